@@ -1,0 +1,40 @@
+using CALMENO.DAL.DBF;
+using CALMENO.DAL.EDMX.Models;
+using System;
+
+namespace CALMENO.BLL
+{
+    public class Escrow_DepositsBLL
+    {
+        DbRoutines _dbEngine;
+        int _ClientID;
+        private string _dataPath = string.Empty;
+
+        public Escrow_DepositsBLL(string dataPath, DbRoutines dbEngine)
+        {
+            _dbEngine = dbEngine;
+            _dataPath = dataPath;
+            _ClientID = HelperBLL.ClientID;
+        }
+
+        /// <summary>
+        /// Returns 0 when SaveToDBF is false, which looks the same as a bank with no deposits.
+        /// </summary>
+        public int GetCount(string BankCode)
+        {
+            try
+            {
+                if (HelperBLL.SaveToDBF == true)
+                    return new DAL.DBF.Escrow_DepositsDAL(_dataPath, _dbEngine).GetCount(BankCode);
+
+
+            }
+            catch (Exception ex)
+            {
+                // Rethrowing with "throw ex" resets the stack trace to this line.
+                throw ex;
+            }
+            return 0;
+        }
+    }
+}

@@ -1,0 +1,5 @@
+''' <summary>
+''' Declares no members and is not used by CcMasterDAL.
+''' </summary>
+Public Class Class1
+End Class

@@ -1,0 +1,10 @@
+namespace CALMENO.DAL.EDMX.Models
+{
+    /// <summary>
+    /// This class is empty.
+    /// </summary>
+    class EDMXExtn
+    {
+
+    }
+}

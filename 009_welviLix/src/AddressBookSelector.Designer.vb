@@ -1,0 +1,243 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class AddressBookSelector
+    Inherits Telerik.WinControls.UI.RadForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Dim TableViewDefinition2 As Telerik.WinControls.UI.TableViewDefinition = New Telerik.WinControls.UI.TableViewDefinition()
+        Me.RadSplitContainer1 = New Telerik.WinControls.UI.RadSplitContainer()
+        Me.SplitPanel1 = New Telerik.WinControls.UI.SplitPanel()
+        Me.CardGroupsListBox = New Telerik.WinControls.UI.RadListControl()
+        Me.SplitPanel2 = New Telerik.WinControls.UI.SplitPanel()
+        Me.CardsGrid = New Telerik.WinControls.UI.RadGridView()
+        Me.RadPanel1 = New Telerik.WinControls.UI.RadPanel()
+        Me.CancelOutButton = New Telerik.WinControls.UI.RadButton()
+        Me.SaveButton = New Telerik.WinControls.UI.RadButton()
+        Me.RadLabel2 = New Telerik.WinControls.UI.RadLabel()
+        Me.RadLabel1 = New Telerik.WinControls.UI.RadLabel()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.IncludeInactivesCheckBox = New System.Windows.Forms.CheckBox()
+        CType(Me.RadSplitContainer1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.RadSplitContainer1.SuspendLayout()
+        CType(Me.SplitPanel1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitPanel1.SuspendLayout()
+        CType(Me.CardGroupsListBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SplitPanel2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitPanel2.SuspendLayout()
+        CType(Me.CardsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CardsGrid.MasterTemplate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RadPanel1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.RadPanel1.SuspendLayout()
+        CType(Me.CancelOutButton, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SaveButton, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RadLabel2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RadLabel1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'RadSplitContainer1
+        '
+        Me.RadSplitContainer1.Controls.Add(Me.SplitPanel1)
+        Me.RadSplitContainer1.Controls.Add(Me.SplitPanel2)
+        Me.RadSplitContainer1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.RadSplitContainer1.Location = New System.Drawing.Point(0, 0)
+        Me.RadSplitContainer1.Name = "RadSplitContainer1"
+        '
+        '
+        '
+        Me.RadSplitContainer1.RootElement.MinSize = New System.Drawing.Size(0, 0)
+        Me.RadSplitContainer1.Size = New System.Drawing.Size(843, 376)
+        Me.RadSplitContainer1.TabIndex = 0
+        Me.RadSplitContainer1.TabStop = False
+        Me.RadSplitContainer1.Text = "RadSplitContainer1"
+        '
+        'SplitPanel1
+        '
+        Me.SplitPanel1.Controls.Add(Me.CardGroupsListBox)
+        Me.SplitPanel1.Location = New System.Drawing.Point(0, 0)
+        Me.SplitPanel1.Name = "SplitPanel1"
+        '
+        '
+        '
+        Me.SplitPanel1.RootElement.MinSize = New System.Drawing.Size(0, 0)
+        Me.SplitPanel1.Size = New System.Drawing.Size(223, 376)
+        Me.SplitPanel1.SizeInfo.AutoSizeScale = New System.Drawing.SizeF(-0.2338843!, 0.0!)
+        Me.SplitPanel1.SizeInfo.SplitterCorrection = New System.Drawing.Size(-141, 0)
+        Me.SplitPanel1.TabIndex = 0
+        Me.SplitPanel1.TabStop = False
+        Me.SplitPanel1.Text = "SplitPanel1"
+        '
+        'CardGroupsListBox
+        '
+        Me.CardGroupsListBox.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CardGroupsListBox.Location = New System.Drawing.Point(0, 0)
+        Me.CardGroupsListBox.Name = "CardGroupsListBox"
+        Me.CardGroupsListBox.Size = New System.Drawing.Size(120, 95)
+        Me.CardGroupsListBox.TabIndex = 0
+        Me.CardGroupsListBox.Text = "RadListControl1"
+        '
+        'SplitPanel2
+        '
+        Me.SplitPanel2.Controls.Add(Me.CardsGrid)
+        Me.SplitPanel2.Location = New System.Drawing.Point(227, 0)
+        Me.SplitPanel2.Name = "SplitPanel2"
+        '
+        '
+        '
+        Me.SplitPanel2.RootElement.MinSize = New System.Drawing.Size(0, 0)
+        Me.SplitPanel2.Size = New System.Drawing.Size(616, 376)
+        Me.SplitPanel2.SizeInfo.AutoSizeScale = New System.Drawing.SizeF(0.2338843!, 0.0!)
+        Me.SplitPanel2.SizeInfo.SplitterCorrection = New System.Drawing.Size(141, 0)
+        Me.SplitPanel2.TabIndex = 1
+        Me.SplitPanel2.TabStop = False
+        Me.SplitPanel2.Text = "SplitPanel2"
+        '
+        'CardsGrid
+        '
+        Me.CardsGrid.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CardsGrid.Location = New System.Drawing.Point(0, 0)
+        '
+        'CardsGrid.MasterTemplate
+        '
+        Me.CardsGrid.MasterTemplate.AllowAddNewRow = False
+        Me.CardsGrid.MasterTemplate.ViewDefinition = TableViewDefinition2
+        Me.CardsGrid.Name = "CardsGrid"
+        Me.CardsGrid.ReadOnly = True
+        Me.CardsGrid.Size = New System.Drawing.Size(240, 150)
+        Me.CardsGrid.TabIndex = 0
+        Me.CardsGrid.Text = "RadGridView1"
+        '
+        'RadPanel1
+        '
+        Me.RadPanel1.Controls.Add(Me.CancelOutButton)
+        Me.RadPanel1.Controls.Add(Me.SaveButton)
+        Me.RadPanel1.Controls.Add(Me.RadLabel2)
+        Me.RadPanel1.Controls.Add(Me.RadLabel1)
+        Me.RadPanel1.Controls.Add(Me.TextBox1)
+        Me.RadPanel1.Controls.Add(Me.IncludeInactivesCheckBox)
+        Me.RadPanel1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.RadPanel1.Location = New System.Drawing.Point(0, 376)
+        Me.RadPanel1.Name = "RadPanel1"
+        Me.RadPanel1.Size = New System.Drawing.Size(843, 74)
+        Me.RadPanel1.TabIndex = 1
+        '
+        'CancelOutButton
+        '
+        Me.CancelOutButton.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CancelOutButton.Location = New System.Drawing.Point(608, 8)
+        Me.CancelOutButton.Name = "CancelOutButton"
+        Me.CancelOutButton.Size = New System.Drawing.Size(113, 34)
+        Me.CancelOutButton.TabIndex = 22
+        Me.CancelOutButton.Text = "Cancel"
+        '
+        'SaveButton
+        '
+        Me.SaveButton.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SaveButton.Location = New System.Drawing.Point(727, 8)
+        Me.SaveButton.Name = "SaveButton"
+        Me.SaveButton.Size = New System.Drawing.Size(113, 34)
+        Me.SaveButton.TabIndex = 21
+        Me.SaveButton.Text = "Save"
+        '
+        'RadLabel2
+        '
+        Me.RadLabel2.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RadLabel2.Location = New System.Drawing.Point(218, 8)
+        Me.RadLabel2.Name = "RadLabel2"
+        Me.RadLabel2.Size = New System.Drawing.Size(83, 21)
+        Me.RadLabel2.TabIndex = 3
+        Me.RadLabel2.Text = "Quick Name:"
+        '
+        'RadLabel1
+        '
+        Me.RadLabel1.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RadLabel1.Location = New System.Drawing.Point(429, 6)
+        Me.RadLabel1.Name = "RadLabel1"
+        Me.RadLabel1.Size = New System.Drawing.Size(68, 21)
+        Me.RadLabel1.TabIndex = 2
+        Me.RadLabel1.Text = "RadLabel1"
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox1.Location = New System.Drawing.Point(303, 5)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(120, 25)
+        Me.TextBox1.TabIndex = 1
+        '
+        'IncludeInactivesCheckBox
+        '
+        Me.IncludeInactivesCheckBox.AutoSize = True
+        Me.IncludeInactivesCheckBox.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.IncludeInactivesCheckBox.Location = New System.Drawing.Point(3, 8)
+        Me.IncludeInactivesCheckBox.Name = "IncludeInactivesCheckBox"
+        Me.IncludeInactivesCheckBox.Size = New System.Drawing.Size(121, 21)
+        Me.IncludeInactivesCheckBox.TabIndex = 0
+        Me.IncludeInactivesCheckBox.Text = "Include Inactives"
+        Me.IncludeInactivesCheckBox.UseVisualStyleBackColor = True
+        '
+        'AddressBookSelector
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(843, 450)
+        Me.Controls.Add(Me.RadSplitContainer1)
+        Me.Controls.Add(Me.RadPanel1)
+        Me.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.Name = "AddressBookSelector"
+        Me.RootElement.ApplyShapeToControl = True
+        Me.ShowIcon = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "AddressBookSelector"
+        CType(Me.RadSplitContainer1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.RadSplitContainer1.ResumeLayout(False)
+        CType(Me.SplitPanel1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitPanel1.ResumeLayout(False)
+        CType(Me.CardGroupsListBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SplitPanel2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitPanel2.ResumeLayout(False)
+        CType(Me.CardsGrid.MasterTemplate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CardsGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RadPanel1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.RadPanel1.ResumeLayout(False)
+        Me.RadPanel1.PerformLayout()
+        CType(Me.CancelOutButton, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SaveButton, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RadLabel2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RadLabel1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents RadSplitContainer1 As Telerik.WinControls.UI.RadSplitContainer
+    Friend WithEvents SplitPanel1 As Telerik.WinControls.UI.SplitPanel
+    Friend WithEvents SplitPanel2 As Telerik.WinControls.UI.SplitPanel
+    Friend WithEvents RadPanel1 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents CardsGrid As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents CardGroupsListBox As Telerik.WinControls.UI.RadListControl
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents IncludeInactivesCheckBox As CheckBox
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents CancelOutButton As Telerik.WinControls.UI.RadButton
+    Friend WithEvents SaveButton As Telerik.WinControls.UI.RadButton
+End Class

@@ -1,0 +1,56 @@
+Partial Class FileNumberInfo
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents CommandBarRowElement2 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents CommandBarStripElement2 As Telerik.WinControls.UI.CommandBarStripElement
+    Friend WithEvents uxNewEmails As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator8 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxOpenEmail As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator9 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxDeleteEmail As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator10 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents xRefreshEmails As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator12 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxEmailCount As Telerik.WinControls.UI.CommandBarLabel
+    Friend WithEvents CommandBarSeparator5 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents CommandBarLabel1 As Telerik.WinControls.UI.CommandBarLabel
+    Friend WithEvents uxDocumentSearch As Telerik.WinControls.UI.CommandBarTextBox
+    Friend WithEvents CommandBarSeparator6 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents CommandBarLabel2 As Telerik.WinControls.UI.CommandBarLabel
+    Friend WithEvents uxEmailSearch As Telerik.WinControls.UI.CommandBarTextBox
+    Friend WithEvents CommandBarSeparator7 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxAddNotes As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator11 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxFileInformationPageViewPage As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents uxPropertyLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadScrollablePanel1 As Telerik.WinControls.UI.RadScrollablePanel
+    Friend WithEvents RadLayoutControl1 As Telerik.WinControls.UI.RadLayoutControl
+    Friend WithEvents RadScrollablePanel2 As Telerik.WinControls.UI.RadScrollablePanel
+    Friend WithEvents LayoutControlSeparatorItem1 As Telerik.WinControls.UI.LayoutControlSeparatorItem
+    Friend WithEvents LayoutControlItem1 As Telerik.WinControls.UI.LayoutControlItem
+    Friend WithEvents LayoutControlItem2 As Telerik.WinControls.UI.LayoutControlItem
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox3 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadGroupBox2 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadGroupBox1 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel6 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel7 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox4 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel8 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxNotificationsPageViewPage As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents rcFileNotifications As Telerik.WinControls.UI.RadChat
+    Friend WithEvents uxNotesPage As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents uxNotesGrid As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents txtNotes As TXTextControl.TextControl
+    Friend WithEvents FileNotes As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents uxGatewayCommandBar As Telerik.WinControls.UI.RadCommandBar
+    Friend WithEvents CommandBarRowElement3 As Telerik.WinControls.UI.CommandBarRowElement
+    Friend WithEvents CommandBarStripElement3 As Telerik.WinControls.UI.CommandBarStripElement
+    Friend WithEvents uxGatewayButton As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator15 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxTitleSearchButton As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator16 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxCplJacketsButton As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator17 As Telerik.WinControls.UI.CommandBarSeparator
+End Class

@@ -1,0 +1,4 @@
+Partial Class AmTrustCplJackets
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class CplJackets
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

@@ -1,0 +1,11 @@
+Imports System.Runtime.Serialization
+<DataContract()> _
+Public Class CriticalItems
+    <DataMember()> Public Property nameType As Integer = 0
+    <DataMember()> Public Property name As String = String.Empty
+    ''' <summary>
+    ''' Starts as Nothing; check before reading its members.
+    ''' </summary>
+    <DataMember()> Public Property address As Address1 = Nothing
+    <DataMember()> Public Property notes As String = String.Empty
+End Class

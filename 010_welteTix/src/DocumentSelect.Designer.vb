@@ -1,0 +1,167 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class DocumentSelect
+    Inherits Telerik.WinControls.UI.RadForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim GridViewCheckBoxColumn1 As Telerik.WinControls.UI.GridViewCheckBoxColumn = New Telerik.WinControls.UI.GridViewCheckBoxColumn()
+        Dim GridViewTextBoxColumn1 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim GridViewCommandColumn1 As Telerik.WinControls.UI.GridViewCommandColumn = New Telerik.WinControls.UI.GridViewCommandColumn()
+        Dim GridViewTextBoxColumn2 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim GridViewTextBoxColumn3 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim GridViewTextBoxColumn4 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim GridViewTextBoxColumn5 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim TableViewDefinition1 As Telerik.WinControls.UI.TableViewDefinition = New Telerik.WinControls.UI.TableViewDefinition()
+        Me.uxDownload = New Telerik.WinControls.UI.RadButton()
+        Me.uxUnselectAll = New Telerik.WinControls.UI.RadButton()
+        Me.uxSelectAll = New Telerik.WinControls.UI.RadButton()
+        Me.uxTitleSearchDocumentsGridView = New Telerik.WinControls.UI.RadGridView()
+        Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
+        CType(Me.uxDownload, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.uxUnselectAll, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.uxSelectAll, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.uxTitleSearchDocumentsGridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.uxTitleSearchDocumentsGridView.MasterTemplate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'uxDownload
+        '
+        Me.uxDownload.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.uxDownload.Location = New System.Drawing.Point(416, 289)
+        Me.uxDownload.Name = "uxDownload"
+        Me.uxDownload.Size = New System.Drawing.Size(110, 24)
+        Me.uxDownload.TabIndex = 5
+        Me.uxDownload.Text = "Download"
+        '
+        'uxUnselectAll
+        '
+        Me.uxUnselectAll.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.uxUnselectAll.Location = New System.Drawing.Point(121, 289)
+        Me.uxUnselectAll.Name = "uxUnselectAll"
+        Me.uxUnselectAll.Size = New System.Drawing.Size(110, 24)
+        Me.uxUnselectAll.TabIndex = 7
+        Me.uxUnselectAll.TabStop = False
+        Me.uxUnselectAll.Text = "Unselect All"
+        '
+        'uxSelectAll
+        '
+        Me.uxSelectAll.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.uxSelectAll.Location = New System.Drawing.Point(5, 289)
+        Me.uxSelectAll.Name = "uxSelectAll"
+        Me.uxSelectAll.Size = New System.Drawing.Size(110, 24)
+        Me.uxSelectAll.TabIndex = 6
+        Me.uxSelectAll.TabStop = False
+        Me.uxSelectAll.Text = "Select All"
+        '
+        'uxTitleSearchDocumentsGridView
+        '
+        Me.uxTitleSearchDocumentsGridView.AutoSizeRows = True
+        Me.uxTitleSearchDocumentsGridView.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.uxTitleSearchDocumentsGridView.Location = New System.Drawing.Point(4, 7)
+        '
+        '
+        '
+        Me.uxTitleSearchDocumentsGridView.MasterTemplate.AllowAddNewRow = False
+        Me.uxTitleSearchDocumentsGridView.MasterTemplate.AllowColumnChooser = False
+        Me.uxTitleSearchDocumentsGridView.MasterTemplate.AllowColumnReorder = False
+        Me.uxTitleSearchDocumentsGridView.MasterTemplate.AllowDeleteRow = False
+        Me.uxTitleSearchDocumentsGridView.MasterTemplate.AllowDragToGroup = False
+        Me.uxTitleSearchDocumentsGridView.MasterTemplate.AutoGenerateColumns = False
+        GridViewCheckBoxColumn1.HeaderText = ""
+        GridViewCheckBoxColumn1.Name = "Select"
+        GridViewCheckBoxColumn1.Width = 20
+        GridViewTextBoxColumn1.FieldName = "DocumentName"
+        GridViewTextBoxColumn1.HeaderText = "Document Name"
+        GridViewTextBoxColumn1.MinWidth = 110
+        GridViewTextBoxColumn1.Name = "DocumentName"
+        GridViewTextBoxColumn1.ReadOnly = True
+        GridViewTextBoxColumn1.Width = 110
+        GridViewCommandColumn1.HeaderText = ""
+        GridViewCommandColumn1.Image = My.Resources.Resources.DownloadIcon32
+        GridViewCommandColumn1.Name = "View"
+        GridViewCommandColumn1.TextAlignment = System.Drawing.ContentAlignment.MiddleCenter
+        GridViewCommandColumn1.Width = 40
+        GridViewTextBoxColumn2.FieldName = "docBytes"
+        GridViewTextBoxColumn2.HeaderText = "docBytes"
+        GridViewTextBoxColumn2.IsVisible = False
+        GridViewTextBoxColumn2.Name = "docBytes"
+        GridViewTextBoxColumn2.ReadOnly = True
+        GridViewTextBoxColumn3.FieldName = "documentid"
+        GridViewTextBoxColumn3.HeaderText = "documentid"
+        GridViewTextBoxColumn3.IsVisible = False
+        GridViewTextBoxColumn3.Name = "documentid"
+        GridViewTextBoxColumn4.FieldName = "ccmasterid"
+        GridViewTextBoxColumn4.HeaderText = "ccmasterid"
+        GridViewTextBoxColumn4.IsVisible = False
+        GridViewTextBoxColumn4.Name = "ccmasterid"
+        GridViewTextBoxColumn5.FieldName = "clientid"
+        GridViewTextBoxColumn5.HeaderText = "clientid"
+        GridViewTextBoxColumn5.IsVisible = False
+        GridViewTextBoxColumn5.Name = "clientid"
+        Me.uxTitleSearchDocumentsGridView.MasterTemplate.Columns.AddRange(New Telerik.WinControls.UI.GridViewDataColumn() {GridViewCheckBoxColumn1, GridViewTextBoxColumn1, GridViewCommandColumn1, GridViewTextBoxColumn2, GridViewTextBoxColumn3, GridViewTextBoxColumn4, GridViewTextBoxColumn5})
+        Me.uxTitleSearchDocumentsGridView.MasterTemplate.ShowRowHeaderColumn = False
+        Me.uxTitleSearchDocumentsGridView.MasterTemplate.ViewDefinition = TableViewDefinition1
+        Me.uxTitleSearchDocumentsGridView.Name = "uxTitleSearchDocumentsGridView"
+        Me.uxTitleSearchDocumentsGridView.ShowGroupPanel = False
+        Me.uxTitleSearchDocumentsGridView.ShowGroupPanelScrollbars = False
+        Me.uxTitleSearchDocumentsGridView.Size = New System.Drawing.Size(522, 276)
+        Me.uxTitleSearchDocumentsGridView.TabIndex = 4
+        Me.uxTitleSearchDocumentsGridView.Text = "View Documents"
+        '
+        'ImageList1
+        '
+        Me.ImageList1.ColorDepth = System.Windows.Forms.ColorDepth.Depth8Bit
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'DocumentSelect
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(531, 322)
+        Me.Controls.Add(Me.uxDownload)
+        Me.Controls.Add(Me.uxUnselectAll)
+        Me.Controls.Add(Me.uxSelectAll)
+        Me.Controls.Add(Me.uxTitleSearchDocumentsGridView)
+        Me.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.Name = "DocumentSelect"
+        Me.RootElement.ApplyShapeToControl = True
+        Me.ShowIcon = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Select Documents"
+        CType(Me.uxDownload, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.uxUnselectAll, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.uxSelectAll, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.uxTitleSearchDocumentsGridView.MasterTemplate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.uxTitleSearchDocumentsGridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents uxDownload As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxUnselectAll As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxSelectAll As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxTitleSearchDocumentsGridView As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents ImageList1 As ImageList
+End Class

@@ -1,0 +1,53 @@
+Partial Class EmailConfiguration
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents uxSmtpServerTextBox As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSmtpPortTextBox As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxFriendlyNameTextBox As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel3 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxEmailPersonalTextBox As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel4 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox1 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel6 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxAuthenticationUserPersonalTextBox As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxEmailCompanyTextBox As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel7 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxTestButton As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxSaveButton As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxAutoBccCheckBox As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents uxReturnReceiptCheckBox As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents txt1 As TXTextControl.TextControl
+    Private WithEvents CommandBar As Telerik.WinControls.UI.RadCommandBar
+    Private WithEvents FormattingRow As Telerik.WinControls.UI.CommandBarRowElement
+    Private WithEvents CommandBarStripElement2 As Telerik.WinControls.UI.CommandBarStripElement
+    Private WithEvents FontNameDropDown As Telerik.WinControls.UI.CommandBarDropDownList
+    Private WithEvents FontSizeDropDown As Telerik.WinControls.UI.CommandBarDropDownList
+    Private WithEvents FontLargerButton As Telerik.WinControls.UI.CommandBarButton
+    Private WithEvents CommandBarSeparator17 As Telerik.WinControls.UI.CommandBarSeparator
+    Private WithEvents BoldToggleButton As Telerik.WinControls.UI.CommandBarToggleButton
+    Private WithEvents ItalicToggleButton As Telerik.WinControls.UI.CommandBarToggleButton
+    Private WithEvents UnderlineToggleButton As Telerik.WinControls.UI.CommandBarToggleButton
+    Private WithEvents StrikeThruToggleButton As Telerik.WinControls.UI.CommandBarToggleButton
+    Private WithEvents CommandBarSeparator19 As Telerik.WinControls.UI.CommandBarSeparator
+    Private WithEvents AlignLeftToggleButton As Telerik.WinControls.UI.CommandBarToggleButton
+    Private WithEvents AlignCenterToggleButton As Telerik.WinControls.UI.CommandBarToggleButton
+    Private WithEvents AlignRightToggleButton As Telerik.WinControls.UI.CommandBarToggleButton
+    Private WithEvents AlignJustifyToggleButton As Telerik.WinControls.UI.CommandBarToggleButton
+    Private WithEvents FontColorDialogButton As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator1 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents RadGroupBox2 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxAuthenticationCompanyCheckBox As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents uxAuthenticationUserCompanyTextBox As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel9 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel8 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxEncryptionDropDown As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel10 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents FontBackColorDialogButton As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents CommandBarSeparator2 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents CommandBarSeparator3 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents FontSmallerButton As Telerik.WinControls.UI.CommandBarButton
+    Friend WithEvents ImageButton As Telerik.WinControls.UI.CommandBarButton
+End Class

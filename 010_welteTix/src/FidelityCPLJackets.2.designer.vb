@@ -1,0 +1,55 @@
+Partial Class FidelityCPLJackets
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents uxJacketsRadioButton As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxCplRadioButton As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents RadStatusStrip1 As Telerik.WinControls.UI.RadStatusStrip
+    Friend WithEvents uxUserLabel As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxUser As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents CommandBarSeparator1 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents s As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxDocsInCloud As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxPartnerLoginSep As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxPartnerLoginLabel As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxPartnerLogin As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents RadLabelElement1 As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxControlPanel As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents RadGroupBox7 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxOrdersGridView As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents RadGroupBox4 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxDocumentsGridView As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents uxDocsWaitingBar As Telerik.WinControls.UI.RadWaitingBar
+    Friend WithEvents DotsRingWaitingBarIndicatorElement2 As Telerik.WinControls.UI.DotsRingWaitingBarIndicatorElement
+    Friend WithEvents rgJacket As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents btnOwnerJacket As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadLabel4 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxJacketNamefordocument As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents uxJacketAgent As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents uxPropertyType As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel6 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents rgCPL As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents btnGetCPL As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxCPLTypes As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents uxAgent As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel3 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents ckUseCPLAddress As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents uxNameforDocument As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents uxCPLAddress As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxAgentsWaitingBar As Telerik.WinControls.UI.RadWaitingBar
+    Friend WithEvents DotsRingWaitingBarIndicatorElement3 As Telerik.WinControls.UI.DotsRingWaitingBarIndicatorElement
+    Friend WithEvents btnLenderJacket As Telerik.WinControls.UI.RadButton
+    Friend WithEvents popupVoid As Telerik.WinControls.UI.RadPopupContainer
+    Friend WithEvents RadGroupBox1 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents btnCancelVoid As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnVoid As Telerik.WinControls.UI.RadButton
+    Friend WithEvents txtVoidReason As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel7 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents rgOldRepublicCPL As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxOPGetCPL As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadLabel8 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxORBranch As Telerik.WinControls.UI.RadDropDownList
+End Class

@@ -1,0 +1,4 @@
+Partial Class FileNumberInfo
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

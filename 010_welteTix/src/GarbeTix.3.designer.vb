@@ -1,0 +1,4 @@
+Partial Class GarbeTix
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

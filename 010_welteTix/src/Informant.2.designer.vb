@@ -1,0 +1,4 @@
+Partial Class Informant
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

@@ -1,0 +1,5 @@
+Partial Class Informant
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Private WithEvents _textControl As TXTextControl.TextControl
+End Class

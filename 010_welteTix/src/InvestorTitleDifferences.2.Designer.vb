@@ -1,0 +1,4 @@
+Partial Class InvestorTitleDifferences
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class JALROVIOCplJackets
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents uxCplRadioButton As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxJacketsRadioButton As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxLetterType As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox4 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxDocumentsGridView As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents uxOrdersGroupBox As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxOrdersGridView As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents RadStatusStrip1 As Telerik.WinControls.UI.RadStatusStrip
+    Friend WithEvents uxUserLabel As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxUser As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents CommandBarSeparator1 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents s As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxDocsInCloud As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxPartnerLoginSep As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxPartnerLoginLabel As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxPartnerLogin As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents RadLabelElement1 As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents lblClosingDate As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxClosingDate As Telerik.WinControls.UI.RadDateTimePicker
+    Friend WithEvents rgCPLAddtlParties As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents lblCPL2ndParty As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents btnSelectApprovedAttorney As Telerik.WinControls.UI.RadButton
+    Friend WithEvents lblApprovedAttorneyText As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel11 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxClosingAttorney As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents lblClosingAtty As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel4 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents btn2ndParty As Telerik.WinControls.UI.RadButton
+    Friend WithEvents rgSignatories As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxSignatories As Telerik.WinControls.UI.RadCheckedListBox
+    Friend WithEvents RadGroupBox1 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxCoveredParties As Telerik.WinControls.UI.RadCheckedListBox
+    Friend WithEvents ckMissouriCPL As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents btnGetCPL As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnCredentials As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxDocsWaitingBar As Telerik.WinControls.UI.RadWaitingBar
+    Friend WithEvents DotsRingWaitingBarIndicatorElement2 As Telerik.WinControls.UI.DotsRingWaitingBarIndicatorElement
+    Friend WithEvents uxOrdersWaitingBar As Telerik.WinControls.UI.RadWaitingBar
+    Friend WithEvents DotsRingWaitingBarIndicatorElement1 As Telerik.WinControls.UI.DotsRingWaitingBarIndicatorElement
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btnClearSecondParty As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnClearAttorney As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadLabel15 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxJacketTypes As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel14 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox5 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel8 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxUnderwriter As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents uxOffice As Telerik.WinControls.UI.RadDropDownList
+End Class

@@ -1,0 +1,51 @@
+Partial Class JALROVIOCplJackets
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents uxJacketSignatory As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel13 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxInitializeWaitingBar As Telerik.WinControls.UI.RadWaitingBar
+    Friend WithEvents DotsRingWaitingBarIndicatorElement3 As Telerik.WinControls.UI.DotsRingWaitingBarIndicatorElement
+    Friend WithEvents RadLabel16 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxAddtlInfo As System.Windows.Forms.WebBrowser
+    Friend WithEvents btnGetJacket As Telerik.WinControls.UI.RadButton
+    Friend WithEvents pnlJacket As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents pnlJacketInfo As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents pnlCPL As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnCredsCPL As Telerik.WinControls.UI.RadButton
+    Friend WithEvents wbEndorsements As System.Windows.Forms.WebBrowser
+    Friend WithEvents popupVoid As Telerik.WinControls.UI.RadPopupContainer
+    Friend WithEvents RadGroupBox3 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents btnCancelVoid As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnVoid As Telerik.WinControls.UI.RadButton
+    Friend WithEvents txtVoidReason As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel17 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents btnRemit As Telerik.WinControls.UI.RadButton
+    Friend WithEvents txtCPLAddress As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents ckUseCPLAddress As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents txtVestedBorrowers As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents ckUseVestedBorrower As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents RadLabel3 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtLoanNum As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxLenderParty As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLenders As Telerik.WinControls.UI.RadButton
+    Friend WithEvents clSavetoAgentNet As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents pnlCPLLender As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents RadLabel6 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents UxFirm As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents uxUWR As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents pnlUWR As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents uxCreateRequest As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadLabel7 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtRequestName As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxTotalLiability As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents RadLabel9 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxClosingdateUWR As Telerik.WinControls.UI.RadDateTimePicker
+    Friend WithEvents RadLabel10 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents uxUWRWaitingbar As Telerik.WinControls.UI.RadWaitingBar
+    Friend WithEvents DotsRingWaitingBarIndicatorElement4 As Telerik.WinControls.UI.DotsRingWaitingBarIndicatorElement
+    Friend WithEvents btnViewRequest As Telerik.WinControls.UI.RadButton
+End Class

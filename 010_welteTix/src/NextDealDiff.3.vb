@@ -1,0 +1,4 @@
+Partial Public Class NextDealDiff
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class OrderExpress
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents uxBuyerZip As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel19 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel20 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBuyerState As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxBuyerCity As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel21 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBuyerLast As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxLastNameBLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBuyerMiddle As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxBuyers As Telerik.WinControls.UI.RadListControl
+    Friend WithEvents uxBuyerFirst As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxFirstNameBLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox2 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel10 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSellerSsn As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxSellerFullName As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxFullNameSLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel15 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSellerLast As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxSellerEmail As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel6 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSellerPhone As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxSellerStreet As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel11 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSellerZip As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel12 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel13 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSellerState As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxSellerCity As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel14 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLastNameSLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSellerMiddle As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxMiddleNameSLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSellers As Telerik.WinControls.UI.RadListControl
+    Friend WithEvents uxSellerFirst As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxFirstNameSLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxListingAgent As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel23 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSellingAgent As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel24 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLenderContact As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel35 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxViewFees As Telerik.WinControls.UI.RadPopupEditor
+    Friend WithEvents popupFees As Telerik.WinControls.UI.RadPopupContainer
+    Friend WithEvents uxFeesGrid As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents lblExistingProperty As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents lblMultipleProperties As Telerik.WinControls.UI.RadLabel
+End Class

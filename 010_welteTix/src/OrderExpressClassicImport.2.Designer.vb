@@ -1,0 +1,77 @@
+Partial Class OrderExpressClassicImport
+    Inherits Telerik.WinControls.UI.RadForm
+    Friend WithEvents RadGroupBox5 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxLenderContact As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel35 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSellingAgent As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel24 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxListingAgent As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel23 As Telerik.WinControls.UI.RadLabel
+
+    Friend WithEvents uxSellingBroker As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel31 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxListingBroker As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel30 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLenderName As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel34 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox1 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel32 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxParcelID As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxShortLegal As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxPropertyStreet As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxPropertyZip As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel4 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxPropertyState As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxPropertyCity As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel3 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox4 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel22 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLoanNumber As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel8 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLoanType As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel33 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSalesPrice As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel28 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxAgentFileNo As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxLoanAmount As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel27 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxRefinance As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents RadLabel26 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxOrderType As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel25 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxClosingDate As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadGroupBox3 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel9 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBuyerSsn As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxBuyerFullName As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxMiddleNameBLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxFullNameBLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel16 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBuyerEmail As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel17 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBuyerPhone As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxBuyerStreet As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel18 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBuyerZip As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel19 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel20 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBuyerState As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxBuyerCity As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel21 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBuyerLast As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxLastNameBLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBuyerMiddle As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxBuyers As Telerik.WinControls.UI.RadListControl
+
+    Friend WithEvents uxBuyerFirst As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxFirstNameBLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox2 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel10 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSellerSsn As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxSellerFullName As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxFullNameSLabel As Telerik.WinControls.UI.RadLabel
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class PartnerEmailForm
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

@@ -1,0 +1,28 @@
+Namespace QuataNor
+''' <summary>
+''' All properties are Strings that stay Nothing until assigned; no member checks format, so blank,
+''' missing or malformed values pass through unchanged.
+''' </summary>
+<Serializable()>
+Public Class AgentListing
+    Public Property ID As String
+    Public Property Contact As String
+    Public Property ContactTitle As String
+    Public Property Description As String
+    Public Property EmailAddress As String
+    Public Property EmailAddress2 As String
+    Public Property Address As String
+    Public Property Address2 As String
+    Public Property City As String
+    Public Property State As String
+    Public Property Zip As String
+    Public Property Mobile As String
+    Public Property Phone As String
+    Public Property NMLSID As String
+    Public Property STLicenseID As String
+    Public Property ContactNMLSID As String
+    Public Property ContactSTLicenseID As String
+    Public Property InsuredClause As String
+    Public Property AlphaID As String
+End Class
+End Namespace

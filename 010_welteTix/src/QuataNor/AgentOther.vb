@@ -1,0 +1,28 @@
+Namespace QuataNor
+''' <summary>
+''' Has the same member list as the other party classes but is a separate type, so a field added
+''' here is not added to them.
+''' </summary>
+<Serializable()>
+Public Class AgentOther
+    Public Property ID As String
+    Public Property Contact As String
+    Public Property ContactTitle As String
+    Public Property Description As String
+    Public Property EmailAddress As String
+    Public Property EmailAddress2 As String
+    Public Property Address As String
+    Public Property Address2 As String
+    Public Property City As String
+    Public Property State As String
+    Public Property Zip As String
+    Public Property Mobile As String
+    Public Property Phone As String
+    Public Property NMLSID As String
+    Public Property STLicenseID As String
+    Public Property ContactNMLSID As String
+    Public Property ContactSTLicenseID As String
+    Public Property InsuredClause As String
+    Public Property AlphaID As String
+End Class
+End Namespace

@@ -1,0 +1,185 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class RedVisionDifferences
+    Inherits Telerik.WinControls.UI.RadForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        components = New System.ComponentModel.Container()
+        Dim GridViewCheckBoxColumn1 As Telerik.WinControls.UI.GridViewCheckBoxColumn = New Telerik.WinControls.UI.GridViewCheckBoxColumn()
+        Dim GridViewTextBoxColumn1 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim GridViewTextBoxColumn2 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim GridViewTextBoxColumn3 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim GridViewTextBoxColumn4 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim TableViewDefinition1 As Telerik.WinControls.UI.TableViewDefinition = New Telerik.WinControls.UI.TableViewDefinition()
+        Me.uxUnselectAll = New Telerik.WinControls.UI.RadButton()
+        Me.uxSelectAll = New Telerik.WinControls.UI.RadButton()
+        Me.uxCancel = New Telerik.WinControls.UI.RadButton()
+        Me.uxAcceptChanges = New Telerik.WinControls.UI.RadButton()
+        Me.uxLienSearchDocumentsGridView = New Telerik.WinControls.UI.RadGridView()
+        Me._textControl = New TXTextControl.TextControl()
+        CType(Me.uxUnselectAll, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.uxSelectAll, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.uxCancel, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.uxAcceptChanges, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.uxLienSearchDocumentsGridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.uxLienSearchDocumentsGridView.MasterTemplate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'uxUnselectAll
+        '
+        Me.uxUnselectAll.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.uxUnselectAll.Location = New System.Drawing.Point(128, 267)
+        Me.uxUnselectAll.Name = "uxUnselectAll"
+        Me.uxUnselectAll.Size = New System.Drawing.Size(110, 24)
+        Me.uxUnselectAll.TabIndex = 4
+        Me.uxUnselectAll.TabStop = False
+        Me.uxUnselectAll.Text = "Unselect All"
+        '
+        'uxSelectAll
+        '
+        Me.uxSelectAll.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.uxSelectAll.Location = New System.Drawing.Point(12, 267)
+        Me.uxSelectAll.Name = "uxSelectAll"
+        Me.uxSelectAll.Size = New System.Drawing.Size(110, 24)
+        Me.uxSelectAll.TabIndex = 3
+        Me.uxSelectAll.TabStop = False
+        Me.uxSelectAll.Text = "Select All"
+        '
+        'uxCancel
+        '
+        Me.uxCancel.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.uxCancel.Location = New System.Drawing.Point(653, 267)
+        Me.uxCancel.Name = "uxCancel"
+        Me.uxCancel.Size = New System.Drawing.Size(110, 24)
+        Me.uxCancel.TabIndex = 2
+        Me.uxCancel.Text = "Cancel"
+        '
+        'uxAcceptChanges
+        '
+        Me.uxAcceptChanges.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.uxAcceptChanges.Location = New System.Drawing.Point(537, 267)
+        Me.uxAcceptChanges.Name = "uxAcceptChanges"
+        Me.uxAcceptChanges.Size = New System.Drawing.Size(110, 24)
+        Me.uxAcceptChanges.TabIndex = 1
+        Me.uxAcceptChanges.Text = "Accept Changes"
+        '
+        'uxLienSearchDocumentsGridView
+        '
+        Me.uxLienSearchDocumentsGridView.AutoSizeRows = True
+        Me.uxLienSearchDocumentsGridView.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.uxLienSearchDocumentsGridView.Location = New System.Drawing.Point(10, 10)
+        Me.uxLienSearchDocumentsGridView.Margin = New System.Windows.Forms.Padding(1)
+        '
+        '
+        '
+        Me.uxLienSearchDocumentsGridView.MasterTemplate.AllowAddNewRow = False
+        Me.uxLienSearchDocumentsGridView.MasterTemplate.AllowColumnChooser = False
+        Me.uxLienSearchDocumentsGridView.MasterTemplate.AllowColumnReorder = False
+        Me.uxLienSearchDocumentsGridView.MasterTemplate.AllowDeleteRow = False
+        Me.uxLienSearchDocumentsGridView.MasterTemplate.AllowDragToGroup = False
+        Me.uxLienSearchDocumentsGridView.MasterTemplate.AutoGenerateColumns = False
+        GridViewCheckBoxColumn1.HeaderText = ""
+        GridViewCheckBoxColumn1.Name = "Selected"
+        GridViewCheckBoxColumn1.Width = 25
+        GridViewTextBoxColumn1.FieldName = "Description"
+        GridViewTextBoxColumn1.HeaderText = "Description"
+        GridViewTextBoxColumn1.MinWidth = 100
+        GridViewTextBoxColumn1.Name = "Description"
+        GridViewTextBoxColumn1.ReadOnly = True
+        GridViewTextBoxColumn1.Width = 100
+        GridViewTextBoxColumn2.FieldName = "CurrentValue"
+        GridViewTextBoxColumn2.HeaderText = "Current Value"
+        GridViewTextBoxColumn2.MinWidth = 100
+        GridViewTextBoxColumn2.Name = "Current"
+        GridViewTextBoxColumn2.ReadOnly = True
+        GridViewTextBoxColumn2.Width = 100
+        GridViewTextBoxColumn3.FieldName = "NewValue"
+        GridViewTextBoxColumn3.HeaderText = "New Value"
+        GridViewTextBoxColumn3.MinWidth = 100
+        GridViewTextBoxColumn3.Name = "New"
+        GridViewTextBoxColumn3.ReadOnly = True
+        GridViewTextBoxColumn3.Width = 100
+        GridViewTextBoxColumn4.FieldName = "Code"
+        GridViewTextBoxColumn4.HeaderText = "Code"
+        GridViewTextBoxColumn4.IsVisible = False
+        GridViewTextBoxColumn4.Name = "Code"
+        GridViewTextBoxColumn4.ReadOnly = True
+        Me.uxLienSearchDocumentsGridView.MasterTemplate.Columns.AddRange(New Telerik.WinControls.UI.GridViewDataColumn() {GridViewCheckBoxColumn1, GridViewTextBoxColumn1, GridViewTextBoxColumn2, GridViewTextBoxColumn3, GridViewTextBoxColumn4})
+        Me.uxLienSearchDocumentsGridView.MasterTemplate.ShowRowHeaderColumn = False
+        Me.uxLienSearchDocumentsGridView.MasterTemplate.ViewDefinition = TableViewDefinition1
+        Me.uxLienSearchDocumentsGridView.Name = "uxLienSearchDocumentsGridView"
+        Me.uxLienSearchDocumentsGridView.ShowGroupPanel = False
+        Me.uxLienSearchDocumentsGridView.ShowGroupPanelScrollbars = False
+        Me.uxLienSearchDocumentsGridView.Size = New System.Drawing.Size(753, 241)
+        Me.uxLienSearchDocumentsGridView.TabIndex = 0
+        Me.uxLienSearchDocumentsGridView.Text = "RadGridView1"
+        '
+        '_textControl
+        '
+        Me._textControl.AllowDrag = True
+        Me._textControl.AllowDrop = True
+        Me._textControl.DocumentTargetMarkers = True
+        Me._textControl.Font = New System.Drawing.Font("Arial", 12.0!)
+        Me._textControl.Location = New System.Drawing.Point(1065, 400)
+        Me._textControl.Name = "_textControl"
+        Me._textControl.PageMargins.Bottom = 79.03
+        Me._textControl.PageMargins.Left = 79.03
+        Me._textControl.PageMargins.Right = 79.03
+        Me._textControl.PageMargins.Top = 79.03
+        Me._textControl.Size = New System.Drawing.Size(105, 83)
+        Me._textControl.TabIndex = 49
+        '
+        'RedVisionDifferences
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(773, 299)
+        Me.Controls.Add(Me._textControl)
+        Me.Controls.Add(Me.uxUnselectAll)
+        Me.Controls.Add(Me.uxSelectAll)
+        Me.Controls.Add(Me.uxCancel)
+        Me.Controls.Add(Me.uxAcceptChanges)
+        Me.Controls.Add(Me.uxLienSearchDocumentsGridView)
+        Me.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.Name = "RedVisionDifferences"
+        Me.RootElement.ApplyShapeToControl = True
+        Me.ShowIcon = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Accept Changes (RedVision)"
+        CType(Me.uxUnselectAll, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.uxSelectAll, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.uxCancel, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.uxAcceptChanges, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.uxLienSearchDocumentsGridView.MasterTemplate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.uxLienSearchDocumentsGridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents uxUnselectAll As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxSelectAll As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxCancel As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxAcceptChanges As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxLienSearchDocumentsGridView As Telerik.WinControls.UI.RadGridView
+    Private WithEvents _textControl As TXTextControl.TextControl
+End Class

@@ -1,0 +1,57 @@
+Partial Class SafeEscrow
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents uxDisbursements As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents uxUploadDocumentsButton As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxAttachDocumentsLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxAttachDocumentsGridView As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents btnSubmit As Telerik.WinControls.UI.RadButton
+    Friend WithEvents GridWaitingBar As Telerik.WinControls.UI.RadWaitingBar
+    Friend WithEvents DotsRingWaitingBarIndicatorElement2 As Telerik.WinControls.UI.DotsRingWaitingBarIndicatorElement
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents btnClose As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxBranch As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents uxUnderwriter As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents RadPageView1 As Telerik.WinControls.UI.RadPageView
+    Friend WithEvents rpTransaction As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents btnCredentials As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadStatusStrip1 As Telerik.WinControls.UI.RadStatusStrip
+    Friend WithEvents uxUserLabel As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxUser As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents CommandBarSeparator1 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxDocsInCloudLabel As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxDocsInCloud As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxPartnerLoginSep As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxPartnerLoginLabel As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxPartnerLogin As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents RadLabelElement1 As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents btnWebsite As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnAuthCodeSubmit As Telerik.WinControls.UI.RadButton
+    Friend WithEvents txtAuthCode As Telerik.WinControls.UI.RadMaskedEditBox
+    Friend WithEvents popupAuthCode As Telerik.WinControls.UI.RadPopupContainer
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents btnAuthCodeCancel As Telerik.WinControls.UI.RadButton
+    Friend WithEvents popUpPrintChecks As Telerik.WinControls.UI.RadPopupContainer
+    Friend WithEvents RadMenu1 As Telerik.WinControls.UI.RadMenu
+    Friend WithEvents mnuClose As Telerik.WinControls.UI.RadMenuButtonItem
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents uxPrintableChecksGrid As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents RadLabel7 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents btnClosePrintCheck As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnPrintCheck As Telerik.WinControls.UI.RadButton
+    Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
+    Friend WithEvents RadMenu2 As Telerik.WinControls.UI.RadMenu
+    Friend WithEvents RadLabel8 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents mnuCloseReleaseFunds As Telerik.WinControls.UI.RadMenuButtonItem
+    Friend WithEvents txtreleaseHoldMessage As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents TableLayoutPanel4 As TableLayoutPanel
+    Friend WithEvents rpHistory As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents TableLayoutPanel5 As TableLayoutPanel
+    Friend WithEvents RadGroupBox1 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxExceptionsGrid As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents uxSafeEscrowOrders As Telerik.WinControls.UI.RadGridView
+End Class

@@ -1,0 +1,4 @@
+Partial Class SkyLineLienSearch
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class TitleSearchForm
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents uxTitleSearchDocumentsGroupBox As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxGetTitleSearchButton As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxHighPriority As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents uxInstructionsTextBox As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxTitleSearchDocumentsGridView As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents uxAttachDocumentsGridView As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents uxOrderTypesDropDown As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents uxOrderTypesLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxInstructionsLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxAttachDocumentsLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxUploadDocumentsButton As Telerik.WinControls.UI.RadButton
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents uxNeedByDateLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxNeedByDatePicker As Telerik.WinControls.UI.RadDateTimePicker
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents uxControlPanel As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents uxSearchFromDatePicker As Telerik.WinControls.UI.RadDateTimePicker
+    Friend WithEvents uxSearchFromDateLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxNeedByPanel As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents btnCredentials As Telerik.WinControls.UI.RadButton
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents uxRefreshOrders As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadStatusStrip1 As Telerik.WinControls.UI.RadStatusStrip
+    Friend WithEvents uxUserLabel As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxUser As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents CommandBarSeparator1 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxDocsInCloudLabel As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxDocsInCloud As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxPartnerLoginSep As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxPartnerLoginLabel As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxPartnerLogin As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents uxExport As Telerik.WinControls.UI.RadButtonElement
+    Friend WithEvents uxImport As Telerik.WinControls.UI.RadButtonElement
+    Friend WithEvents RadLabelElement1 As Telerik.WinControls.UI.RadLabelElement
+    Friend WithEvents CommandBarSeparator2 As Telerik.WinControls.UI.CommandBarSeparator
+    Friend WithEvents uxVideos As Telerik.WinControls.UI.RadButtonElement
+    Friend WithEvents uxFilesWaitingBar As Telerik.WinControls.UI.RadWaitingBar
+    Friend WithEvents DotsRingWaitingBarIndicatorElement3 As Telerik.WinControls.UI.DotsRingWaitingBarIndicatorElement
+    Friend WithEvents uxAdditionalEmail As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxAdditionalEmailLabel As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxDatePanel As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents ckLoanCmmitDeadline As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents uxAttachDocumentsGroupBox As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents ckSecondEscrowDeadlin As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents lblSecondEscDeadlineDate As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSecondEscrowDeadlineDate As Telerik.WinControls.UI.RadDateTimePicker
+    Friend WithEvents ckisRefinance As Telerik.WinControls.UI.RadCheckBox
+    Friend WithEvents uxInspectionDeadline As Telerik.WinControls.UI.RadDateTimePicker
+    Friend WithEvents RadLabel6 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLoanCommitmentDate As Telerik.WinControls.UI.RadDateTimePicker
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxSpecialEffDate As Telerik.WinControls.UI.RadDateTimePicker
+End Class

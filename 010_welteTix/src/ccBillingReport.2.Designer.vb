@@ -1,0 +1,55 @@
+Partial Class ccBillingReport
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents uxRunReport As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxPrintReport As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxFileGrid As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents uxNotificationFromDate As Telerik.WinControls.UI.RadDateTimePicker
+    Friend WithEvents RadLabel14 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxNotificationThruDate As Telerik.WinControls.UI.RadDateTimePicker
+    Friend WithEvents RadLabel13 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox1 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxFileTypeGroupBox As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxFileTypeEmd As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxFileTypeQuote As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxFileTypeUninsured As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxFileTypeInsured As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxFileStatusGroupBox As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxFileStatusAll As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxFileStatusCanceled As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxFileStatusClosed As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxFileStatusOpen As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxFileTypeAll As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxFileTypeSecongMtg As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents RadGroupBox2 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxLabelAll As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelSecongMtg As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelQuote As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelEmd As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelInsured As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelUninsured As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadGroupBox5 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents RadLabel4 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents RadLabel6 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelTotalCount As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelSecondMtgCount As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelEmdCount As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelQuoteCount As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelUninsuredCount As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelInsuredCount As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelCanceledCount As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelClosedCount As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxLabelOpenCount As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents uxExportExcel As Telerik.WinControls.UI.RadButton
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents uxInvoicingReportGroup As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxInvoiceReportButton As Telerik.WinControls.UI.RadButton
+    Friend WithEvents uxFileReportGroupBox As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents uxInvoiceReportRadio As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxFileReportRadio As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents uxInvoicingDropDown As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents uxInvoicingGrid As Telerik.WinControls.UI.RadGridView
+    Friend WithEvents RadPanel1 As Telerik.WinControls.UI.RadPanel
+    Friend WithEvents uxInvoicingNoteLabel As Telerik.WinControls.UI.RadLabel
+End Class

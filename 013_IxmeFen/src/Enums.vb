@@ -1,0 +1,6 @@
+''' <summary>
+''' Declares no members.
+''' </summary>
+Public Class Enums
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class PremCalc
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

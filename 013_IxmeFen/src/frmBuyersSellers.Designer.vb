@@ -1,0 +1,50 @@
+Partial Class frmBuyersSellers
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Public WithEvents mnuFileSettlementStatement As Telerik.WinControls.UI.RadMenuItem
+    Public WithEvents mnuFileExitSep As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Public WithEvents mnuFinished As Telerik.WinControls.UI.RadMenuItem
+    Public WithEvents mnufile As Telerik.WinControls.UI.RadMenuItem
+    Public WithEvents mnuListsJoiningPhrases As Telerik.WinControls.UI.RadMenuItem
+    Public WithEvents mnuListsPhoneTypes As Telerik.WinControls.UI.RadMenuItem
+    Public WithEvents mnuListsSalutations As Telerik.WinControls.UI.RadMenuItem
+    Public WithEvents mnuListsSep0 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Public WithEvents mnuListsAddressBook As Telerik.WinControls.UI.RadMenuItem
+    Public WithEvents mnuListsSep1 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Public WithEvents mnuLists As Telerik.WinControls.UI.RadMenuItem
+    Public WithEvents mnuHelpContents As Telerik.WinControls.UI.RadMenuItem
+    Public WithEvents mnuHelp As Telerik.WinControls.UI.RadMenuItem
+    Public WithEvents cmdAdd As Telerik.WinControls.UI.RadButton
+    Public WithEvents cmdDelete As Telerik.WinControls.UI.RadButton
+    Public WithEvents grpTop As Telerik.WinControls.UI.RadPanel
+    Public WithEvents BSGrid As Telerik.WinControls.UI.RadGridView
+    Public WithEvents txtPronounAcknowledgment As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents lblPronoun As Telerik.WinControls.UI.RadLabel
+    Public WithEvents fraPronoun As Telerik.WinControls.UI.RadGroupBox
+    Public WithEvents txtNotes As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents lblNotes As Telerik.WinControls.UI.RadLabel
+    Public WithEvents fraNotes As Telerik.WinControls.UI.RadPanel
+    Public WithEvents _optNames_0 As Telerik.WinControls.UI.RadRadioButton
+    Public WithEvents txtNames As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents _optNames_1 As Telerik.WinControls.UI.RadRadioButton
+    Public WithEvents _optNames_2 As Telerik.WinControls.UI.RadRadioButton
+    Public WithEvents fraJoining As Telerik.WinControls.UI.RadPanel
+    Public WithEvents txtTitleVestedIn As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents cmdRefreshTitleVested As Telerik.WinControls.UI.RadButton
+    Public WithEvents fraTitleVested As Telerik.WinControls.UI.RadPanel
+    Public WithEvents fraRight As Telerik.WinControls.UI.RadGroupBox
+    Public WithEvents txtSignHud As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents lblSignHud As Telerik.WinControls.UI.RadLabel
+    Public WithEvents fraSignHud As Telerik.WinControls.UI.RadGroupBox
+    Public WithEvents _txtEmail_2 As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents _txtEmail_1 As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents _txtEmail_0 As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents _lblEmails_2 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblEmails_1 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblEmails_0 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblEmails_3 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents fraEmails As Telerik.WinControls.UI.RadGroupBox
+    Public WithEvents _txtExt_0 As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents _txtExt_1 As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents _txtExt_2 As Telerik.WinControls.UI.RadTextBox
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmPlayersQuickEdit
+    Inherits Telerik.WinControls.UI.RadForm
+
+End Class

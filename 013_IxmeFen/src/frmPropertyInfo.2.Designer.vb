@@ -1,0 +1,49 @@
+Partial Class frmPropertyInfo
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Public WithEvents grpBottom As Telerik.WinControls.UI.RadPanel
+    Public WithEvents fraTaxes As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents txtTaxesShown As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtTax As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtPropertyTaxYear As Telerik.WinControls.UI.RadDateTimePicker
+    Public WithEvents _lblTaxes_2 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblTaxes_0 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_7 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_6 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents fraAssessments As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents txtTotal As NumericControl
+    Friend WithEvents txtOther As NumericControl
+    Friend WithEvents txtImprovements As NumericControl
+    Friend WithEvents txtLand As NumericControl
+    Friend WithEvents txtOtherInfo As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents _lblTaxes_1 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_8 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_9 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_10 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_11 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Public WithEvents lblSpeedOrder As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtStreet As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents uxPropertyAddress As Telerik.WinControls.UI.RadAutoCompleteBox
+    Friend WithEvents object_a8ecd478_46da_4caa_85b4_3f549abc4ecd As Telerik.WinControls.RootRadElement
+    Friend WithEvents RadGroupBox1 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents cmdAdd As Telerik.WinControls.UI.RadButton
+    Friend WithEvents cmdReloadLegal As Telerik.WinControls.UI.RadButton
+    Friend WithEvents cmdDelete As Telerik.WinControls.UI.RadButton
+    Friend WithEvents cmdNext As Telerik.WinControls.UI.RadButton
+    Friend WithEvents cmdFinished As Telerik.WinControls.UI.RadButton
+    Friend WithEvents cmdPrevious As Telerik.WinControls.UI.RadButton
+    Friend WithEvents DefaultTheme1 As SelnoTor.Themes.DefaultTheme
+    Friend WithEvents RadMenu1 As Telerik.WinControls.UI.RadMenu
+    Friend WithEvents RadMenuItem1 As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuFinished As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuItem2 As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuListsSubCondo As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents mnuListsPropertyTypes As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuSeparatorItem1 As Telerik.WinControls.UI.RadMenuSeparatorItem
+    Friend WithEvents mnuListsShortFormLegalSequence As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents rwbWaitingBar As Telerik.WinControls.UI.RadWaitingBar
+    Friend WithEvents DotsRingWaitingBarIndicatorElement1 As Telerik.WinControls.UI.DotsRingWaitingBarIndicatorElement
+    Friend WithEvents btnDarwin As Telerik.WinControls.UI.RadButton
+End Class

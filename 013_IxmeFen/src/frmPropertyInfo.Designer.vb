@@ -1,0 +1,52 @@
+Partial Class frmPropertyInfo
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Public WithEvents fraPlat As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents txtShortLegal As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtSection As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtDistrict As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtLandLot As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtPage As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtBook As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtWeek As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtUnit As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtSubCondo As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtBlock As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtLot As Telerik.WinControls.UI.RadTextBox
+    Public WithEvents lblShortFormLegal As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_0 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_1 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_2 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_3 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_4 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPlatMap_5 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents lblDistrict As Telerik.WinControls.UI.RadLabel
+    Public WithEvents lblSection As Telerik.WinControls.UI.RadLabel
+    Public WithEvents lblLandLot As Telerik.WinControls.UI.RadLabel
+    Public WithEvents fraProperty As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents optBuyerSellerAddress_1 As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents optBuyerSellerAddress_0 As Telerik.WinControls.UI.RadRadioButton
+    Friend WithEvents txtTownship As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents txtParcelID As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents cboSubcondo As Telerik.WinControls.UI.RadMultiColumnComboBox
+    Friend WithEvents txtZip As Telerik.WinControls.UI.RadMaskedEditBox
+    Friend WithEvents cboTaxCategory As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cboCounty As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cboStates As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cboCity As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cboProperty As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents cboPropType As Telerik.WinControls.UI.RadDropDownList
+    Public WithEvents lblGovernmentRecording As Telerik.WinControls.UI.RadLabel
+    Public WithEvents lblCounty As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPropertyAddress_3 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPropertyAddress_0 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPropertyAddress_6 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents lblSubdivisionCondoIndex As Telerik.WinControls.UI.RadLabel
+    Public WithEvents lblPropertyNumberIndex As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPropertyAddress_4 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPropertyAddress_2 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents lblTaxCategory As Telerik.WinControls.UI.RadLabel
+    Public WithEvents lblSubcondoSort As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPropertyAddress_7 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents _lblPropertyAddress_8 As Telerik.WinControls.UI.RadLabel
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmUWMaintenance
+    Inherits Telerik.WinControls.UI.RadForm
+
+    Friend WithEvents txtUWCode As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel1 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents lblEmailAddr As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtUWDocsPath As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel13 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtUWFax As Telerik.WinControls.UI.RadMaskedEditBox
+    Friend WithEvents RadLabel12 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtUWPhone2 As Telerik.WinControls.UI.RadMaskedEditBox
+    Friend WithEvents RadLabel11 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtUWPhone1 As Telerik.WinControls.UI.RadMaskedEditBox
+    Friend WithEvents RadLabel10 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtUWAddr1 As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel8 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtUWAgentNumber As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel7 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtUWZIP As Telerik.WinControls.UI.RadMaskedEditBox
+    Friend WithEvents RadLabel6 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtUWCity As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel5 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtUWAddr2 As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel4 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtAddArea As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel3 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents txtUWName As Telerik.WinControls.UI.RadTextBox
+    Friend WithEvents RadLabel2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents cmdBrowseDocsPath As Telerik.WinControls.UI.RadButton
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents cmdNew As Telerik.WinControls.UI.RadButton
+    Friend WithEvents cmdCancelAdd As Telerik.WinControls.UI.RadButton
+    Friend WithEvents cmdDelete As Telerik.WinControls.UI.RadButton
+    Friend WithEvents cmdOKAdd As Telerik.WinControls.UI.RadButton
+    Friend WithEvents ssTab As Telerik.WinControls.UI.RadPageView
+    Friend WithEvents rpvRemittance As Telerik.WinControls.UI.RadPageViewPage
+    Public WithEvents _fraUWInfo_0 As Telerik.WinControls.UI.RadGroupBox
+    Friend WithEvents cmdImportRates As Telerik.WinControls.UI.RadButton
+    Friend WithEvents txtSIAmount As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents txtEndEach3 As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents txtEndEach2 As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents txtEndPercent As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents txtEndRemit As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents txtOwnerPremRemit As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents txtPremRemit As Telerik.WinControls.UI.RadSpinEditor
+    Friend WithEvents Label6 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents Label5 As Telerik.WinControls.UI.RadLabel
+    Public WithEvents Label4 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents Label3 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents Label2 As Telerik.WinControls.UI.RadLabel
+    Friend WithEvents Label1 As Telerik.WinControls.UI.RadLabel
+End Class

@@ -1,0 +1,96 @@
+Option Strict On
+Option Explicit On
+
+Namespace My
+
+    <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(), _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "16.10.0.0"), _
+     Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Partial Friend NotInheritable Class MySettings
+        Inherits Global.System.Configuration.ApplicationSettingsBase
+
+        Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings), MySettings)
+
+#Region "My.Settings Auto-Save Functionality"
+#If _MyType = "WindowsForms" Then
+        Private Shared addedHandler As Boolean
+
+        Private Shared addedHandlerLockObject As New Object
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
+            If My.Application.SaveMySettingsOnExit Then
+                My.Settings.Save()
+            End If
+        End Sub
+#End If
+#End Region
+
+        Public Shared ReadOnly Property [Default]() As MySettings
+            Get
+
+#If _MyType = "WindowsForms" Then
+                   If Not addedHandler Then
+                        SyncLock addedHandlerLockObject
+                            If Not addedHandler Then
+                                AddHandler My.Application.Shutdown, AddressOf AutoSaveSettings
+                                addedHandler = True
+                            End If
+                        End SyncLock
+                    End If
+#End If
+                Return defaultInstance
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://syrodor.com/webservices.asmx"), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public ReadOnly Property ccWebServices_com_syrodor_WebServices() As String
+            Get
+                Return CType(Me("ccWebServices_com_syrodor_WebServices"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://staging.pelvora.com/webservices/pelvora-web-service.asmx"), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public ReadOnly Property ccWebServices_com_pelvora_staging_pelvora_web_service() As String
+            Get
+                Return CType(Me("ccWebServices_com_pelvora_staging_pelvora_web_service"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.pelvora.com/webservices/pelvora-web-service.asmx"), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public ReadOnly Property ccWebServices_com_pelvora_www_pelvora_web_service() As String
+            Get
+                Return CType(Me("ccWebServices_com_pelvora_www_pelvora_web_service"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://demo.brivatix.com/webservices.asmx"), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public ReadOnly Property ccWebServices_com_brivatix_demo_WebServices() As String
+            Get
+                Return CType(Me("ccWebServices_com_brivatix_demo_WebServices"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.ccservice.example/SilverService/CCService.svc"), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public ReadOnly Property ccWebServices_com_zendaren_www_CCService() As String
+            Get
+                Return CType(Me("ccWebServices_com_zendaren_www_CCService"), String)
+            End Get
+        End Property
+    End Class
+End Namespace
