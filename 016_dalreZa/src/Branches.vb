@@ -24,6 +24,19 @@ Public Class Branches
     End Property
     Private _Branches As Branch()
 
+    ''' <summary>
+    ''' The same array as Items, under the name that the programs read; written once, as Items.
+    ''' </summary>
+    <XmlIgnore()>
+    Public Property Branches() As Branch()
+        Get
+            Return _Branches
+        End Get
+        Set(value As Branch())
+            _Branches = value
+        End Set
+    End Property
+
 #End Region
 
 #Region " Methods "
