@@ -45,7 +45,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://syrodor.com/webservices.asmx"), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18018/syrodor/webservices.asmx"), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Public ReadOnly Property ccWebServices_com_syrodor_WebServices() As String
             Get
@@ -55,7 +55,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://staging.pelvora.com/webservices/pelvora-web-service.asmx"), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18018/pelvora-staging/webservices/pelvora-web-service.asmx"), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Public ReadOnly Property ccWebServices_com_pelvora_staging_pelvora_web_service() As String
             Get
@@ -65,7 +65,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://www.pelvora.com/webservices/pelvora-web-service.asmx"), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18018/pelvora/webservices/pelvora-web-service.asmx"), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Public ReadOnly Property ccWebServices_com_pelvora_www_pelvora_web_service() As String
             Get
@@ -75,7 +75,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://demo.brivatix.com/webservices.asmx"), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18018/brivatix-demo/webservices.asmx"), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Public ReadOnly Property ccWebServices_com_brivatix_demo_WebServices() As String
             Get
@@ -85,7 +85,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://www.ccservice.example/SilverService/CCService.svc"), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18018/SilverService/CCService.svc"), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
         Public ReadOnly Property ccWebServices_com_zendaren_www_CCService() As String
             Get
@@ -93,4 +93,20 @@ Namespace My
             End Get
         End Property
     End Class
+End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.valdaRex.My.MySettings
+            Get
+                Return Global.valdaRex.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
