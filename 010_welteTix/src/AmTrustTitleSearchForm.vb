@@ -44,10 +44,10 @@ Public Class AmTrustTitleSearchForm
     ''' The Refresh column caption shows the count of these responses, so the array must be set
     ''' before that column is formatted.
     ''' </summary>
-    Private refreshResponses() As zenvaLio.tblTitlePartnerResponse = Nothing
+    Private refreshResponses() As ccLink.tblTitlePartnerResponse = Nothing
     Private _clientFeatures As ClientFeaturesAndUpdatesOnLaunch = Nothing
-    Private entProperty As zenvaLio.PROPERTY
-    Private entCcMaster As zenvaLio.CCMASTER
+    Private entProperty As ccLink.PROPERTY
+    Private entCcMaster As ccLink.CCMASTER
 
     ''' <summary>
     ''' A BackgroundWorker throws if RunWorkerAsync is called while it is still busy. Every caller
@@ -100,7 +100,7 @@ Public Class AmTrustTitleSearchForm
                     uxPartnerLogin.Text = credsCollab.Credential.CollabUserName
                 End If
 
-                Using closers = New zenvaLio.TelteNexClient
+                Using closers = New ccLink.TelteNexClient
                     ' The grid is reset so that formatting re-reads the new response count.
                     refreshResponses = closers.GetTitlePartnerResponseByCCMasterID(ccMasterId, clientId)
                     uxTitleSearchDocumentsGridView.TableElement.Update(Telerik.WinControls.UI.GridUINotifyAction.Reset)
@@ -165,7 +165,7 @@ Public Class AmTrustTitleSearchForm
 
                 Dim fileNotesDal As FileNotesDAL = New FileNotesDAL(args(2), dbEngine)
                 ' The first QAPP note, if any, prefills the order comments.
-                Dim qApp As List(Of zenvaLio.FILENOTE) = fileNotesDal.GetRecord(args(1), "QAPP")
+                Dim qApp As List(Of ccLink.FILENOTE) = fileNotesDal.GetRecord(args(1), "QAPP")
 
                 If Not qApp Is Nothing AndAlso qApp.Count > 0 Then
                     uxCommentsTextBox.Text = qApp(0).TEXT
@@ -389,7 +389,7 @@ Public Class AmTrustTitleSearchForm
                 Exit Sub
             End If
         Else
-            Using closers = New zenvaLio.TelteNexClient
+            Using closers = New ccLink.TelteNexClient
 
                 Dim orders = closers.GetTitleSearchesByCCMasterID(ccMasterId, clientId).ToList()
                 If Not orders Is Nothing AndAlso orders.Count > 0 Then
@@ -746,7 +746,7 @@ Public Class AmTrustTitleSearchForm
                 Using reqRespView As frmViewReqResponse = New frmViewReqResponse()
                     ' The rows are bound from the worker's list of TitleSearch, so DataBoundItem
                     ' has that type.
-                    Dim title As zenvaLio.TitleSearch = CType(e.Row.DataBoundItem, zenvaLio.TitleSearch)
+                    Dim title As ccLink.TitleSearch = CType(e.Row.DataBoundItem, ccLink.TitleSearch)
 
                     reqRespView.ccMasterID = Me.ccMasterId
                     reqRespView.clientID = Me.clientId
@@ -850,7 +850,7 @@ Public Class AmTrustTitleSearchForm
     ''' orders rather than an error.
     ''' </summary>
     Private Sub _titleSearchDocsThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _titleSearchDocsThread.DoWork
-        Dim myInfos As List(Of zenvaLio.TitleSearch) = New List(Of zenvaLio.TitleSearch)
+        Dim myInfos As List(Of ccLink.TitleSearch) = New List(Of ccLink.TitleSearch)
 
         Try
 
@@ -878,7 +878,7 @@ Public Class AmTrustTitleSearchForm
 
             Using reader = New StreamReader(request.GetResponse.GetResponseStream())
                 Dim responseText As String = reader.ReadToEnd()
-                myInfos = serializer.Deserialize(Of List(Of zenvaLio.TitleSearch))(responseText)
+                myInfos = serializer.Deserialize(Of List(Of ccLink.TitleSearch))(responseText)
             End Using
 
         Catch ex As Exception

@@ -1,4 +1,4 @@
-Imports welteTix.zenvaLio
+Imports welteTix.ccLink
 Imports Newtonsoft.Json
 Imports Telerik.WinControls.UI
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement
@@ -83,7 +83,7 @@ Public Class BringDownSytato
             ' The new order is recorded and the form closed only after the API reports success; on
             ' failure the form stays open so the user can retry.
             If resp.success Then
-                Using titleHub As New zenvaLio.TelteNexClient
+                Using titleHub As New ccLink.TelteNexClient
                     titleHub.SaveTitleSearchOrderForACCMasterID(ccMasterId, clientId, resp.orderID, resp.orderStatus, creds.userName, "Sytato", "Other", "", uxInstructionsTextBox.Text.Trim, String.Empty, OrderID, "Update", 0L, "", "Update", "")
                 End Using
                 MsgBox("Update submitted succesfully", vbInformation, "Sytato Update")

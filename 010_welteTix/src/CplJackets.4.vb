@@ -43,7 +43,7 @@ Partial Public Class CplJackets
         Try
             Dim s As String = e.Column.Name
             If s = "View" Then
-                Dim doc As zenvaLio.tblDocument = DirectCast(e.Row.DataBoundItem, zenvaLio.tblDocument)
+                Dim doc As ccLink.tblDocument = DirectCast(e.Row.DataBoundItem, ccLink.tblDocument)
                 Dim documents1 As New Documents()
 
                 documents1.createDate = doc.CreatedDateTime
@@ -121,7 +121,7 @@ Partial Public Class CplJackets
         Try
             Dim s As String = e.Column.Name
             If s = "View" Then
-                Dim doc As zenvaLio.tblDocument = DirectCast(e.Row.DataBoundItem, zenvaLio.tblDocument)
+                Dim doc As ccLink.tblDocument = DirectCast(e.Row.DataBoundItem, ccLink.tblDocument)
                 Dim documents1 As New Documents()
                 documents1.createDate = doc.CreatedDateTime
                 documents1.displayText = doc.DocumentName
@@ -211,7 +211,7 @@ Partial Public Class CplJackets
             Case "DOCUMENTS"
                 Dim i As Integer = 0
                 Dim folder = args(2) + "ARCHIVE DOCUMENTS" + "\" + HelperFunctions.ValidFileName(args(1).Trim)
-                Dim myrow As zenvaLio.tblGarbeTixOrderLog = DirectCast(e.Row.DataBoundItem, zenvaLio.tblGarbeTixOrderLog)
+                Dim myrow As ccLink.tblGarbeTixOrderLog = DirectCast(e.Row.DataBoundItem, ccLink.tblGarbeTixOrderLog)
                 If myrow IsNot Nothing Then
                     Dim URLList As New List(Of String)
                     ' The URL field can hold several links joined by "~". Each link becomes one
@@ -517,7 +517,7 @@ Partial Public Class CplJackets
     End Sub
 
     Private Sub _cplJacketsOrdersThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _cplJacketsOrdersThread.DoWork
-        Using client = New zenvaLio.TelteNexClient()
+        Using client = New ccLink.TelteNexClient()
             ' Investors always get CPLs, whatever mode is selected.
             If partner = "Investors" Then
                 orders = client.GetCPLsByUnderwriterAndCCMasterID(ccMasterId, clientId, partner).ToList

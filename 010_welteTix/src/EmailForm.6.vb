@@ -104,7 +104,7 @@ Partial Public Class EmailForm
     ''' nothing.
     ''' </summary>
     Private Sub btnTemplate_Click(sender As Object, e As EventArgs) Handles btnTemplate.Click
-        Dim starter As New IxmeFen.StartProgram
+        Dim starter As Object = CreateObject("IxmeFen.StartProgram")
         starter.Start(args(0))
         Dim emailContents As String = starter.SpeedTextEmailTemplate(2, args(1))
 

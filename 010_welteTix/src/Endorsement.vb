@@ -1,7 +1,7 @@
 Imports Newtonsoft.Json
 
 Public Class Endorsement
-    Inherits zenvaLio.TIENDORSEMENT
+    Inherits ccLink.TIENDORSEMENT
 
     Private _EffectiveDate As DateTime
 

@@ -1,6 +1,6 @@
 Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
-Imports welteTix.zenvaLio
+Imports welteTix.ccLink
 Imports welteTix.Jackets
 Imports welteTix.OldRepublic
 

@@ -111,7 +111,7 @@ Partial Public Class FileNumberInfo
             ' The StartProgram instance is created and started once and then reused on later
             ' clicks. Start(_clientNo) runs only on the first click.
             If ccnet Is Nothing Then
-                ccnet = New IxmeFen.StartProgram
+                ccnet = CreateObject("IxmeFen.StartProgram")
                 ccnet.Start(_clientNo)
             End If
             ' Me.Handle is passed so the text tool is tied to this form's window.
@@ -361,7 +361,7 @@ Partial Public Class FileNumberInfo
     Private Sub uxErnst_Click(sender As Object, e As EventArgs)
         ' Unlike SpeedText, a new StartProgram is created and started on every click. There is no
         ' Try, so errors reach the caller.
-        Dim ccLinkCreditCalc As New IxmeFen.StartProgram
+        Dim ccLinkCreditCalc As Object = CreateObject("IxmeFen.StartProgram")
         ccLinkCreditCalc.Start(_clientNo)
         ccLinkCreditCalc.ErnstRates(_fileNo, _clientNo)
     End Sub

@@ -259,5 +259,5 @@ Partial Class FileNumberInfo
     Private entTiLender As ccLink.TILENDER
     Private entTiEndorsement As List(Of ccLink.TIENDORSEMENT)
     Private entEndorsement As List(Of Model.Endorsement)
-    Private ccnet As IxmeFen.StartProgram
+    Private ccnet As Object
 End Class

@@ -61,7 +61,7 @@ Public Class FileNumberTrackingEditForm
             AssignedToDropDown.Text = _activity.TACTOPERNM
         End If
 
-        Dim actMasterList As List(Of zenvaLio.TRACKMSTR) = New TrackMstrDAL(_dataPath, _dbEngine).GetTrackMstr()
+        Dim actMasterList As List(Of ccLink.TRACKMSTR) = New TrackMstrDAL(_dataPath, _dbEngine).GetTrackMstr()
         ActivitiesDropDown.DataSource = actMasterList
         ActivitiesDropDown.DisplayMember = "TRAKNAME"
         ActivitiesDropDown.ValueMember = "TRAKCODE"

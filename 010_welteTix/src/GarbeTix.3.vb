@@ -1,6 +1,6 @@
 Imports System.IO
 Imports Telerik.WinControls.Data
-Imports welteTix.zenvaLio
+Imports welteTix.ccLink
 Imports welteTix.Models.Credentials
 Imports System.Web.Script.Serialization
 Imports Newtonsoft.Json

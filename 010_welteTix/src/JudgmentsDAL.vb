@@ -1,4 +1,4 @@
-Imports welteTix.zenvaLio
+Imports welteTix.ccLink
 
 Public Class JudgmentsDAL
     ''' <summary>

@@ -14,7 +14,7 @@ Public Class NexsysParticipant
     Public selected As Models.Nexsys.Participant
     Public dbEngine As DbRoutines = Nothing
     Public args() As String
-    Public bsinfo As List(Of zenvaLio.BSINFO)
+    Public bsinfo As List(Of ccLink.BSINFO)
     Public creds As Models.Credentials.LinkCredentials
     Public ClientID As Integer
     Public orderID As String
@@ -69,7 +69,7 @@ Public Class NexsysParticipant
 
     Private Sub uxBuyerseller_CommandCellClick(sender As Object, e As GridViewCellEventArgs) Handles uxBuyerseller.CommandCellClick
         ' The grid is bound to a List(Of BSINFO), so each row's DataBoundItem is a BSINFO.
-        Dim info = CType(CType(e, GridViewCellEventArgs).Row.DataBoundItem, zenvaLio.BSINFO)
+        Dim info = CType(CType(e, GridViewCellEventArgs).Row.DataBoundItem, ccLink.BSINFO)
         txtFirstName.Text = info.BSFIRST
         txtLastName.Text = info.BSLASTNAME
         txtMiddleName.Text = info.BSMIDDLE

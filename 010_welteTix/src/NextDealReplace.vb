@@ -1,4 +1,4 @@
-Imports welteTix.zenvaLio
+Imports welteTix.ccLink
 
 Public Class NextDealReplace
     Public entityType As String = String.Empty

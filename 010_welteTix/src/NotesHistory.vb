@@ -127,11 +127,11 @@ Public Class NotesHistory
         Try
             ' JsonConvert sends these anonymous property names exactly as written.
             Dim psc = New With {.ClientID = clientId, .CCMasterID = ccMasterId, .TitleSearchID = orderId, .UpdateType = "Notes/Docs"}
-            Dim myTitleSearchResults As List(Of zenvaLio.TitleSearchContent) = New List(Of zenvaLio.TitleSearchContent)()
+            Dim myTitleSearchResults As List(Of ccLink.TitleSearchContent) = New List(Of ccLink.TitleSearchContent)()
             Try
                 ' If the call or deserialization fails here, the empty list stays, so the grid is
                 ' still set up and shows no rows.
-                myTitleSearchResults = JsonConvert.DeserializeObject(Of List(Of zenvaLio.TitleSearchContent))(
+                myTitleSearchResults = JsonConvert.DeserializeObject(Of List(Of ccLink.TitleSearchContent))(
                     CallBrariZaAPI(WebMethods.POSTMethod, "Client/TitleSearch/Investors/GetHistory", JsonConvert.SerializeObject(psc)))
             Catch ex As Exception
             End Try

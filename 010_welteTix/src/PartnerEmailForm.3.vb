@@ -291,7 +291,7 @@ Partial Public Class PartnerEmailForm
                 Dim propertyAccess As New PropertyDAL(args(2), dbEngine)
                 ' These are the properties recorded for file args(1). An empty list adds no
                 ' property lines and the order is still sent.
-                Dim rsProperties As List(Of zenvaLio.PROPERTY) = propertyAccess.GetRecord(args(1).Trim)
+                Dim rsProperties As List(Of ccLink.PROPERTY) = propertyAccess.GetRecord(args(1).Trim)
                 Dim i As Integer = 0
                 For Each rs In rsProperties
                     i += 1

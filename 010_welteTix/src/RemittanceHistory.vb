@@ -160,7 +160,7 @@ Public Class RemittanceHistory
     End Sub
 
     Private Sub RemittanceHistory_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Using client As zenvaLio.TelteNexClient = New zenvaLio.TelteNexClient
+        Using client As ccLink.TelteNexClient = New ccLink.TelteNexClient
             ' args(0) is the client number; args(2) is used both for credentials and as the root
             ' of the archive path.
             clientID = client.GetClientIDByClientNo(args(0))

@@ -618,7 +618,7 @@ Public Class SetCollaborationCredentials
         ' filled. Every other field of the stored credential is left at its default, so the caller
         ' must copy over anything else it needs.
         Me.credsCollab = New Models.Credentials.StoredCredentialResponse
-        Me.credsCollab.Credential = New welteTix.zenvaLio.tblCollaborationUserCredential
+        Me.credsCollab.Credential = New welteTix.ccLink.tblCollaborationUserCredential
         ' Hidden boxes still contribute here. A partner that hides the user name or password saves
         ' whatever Load put in the box.
         Me.credsCollab.Credential.CollabUserName = Me.uxUserNameTextBox.Text.Trim()

@@ -32,7 +32,7 @@ Public Class SimplifileConfigurationForm
     Private Sub uxSaveButton_Click(sender As Object, e As EventArgs) Handles uxSaveButton.Click
         Try
             credsCollab = New Models.Credentials.StoredCredentialResponse
-            credsCollab.Credential = New zenvaLio.tblCollaborationUserCredential
+            credsCollab.Credential = New ccLink.tblCollaborationUserCredential
             credsCollab.Credential.CollabUserName = uxUserNameTextBox.Text
             credsCollab.Credential.CollabPassword = uxPasswordTextBox.Text
             credsCollab.Credential.APIKey = URL + "~" + uxOrganizationIdTextBox.Text

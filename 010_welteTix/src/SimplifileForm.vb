@@ -4,7 +4,7 @@ Imports System.Web
 Imports System.Xml
 Imports Telerik.WinControls.UI
 Imports Telerik.WinControls.Primitives
-Imports welteTix.zenvaLio
+Imports welteTix.ccLink
 Imports welteTix.Models.Simplifile
 Imports welteTix.Models.Credentials
 

@@ -19,7 +19,7 @@ Partial Public Class SkyLineLienSearch
                 HelperFunctions.UploadDocumentToCloud(args, clientId, ccMasterId, creds, docResp.DocumentName, "Lien", docResp.docBytes, docsInCloud)
             Next
 
-            Using Client As New welteTix.zenvaLio.TelteNexClient
+            Using Client As New welteTix.ccLink.TelteNexClient
                 Client.UpdateLienSearchOrderForACCMasterIDAndOrderID(args(1), args(0), ccMasterId, e.Row.Cells("OrderId").Value, lienSearch.status)
             End Using
 
@@ -228,7 +228,7 @@ Partial Public Class SkyLineLienSearch
 
                     'New critical Item here
                     Dim da As New CritItemsDAL(args(2), dbEngine)
-                    Dim row As zenvaLio.CRITITEM = da.Initialize_Field_Values()
+                    Dim row As ccLink.CRITITEM = da.Initialize_Field_Values()
                     ' Gives "Lien Search - Skyline Lien Search" in TYPE, with the reference alone
                     ' in NAMEADDRX.
                     row.TYPE = "Lien Search" & " - " & referenceNo
@@ -539,7 +539,7 @@ Partial Public Class SkyLineLienSearch
         uxOrderTypesDropDown.EndUpdate()
     End Sub
     Private Sub _lienSearchDocuments_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles _lienSearchDocuments.DoWork
-        Dim lienSearchDocumentsList As New List(Of zenvaLio.tblLienSearch)
+        Dim lienSearchDocumentsList As New List(Of ccLink.tblLienSearch)
         Try
 
             Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("User/LienSearch/GetLienSearchDocumentsByPartner"))
@@ -573,7 +573,7 @@ Partial Public Class SkyLineLienSearch
 
             Using reader As New System.IO.StreamReader(request.GetResponse.GetResponseStream())
                 Dim body As String = reader.ReadToEnd()
-                lienSearchDocumentsList = serializer.Deserialize(Of List(Of zenvaLio.tblLienSearch))(body)
+                lienSearchDocumentsList = serializer.Deserialize(Of List(Of ccLink.tblLienSearch))(body)
             End Using
         Catch ex As Exception
             ' On any failure the result is an empty list, not Nothing, so the completed handler

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Text
-Imports welteTix.zenvaLio
+Imports welteTix.ccLink
 Imports Newtonsoft.Json
 Imports Telerik.WinControls
 Imports Telerik.WinControls.UI

@@ -1,4 +1,4 @@
-Imports welteTix.zenvaLio
+Imports welteTix.ccLink
 Imports welteTix.Models.Credentials
 Imports Newtonsoft.Json
 ''' <summary>

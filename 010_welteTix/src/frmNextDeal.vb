@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
-Imports welteTix.zenvaLio
+Imports welteTix.ccLink
 
 Public Class frmNextDeal
     ''' <summary>
@@ -124,7 +124,7 @@ Public Class frmNextDeal
     Private Sub LoadProperty()
         ' Retrieve property data.
         Dim dal As New PropertyDAL(args(2), dbEngine)
-        Dim rSet As zenvaLio.PROPERTY = dal.GetRecord(args(1).Trim, 1)
+        Dim rSet As ccLink.PROPERTY = dal.GetRecord(args(1).Trim, 1)
         propId = rSet.PROPIDENT.Value
         With rSet
             uxStreetTextBox.Text = .PROPSTREET
@@ -141,7 +141,7 @@ Public Class frmNextDeal
     Private Sub _propertyThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _propertyThread.DoWork
         ' Retrieve property data.
         Dim dal As New PropertyDAL(args(2), dbEngine)
-        Dim zenvaLioRecord As zenvaLio.PROPERTY = dal.GetRecord(args(1).Trim, 1)
+        Dim zenvaLioRecord As ccLink.PROPERTY = dal.GetRecord(args(1).Trim, 1)
         propId = zenvaLioRecord.PROPIDENT.Value
         e.Result = zenvaLioRecord
     End Sub
@@ -571,7 +571,7 @@ Public Class frmNextDeal
 
     Private Sub SaveTriggerDocument(clientId As Integer, ccMasterId As Long)
         ' Copy the trigger document into the cloud.
-        Dim doc As zenvaLio.tblDocument = New zenvaLio.tblDocument()
+        Dim doc As ccLink.tblDocument = New ccLink.tblDocument()
         doc.Active = True
 
         ' The followings ARE needed

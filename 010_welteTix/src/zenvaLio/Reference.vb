@@ -1,6 +1,6 @@
 Imports System.Runtime.Serialization
 
-Namespace zenvaLio
+Namespace ccLink
     
     ''' <summary>
     ''' Data contract for one HOA document order. The service matches the Name and Namespace here,
