@@ -13,16 +13,16 @@ Public Class AgOrderPostProductLender
     <System.Runtime.Serialization.DataMember()>
     Public Property name As String
     <System.Runtime.Serialization.DataMember()>
-    Public Property address As AgOrderPostProductAddress
+    Public Property address As AgOrderResponseAddress
 End Class
 <System.Runtime.Serialization.DataContract()>
 Public Class AgOrderPostProductParties
     <System.Runtime.Serialization.DataMember()>
-    Public Property buyer As AgOrderPostProductBuyer
+    Public Property buyer As AgOrderResponseBuyer
     <System.Runtime.Serialization.DataMember()>
     Public Property lender As AgOrderPostProductLender
     <System.Runtime.Serialization.DataMember()>
-    Public Property seller As AgOrderPostProductSeller
+    Public Property seller As AgOrderResponseSeller
     <System.Runtime.Serialization.DataMember()>
     Public Property additional As Object
 End Class
@@ -63,4 +63,39 @@ Public Class AgOrderPostProductRoot
     Public Property endorsements As List(Of agEndorsement)
     <System.Runtime.Serialization.DataMember()>
     Public Property void As AgOrderVoid
+End Class
+''' <summary>
+''' One endorsement ordered with a jacket: the product the grid row names, its void request and its
+''' prices (the GarbeTix jacket forms fill these from the endorsement grid).
+''' </summary>
+<System.Runtime.Serialization.DataContract()>
+Public Class agEndorsement
+    <System.Runtime.Serialization.DataMember()>
+    Public Property product_id As Integer
+    <System.Runtime.Serialization.DataMember()>
+    Public Property product_type_id As Integer
+    <System.Runtime.Serialization.DataMember()>
+    Public Property product_type As String
+    <System.Runtime.Serialization.DataMember()>
+    Public Property void As agEndorsementVoid
+    <System.Runtime.Serialization.DataMember()>
+    Public Property tps_prices As agEndorsementTpsPrices
+End Class
+<System.Runtime.Serialization.DataContract()>
+Public Class agEndorsementVoid
+    <System.Runtime.Serialization.DataMember()>
+    Public Property request As Boolean
+End Class
+<System.Runtime.Serialization.DataContract()>
+Public Class agEndorsementTpsPrices
+    <System.Runtime.Serialization.DataMember()>
+    Public Property gross As Decimal
+    <System.Runtime.Serialization.DataMember()>
+    Public Property discount As Decimal
+    <System.Runtime.Serialization.DataMember()>
+    Public Property net As Decimal
+    <System.Runtime.Serialization.DataMember()>
+    Public Property remittance As Decimal
+    <System.Runtime.Serialization.DataMember()>
+    Public Property retained As Decimal
 End Class

@@ -42,3 +42,10 @@ Public Class AmTrustJacketResponse
     Public Property jacketNumber As String
 
 End Class
+
+''' <summary>
+''' One endorsement chosen for a jacket, in the endorsement lists of the AmTrust and WFG jacket
+''' requests; no caller fills one yet.
+''' </summary>
+Public Class EndorstmentListValue
+End Class

@@ -10,3 +10,13 @@ Public Class FormFieldModel
     Public Property Options As List(Of TextValueModel)
 
 End Class
+
+''' <summary>
+''' One choice of a drop-down that the service describes: Text is shown, Value is kept, and Group
+''' sorts the jacket policy choices into OWNER and LOAN.
+''' </summary>
+Public Class TextValueModel
+    Public Property Text As String
+    Public Property Value As String
+    Public Property Group As String
+End Class

@@ -149,3 +149,9 @@ End Class
     <DataMember()> Public Property data As AgOrderResponseData
     <DataMember()> Public Property meta As AgOrderResponseMeta
 End Class
+
+''' <summary>
+''' The order answer that newGarbeTixOrderProductPDFResponse carries; nothing reads it yet.
+''' </summary>
+<DataContract()> Public Class AgOrderProductPDFRoot
+End Class

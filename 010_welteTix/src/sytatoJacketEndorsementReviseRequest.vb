@@ -38,3 +38,10 @@ End Class
     ''' </summary>
     <Runtime.Serialization.DataMember()> Public Property endorsementReviseType As String
 End Class
+
+''' <summary>
+''' One answer to an underwriter's question, sent in a jacket request's questionAnswersList; the
+''' callers send the list empty.
+''' </summary>
+<Runtime.Serialization.DataContract()> Public Class questionAnswer
+End Class

@@ -277,3 +277,24 @@ Public Class sytatoSettlementCompanyResponse
     Public Property sytatoSecondaryAgencyList As List(Of sytatoSettlementCompany)
 
 End Class
+
+''' <summary>
+''' A settlement agency of the user's Sytato account, as GetAllSettlementAgencies and the metadata
+''' list them: the CPL agency drop-down shows agencyName and keeps agencyID.
+''' </summary>
+<DataContract()>
+Public Class sytatoSettlementAgency
+    <DataMember()>
+    Public Property agencyName As String
+
+    <DataMember()>
+    Public Property agencyID As String
+End Class
+
+<DataContract()>
+Public Class sytatoSettlementAgencyResponse
+    Inherits Response
+
+    <DataMember()>
+    Public Property settlementAgencyList As List(Of sytatoSettlementAgency)
+End Class

@@ -462,4 +462,13 @@ Public Class Add1099PayeeAPIMessage
     Public Property Payee As Payees1099ListResult
 End Class
 
+''' <summary>
+''' The list elements of the Users, Companies and Underwriters replies and of the 1099 filer
+''' messages; no caller reads their members yet.
+''' </summary>
+<Serializable()> Public Class UserRequestAPIMessage : End Class
+<Serializable()> Public Class CompanyRequestAPIMessage : End Class
+<Serializable()> Public Class UnderwriterRequestAPIMessage : End Class
+<Serializable()> Public Class Filers1099ListResult : End Class
+
 End Namespace

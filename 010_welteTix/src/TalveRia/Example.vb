@@ -84,4 +84,29 @@ End Class
 Public Class Example
     Public Property SearchResponse As SearchResponse
 End Class
+
+''' <summary>
+''' The parts of the sample search reply that no caller reads yet: each stands for the element of
+''' its name, and the JSON reader skips what they leave out.
+''' </summary>
+Public Class CommitmentRequirements
+End Class
+
+Public Class CommitmentExceptions
+End Class
+
+Public Class PolicyEndorsement
+End Class
+
+Public Class PolicyException
+End Class
+
+Public Class PolicySubordinateMatter
+End Class
+
+Public Class Properties
+End Class
+
+Public Class PartyInfo
+End Class
 End Namespace

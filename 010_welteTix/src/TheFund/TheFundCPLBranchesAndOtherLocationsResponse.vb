@@ -7,8 +7,8 @@ Public Class TheFundCPLBranchesAndOtherLocationsResponse
     ''' Branches and other locations are separate lists of the same ExternalBranch type.
     ''' </summary>
     <Runtime.Serialization.DataMember>
-    Public Property theFundBranchList As List(Of welteTix.ExternalBranch)
+    Public Property theFundBranchList As List(Of welteTix.TheFund.ExternalBranch)
     <Runtime.Serialization.DataMember>
-    Public Property theFundOtherLocationsList As List(Of welteTix.ExternalBranch)
+    Public Property theFundOtherLocationsList As List(Of welteTix.TheFund.ExternalBranch)
 End Class
 End Namespace

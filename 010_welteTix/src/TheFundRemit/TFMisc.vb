@@ -174,4 +174,22 @@ Public Class Endorsement
 End Class
 
 
+' The sign-in that heads an upload, and the sending program's name and version (TheFundRemittance
+' fills both).
+<XmlRoot(ElementName:="cred", Namespace:="http://www.thefund.com/fundpolicymanager")>
+Public Class Cred
+    <XmlElement(ElementName:="username", Namespace:="http://www.thefund.com/fundpolicymanager")>
+    Public Property Username As String
+    <XmlElement(ElementName:="password", Namespace:="http://www.thefund.com/fundpolicymanager")>
+    Public Property Password As String
+End Class
+
+<XmlRoot(ElementName:="client", Namespace:="http://www.thefund.com/fundpolicymanager")>
+Public Class Client
+    <XmlElement(ElementName:="clientName", Namespace:="http://www.thefund.com/fundpolicymanager")>
+    Public Property ClientName As String
+    <XmlElement(ElementName:="clientVersion", Namespace:="http://www.thefund.com/fundpolicymanager")>
+    Public Property ClientVersion As String
+End Class
+
 End Namespace
