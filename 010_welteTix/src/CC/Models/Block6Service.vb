@@ -1,7 +1,7 @@
 Imports System.Xml.Serialization
 
 
-Namespace Model.Response
+Namespace CC.Models
     ''' <summary>
     ''' A named service with its vendor. Element names come from the property names.
     ''' </summary>
