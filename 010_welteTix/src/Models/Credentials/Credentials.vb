@@ -29,4 +29,13 @@ Public Enum CredentialsScreenPurpose
     ManageCredentials
 End Enum
 
+''' <summary>
+''' The Result of a stored-credential answer: 0 when the partner connection is good, anything else
+''' an error (the callers treat every nonzero Result as a failure).
+''' </summary>
+Public Enum AgentConnectionsResult
+    Connected
+    ErrorEncounter
+End Enum
+
 End Namespace
