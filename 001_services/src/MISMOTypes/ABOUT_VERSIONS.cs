@@ -1,7 +1,7 @@
 using System.Runtime.Serialization;
 using System.Xml.Serialization;
 
-namespace MISMOTypes
+namespace www.mismo.org.residential._2009.schemas.v32
 {
     /// <summary>
     /// This is used to communicate information about versions of the sending and receiving systems.

@@ -1,7 +1,7 @@
 using System.Runtime.Serialization;
 using System.Xml.Serialization;
 
-namespace MISMOTypes
+namespace www.mismo.org.residential._2009.schemas.v32
 {
     [DataContract(Name="ADDRESSES", Namespace="http://www.mismo.org/residential/2009/schemas/v32")]
     public class ADDRESSES

@@ -1,4 +1,4 @@
-namespace MISMOTypes
+namespace services.rennomex.com.entity.agentnet.v2._0
 {
 	using System.Xml.Serialization;
 	using System.Xml.Schema;
@@ -8,11 +8,11 @@ namespace MISMOTypes
 	/// Holder for the questions array. Items are written as repeated siblings, and a null array
 	/// writes none.
 	/// </summary>
-	[DataContract(Name="AGENTNET_ADDITIONAL_QUESTIONS", Namespace="http://services.example/entity/agentnet/v2.0")]
-	public class AGENTNET_ADDITIONAL_QUESTIONS : BaseDataContract
+	[DataContract(Name="AGENTNET_ADDITIONAL_QUESTIONS", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
+	public partial class AGENTNET_ADDITIONAL_QUESTIONS : BaseDataContract
 	{
 
-	[XmlElement(ElementName="AGENTNET_ADDITIONAL_QUESTION", Namespace="http://services.example/entity/agentnet/v2.0")]
+	[XmlElement(ElementName="AGENTNET_ADDITIONAL_QUESTION", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	[DataMember()]
 	public AGENTNET_ADDITIONAL_QUESTION[] AGENTNET_ADDITIONAL_QUESTION{ get; set;}
 

@@ -1,4 +1,4 @@
-namespace MISMOTypes
+namespace services.rennomex.com.entity.agentnet.v2._0
 {
 	using System.Xml.Serialization;
 	using System.Xml.Schema;
@@ -8,11 +8,11 @@ namespace MISMOTypes
 	/// Holder for fee entries. The array is written as repeated AGENTNET_RATE_FEE elements with no
 	/// wrapper.
 	/// </summary>
-	[DataContract(Name="AGENTNET_RATE_FEES", Namespace="http://services.example/entity/agentnet/v2.0")]
+	[DataContract(Name="AGENTNET_RATE_FEES", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	public class AGENTNET_RATE_FEES : BaseDataContract
 	{
 
-	[XmlElement(ElementName="AGENTNET_RATE_FEE", Namespace="http://services.example/entity/agentnet/v2.0")]
+	[XmlElement(ElementName="AGENTNET_RATE_FEE", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	[DataMember()]
 	public AGENTNET_RATE_FEE[] AGENTNET_RATE_FEE{ get; set;}
 

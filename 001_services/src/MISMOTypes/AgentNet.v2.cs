@@ -1,4 +1,4 @@
-namespace MISMOTypes {
+namespace services.rennomex.com.entity.agentnet.v2._0 {
     using System.Runtime.Serialization;
     using System;
     
@@ -9,7 +9,7 @@ namespace MISMOTypes {
     /// BaseResponse are written before this class's own members.
     /// </summary>
     [System.Runtime.Serialization.DataContractAttribute(Name="AgentNetJacketDetailResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class AgentNetJacketDetailResponse : MISMOTypes.BaseResponse {
+    public class AgentNetJacketDetailResponse : BaseResponse {
         
         /// <summary>
         /// No Order is given, so DataContractSerializer writes the members alphabetically. Moving
@@ -22,13 +22,14 @@ namespace MISMOTypes {
         }
     }
     
+#if MISMOTYPES_REPEATS // ProductServiceFieldItemsResponse: the copy in services/.../v2/_0/ProductServiceFieldItemsResponse.cs is built
     /// <summary>
     /// Both arrays sit side by side under the same response. Each field row and each endorsement
     /// row carries its own StateCode, UnderwriterCode and ProductTypeId, so they can be matched up
     /// again after reading.
     /// </summary>
     [System.Runtime.Serialization.DataContractAttribute(Name="ProductServiceFieldItemsResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class ProductServiceFieldItemsResponse : MISMOTypes.BaseResponse {
+    public class ProductServiceFieldItemsResponse : BaseResponse {
         
         [System.Runtime.Serialization.DataMemberAttribute()]
         public AGENTNET_PRODUCT_SERVICE_FIELD[] AGENTNET_PRODUCT_SERVICE_FIELD {
@@ -42,9 +43,10 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
     [System.Runtime.Serialization.DataContractAttribute(Name="JacketEndorsementsResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class JacketEndorsementsResponse : MISMOTypes.BaseResponse {
+    public class JacketEndorsementsResponse : BaseResponse {
         
         [System.Runtime.Serialization.DataMemberAttribute()]
         public AGENTNET_JACKET_ENDORSEMENT[] AGENTNET_JACKET_ENDORSEMENT {
@@ -53,12 +55,13 @@ namespace MISMOTypes {
         }
     }
     
+#if MISMOTYPES_REPEATS // AgentNetBOUploadedDocumentDetailsResponse: the copy in services/.../v2/_0/AgentNetBOUploadedDocumentDetailsResponse.cs is built
     /// <summary>
     /// This response holds a single detail object, not an array like most of its siblings. Callers
     /// must handle null, not an empty array, when nothing came back.
     /// </summary>
     [System.Runtime.Serialization.DataContractAttribute(Name="AgentNetBOUploadedDocumentDetailsResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class AgentNetBOUploadedDocumentDetailsResponse : MISMOTypes.BaseResponse {
+    public class AgentNetBOUploadedDocumentDetailsResponse : BaseResponse {
         
         [System.Runtime.Serialization.DataMemberAttribute()]
         public AGENTNET_TITLE_SERVICE_DETAIL AGENTNET_TITLE_SERVICE_DETAIL {
@@ -66,9 +69,10 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
     [System.Runtime.Serialization.DataContractAttribute(Name="PartiesResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class PartiesResponse : MISMOTypes.BaseResponse {
+    public class PartiesResponse : BaseResponse {
         
         /// <summary>
         /// The property is named in the plural while its item type is singular. With no explicit
@@ -82,7 +86,7 @@ namespace MISMOTypes {
     }
     
     [System.Runtime.Serialization.DataContractAttribute(Name="AccountsResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class AccountsResponse : MISMOTypes.BaseResponse {
+    public class AccountsResponse : BaseResponse {
         
         [System.Runtime.Serialization.DataMemberAttribute()]
         public AGENTNET_ACCOUNT[] AGENTNET_ACCOUNTS {
@@ -92,7 +96,7 @@ namespace MISMOTypes {
     }
     
     [System.Runtime.Serialization.DataContractAttribute(Name="BOPSOrdersCompletedResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class BOPSOrdersCompletedResponse : MISMOTypes.BaseResponse {
+    public class BOPSOrdersCompletedResponse : BaseResponse {
         
         [System.Runtime.Serialization.DataMemberAttribute()]
         public AGENTNET_TITLE_SERVICE_COMPL[] AGENTNET_TITLE_SERVICE_COMPLS {
@@ -102,7 +106,7 @@ namespace MISMOTypes {
     }
     
     [System.Runtime.Serialization.DataContractAttribute(Name="BOPSOrderUpdateDetailResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class BOPSOrderUpdateDetailResponse : MISMOTypes.BaseResponse {
+    public class BOPSOrderUpdateDetailResponse : BaseResponse {
         
         [System.Runtime.Serialization.DataMemberAttribute()]
         public AGENTNET_TITLE_SERVICE_UPDATE_DETAIL[] AGENTNET_TITLE_SERVICE_UPDATE_DETAILS {
@@ -116,7 +120,7 @@ namespace MISMOTypes {
     /// AGENTNET_TITLE_SERVICE_DOCS, which can be null.
     /// </summary>
     [System.Runtime.Serialization.DataContractAttribute(Name="BOPSDocumentsListResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class BOPSDocumentsListResponse : MISMOTypes.BaseResponse {
+    public class BOPSDocumentsListResponse : BaseResponse {
         
         [System.Runtime.Serialization.DataMemberAttribute()]
         public AGENTNET_TITLE_SERVICE_DOCS AGENTNET_TITLE_SERVICE_DOCS {
@@ -126,7 +130,7 @@ namespace MISMOTypes {
     }
     
     [System.Runtime.Serialization.DataContractAttribute(Name="PolicyImageResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class PolicyImageResponse : MISMOTypes.BaseResponse {
+    public class PolicyImageResponse : BaseResponse {
         
         [System.Runtime.Serialization.DataMemberAttribute()]
         public AGENTNET_POLICY_IMAGE_DETAIL[] AGENTNET_POLICY_IMAGE_DETAILS {
@@ -140,7 +144,7 @@ namespace MISMOTypes {
     /// comes from BaseResponse.
     /// </summary>
     [System.Runtime.Serialization.DataContractAttribute(Name="AgentNetStatusResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class AgentNetStatusResponse : MISMOTypes.BaseResponse {
+    public class AgentNetStatusResponse : BaseResponse {
     }
     
     /// <summary>
@@ -189,6 +193,7 @@ namespace MISMOTypes {
         }
     }
     
+#if MISMOTYPES_REPEATS // AGENTNET_TYPE_DATA: the copy in services/.../v2/_0/AGENTNET_TYPE_DATA.cs is built
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_TYPE_DATA", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_TYPE_DATA {
         
@@ -235,6 +240,7 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_PRODUCT_SERVICE_FIELDS", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_PRODUCT_SERVICE_FIELDS {
@@ -247,6 +253,7 @@ namespace MISMOTypes {
         }
     }
     
+#if MISMOTYPES_REPEATS // AGENTNET_PRODUCT_SERVICE_FIELD: the copy in services/.../v2/_0/AGENTNET_PRODUCT_SERVICE_FIELD.cs is built
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_PRODUCT_SERVICE_FIELD", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_PRODUCT_SERVICE_FIELD {
         
@@ -342,7 +349,9 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
+#if MISMOTYPES_REPEATS // AGENTNET_SERVICE_ORDER_FIELDS: the copy in services/.../v2/_0/DataObject.cs is built
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_SERVICE_ORDER_FIELDS", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_SERVICE_ORDER_FIELDS {
         
@@ -353,7 +362,9 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
+#if MISMOTYPES_REPEATS // AGENTNET_SERVICE_ORDER_FIELD: the copy in services/.../v2/_0/DataObject.cs is built
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_SERVICE_ORDER_FIELD", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_SERVICE_ORDER_FIELD {
         
@@ -445,7 +456,9 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
+#if MISMOTYPES_REPEATS // AGENTNET_SERVICE_ORDER_GROUPS: the copy in services/.../v2/_0/DataObject.cs is built
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_SERVICE_ORDER_GROUPS", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_SERVICE_ORDER_GROUPS {
         
@@ -456,7 +469,9 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
+#if MISMOTYPES_REPEATS // AGENTNET_SERVICE_ORDER_GROUP: the copy in services/.../v2/_0/DataObject.cs is built
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_SERVICE_ORDER_GROUP", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_SERVICE_ORDER_GROUP {
         
@@ -509,6 +524,7 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_JACKET_ENDORSEMENTS", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_JACKET_ENDORSEMENTS {
@@ -532,6 +548,7 @@ namespace MISMOTypes {
         }
     }
     
+#if MISMOTYPES_REPEATS // AGENTNET_JACKET_ENDORSEMENT: the copy in services/.../v2/_0/AGENTNET_JACKET_ENDORSEMENT.cs is built
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_JACKET_ENDORSEMENT", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_JACKET_ENDORSEMENT {
         
@@ -609,6 +626,7 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_CONTROLS", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_CONTROLS {
@@ -621,6 +639,7 @@ namespace MISMOTypes {
         }
     }
     
+#if MISMOTYPES_REPEATS // AGENTNET_CONTROL: the copy in services/.../v2/_0/AGENTNET_CONTROL.cs is built
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_CONTROL", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_CONTROL {
         
@@ -690,6 +709,7 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_ACCOUNTS", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_ACCOUNTS {
@@ -702,6 +722,7 @@ namespace MISMOTypes {
         }
     }
     
+#if MISMOTYPES_REPEATS // AGENTNET_ACCOUNT: the copy in services/.../v2/_0/AGENTNET_ACCOUNT.cs is built
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_ACCOUNT", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AGENTNET_ACCOUNT {
         
@@ -767,13 +788,15 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
+#if MISMOTYPES_REPEATS // AGENTNET_CPL_DETAIL: the copy in services/.../v2/_0/AGENTNET_CPL_DETAIL.cs is built
     /// <summary>
     /// The CPL types derive from BaseDataContract, not BaseResponse. Their base members are
     /// serialized before the members declared here.
     /// </summary>
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_CPL_DETAIL", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class AGENTNET_CPL_DETAIL : MISMOTypes.BaseDataContract {
+    public class AGENTNET_CPL_DETAIL : BaseDataContract {
         
         [System.Xml.Serialization.XmlElementAttribute("FileServiceCPLId")]
         [System.Runtime.Serialization.DataMemberAttribute()]
@@ -812,13 +835,15 @@ namespace MISMOTypes {
             set;
         }
     }
+#endif
     
     /// <summary>
-    /// The contract name differs from the class name. Keep "AGENTNET_CPL_COVERRED_PARTYS" as it is,
-    /// or existing peers will stop matching.
+    /// Named after its contract, "AGENTNET_CPL_COVERRED_PARTYS", as AGENTNET_CPL_DETAIL names it; the
+    /// member that holds it there is still AGENTNET_CPL_COVERRED_PARTIES. Keep the contract name as it
+    /// is, or existing peers will stop matching.
     /// </summary>
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_CPL_COVERRED_PARTYS", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class AGENTNET_CPL_COVERRED_PARTIES : MISMOTypes.BaseDataContract {
+    public class AGENTNET_CPL_COVERRED_PARTYS : BaseDataContract {
         
         [System.Xml.Serialization.XmlElementAttribute(ElementName="AGENTNET_CPL_COVERRED_PARTY", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
         [System.Runtime.Serialization.DataMemberAttribute()]
@@ -828,8 +853,9 @@ namespace MISMOTypes {
         }
     }
     
+#if MISMOTYPES_REPEATS // AGENTNET_CPL_COVERRED_PARTY: the copy in services/.../v2/_0/AGENTNET_CPL_COVERRED_PARTY.cs is built
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_CPL_COVERRED_PARTY", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class AGENTNET_CPL_COVERRED_PARTY : MISMOTypes.BaseDataContract {
+    public class AGENTNET_CPL_COVERRED_PARTY : BaseDataContract {
         
         [System.Xml.Serialization.XmlElementAttribute("CoveredPartyId")]
         [System.Runtime.Serialization.DataMemberAttribute()]
@@ -890,18 +916,19 @@ namespace MISMOTypes {
         /// </summary>
         [System.Xml.Serialization.XmlElementAttribute(ElementName="DOCUMENT", Namespace="http://www.mismo.org/residential/2009/schemas/v32")]
         [System.Runtime.Serialization.DataMemberAttribute()]
-        public MISMOTypes.FOREIGN_OBJECT DOCUMENT {
+        public www.mismo.org.residential._2009.schemas.v32.FOREIGN_OBJECT DOCUMENT {
             get;
             set;
         }
     }
+#endif
     
     /// <summary>
     /// This wrapper holds the back-title rows as repeated AGENTNET_BACKTITLE_DETAIL elements with
     /// no extra level. A null array writes no elements.
     /// </summary>
     [System.Runtime.Serialization.DataContractAttribute(Name="AGENTNET_BACKTITLE_DETAILS", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class AGENTNET_BACKTITLE_DETAILS : MISMOTypes.BaseDataContract {
+    public class AGENTNET_BACKTITLE_DETAILS : BaseDataContract {
         
         [System.Xml.Serialization.XmlElementAttribute(ElementName="AGENTNET_BACKTITLE_DETAIL", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
         [System.Runtime.Serialization.DataMemberAttribute()]

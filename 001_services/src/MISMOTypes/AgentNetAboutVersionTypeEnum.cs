@@ -1,4 +1,4 @@
-namespace MISMOTypes
+namespace services.rennomex.com.entity.agentnet.v2._0
 {
     /// <summary>
     /// Enumeration of About Version types; indicates what system containing the version data being sent.

@@ -1,6 +1,6 @@
 using System.Runtime.Serialization;
 
-namespace MISMOTypes
+namespace services.rennomex.com.entity.agentnet.v2._0
 {
     [DataContract(Name = "AgentNetPolicyImageTypeEnum", Namespace = "http://services.rennomex.com/entity/agentnet/v2.0")]
     public class AgentNetPolicyImageTypeEnum

@@ -1,4 +1,4 @@
-namespace MISMOTypes
+namespace services.rennomex.com.entity.agentnet.v2._0
 {
     public class AgentNetRealtionshipType
     {

@@ -1,6 +1,6 @@
 using System.Runtime.Serialization;
 
-namespace MISMOTypes
+namespace services.rennomex.com.entity.agentnet.v2._0
 {
     /// <summary>
     /// Holds constants only, so the contract attribute serializes no members.

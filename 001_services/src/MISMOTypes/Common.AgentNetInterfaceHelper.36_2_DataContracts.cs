@@ -5,13 +5,14 @@ using System.Runtime.Serialization;
 using System.Xml.Serialization;
 using System.ServiceModel;
 
-namespace MISMOTypes {
+namespace services.rennomex.com.entity.agentnet.v2._0 {
 	#region data contracts from latest service version namespace
 
 	#region agentnetservicev2 v2.0
 
 	#region AGENTNET_PRODUCT_UNDERWRITING_RESPONSE
 
+#if MISMOTYPES_REPEATS // AGENTNET_PRODUCT_UNDERWRITING_RESPONSE: the copy in services/.../v2/_0/AGENTNET_PRODUCT_UNDERWRITING_RESPONSE.cs is built
 	[DataContract(Name="AGENTNET_PRODUCT_UNDERWRITING_RESPONSE", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	public class AGENTNET_PRODUCT_UNDERWRITING_RESPONSE : BaseDataContract
 	{
@@ -64,10 +65,12 @@ namespace MISMOTypes {
 		public AGENTNET_PRODUCT_UNDERWRITING_DOCUMENTINFOS AGENTNET_PRODUCT_UNDERWRITING_DOCUMENTINFOS { get; set; }
 		
 	}
+#endif
 
 	#endregion
 	#region AGENTNET_PRODUCT_UNDERWRITING_FILEINFO
 
+#if MISMOTYPES_REPEATS // AGENTNET_PRODUCT_UNDERWRITING_FILEINFO: the copy in services/.../v2/_0/AgentNetInterface.v2.0.cs is built
 	[DataContract(Name="AGENTNET_PRODUCT_UNDERWRITING_FILEINFO", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	public class AGENTNET_PRODUCT_UNDERWRITING_FILEINFO : BaseDataContract
 	{
@@ -132,6 +135,7 @@ namespace MISMOTypes {
 		public int FirmId { get; set; }
 		
 	}
+#endif
 
 	#endregion
 	#region AGENTNET_PRODUCT_UNDERWRITING_FILEINFOS
@@ -151,6 +155,7 @@ namespace MISMOTypes {
 	#endregion
 	#region AGENTNET_PRODUCT_UNDERWRITING_DOCUMENTINFO
 
+#if MISMOTYPES_REPEATS // AGENTNET_PRODUCT_UNDERWRITING_DOCUMENTINFO: the copy in services/.../v2/_0/AgentNetInterface.v2.0.cs is built
 	[DataContract(Name="AGENTNET_PRODUCT_UNDERWRITING_DOCUMENTINFO", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	public class AGENTNET_PRODUCT_UNDERWRITING_DOCUMENTINFO : BaseDataContract
 	{
@@ -198,6 +203,7 @@ namespace MISMOTypes {
 		public string FileExtension { get; set; }
 		
 	}
+#endif
 
 	#endregion
 	#region AGENTNET_PRODUCT_UNDERWRITING_DOCUMENTINFOS
@@ -217,6 +223,7 @@ namespace MISMOTypes {
 	#endregion
 	#region AGENTNET_PRODUCT_RECORDING_FEES_REQUEST
 
+#if MISMOTYPES_REPEATS // AGENTNET_PRODUCT_RECORDING_FEES_REQUEST: the copy in services/.../v2/_0/AgentNetInterface.v2.0.cs is built
 	[DataContract(Name="AGENTNET_PRODUCT_RECORDING_FEES_REQUEST", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	public class AGENTNET_PRODUCT_RECORDING_FEES_REQUEST : BaseDataContract
 	{
@@ -250,10 +257,12 @@ namespace MISMOTypes {
 		public AGENTNET_PRODUCT_RECORDING_FEES_DOCUMENTINFOS AGENTNET_PRODUCT_RECORDING_FEES_DOCUMENTINFOS { get; set; }
 		
 	}
+#endif
 
 	#endregion
 	#region AGENTNET_PRODUCT_RECORDING_FEES_DOCUMENTINFO
 
+#if MISMOTYPES_REPEATS // AGENTNET_PRODUCT_RECORDING_FEES_DOCUMENTINFO: the copy in services/.../v2/_0/AgentNetInterface.v2.0.cs is built
 	[DataContract(Name="AGENTNET_PRODUCT_RECORDING_FEES_DOCUMENTINFO", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	public class AGENTNET_PRODUCT_RECORDING_FEES_DOCUMENTINFO : BaseDataContract
 	{
@@ -279,6 +288,7 @@ namespace MISMOTypes {
 		public AGENTNET_TYPE_DATAS AGENTNET_TYPE_DATAS { get; set; }
 		
 	}
+#endif
 
 	#endregion
 	#region AGENTNET_PRODUCT_RECORDING_FEES_DOCUMENTINFOS
@@ -297,6 +307,7 @@ namespace MISMOTypes {
 	#endregion
 	#region AGENTNET_PRODUCT_RECORDING_FEES_RESPONSE
 
+#if MISMOTYPES_REPEATS // AGENTNET_PRODUCT_RECORDING_FEES_RESPONSE: the copy in services/.../v2/_0/AgentNetInterface.v2.0.cs is built
 	[DataContract(Name="AGENTNET_PRODUCT_RECORDING_FEES_RESPONSE", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	public class AGENTNET_PRODUCT_RECORDING_FEES_RESPONSE : BaseDataContract
 	{
@@ -342,10 +353,12 @@ namespace MISMOTypes {
 		public FOREIGN_OBJECT DOCUMENT { get; set; }
 		
 	}
+#endif
 
 	#endregion
 	#region AGENTNET_PRODUCT_RECORDING_FEES_OFFICE_ADDRESS
 
+#if MISMOTYPES_REPEATS // AGENTNET_PRODUCT_RECORDING_FEES_OFFICE_ADDRESS: the copy in services/.../v2/_0/AgentNetInterface.v2.0.cs is built
 	[DataContract(Name="AGENTNET_PRODUCT_RECORDING_FEES_OFFICE_ADDRESS", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	public class AGENTNET_PRODUCT_RECORDING_FEES_OFFICE_ADDRESS : BaseDataContract
 	{
@@ -371,6 +384,7 @@ namespace MISMOTypes {
 		public string Attention { get; set; }
 		
 	}
+#endif
 
 	#endregion
 	#region AGENTNET_PRODUCT_RECORDING_FEES_OFFICE_ADDRESSES
@@ -389,6 +403,7 @@ namespace MISMOTypes {
 	#endregion
 	#region AGENTNET_PRODUCT_RECORDING_FEES_COST
 
+#if MISMOTYPES_REPEATS // AGENTNET_PRODUCT_RECORDING_FEES_COST: the copy in services/.../v2/_0/AgentNetInterface.v2.0.cs is built
 	[DataContract(Name="AGENTNET_PRODUCT_RECORDING_FEES_COST", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	public class AGENTNET_PRODUCT_RECORDING_FEES_COST : BaseDataContract
 	{
@@ -431,6 +446,7 @@ namespace MISMOTypes {
 		public AGENTNET_TYPE_DATAS Notes { get; set; }
 		
 	}
+#endif
 
 	#endregion
 	#region AGENTNET_PRODUCT_RECORDING_FEES_COSTS
@@ -485,7 +501,7 @@ namespace MISMOTypes {
 	#region AGENTNET_PARTIES
 
 	[DataContract(Name="AGENTNET_PARTIES", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
-	public class AGENTNET_PARTIES
+	public partial class AGENTNET_PARTIES
 	{
 		/// <summary>
 		/// Parties are written as repeated flat AGENTNET_PARTY elements in the v2.0 namespace.
@@ -568,12 +584,14 @@ namespace MISMOTypes {
 	#endregion
 	#region AgentNetMultiTypeDatasResponse
 
+#if MISMOTYPES_REPEATS // AgentNetMultiTypeDatasResponse: the copy in services/.../v2/_0/AgentNetMultiTypeDatasResponse.cs is built
 	[DataContract(Name="AgentNetMultiTypeDatasResponse", Namespace="http://services.rennomex.com/entity/agentnet/v2.0")]
 	public class AgentNetMultiTypeDatasResponse : BaseResponse
 	{
 		[DataMember]
 		public AGENTNET_TYPE_DATAS_MULTI AGENTNET_TYPE_DATAS_MULTI { get; set; }
 	}
+#endif
 	#endregion
 	#region AgentNetGetDataResponse
 
@@ -616,7 +634,7 @@ namespace MISMOTypes {
 	public class AgentNetCPLDetailResponse : BaseResponse
 	{
 		[DataMember]
-		public SERVICE[] SERVICE { get; set; }
+		public www.mismo.org.residential._2009.schemas.v32.SERVICE[] SERVICE { get; set; }
 	}
 	#endregion
 

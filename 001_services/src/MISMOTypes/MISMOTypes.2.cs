@@ -2,7 +2,7 @@ using System;
 using System.Runtime.Serialization;
 using System.Xml.Serialization;
 
-namespace MISMOTypes {
+namespace www.mismo.org.residential._2009.schemas.v32 {
 /// <summary>
 /// DataMember has no Order, so DataContractSerializer writes members in alphabetical order, while
 /// XmlSerializer follows declaration order. Property names equal the element names, so both
@@ -22,6 +22,7 @@ public class SALES_CONTRACTS {
     }
 }
 
+#if MISMOTYPES_REPEATS // SALES_CONTRACT_DETAIL: the copy in www/.../v32/SALES_CONTRACT_DETAIL.cs is built
 [DataContract(Name = "SALES_CONTRACT_DETAIL", Namespace = "http://www.mismo.org/residential/2009/schemas/v32")]
 public class SALES_CONTRACT_DETAIL {
     /// <summary>
@@ -34,6 +35,7 @@ public class SALES_CONTRACT_DETAIL {
         set;
     }
 }
+#endif
 
 [DataContract(Name = "SERVICE", Namespace = "http://www.mismo.org/residential/2009/schemas/v32")]
 public class SERVICE {
@@ -152,6 +154,7 @@ public class SERVICE_PRODUCT_REQUEST_EXTENSION {
     }
 }
 
+#if MISMOTYPES_REPEATS // SERVICE_PRODUCT_REQUEST_OTHER: the copy in www/.../v32/SERVICE_PRODUCT_REQUEST_OTHER.cs is built
 [DataContract(Name = "SERVICE_PRODUCT_REQUEST_OTHER", Namespace = "http://www.mismo.org/residential/2009/schemas/v32")]
 public class SERVICE_PRODUCT_REQUEST_OTHER {
     /// <summary>
@@ -176,6 +179,7 @@ public class SERVICE_PRODUCT_REQUEST_OTHER {
         set;
     }
 }
+#endif
 
 [DataContract(Name = "SERVICE_PRODUCT_RESPONSE", Namespace = "http://www.mismo.org/residential/2009/schemas/v32")]
 public class SERVICE_PRODUCT_RESPONSE {
@@ -208,6 +212,7 @@ public class SERVICE_PRODUCT_RESPONSE_EXTENSION {
     }
 }
 
+#if MISMOTYPES_REPEATS // SERVICE_PRODUCT_RESPONSE_OTHER: the copy in www/.../v32/SERVICE_PRODUCT_RESPONSE_OTHER.cs is built
 [DataContract(Name = "SERVICE_PRODUCT_RESPONSE_OTHER", Namespace = "http://www.mismo.org/residential/2009/schemas/v32")]
 public class SERVICE_PRODUCT_RESPONSE_OTHER {
     /// <summary>
@@ -228,6 +233,7 @@ public class SERVICE_PRODUCT_RESPONSE_OTHER {
         set;
     }
 }
+#endif
 
 [DataContract(Name = "STATUS", Namespace = "http://www.mismo.org/residential/2009/schemas/v32")]
 public class STATUS {
@@ -284,6 +290,7 @@ public class SUBMITTING_PARTY {
     }
 }
 
+#if MISMOTYPES_REPEATS // TERMS_OF_LOAN: the copy in www/.../v32/TERMS_OF_LOAN.cs is built
 [DataContract(Name = "TERMS_OF_LOAN", Namespace = "http://www.mismo.org/residential/2009/schemas/v32")]
 public class TERMS_OF_LOAN {
     /// <summary>
@@ -396,6 +403,7 @@ public class TERMS_OF_LOAN {
         set;
     }
 }
+#endif
 
 [DataContract(Name = "UNPARSED_LEGAL_DESCRIPTION", Namespace = "http://www.mismo.org/residential/2009/schemas/v32")]
 public class UNPARSED_LEGAL_DESCRIPTION {

@@ -1,4 +1,4 @@
-namespace MISMOTypes
+namespace www.mismo.org.residential._2009.schemas.v32
 {
     /// <summary>
     /// The data contract serializer matches on this Name and Namespace exactly. Changing either

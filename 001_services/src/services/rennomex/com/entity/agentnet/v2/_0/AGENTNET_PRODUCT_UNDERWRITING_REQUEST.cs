@@ -6,7 +6,7 @@ namespace services.rennomex.com.entity.agentnet.v2._0
     [DebuggerStepThrough()]
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0")]
     [DataContract(Name = "AGENTNET_PRODUCT_UNDERWRITING_REQUEST", Namespace = "http://services.rennomex.com/entity/agentnet/v2.0")]
-    public class AGENTNET_PRODUCT_UNDERWRITING_REQUEST : BaseDataContract
+    public partial class AGENTNET_PRODUCT_UNDERWRITING_REQUEST : BaseDataContract
     {
 
         private string RequestNameField;
