@@ -35,6 +35,24 @@ namespace Telerik.WinControls
             RootElement.Arrange(new System.Drawing.RectangleF(System.Drawing.PointF.Empty, Control.ClientSize));
         }
 
+        /// <summary>The innermost visible element whose bounds hold the point (control coordinates).</summary>
+        public RadElement GetElementAtPoint(System.Drawing.Point point)
+        {
+            RadElement found = null;
+            for (var e = (RadElement)RootElement; e != null;)
+            {
+                found = e;
+                RadElement next = null;
+                for (int i = e.Children.Count - 1; i >= 0 && next == null; i--)
+                {
+                    var child = e.Children[i];
+                    if (child.Visibility == ElementVisibility.Visible && child.ControlBounds.Contains(point)) next = child;
+                }
+                e = next;
+            }
+            return found;
+        }
+
         internal void OnElementPropertyChanged(RadElement element, string propertyName)
         {
             if (Control.IsHandleCreated && !Control.InvokeRequired) Control.Invalidate();

@@ -78,7 +78,7 @@ namespace Telerik.WinControls.TextPrimitiveUtils
                     foreach (var word in SplitWords(Decode(m.Value)))
                     {
                         if (word == "\n") { EndLine(); continue; }
-                        var size = TextRenderer.MeasureText(word, runFont, Size.Empty, Flags);
+                        var size = Measure(word, runFont);
                         if (maxWidth > 0 && x > 0 && x + size.Width > maxWidth && word.Trim().Length > 0) EndLine();
                         line.List.Add(new FormattedText
                         {
@@ -121,6 +121,20 @@ namespace Telerik.WinControls.TextPrimitiveUtils
             if (line.List.Count > 0 || block.Lines.Count == 0) EndLine();
             TextBlock = block;
             return block;
+        }
+
+        /// <summary>The width of a word with its trailing spaces (which MeasureText alone leaves out).</summary>
+        private static Size Measure(string word, Font font)
+        {
+            var trimmed = word.TrimEnd(' ');
+            var size = TextRenderer.MeasureText(trimmed.Length == 0 ? " " : trimmed, font, Size.Empty, Flags);
+            int spaces = word.Length - trimmed.Length;
+            if (spaces > 0)
+            {
+                int space = TextRenderer.MeasureText("a a", font, Size.Empty, Flags).Width - TextRenderer.MeasureText("aa", font, Size.Empty, Flags).Width;
+                size.Width = (trimmed.Length == 0 ? 0 : size.Width) + spaces * space;
+            }
+            return size;
         }
 
         private static IEnumerable<string> SplitWords(string text)

@@ -103,6 +103,7 @@ namespace Telerik.WinControls.UI
         {
             base.OnKeyPress(e);
             MaskedEditBoxElement.TextBoxItem.RaiseKeyPress(e);
+            MaskedEditBoxElement.RaiseKeyPress(e);
             if (e.Handled || ReadOnly || maskType != MaskType.Numeric) return;
             var next = TextInput.Typed(this, e.KeyChar);
             if (next == null) return;
@@ -116,6 +117,7 @@ namespace Telerik.WinControls.UI
         {
             base.OnKeyDown(e);
             MaskedEditBoxElement.TextBoxItem.RaiseKeyDown(e);
+            MaskedEditBoxElement.RaiseKeyDown(e);
         }
 
         protected override void OnKeyUp(KeyEventArgs e)

@@ -61,6 +61,10 @@ namespace Telerik.WinControls.UI
         public BorderPrimitive Border => (BorderPrimitive)Children[2];
     }
 
+    /// <summary>
+    /// The masked editor element: the main element of RadMaskedEditBox, or an item of its own in a
+    /// command bar, whose host shows its Text and raises its key events.
+    /// </summary>
     public class RadMaskedEditBoxElement : RadTextBoxElement
     {
         public MaskType MaskType { get; set; }
@@ -68,7 +72,23 @@ namespace Telerik.WinControls.UI
         public MaskFormat TextMaskFormat { get; set; }
         public bool IncludePrompt { get; set; }
         public char PromptChar { get; set; } = '_';
-        public object Value { get; set; }
         public HorizontalAlignment TextAlign { get; set; }
+
+        public event KeyPressEventHandler KeyPress;
+        public event KeyEventHandler KeyDown;
+
+        /// <summary>Numeric: the number in Text (Nothing when there is none); otherwise Text.</summary>
+        public object Value
+        {
+            get
+            {
+                if (MaskType != MaskType.Numeric) return Text;
+                return decimal.TryParse(Text, System.Globalization.NumberStyles.Any, System.Globalization.CultureInfo.CurrentCulture, out var d) ? (object)d : null;
+            }
+            set => Text = System.Convert.ToString(value, System.Globalization.CultureInfo.CurrentCulture);
+        }
+
+        internal protected void RaiseKeyPress(KeyPressEventArgs e) => KeyPress?.Invoke(this, e);
+        internal protected void RaiseKeyDown(KeyEventArgs e) => KeyDown?.Invoke(this, e);
     }
 }
