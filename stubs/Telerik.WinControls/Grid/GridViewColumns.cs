@@ -16,7 +16,7 @@ namespace Telerik.WinControls.UI
     public enum BestFitColumnMode { None, HeaderCells, DataCells, FilterCells, SummaryRowCells, SystemCells, DisplayedDataCells, DisplayedCells, AllCells }
     public enum RadSortOrder { None, Ascending, Descending }
 
-    public abstract class GridViewColumn : INotifyPropertyChanged
+    public abstract class GridViewColumn : RadObject
     {
         private string name = string.Empty;
         private string headerText;
@@ -32,8 +32,6 @@ namespace Telerik.WinControls.UI
             name = uniqueName ?? string.Empty;
             FieldName = fieldName;
         }
-
-        public event PropertyChangedEventHandler PropertyChanged;
 
         /// <summary>The template that holds the column (Nothing until it is added).</summary>
         public GridViewTemplate OwnerTemplate { get; internal set; }
@@ -94,7 +92,6 @@ namespace Telerik.WinControls.UI
         public RadSortOrder SortOrder { get; set; }
         public BestFitColumnMode AutoSizeMode { get; set; }
         public object Tag { get; set; }
-        public Type RadObjectType => GetType();
 
         /// <summary>The rules that colour a cell (or its row) by the cell's value.</summary>
         public ConditionalFormattingObjectCollection ConditionalFormattingObjectList { get; } = new ConditionalFormattingObjectCollection();
@@ -112,7 +109,7 @@ namespace Telerik.WinControls.UI
 
         protected void OnChanged(string property)
         {
-            PropertyChanged?.Invoke(this, new PropertyChangedEventArgs(property));
+            OnPropertyChanged(property);
             OwnerTemplate?.OnColumnChanged(this, property);
         }
 
@@ -331,6 +328,13 @@ namespace Telerik.WinControls.UI
         public GridViewDataColumn Add(string name, string headerText)
         {
             var c = new GridViewTextBoxColumn(name) { HeaderText = headerText };
+            Add(c);
+            return c;
+        }
+
+        public GridViewDataColumn Add(string uniqueName, string headerText, string fieldName)
+        {
+            var c = new GridViewTextBoxColumn(uniqueName, fieldName) { HeaderText = headerText };
             Add(c);
             return c;
         }

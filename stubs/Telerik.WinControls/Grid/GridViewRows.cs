@@ -83,6 +83,10 @@ namespace Telerik.WinControls.UI
         }
 
         public bool IsExpanded { get; set; }
+
+        /// <summary>The rows under this one (child rows of a hierarchy row, the rows of a group); none for others.</summary>
+        public virtual GridViewChildRowCollection ChildRows => new GridViewChildRowCollection(new List<GridViewRowInfo>());
+
         public int HierarchyLevel => ParentRow == null ? 0 : ParentRow.HierarchyLevel + 1;
 
         /// <summary>The value of a column's cell.</summary>
@@ -156,7 +160,7 @@ namespace Telerik.WinControls.UI
         public bool HasChildRows() => ChildRows.Count > 0;
 
         /// <summary>The rows of every child template related to this row.</summary>
-        public GridViewChildRowCollection ChildRows
+        public override GridViewChildRowCollection ChildRows
         {
             get
             {
@@ -189,7 +193,7 @@ namespace Telerik.WinControls.UI
         public int GroupLevel { get; }
         public string HeaderText { get; set; }
         internal List<GridViewGroupRowInfo> SubGroups { get; set; }
-        public GridViewChildRowCollection ChildRows => new GridViewChildRowCollection(Members);
+        public override GridViewChildRowCollection ChildRows => new GridViewChildRowCollection(Members);
     }
 
     public class GridViewTableHeaderRowInfo : GridViewRowInfo

@@ -4,6 +4,7 @@ using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.Collections.ObjectModel;
+using System.Collections.Specialized;
 using System.ComponentModel;
 using System.Data;
 using System.Linq;
@@ -52,6 +53,7 @@ namespace Telerik.WinControls.UI
             GroupDescriptors.CollectionChanged += (s, e) => OnViewChanged();
             SummaryRowsBottom.Changed += (s, e) => OnViewChanged();
             SummaryRowsTop.Changed += (s, e) => OnViewChanged();
+            SummaryRowGroupHeaders.Changed += (s, e) => OnViewChanged();
         }
 
         /// <summary>The grid that shows the template (through the parent template for a child one).</summary>
@@ -68,6 +70,8 @@ namespace Telerik.WinControls.UI
         public GroupDescriptorCollection GroupDescriptors { get; } = new GroupDescriptorCollection();
         public GridViewSummaryRowItemCollection SummaryRowsBottom { get; } = new GridViewSummaryRowItemCollection();
         public GridViewSummaryRowItemCollection SummaryRowsTop { get; } = new GridViewSummaryRowItemCollection();
+        /// <summary>Summaries shown in each group's header, over the group's rows.</summary>
+        public GridViewSummaryRowItemCollection SummaryRowGroupHeaders { get; } = new GridViewSummaryRowItemCollection();
         public IGridViewDefinition ViewDefinition { get; set; } = new TableViewDefinition();
 
         public string Caption { get; set; }
@@ -83,7 +87,6 @@ namespace Telerik.WinControls.UI
         public bool ShowTotals { get; set; }
         public bool ShowParentGroupSummaries { get; set; }
         public bool ShowChildViewCaptions { get; set; }
-        public bool SummaryRowGroupHeaders { get; set; }
         public bool AllowColumnReorder { get; set; } = true;
         public bool AllowColumnResize { get; set; } = true;
         public bool AllowColumnChooser { get; set; } = true;
@@ -383,7 +386,7 @@ namespace Telerik.WinControls.UI
         private void Fill(List<GridViewGroupRowInfo> into, IEnumerable<GridViewRowInfo> rows, List<GroupDescriptor> descriptors, int level, string path)
         {
             var descriptor = descriptors[level];
-            foreach (var group in rows.GroupBy(r => string.Join(", ", descriptor.GroupNames.Select(n => Convert.ToString(ValueOf(r, n.PropertyName))))))
+            foreach (var group in rows.GroupBy(r => string.Join(",", descriptor.GroupNames.Select(n => Convert.ToString(ValueOf(r, n.PropertyName))))))
             {
                 string id = path + "\u0001" + group.Key;
                 if (!groupRows.TryGetValue(id, out var row))
@@ -396,20 +399,18 @@ namespace Telerik.WinControls.UI
                 string text;
                 try { text = string.Format(descriptor.Format ?? "{0}: {1}", header, row.Key); }
                 catch (FormatException) { text = header + ": " + row.Key; }
-                row.HeaderText = Owner?.EvaluateGroupHeader(row, descriptor, text) ?? text;
                 row.Members.Clear();
+                row.Members.AddRange(group);
+                row.HeaderText = Owner?.EvaluateGroupHeader(row, descriptor, text) ?? text;
+                foreach (var item in SummaryRowGroupHeaders.SelectMany(s => s))
+                    row.HeaderText += "  " + (Owner?.SummaryText(item, row) ?? Convert.ToString(item.Evaluate(row)));
                 if (level + 1 < descriptors.Count)
                 {
                     var sub = new List<GridViewGroupRowInfo>();
                     Fill(sub, group, descriptors, level + 1, id);
-                    row.Members.AddRange(group);
                     row.SubGroups = sub;
                 }
-                else
-                {
-                    row.Members.AddRange(group);
-                    row.SubGroups = null;
-                }
+                else row.SubGroups = null;
                 into.Add(row);
             }
         }
@@ -525,8 +526,10 @@ namespace Telerik.WinControls.UI
         public GridViewTemplate ParentTemplate { get; set; }
         public GridViewTemplate ChildTemplate { get; set; }
         public string RelationName { get; set; }
-        public List<string> ParentColumnNames { get; } = new List<string>();
-        public List<string> ChildColumnNames { get; } = new List<string>();
+        /// <summary>The relation's column names; a Designer that loads them from resources may set them.</summary>
+        public StringCollection ParentColumnNames { get => parentNames; set => parentNames = value ?? new StringCollection(); }
+        public StringCollection ChildColumnNames { get => childNames; set => childNames = value ?? new StringCollection(); }
+        private StringCollection parentNames = new StringCollection(), childNames = new StringCollection();
     }
 
     public class GridViewRelationCollection : Collection<GridViewRelation>

@@ -174,6 +174,11 @@ namespace Telerik.WinControls.UI
         public bool EnableHotTracking { get; set; } = true;
         public bool EnableFastScrolling { get; set; }
         public bool HideSelection { get; set; }
+        public bool AutoScroll { get; set; }
+
+        /// <summary>The number of rows the grid shows (in its viewport once it is on screen).</summary>
+        public int DisplayedRowCount(bool includePartialRow) =>
+            dgv.IsHandleCreated && dgv.Visible && dgv.DisplayedRowCount(includePartialRow) > 0 ? dgv.DisplayedRowCount(includePartialRow) : display.Count(d => d.Kind == Kind.Data);
         public GridExpandAnimationType GroupExpandAnimationType { get; set; }
         public RadGridViewNewRowEnterKeyMode NewRowEnterKeyMode { get; set; }
         public SystemRowPosition SearchRowPosition { get; set; }
@@ -249,7 +254,6 @@ namespace Telerik.WinControls.UI
         public event GridViewCellEventHandler CellEndEdit;
         public event GridViewCellEventHandler CellValueChanged;
         public event EventHandler ValueChanged;
-        public event ValueChangingEventHandler ValueChanging;
         public event CellFormattingEventHandler CellFormatting;
         public event CellFormattingEventHandler ViewCellFormatting;
         public event RowFormattingEventHandler RowFormatting;
@@ -907,9 +911,14 @@ namespace Telerik.WinControls.UI
         {
             if (column == null) return null;
             var item = ((GridViewSummaryRowInfo)d.Row).SummaryRowItem.FirstOrDefault(s => Matches(column, s.Name));
-            if (item == null) return null;
-            var value = item.Evaluate(d.Template.MasterViewInfo);
-            var e = new GroupSummaryEvaluationEventArgs(value, item.FormatString, item, d.Template.MasterViewInfo);
+            return item == null ? null : SummaryText(item, d.Template.MasterViewInfo);
+        }
+
+        /// <summary>A summary's text over a view or group, after GroupSummaryEvaluate.</summary>
+        internal string SummaryText(GridViewSummaryItem item, IHierarchicalRow rows)
+        {
+            var value = item.Evaluate(rows);
+            var e = new GroupSummaryEvaluationEventArgs(value, item.FormatString, item, rows);
             GroupSummaryEvaluate?.Invoke(this, e);
             return FormatSafe(e.FormatString, e.Value);
         }
@@ -1650,13 +1659,7 @@ namespace Telerik.WinControls.UI
             return element;
         }
 
-        internal string SummaryTextForExport(GridViewSummaryItem item, GridViewTemplate template)
-        {
-            var value = item.Evaluate(template.MasterViewInfo);
-            var e = new GroupSummaryEvaluationEventArgs(value, item.FormatString, item, template.MasterViewInfo);
-            GroupSummaryEvaluate?.Invoke(this, e);
-            return FormatSafe(e.FormatString, e.Value);
-        }
+        internal string SummaryTextForExport(GridViewSummaryItem item, GridViewTemplate template) => SummaryText(item, template.MasterViewInfo);
 
         #endregion
 
