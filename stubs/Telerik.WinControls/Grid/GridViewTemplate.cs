@@ -96,7 +96,13 @@ namespace Telerik.WinControls.UI
         public bool AllowDragToGroup { get; set; } = true;
         public bool AllowRowResize { get; set; } = true;
         public bool AllowRowReorder { get; set; }
-        public bool AutoExpandGroups { get; set; }
+        /// <summary>Whether groups start expanded (groups made anew take the setting).</summary>
+        public bool AutoExpandGroups
+        {
+            get => autoExpandGroups;
+            set { autoExpandGroups = value; groupRows.Clear(); OnViewChanged(); }
+        }
+        private bool autoExpandGroups;
         public bool EnablePaging { get; set; }
         public bool EnableAlternatingRowColor { get; set; }
         public bool EnableCustomFiltering { get; set; }
@@ -154,7 +160,8 @@ namespace Telerik.WinControls.UI
             {
                 var list = ListBindingHelper.GetList(dataSource, dataMember);
                 boundList = list as IList ?? (list as IEnumerable)?.Cast<object>().ToList() ?? new List<object> { list };
-                itemProperties = ListBindingHelper.GetListItemProperties(dataSource, dataMember, null);
+                itemProperties = boundList is ITypedList typed ? typed.GetItemProperties(null)
+                    : TypeDescriptor.GetProperties(ListBindingHelper.GetListItemType(boundList));
                 if (itemProperties.Count == 0 && boundList.Count > 0 && boundList[0] != null)
                     itemProperties = TypeDescriptor.GetProperties(boundList[0]);
             }

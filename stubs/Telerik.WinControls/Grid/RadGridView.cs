@@ -162,7 +162,7 @@ namespace Telerik.WinControls.UI
         public bool ShowRowHeaderColumn { get => MasterTemplate.ShowRowHeaderColumn; set { MasterTemplate.ShowRowHeaderColumn = value; dgv.RowHeadersVisible = value; } }
         public bool ShowHeaderCellButtons { get => MasterTemplate.ShowHeaderCellButtons; set => MasterTemplate.ShowHeaderCellButtons = value; }
         public bool ShowChildViewCaptions { get => MasterTemplate.ShowChildViewCaptions; set => MasterTemplate.ShowChildViewCaptions = value; }
-        public bool AutoExpandGroups { get => MasterTemplate.AutoExpandGroups; set => MasterTemplate.AutoExpandGroups = value; }
+        public bool AutoExpandGroups { get => MasterTemplate.AutoExpandGroups; set { MasterTemplate.AutoExpandGroups = value; MasterTemplate.Refresh(); } }
         public bool MultiSelect { get => MasterTemplate.MultiSelect; set { MasterTemplate.MultiSelect = value; dgv.MultiSelect = value; } }
         public GridViewAutoSizeColumnsMode AutoSizeColumnsMode { get => MasterTemplate.AutoSizeColumnsMode; set => MasterTemplate.AutoSizeColumnsMode = value; }
         public bool ShowGroupPanel { get; set; } = true;
@@ -880,7 +880,8 @@ namespace Telerik.WinControls.UI
                     if (column == null) { e.Value = null; return; }
                     var value = d.Row.GetValue(column);
                     var dc = dgv.Columns[e.ColumnIndex];
-                    if (dc is DataGridViewCheckBoxColumn) e.Value = ToBool(value);
+                    if (d.Template != MasterTemplate) e.Value = (column as GridViewDataColumn)?.FormatValue(value) ?? Convert.ToString(value);
+                    else if (dc is DataGridViewCheckBoxColumn) e.Value = ToBool(value);
                     else if (dc is DataGridViewComboBoxColumn && column is GridViewComboBoxColumn combo) e.Value = combo.FormatValue(value);
                     else if (column is GridViewCommandColumn command) e.Value = command.UseDefaultText ? command.DefaultText : Convert.ToString(value);
                     else e.Value = (column as GridViewDataColumn)?.FormatValue(value) ?? Convert.ToString(value);
@@ -1031,11 +1032,7 @@ namespace Telerik.WinControls.UI
 
         private void OnCellFormatting(object sender, DataGridViewCellFormattingEventArgs e)
         {
-            if (e.RowIndex < 0)
-            {
-                FormatHeader(e);
-                return;
-            }
+            if (e.RowIndex < 0) return;
             var d = At(e.RowIndex);
             if (d == null) return;
             if (d.Kind == Kind.ChildHeader || d.Kind == Kind.Summary)
@@ -1091,7 +1088,8 @@ namespace Telerik.WinControls.UI
                 e.CellStyle.BackColor = TableElement.AlternatingRowColor;
         }
 
-        private void FormatHeader(DataGridViewCellFormattingEventArgs e)
+        /// <summary>A header cell goes through ViewCellFormatting; what the handlers set is painted.</summary>
+        private void PaintHeader(DataGridViewCellPaintingEventArgs e)
         {
             if (ViewCellFormatting == null || e.ColumnIndex < Offset) return;
             var column = ColumnAt(-1, e.ColumnIndex);
@@ -1099,8 +1097,19 @@ namespace Telerik.WinControls.UI
             var header = new GridHeaderCellElement(column, new GridTableHeaderRowElement(new GridViewTableHeaderRowInfo(MasterTemplate.MasterViewInfo), TableElement));
             header.Text = column.HeaderText;
             ViewCellFormatting(this, new CellFormattingEventArgs(header));
-            if (header.Text != column.HeaderText) { e.Value = header.Text; e.FormattingApplied = true; }
-            ApplyElementStyle(header, e.CellStyle);
+            bool changed = header.Text != column.HeaderText || header.HasLocalValue(VisualElement.BackColorProperty) ||
+                           header.HasLocalValue(VisualElement.ForeColorProperty) || header.HasLocalValue(VisualElement.FontProperty) || header.Visibility != ElementVisibility.Visible;
+            if (!changed) return;
+            var style = e.CellStyle.Clone();
+            ApplyElementStyle(header, style);
+            if (header.HasLocalValue(VisualElement.BackColorProperty))
+                using (var b = new SolidBrush(style.BackColor)) e.Graphics.FillRectangle(b, e.CellBounds);
+            else e.PaintBackground(e.ClipBounds, false);
+            if (header.Visibility == ElementVisibility.Visible)
+                TextRenderer.DrawText(e.Graphics, header.Text, style.Font ?? Font, Rectangle.Inflate(e.CellBounds, -3, 0), style.ForeColor,
+                    TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | (column.HeaderTextAlignment == ContentAlignment.MiddleCenter ? TextFormatFlags.HorizontalCenter : TextFormatFlags.Left));
+            e.Paint(e.ClipBounds, DataGridViewPaintParts.Border);
+            e.Handled = true;
         }
 
         private static void ApplyRowStyle(GridRowElement row, DataGridViewCellStyle style)
@@ -1144,9 +1153,28 @@ namespace Telerik.WinControls.UI
 
         private void OnCellPainting(object sender, DataGridViewCellPaintingEventArgs e)
         {
+            if (e.RowIndex == -1 && e.ColumnIndex >= 0) { PaintHeader(e); return; }
             if (e.RowIndex < 0 || e.ColumnIndex < 0) return;
             var d = At(e.RowIndex);
-            if (d == null || d.Kind != Kind.Data) return;
+            if (d == null) return;
+            if (d.Kind == Kind.Summary || d.Kind == Kind.ChildHeader || (d.Kind == Kind.Data && d.Template != MasterTemplate && !(hasExpander && e.ColumnIndex == 0)))
+            {
+                // Rows that are not the master template's: their cells are text (or a check box) whatever the master column's kind.
+                e.PaintBackground(e.ClipBounds, (e.State & DataGridViewElementStates.Selected) != 0 && d.Kind == Kind.Data);
+                var childColumn = d.Kind == Kind.Summary ? null : ColumnAt(e.RowIndex, e.ColumnIndex);
+                var text = Convert.ToString(e.Value);
+                if (d.Kind == Kind.Data && childColumn is GridViewCheckBoxColumn)
+                    CheckBoxRenderer.DrawCheckBox(e.Graphics, new Point(e.CellBounds.X + (e.CellBounds.Width - 13) / 2, e.CellBounds.Y + (e.CellBounds.Height - 13) / 2),
+                        ToBool(d.Row.GetValue(childColumn)) ? CheckBoxState.CheckedNormal : CheckBoxState.UncheckedNormal);
+                else
+                    TextRenderer.DrawText(e.Graphics, text, e.CellStyle.Font ?? Font, Rectangle.Inflate(e.CellBounds, -3, 0),
+                        (e.State & DataGridViewElementStates.Selected) != 0 && d.Kind == Kind.Data ? e.CellStyle.SelectionForeColor : e.CellStyle.ForeColor,
+                        TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.Left);
+                e.Paint(e.ClipBounds, DataGridViewPaintParts.Border);
+                e.Handled = true;
+                return;
+            }
+            if (d.Kind != Kind.Data) return;
             var column = ColumnAt(e.RowIndex, e.ColumnIndex);
             if (column == null) return;
             // The rules of a column colour its own cells; a rule with ApplyToRow colours the row (above).
