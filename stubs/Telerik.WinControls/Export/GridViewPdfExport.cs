@@ -57,6 +57,9 @@ namespace Telerik.WinControls.Export
 
             using (var document = new PdfDocument())
             {
+                // Uncompressed: under Mono the streams PDFsharp deflates come out cut short.
+                document.Options.NoCompression = true;
+                document.Options.CompressContentStreams = false;
                 var font = new XFont("Arial", 8);
                 var bold = new XFont("Arial", 8, XFontStyleEx.Bold);
                 const double margin = 36, rowHeight = 16;

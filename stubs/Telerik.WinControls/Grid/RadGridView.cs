@@ -84,7 +84,7 @@ namespace Telerik.WinControls.UI
         private BaseInputEditor activeEditor;
         private GridViewRowInfo editRow;
         private GridViewColumn editColumn;
-        private object editOldValue;
+        private object editOldValue, checkValue;
 
         public RadGridView()
         {
@@ -793,6 +793,7 @@ namespace Telerik.WinControls.UI
             dgv.CellBeginEdit += OnCellBeginEdit;
             dgv.EditingControlShowing += OnEditingControlShowing;
             dgv.CurrentCellDirtyStateChanged += OnDirtyStateChanged;
+            dgv.CellContentClick += (s, e) => OnDirtyStateChanged(s, e);
             dgv.CellValidating += OnCellValidating;
             dgv.CellValidated += (s, e) => { if (editRow != null) CellValidated?.Invoke(this, new GridViewCellEventArgs(editRow, editColumn, activeEditor)); };
             dgv.CellEndEdit += OnCellEndEdit;
@@ -1465,6 +1466,7 @@ namespace Telerik.WinControls.UI
             {
                 check.Cell = dgv[e.ColumnIndex, e.RowIndex] as DataGridViewCheckBoxCell;
                 check.SetValueFromCell(editOldValue);
+                checkValue = ToBool(editOldValue);
                 CellEditorInitialized?.Invoke(this, new GridViewCellEventArgs(d.Row, column, editor));
             }
         }
@@ -1520,9 +1522,12 @@ namespace Telerik.WinControls.UI
 
         private void OnDirtyStateChanged(object sender, EventArgs e)
         {
-            if (activeEditor is RadCheckBoxEditor && dgv.IsCurrentCellDirty)
+            // A check box cell changes as it is clicked: the change is committed and ValueChanged raised at once.
+            if (activeEditor is RadCheckBoxEditor check && dgv.CurrentCell is DataGridViewCheckBoxCell cell) check.Cell = cell;
+            if (activeEditor is RadCheckBoxEditor check2 && !Equals(check2.Value, checkValue))
             {
-                dgv.CommitEdit(DataGridViewDataErrorContexts.Commit);
+                checkValue = check2.Value;
+                if (dgv.IsCurrentCellDirty) dgv.CommitEdit(DataGridViewDataErrorContexts.Commit);
                 activeEditor.OnValueChanged();
             }
         }
@@ -1569,7 +1574,7 @@ namespace Telerik.WinControls.UI
             var d = At(e.RowIndex);
             if (d == null || d.Kind != Kind.NewRow) return;
             if (dgv.IsCurrentCellInEditMode) dgv.EndEdit();
-            BeginInvoke((MethodInvoker)CommitNewRow);
+            if (IsHandleCreated && !Disposing && !IsDisposed) BeginInvoke((MethodInvoker)CommitNewRow);
         }
 
         /// <summary>Adds the values typed into the new row as a row of the template (UserAddingRow may refuse).</summary>
@@ -1606,7 +1611,7 @@ namespace Telerik.WinControls.UI
 
         private void OnColumnDisplayIndexChanged(object sender, DataGridViewColumnEventArgs e)
         {
-            if (syncing || !(e.Column.Tag is GridViewColumn column) || dgv.Columns.Count != shownColumns.Count + Offset) return;
+            if (syncing || !IsHandleCreated || !(e.Column.Tag is GridViewColumn column) || dgv.Columns.Count != shownColumns.Count + Offset) return;
             // The user moved a column: the template's columns take the shown order.
             var order = dgv.Columns.Cast<DataGridViewColumn>().Where(c => c.Tag is GridViewColumn).OrderBy(c => c.DisplayIndex).Select(c => (GridViewColumn)c.Tag).ToList();
             if (order.Count != shownColumns.Count) return;
@@ -1752,7 +1757,11 @@ namespace Telerik.WinControls.UI
 
         protected override void Dispose(bool disposing)
         {
-            if (disposing && MasterTemplate.DataSource != null) MasterTemplate.DataSource = null;
+            if (disposing && MasterTemplate.DataSource != null)
+            {
+                updateCount++;
+                MasterTemplate.DataSource = null;
+            }
             base.Dispose(disposing);
         }
 
