@@ -267,6 +267,12 @@ namespace Telerik.WinControls.UI
         }
 
         public void EnsureRowVisible(GridViewRowInfo row) => Grid.EnsureVisible(row);
+
+        protected override void OnPropertyChanged(string propertyName)
+        {
+            base.OnPropertyChanged(propertyName);
+            Grid?.OnElementStyleChanged();
+        }
     }
 
     public class RadGridViewElement : VisualElement
@@ -275,5 +281,11 @@ namespace Telerik.WinControls.UI
         internal RadGridView Grid { get; }
         public GridTableElement TableElement => Grid.TableElement;
         public GridViewTemplate Template => Grid.MasterTemplate;
+
+        protected override void OnPropertyChanged(string propertyName)
+        {
+            base.OnPropertyChanged(propertyName);
+            Grid?.OnElementStyleChanged();
+        }
     }
 }

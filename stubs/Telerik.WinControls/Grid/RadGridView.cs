@@ -286,6 +286,23 @@ namespace Telerik.WinControls.UI
         }
 
         public void EndUpdate(bool performUpdate) => EndUpdate();
+
+        /// <summary>A Designer's settings are shown once, at EndInit.</summary>
+        public override void BeginInit() => BeginUpdate();
+        public override void EndInit() => EndUpdate();
+
+        /// <summary>The table element's and grid element's colours and font go to the DataGridView.</summary>
+        internal void OnElementStyleChanged()
+        {
+            if (TableElement == null || GridViewElement == null) return;
+            if (TableElement.HasLocalValue(VisualElement.ForeColorProperty)) dgv.DefaultCellStyle.ForeColor = TableElement.ForeColor;
+            if (TableElement.HasLocalValue(VisualElement.BackColorProperty))
+            {
+                dgv.DefaultCellStyle.BackColor = TableElement.BackColor;
+                dgv.BackgroundColor = TableElement.BackColor;
+            }
+            if (GridViewElement.HasLocalValue(VisualElement.FontProperty) && GridViewElement.Font != null) Font = GridViewElement.Font;
+        }
         public void SuspendUpdate() => BeginUpdate();
         public void ResumeUpdate() => EndUpdate();
 
@@ -1001,7 +1018,8 @@ namespace Telerik.WinControls.UI
                 return;
             }
             if (d.Kind == Kind.ChildHeader || d.Kind == Kind.Summary) return;
-            // Group headers, child captions and the new row take the whole row.
+            if (d.Kind == Kind.NewRow && (d.Row == currentRow || MasterTemplate.Columns.Any(c => d.Row.GetValue(c) != null))) return;
+            // Group headers, child captions and the empty new row take the whole row.
             var g = e.Graphics;
             var bounds = e.RowBounds;
             bool selected = d.Row != null && d.Row == currentRow;
@@ -1396,7 +1414,12 @@ namespace Telerik.WinControls.UI
 
         private void OnCellMouseClick(object sender, DataGridViewCellMouseEventArgs e)
         {
-            if (e.Button != MouseButtons.Right) return;
+            // A header's right click comes through ColumnHeaderMouseClick.
+            if (e.Button == MouseButtons.Right && e.RowIndex >= 0) ShowContextMenu(e);
+        }
+
+        private void ShowContextMenu(DataGridViewCellMouseEventArgs e)
+        {
             var d = At(e.RowIndex);
             var column = e.ColumnIndex >= 0 ? ColumnAt(e.RowIndex, e.ColumnIndex) : null;
             object provider;
@@ -1427,6 +1450,7 @@ namespace Telerik.WinControls.UI
 
         private void OnColumnHeaderMouseClick(object sender, DataGridViewCellMouseEventArgs e)
         {
+            if (e.Button == MouseButtons.Right) ShowContextMenu(e);
             if (e.Button != MouseButtons.Left) return;
             var column = ColumnAt(-1, e.ColumnIndex);
             if (column == null || !MasterTemplate.EnableSorting || !column.AllowSort || column is GridViewCommandColumn) return;
