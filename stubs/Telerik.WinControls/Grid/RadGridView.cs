@@ -85,6 +85,8 @@ namespace Telerik.WinControls.UI
         private GridViewRowInfo editRow;
         private GridViewColumn editColumn;
         private object editOldValue, checkValue;
+        private BaseInputEditor pendingEditor;
+        private Point pendingCell;
 
         public RadGridView()
         {
@@ -552,8 +554,7 @@ namespace Telerik.WinControls.UI
                         column is GridViewCheckBoxColumn ? new DataGridViewCheckBoxColumn { ThreeState = false } :
                         column is GridViewCommandColumn ? new DataGridViewButtonColumn() :
                         column is GridViewHyperlinkColumn ? new DataGridViewLinkColumn() :
-                        column is GridViewComboBoxColumn combo ? ComboColumn(combo) :
-                        (DataGridViewColumn)new DataGridViewTextBoxColumn();
+                        new DataGridViewColumn(new GridCell());
                     dc.Tag = column;
                     dc.Name = column.Name;
                     dc.HeaderText = column.HeaderText;
@@ -575,18 +576,6 @@ namespace Telerik.WinControls.UI
                 ApplyReadOnly();
             }
             finally { syncing = false; }
-        }
-
-        private static DataGridViewColumn ComboColumn(GridViewComboBoxColumn combo)
-        {
-            var dc = new DataGridViewComboBoxColumn { DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing, ValueType = typeof(object) };
-            if (combo.DataSource != null)
-            {
-                dc.DataSource = combo.DataSource;
-                dc.DisplayMember = combo.DisplayMember ?? string.Empty;
-                dc.ValueMember = combo.ValueMember ?? string.Empty;
-            }
-            return dc;
         }
 
         private void ApplyWidth(DataGridViewColumn dc, GridViewColumn column)
@@ -900,7 +889,6 @@ namespace Telerik.WinControls.UI
                     var dc = dgv.Columns[e.ColumnIndex];
                     if (d.Template != MasterTemplate) e.Value = (column as GridViewDataColumn)?.FormatValue(value) ?? Convert.ToString(value);
                     else if (dc is DataGridViewCheckBoxColumn) e.Value = ToBool(value);
-                    else if (dc is DataGridViewComboBoxColumn && column is GridViewComboBoxColumn combo) e.Value = combo.FormatValue(value);
                     else if (column is GridViewCommandColumn command) e.Value = command.UseDefaultText ? command.DefaultText : Convert.ToString(value);
                     else e.Value = (column as GridViewDataColumn)?.FormatValue(value) ?? Convert.ToString(value);
                     break;
@@ -1463,35 +1451,87 @@ namespace Telerik.WinControls.UI
 
         private void OnCellBeginEdit(object sender, DataGridViewCellCancelEventArgs e)
         {
+            var editor = EditorFor(e.RowIndex, e.ColumnIndex);
+            pendingEditor = null;
+            if (editor == null) { e.Cancel = true; return; }
             var d = At(e.RowIndex);
             var column = ColumnAt(e.RowIndex, e.ColumnIndex);
-            if (d == null || column == null || (d.Kind != Kind.Data && d.Kind != Kind.NewRow) || column is GridViewCommandColumn
-                || column.ReadOnly || d.Template.ReadOnly || !d.Template.AllowEditRow || (d.Row.Cells.Peek(column)?.ReadOnly ?? false))
-            {
-                e.Cancel = true;
-                return;
-            }
-            var element = CellElementAt(e.RowIndex, e.ColumnIndex);
-            if (element != null && !element.Enabled) { e.Cancel = true; return; }
             var begin = new GridViewCellCancelEventArgs(d.Row, column, null);
             CellBeginEdit?.Invoke(this, begin);
             if (begin.Cancel) { e.Cancel = true; return; }
-            var required = new EditorRequiredEventArgs(DefaultEditorType(column), d.Row, column);
-            EditorRequired?.Invoke(this, required);
-            var editor = required.Editor as BaseInputEditor ?? CreateEditor(required.EditorType);
             editor.Grid = this;
-            editor.OwnerElement = element;
+            editor.OwnerElement = CellElementAt(e.RowIndex, e.ColumnIndex);
             editRow = d.Row;
             editColumn = column;
             editOldValue = d.Row.GetValue(column);
             activeEditor = editor;
-            EnsureCellKind(e.RowIndex, e.ColumnIndex, editor, column);
             if (editor is RadCheckBoxEditor check)
             {
-                check.Cell = dgv[e.ColumnIndex, e.RowIndex] as DataGridViewCheckBoxCell;
+                check.Cell = dgv.CurrentCell as DataGridViewCheckBoxCell;
                 check.SetValueFromCell(editOldValue);
                 checkValue = ToBool(editOldValue);
                 CellEditorInitialized?.Invoke(this, new GridViewCellEventArgs(d.Row, column, editor));
+            }
+        }
+
+        /// <summary>
+        /// The editor a cell opens with (EditorRequired may name another), or Nothing when the cell cannot be
+        /// edited. It is worked out once per edit: the DataGridView asks the cell's EditType before CellBeginEdit.
+        /// </summary>
+        private BaseInputEditor EditorFor(int rowIndex, int columnIndex)
+        {
+            if (pendingEditor != null && pendingCell == new Point(columnIndex, rowIndex)) return pendingEditor;
+            pendingEditor = null;
+            var d = At(rowIndex);
+            var column = ColumnAt(rowIndex, columnIndex);
+            if (d == null || column == null || (d.Kind != Kind.Data && d.Kind != Kind.NewRow) || column is GridViewCommandColumn
+                || column.ReadOnly || d.Template.ReadOnly || !d.Template.AllowEditRow || (d.Row.Cells.Peek(column)?.ReadOnly ?? false))
+                return null;
+            var element = d.Kind == Kind.Data ? CellElementAt(rowIndex, columnIndex) : null;
+            if (element != null && !element.Enabled) return null;
+            // The form's BindingContext is made now, not while a combo box editor binds its list (Mono's DataGridView
+            // ends an edit when the binding context appears).
+            if (dgv.BindingContext == null) return null;
+            var required = new EditorRequiredEventArgs(DefaultEditorType(column), d.Row, column);
+            EditorRequired?.Invoke(this, required);
+            pendingEditor = required.Editor as BaseInputEditor ?? CreateEditor(required.EditorType);
+            pendingCell = new Point(columnIndex, rowIndex);
+            return pendingEditor;
+        }
+
+        /// <summary>The editing control the DataGridView opens for the current cell: a combo box for a drop-down editor.</summary>
+        internal Type EditingControlType()
+        {
+            var at = dgv.CurrentCellAddress;
+            return EditorFor(at.Y, at.X) is RadDropDownListEditor ? typeof(DataGridViewComboBoxEditingControl) : typeof(DataGridViewTextBoxEditingControl);
+        }
+
+        /// <summary>Fills a drop-down editor's combo box from its column's data source and selects the cell's value.</summary>
+        internal void InitializeCombo(ComboBox combo)
+        {
+            var at = dgv.CurrentCellAddress;
+            var column = ColumnAt(at.Y, at.X) as GridViewComboBoxColumn;
+            var value = At(at.Y)?.Row?.GetValue(ColumnAt(at.Y, at.X));
+            combo.DropDownStyle = ComboBoxStyle.DropDownList;
+            combo.DataSource = null;
+            combo.Items.Clear();
+            if (column?.DataSource != null)
+            {
+                combo.DisplayMember = column.DisplayMember ?? string.Empty;
+                combo.ValueMember = column.ValueMember ?? string.Empty;
+                var list = ListBindingHelper.GetList(column.DataSource);
+                combo.DataSource = list is System.Collections.IList || list is IListSource ? list : new System.Collections.ArrayList(((System.Collections.IEnumerable)list).Cast<object>().ToList());
+                if (!string.IsNullOrEmpty(combo.ValueMember))
+                {
+                    for (int i = 0; i < combo.Items.Count; i++)
+                        if (Data.ValueComparer.Compare(GridViewComboBoxColumn.Member(combo.Items[i], combo.ValueMember), value) == 0) { combo.SelectedIndex = i; break; }
+                }
+                else combo.SelectedItem = value;
+            }
+            else if (value != null && !(value is DBNull))
+            {
+                combo.Items.Add(value);
+                combo.SelectedIndex = 0;
             }
         }
 
@@ -1507,6 +1547,7 @@ namespace Telerik.WinControls.UI
             }
         }
 
+        /// <summary>An editor of the type asked for; a type that is no grid editor (RadSpinEditor ...) gets the grid editor of its kind.</summary>
         private static BaseInputEditor CreateEditor(Type type)
         {
             if (type != null && typeof(BaseInputEditor).IsAssignableFrom(type) && !type.IsAbstract)
@@ -1517,24 +1558,6 @@ namespace Telerik.WinControls.UI
             if (name.Contains("DropDown") || name.Contains("Combo")) return new RadDropDownListEditor();
             if (name.Contains("CheckBox")) return new RadCheckBoxEditor();
             return new RadTextBoxEditor();
-        }
-
-        /// <summary>Gives a cell the DataGridView cell kind that its editor needs (a combo for a drop-down editor ...).</summary>
-        private void EnsureCellKind(int rowIndex, int columnIndex, BaseInputEditor editor, GridViewColumn column)
-        {
-            var cell = dgv[columnIndex, rowIndex];
-            DataGridViewCell wanted = null;
-            if (editor is RadDropDownListEditor && !(cell is DataGridViewComboBoxCell))
-            {
-                var combo = new DataGridViewComboBoxCell { DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing, ValueType = typeof(object) };
-                var value = Convert.ToString(cell.Value);
-                if (!string.IsNullOrEmpty(value)) combo.Items.Add(value);
-                wanted = combo;
-            }
-            else if (editor is RadCheckBoxEditor && !(cell is DataGridViewCheckBoxCell)) wanted = new DataGridViewCheckBoxCell();
-            else if ((editor is RadTextBoxEditor) && !(cell is DataGridViewTextBoxCell)) wanted = new DataGridViewTextBoxCell();
-            if (wanted == null) return;
-            dgv.Rows[rowIndex].Cells[columnIndex] = wanted;
         }
 
         private void OnEditingControlShowing(object sender, DataGridViewEditingControlShowingEventArgs e)
@@ -1789,6 +1812,23 @@ namespace Telerik.WinControls.UI
             base.Dispose(disposing);
         }
 
+        /// <summary>A text cell whose editing control follows the editor the grid opens (a combo box for a drop-down).</summary>
+        private sealed class GridCell : DataGridViewTextBoxCell
+        {
+            public override Type EditType => (DataGridView as GridDataGridView)?.Grid.EditingControlType() ?? base.EditType;
+            public override Type ValueType { get => typeof(object); set { } }
+
+            public override void InitializeEditingControl(int rowIndex, object initialFormattedValue, DataGridViewCellStyle dataGridViewCellStyle)
+            {
+                if (DataGridView.EditingControl is ComboBox combo)
+                {
+                    combo.Font = dataGridViewCellStyle.Font;
+                    ((GridDataGridView)DataGridView).Grid.InitializeCombo(combo);
+                }
+                else base.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle);
+            }
+        }
+
         /// <summary>The grid's DataGridView: double buffered, with Delete and Ctrl+C going to the grid.</summary>
         private sealed class GridDataGridView : DataGridView
         {
@@ -1799,6 +1839,8 @@ namespace Telerik.WinControls.UI
                 this.grid = grid;
                 DoubleBuffered = true;
             }
+
+            public RadGridView Grid => grid;
 
             protected override bool ProcessDataGridViewKey(KeyEventArgs e)
             {
