@@ -95,7 +95,12 @@ namespace Telerik.WinControls.UI
             if (DataBoundItem != null && column.OwnerTemplate != null)
             {
                 var p = column.OwnerTemplate.FindProperty(DataBoundItem, column.FieldName);
-                if (p != null) return p.GetValue(DataBoundItem);
+                if (p != null)
+                {
+                    // A DataRow deleted from its table has no values until the grid drops its row.
+                    try { return p.GetValue(DataBoundItem); }
+                    catch (DataException) { return null; }
+                }
             }
             return values.TryGetValue(column, out var v) ? v : null;
         }

@@ -832,6 +832,9 @@ namespace Telerik.WinControls.UI
         protected override void OnHandleCreated(EventArgs e)
         {
             base.OnHandleCreated(e);
+            // The form's BindingContext is made now, not while a combo box editor binds its list: Mono's
+            // DataGridView ends an edit when a binding context appears.
+            GC.KeepAlive(dgv.BindingContext);
             if (refreshPending || dgv.RowCount != display.Count) RefreshView();
         }
 
@@ -1489,9 +1492,6 @@ namespace Telerik.WinControls.UI
                 return null;
             var element = d.Kind == Kind.Data ? CellElementAt(rowIndex, columnIndex) : null;
             if (element != null && !element.Enabled) return null;
-            // The form's BindingContext is made now, not while a combo box editor binds its list (Mono's DataGridView
-            // ends an edit when the binding context appears).
-            if (dgv.BindingContext == null) return null;
             var required = new EditorRequiredEventArgs(DefaultEditorType(column), d.Row, column);
             EditorRequired?.Invoke(this, required);
             pendingEditor = required.Editor as BaseInputEditor ?? CreateEditor(required.EditorType);
