@@ -29,7 +29,7 @@ Public Class BsCorpDAL
     ''' string fields directly.
     ''' </summary>
     Public Function Initialize_Field_Values() As BSCORP
-        Return New BSCORP() _
+        Return New BSCORP() With
                 {.CORPFILENO = String.Empty,
                  .CORPFLAG = String.Empty,
                  .CORPORDER = 0,

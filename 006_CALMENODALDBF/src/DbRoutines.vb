@@ -148,6 +148,19 @@ Public Class DbRoutines
         ResetCodebase()
         Return returnValue
     End Function
+    ''' <summary>
+    ''' Nothing seeks 0.
+    ''' </summary>
+    Public Function FindDatabase(databasePointer As Integer, nValue As Integer?) As Short
+        Dim returnValue As Short = -1
+        Try
+            returnValue = CodeBase.d4seekDouble(databasePointer, nValue.GetValueOrDefault())
+        Catch ex As Exception
+            Throw
+        End Try
+        ResetCodebase()
+        Return returnValue
+    End Function
     Public Function FindDatabase(databasePointer As Integer, nValue As Short) As Short
         Dim returnValue As Short = -1
         Try
@@ -373,14 +386,15 @@ Public Class DbRoutines
                     ' "\DATA\" is 6 characters, so a path ending in it loses that suffix:
                     ' "C:\CO\DATA\" becomes "C:\CO" plus "\Options.xml". The other branches cut
                     ' 14, 11 and 19, the lengths of their own markers, so each marker must end the
-                    ' path. The Contains match is case-sensitive, though the result is uppercased.
-                    optionsFile = dataPath.ToUpper.Substring(0, dataPath.Length - 6) & "\Options.xml"
+                    ' path. The Contains match is case-sensitive; the path keeps its case, so the
+                    ' folder is found on a file system that tells case apart.
+                    optionsFile = dataPath.Substring(0, dataPath.Length - 6) & "\Options.xml"
                 ElseIf dataPath.Contains("\UNDERWRITERS\") Then
-                    optionsFile = dataPath.ToUpper.Substring(0, dataPath.Length - 14) & "\Options.xml"
+                    optionsFile = dataPath.Substring(0, dataPath.Length - 14) & "\Options.xml"
                 ElseIf dataPath.Contains("\VARIABLES\") Then
-                    optionsFile = dataPath.ToUpper.Substring(0, dataPath.Length - 11) & "\Options.xml"
+                    optionsFile = dataPath.Substring(0, dataPath.Length - 11) & "\Options.xml"
                 ElseIf dataPath.Contains("\ESCROW ACCOUNTING\") Then
-                    optionsFile = dataPath.ToUpper.Substring(0, dataPath.Length - 19) & "\Options.xml"
+                    optionsFile = dataPath.Substring(0, dataPath.Length - 19) & "\Options.xml"
                 End If
                 ' If no marker matches, the path stays empty and Load throws. A missing
                 ' UseLargeFileSupport node throws too. Both are rethrown, so this method never
@@ -677,9 +691,32 @@ Public Class DbRoutines
         ResetCodebase()
     End Sub
     ''' <summary>
-    ''' stringMethodType takes the GetStringMethodTypes values; any other value writes nothing.
+    ''' Nothing is stored as 0.
     ''' </summary>
-    Public Sub SetFieldValue(fieldPtr As Integer, sValue As String, stringMethodType As Short)
+    Public Sub SetFieldValue(fieldPtr As Integer, nValue As Integer?)
+        SetFieldValue(fieldPtr, nValue.GetValueOrDefault())
+    End Sub
+    ''' <summary>
+    ''' Nothing is stored as 0.
+    ''' </summary>
+    Public Sub SetFieldValue(fieldPtr As Integer, nValue As Decimal?)
+        SetFieldValue(fieldPtr, nValue.GetValueOrDefault())
+    End Sub
+    Public Sub SetFieldValue(fieldPtr As Integer, nValue As Decimal)
+        SetFieldValue(fieldPtr, CDbl(nValue))
+    End Sub
+    ''' <summary>
+    ''' Nothing is stored as F.
+    ''' </summary>
+    Public Sub SetFieldValue(fieldPtr As Integer, bValue As Boolean?)
+        SetFieldValue(fieldPtr, bValue.GetValueOrDefault())
+    End Sub
+    ''' <summary>
+    ''' stringMethodType takes the GetStringMethodTypes values (or the FieldType and DataType
+    ''' values, which match them); any other value writes nothing. Without it the text is written
+    ''' as it is.
+    ''' </summary>
+    Public Sub SetFieldValue(fieldPtr As Integer, sValue As String, Optional stringMethodType As Short = GetStringMethodTypes.StringType)
         Try
             If fieldPtr > 0 Then
                 Select Case stringMethodType
@@ -771,12 +808,75 @@ Public Class DbRoutines
     End Function
     ''' <summary>
     ''' The record is only marked as deleted. Unlocking is needed because automatic unlocking is
-    ''' off, and its result is discarded.
+    ''' off; it also writes the mark. True when both the mark and the unlock succeed.
     ''' </summary>
-    Public Sub DeleteRecord(databasePointer As Integer)
-        CodeBase.d4delete(databasePointer)
-        UnlockTheRecord(databasePointer)
+    Public Function DeleteRecord(databasePointer As Integer) As Boolean
+        Dim returnValue As Short = CodeBase.d4delete(databasePointer)
+        If UnlockTheRecord(databasePointer) <> 0 Then returnValue = -1
+        ResetCodebase()
+        Return returnValue = 0
+    End Function
+    ''' <summary>
+    ''' The number of records in the table, deleted ones included.
+    ''' </summary>
+    Public Function RecordCount(databasePointer As Integer) As Integer
+        Dim returnValue As Integer = CodeBase.d4recCount(databasePointer)
+        ResetCodebase()
+        Return returnValue
+    End Function
+    Public Function RecordNumber(databasePointer As Integer) As Integer
+        Dim returnValue As Integer = CodeBase.d4recNo(databasePointer)
+        ResetCodebase()
+        Return returnValue
+    End Function
+    ''' <summary>
+    ''' Closes the table and deletes its files (.DBF with its .CDX and .FPT). Zero on success.
+    ''' </summary>
+    Public Function RemoveDatabase(databasePointer As Integer) As Short
+        Dim returnValue As Short = CodeBase.d4remove(databasePointer)
+        ResetCodebase()
+        Return returnValue
+    End Function
+    ''' <summary>
+    ''' Sets tagFound to whether the table has the tag; returns 0 unless the table pointer is 0.
+    ''' </summary>
+    Public Function TagExist(databasePointer As Integer, tagName As String, ByRef tagFound As Boolean) As Short
+        tagFound = False
+        If databasePointer = 0 Then Return -1
+        tagFound = GetTag(databasePointer, tagName) <> 0
+        Return 0
+    End Function
+    ''' <summary>
+    ''' The field's type letter (C, N, D, L, M ...), width and decimals. A pointer of 0 or less
+    ''' leaves the arguments unchanged.
+    ''' </summary>
+    Public Sub GetFieldPropertiesByPointer(fieldPtr As Integer, ByRef fieldType As String, ByRef fieldLength As Integer, ByRef fieldDecimals As Integer)
+        If fieldPtr <= 0 Then Return
+        fieldType = ChrW(CodeBase.f4type(fieldPtr))
+        fieldLength = CodeBase.f4len(fieldPtr)
+        fieldDecimals = CodeBase.f4decimals(fieldPtr)
+        ResetCodebase()
     End Sub
+    ''' <summary>
+    ''' Any nonzero value, as numeric flags are stored, reads as True.
+    ''' </summary>
+    Public Shared Function ConvertToBoolean(value As Integer) As Boolean
+        Return value <> 0
+    End Function
+    ''' <summary>
+    ''' Nothing gives 0.
+    ''' </summary>
+    Public Shared Function ConvertToDecimal(value As Decimal?) As Decimal
+        Return value.GetValueOrDefault()
+    End Function
+    ''' <summary>
+    ''' Nothing gives 0; a flag gives 1 for True and 0 for False, as numeric flags are stored.
+    ''' </summary>
+    Public Shared Function ConvertToInteger(value As Object) As Integer
+        If value Is Nothing Then Return 0
+        If TypeOf value Is Boolean Then Return If(CBool(value), 1, 0)
+        Return CInt(value)
+    End Function
 
     ''' <summary>
     ''' Locks the current record. A record number of 0 or less means there is no current record, so
