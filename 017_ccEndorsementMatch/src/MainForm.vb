@@ -13,9 +13,10 @@ Public Class MainForm
   Private Sub uxStandardBrowse_Click(sender As Object, e As EventArgs) Handles uxStandardBrowse.Click
     Using openFile = New OpenFileDialog() With {.Filter = "DBF Files|*.dbf"}
       If openFile.ShowDialog() = DialogResult.OK Then
-        ' GetDirectoryName gives "C:\data" for "C:\data\end.dbf", so a backslash is added. A file
+        ' GetDirectoryName gives "C:\data" for "C:\data\end.dbf", so a backslash is added (under Mono
+        ' its "/" become "\", the separator DbRoutines looks for; MONO_IOMAP reads them back). A file
         ' at a drive root already gives "C:\", which is left as it is.
-        Dim basePath As String = IO.Path.GetDirectoryName(openFile.FileName)
+        Dim basePath As String = IO.Path.GetDirectoryName(openFile.FileName).Replace("/"c, "\"c)
         If Not basePath.EndsWith("\") Then
           basePath &= "\"
         End If
@@ -70,7 +71,7 @@ Public Class MainForm
   Private Sub uxClientBrowse_Click(sender As Object, e As EventArgs) Handles uxClientBrowse.Click
     Using openFile = New OpenFileDialog() With {.Filter = "DBF Files|*.dbf"}
       If openFile.ShowDialog() = DialogResult.OK Then
-        Dim basePath As String = IO.Path.GetDirectoryName(openFile.FileName)
+        Dim basePath As String = IO.Path.GetDirectoryName(openFile.FileName).Replace("/"c, "\"c)
         If Not basePath.EndsWith("\") Then
           basePath &= "\"
         End If
