@@ -1,0 +1,91 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports CALMENO.DAL.DBF
+Imports ccEndorsementMatch
+
+''' <summary>
+''' 017's Start Merge on two small ENDORSEMNT tables made here through the CodeBase stand-in: the
+''' standard and client tables are loaded into MainForm as its Browse buttons load them, the code,
+''' state and area are picked in its drop-down lists, and the merge runs as the button runs it.
+''' </summary>
+Public Class EndorsementMatchTests
+    Implements IDisposable
+
+    Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), "em-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly engine As New DbRoutines
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        engine.FinishCodebase()
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>A company folder with UNDERWRITERS\ENDORSEMNT.DBF holding rows of code, state, area, name.</summary>
+    Private Function MakeTable(company As String, ParamArray rows As String()()) As String
+        Directory.CreateDirectory(Path.Combine(root, company, "UNDERWRITERS"))
+        File.WriteAllText(Path.Combine(root, company, "Options.xml"), "<CompanyOptions><DatabaseSettings><UseLargeFileSupport>False</UseLargeFileSupport></DatabaseSettings></CompanyOptions>")
+        Dim folder = Path.Combine(root, company) & "\UNDERWRITERS\"
+        If engine.Cb = 0 Then engine.InitializeCodebase(folder)
+        Dim f = Function(n As String, t As String, l As Integer) New CodeBase.FIELD4INFO With {.fName = n, .ftype = t, .flength = l, .fdecimals = If(t = "N" AndAlso n <> "ID" AndAlso n <> "TYPE", 2, 0)}
+        Dim fields = {f("ID", "N", 10), f("UWCODE", "C", 10), f("STATE", "C", 2), f("AREA", "C", 10), f("NAME", "C", 50), f("PREFIX", "C", 10), f("TYPE", "N", 2),
+                      f("PERCENT", "N", 8), f("AMOUNT", "N", 12), f("REMITON", "N", 8), f("DOCCLASS", "C", 10), f("DOCNAME", "C", 50), f("DOCSUFFIX", "C", 10),
+                      f("MINCHARGE", "N", 12), f("MAXCHARGE", "N", 12), f("RNDFACTOR", "N", 12)}
+        Dim tags = {New CodeBase.TAG4INFO With {.name = "ID", .expression = "ID", .filter_Renamed = ".NOT. DELETED()"},
+                    New CodeBase.TAG4INFO With {.name = "UWCODE", .expression = "UPPER(UWCODE + STATE + AREA)", .filter_Renamed = ".NOT. DELETED()"}}
+        Dim table = CodeBase.d4create(engine.Cb, folder & "ENDORSEMNT.DBF", fields, tags)
+        For i = 0 To rows.Length - 1
+            CodeBase.d4appendStart(table, 0)
+            CodeBase.d4blank(table)
+            CodeBase.f4assignDouble(CodeBase.d4field(table, "ID"), i + 1)
+            For Each field In {"UWCODE", "STATE", "AREA", "NAME"}.Select(Function(name, n) (name, n))
+                CodeBase.f4assign(CodeBase.d4field(table, field.name), rows(i)(field.n))
+            Next
+            CodeBase.d4append(table)
+        Next
+        CodeBase.d4close(table)
+        Return folder
+    End Function
+
+    Private Shared Function Member(form As MainForm, name As String) As Object
+        Return GetType(MainForm).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)
+    End Function
+
+    Private Shared Sub SetField(form As MainForm, name As String, value As Object)
+        GetType(MainForm).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, value)
+    End Sub
+
+    ''' <summary>Loads one side's records and picks its code, state and area in the form's lists.</summary>
+    Private Sub LoadSide(form As MainForm, side As String, folder As String, code As String, state As String, area As String)
+        Dim ends = New EndorsementDAL(folder, engine).GetRecord()
+        SetField(form, side.ToLower() & "Ends", ends)
+        CType(Member(form, "ux" & side & "Path"), Control).Text = folder
+        Dim codes = CType(Member(form, "ux" & side & "Codes"), Telerik.WinControls.UI.RadDropDownList)
+        codes.DisplayMember = "UWCODE"
+        codes.ValueMember = "UWCODE"
+        codes.DataSource = ends
+        codes.SelectedValue = code
+        CType(Member(form, "ux" & side & "States"), Telerik.WinControls.UI.RadDropDownList).SelectedValue = state
+        CType(Member(form, "ux" & side & "Areas"), Telerik.WinControls.UI.RadDropDownList).SelectedValue = area
+    End Sub
+
+    <Fact>
+    Public Sub MergeMarksMatchesCopiesMissingOnesAndLeavesOtherUnderwritersAlone()
+        Dim standard = MakeTable("std", {"FNT", "CA", "LA", "ALTA 4"}, {"FNT", "CA", "LA", "ALTA 9"}, {"FNT", "CA", "SF", "ALTA 8.1"})
+        Dim client = MakeTable("cli", {"100", "CA", "LA", "ALTA 4"}, {"200", "CA", "LA", "ALTA 9"}, {"100", "CA", "SF", "ALTA 8.1"})
+
+        Using form As New MainForm
+            SetField(form, "dbEngine", engine)
+            LoadSide(form, "Standard", standard, "FNT", "CA", "LA")
+            LoadSide(form, "Client", client, "100", "CA", "LA")
+            ' The merge ends with a message box; this timer closes it.
+            Using closer As New Timer With {.Interval = 100}
+                AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList().ForEach(Sub(f) f.Close())
+                closer.Start()
+                GetType(MainForm).GetMethod("uxStart_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            End Using
+        End Using
+
+        Dim rows = New EndorsementDAL(client, engine).GetRecord().Select(Function(r) $"{r.ID} {r.UWCODE} {r.STATE} {r.AREA} {r.NAME} {r.RNDFACTOR}").ToList()
+        Assert.Equal({"1 100 CA LA ALTA 4 -1.00", "4 100 CA LA ALTA 9 -1.00", "3 100 CA SF ALTA 8.1 0.00", "2 200 CA LA ALTA 9 0.00"}, rows)
+    End Sub
+
+End Class
