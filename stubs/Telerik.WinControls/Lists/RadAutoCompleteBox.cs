@@ -1,7 +1,8 @@
-// Stands in for Telerik UI for WinForms: RadAutoCompleteBox is a real TextBox holding tokens separated
-// by ';'. While a token is typed, the entries of AutoCompleteDataSource whose display text starts
-// with it are offered in a drop-down; picking one puts its value in the token's place. Each finished
-// token is passed to TokenValidating. RadMultiColumnComboBox is shown as a drop-down list.
+// Stands in for Telerik UI for WinForms: RadAutoCompleteBox is a RadTextBoxControl (a real TextBox)
+// holding tokens separated by ';'. While a token is typed, the entries of AutoCompleteDataSource whose
+// display text starts with it are offered in a drop-down; picking one puts its value in the token's
+// place. Each finished token is passed to TokenValidating. RadMultiColumnComboBox is shown as a
+// drop-down list.
 using System;
 using System.ComponentModel;
 using System.Linq;
@@ -9,22 +10,15 @@ using System.Windows.Forms;
 
 namespace Telerik.WinControls.UI
 {
-    public class RadAutoCompleteBox : TextBox, ISupportInitialize
+    public class RadAutoCompleteBox : RadTextBoxControl
     {
-        private readonly RadElementTree tree;
         private readonly ToolStripDropDown suggestions = new ToolStripDropDown { AutoClose = true };
         private object autoCompleteDataSource;
 
         public RadAutoCompleteBox()
         {
-            tree = new RadElementTree(this, new RadTextBoxElement());
             ListElement = new RadListElement();
         }
-
-        public RootRadElement RootElement => tree.RootElement;
-        public RadElementTree ElementTree => tree;
-        public RadElement GetChildAt(int index) => tree.RootElement.GetChildAt(index);
-        public string ThemeName { get; set; }
 
         /// <summary>The entries offered while typing (made from AutoCompleteDataSource).</summary>
         public RadListElement ListElement { get; }
@@ -34,12 +28,6 @@ namespace Telerik.WinControls.UI
         public new AutoCompleteMode AutoCompleteMode { get; set; } = AutoCompleteMode.Suggest;
 
         public event EventHandler<TokenValidatingEventArgs> TokenValidating;
-
-        public bool IsReadOnly
-        {
-            get => ReadOnly;
-            set => ReadOnly = value;
-        }
 
         public object AutoCompleteDataSource
         {
@@ -118,9 +106,6 @@ namespace Telerik.WinControls.UI
             SelectionStart = start + value.Length + 1;
             ValidateToken(value);
         }
-
-        public void BeginInit() { }
-        public void EndInit() { }
     }
 
     /// <summary>A drop-down list; SelectedItem is the picked row, whose DataBoundItem is its data.</summary>

@@ -125,7 +125,7 @@ namespace Telerik.WinControls.UI
         }
 
         /// <summary>Selects exactly these items; the last becomes the current one.</summary>
-        private void Select(IList<ListViewDataItem> items)
+        public void Select(ListViewDataItem[] items)
         {
             var old = current;
             foreach (var item in Items) item.selected = items.Contains(item);
