@@ -12,6 +12,12 @@ Public Class DbRoutines
         DateType = 1
         MemoType = 2
     End Enum
+    ''' <summary>
+    ''' The engine's return code for a call that worked.
+    ''' </summary>
+    Public Enum RetCode As Short
+        Success = 0
+    End Enum
     Public Sub New()
         Cb = 0
     End Sub
@@ -486,6 +492,12 @@ Public Class DbRoutines
         ResetCodebase()
         Return returnValue
     End Function
+    ''' <summary>
+    ''' Nothing pads 0.
+    ''' </summary>
+    Public Function PadSearch(fieldPtr As Integer, nValue As Double?) As String
+        Return PadSearch(fieldPtr, nValue.GetValueOrDefault())
+    End Function
     Public Function PadSearch(fieldPtr As Integer, sValue As String) As String
         Dim returnValue As String = String.Empty
         Try
@@ -555,6 +567,12 @@ Public Class DbRoutines
         End Try
         ResetCodebase()
         Return returnValue
+    End Function
+    ''' <summary>
+    ''' A nullable key (Integer? or Long? widen to it) seeks as a Double; Nothing seeks 0.
+    ''' </summary>
+    Public Function SeekDatabase(databasePointer As Integer, nValue As Double?) As Short
+        Return SeekDatabase(databasePointer, nValue.GetValueOrDefault())
     End Function
     Public Function SeekDatabaseNext(databasePointer As Integer, nValue As Double) As Short
         Dim returnValue As Short = -1
@@ -710,6 +728,12 @@ Public Class DbRoutines
     ''' </summary>
     Public Sub SetFieldValue(fieldPtr As Integer, bValue As Boolean?)
         SetFieldValue(fieldPtr, bValue.GetValueOrDefault())
+    End Sub
+    ''' <summary>
+    ''' Nothing is stored as 0.
+    ''' </summary>
+    Public Sub SetFieldValue(fieldPtr As Integer, nValue As Double?)
+        SetFieldValue(fieldPtr, nValue.GetValueOrDefault())
     End Sub
     ''' <summary>
     ''' stringMethodType takes the GetStringMethodTypes values (or the FieldType and DataType
