@@ -1448,15 +1448,15 @@ Public Class CcMasterDAL
 
             _dbEngine.SetFieldValue(Me._setlSigner, .SETLSIGNER)
 
-            _dbEngine.SetFieldValue(Me._bNames, .BNAMES, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._bNames, .BNAMES, Enums.FieldType.Memo)
 
-            _dbEngine.SetFieldValue(Me._bNamesAka, .BNAMESAKA, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._bNamesAka, .BNAMESAKA, Enums.FieldType.Memo)
 
             _dbEngine.SetFieldValue(Me._bProAcknow, .BPROACKNOW)
 
-            _dbEngine.SetFieldValue(Me._sNames, .SNAMES, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._sNames, .SNAMES, Enums.FieldType.Memo)
 
-            _dbEngine.SetFieldValue(Me._sNamesAka, .SNAMESAKA, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._sNamesAka, .SNAMESAKA, Enums.FieldType.Memo)
 
             _dbEngine.SetFieldValue(Me._sProAcknow, .SPROACKNOW)
 
@@ -1464,7 +1464,7 @@ Public Class CcMasterDAL
             ' written as text in MM/dd/yyyy form, with a two-digit month first, then a two-digit
             ' day and a four-digit year, together with FieldType.Dates.
             If .ORDMADEDAT IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._ordMadeDat, CDate(.ORDMADEDAT).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._ordMadeDat, CDate(.ORDMADEDAT).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             ' The -1 default from Initialize_Field_Values is not Nothing. A record built from the
@@ -1475,7 +1475,7 @@ Public Class CcMasterDAL
             End If
             Console.WriteLine(entItem.DUEBACKDAT)
             If .DUEBACKDAT IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._dueBackDat, CDate(.DUEBACKDAT).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._dueBackDat, CDate(.DUEBACKDAT).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             If .DUEBACKTIM IsNot Nothing Then
@@ -1555,7 +1555,7 @@ Public Class CcMasterDAL
             _dbEngine.SetFieldValue(Me._closePrep, .CLOSEPREP)
 
             If .CLOSEDATE IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._closeDate, CDate(.CLOSEDATE).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._closeDate, CDate(.CLOSEDATE).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             If .CLOSETIME IsNot Nothing Then
@@ -1595,19 +1595,19 @@ Public Class CcMasterDAL
 
 
             If .FSTPAYDATE IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._fstPayDate, CDate(.FSTPAYDATE).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._fstPayDate, CDate(.FSTPAYDATE).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             If .MATURDATE IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._maturDate, CDate(.MATURDATE).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._maturDate, CDate(.MATURDATE).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             If .RECSNDATE IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._recsnDate, CDate(.RECSNDATE).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._recsnDate, CDate(.RECSNDATE).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             If .INTBEGDATE IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._intBegDate, CDate(.INTBEGDATE).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._intBegDate, CDate(.INTBEGDATE).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             If .PAYSCHEDUL IsNot Nothing Then
@@ -1628,11 +1628,11 @@ Public Class CcMasterDAL
             End If
 
             If .INTERFMDAT IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._interFmDat, CDate(.INTERFMDAT).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._interFmDat, CDate(.INTERFMDAT).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             If .INTERTODAT IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._interToDat, CDate(.INTERTODAT).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._interToDat, CDate(.INTERTODAT).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             If .INTERPERDY IsNot Nothing Then
@@ -1686,11 +1686,11 @@ Public Class CcMasterDAL
 
             _dbEngine.SetFieldValue(Me._agntCode, .AGNTCODE)
 
-            _dbEngine.SetFieldValue(Me._lendInsure, .LENDINSURE, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._lendInsure, .LENDINSURE, Enums.FieldType.Memo)
 
-            _dbEngine.SetFieldValue(Me._lendAttmnt, .LENDATTMNT, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._lendAttmnt, .LENDATTMNT, Enums.FieldType.Memo)
 
-            _dbEngine.SetFieldValue(Me._titleVest, .TITLEVEST, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._titleVest, .TITLEVEST, Enums.FieldType.Memo)
 
             If .TYPEESTATE IsNot Nothing Then
                _dbEngine.SetFieldValue(Me._typeEstate, CDbl(.TYPEESTATE))
@@ -1727,9 +1727,9 @@ Public Class CcMasterDAL
 
             _dbEngine.SetFieldValue(Me._prevFileNo, .PREVFILENO)
 
-            _dbEngine.SetFieldValue(Me._bNamesJoin, .BNAMESJOIN, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._bNamesJoin, .BNAMESJOIN, Enums.FieldType.Memo)
 
-            _dbEngine.SetFieldValue(Me._sNamesJoin, .SNAMESJOIN, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._sNamesJoin, .SNAMESJOIN, Enums.FieldType.Memo)
 
             If .FILELOCKED IsNot Nothing Then
                If .FILELOCKED = True Then
@@ -1822,9 +1822,9 @@ Public Class CcMasterDAL
                _dbEngine.SetFieldValue(Me._lendVaCls, "F")
             End If
 
-            _dbEngine.SetFieldValue(Me._lendAttach, .LENDATTACH, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._lendAttach, .LENDATTACH, Enums.FieldType.Memo)
 
-            _dbEngine.SetFieldValue(Me._lendTruste, .LENDTRUSTE, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._lendTruste, .LENDTRUSTE, Enums.FieldType.Memo)
 
             _dbEngine.SetFieldValue(Me._invtrCode, .INVTRCODE)
 
@@ -2069,17 +2069,17 @@ Public Class CcMasterDAL
             _dbEngine.SetFieldValue(Me._custClass, .CUSTCLASS)
 
             If .CANCELEDDT IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._canceledDt, CDate(.CANCELEDDT).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._canceledDt, CDate(.CANCELEDDT).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             _dbEngine.SetFieldValue(Me._agentCode, .AGENTCODE)
 
-            _dbEngine.SetFieldValue(Me._bSignHud, .BSIGNHUD, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._bSignHud, .BSIGNHUD, Enums.FieldType.Memo)
 
-            _dbEngine.SetFieldValue(Me._sSignHud, .SSIGNHUD, DbRoutines.FieldType.Memo)
+            _dbEngine.SetFieldValue(Me._sSignHud, .SSIGNHUD, Enums.FieldType.Memo)
 
             If .ORDBACKDAT IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._ordBackDat, CDate(.ORDBACKDAT).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._ordBackDat, CDate(.ORDBACKDAT).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             If .ORDBACKTIM IsNot Nothing Then
@@ -2087,7 +2087,7 @@ Public Class CcMasterDAL
             End If
 
             If .DISBURSEDT IsNot Nothing Then
-               _dbEngine.SetFieldValue(Me._disburseDt, CDate(.DISBURSEDT).ToString("MM/dd/yyyy"), DbRoutines.FieldType.Dates)
+               _dbEngine.SetFieldValue(Me._disburseDt, CDate(.DISBURSEDT).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
             End If
 
             If .REVERSEMTG IsNot Nothing Then

@@ -69,7 +69,7 @@ Public Class CritItemsDAL
             .BOOKNO = String.Empty,
             .PAGENO = String.Empty,
             .ZONE = String.Empty,
-            .NEW = False,
+            .[NEW] = False,
             .COVERAGE = 0,
             .PREMIUM = 0,
             .ID = -1,
@@ -148,7 +148,7 @@ Public Class CritItemsDAL
                 .BOOKNO = _dbEngine.GetFieldValue_String(_bookNo)
                 .PAGENO = _dbEngine.GetFieldValue_String(_pageNo)
                 .ZONE = _dbEngine.GetFieldValue_String(_zone)
-                .NEW = ConvertToBoolean(_dbEngine.GetFieldValue_String(_New))
+                .[NEW] = ConvertToBoolean(_dbEngine.GetFieldValue_String(_New))
                 .COVERAGE = _dbEngine.GetFieldValue_Double(_coverage)
                 .PREMIUM = _dbEngine.GetFieldValue_Double(_premium)
                 .ID = _dbEngine.GetFieldValue_Integer(_id)
@@ -217,7 +217,7 @@ Public Class CritItemsDAL
                         .BOOKNO = _dbEngine.GetFieldValue_String(_bookNo)
                         .PAGENO = _dbEngine.GetFieldValue_String(_pageNo)
                         .ZONE = _dbEngine.GetFieldValue_String(_zone)
-                        .NEW = ConvertToBoolean(_dbEngine.GetFieldValue_String(_New))
+                        .[NEW] = ConvertToBoolean(_dbEngine.GetFieldValue_String(_New))
                         ' The dBASE numbers are read as Double and converted to Decimal for the
                         ' item.
                         .COVERAGE = CDec(_dbEngine.GetFieldValue_Double(_coverage))
@@ -315,7 +315,7 @@ Public Class CritItemsDAL
                         .BOOKNO = _dbEngine.GetFieldValue_String(_bookNo)
                         .PAGENO = _dbEngine.GetFieldValue_String(_pageNo)
                         .ZONE = _dbEngine.GetFieldValue_String(_zone)
-                        .NEW = ConvertToBoolean(_dbEngine.GetFieldValue_String(_New))
+                        .[NEW] = ConvertToBoolean(_dbEngine.GetFieldValue_String(_New))
                         .COVERAGE = CDec(_dbEngine.GetFieldValue_Double(_coverage))
                         .PREMIUM = CDec(_dbEngine.GetFieldValue_Double(_premium))
                         .ID = _dbEngine.GetFieldValue_Integer(_id)
@@ -498,7 +498,7 @@ Public Class CritItemsDAL
 
             ' NEW is stored as "T" or "F". Nothing is written as "F". ConvertToBoolean reads it
             ' back.
-            If entCritItem.NEW IsNot Nothing AndAlso entCritItem.NEW = True Then
+            If entCritItem.[NEW] IsNot Nothing AndAlso entCritItem.[NEW] = True Then
                 _dbEngine.SetFieldValue(_New, "T")
             Else
                 _dbEngine.SetFieldValue(_New, "F")
@@ -543,7 +543,7 @@ Public Class CritItemsDAL
             _dbEngine.SetFieldValue(_pageNo, entCritItem.PAGENO)
             _dbEngine.SetFieldValue(_zone, entCritItem.ZONE)
 
-            If entCritItem.NEW IsNot Nothing AndAlso entCritItem.NEW = True Then
+            If entCritItem.[NEW] IsNot Nothing AndAlso entCritItem.[NEW] = True Then
                 _dbEngine.SetFieldValue(_New, "T")
             Else
                 _dbEngine.SetFieldValue(_New, "F")

@@ -234,14 +234,14 @@ Public Class EndorsementDAL
     ''' non-blank NAME is appended with a new ID. Any other item is skipped. Returns True if at
     ''' least one write succeeded, not only when all did.
     ''' </summary>
-    Function UpdateRecord(entItems As List(Of Endorsement)) As Boolean
+    Function UpdateRecord(entItems As List(Of Model.Endorsement)) As Boolean
         Dim result As Boolean = False
         Try
 
             If OpenDatabase() = True Then
 
                 _dbEngine.SelectTag(_endorsemnt, "ID")
-                For Each transDet As Endorsement In entItems
+                For Each transDet As Model.Endorsement In entItems
                     If transDet.ID > 0 Then
                         Dim pSearch As String = _dbEngine.PadSearch(_id, transDet.ID)
                         _retCode = _dbEngine.FindDatabase(_endorsemnt, pSearch)

@@ -90,7 +90,7 @@ Public Class FileNotesDAL
                 _dbEngine.SetFieldValue(_noteType, .NOTETYPE)
                 _dbEngine.SetFieldValue(_key, .KEY)
                 _dbEngine.SetFieldValue(_noteDesc, .NOTEDESC)
-                _dbEngine.SetFieldValue(_text, .TEXT, DbRoutines.TextType.Memo)
+                _dbEngine.SetFieldValue(_text, .TEXT, DbRoutines.GetStringMethodTypes.MemoType)
             End With
         Catch ex As Exception
         End Try

@@ -2,7 +2,7 @@
 ''' Data access for PROPERTY.DBF. Each public lookup or update opens the table, works under one
 ''' index tag and closes the table in Finally.
 ''' </summary>
-Public Class PropertyDAL
+Partial Public Class PropertyDAL
 
 
     Private _dbEngine As DbRoutines = Nothing

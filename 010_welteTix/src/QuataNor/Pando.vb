@@ -55,7 +55,7 @@ Public Class Pando
         requestToken.UserPWD = strPassword
         requestToken.CreateFile = False
         requestToken.UpdateFile = False
-        Dim myCustomer As CustomersRecord
+        Dim myCustomer As ccLink.CCMASTER
         myCustomer = New CcMasterDAL(args(2), dbEngine).GetRecord(args(1).ToUpper)
         If strApplicationData.Length > 0 Then
             Dim myApplicationData As New ApplicationResponseAPIMessage
@@ -275,5 +275,13 @@ End Class
 
 Public Class CompaniesRequestAPIMessage
     Public Property Token As String
+End Class
+
+''' <summary>
+''' The service's plain reply: Success, and the text (the token, or why it failed) in Message.
+''' </summary>
+Public Class BoolAPIMessage
+    Public Property Success As Boolean
+    Public Property Message As String
 End Class
 End Namespace
