@@ -300,7 +300,7 @@ Partial Public Class CcMasterDAL
         Try
             If (OpenDatabase()) Then
                 _dbEngine.SelectTag(_ccMaster, "CUSTCODE")
-                _retCode = _dbEngine.FindDatabase(_custCode, Code)
+                _retCode = _dbEngine.FindDatabase(_ccMaster, Code)
                 If _retCode = 0 Then
                     FileNo = _dbEngine.GetFieldValue_String(Me._fileNo)
                     Msg = Code & " is the Customer for File Number " + FileNo + " ."
@@ -308,14 +308,14 @@ Partial Public Class CcMasterDAL
                     Exit Sub
                 End If
                 _dbEngine.SelectTag(_ccMaster, "SRCHCODE")
-                _retCode = _dbEngine.FindDatabase(_srchCode, Code)
+                _retCode = _dbEngine.FindDatabase(_ccMaster, Code)
                 If _retCode = 0 Then
                     FileNo = _dbEngine.GetFieldValue_String(Me._fileNo)
                     Msg = Code & " is the Searcher for File Number " + FileNo + " ."
                     Exit Sub
                 End If
                 _dbEngine.SelectTag(_ccMaster, "LENDCODE")
-                _retCode = _dbEngine.FindDatabase(_lendCode, Code)
+                _retCode = _dbEngine.FindDatabase(_ccMaster, Code)
                 If _retCode = 0 Then
                     FileNo = _dbEngine.GetFieldValue_String(Me._fileNo)
                     Msg = Code & " is the Lender for File Number " + FileNo + " ."

@@ -444,7 +444,7 @@ Public Class PropertyDAL
                 ' sees the assigned identifier.
                 If entItem.PROPIDENT <= 0 Then
 
-                    entItem.PROPIDENT = CInt(_dbEngine.GetLastTagValue(_property, "PROPIDENT") + 1)
+                    entItem.PROPIDENT = CInt(Val(_dbEngine.GetLastTagValue(_property, "PROPIDENT")) + 1)
 
                 End If
 

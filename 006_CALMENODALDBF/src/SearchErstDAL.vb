@@ -157,7 +157,7 @@ Public Class SearchErstDAL
                 If _retCode = 0 Then
                     ' The ID is one more than the last tag value, so "41" gives 42. A value
                     ' Convert.ToInt32 cannot parse throws after the add was started.
-                    Dim lastSearch As String = _dbEngine.GetLastTagValue(_searchErst, CStr(_srchsID))
+                    Dim lastSearch As String = _dbEngine.GetLastTagValue(_searchErst, "SRCHSID")
                     entItem.SRCHSID = Convert.ToInt32(lastSearch) + 1
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_searchErst)

@@ -415,8 +415,8 @@ Public Module CodeBase
         End If
         Dim cdx = Sibling(p, ".CDX")
         If tags IsNot Nothing AndAlso tags.Length > 0 Then
-            File.WriteAllLines(cdx, tags.Select(Function(t) String.Join(ControlChars.Tab,
-                t.name, t.expression, If(t.filter_Renamed, String.Empty), If(t.unique <> 0, "1", "0"), If(t.descending <> 0, "1", "0"))), Latin1)
+            File.WriteAllLines(cdx, {"* CodeBase stand-in tags: name, expression, FOR filter, unique, descending"}.Concat(tags.Select(Function(t) String.Join(ControlChars.Tab,
+                t.name, t.expression, If(t.filter_Renamed, String.Empty), If(t.unique <> 0, "1", "0"), If(t.descending <> 0, "1", "0")))), Latin1)
         ElseIf File.Exists(cdx) Then
             File.Delete(cdx)
         End If
@@ -464,7 +464,10 @@ Public Module CodeBase
     Public Function d4field(db As Integer, name As String) As Integer
         Dim d = Find(Of Data4)(db)
         If d Is Nothing OrElse name Is Nothing Then Return 0
-        Dim f = d.Fields.FirstOrDefault(Function(x) String.Equals(x.Name, name.Trim(), StringComparison.OrdinalIgnoreCase))
+        ' A field name has at most 10 characters; a longer name is cut to that.
+        name = name.Trim()
+        If name.Length > 10 Then name = name.Substring(0, 10)
+        Dim f = d.Fields.FirstOrDefault(Function(x) String.Equals(x.Name, name, StringComparison.OrdinalIgnoreCase))
         If f Is Nothing Then Return SetError(d.Code, e4fieldName)
         Return f.Handle
     End Function
@@ -591,10 +594,9 @@ Public Module CodeBase
         End If
     End Sub
 
-    ''' <summary>Reads a memo's text into value.</summary>
+    ''' <summary>Reads a memo's text into value; any other field gives its contents.</summary>
     Public Sub f4memoStr64(field As Integer, ByRef value As String)
-        Dim f = Find(Of Field4)(field)
-        value = If(f Is Nothing, String.Empty, MemoText(f.Data, f.Data.Buf, f))
+        value = f4str(field)
     End Sub
 
     ''' <summary>The text goes to the .FPT when the record is written.</summary>

@@ -1,0 +1,155 @@
+Imports CALMENO.DAL.DBF
+Imports CALMENO.DAL.EDMX
+
+''' <summary>
+''' 006's DALs over a temporary copy of the sample company (data/Company), through DbRoutines and
+''' the CodeBase stand-in.
+''' </summary>
+Public Class DbfTests
+    Implements IDisposable
+
+    Private ReadOnly company As String = Path.Combine(Path.GetTempPath(), "dbf-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly dataPath As String = company & "\DATA\"
+    Private ReadOnly engine As New DbRoutines
+
+    Public Sub New()
+        Dim sample = Path.Combine(Path.GetDirectoryName(GetType(DbfTests).Assembly.Location), "..", "data", "Company")
+        For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
+            Dim target = company & f.Substring(sample.Length)
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.Copy(f, target)
+        Next
+        Assert.True(engine.InitializeCodebase(dataPath))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        engine.FinishCodebase()
+        Directory.Delete(company, True)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingFileIsAddedFoundChangedAndDeleted()
+        Dim dal As New CcMasterDAL(dataPath, engine)
+        Dim closing = dal.Initialize_Field_Values()
+        closing.BNAMES = "Ann Buyer" : closing.LOANAMOUNT = 250000 : closing.CLOSEDATE = #5/1/2024#
+        Assert.True(dal.AddRecord(closing, "cc-1001"))
+        Assert.True(dal.AddRecord(dal.Initialize_Field_Values(), "CC-1002"))
+
+        Dim back = dal.GetRecord("cc-1001")
+        Assert.Equal("CC-1001", back.FILENO)
+        Assert.Equal("Ann Buyer", back.BNAMES)
+        Assert.Equal(250000, back.LOANAMOUNT)
+        Assert.Equal(#5/1/2024#, back.CLOSEDATE.Value)
+        Assert.Equal({"CC-1001", "CC-1002"}, dal.GetRecordPartial("CC-10").Select(Function(c) c.FILENO))
+
+        back.BNAMES = "Ann B. Buyer"
+        Assert.True(dal.UpdateRecord(back, "CC-1001"))
+        Assert.Equal("Ann B. Buyer", dal.GetRecord("CC-1001").BNAMES)
+        Assert.True(dal.DeleteRecord("CC-1001"))
+        Assert.Null(dal.GetRecord("CC-1001"))
+        Assert.Single(dal.GetRecordPartial("CC-10"))
+    End Sub
+
+    <Fact>
+    Public Sub BuyersAndSellersAreFoundByFileFlagAndOrder()
+        Dim dal As New BsInfoDAL(dataPath, engine)
+        Dim party = Function(flag As String, order As Integer, name As String)
+                        Dim p = dal.Initialize_Field_Values()
+                        p.BSFLAG = flag : p.BSORDER = order : p.BSNAME = name
+                        Return p
+                    End Function
+        Dim secondBuyer = party("B", 2, "Bob Buyer")
+        Assert.True(dal.AddRecord(New List(Of BSINFO) From {party("B", 1, "Ann Buyer"), party("S", 1, "Sam Seller"), secondBuyer}, "cc-9"))
+
+        Assert.Equal({"Ann Buyer", "Bob Buyer"}, dal.GetRecord("CC-9", "b").Select(Function(p) p.BSNAME))
+        Assert.Equal("Sam Seller", dal.GetRecord("cc-9", "S", 1).BSNAME)
+        secondBuyer.BSNAME = "Bob B. Buyer"
+        Assert.True(dal.UpdateRecord(New List(Of BSINFO) From {secondBuyer}, "CC-9"))
+        Assert.Equal("Bob B. Buyer", dal.GetRecord("CC-9", "B", 2).BSNAME)
+        Assert.True(dal.DeleteRecord("CC-9", "B"))
+        Assert.Equal({"Sam Seller"}, dal.GetRecord("CC-9").Select(Function(p) p.BSNAME))
+    End Sub
+
+    <Fact>
+    Public Sub PropertiesTakeTheNextIdAndAreFoundByFileAndId()
+        Dim dal As New PropertyDAL(dataPath, engine)
+        Dim first = dal.Initialize_Field_Values()
+        first.PROPSTREET = "1 Main St" : first.ASESLAND = 40000.5D
+        Dim second = dal.Initialize_Field_Values()
+        second.PROPSTREET = "2 Oak Ave"
+        Assert.True(dal.UpdateRecord(first, "cc-7"))
+        Assert.True(dal.UpdateRecord(second, "CC-7"))
+        Assert.Equal({1, 2}, {first.PROPIDENT.Value, second.PROPIDENT.Value})
+
+        Assert.Equal({"1 Main St", "2 Oak Ave"}, dal.GetRecord("cc-7").Select(Function(p) p.PROPSTREET))
+        Assert.Equal("2 Oak Ave", dal.GetRecord("CC-7", 2).PROPSTREET)
+        second.PROPCITY = "Springfield"
+        Assert.True(dal.UpdateRecord(second, "CC-7"))
+        Assert.Equal("Springfield", dal.GetRecord(2).PROPCITY)
+        Assert.Equal(40000.5D, dal.GetRecord(1).ASESLAND)
+
+        Assert.True(dal.DeleteRecord(2))
+        Assert.Null(dal.GetRecord(2))
+        Dim third = dal.Initialize_Field_Values()
+        Assert.True(dal.UpdateRecord(third, "CC-7"))
+        Assert.Equal(2, third.PROPIDENT)
+    End Sub
+
+    <Fact>
+    Public Sub UniqueTagRefusesADuplicateKey()
+        Dim table = engine.OpenDatabase(dataPath & "PROPERTY.DBF")
+        Dim ident = engine.GetFieldPointer(table, "PROPIDENT")
+        For Each expected As Short In {0, 20}
+            Assert.Equal(0S, engine.AddRecordStart(table))
+            engine.SetFieldValue(ident, 5)
+            Assert.Equal(expected, engine.AddRecordFinish(table))
+        Next
+        Assert.Equal(1, engine.RecordCount(table))
+        engine.CloseDatabase(table)
+    End Sub
+
+    <Fact>
+    Public Sub RecordLockedByAnotherHandleIsNotWritten()
+        Dim dal As New PropertyDAL(dataPath, engine)
+        Dim prop = dal.Initialize_Field_Values()
+        Assert.True(dal.UpdateRecord(prop, "CC-5"))
+        Dim other As New DbRoutines
+        other.InitializeCodebase(dataPath)
+        Dim table = other.OpenDatabase(dataPath & "PROPERTY.DBF")
+        other.SelectTag(table, "PROPIDENT")
+        Assert.Equal(0S, other.FindDatabase(table, 1))
+        Assert.True(other.LockTheRecord(table))
+
+        prop.PROPCITY = "Elsewhere"
+        Assert.False(dal.UpdateRecord(prop, "CC-5"))
+        Assert.Equal(0S, other.UnlockTheRecord(table))
+        Assert.True(dal.UpdateRecord(prop, "CC-5"))
+        Assert.Equal("Elsewhere", dal.GetRecord(1).PROPCITY)
+        other.FinishCodebase()
+    End Sub
+    <Fact>
+    Public Sub RelationWalksTheRecordsItsForExpressionSelects()
+        Dim dal As New CcMasterDAL(dataPath, engine)
+        For Each d In {1, 15, 28}
+            Dim closing = dal.Initialize_Field_Values()
+            closing.CLOSEDATE = New Date(2024, 5, d)
+            Assert.True(dal.AddRecord(closing, "Q-" & d))
+        Next
+        Assert.True(dal.AddRecord(dal.Initialize_Field_Values(), "R-20"))
+        Assert.True(dal.DeleteRecord("Q-28"))
+
+        Dim table = engine.OpenDatabase(dataPath & "CCMASTER.DBF")
+        Dim fileNo = engine.GetFieldPointer(table, "FILENO")
+        Dim relation = engine.RelationInitialize(table)
+        Assert.Equal(0, engine.RelationQuerySet(relation, "DTOS(CLOSEDATE) >= '20240510' .AND. UPPER(FILENO) = 'Q-' .AND. .NOT. DELETED()"))
+        Dim found As New List(Of String)
+        Dim code = engine.RelationTop(relation)
+        While code = 0
+            found.Add(engine.GetFieldValue_String(fileNo))
+            code = engine.RelationSkip(relation, 1)
+        End While
+        engine.RelationFree(relation, False)
+        engine.CloseDatabase(table)
+        Assert.Equal({"Q-15"}, found)
+    End Sub
+End Class
