@@ -75,6 +75,7 @@ namespace EnterpriseTests.BLL
             Assert.Equal(("First Bank", true, 0.125m), (back.CARDNAME, back.AGNTREMIT.Value, back.AGNTUWRATE.Value));
             Assert.Equal(new[] { "Acme Lending", "First Bank" }, cards.GetRecord(lenders.CRDGRPID).Select(c => c.CARDNAME));
             Assert.Equal("BANK1", cards.GetRecordByAccessCode("fb77").MCARDCODE);
+            Assert.Null(cards.GetRecord("BANK"));
             Assert.True(cards.CardCodeHasNotes("BANK1"));
             Assert.False(cards.CardCodeHasNotes("ACME"));
 
@@ -83,7 +84,6 @@ namespace EnterpriseTests.BLL
             Assert.Equal(3, cards.GetRecord().Count);
             Assert.True(cards.DeleteRecord("BANK1", 0));
             Assert.Null(cards.GetRecord("BANK1"));
-            Assert.Null(cards.GetRecord("BANK"));
             Assert.False(cards.DeleteRecord("NOBODY", 0));
         }
 
