@@ -19,19 +19,16 @@ Public Class EndorsementMatchTests
         Directory.Delete(root, True)
     End Sub
 
-    ''' <summary>A company folder with UNDERWRITERS\ENDORSEMNT.DBF holding rows of code, state, area, name.</summary>
+    ''' <summary>A company folder (copies of data/Company's Options.xml and empty ENDORSEMNT) whose table holds rows of code, state, area, name.</summary>
     Private Function MakeTable(company As String, ParamArray rows As String()()) As String
-        Directory.CreateDirectory(Path.Combine(root, company, "UNDERWRITERS"))
-        File.WriteAllText(Path.Combine(root, company, "Options.xml"), "<CompanyOptions><DatabaseSettings><UseLargeFileSupport>False</UseLargeFileSupport></DatabaseSettings></CompanyOptions>")
-        Dim folder = Path.Combine(root, company) & "\UNDERWRITERS\"
+        Dim sample = Path.Combine(Path.GetDirectoryName(GetType(EndorsementMatchTests).Assembly.Location), "..", "data", "Company")
+        Directory.CreateDirectory(Path.Combine(root, company, "DATA"))
+        For Each name In {"Options.xml", "DATA/ENDORSEMNT.DBF", "DATA/ENDORSEMNT.CDX"}
+            File.Copy(Path.Combine(sample, name), Path.Combine(root, company, name))
+        Next
+        Dim folder = Path.Combine(root, company) & "\DATA\"
         If engine.Cb = 0 Then engine.InitializeCodebase(folder)
-        Dim f = Function(n As String, t As String, l As Integer) New CodeBase.FIELD4INFO With {.fName = n, .ftype = t, .flength = l, .fdecimals = If(t = "N" AndAlso n <> "ID" AndAlso n <> "TYPE", 2, 0)}
-        Dim fields = {f("ID", "N", 10), f("UWCODE", "C", 10), f("STATE", "C", 2), f("AREA", "C", 10), f("NAME", "C", 50), f("PREFIX", "C", 10), f("TYPE", "N", 2),
-                      f("PERCENT", "N", 8), f("AMOUNT", "N", 12), f("REMITON", "N", 8), f("DOCCLASS", "C", 10), f("DOCNAME", "C", 50), f("DOCSUFFIX", "C", 10),
-                      f("MINCHARGE", "N", 12), f("MAXCHARGE", "N", 12), f("RNDFACTOR", "N", 12)}
-        Dim tags = {New CodeBase.TAG4INFO With {.name = "ID", .expression = "ID", .filter_Renamed = ".NOT. DELETED()"},
-                    New CodeBase.TAG4INFO With {.name = "UWCODE", .expression = "UPPER(UWCODE + STATE + AREA)", .filter_Renamed = ".NOT. DELETED()"}}
-        Dim table = CodeBase.d4create(engine.Cb, folder & "ENDORSEMNT.DBF", fields, tags)
+        Dim table = CodeBase.d4open(engine.Cb, folder & "ENDORSEMNT.DBF")
         For i = 0 To rows.Length - 1
             CodeBase.d4appendStart(table, 0)
             CodeBase.d4blank(table)
@@ -55,7 +52,7 @@ Public Class EndorsementMatchTests
 
     ''' <summary>Loads one side's records and picks its code, state and area in the form's lists.</summary>
     Private Sub LoadSide(form As MainForm, side As String, folder As String, code As String, state As String, area As String)
-        Dim ends = New EndorsementDAL(folder, engine).GetRecord()
+        Dim ends = New ccEndorsementMatch.EndorsementDAL(folder, engine).GetRecord()
         SetField(form, side.ToLower() & "Ends", ends)
         CType(Member(form, "ux" & side & "Path"), Control).Text = folder
         Dim codes = CType(Member(form, "ux" & side & "Codes"), Telerik.WinControls.UI.RadDropDownList)
@@ -84,7 +81,7 @@ Public Class EndorsementMatchTests
             End Using
         End Using
 
-        Dim rows = New EndorsementDAL(client, engine).GetRecord().Select(Function(r) $"{r.ID} {r.UWCODE} {r.STATE} {r.AREA} {r.NAME} {r.RNDFACTOR}").ToList()
+        Dim rows = New ccEndorsementMatch.EndorsementDAL(client, engine).GetRecord().Select(Function(r) $"{r.ID} {r.UWCODE} {r.STATE} {r.AREA} {r.NAME} {r.RNDFACTOR}").ToList()
         Assert.Equal({"1 100 CA LA ALTA 4 -1.00", "4 100 CA LA ALTA 9 -1.00", "3 100 CA SF ALTA 8.1 0.00", "2 200 CA LA ALTA 9 0.00"}, rows)
     End Sub
 
