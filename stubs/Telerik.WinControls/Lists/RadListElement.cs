@@ -217,15 +217,28 @@ namespace Telerik.WinControls.UI
 
         internal void OnItemRemoved(int index, RadListDataItem old)
         {
+            var gone = index == selectedIndex;
             if (index < selectedIndex) selectedIndex--;
+            if (gone) selectedIndex = -1;
             OnItemsChanged();
-            if (index == selectedIndex) { selectedIndex = -2; SelectIndex(-1); }
+            if (gone) OnSelectionGone(old.Value);
         }
 
         internal void OnItemsCleared()
         {
+            var gone = selectedIndex != -1;
+            selectedIndex = -1;
             OnItemsChanged();
-            if (selectedIndex != -1) { selectedIndex = -2; SelectIndex(-1); }
+            if (gone) OnSelectionGone(null);
+        }
+
+        /// <summary>The selected item left the list: nothing is selected now.</summary>
+        private void OnSelectionGone(object oldValue)
+        {
+            OnPropertyChanged(nameof(SelectedIndex));
+            SelectionChanged?.Invoke(this, EventArgs.Empty);
+            SelectedIndexChanged?.Invoke(this, new PositionChangedEventArgs(-1));
+            SelectedValueChanged?.Invoke(this, new ValueChangedEventArgs(-1, null, oldValue));
         }
 
         internal void OnItemTextChanged(RadListDataItem item) => OnItemsChanged();

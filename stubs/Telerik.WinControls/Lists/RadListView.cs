@@ -136,7 +136,7 @@ namespace Telerik.WinControls.UI
 
         private void OnSelectionChanged()
         {
-            OnSelectedIndexChanged(EventArgs.Empty);
+            base.OnSelectedIndexChanged(EventArgs.Empty);
             SelectedItemChanged?.Invoke(this, EventArgs.Empty);
         }
 
