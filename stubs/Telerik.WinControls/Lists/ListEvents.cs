@@ -46,6 +46,7 @@ namespace Telerik.WinControls.UI.Data
 namespace Telerik.WinControls.UI
 {
     public enum ListViewType { ListView, IconsView, DetailsView }
+    public enum CheckOnClickMode { Never, FirstClick, SecondClick }
 
     /// <summary>Raised for each visual item of a list as it is shown; handlers may change its looks.</summary>
     public class VisualItemFormattingEventArgs : EventArgs

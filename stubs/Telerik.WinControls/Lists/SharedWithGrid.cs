@@ -1,6 +1,7 @@
-// Stands in for Telerik UI for WinForms: types the list views share with the grid and command bar
-// families (sort descriptors, scroll state, check-on-click mode). Only one copy of each may stand in
-// the assembly; whichever family's copy is kept, the list views use only the members below.
+// Stands in for Telerik UI for WinForms: the types the list views share with the grid (sort
+// descriptors, scroll state). The grid family declares them too; where both stand in the assembly,
+// keep the grid's copy and drop this file: the list views use only PropertyName, Direction, the
+// collection's Add/AddRange/Clear/Count, its CollectionChanged event and ScrollState's names.
 using System.Collections.ObjectModel;
 using System.ComponentModel;
 
@@ -31,5 +32,4 @@ namespace Telerik.WinControls.Data
 namespace Telerik.WinControls.UI
 {
     public enum ScrollState { AutoHide, AlwaysHide, AlwaysShow }
-    public enum CheckOnClickMode { Never, FirstClick, SecondClick }
 }
