@@ -1,0 +1,57 @@
+// Stands in for Telerik UI for WinForms: RadCollapsiblePanel is a real Panel with a header button
+// above PanelContainer, which holds its controls. A click on the header collapses the panel to the
+// header and the next click expands it to its height again.
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Telerik.WinControls.UI
+{
+    public class RadCollapsiblePanel : Panel, ISupportInitialize
+    {
+        private readonly RadElementTree tree;
+        private readonly Button header;
+        private int expandedHeight;
+
+        public RadCollapsiblePanel()
+        {
+            tree = new RadElementTree(this, new RadPanelElement());
+            PanelContainer = new ScrollablePanelContainer { Dock = DockStyle.Fill, AutoScroll = true };
+            header = new Button { Dock = DockStyle.Top, Height = 24, FlatStyle = FlatStyle.Flat, TextAlign = ContentAlignment.MiddleLeft };
+            header.Click += (s, e) => IsExpanded = !IsExpanded;
+            Controls.Add(PanelContainer);
+            Controls.Add(header);
+        }
+
+        public RootRadElement RootElement => tree.RootElement;
+        public RadElementTree ElementTree => tree;
+        public RadElement GetChildAt(int index) => tree.RootElement.GetChildAt(index);
+        public string ThemeName { get; set; }
+        public ScrollablePanelContainer PanelContainer { get; }
+        public Rectangle OwnerBoundsCache { get; set; }
+
+        public string HeaderText
+        {
+            get => header.Text;
+            set => header.Text = value;
+        }
+
+        public bool IsExpanded
+        {
+            get => PanelContainer.Visible;
+            set
+            {
+                if (value == IsExpanded) return;
+                if (!value) expandedHeight = Height;
+                PanelContainer.Visible = value;
+                Height = value ? expandedHeight : header.Height;
+            }
+        }
+
+        public void Expand() => IsExpanded = true;
+        public void Collapse() => IsExpanded = false;
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+}
