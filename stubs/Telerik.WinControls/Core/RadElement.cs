@@ -85,6 +85,11 @@ namespace Telerik.WinControls
                     r.Offset(p.Bounds.Location);
                 return r;
             }
+            set
+            {
+                var origin = Parent?.ControlBounds.Location ?? Point.Empty;
+                Bounds = new Rectangle(value.X - origin.X, value.Y - origin.Y, value.Width, value.Height);
+            }
         }
 
         public RadElement GetChildAt(int index)

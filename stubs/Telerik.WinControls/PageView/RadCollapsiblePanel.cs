@@ -1,4 +1,4 @@
-// Stands in for Telerik UI for WinForms: RadCollapsiblePanel is a real Panel with a header button
+// Stands in for Telerik UI for WinForms: RadCollapsiblePanel is a real Panel with a header bar
 // above PanelContainer, which holds its controls. A click on the header collapses the panel to the
 // header and the next click expands it to its height again.
 using System.ComponentModel;
@@ -10,14 +10,14 @@ namespace Telerik.WinControls.UI
     public class RadCollapsiblePanel : Panel, ISupportInitialize
     {
         private readonly RadElementTree tree;
-        private readonly Button header;
+        private readonly Label header;
         private int expandedHeight;
 
         public RadCollapsiblePanel()
         {
             tree = new RadElementTree(this, new RadPanelElement());
             PanelContainer = new ScrollablePanelContainer { Dock = DockStyle.Fill, AutoScroll = true };
-            header = new Button { Dock = DockStyle.Top, Height = 24, FlatStyle = FlatStyle.Flat, TextAlign = ContentAlignment.MiddleLeft };
+            header = new Label { Dock = DockStyle.Top, Height = 24, BorderStyle = BorderStyle.FixedSingle, TextAlign = ContentAlignment.MiddleLeft, BackColor = SystemColors.ControlLight };
             header.Click += (s, e) => IsExpanded = !IsExpanded;
             Controls.Add(PanelContainer);
             Controls.Add(header);

@@ -254,7 +254,7 @@ namespace Telerik.WinControls.UI
         public RadPageViewItem Item { get; }
         public SizeF ItemSize { get; set; }
         public ContentAlignment TextAlignment { get; set; } = ContentAlignment.MiddleLeft;
-        public bool IsContentVisible => Owner != null && Owner.SelectedPage == this;
+        public bool IsContentVisible { get; set; } = true;
 
         public override string Text
         {
