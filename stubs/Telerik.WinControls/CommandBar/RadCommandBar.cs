@@ -3,7 +3,9 @@
 // and a strip that stretches takes the rest of its row. A right click on the bar opens
 // CustomizeContextMenu, which shows and hides the strips.
 using System;
+using System.Collections.Generic;
 using System.Drawing;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace Telerik.WinControls.UI
@@ -26,16 +28,18 @@ namespace Telerik.WinControls.UI
 
         private void OnRowsChanged()
         {
+            var shown = new List<ToolStrip>();
             foreach (var row in Rows)
             {
                 row.Owner = this;
                 foreach (var strip in row.Strips)
                 {
-                    if (Controls.Contains(strip.Strip)) continue;
-                    Controls.Add(strip.Strip);
-                    strip.Strip.MouseUp += (s, e) => { if (e.Button == MouseButtons.Right) CustomizeContextMenu.Show((Control)s, e.Location); };
+                    shown.Add(strip.Strip);
+                    if (!Controls.Contains(strip.Strip)) Controls.Add(strip.Strip);
                 }
             }
+            foreach (var old in Controls.OfType<ToolStrip>().Where(c => !shown.Contains(c)).ToList())
+                Controls.Remove(old);
             PerformLayout();
         }
 
@@ -52,14 +56,15 @@ namespace Telerik.WinControls.UI
                 int y = 0;
                 foreach (var row in Rows)
                 {
-                    if (row.Visibility == ElementVisibility.Collapsed) continue;
-                    int x = 0, height = row.MinSize.Height;
+                    bool rowShown = row.Visibility != ElementVisibility.Collapsed;
+                    int x = 0, height = rowShown ? row.MinSize.Height : 0;
                     for (int i = 0; i < row.Strips.Count; i++)
                     {
                         var strip = row.Strips[i];
                         var bar = strip.Strip;
-                        bar.Visible = strip.Visibility == ElementVisibility.Visible;
-                        if (!bar.Visible) continue;
+                        bool shown = rowShown && strip.Visibility == ElementVisibility.Visible;
+                        bar.Visible = shown;
+                        if (!shown) continue;
                         bool last = i == row.Strips.Count - 1;
                         bar.AutoSize = !(last && strip.StretchHorizontally);
                         bar.Location = new Point(x, y);
@@ -128,6 +133,10 @@ namespace Telerik.WinControls.UI
         {
             Strip = new ToolStrip { Dock = DockStyle.None, AutoSize = true, Tag = this };
             Strip.ItemClicked += (s, e) => { if (e.ClickedItem.Tag is RadItem item) OnItemClicked(item); };
+            Strip.MouseUp += (s, e) =>
+            {
+                if (e.Button == MouseButtons.Right && Strip.Parent is RadCommandBar bar) bar.CustomizeContextMenu.Show(Strip, e.Location);
+            };
             Items = new RadItemCollection<RadCommandBarBaseItem>();
             Items.ItemsChanged += (s, e) => { ToolStripBridge.Fill(Strip.Items, Items, false); Strip.Parent?.PerformLayout(); };
             Grip.PropertyChanged += (s, e) => Strip.GripStyle = Grip.Visibility == ElementVisibility.Visible ? ToolStripGripStyle.Visible : ToolStripGripStyle.Hidden;

@@ -4,6 +4,7 @@ using System;
 using System.ComponentModel;
 using System.Windows.Forms;
 using Telerik.WinControls.Enumerations;
+using Telerik.WinControls.Primitives;
 
 namespace Telerik.WinControls.UI
 {
@@ -92,11 +93,16 @@ namespace Telerik.WinControls.UI
 
     public class RadMenuSeparatorItem : RadMenuItemBase { }
 
-    /// <summary>A menu item shown as a button; its ButtonElement holds the button's own settings.</summary>
+    /// <summary>A menu item shown as a button. Children: 0 fill, 1 border, 2 the ButtonElement, which holds the button's own settings.</summary>
     public class RadMenuButtonItem : RadMenuItemBase
     {
-        protected override void CreateChildElements() => Children.Add(new RadButtonElement());
+        protected override void CreateChildElements()
+        {
+            Children.Add(new FillPrimitive());
+            Children.Add(new BorderPrimitive());
+            Children.Add(new RadButtonElement());
+        }
 
-        public RadButtonElement ButtonElement => (RadButtonElement)Children[0];
+        public RadButtonElement ButtonElement => (RadButtonElement)Children[2];
     }
 }

@@ -20,6 +20,7 @@ namespace Telerik.WinControls.UI
     {
         private static readonly ConditionalWeakTable<RadItem, ToolStripItem> shown = new ConditionalWeakTable<RadItem, ToolStripItem>();
         private static readonly ConditionalWeakTable<RadItem, object> hooked = new ConditionalWeakTable<RadItem, object>();
+        private static readonly ConditionalWeakTable<ToolStripItem, object> menuItems = new ConditionalWeakTable<ToolStripItem, object>();
         [ThreadStatic] private static bool updating;
 
         /// <summary>Replaces the real items of a strip or drop-down with ones that show the elements.</summary>
@@ -33,8 +34,17 @@ namespace Telerik.WinControls.UI
         /// <summary>The real item that shows the element now (Nothing while it is shown nowhere).</summary>
         internal static ToolStripItem Find(RadItem item) => shown.TryGetValue(item, out var t) ? t : null;
 
+        /// <summary>
+        /// The real item for the element: the one that shows it already where it suits the place
+        /// (a menu or a strip), else a new one.
+        /// </summary>
         internal static ToolStripItem Create(RadItem item, bool inMenu)
         {
+            if (shown.TryGetValue(item, out var existing) && menuItems.TryGetValue(existing, out _) == inMenu)
+            {
+                Update(existing);
+                return existing;
+            }
             var element = item is CommandBarHostItem host && host.HostedItem is RadItem hosted ? hosted : item;
             ToolStripItem t;
             switch (element)
@@ -86,14 +96,18 @@ namespace Telerik.WinControls.UI
             }
             t.Name = item.Name;
             t.Tag = item;
+            if (inMenu) menuItems.Add(t, null);
+            // A host that is let go must not be finalized: it would dispose its control off the UI thread.
+            if (t is ToolStripControlHost) GC.SuppressFinalize(t);
             if (!(t is ToolStripControlHost h && h.Control is CheckBox)) t.Click += (s, e) => item.PerformClick();
             t.MouseDown += (s, e) => item.OnMouseDown(e);
-            if (item != element) shown.Remove(element);
-            shown.Remove(item);
-            shown.Add(element, t);
-            if (item != element) { shown.Add(item, t); Hook(item); }
-            Hook(element);
-            Update(element, t);
+            foreach (var shownItem in new[] { item, element })
+            {
+                shown.Remove(shownItem);
+                shown.Add(shownItem, t);
+                Hook(shownItem);
+            }
+            Update(t);
             return t;
         }
 
@@ -102,7 +116,7 @@ namespace Telerik.WinControls.UI
         {
             if (updating) return;
             item.Text = box.Text;
-            if (item.Text != box.Text) Update(item, box);
+            if (item.Text != box.Text) Update(box);
         }
 
         private static void Hook(RadItem item)
@@ -111,18 +125,19 @@ namespace Telerik.WinControls.UI
             hooked.Add(item, null);
             item.PropertyChanged += (s, e) =>
             {
-                if (shown.TryGetValue(item, out var t)) Update(item, t);
+                if (shown.TryGetValue(item, out var t)) Update(t);
             };
         }
 
-        /// <summary>Shows the element's current state on the real item.</summary>
-        internal static void Update(RadItem item, ToolStripItem t)
+        /// <summary>Shows the element's current state (and its host item's) on the real item.</summary>
+        private static void Update(ToolStripItem t)
         {
             if (updating) return;
             updating = true;
             try
             {
                 var host = t.Tag as CommandBarHostItem;
+                var item = host?.HostedItem as RadItem ?? (RadItem)t.Tag;
                 var baseItem = (host as RadCommandBarBaseItem) ?? item as RadCommandBarBaseItem;
                 t.Available = item.Visibility == ElementVisibility.Visible
                     && (host == null || host.Visibility == ElementVisibility.Visible)
