@@ -49,7 +49,6 @@ namespace Telerik.WinControls.UI
     {
         private ToggleState toggleState;
 
-        public event StateChangingEventHandler ToggleStateChanging;
         public event StateChangedEventHandler ToggleStateChanged;
 
         public ToggleState ToggleState
@@ -58,9 +57,6 @@ namespace Telerik.WinControls.UI
             set
             {
                 if (value == toggleState) return;
-                var changing = new StateChangingEventArgs(toggleState, value, false);
-                ToggleStateChanging?.Invoke(this, changing);
-                if (changing.Cancel) return;
                 toggleState = value;
                 OnPropertyChanged(nameof(ToggleState));
                 ToggleStateChanged?.Invoke(this, new StateChangedEventArgs(value));

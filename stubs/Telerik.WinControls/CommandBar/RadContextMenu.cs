@@ -30,11 +30,6 @@ namespace Telerik.WinControls.UI
         protected virtual void OnDropDownOpening(CancelEventArgs e) => DropDownOpening?.Invoke(this, e);
 
         public void Show(Control control, Point location) => Menu.Show(control, location);
-        public void Show(Point screenLocation) => Menu.Show(screenLocation);
-        public void Show(int x, int y) => Menu.Show(new Point(x, y));
-        public void ClosePopup() => Menu.Close();
-
-        public bool IsPopupVisible => Menu.Visible;
     }
 
     public class RadDropDownMenu : RadItemsPopupControl
@@ -70,19 +65,13 @@ namespace Telerik.WinControls.UI
             DropDown.DropDownOpening += (s, e) => DropDownOpening?.Invoke(this, e);
         }
 
-        public RadContextMenu(IContainer container) : this() { container?.Add(this); }
-
         public RadDropDownMenu DropDown { get; }
         public RadItemCollection Items => DropDown.Items;
-        public string ThemeName { get; set; }
 
         /// <summary>Raised before the menu opens; setting Cancel keeps it closed.</summary>
         public event CancelEventHandler DropDownOpening;
 
-        public void Show(Control control, Point location) => DropDown.Show(control, location);
         public void Show(Control control, int x, int y) => DropDown.Show(control, new Point(x, y));
-        public void Show(Point screenLocation) => DropDown.Show(screenLocation);
-        public void Show(int x, int y) => DropDown.Show(x, y);
     }
 
     public class RadDropDownButton : Button, ISupportInitialize

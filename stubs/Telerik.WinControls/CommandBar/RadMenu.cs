@@ -55,13 +55,8 @@ namespace Telerik.WinControls.UI
             };
         }
 
-        public RadMenuItem(string text, object tag) : this(text) { Tag = tag; }
-
         public RadItemCollection Items { get; }
         public bool CheckOnClick { get; set; }
-
-        public event StateChangingEventHandler ToggleStateChanging;
-        public event StateChangedEventHandler ToggleStateChanged;
 
         public ToggleState ToggleState
         {
@@ -69,12 +64,8 @@ namespace Telerik.WinControls.UI
             set
             {
                 if (value == toggleState) return;
-                var changing = new StateChangingEventArgs(toggleState, value, false);
-                ToggleStateChanging?.Invoke(this, changing);
-                if (changing.Cancel) return;
                 toggleState = value;
                 OnPropertyChanged(nameof(ToggleState));
-                ToggleStateChanged?.Invoke(this, new StateChangedEventArgs(value));
             }
         }
 

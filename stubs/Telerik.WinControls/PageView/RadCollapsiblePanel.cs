@@ -18,7 +18,7 @@ namespace Telerik.WinControls.UI
             tree = new RadElementTree(this, new RadPanelElement());
             PanelContainer = new ScrollablePanelContainer { Dock = DockStyle.Fill, AutoScroll = true };
             header = new Label { Dock = DockStyle.Top, Height = 24, BorderStyle = BorderStyle.FixedSingle, TextAlign = ContentAlignment.MiddleLeft, BackColor = SystemColors.ControlLight };
-            header.Click += (s, e) => IsExpanded = !IsExpanded;
+            header.Click += (s, e) => Toggle();
             Controls.Add(PanelContainer);
             Controls.Add(header);
         }
@@ -36,20 +36,13 @@ namespace Telerik.WinControls.UI
             set => header.Text = value;
         }
 
-        public bool IsExpanded
+        private void Toggle()
         {
-            get => PanelContainer.Visible;
-            set
-            {
-                if (value == IsExpanded) return;
-                if (!value) expandedHeight = Height;
-                PanelContainer.Visible = value;
-                Height = value ? expandedHeight : header.Height;
-            }
+            bool expand = !PanelContainer.Visible;
+            if (!expand) expandedHeight = Height;
+            PanelContainer.Visible = expand;
+            Height = expand ? expandedHeight : header.Height;
         }
-
-        public void Expand() => IsExpanded = true;
-        public void Collapse() => IsExpanded = false;
 
         public void BeginInit() { }
         public void EndInit() { }

@@ -198,7 +198,6 @@ namespace Telerik.WinControls.UI
         public int Count => pages.Count;
         public RadPageViewPage this[int index] => pages[index];
         public bool Contains(RadPageViewPage page) => pages.Contains(page);
-        public int IndexOf(RadPageViewPage page) => pages.IndexOf(page);
 
         public void Add(RadPageViewPage page)
         {
@@ -247,8 +246,6 @@ namespace Telerik.WinControls.UI
                 else Owner?.Invalidate();
             };
         }
-
-        public RadPageViewPage(string text) : this() { Text = text; }
 
         internal RadPageView Owner { get; set; }
         public RadPageViewItem Item { get; }
