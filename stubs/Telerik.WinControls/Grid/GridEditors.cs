@@ -164,7 +164,7 @@ namespace Telerik.WinControls.UI
         internal DataGridViewCheckBoxCell Cell { get; set; }
     }
 
-    /// <summary>Edits a drop-down cell; EditorElement works the combo box the grid opens.</summary>
+    /// <summary>Edits a drop-down cell; EditorElement is the list the grid's combo box shows.</summary>
     public class RadDropDownListEditor : BaseGridEditor
     {
         private readonly RadDropDownListEditorElement element = new RadDropDownListEditorElement();
@@ -174,126 +174,52 @@ namespace Telerik.WinControls.UI
         internal override void Attach(Control control, object initialValue)
         {
             base.Attach(control, initialValue);
-            if (control is ComboBox combo)
-            {
-                element.Attach(combo);
-                combo.SelectedIndexChanged += OnSelected;
-            }
+            if (control is ComboBox combo) element.Attach(combo, OnValueChanged);
         }
 
         internal override void Detach()
         {
-            if (EditingControl is ComboBox combo) combo.SelectedIndexChanged -= OnSelected;
             element.Detach();
             base.Detach();
         }
 
-        private void OnSelected(object sender, EventArgs e) => OnValueChanged();
-
-        protected override object ReadControl()
-        {
-            var combo = (ComboBox)EditingControl;
-            if (combo.SelectedIndex >= 0 && !string.IsNullOrEmpty(combo.ValueMember)) return combo.SelectedValue;
-            if (combo.SelectedIndex >= 0 && combo.DataSource != null) return combo.SelectedItem;
-            return combo.Text;
-        }
+        protected override object ReadControl() => element.SelectedItem != null ? element.SelectedItem.Value : EditingControl.Text;
 
         protected override void WriteControl(object v)
         {
-            var combo = (ComboBox)EditingControl;
-            if (!string.IsNullOrEmpty(combo.ValueMember)) combo.SelectedValue = v;
-            else combo.Text = Convert.ToString(v);
+            element.SelectedValue = v;
+            if (element.SelectedIndex < 0 && v != null) element.SelectedIndex = element.FindStringExact(Convert.ToString(v));
         }
     }
 
     /// <summary>
-    /// The drop-down list of a RadDropDownListEditor, over the grid's combo box: its items (DataSource,
-    /// DisplayMember, ValueMember), the selected value, the popup and its least size. ListElement holds
-    /// one child per item, each with the item's text.
+    /// The drop-down list of a RadDropDownListEditor: a RadDropDownListElement (items, DataSource,
+    /// DisplayMember, ValueMember, selection, PopupOpening with its visual items, Popup.MinimumSize and
+    /// DropDownMinSize) shown by the combo box the grid's DataGridView opens for the cell.
     /// </summary>
-    public class RadDropDownListEditorElement : LightVisualElement
+    public class RadDropDownListEditorElement : RadDropDownListElement
     {
         private ComboBox combo;
-        private object dataSource;
-        private string displayMember, valueMember;
-        private readonly RadElement listElement = new RadElement();
+        private Action changed;
+        private bool syncing;
 
         public RadDropDownListEditorElement()
         {
-            listElement.Children.Add(new RadElement());
+            DropDownStyle = RadDropDownStyle.DropDownList;
+            ListElement.ItemsChanged += (s, e) => SyncItems();
+            ListElement.SelectionChanged += (s, e) => Sync(() => { if (combo != null && combo.SelectedIndex != SelectedIndex) combo.SelectedIndex = SelectedIndex; });
         }
 
-        public event CancelEventHandler PopupOpening;
-        public event EventHandler PopupOpened;
-        public event EventHandler PopupClosed;
-        public event EventHandler SelectedIndexChanged;
-
-        /// <summary>The popup whose MinimumSize widens the list.</summary>
-        public Control Popup { get; } = new Control();
-        public RadElement ListElement => listElement;
-        public Size DropDownMinSize { get; set; }
-        public Size DropDownMaxSize { get; set; }
-        public bool IsPopupOpen => combo != null && combo.DroppedDown;
-
-        public object DataSource
-        {
-            get => dataSource;
-            set { dataSource = value; Apply(); }
-        }
-
-        public string DisplayMember
-        {
-            get => displayMember;
-            set { displayMember = value; Apply(); }
-        }
-
-        public string ValueMember
-        {
-            get => valueMember;
-            set { valueMember = value; Apply(); }
-        }
-
-        public object SelectedValue
-        {
-            get => combo == null ? null : (string.IsNullOrEmpty(combo.ValueMember) ? combo.SelectedItem : combo.SelectedValue);
-            set
-            {
-                if (combo == null) return;
-                if (!string.IsNullOrEmpty(combo.ValueMember)) combo.SelectedValue = value;
-                else combo.SelectedItem = value;
-            }
-        }
-
-        public int SelectedIndex
-        {
-            get => combo?.SelectedIndex ?? -1;
-            set { if (combo != null) combo.SelectedIndex = value; }
-        }
-
-        public override string Text
-        {
-            get => combo?.Text ?? base.Text;
-            set { base.Text = value; if (combo != null) combo.Text = value; }
-        }
-
-        public void ShowPopup()
-        {
-            if (combo != null && !combo.DroppedDown) combo.DroppedDown = true;
-        }
-
-        public void ClosePopup()
-        {
-            if (combo != null) combo.DroppedDown = false;
-        }
-
-        internal void Attach(ComboBox box)
+        internal void Attach(ComboBox box, Action onChanged)
         {
             combo = box;
+            changed = onChanged;
+            Host = new ComboHost(box);
+            combo.DropDownStyle = ComboBoxStyle.DropDownList;
             combo.DropDown += OnDropDown;
             combo.DropDownClosed += OnClosed;
-            combo.SelectedIndexChanged += OnSelectedIndexChanged;
-            if (dataSource != null) Apply();
-            FillItems();
+            combo.SelectedIndexChanged += OnComboSelected;
+            SyncItems();
         }
 
         internal void Detach()
@@ -301,44 +227,55 @@ namespace Telerik.WinControls.UI
             if (combo == null) return;
             combo.DropDown -= OnDropDown;
             combo.DropDownClosed -= OnClosed;
-            combo.SelectedIndexChanged -= OnSelectedIndexChanged;
+            combo.SelectedIndexChanged -= OnComboSelected;
+            Host = null;
             combo = null;
         }
 
-        private void Apply()
+        private void SyncItems() => Sync(() =>
         {
-            if (combo == null || dataSource == null) return;
-            combo.DataSource = null;
-            combo.DisplayMember = displayMember ?? string.Empty;
-            combo.ValueMember = valueMember ?? string.Empty;
-            combo.DataSource = dataSource is IEnumerable && !(dataSource is IList) && !(dataSource is IListSource)
-                ? new ArrayList(((IEnumerable)dataSource).Cast<object>().ToList()) : dataSource;
-            FillItems();
-        }
-
-        private void FillItems()
-        {
-            var container = listElement.Children[0];
-            container.Children.Clear();
             if (combo == null) return;
-            foreach (var item in combo.Items)
-                container.Children.Add(new LightVisualElement { Text = combo.GetItemText(item) });
+            combo.DataSource = null;
+            combo.BeginUpdate();
+            combo.Items.Clear();
+            combo.Items.AddRange(Items.Cast<object>().ToArray());
+            combo.SelectedIndex = SelectedIndex < combo.Items.Count ? SelectedIndex : -1;
+            combo.EndUpdate();
+        });
+
+        private void OnComboSelected(object sender, EventArgs e)
+        {
+            if (syncing) return;
+            if (SelectedIndex != combo.SelectedIndex) Sync(() => SelectedIndex = combo.SelectedIndex);
+            changed?.Invoke();
         }
 
         private void OnDropDown(object sender, EventArgs e)
         {
-            FillItems();
-            var args = new CancelEventArgs();
-            PopupOpening?.Invoke(this, args);
-            if (args.Cancel) { combo.DroppedDown = false; return; }
-            int width = Math.Max(Popup.MinimumSize.Width, DropDownMinSize.Width);
+            if (!OnPopupOpening()) { combo.BeginInvoke((MethodInvoker)(() => combo.DroppedDown = false)); return; }
+            int width = PopupWidth(combo.Width);
             if (width > combo.DropDownWidth) combo.DropDownWidth = width;
             int height = Math.Max(Popup.MinimumSize.Height, DropDownMinSize.Height);
             if (height > combo.DropDownHeight) combo.DropDownHeight = height;
-            PopupOpened?.Invoke(this, EventArgs.Empty);
+            OnPopupOpened();
         }
 
-        private void OnClosed(object sender, EventArgs e) => PopupClosed?.Invoke(this, EventArgs.Empty);
-        private void OnSelectedIndexChanged(object sender, EventArgs e) => SelectedIndexChanged?.Invoke(this, EventArgs.Empty);
+        private void OnClosed(object sender, EventArgs e) => OnPopupClosed();
+
+        private void Sync(Action action)
+        {
+            if (syncing) { action(); return; }
+            syncing = true;
+            try { action(); } finally { syncing = false; }
+        }
+
+        private sealed class ComboHost : IDropDownHost
+        {
+            private readonly ComboBox combo;
+            public ComboHost(ComboBox combo) { this.combo = combo; }
+            public void ShowDropDown() => combo.DroppedDown = true;
+            public void CloseDropDown() => combo.DroppedDown = false;
+            public bool IsDroppedDown => combo.DroppedDown;
+        }
     }
 }

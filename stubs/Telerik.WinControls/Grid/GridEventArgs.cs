@@ -107,19 +107,18 @@ namespace Telerik.WinControls.UI
 
     /// <summary>
     /// Raised before the grid shows a context menu. ContextMenuProvider is the element under the mouse
-    /// (a GridHeaderCellElement on a header); ContextMenu is the menu (a RadDropDownMenu of the menu
-    /// family's stand-in, held as Object so that the grid builds on its own) and may be replaced.
+    /// (a GridHeaderCellElement on a header); ContextMenu is the menu, which a handler may change or replace.
     /// </summary>
     public class ContextMenuOpeningEventArgs : CancelEventArgs
     {
-        public ContextMenuOpeningEventArgs(object provider, object contextMenu)
+        public ContextMenuOpeningEventArgs(object provider, RadDropDownMenu contextMenu)
         {
             ContextMenuProvider = provider;
             ContextMenu = contextMenu;
         }
 
         public object ContextMenuProvider { get; }
-        public object ContextMenu { get; set; }
+        public RadDropDownMenu ContextMenu { get; set; }
     }
 
     public class EditorRequiredEventArgs : EventArgs

@@ -1,7 +1,6 @@
 // Stands in for Telerik UI for WinForms: the conditional formatting rules of grid columns, and the
-// grid's own context menu. The menu is a RadDropDownMenu with RadMenuItems of the menu family's
-// stand-in (looked up at run time, so that the grid builds on its own); its items sort, hide and
-// best-fit the column under the mouse, or copy and delete rows.
+// grid's own context menu (a RadDropDownMenu whose items sort, hide and best-fit the column under the
+// mouse, or copy and delete rows).
 using System;
 using System.Collections.ObjectModel;
 using System.ComponentModel;
@@ -66,7 +65,7 @@ namespace Telerik.WinControls.UI
             var value = row.GetValue(column);
             var text = value == null || value is DBNull ? string.Empty : Convert.ToString(value);
             var cmp = CaseSensitive ? StringComparison.CurrentCulture : StringComparison.CurrentCultureIgnoreCase;
-            int c1 = Data.ValueComparer.Compare(value, TValue1);
+            int c1 = global::Telerik.WinControls.Data.ValueComparer.Compare(value, TValue1);
             switch (ConditionType)
             {
                 case ConditionTypes.Equal: return c1 == 0;
@@ -79,8 +78,8 @@ namespace Telerik.WinControls.UI
                 case ConditionTypes.GreaterOrEqual: return c1 >= 0;
                 case ConditionTypes.Less: return c1 < 0;
                 case ConditionTypes.LessOrEqual: return c1 <= 0;
-                case ConditionTypes.Between: return c1 >= 0 && Data.ValueComparer.Compare(value, TValue2) <= 0;
-                case ConditionTypes.NotBetween: return c1 < 0 || Data.ValueComparer.Compare(value, TValue2) > 0;
+                case ConditionTypes.Between: return c1 >= 0 && global::Telerik.WinControls.Data.ValueComparer.Compare(value, TValue2) <= 0;
+                case ConditionTypes.NotBetween: return c1 < 0 || global::Telerik.WinControls.Data.ValueComparer.Compare(value, TValue2) > 0;
             }
             return false;
         }
@@ -120,62 +119,35 @@ namespace Telerik.WinControls.UI
 
     public class ConditionalFormattingObjectCollection : Collection<BaseFormattingObject> { }
 
-    /// <summary>The grid's default context menus, made of the menu family's RadDropDownMenu and RadMenuItem.</summary>
+    /// <summary>The grid's default context menus: a header's sorts, hides and best-fits its column; a row's copies and deletes.</summary>
     internal static class GridContextMenu
     {
-        private static Type Find(string name) => typeof(GridContextMenu).Assembly.GetType("Telerik.WinControls.UI." + name);
-
-        /// <summary>A header menu (column given) or a row menu; Nothing when the menu types are not in the assembly.</summary>
-        public static object Create(RadGridView grid, GridViewColumn column, GridViewRowInfo row)
+        public static RadDropDownMenu Create(RadGridView grid, GridViewColumn column, GridViewRowInfo row)
         {
-            var menuType = Find("RadDropDownMenu");
-            var itemType = Find("RadMenuItem");
-            if (menuType == null || itemType == null) return null;
-            try
+            var menu = new RadDropDownMenu();
+            void Add(string text, Action action)
             {
-                var menu = Activator.CreateInstance(menuType);
-                var items = menuType.GetProperty("Items")?.GetValue(menu) as System.Collections.IList;
-                if (items == null) return null;
-                void Add(string text, Action action)
-                {
-                    var item = (RadItem)Activator.CreateInstance(itemType);
-                    item.Text = text;
-                    item.Click += (s, e) => action();
-                    items.Add(item);
-                }
-                if (row == null && column != null)
-                {
-                    if (grid.MasterTemplate.EnableSorting && column.AllowSort && !(column is GridViewCommandColumn))
-                    {
-                        Add("Sort Ascending", () => grid.SortBy(column, ListSortDirection.Ascending));
-                        Add("Sort Descending", () => grid.SortBy(column, ListSortDirection.Descending));
-                        Add("Clear Sorting", () => grid.SortBy(column, null));
-                    }
-                    if (column.AllowHide) Add("Hide Column", () => column.IsVisible = false);
-                    Add("Best Fit", () => column.BestFit());
-                }
-                else
-                {
-                    Add("Copy", grid.CopySelection);
-                    if (grid.MasterTemplate.AllowDeleteRow && !grid.MasterTemplate.ReadOnly) Add("Delete Row", () => grid.DeleteSelectedRows());
-                }
-                return menu;
+                var item = new RadMenuItem(text);
+                item.Click += (s, e) => action();
+                menu.Items.Add(item);
             }
-            catch (Exception) { return null; }
-        }
-
-        /// <summary>Shows a RadDropDownMenu (or a WinForms context menu) at a point of a control.</summary>
-        public static void Show(object menu, Control control, Point point)
-        {
-            switch (menu)
+            if (row == null && column != null)
             {
-                case ContextMenuStrip strip: strip.Show(control, point); return;
-                case ContextMenu old: old.Show(control, point); return;
+                if (grid.MasterTemplate.EnableSorting && column.AllowSort && !(column is GridViewCommandColumn))
+                {
+                    Add("Sort Ascending", () => grid.SortBy(column, ListSortDirection.Ascending));
+                    Add("Sort Descending", () => grid.SortBy(column, ListSortDirection.Descending));
+                    Add("Clear Sorting", () => grid.SortBy(column, null));
+                }
+                if (column.AllowHide) Add("Hide Column", () => column.IsVisible = false);
+                Add("Best Fit", () => column.BestFit());
             }
-            var show = menu.GetType().GetMethod("Show", new[] { typeof(Control), typeof(Point) });
-            if (show != null) { show.Invoke(menu, new object[] { control, point }); return; }
-            show = menu.GetType().GetMethod("Show", new[] { typeof(Point) });
-            show?.Invoke(menu, new object[] { control.PointToScreen(point) });
+            else
+            {
+                Add("Copy", grid.CopySelection);
+                if (grid.MasterTemplate.AllowDeleteRow && !grid.MasterTemplate.ReadOnly) Add("Delete Row", () => grid.DeleteSelectedRows());
+            }
+            return menu;
         }
     }
 }

@@ -250,7 +250,7 @@ namespace Telerik.WinControls.UI
             var list = DataSource == null ? null : ListBindingHelper.GetList(DataSource) as IList;
             if (list == null) return cellValue;
             foreach (var item in list)
-                if (Data.ValueComparer.Compare(Member(item, ValueMember), cellValue) == 0)
+                if (global::Telerik.WinControls.Data.ValueComparer.Compare(Member(item, ValueMember), cellValue) == 0)
                     return Member(item, DisplayMember);
             return null;
         }

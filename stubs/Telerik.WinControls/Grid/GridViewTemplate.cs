@@ -352,7 +352,7 @@ namespace Telerik.WinControls.UI
                     foreach (var k in keys)
                     {
                         var key = k;
-                        var cmp = Comparer<object>.Create(Data.ValueComparer.Compare);
+                        var cmp = Comparer<object>.Create(global::Telerik.WinControls.Data.ValueComparer.Compare);
                         Func<GridViewRowInfo, object> sel = r => ValueOf(r, key.PropertyName);
                         bool desc = key.Direction == ListSortDirection.Descending;
                         sorted = sorted == null
@@ -430,7 +430,7 @@ namespace Telerik.WinControls.UI
             var rows = child.View.Where(c =>
             {
                 for (int i = 0; i < relation.ParentColumnNames.Count && i < relation.ChildColumnNames.Count; i++)
-                    if (Data.ValueComparer.Compare(ValueOf(parent, relation.ParentColumnNames[i]), child.ValueOf(c, relation.ChildColumnNames[i])) != 0)
+                    if (global::Telerik.WinControls.Data.ValueComparer.Compare(ValueOf(parent, relation.ParentColumnNames[i]), child.ValueOf(c, relation.ChildColumnNames[i])) != 0)
                         return false;
                 return true;
             }).ToList();

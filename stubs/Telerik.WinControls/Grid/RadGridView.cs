@@ -1430,7 +1430,7 @@ namespace Telerik.WinControls.UI
             ContextMenuOpening?.Invoke(this, args);
             if (args.Cancel || args.ContextMenu == null) return;
             var rect = dgv.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false);
-            GridContextMenu.Show(args.ContextMenu, dgv, new Point(rect.X + e.X, rect.Y + e.Y));
+            args.ContextMenu.Show(dgv, new Point(rect.X + e.X, rect.Y + e.Y));
         }
 
         internal void SortBy(GridViewColumn column, ListSortDirection? direction)
@@ -1506,33 +1506,22 @@ namespace Telerik.WinControls.UI
             return EditorFor(at.Y, at.X) is RadDropDownListEditor ? typeof(DataGridViewComboBoxEditingControl) : typeof(DataGridViewTextBoxEditingControl);
         }
 
-        /// <summary>Fills a drop-down editor's combo box from its column's data source and selects the cell's value.</summary>
+        /// <summary>Gives a drop-down editor its column's data source and the cell's value.</summary>
         internal void InitializeCombo(ComboBox combo)
         {
             var at = dgv.CurrentCellAddress;
-            var column = ColumnAt(at.Y, at.X) as GridViewComboBoxColumn;
-            var value = At(at.Y)?.Row?.GetValue(ColumnAt(at.Y, at.X));
-            combo.DropDownStyle = ComboBoxStyle.DropDownList;
-            combo.DataSource = null;
-            combo.Items.Clear();
-            if (column?.DataSource != null)
+            var column = ColumnAt(at.Y, at.X);
+            var value = column == null ? null : At(at.Y)?.Row?.GetValue(column);
+            if (!(activeEditor is RadDropDownListEditor editor) || !(editor.EditorElement is RadDropDownListEditorElement element)) return;
+            if (column is GridViewComboBoxColumn combos && combos.DataSource != null)
             {
-                combo.DisplayMember = column.DisplayMember ?? string.Empty;
-                combo.ValueMember = column.ValueMember ?? string.Empty;
-                var list = ListBindingHelper.GetList(column.DataSource);
-                combo.DataSource = list is System.Collections.IList || list is IListSource ? list : new System.Collections.ArrayList(((System.Collections.IEnumerable)list).Cast<object>().ToList());
-                if (!string.IsNullOrEmpty(combo.ValueMember))
-                {
-                    for (int i = 0; i < combo.Items.Count; i++)
-                        if (Data.ValueComparer.Compare(GridViewComboBoxColumn.Member(combo.Items[i], combo.ValueMember), value) == 0) { combo.SelectedIndex = i; break; }
-                }
-                else combo.SelectedItem = value;
+                element.DisplayMember = combos.DisplayMember ?? string.Empty;
+                element.ValueMember = combos.ValueMember ?? string.Empty;
+                element.DataSource = combos.DataSource;
             }
-            else if (value != null && !(value is DBNull))
-            {
-                combo.Items.Add(value);
-                combo.SelectedIndex = 0;
-            }
+            else if (value != null && !(value is DBNull)) element.Items.Add(new RadListDataItem(Convert.ToString(value), value));
+            editor.Attach(combo, value);
+            editor.Value = value;
         }
 
         private static Type DefaultEditorType(GridViewColumn column)
@@ -1563,7 +1552,7 @@ namespace Telerik.WinControls.UI
         private void OnEditingControlShowing(object sender, DataGridViewEditingControlShowingEventArgs e)
         {
             if (activeEditor == null || editRow == null) return;
-            activeEditor.Attach(e.Control, editOldValue);
+            if (!(activeEditor is RadDropDownListEditor)) activeEditor.Attach(e.Control, editOldValue);
             CellEditorInitialized?.Invoke(this, new GridViewCellEventArgs(editRow, editColumn, activeEditor));
         }
 
