@@ -151,7 +151,7 @@ namespace TXTextControl
                 if (e < Chars.Count) { Chars[e].P = Chars[e].P.Clone(); set(Chars[e].P); }
                 else { EndPara = EndPara.Clone(); set(EndPara); break; }
                 i = e + 1;
-                if (i > stop || (len <= 0 && i > start)) break;
+                if (len <= 0 || i >= stop) break;
             }
             Touch();
         }

@@ -255,7 +255,8 @@ namespace TXTextControl
                     foreach (W.TableCell cell in row.Elements<W.TableCell>())
                     {
                         string w = cell.TableCellProperties?.TableCellWidth?.Width?.Value;
-                        x += int.TryParse(w, out int wv) && cell.TableCellProperties.TableCellWidth.Type?.Value == W.TableWidthUnitValues.Dxa ? wv : 1440 * 2;
+                        var unit = cell.TableCellProperties?.TableCellWidth?.Type?.Value;
+                        x += int.TryParse(w, out int wv) && (unit == null || unit == W.TableWidthUnitValues.Dxa) ? wv : 1440 * 2;
                         _b.Widths.Add(x);
                     }
                     foreach (W.TableCell cell in row.Elements<W.TableCell>())

@@ -259,6 +259,7 @@ namespace TXTextControl
         {
             Doc.Chars.Clear();
             Doc.Tables.Clear();
+            Doc.Frames.Clear();
             Doc.Default = d.Default;
             Doc.CopyMargins(d, Doc);
             Doc.InsertDoc(0, d);

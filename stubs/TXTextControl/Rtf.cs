@@ -219,6 +219,7 @@ namespace TXTextControl
         private int _fontNum, _deff, _skipUnits, _li, _fi;
         private bool _intbl, _starred;
         private int _r, _g, _bl;
+        private bool _rgb; // an entry without colour words is "auto"
         private readonly StringBuilder _name = new StringBuilder();
         private readonly List<byte> _pict = new List<byte>();
         private int _pictKind, _scaleX = 100, _scaleY = 100, _pendingTab;
@@ -299,7 +300,7 @@ namespace TXTextControl
             if (_p < _s.Length && _s[_p] == ' ') _p++;
             bool starred = _starred;
             _starred = false;
-            if (word != "u") _skipUnits = 0;
+            _skipUnits = 0;
             Word(word, num, has);
             if (starred && !Known(word)) _cur.D = Dest.Skip;
         }
@@ -339,9 +340,9 @@ namespace TXTextControl
                     break;
                 case "f": if (_cur.D == Dest.FontTable) _fontNum = n; else F().Font = _fonts.TryGetValue(n, out string name) ? name : F().Font; break;
                 case "deff": _deff = n; break;
-                case "red": _r = n; break;
-                case "green": _g = n; break;
-                case "blue": _bl = n; break;
+                case "red": _r = n; _rgb = true; break;
+                case "green": _g = n; _rgb = true; break;
+                case "blue": _bl = n; _rgb = true; break;
                 case "plain":
                     _cur.F = new CharFmt();
                     if (_fonts.TryGetValue(_deff, out string dn)) _cur.F.Font = dn;
@@ -409,7 +410,7 @@ namespace TXTextControl
             _b.Para.Hanging = -_fi;
         }
 
-        private Color ColorAt(int n) => n > 0 && n <= _colors.Count ? _colors[n - 1] : Color.Empty;
+        private Color ColorAt(int n) => n >= 0 && n < _colors.Count ? _colors[n] : Color.Empty;
 
         private void Char(char c)
         {
@@ -420,7 +421,7 @@ namespace TXTextControl
                     if (c == ';') FontName(); else _name.Append(c);
                     return;
                 case Dest.ColorTable:
-                    if (c == ';') { _colors.Add(System.Drawing.Color.FromArgb(_r, _g, _bl)); _r = _g = _bl = 0; }
+                    if (c == ';') { _colors.Add(_rgb ? System.Drawing.Color.FromArgb(_r, _g, _bl) : System.Drawing.Color.Empty); _r = _g = _bl = 0; _rgb = false; }
                     return;
                 case Dest.FieldInstr: _cur.Field.Instr.Append(c); return;
                 case Dest.Picture:
