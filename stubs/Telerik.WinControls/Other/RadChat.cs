@@ -17,7 +17,7 @@ namespace Telerik.WinControls.UI
 {
     public class RadChat : RadControl
     {
-        private readonly ListBox list = new ListBox { Dock = DockStyle.Fill, DrawMode = DrawMode.OwnerDrawVariable, IntegralHeight = false, BorderStyle = BorderStyle.None };
+        private readonly ListBox list = new ListBox { Dock = DockStyle.Fill, DrawMode = DrawMode.OwnerDrawVariable, IntegralHeight = false, BorderStyle = BorderStyle.None, BackColor = SystemColors.Window };
         private int suspended;
 
         public RadChat()
@@ -39,6 +39,13 @@ namespace Telerik.WinControls.UI
 
         public event EventHandler<ChatItemElementEventArgs> ItemFormatting;
         public event EventHandler<TimeSeparatorEventArgs> TimeSeparatorAdding;
+
+        /// <summary>The caller's controls (buttons, labels) show above the message list.</summary>
+        protected override void OnControlAdded(ControlEventArgs e)
+        {
+            base.OnControlAdded(e);
+            if (e.Control != list) list.SendToBack();
+        }
 
         protected override void CreateChildItems(RadElement parent) => parent.Children.Add(new RadChatElement());
 

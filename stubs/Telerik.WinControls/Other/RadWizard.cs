@@ -116,11 +116,14 @@ namespace Telerik.WinControls.UI
             base.OnPaint(e);
             if (selectedPage == null) return;
             int top = selectedPage.ContentArea?.Top ?? 60;
-            using (var bold = new Font(Font, FontStyle.Bold))
-            {
-                TextRenderer.DrawText(e.Graphics, selectedPage.Title, bold, new Point(8, 4), ForeColor);
-                TextRenderer.DrawText(e.Graphics, selectedPage.Header, Font, new Rectangle(8, 6 + bold.Height, Width - 16, Math.Max(0, top - 6 - bold.Height)), ForeColor, TextFormatFlags.WordBreak);
-            }
+            int y = 4;
+            if (!string.IsNullOrEmpty(selectedPage.Title))
+                using (var bold = new Font(Font, FontStyle.Bold))
+                {
+                    TextRenderer.DrawText(e.Graphics, selectedPage.Title, bold, new Point(8, y), ForeColor);
+                    y += bold.Height + 2;
+                }
+            TextRenderer.DrawText(e.Graphics, selectedPage.Header, Font, new Rectangle(8, y, Width - 16, Math.Max(0, top - y)), ForeColor, TextFormatFlags.WordBreak);
             e.Graphics.DrawLine(SystemPens.ControlDark, 0, Height - CommandAreaHeight, Width, Height - CommandAreaHeight);
         }
     }
