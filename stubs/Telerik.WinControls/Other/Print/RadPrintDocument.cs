@@ -1,7 +1,9 @@
 // Stands in for Telerik UI for WinForms: printing. RadPrintDocument is a real PrintDocument
 // (System.Drawing.Printing) that draws the header and footer texts on every page and lets its
-// AssociatedObject (a control that implements IPrintable) draw the pages between them. In the
-// texts, [Page #], [Total Pages], [Date Printed] and [Time Printed] are filled in per page.
+// AssociatedObject (a control that implements IPrintable) and PrintPage handlers draw the page
+// between them: the MarginBounds they are handed is the part of the page inside the margins, below
+// the header and above the footer. In the header and footer texts, [Page #], [Total Pages],
+// [Date Printed] and [Time Printed] are filled in per page.
 // RadPrintPreviewDialog is the WinForms print preview dialog.
 using System;
 using System.Drawing;
@@ -16,7 +18,7 @@ namespace Telerik.WinControls.UI
         /// <summary>Gets ready and returns the number of pages.</summary>
         int BeginPrint(RadPrintDocument sender, PrintEventArgs args);
 
-        /// <summary>Draws page pageNumber (from 1) in sender.GetContentBounds(args); True while more pages follow.</summary>
+        /// <summary>Draws page pageNumber (from 1) in args.MarginBounds; True while more pages follow.</summary>
         bool PrintPage(int pageNumber, RadPrintDocument sender, PrintPageEventArgs args);
 
         void EndPrint(RadPrintDocument sender, PrintEventArgs args);
@@ -46,12 +48,6 @@ namespace Telerik.WinControls.UI
         public string MiddleFooter { get; set; }
         public string RightFooter { get; set; }
 
-        /// <summary>The part of the page between header and footer, inside the margins.</summary>
-        internal Rectangle GetContentBounds(PrintPageEventArgs e)
-        {
-            var m = e.MarginBounds;
-            return Rectangle.FromLTRB(m.Left, m.Top + HeaderHeight, m.Right, Math.Max(m.Top + HeaderHeight, m.Bottom - FooterHeight));
-        }
 
         protected override void OnBeginPrint(PrintEventArgs e)
         {
@@ -63,12 +59,16 @@ namespace Telerik.WinControls.UI
 
         protected override void OnPrintPage(PrintPageEventArgs e)
         {
-            base.OnPrintPage(e);
             pageNumber++;
             var m = e.MarginBounds;
             DrawBand(e.Graphics, HeaderFont, new Rectangle(m.Left, m.Top, m.Width, HeaderHeight), LeftHeader, MiddleHeader, RightHeader);
             DrawBand(e.Graphics, FooterFont, new Rectangle(m.Left, m.Bottom - FooterHeight, m.Width, FooterHeight), LeftFooter, MiddleFooter, RightFooter);
-            e.HasMorePages = AssociatedObject != null && AssociatedObject.PrintPage(pageNumber, this, e);
+            var content = Rectangle.FromLTRB(m.Left, m.Top + HeaderHeight, m.Right, Math.Max(m.Top + HeaderHeight, m.Bottom - FooterHeight));
+            var page = new PrintPageEventArgs(e.Graphics, content, e.PageBounds, e.PageSettings);
+            base.OnPrintPage(page);
+            bool more = AssociatedObject != null && AssociatedObject.PrintPage(pageNumber, this, page);
+            e.HasMorePages = more || page.HasMorePages;
+            e.Cancel = page.Cancel;
         }
 
         protected override void OnEndPrint(PrintEventArgs e)

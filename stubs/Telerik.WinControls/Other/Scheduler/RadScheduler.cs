@@ -317,7 +317,7 @@ namespace Telerik.WinControls.UI
                 AppointmentPrintElementFormatting?.Invoke(this, new PrintAppointmentEventArgs(element));
                 return element;
             }).ToList();
-            PrintStyle.DrawPage(args.Graphics, sender.GetContentBounds(args), day, elements, culture);
+            PrintStyle.DrawPage(args.Graphics, args.MarginBounds, day, elements, culture);
             return pageNumber < printDays.Count;
         }
 
