@@ -200,6 +200,13 @@ namespace Telerik.WinControls.UI
         public IEvent Appointment { get; }
     }
 
+    public class SchedulerContextMenuOpeningEventArgs : CancelEventArgs
+    {
+        public SchedulerContextMenuOpeningEventArgs(RadContextMenu menu) { Menu = menu; }
+
+        public RadContextMenu Menu { get; }
+    }
+
     public class SchedulerAppointmentEventArgs : EventArgs
     {
         public SchedulerAppointmentEventArgs(IEvent appointment, AppointmentElement element) { Appointment = appointment; AppointmentElement = element; }

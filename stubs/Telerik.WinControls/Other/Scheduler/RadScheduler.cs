@@ -3,7 +3,8 @@
 // that ElementProvider makes for it (AppointmentFormatting is raised for it). A click selects days
 // (SelectionBehavior), a double click raises AppointmentEditDialogShowing for the appointment
 // under the mouse, or for a new all-day appointment from AppointmentFactory on an empty part of a
-// day. There is no built-in edit dialog: the caller's handler does the editing. Appointments hold
+// day; so do New Appointment and Edit Appointment of the right-click menu (a RadContextMenu that
+// ContextMenuOpening can change). There is no built-in edit dialog: the caller's handler edits. Appointments hold
 // the bound ones (DataSource, a SchedulerBindingDataSource; each assignment reads it again) and
 // any added. PrintPreview prints PrintStyle's days through a RadPrintDocument.
 using System;
@@ -53,6 +54,7 @@ namespace Telerik.WinControls.UI
         public event EventHandler<AppointmentEditDialogShowingEventArgs> AppointmentEditDialogShowing;
         public event EventHandler<SchedulerAppointmentEventArgs> AppointmentFormatting;
         public event EventHandler<PrintAppointmentEventArgs> AppointmentPrintElementFormatting;
+        public event EventHandler<SchedulerContextMenuOpeningEventArgs> ContextMenuOpening;
 
         /// <summary>Raised when the shown days change (navigator).</summary>
         internal event EventHandler ShownDaysChanged;
@@ -267,6 +269,26 @@ namespace Telerik.WinControls.UI
         {
             base.OnMouseUp(e);
             selecting = false;
+            if (e.Button == MouseButtons.Right) ShowContextMenu(e.Location);
+        }
+
+        private void ShowContextMenu(Point p)
+        {
+            var element = ElementAt(p);
+            var day = DayAt(p);
+            var menu = new RadContextMenu();
+            var create = new RadMenuItem("New Appointment");
+            create.Click += (s, e) => { if (day != null) NewAppointment(day.Value); };
+            menu.Items.Add(create);
+            if (element != null)
+            {
+                var edit = new RadMenuItem("Edit Appointment");
+                edit.Click += (s, e) => ShowAppointmentEditDialog(element.Appointment);
+                menu.Items.Add(edit);
+            }
+            var args = new SchedulerContextMenuOpeningEventArgs(menu);
+            ContextMenuOpening?.Invoke(this, args);
+            if (!args.Cancel) menu.Show(this, p.X, p.Y);
         }
 
         private void Select(DateTime a, DateTime b)
@@ -286,10 +308,14 @@ namespace Telerik.WinControls.UI
                 return;
             }
             var day = DayAt(e.Location);
-            if (day == null) return;
+            if (day != null) NewAppointment(day.Value);
+        }
+
+        private void NewAppointment(DateTime day)
+        {
             var appointment = AppointmentFactory?.CreateNewAppointment() ?? new Appointment();
-            appointment.Start = day.Value;
-            appointment.End = day.Value.AddDays(1);
+            appointment.Start = day;
+            appointment.End = day.AddDays(1);
             appointment.AllDay = true;
             ShowAppointmentEditDialog(appointment);
         }
