@@ -10,8 +10,6 @@ namespace Telerik.WinControls.UI
 {
     public class RadCalculatorDropDown : TextBox, ISupportInitialize
     {
-        public string ThemeName { get; set; }
-
         public decimal Value
         {
             get => decimal.TryParse(Text, NumberStyles.Number, CultureInfo.CurrentCulture, out var value) ? value : 0m;
@@ -24,7 +22,6 @@ namespace Telerik.WinControls.UI
 
     public class RadRichTextEditor : RichTextBox, ISupportInitialize
     {
-        public string ThemeName { get; set; }
         public Color BorderColor { get; set; }
         public Color SelectionFill { get; set; }
 

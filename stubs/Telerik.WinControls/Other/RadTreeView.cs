@@ -137,8 +137,6 @@ namespace Telerik.WinControls.UI
             Nodes = new RadTreeNodeCollection(base.Nodes);
         }
 
-        public RadTreeNode(string text) : this() { Text = text; }
-
         public new RadTreeNodeCollection Nodes { get; }
         public new RadTreeNode Parent => base.Parent as RadTreeNode;
         public object Value { get; set; }
@@ -173,15 +171,7 @@ namespace Telerik.WinControls.UI
         public int Count => nodes.Count;
         public RadTreeNode this[int index] => (RadTreeNode)nodes[index];
 
-        public RadTreeNode Add(string text)
-        {
-            var node = new RadTreeNode(text);
-            Add(node);
-            return node;
-        }
-
         public void Add(RadTreeNode node) => nodes.Add(node);
-        public void Remove(RadTreeNode node) => nodes.Remove(node);
         public void Clear() => nodes.Clear();
 
         public IEnumerator<RadTreeNode> GetEnumerator() => nodes.OfType<RadTreeNode>().GetEnumerator();

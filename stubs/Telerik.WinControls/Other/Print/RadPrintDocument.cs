@@ -98,13 +98,8 @@ namespace Telerik.WinControls.UI
         }
     }
 
-    public class RadPrintPreviewDialog : PrintPreviewDialog, System.ComponentModel.ISupportInitialize
+    public class RadPrintPreviewDialog : PrintPreviewDialog
     {
-        public RadPrintPreviewDialog() { }
-
         public RadPrintPreviewDialog(RadPrintDocument document) { Document = document; }
-
-        public void BeginInit() { }
-        public void EndInit() { }
     }
 }
