@@ -43,6 +43,7 @@ namespace Telerik.WinControls.UI
         public SchedulerElementProvider ElementProvider { get; set; }
         public SchedulerSelectionBehavior SelectionBehavior { get; } = new SchedulerSelectionBehavior();
         public SchedulerDailyPrintStyle PrintStyle { get; set; } = new SchedulerDailyPrintStyle();
+        public CopyPasteMode AllowCopyPaste { get; set; }
         public bool AllowAppointmentCreateInline { get; set; }
         public bool AllowAppointmentMove { get; set; }
         public bool AllowAppointmentResize { get; set; }
