@@ -3,7 +3,8 @@
 // AssociatedObject (a control that implements IPrintable) and PrintPage handlers draw the page
 // between them: the MarginBounds they are handed is the part of the page inside the margins, below
 // the header and above the footer. In the header and footer texts, [Page #], [Total Pages],
-// [Date Printed] and [Time Printed] are filled in per page.
+// [Date Printed] and [Time Printed] are filled in per page; without an AssociatedObject, the total
+// is found by letting the PrintPage handlers draw every page once on a scratch bitmap first.
 // RadPrintPreviewDialog is the WinForms print preview dialog.
 using System;
 using System.Drawing;
@@ -48,14 +49,42 @@ namespace Telerik.WinControls.UI
         public string MiddleFooter { get; set; }
         public string RightFooter { get; set; }
 
-
         protected override void OnBeginPrint(PrintEventArgs e)
         {
             base.OnBeginPrint(e);
             pageNumber = 0;
             printed = DateTime.Now;
-            totalPages = AssociatedObject?.BeginPrint(this, e) ?? 1;
+            totalPages = AssociatedObject?.BeginPrint(this, e) ?? CountPages();
         }
+
+        private int CountPages()
+        {
+            var texts = string.Concat(LeftHeader, MiddleHeader, RightHeader, LeftFooter, MiddleFooter, RightFooter);
+            if (!texts.Contains("[Total Pages]")) return 1;
+            var settings = DefaultPageSettings;
+            var m = settings.Margins;
+            var bounds = settings.Bounds;
+            var margins = Rectangle.FromLTRB(bounds.Left + m.Left, bounds.Top + m.Top, bounds.Right - m.Right, bounds.Bottom - m.Bottom);
+            using (var scratch = new Bitmap(1, 1))
+            {
+                scratch.SetResolution(100, 100);
+                using (var g = Graphics.FromImage(scratch))
+                {
+                    int count = 0;
+                    PrintPageEventArgs page;
+                    do
+                    {
+                        page = new PrintPageEventArgs(g, Content(margins), bounds, settings);
+                        base.OnPrintPage(page);
+                        count++;
+                    } while (page.HasMorePages && !page.Cancel && count < 10000);
+                    return count;
+                }
+            }
+        }
+
+        private Rectangle Content(Rectangle m) =>
+            Rectangle.FromLTRB(m.Left, m.Top + HeaderHeight, m.Right, Math.Max(m.Top + HeaderHeight, m.Bottom - FooterHeight));
 
         protected override void OnPrintPage(PrintPageEventArgs e)
         {
@@ -63,8 +92,7 @@ namespace Telerik.WinControls.UI
             var m = e.MarginBounds;
             DrawBand(e.Graphics, HeaderFont, new Rectangle(m.Left, m.Top, m.Width, HeaderHeight), LeftHeader, MiddleHeader, RightHeader);
             DrawBand(e.Graphics, FooterFont, new Rectangle(m.Left, m.Bottom - FooterHeight, m.Width, FooterHeight), LeftFooter, MiddleFooter, RightFooter);
-            var content = Rectangle.FromLTRB(m.Left, m.Top + HeaderHeight, m.Right, Math.Max(m.Top + HeaderHeight, m.Bottom - FooterHeight));
-            var page = new PrintPageEventArgs(e.Graphics, content, e.PageBounds, e.PageSettings);
+            var page = new PrintPageEventArgs(e.Graphics, Content(m), e.PageBounds, e.PageSettings);
             base.OnPrintPage(page);
             bool more = AssociatedObject != null && AssociatedObject.PrintPage(pageNumber, this, page);
             e.HasMorePages = more || page.HasMorePages;
