@@ -55,7 +55,7 @@ namespace Telerik.WinControls.UI
         }
     }
 
-    public class RadGridView : RadControl
+    public class RadGridView : RadControl, IPrintable
     {
         private enum Kind { Data, Group, Caption, ChildHeader, Summary, NewRow }
 
@@ -1750,6 +1750,11 @@ namespace Telerik.WinControls.UI
             try { document.Print(); }
             finally { document.PrintPage -= handler; }
         }
+
+        private int printNext;
+        int IPrintable.BeginPrint(RadPrintDocument sender, PrintEventArgs args) { printNext = 0; return 1; }
+        bool IPrintable.PrintPage(int pageNumber, RadPrintDocument sender, PrintPageEventArgs args) { printNext = PrintPage(args, printNext); return args.HasMorePages; }
+        void IPrintable.EndPrint(RadPrintDocument sender, PrintEventArgs args) { }
 
         private int PrintPage(PrintPageEventArgs e, int first)
         {
