@@ -1,11 +1,15 @@
 Imports System.IO
+Imports System.Text
 Imports System.Text.RegularExpressions
+Imports System.Xml
+Imports System.Xml.Serialization
 
 ''' <summary>
 ''' The shared helpers that 010's classes and the programs that use 010 call as
 ''' welteTix.HelperFunctions. This part holds the rules that need no dialog: file names, phone
-''' numbers, state names, addresses, RTF text, times and the Boolean/Integer flags (the
-''' members that open the credential, document and printer dialogs come with the forms).
+''' numbers, state names, addresses, RTF text, times, the Boolean/Integer flags, buyer/seller
+''' name phrases, closing types, Westcor keys and XML. HelperFunctions.2.vb holds the members
+''' that show dialogs, bind grids or reach the back end and the cloud store.
 ''' </summary>
 Partial Public Class HelperFunctions
 
@@ -186,6 +190,100 @@ Partial Public Class HelperFunctions
         Using box As New RichTextBox()
             box.Rtf = text
             Return box.Text
+        End Using
+    End Function
+
+    ' The Westcor key is saved as "email,agent number" (SetCollaborationCredentials); the first
+    ' comma splits it, so "a@b.com,123" gives EmailAddress "a@b.com" and AgentNumber "123". An
+    ' empty key, or one without a comma, leaves the agent number empty.
+    Public Shared Function SplitWestorCredentials(ByVal apiKey As String) As WCCreds
+        Dim creds As New WCCreds
+        If String.IsNullOrEmpty(apiKey) Then Return creds
+        Dim parts As String() = apiKey.Split(New Char() {","c}, 2)
+        creds.EmailAddress = parts(0)
+        If parts.Length > 1 Then creds.AgentNumber = parts(1)
+        Return creds
+    End Function
+
+    ' CCMASTER.CLOSETYPE codes, which are the loanType values: 0 "FHA", 1 "VA", 2 "Conventional",
+    ' 3 "Cash" ... 9 "USDA Rural Development". Any other code gives String.Empty.
+    Public Shared Function GetClosingTypeDescription(ByVal closeType As Integer) As String
+        Select Case closeType
+            Case 0 : Return "FHA"
+            Case 1 : Return "VA"
+            Case 2 : Return "Conventional"
+            Case 3 : Return "Cash"
+            Case 4 : Return "RHS"
+            Case 5 : Return "Other"
+            Case 6 : Return "Local Agency"
+            Case 7 : Return "Public And Indian Housing"
+            Case 8 : Return "State Agency"
+            Case 9 : Return "USDA Rural Development"
+            Case Else : Return String.Empty
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' The file's buyer and seller name fields (BNAMES/BNAMESAKA/BNAMESJOIN and the S ones) built
+    ''' from all its parties: BSFLAG "B" are buyers, "S" sellers, each in BSORDER order. "A", "B"
+    ''' and "C" give names "A, B And C"; the attach and joined forms add each party's BSATTACH and
+    ''' BSJOINING.
+    ''' </summary>
+    Public Shared Function BuildBuyerSellerMemoNames(ByVal parties As List(Of ccLink.BSINFO)) As BuyerSellerPhrases
+        Dim phrases As New BuyerSellerPhrases
+        Dim names As String = String.Empty, attach As String = String.Empty, joined As String = String.Empty
+        AppendPartyNames(parties.Where(Function(p) p.BSFLAG = "B").OrderBy(Function(p) p.BSORDER).ToList(), names, attach, joined)
+        phrases.buyerNames = names : phrases.buyerNamesAttach = attach : phrases.buyerNamesJoined = joined
+        names = String.Empty : attach = String.Empty : joined = String.Empty
+        AppendPartyNames(parties.Where(Function(p) p.BSFLAG = "S").OrderBy(Function(p) p.BSORDER).ToList(), names, attach, joined)
+        phrases.sellerNames = names : phrases.sellerNamesAttach = attach : phrases.sellerNamesJoined = joined
+        Return phrases
+    End Function
+
+    ' One side's names, as 013's BuyerSeller.BuildBuyerSellerMemoNames builds them one name at a
+    ' time (the pronoun it also builds has no field in BuyerSellerPhrases).
+    Private Shared Sub AppendPartyNames(ByVal side As List(Of ccLink.BSINFO), ByRef names As String, ByRef attach As String, ByRef joined As String)
+        For index As Integer = 1 To side.Count
+            Dim party As ccLink.BSINFO = side(index - 1)
+            If Len(party.BSNAME) = 0 Then Continue For
+            ' " And " goes before the last of several names.
+            If Len(names) <> 0 Then names &= If(side.Count > 1 AndAlso index = side.Count, " And ", ", ")
+            names &= party.BSNAME
+
+            If Len(attach) <> 0 Then attach &= " "
+            attach &= party.BSNAME
+            If Len(party.BSATTACH) <> 0 Then attach &= ", " & party.BSATTACH
+            attach &= Joiner(party.BSJOINING)
+
+            If Len(joined) <> 0 Then joined &= " "
+            joined &= party.BSNAME & Joiner(party.BSJOINING)
+        Next
+    End Sub
+
+    ' A joiner starting with a comma is attached directly, any other after a space.
+    Private Shared Function Joiner(ByVal nameJoiner As String) As String
+        If Len(nameJoiner) = 0 Then Return String.Empty
+        Return If(Left(nameJoiner, 1) = ",", nameJoiner, " " & nameJoiner)
+    End Function
+
+    ''' <summary>
+    ''' The object as UTF-8 XML text (TheFund's policy upload). defaultNamespace goes to the
+    ''' XmlSerializer; namespaces lists the declarations the root carries, each as "prefix=uri".
+    ''' No xsi/xsd declarations are written unless listed.
+    ''' </summary>
+    Public Shared Function SerializeObject(ByVal obj As Object, ByVal objType As Type, ByVal defaultNamespace As String, ByVal namespaces As List(Of String)) As String
+        Dim declarations As New XmlSerializerNamespaces()
+        declarations.Add(String.Empty, String.Empty)
+        For Each declaration As String In namespaces
+            Dim at As Integer = declaration.IndexOf("="c)
+            declarations.Add(declaration.Substring(0, at), declaration.Substring(at + 1))
+        Next
+        Dim serializer As New XmlSerializer(objType, If(defaultNamespace = String.Empty, Nothing, defaultNamespace))
+        Using ms As New MemoryStream()
+            Using writer As XmlWriter = XmlWriter.Create(ms, New XmlWriterSettings With {.Encoding = New UTF8Encoding(False), .Indent = True})
+                serializer.Serialize(writer, obj, declarations)
+            End Using
+            Return Encoding.UTF8.GetString(ms.ToArray())
         End Using
     End Function
 
