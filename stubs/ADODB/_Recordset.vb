@@ -1,3 +1,5 @@
+' Part of the stand-in for ADO (stubs/ADODB): the interop interface _Recordset as 010 held it; the
+' stand-in's Recordset implements it.
 Imports welteTix
 Imports System.Reflection
 Imports System.Runtime.InteropServices

@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Windows.Forms
 Imports CALMENO.DAL.DBF
 Imports ccEndorsementMatch
 

@@ -8,6 +8,7 @@ Public Class SettingsTests
 
     Private ReadOnly root As String = Path.Combine(Path.GetTempPath(), "dalreZa-" & Guid.NewGuid().ToString("N")) & "/"
     Private ReadOnly azureFile As String = Path.Combine(Path.GetDirectoryName(GetType(dalreZa.Helper).Assembly.Location), "ccAzure.dat")
+    Private ReadOnly savedAzureFile As String = If(File.Exists(azureFile), File.ReadAllText(azureFile), Nothing)
 
     Public Sub New()
         Directory.CreateDirectory(root & Environment.UserName)
@@ -15,7 +16,7 @@ Public Class SettingsTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        File.Delete(azureFile)
+        If savedAzureFile Is Nothing Then File.Delete(azureFile) Else File.WriteAllText(azureFile, savedAzureFile)
         Directory.Delete(root, True)
     End Sub
 

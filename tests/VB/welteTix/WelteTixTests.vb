@@ -1,6 +1,5 @@
 Imports System.Runtime.Serialization
 Imports System.ServiceModel.Description
-Imports System.Xml.Linq
 
 ''' <summary>
 ''' 010 welteTix's shared rules and contracts, through its own classes.
