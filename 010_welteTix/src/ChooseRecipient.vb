@@ -1,3 +1,4 @@
+Imports Card = CALMENO.DAL.EDMX.Models.Card
 Imports CefSharp.WinForms
 Public Class ChooseRecipient
 

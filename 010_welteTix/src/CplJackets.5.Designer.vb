@@ -55,7 +55,7 @@ Partial Class CplJackets
     <System.Runtime.Serialization.DataContract()>
     Public Class EnvelopeBase
         Private _Messages As EnvelopeMessage()
-        Private _Status As EnvelopeStatus
+        Private _Status As GarbeTix.EnvelopeStatus
         Private _Version As VersionInfo
         <System.Runtime.Serialization.DataMember()>
         Public Property Messages() As EnvelopeMessage()
@@ -68,11 +68,11 @@ Partial Class CplJackets
             End Set
         End Property
         <System.Runtime.Serialization.DataMember()>
-        Public Property Status() As EnvelopeStatus
+        Public Property Status() As GarbeTix.EnvelopeStatus
             Get
                 Return Me._Status
             End Get
-            Set(ByVal value As EnvelopeStatus)
+            Set(ByVal value As GarbeTix.EnvelopeStatus)
                 Me._Status = value
 
             End Set
@@ -824,7 +824,6 @@ Partial Class CplJackets
         End Property
     End Class
 
-    <System.Runtime.Serialization.DataContract()>
     Partial Public Class ICLDocumentDto
     End Class
 

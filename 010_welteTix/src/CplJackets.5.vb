@@ -256,7 +256,7 @@ Partial Public Class CplJackets
                         ' A failed status stops here only when the reply has no documents and has
                         ' messages. A failed status that has documents, or has no messages,
                         ' continues.
-                        If responses.Status <> EnvelopeStatus.Success Then
+                        If responses.Status <> GarbeTix.EnvelopeStatus.Success Then
                             If responses.ICLDocuments Is Nothing OrElse responses.ICLDocuments.Count = 0 Then
                                 If responses.Messages IsNot Nothing AndAlso responses.Messages.Count > 0 Then
                                     Dim errorStr As String = String.Empty
@@ -314,7 +314,7 @@ Partial Public Class CplJackets
                         Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/ResubmitCATICCPL?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&cplType=" & row.PolicyType & "&cplid=" & row.PolicyId, "")
                         Dim responses As ICLEnvelope = js.Deserialize(Of ICLEnvelope)(responseString)
 
-                        If responses.Status <> EnvelopeStatus.Success Then
+                        If responses.Status <> GarbeTix.EnvelopeStatus.Success Then
                             If responses.ICLDocuments Is Nothing OrElse responses.ICLDocuments.Count = 0 Then
                                 If responses.Messages IsNot Nothing AndAlso responses.Messages.Count > 0 Then
                                     Dim errorStr As String = String.Empty

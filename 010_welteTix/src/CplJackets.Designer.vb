@@ -126,7 +126,6 @@ Partial Class CplJackets
     Public dbEngine As DbRoutines
     Public logo As Image
     Public invResponse As InvestorsAuthenticationResponse
-    Private prop As ccLink.PROPERTY
     Private optionsFirstNational As ReturnPreRequisitesClass
     Private branchesPRIBETOR As List(Of PRIBETORBranch_Agency)
     Private permissionsPRIBETOR As List(Of String)

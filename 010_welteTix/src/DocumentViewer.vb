@@ -1,4 +1,4 @@
-Imports DTI = DTI.ImageMan
+Imports DTIImageMan = DTI.ImageMan
 Imports TerX = TXTextControl
 Imports MailBee.Mime
 Imports MailBee.Outlook
@@ -29,7 +29,7 @@ Public Class DocumentViewer
     Private _rotateAngle As Integer = 0
     Private _MRUBranch As String
     Private _printingMultiplePages As Boolean = False
-    Private _imagePrint As DTI.Winforms.Viewer = Nothing
+    Private _imagePrint As DTIImageMan.Winforms.Viewer = Nothing
     Private _currentBranch As dalreZa.Branches.Branch
     Private _docBytes As Byte() = Nothing
 
@@ -146,7 +146,7 @@ Public Class DocumentViewer
                 uxGraphicViewer.ZoomLevel = 100
                 ' Fit scaling is applied after loading at 100%, so the first image opens fitted to
                 ' the window.
-                uxGraphicViewer.AutoScaleMode = DTI.Winforms.ScaleMode.Fit
+                uxGraphicViewer.AutoScaleMode = DTIImageMan.Winforms.ScaleMode.Fit
                 _pageTotal = uxGraphicViewer.Images.Count
         End Select
 
@@ -362,7 +362,7 @@ Public Class DocumentViewer
             uxPdfViewer.ZoomMode = Spire.PdfViewer.Forms.ZoomMode.FitPage
             _currentZoom = uxPdfViewer.ZoomFactor * 100
         ElseIf uxGraphicViewer.Visible = True Then
-            Dim _imageScaling As DTI.Winforms.ScaleMode = DTI.Winforms.ScaleMode.FitHeight
+            Dim _imageScaling As DTIImageMan.Winforms.ScaleMode = DTIImageMan.Winforms.ScaleMode.FitHeight
             uxGraphicViewer.AutoScaleMode = _imageScaling
             _currentZoom = uxGraphicViewer.ZoomLevel
         End If
@@ -377,7 +377,7 @@ Public Class DocumentViewer
             uxPdfViewer.ZoomMode = Spire.PdfViewer.Forms.ZoomMode.FitWidth
             _currentZoom = uxPdfViewer.ZoomFactor * 100
         ElseIf uxGraphicViewer.Visible = True Then
-            Dim _imageScaling As DTI.Winforms.ScaleMode = DTI.Winforms.ScaleMode.FitWidth
+            Dim _imageScaling As DTIImageMan.Winforms.ScaleMode = DTIImageMan.Winforms.ScaleMode.FitWidth
             uxGraphicViewer.AutoScaleMode = _imageScaling
             _currentZoom = uxGraphicViewer.ZoomLevel
         End If
@@ -399,7 +399,7 @@ Public Class DocumentViewer
         ElseIf uxGraphicViewer.Visible = True Then
             ' The angle given to RotateCommand is 90 for left and 270 for right. The result
             ' replaces the first image in the collection.
-            Dim _img As DTI.ImImage = New DTI.Commands.RotateCommand(90, Color.White).Process(uxGraphicViewer.Images(0))
+            Dim _img As DTIImageMan.ImImage = New DTIImageMan.Commands.RotateCommand(90, Color.White).Process(uxGraphicViewer.Images(0))
             uxGraphicViewer.Images(0) = _img
         End If
     End Sub
@@ -413,7 +413,7 @@ Public Class DocumentViewer
 
             uxPdfViewer.Rotate(1)
         ElseIf uxGraphicViewer.Visible = True Then
-            Dim _img As DTI.ImImage = New DTI.Commands.RotateCommand(270, Color.White).Process(uxGraphicViewer.Images(0))
+            Dim _img As DTIImageMan.ImImage = New DTIImageMan.Commands.RotateCommand(270, Color.White).Process(uxGraphicViewer.Images(0))
             uxGraphicViewer.Images(0) = _img
         End If
     End Sub
@@ -818,7 +818,7 @@ Public Class DocumentViewer
     ''' </summary>
     Private Sub pDoc_PrintScaledPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         'Whole image onto page
-        Dim img As DTI.ImImage = _imagePrint.Images.CurrentImage
+        Dim img As DTIImageMan.ImImage = _imagePrint.Images.CurrentImage
         Dim bounds As Rectangle = e.PageBounds
 
         'These values are in 1/100 of an inch.  Divide by 100 * 72  (72 is the default printing resolution)

@@ -1,3 +1,4 @@
+Imports CARD = CALMENO.DAL.EDMX.CARD
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Web.UI

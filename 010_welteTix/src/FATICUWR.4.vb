@@ -9,7 +9,6 @@ Partial Public Class FATICUWR
     Inherits Telerik.WinControls.UI.RadForm
 
 
-    Public prop As [PROPERTY]
 
     ''' <summary>
     ''' Both pages are validated up front, and the request is sent only when both pass.

@@ -20,7 +20,6 @@ Imports welteTix.OldRepublic
 Partial Public Class FidelityCPLJackets
     Inherits Telerik.WinControls.UI.RadForm
 
-    Public prop As [PROPERTY]
 
     Private Sub FidelityCPLJackets_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         bLoaded = False

@@ -28,11 +28,6 @@ Imports TXTextControl.Web
 Partial Public Class FileNumberInfo
     Inherits RadForm
 
-    Private ReadOnly _clientNo As String, _
-            _fileNo As String, _
-            _dataPath As String, _
-            _docsInCloud As Boolean
-
     Private Sub uxPropertyLabel_MouseDown(sender As Object, e As MouseEventArgs) Handles uxPropertyLabel.MouseDown
 
         ' Reads the non-public "textPrimitiveImpl" field by reflection to get the laid-out text

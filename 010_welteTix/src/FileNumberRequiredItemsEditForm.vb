@@ -1,3 +1,4 @@
+Imports Card = CALMENO.DAL.EDMX.Models.Card
 Imports System.ComponentModel
 Imports welteTix.ccLink
 

@@ -8,7 +8,6 @@ Imports welteTix.ccLink
 Partial Public Class GarbeTix
     Inherits Telerik.WinControls.UI.RadForm
 
-    Dim prop As ccLink.[PROPERTY]
     ' -- NOTE: Used for GarbeTix AS A Partner --
     ' -- Variables to store GarbeTix Menu Information. --
 

@@ -11,7 +11,6 @@ Partial Public Class GarbeTix
 
 #Region "Vars"
 
-    Private prop As [PROPERTY]
 
 #End Region
 

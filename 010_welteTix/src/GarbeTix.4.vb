@@ -298,7 +298,7 @@ Partial Public Class GarbeTix
 
     <System.Runtime.Serialization.DataContract()>
     Public Class ICLEnvelope
-        Inherits ICLEnvelopeBase
+        Inherits CplJackets.ICLEnvelopeBase
 
         <System.Runtime.Serialization.DataMember()>
         Public Property ICLDocuments() As ICLDocumentDto()

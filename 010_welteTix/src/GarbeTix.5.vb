@@ -7,7 +7,6 @@ Imports CefSharp
 Partial Public Class GarbeTix
 	Inherits Telerik.WinControls.UI.RadForm
 
-	<DataContract()>
 	Partial Public Class ICLDocumentDto
 
 		<DataMember>

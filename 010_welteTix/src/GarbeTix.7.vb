@@ -17,6 +17,19 @@ Public Class newGarbeTixMenuResponse
     Public menuData As List(Of menuDatum)
 End Class
 
+''' <summary>
+''' The back end's reply to GarbeTix/PostProduct: the posted product in orderResponse.
+''' </summary>
+<Runtime.Serialization.DataContract()>
+Public Class newGarbeTixProductResponse
+    <Runtime.Serialization.DataMember()>
+    Public hasErrors As Boolean
+    <Runtime.Serialization.DataMember()>
+    Public errorDescription As String
+    <Runtime.Serialization.DataMember()>
+    Public orderResponse As AgOrderPostProductResponseRoot
+End Class
+
 <Runtime.Serialization.DataContract()>
 Public Class menuDiscountType
     <Runtime.Serialization.DataMember()>

@@ -8,11 +8,6 @@ Imports welteTix.ccLink
 Partial Public Class JALROVIOCplJackets
     Inherits Telerik.WinControls.UI.RadForm
 
-    Private Property _cplJacketDocumentsThread As System.ComponentModel.BackgroundWorker
-    Private Property _cplJacketsOrdersThread As System.ComponentModel.BackgroundWorker
-    Private Property _cplInitializeThread As System.ComponentModel.BackgroundWorker
-    Private Property _loadFirmOfficeThread As System.ComponentModel.BackgroundWorker
-
 
     ''' <summary>
     ''' Reads the endorsement form in wbEndorsements and appends its values to namedValues. Checked

@@ -22,7 +22,7 @@ Public Class NexsysDocument
     Private _widestOrderTypes As Integer = 0
     Public ccMasterId As Int64 = 0
     Public clientId As Int32 = 0
-    Public dbEngine As welteTix.DbRoutines = Nothing
+    Public dbEngine As DbRoutines = Nothing
 
     Public orderID As String = String.Empty
     Private bsinfoList As List(Of BSINFO)

@@ -1,3 +1,4 @@
+Imports Card = CALMENO.DAL.EDMX.Models.Card
 Imports System.Data.SqlClient
 Imports Spire.Pdf
 Imports Telerik.WinControls

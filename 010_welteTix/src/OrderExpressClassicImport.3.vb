@@ -9,7 +9,6 @@ Imports System.Threading
 Partial Public Class OrderExpressClassicImport
     Inherits Telerik.WinControls.UI.RadForm
 
-    Private props As List(Of [PROPERTY])
 
 
     Private Sub uxBuyers_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxBuyers.SelectedIndexChanged

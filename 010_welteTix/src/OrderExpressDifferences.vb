@@ -1,3 +1,4 @@
+Imports Card = CALMENO.DAL.EDMX.Models.Card
 Imports System.ComponentModel
 Imports System.Web.UI.WebControls
 Imports welteTix.ccLink

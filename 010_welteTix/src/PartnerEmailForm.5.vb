@@ -14,7 +14,6 @@ Imports System.Web.Script.Serialization
 Partial Public Class PartnerEmailForm
     Inherits Telerik.WinControls.UI.RadForm
 
-    Private WithEvents _propertyThread, _parcelThread, _bsThread As System.ComponentModel.BackgroundWorker
 
     Private Sub _bsThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _bsThread.DoWork
         Dim results As List(Of ccLink.BSINFO)

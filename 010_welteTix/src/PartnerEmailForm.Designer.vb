@@ -155,6 +155,5 @@ Partial Class PartnerEmailForm
     Public dbEngine As DbRoutines
 
     Private entCcMaster As welteTix.ccLink.CCMASTER
-    Private entProperty As welteTix.ccLink.PROPERTY
 
 End Class

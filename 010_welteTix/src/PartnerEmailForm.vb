@@ -26,7 +26,6 @@ Partial Public Class PartnerEmailForm
     Private _docs As New List(Of AttachDocuments)
     Private daysBeforeClosing As Integer = 3
     Private daysAfterOrder As Integer = 5
-    Private entProperty As [Property] = Nothing
     Private propId As Int64 = 0
     Private bEmail As String = String.Empty
     Private sEmail As String = String.Empty

@@ -11,3 +11,16 @@ Public Class SDNSearchRequest
     Public Property includeParties As List(Of String)
     Public Property otherNames As List(Of String)
 End Class
+
+''' <summary>
+''' One party of RennoMexPatriotSearch's grid: a buyer, seller or lender of the file, or a name the
+''' user added (Type "Other"). The selected ones are sent in the search request.
+''' </summary>
+Public Class Parties
+    Public Property Selected As Boolean
+    Public Property Type As String
+    Public Property FirstName As String
+    Public Property MiddleName As String
+    Public Property LastName As String
+    Public Property FullName As String
+End Class

@@ -1,3 +1,4 @@
+Imports Card = CALMENO.DAL.EDMX.Models.Card
 Imports welteTix.ccLink
 Imports System.Xml
 Imports System.IO

@@ -1,3 +1,4 @@
+Imports Card = CALMENO.DAL.EDMX.Models.Card
 Imports System.Windows.Forms
 Imports Telerik.WinControls.Data
 Imports Telerik.WinControls.UI

@@ -187,7 +187,7 @@ Public Class WFGData
     Public Property ResponseType As Integer
     Public Property ErrorMessage As String
     Public Property ErrorCode As String
-    Public Property Data As Data
+    Public Property Data As WFGResponseData
 End Class
 
 ''' <summary>
@@ -195,7 +195,7 @@ End Class
 ''' envelope.
 ''' </summary>
 <DataContract()>
-Public Class Data
+Public Class WFGResponseData
     <DataMember()> Public Property WFGFileNumber As String
     <DataMember()> Public Property WFGTransactionID As String
     <DataMember()> Public Property AgentReferenceNumber As String

@@ -594,8 +594,3 @@ Public Class WorkflowAdmin
   End Sub
 
 End Class
-
-Public Class WFUsers
-  Public Property selected As Boolean
-  Public Property [User] As String
-End Class

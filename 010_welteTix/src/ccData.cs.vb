@@ -698,6 +698,16 @@ Partial Public Class ccData
 #Region "CSC Verification"
 
     ''' <summary>
+    ''' What VerifyCSCLoginCredentials hands back to StartCSC: the FIPS code and the property's
+    ''' state and county, all empty unless every check passed.
+    ''' </summary>
+    Private Class CSCReturn
+        Public fipsCode As String
+        Public state As String
+        Public county As String
+    End Class
+
+    ''' <summary>
     ''' Makes three calls in order: credentials, county support, then the FIPS code. Any failure
     ''' returns the result with empty fields, so only a fully verified call fills fipsCode,
     ''' state and county.
