@@ -8,6 +8,7 @@ Imports welteTix.WCFPreClosing
 Imports welteTix.WCFFundingMentor
 Imports welteTix.WCFClosingAtoms
 Imports System.IO
+Imports File = System.IO.File
 Imports System.Runtime.Serialization.Json
 Imports Closers_Choice
 Imports System.Web.Script.Serialization

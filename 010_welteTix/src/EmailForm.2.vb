@@ -1,6 +1,7 @@
 Imports CARD = CALMENO.DAL.EDMX.CARD
 Imports System.ComponentModel
 Imports System.IO
+Imports File = System.IO.File
 Imports System.Web.UI
 Imports welteTix.ccLink
 Imports dalreZa

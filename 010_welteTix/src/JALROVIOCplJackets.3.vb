@@ -1,6 +1,7 @@
 Imports welteTix.ccLink
 Imports System.ComponentModel
 Imports System.IO
+Imports File = System.IO.File
 Imports Newtonsoft
 
 Partial Public Class JALROVIOCplJackets

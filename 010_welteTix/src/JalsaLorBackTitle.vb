@@ -1,6 +1,7 @@
 Imports Telerik.WinControls.UI
 Imports Newtonsoft.Json
 Imports System.IO
+Imports File = System.IO.File
 Imports welteTix.ccLink
 Imports System.Xml
 Imports System.Linq

@@ -1,5 +1,6 @@
 Imports System.ComponentModel
 Imports System.IO
+Imports File = System.IO.File
 Imports System.Net
 Imports System.Web
 Imports System.Xml

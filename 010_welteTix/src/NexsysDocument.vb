@@ -1,5 +1,6 @@
 Imports System.Drawing.Imaging
 Imports System.IO
+Imports File = System.IO.File
 Imports welteTix.ccLink
 Imports welteTix.Models.Credentials
 Imports welteTix.Models.Nexsys

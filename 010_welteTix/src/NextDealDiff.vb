@@ -1,5 +1,6 @@
 Imports Telerik.WinControls.UI
 Imports System.IO
+Imports File = System.IO.File
 Imports System.Xml.Serialization
 Imports welteTix.ccLink
 Imports welteTix.Model.NextDeal

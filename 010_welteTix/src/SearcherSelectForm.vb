@@ -2,6 +2,7 @@ Imports Card = CALMENO.DAL.EDMX.Models.Card
 Imports welteTix.ccLink
 Imports System.Xml
 Imports System.IO
+Imports File = System.IO.File
 Imports dalreZa
 Imports Telerik.WinControls.UI
 

@@ -1,5 +1,6 @@
 Imports System.ComponentModel
 Imports System.IO
+Imports File = System.IO.File
 Imports System.Text
 Imports welteTix.ccLink
 Imports Newtonsoft.Json

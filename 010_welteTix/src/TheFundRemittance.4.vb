@@ -2,6 +2,7 @@ Imports welteTix.ccLink
 Imports welteTix.Models.Credentials
 Imports Newtonsoft.Json
 Imports System.IO
+Imports File = System.IO.File
 Imports Telerik.WinControls.UI
 
 Partial Public Class TheFundRemittance

@@ -1,6 +1,7 @@
 Imports Telerik.WinControls.UI
 Imports Telerik.WinControls.UI.Export
 Imports System.IO
+Imports File = System.IO.File
 Imports Telerik.WinControls.Zip.Extensions
 Imports WindowsApplication1
 Imports Newtonsoft.Json

@@ -1,6 +1,7 @@
 #Region "Imports"
 
 Imports System.IO
+Imports File = System.IO.File
 Imports System.Xml
 Imports welteTix.ccLink
 Imports Telerik.WinControls.Enumerations

@@ -4,6 +4,7 @@ Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
 Imports Telerik.WinControls.UI.Export
 Imports System.IO
+Imports File = System.IO.File
 Imports System.Data
 Imports DAL = welteTix.DAL
 Imports CefSharp.WinForms

@@ -14,6 +14,7 @@ Imports MailBee.SmtpMail
 Imports Microsoft.Azure.Storage
 Imports Microsoft.Azure.Storage.Blob
 Imports System.IO
+Imports File = System.IO.File
 Imports System.Net
 Imports System.Reflection
 Imports System.Runtime.InteropServices

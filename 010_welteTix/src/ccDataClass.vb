@@ -6,6 +6,7 @@ Imports System.Web.Script.Serialization
 Imports System.Data.OleDb
 Imports welteTix.ccLink
 Imports System.IO
+Imports File = System.IO.File
 Imports welteTix.API
 Imports welteTix.Classes.Credentials
 Imports System.Windows.Forms

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports File = System.IO.File
 Imports System.IO.MemoryMappedFiles
 Imports System.ServiceModel
 Imports Microsoft.Azure
