@@ -37,8 +37,8 @@ Partial Public Class AmTrustCplJackets
 
         ' GetTransactionTypes reads entProperty.PROPSTATE and the endorsement calls read
         ' SALESPRICE, so these records must be loaded before the lookups below.
-        entCcMaster = CType(New CcMasterDAL(Args(2), DbEngine).GetRecord(Args(1)), ccMaster)
-        entProperty = CType(New PropertyDAL(Args(2), DbEngine).GetRecord(Args(1), 1), Property1)
+        entCcMaster = CType(New CcMasterDAL(Args(2), DbEngine).GetRecord(Args(1)), ccLink.CCMASTER)
+        entProperty = CType(New PropertyDAL(Args(2), DbEngine).GetRecord(Args(1), 1), ccLink.PROPERTY)
 
 
         ' CPL mode is the starting state; the void handler reads this toggle to choose the cancel

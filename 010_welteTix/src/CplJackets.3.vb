@@ -547,4 +547,18 @@ Partial Public Class CplJackets
         End Select
     End Sub
 
+    ''' <summary>
+    ''' A checked box shows the file's CPL address and an unchecked box the lender's address. The
+    ''' file record is read on first use.
+    ''' </summary>
+    Private Sub ckWCUseCPLAddress_ToggleStateChanged(sender As Object, e As StateChangedEventArgs) Handles ckWCUseCPLAddress.ToggleStateChanged
+        If entccMaster Is Nothing Then entccMaster = New CcMasterDAL(args(2), dbEngine).GetRecord(args(1).Trim)
+        If entccMaster Is Nothing Then Exit Sub
+        If ckWCUseCPLAddress.Checked Then
+            uxWCCPLAddress.Text = entccMaster.CPLNAME + vbNewLine + MakeAddress(entccMaster.CPLSTRET1, entccMaster.CPLSTRET2, entccMaster.CPLCITY, entccMaster.CPLSTATE, entccMaster.CPLZIP)
+        Else
+            uxWCCPLAddress.Text = entccMaster.LENDNAME + vbNewLine + MakeAddress(entccMaster.LENDSTRET1, entccMaster.LENDSTRET2, entccMaster.LENDCITY, entccMaster.LENDSTATE, entccMaster.LENDZIP)
+        End If
+    End Sub
+
 End Class

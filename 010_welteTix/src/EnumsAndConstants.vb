@@ -98,6 +98,7 @@ Public Enum DisplayPlace
     First
     Second
     Both
+    None
 End Enum
 
 Public Enum PolicyCategoryEnum
@@ -111,6 +112,7 @@ Public Enum PolicyTypeDescription
     Loan
     SimultaneousLoan
     Miscellaneous
+    SimultaneousOwner
 End Enum
 
 Public Enum FeePolicyCategoryEnum

@@ -102,7 +102,7 @@ Partial Public Class FidelityCPLJackets
                                 nv.Value = ccm.SNAMES
                             Else
                                 Dim sellerCount As Integer = 0
-                                For Each s In bsList
+                                For Each s As BSINFO In bsList
                                     If (sellerCount >= 1) Then
                                         If (s.BSFLAG = "S") Then
                                             nv.Value &= " and "

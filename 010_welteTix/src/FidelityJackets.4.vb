@@ -84,7 +84,7 @@ Partial Public Class FidelityJackets
         ' those whose code the selected form offers. Their recorded premium is passed as the fee.
         Dim xlk = tiEndorsements.Where(Function(i) i.POLICYCD = jacketType).ToList()
         For Each ccj In xlk
-            Dim xxx = afterFormSelected.endorsements.FirstOrDefault(Function(i) i.endorsementCode = ccj.ENDOCD)
+            Dim xxx = afterFormSelected.endorsements.FirstOrDefault(Function(i) i.endorsementCode = ccj.ENDNUMBER)
             If xxx IsNot Nothing Then
                 AddEndorsementFidelity(xxx, ccj.PREMIUMDLR.Value)
             End If

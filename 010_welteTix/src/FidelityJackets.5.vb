@@ -105,7 +105,7 @@ Partial Public Class FidelityJackets
         ' Nothing happens until a jacket form has been selected and its fields loaded.
         If afterFormSelected Is Nothing OrElse afterFormSelected.formFields Is Nothing Then Return
         ' If no field has this exact key, the entered amount is not stored anywhere.
-        Dim ffld As Formfield = afterFormSelected.formFields.Where(Function(i) i.key = "Reissue_PriorPolicyLiabilityAmount").FirstOrDefault
+        Dim ffld As Jackets.Formfield = afterFormSelected.formFields.Where(Function(i) i.key = "Reissue_PriorPolicyLiabilityAmount").FirstOrDefault
         If ffld IsNot Nothing Then
             ' CStr uses the current culture, so 1234.5 becomes "1234,5" where the comma is the
             ' decimal separator.

@@ -20,3 +20,11 @@ Public Class TextValueModel
     Public Property Value As String
     Public Property Group As String
 End Class
+
+''' <summary>
+''' A lender choice of the AmTrust CPL and jacket lists: Text is shown and Value kept, as in
+''' TextValueModel.
+''' </summary>
+Public Class TextValueAddressModel
+    Inherits TextValueModel
+End Class

@@ -423,4 +423,36 @@ Partial Public Class GarbeTix
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' A file that already holds a GarbeTix order (the back end keeps its file type) gets the
+    ''' product added with PostProduct; any other file gets a new order with PostOrder. A failed
+    ''' post has shown its message already. After a post the orders and documents reload.
+    ''' agentBranch is the "agentID~branchID" pair the order goes under; params carries both.
+    ''' </summary>
+    Private Sub GetGarbeTixCPLJacket(ByVal params As LocalParametersAsString, ByVal agentBranch As String)
+        Dim posted As Boolean
+        Using New WaitCursor
+            Dim jsonString As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetGarbeTixOrderFileType?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + ClientId.ToString, "")
+            If String.IsNullOrEmpty(jsonSerializer.Deserialize(Of String)(jsonString)) Then
+                posted = PostOrder(params) IsNot Nothing
+            Else
+                posted = PostProduct(params) IsNot Nothing
+            End If
+        End Using
+        If posted Then uxRefreshOrders_Click(uxRefreshOrders, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the file's CPL address when "Use CPL Address" is checked, else the lender's address,
+    ''' from the record the Load read.
+    ''' </summary>
+    Private Sub InvestorCPLAddress() Handles uxInvestorUseCPL.ToggleStateChanged
+        If entccMaster Is Nothing Then Exit Sub
+        If uxInvestorUseCPL.Checked Then
+            uxInvestorCPLAddress.Text = entccMaster.CPLNAME & " " & MakeAddress(entccMaster.CPLSTRET1, entccMaster.CPLSTRET2, entccMaster.CPLCITY, entccMaster.CPLSTATE, entccMaster.CPLZIP).Replace(Environment.NewLine, " ")
+        Else
+            uxInvestorCPLAddress.Text = entccMaster.LENDNAME & " " & MakeAddress(entccMaster.LENDSTRET1, entccMaster.LENDSTRET2, entccMaster.LENDCITY, entccMaster.LENDSTATE, entccMaster.LENDZIP).Replace(Environment.NewLine, " ")
+        End If
+    End Sub
+
 End Class

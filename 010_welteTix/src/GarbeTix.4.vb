@@ -7,6 +7,7 @@ Partial Public Class GarbeTix
 
 #Region "Contract classes"
     Partial Public Class ClientIdentityDto
+        Private _LogOnName As String
         ''' <summary>
         ''' The attribute sits on the property, so serialization reads and writes through this
         ''' getter and setter and the wire name is LogOnName, not the backing field's name.

@@ -30,6 +30,38 @@ Public Class newGarbeTixProductResponse
     Public orderResponse As AgOrderPostProductResponseRoot
 End Class
 
+''' <summary>
+''' What GarbeTix posts to GarbeTix/PostProduct: the file, the agent, branch, state and county,
+''' the chosen file type, product category and product type, and the ticked endorsements.
+''' </summary>
+<Runtime.Serialization.DataContract()>
+Public Class newGarbeTixPostProductRequest
+    <Runtime.Serialization.DataMember()> Public CCMasterID As Long
+    <Runtime.Serialization.DataMember()> Public ClientID As Integer
+    <Runtime.Serialization.DataMember()> Public emailAddress As String
+    <Runtime.Serialization.DataMember()> Public agentID As String
+    <Runtime.Serialization.DataMember()> Public branchID As String
+    <Runtime.Serialization.DataMember()> Public stateID As String
+    <Runtime.Serialization.DataMember()> Public countyID As String
+    <Runtime.Serialization.DataMember()> Public transactionTypeID As String
+    <Runtime.Serialization.DataMember()> Public fileType As String
+    <Runtime.Serialization.DataMember()> Public fileTypeID As String
+    <Runtime.Serialization.DataMember()> Public productCategory As String
+    <Runtime.Serialization.DataMember()> Public productCategoryID As String
+    <Runtime.Serialization.DataMember()> Public productType As String
+    <Runtime.Serialization.DataMember()> Public productTypeID As String
+    <Runtime.Serialization.DataMember()> Public useCPLAddress As Boolean
+    <Runtime.Serialization.DataMember()> Public endorsementList As List(Of agEndorsement)
+End Class
+
+''' <summary>
+''' What GarbeTix posts to GarbeTix/PostOrder: the same values, for a file with no order yet.
+''' </summary>
+<Runtime.Serialization.DataContract()>
+Public Class newGarbeTixPostOrderRequest
+    Inherits newGarbeTixPostProductRequest
+End Class
+
 <Runtime.Serialization.DataContract()>
 Public Class menuDiscountType
     <Runtime.Serialization.DataMember()>

@@ -567,4 +567,12 @@ Partial Public Class JALROVIOCplJackets
 
     End Sub
 
+    ' The owner and lender records are read once and kept for the life of the form.
+    Private Sub GetTIowner()
+        If entTIOWNER Is Nothing Then entTIOWNER = New TiOwnersDAL(args(2), dbEngine).GetRecord(args(1))
+    End Sub
+    Private Sub GetTILender()
+        If entTILENDER Is Nothing Then entTILENDER = New TiLendersDAL(args(2), dbEngine).GetRecord(args(1))
+    End Sub
+
 End Class

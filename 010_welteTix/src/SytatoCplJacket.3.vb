@@ -463,4 +463,68 @@ Partial Public Class SytatoCplJacket
         End If
     End Sub
 
+    ''' <summary>
+    ''' The jacket types offered are the jacket form names of the selected agency's metadata.
+    ''' </summary>
+    Private Sub GetJacketTypes()
+        uxJType.DataSource = metadata.lAgency(0).lProductsJacketFormNames
+    End Sub
+
+    ''' <summary>
+    ''' Fills the successor language choices for the selected agency. On a failed request the list
+    ''' is left empty and the message is shown; the text box keeps the file's own clause.
+    ''' </summary>
+    Private Sub GetSuccessorLanguage()
+        Dim successors = Newtonsoft.Json.JsonConvert.DeserializeObject(Of SuccessorLanguageListMetaDataResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetSuccessorLanguageList?emailAddress=" + creds.userName + "&ClientID=" + clientId.ToString() + "&CCMasterID=" & ccMasterId & "&agencyID=" & uxCplAgencyDropDown.SelectedValue, ""))
+        uxSuccessorDropDown.DataSource = Nothing
+        If successors IsNot Nothing AndAlso successors.success Then
+            uxSuccessorDropDown.DisplayMember = "Text"
+            uxSuccessorDropDown.ValueMember = "Text"
+            uxSuccessorDropDown.DataSource = successors.lSuccessorLanguageList
+        ElseIf successors IsNot Nothing Then
+            MsgBox(successors.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The chosen successor language replaces the text sent with the jacket.
+    ''' </summary>
+    Private Sub uxSelectSuccessor_Click(sender As Object, e As EventArgs) Handles uxSelectSuccessor.Click
+        If uxSuccessorDropDown.SelectedItem IsNot Nothing Then uxSuccessorTextBox.Text = uxSuccessorDropDown.Text
+    End Sub
+
+End Class
+
+''' <summary>
+''' What SytatoCplJacket posts to Sytato/CPLJacket/JacketIssueOrRevise for a commitment or jacket.
+''' </summary>
+Public Class sytatoJacketRequest
+    Public Property AgencyID As String
+    Public Property Agencyname As String
+    Public Property Location As String
+    Public Property Branch As String
+    Public Property emailAddress As String
+    Public Property ClientID As Integer
+    Public Property CCMasterID As Long
+    Public Property productActionStr As String
+    Public Property coveredPartyStr As String
+    Public Property cplFormStr As String
+    Public Property jacketFormName As String
+    Public Property lenderSuccessorLanguage As String
+    Public Property liabilityamount As Decimal
+    Public Property municipalCode As String
+    Public Property endorsementsList As List(Of EndorsementData)
+    Public Property questionAnswerList As List(Of questionAnswer)
+End Class
+
+''' <summary>
+''' Sytato's answer to a jacket issue: the CPL answer's document and order values, and the policy
+''' number of the jacket.
+''' </summary>
+<Runtime.Serialization.DataContract()>
+Public Class SytatoAccessIntegrationNewJacketResponse
+    Inherits SytatoAccessIntegrationNewCPLResponse
+
+    <Runtime.Serialization.DataMember()>
+    Public Property policyNumber As String
 End Class

@@ -65,6 +65,7 @@ End Class
     <DataMember()> Public Property SelectEndorsements As Boolean
     <DataMember()> Public Property FormID As String
     <DataMember()> Public Property PolicyPK As Int64
+    <DataMember()> Public Property SimultaneousPolicyPK As Int64
     <DataMember()> Public Property [Description] As String  '[nvarchar](max) NULL,
     <DataMember()> Public Property TransCode As String '[nvarchar](max) NULL,
     ''' <summary>
