@@ -45,7 +45,9 @@ End Class
 
 ''' <summary>
 ''' One endorsement chosen for a jacket, in the endorsement lists of the AmTrust and WFG jacket
-''' requests; no caller fills one yet.
+''' requests: the endorsement's name and value as the partner lists them.
 ''' </summary>
 Public Class EndorstmentListValue
+    Public Property Name As String
+    Public Property Value As String
 End Class

@@ -77,6 +77,16 @@ Partial Public Class FidelityJackets
         bLoading = False
     End Sub
 
+    ''' <summary>
+    ''' The net amount is entered only for a flat remit: its label and box show while the flat
+    ''' remit box is enabled for this agent and ticked.
+    ''' </summary>
+    Private Sub HandleFlatRemit() Handles ckFlatRemit.ToggleStateChanged
+        Dim flatRemit As Boolean = ckFlatRemit.Enabled AndAlso ckFlatRemit.Checked
+        lblnetAmt.Visible = flatRemit
+        uxNetAmount.Visible = flatRemit
+    End Sub
+
 
     Private Sub GetTIendorsements()
         ' The lookup runs once per form and is reused. It needs args to hold at least three

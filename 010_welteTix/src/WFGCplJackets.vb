@@ -757,7 +757,7 @@ Public Class WFGCplJackets
     ''' JSON shape shared by the lookup calls. PairsList holds the Name/Value pairs bound to the
     ''' dropdowns.
     ''' </summary>
-    Private Class WFGDataResponse
+    Friend Class WFGDataResponse
         Public Property HasErrors As Boolean
         Public Property ErrorDescription As String
         Public Property PairsList As List(Of NVPair)
