@@ -3,7 +3,7 @@
 ''' in a field, so calls on one instance must not overlap.
 ''' </summary>
 Public Class TsActivityDAL
-	Private _dbEngine As welteTix.DbRoutines = Nothing
+	Private _dbEngine As DbRoutines = Nothing
 	Private _tsActivity As Integer = 0
 
 	Private _dataPath As String = String.Empty
@@ -13,10 +13,10 @@ Public Class TsActivityDAL
 	Private _tsActName As Integer = 0
 	Private _tsActGrpId As Integer = 0
 
-	Public Sub New(ByVal dataPath As String, ByVal dbEngine As welteTix.DbRoutines)
+	Public Sub New(ByVal dataPath As String, ByVal dbEngine As DbRoutines)
 		_dataPath = dataPath
 
-		_dbEngine = New welteTix.DbRoutines()
+		_dbEngine = New DbRoutines()
 		_dbEngine = dbEngine
 	End Sub
 
