@@ -1,0 +1,142 @@
+Imports System.Reflection
+Imports Closers_Time_Keeper
+Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
+
+''' <summary>
+''' 012's jobs on a temporary copy of the sample company (data/Company): the timer on Main writes
+''' TSDATA, the groups and activities are kept in TSGROUPS and TSACTIVITY, the report gathers a
+''' period's entries, and Rebuild copies the live entries into a fresh table.
+''' </summary>
+Public Class TimeKeeperTests
+    Implements IDisposable
+
+    Private ReadOnly company As String = Path.Combine(Path.GetTempPath(), "tk-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly dataPath As String = company & "\DATA\"
+    Private ReadOnly engine As New DbRoutines
+
+    Public Sub New()
+        Dim sample = Path.Combine(Path.GetDirectoryName(GetType(TimeKeeperTests).Assembly.Location), "..", "data", "Company")
+        For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
+            Dim target = company & f.Substring(sample.Length)
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.Copy(f, target)
+        Next
+        Assert.True(engine.InitializeCodebase(dataPath))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        engine.FinishCodebase()
+        Directory.Delete(company, True)
+    End Sub
+
+    Private Shared Sub Run(form As Form, handler As String)
+        form.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Member(form As Form, name As String) As Object
+        Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)
+    End Function
+
+    Private Shared Sub SetField(form As Form, name As String, value As Object)
+        form.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, value)
+    End Sub
+
+    Private Function Entry(file As String, user As Long, act As Long, start As String, time As Long, elapsed As Long) As TsData
+        Return New TsData With {.tsDataId = -1, .tsFileNo = file, .tsUserId = user, .tsActId = act, .tsStartDat = start,
+                                .tsStartTim = time, .tsEndDate = start, .tsEndTime = time + 100, .tsElapsed = elapsed}
+    End Function
+
+    <Fact>
+    Public Sub StartingAnActivityOpensAnEntryForTheOperatorAndFinishClosesIt()
+        Using main As New Main()
+            main.DataPaths = New Classes.DataPathClass(company & "\")
+            main.DbEngine = engine
+            SetField(main, "_entOperatorCurrent", New welteTix.OPERATOR With {.operNumber = 7, .operName = "Ann"})
+            Member(main, "uxFileNumbersDropDown").Text = "T-1"
+            Dim ts As New TsDataDAL(dataPath, engine)
+
+            ' The first start creates TSDATA; starting another activity closes the running one.
+            For Each act In {3, 4}
+                SetField(main, "_entActivityCurrent", New TsActivity With {.tsActIdent = act, .tsActName = "A" & act})
+                Run(main, "uxStartTimerButton_Click")
+                Dim open = ts.Get_Field_Values_Current(7)
+                Assert.Equal({act, 7}, {open.tsActId, open.tsUserId})
+                Assert.Equal({"T-1", Now.ToString("MM/dd/yyyy"), ""}, {open.tsFileNo, open.tsStartDat, open.tsEndDate})
+            Next
+            Assert.Equal("T-1 - A4", Member(main, "uxCurrentActivityLabel").Text)
+            Run(main, "uxFinishButton_Click")
+
+            Assert.Null(ts.Get_Field_Values_Current(7))
+            Dim entries = ts.GetRecord("t-1")
+            Assert.Equal({3L, 4L}, entries.Select(Function(e) e.tsActId).OrderBy(Function(a) a))
+            Assert.All(entries, Sub(e) Assert.Equal(Now.ToString("MM/dd/yyyy"), e.tsEndDate))
+            Assert.Equal("(Nothing Active)", Member(main, "uxCurrentActivityLabel").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GroupsAndActivitiesAreNumberedListedByNameUpdatedAndDeleted()
+        Dim groups As New TsGroupsDAL(dataPath, engine)
+        Dim closing As New TsGroups With {.tsGrpName = "Closing"}, admin As New TsGroups With {.tsGrpName = "Admin"}
+        Assert.True(groups.AddRecord(closing))
+        Assert.True(groups.AddRecord(admin))
+        Assert.Equal({1L, 2L}, {closing.tsGrpIdent, admin.tsGrpIdent})
+        Assert.Equal({"Admin", "Closing"}, groups.GetRecord().Select(Function(g) g.tsGrpName.Trim))
+        admin.tsGrpName = "Office"
+        Assert.True(groups.UpdateRecord(admin))
+        Assert.Equal("Office", groups.GetRecord(2).tsGrpName.Trim)
+        Assert.True(groups.DeleteRecord(1))
+        Assert.Null(groups.GetRecord(1))
+        Assert.Equal({"Office"}, groups.GetRecord().Select(Function(g) g.tsGrpName.Trim))
+
+        ' UpdateRecord adds an activity it doesn't find.
+        Dim acts As New TsActivityDAL(dataPath, engine)
+        Assert.True(acts.UpdateRecord(New TsActivity With {.tsActName = "Search", .tsActGrpId = 2}))
+        Assert.True(acts.AddRecord(New TsActivity With {.tsActName = "Deed", .tsActGrpId = 2}))
+        Assert.Equal({"Deed 2 2", "Search 1 2"}, acts.GetRecord().Select(Function(a) $"{a.tsActName.Trim} {a.tsActIdent} {a.tsActGrpId}"))
+        Assert.True(acts.DeleteRecord(2))
+        Assert.Equal({"Search"}, acts.GetRecord().Select(Function(a) a.tsActName.Trim))
+    End Sub
+
+    <Fact>
+    Public Sub TheReportListsThePeriodsEntriesWithTheirNames()
+        Dim ts As New TsDataDAL(dataPath, engine)
+        Assert.True(ts.AddRecord(Entry("F-1", 7, 1, "03/02/2026", 93015, 135)))
+        Assert.True(ts.AddRecord(Entry("F-2", 8, 9, "03/05/2026", 140000, 5)))
+        Assert.True(ts.AddRecord(Entry("F-1", 7, 1, "04/01/2026", 80000, 1)))
+
+        ' Reporting1 reads the lists of Main's default instance, as when Main opens it.
+        Dim forms = GetType(Main).Assembly.GetType("Closers_Time_Keeper.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim main = CType(forms.GetType().GetProperty("Main").GetValue(forms), Main)
+        main.DataPaths = New Classes.DataPathClass(company & "\")
+        main.DbEngine = engine
+        main.OperatorsList = New List(Of welteTix.OPERATOR) From {New welteTix.OPERATOR With {.operNumber = 7, .operName = "Ann"}}
+        main.ActivityList = New List(Of TsActivity) From {New TsActivity With {.tsActIdent = 1, .tsActName = "Search", .tsActGrpId = 2}}
+        main.GroupList = New List(Of TsGroups) From {New TsGroups With {.tsGrpIdent = 2, .tsGrpName = "Closing"}}
+        Using report As New Reporting1()
+            report.Show()
+            Member(report, "uxFromDatePicker").Value = #3/1/2026#
+            Member(report, "uxThruDatePicker").Value = #3/31/2026#
+            Run(report, "uxStartButton_Click")
+            Dim rows = report._myCustomList.OrderBy(Function(r) r.FileNumber).ToList()
+            Assert.Equal({"F-1 Search Closing Ann 02:15", "F-2 (Not Found) (Not Found)  00:05"},
+                         rows.Select(Function(r) $"{r.FileNumber.Trim} {r.ActivityName} {r.GroupName} {r.UserName} {r.ElapsedTimePretty}"))
+            Assert.Equal(#3/2/2026 9:30:15 AM#, rows(0).StartDate)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RebuildKeepsTheLiveEntriesAndGivesAnEmptyElapsedOneMinute()
+        Dim ts As New TsDataDAL(dataPath, engine)
+        Assert.True(ts.AddRecord(Entry("F-1", 7, 1, "03/02/2026", 90000, 0)))
+        Assert.True(ts.AddRecord(Entry("F-2", 7, 1, "03/02/2026", 100000, 30)))
+        Assert.True(ts.DeleteRecord(1))
+        Dim temp = company & "\TEMP\"
+        Directory.CreateDirectory(temp)
+        Directory.CreateDirectory(dataPath & "BACKUP")
+
+        Assert.True(ts.RebuildTsData(dataPath, temp))
+        Assert.True(File.Exists(dataPath & "BACKUP\TsData.DBF"))
+        Assert.Equal({"F-2 2 30"}, ts.GetRecord("", 0, 0, "", "").Select(Function(e) $"{e.tsFileNo.Trim} {e.tsDataId} {e.tsElapsed}"))
+    End Sub
+End Class
