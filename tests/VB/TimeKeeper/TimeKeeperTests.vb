@@ -98,6 +98,49 @@ Public Class TimeKeeperTests
         Assert.Equal({"Search"}, acts.GetRecord().Select(Function(a) a.tsActName.Trim))
     End Sub
 
+    ''' <summary>
+    ''' Maintenance and Reporting1 read the lists of Main's default instance, as when Main opens them:
+    ''' operator 7 Ann, activity 1 Search in group 2 Closing.
+    ''' </summary>
+    Private Function SetUpMain() As Main
+        Dim forms = GetType(Main).Assembly.GetType("Closers_Time_Keeper.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim main = CType(forms.GetType().GetProperty("Main").GetValue(forms), Main)
+        main.DataPaths = New Classes.DataPathClass(company & "\")
+        main.DbEngine = engine
+        main.LastFiles = New List(Of String)
+        main.OperatorsList = New List(Of welteTix.OPERATOR) From {New welteTix.OPERATOR With {.operNumber = 7, .operName = "Ann"}}
+        main.ActivityList = New List(Of TsActivity) From {New TsActivity With {.tsActIdent = 1, .tsActName = "Search", .tsActGrpId = 2}}
+        main.GroupList = New List(Of TsGroups) From {New TsGroups With {.tsGrpIdent = 2, .tsGrpName = "Closing"}}
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub EditRecordsListsAFilesEntriesAndAddsOne()
+        Assert.True(New TsDataDAL(dataPath, engine).AddRecord(Entry("F-1", 7, 1, "03/02/2026", 93015, 135)))
+        Dim main = SetUpMain()
+        Using edit As New Maintenance()
+            edit.Show()
+            Member(edit, "RadDropDownList1").Text = "F-1"
+            edit.GetFileActivities()
+            Dim rows = Function() CType(edit.GetType().GetField("_myCustomList", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(edit), List(Of ActivitiesClass))
+            Assert.Equal({"Closing Search Ann 135 02:15 03/02/2026 09:30:15"},
+                         rows().Select(Function(r) $"{r.GroupName} {r.ActivityName} {r.UserName} {r.ElapsedTime} {r.ElapsedTimePretty} {r.StartDate:MM/dd/yyyy HH:mm:ss}"))
+
+            ' Add, then Update saves a new entry for the file; the elapsed time is hours and minutes.
+            Run(edit, "uxAddRecordButton_Click")
+            Member(edit, "uxOperatorsDropDown").SelectedValue = main.OperatorsList(0)
+            Member(edit, "uxActivitiesDropDown").SelectedValue = main.ActivityList(0)
+            Member(edit, "uxStartDatePicker").Value = #3/3/2026#
+            Member(edit, "uxStartTimePicker").Value = #3/3/2026 8:05:00 AM#
+            Member(edit, "uxFinishedDatePicker").Value = #3/3/2026#
+            Member(edit, "uxFinishedTimePicker").Value = #3/3/2026 9:35:00 AM#
+            Member(edit, "uxElapsedTimeHours").Value = "1"
+            Member(edit, "uxElapsedTimeMinutes").Value = "30"
+            Run(edit, "uxUpdateRecordButton_Click")
+            Assert.Equal("F-1 7 1 90 03/03/2026 08:05 09:35", rows().Where(Function(r) r.DataId = 2).Select(Function(r) $"{r.FileNumber.Trim} {r.UserId} {r.ActivityId} {r.ElapsedTime} {r.StartDate:MM/dd/yyyy HH:mm} {r.FinishDate:HH:mm}").Single())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TheReportListsThePeriodsEntriesWithTheirNames()
         Dim ts As New TsDataDAL(dataPath, engine)
@@ -105,14 +148,7 @@ Public Class TimeKeeperTests
         Assert.True(ts.AddRecord(Entry("F-2", 8, 9, "03/05/2026", 140000, 5)))
         Assert.True(ts.AddRecord(Entry("F-1", 7, 1, "04/01/2026", 80000, 1)))
 
-        ' Reporting1 reads the lists of Main's default instance, as when Main opens it.
-        Dim forms = GetType(Main).Assembly.GetType("Closers_Time_Keeper.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim main = CType(forms.GetType().GetProperty("Main").GetValue(forms), Main)
-        main.DataPaths = New Classes.DataPathClass(company & "\")
-        main.DbEngine = engine
-        main.OperatorsList = New List(Of welteTix.OPERATOR) From {New welteTix.OPERATOR With {.operNumber = 7, .operName = "Ann"}}
-        main.ActivityList = New List(Of TsActivity) From {New TsActivity With {.tsActIdent = 1, .tsActName = "Search", .tsActGrpId = 2}}
-        main.GroupList = New List(Of TsGroups) From {New TsGroups With {.tsGrpIdent = 2, .tsGrpName = "Closing"}}
+        SetUpMain()
         Using report As New Reporting1()
             report.Show()
             Member(report, "uxFromDatePicker").Value = #3/1/2026#
