@@ -6,7 +6,10 @@ Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 ''' 012's jobs on a temporary copy of the sample company (data/Company): the timer on Main writes
 ''' TSDATA, the groups and activities are kept in TSGROUPS and TSACTIVITY, the report gathers a
 ''' period's entries, and Rebuild copies the live entries into a fresh table.
+''' These tests show forms, so they run apart from the other test classes (WinForms under Mono
+''' is not safe across threads at once).
 ''' </summary>
+<Collection("TimeKeeper")>
 Public Class TimeKeeperTests
     Implements IDisposable
 
@@ -175,4 +178,8 @@ Public Class TimeKeeperTests
         Assert.True(File.Exists(dataPath & "BACKUP\TsData.DBF"))
         Assert.Equal({"F-2 2 30"}, ts.GetRecord("", 0, 0, "", "").Select(Function(e) $"{e.tsFileNo.Trim} {e.tsDataId} {e.tsElapsed}"))
     End Sub
+End Class
+
+<CollectionDefinition("TimeKeeper", DisableParallelization:=True)>
+Public Class TimeKeeperCollection
 End Class
