@@ -1,5 +1,6 @@
 Imports System.Drawing.Imaging
 Imports System.IO
+Imports File = System.IO.File
 Imports welteTix.ccLink
 Imports welteTix.Models.Credentials
 Imports welteTix.Models.Nexsys
@@ -22,7 +23,7 @@ Public Class NexsysDocument
     Private _widestOrderTypes As Integer = 0
     Public ccMasterId As Int64 = 0
     Public clientId As Int32 = 0
-    Public dbEngine As welteTix.DbRoutines = Nothing
+    Public dbEngine As DbRoutines = Nothing
 
     Public orderID As String = String.Empty
     Private bsinfoList As List(Of BSINFO)

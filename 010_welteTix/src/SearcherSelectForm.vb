@@ -1,6 +1,8 @@
+Imports Card = CALMENO.DAL.EDMX.Models.Card
 Imports welteTix.ccLink
 Imports System.Xml
 Imports System.IO
+Imports File = System.IO.File
 Imports dalreZa
 Imports Telerik.WinControls.UI
 

@@ -14,6 +14,7 @@ Imports MailBee.SmtpMail
 Imports Microsoft.Azure.Storage
 Imports Microsoft.Azure.Storage.Blob
 Imports System.IO
+Imports File = System.IO.File
 Imports System.Net
 Imports System.Reflection
 Imports System.Runtime.InteropServices
@@ -696,6 +697,16 @@ Partial Public Class ccData
 #End Region
 
 #Region "CSC Verification"
+
+    ''' <summary>
+    ''' What VerifyCSCLoginCredentials hands back to StartCSC: the FIPS code and the property's
+    ''' state and county, all empty unless every check passed.
+    ''' </summary>
+    Private Class CSCReturn
+        Public fipsCode As String
+        Public state As String
+        Public county As String
+    End Class
 
     ''' <summary>
     ''' Makes three calls in order: credentials, county support, then the FIPS code. Any failure
