@@ -76,24 +76,24 @@ Partial Public Class JALROVIORemittanceList
                         ' WestCor files also carry the legal description and the lender and owner
                         ' exceptions, each converted from RTF to plain text.
                         If partner = "WestCor" Then
-                            Dim Property1 = New PropertyDAL(args(2), dbEngine).GetRecord(row.FileNo, FileTypes.CommercialClosing)
+                            Dim Property1 = New PropertyDAL(args(2), dbEngine).GetRecord(row.FileNo, 1)
                             Dim parcels = New ParcelDAL(args(2), dbEngine).GetParcels(row.FileNo)
 
-                            ' SingleOrDefault throws if more than one parcel has the property's
-                            ' LegalParcel id. When there is no match, LegalDesc stays unset.
-                            Dim parcel = parcels.Where(Function(p) p.PARCELID = Property1.LegalParcel).Select(Function(p) p).SingleOrDefault
+                            ' SingleOrDefault throws if the first property has more than one
+                            ' legal ("LGL") parcel. When there is no match, LegalDesc stays unset.
+                            Dim parcel = parcels.Where(Function(p) p.PROPID = Property1.PROPIDENT AndAlso p.TYPECODE = "LGL").Select(Function(p) p).SingleOrDefault
                             If parcel IsNot Nothing Then
                                 file.LegalDesc = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                             End If
 
-                            ' Exception text lives on the parcel with PARCELID 0 for each use.
-                            ' Only the first match is taken.
-                            parcel = parcels.Where(Function(p) p.ParcelSType = ParcelUses.Lender And p.PARCELID = 0).Select(Function(p) p).FirstOrDefault
+                            ' Exception text lives on the "LE" (lender) and "OE" (owner) parcels
+                            ' that the WestCor import saves. Only the first match is taken.
+                            parcel = parcels.Where(Function(p) p.TYPECODE = "LE" And p.PARCELID = 0).Select(Function(p) p).FirstOrDefault
                             If parcel IsNot Nothing Then
                                 file.LenderExceptions = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                             End If
 
-                            parcel = parcels.Where(Function(p) p.ParcelSType = ParcelUses.Borrower And p.PARCELID = 0).Select(Function(p) p).FirstOrDefault
+                            parcel = parcels.Where(Function(p) p.TYPECODE = "OE" And p.PARCELID = 0).Select(Function(p) p).FirstOrDefault
                             If parcel IsNot Nothing Then
                                 file.OwnerExceptions = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                             End If
@@ -166,20 +166,20 @@ Partial Public Class JALROVIORemittanceList
                         End If
 
                         If partner = "WestCor" Then
-                            Dim Property1 = New PropertyDAL(args(2), dbEngine).GetRecord(row.FileNo, FileTypes.CommercialClosing)
+                            Dim Property1 = New PropertyDAL(args(2), dbEngine).GetRecord(row.FileNo, 1)
                             Dim parcels = New ParcelDAL(args(2), dbEngine).GetParcels(row.FileNo)
 
-                            Dim parcel = parcels.Where(Function(p) p.PARCELID = Property1.LegalParcel).Select(Function(p) p).SingleOrDefault
+                            Dim parcel = parcels.Where(Function(p) p.PROPID = Property1.PROPIDENT AndAlso p.TYPECODE = "LGL").Select(Function(p) p).SingleOrDefault
                             If parcel IsNot Nothing Then
                                 file.LegalDesc = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                             End If
 
-                            parcel = parcels.Where(Function(p) p.ParcelSType = ParcelUses.Lender And p.PARCELID = 0).Select(Function(p) p).FirstOrDefault
+                            parcel = parcels.Where(Function(p) p.TYPECODE = "LE" And p.PARCELID = 0).Select(Function(p) p).FirstOrDefault
                             If parcel IsNot Nothing Then
                                 file.LenderExceptions = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                             End If
 
-                            parcel = parcels.Where(Function(p) p.ParcelSType = ParcelUses.Borrower And p.PARCELID = 0).Select(Function(p) p).FirstOrDefault
+                            parcel = parcels.Where(Function(p) p.TYPECODE = "OE" And p.PARCELID = 0).Select(Function(p) p).FirstOrDefault
                             If parcel IsNot Nothing Then
                                 file.OwnerExceptions = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                             End If
@@ -265,7 +265,7 @@ Partial Public Class JALROVIORemittanceList
         If e.Result Is Nothing Then
             MessageBox.Show("Error loading Remittance files list")
         ElseIf e.Result.success = True AndAlso e.Result.files IsNot Nothing Then
-            SetDataSource(Of RemittanceFiles)(e.Result.files, uxFilesList, True)
+            SetDataSource(e.Result.files, uxFilesList, True)
             uxFilesList.Visible = True
             btnReview.Visible = True
             rgMessage.Visible = False

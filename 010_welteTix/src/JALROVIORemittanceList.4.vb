@@ -58,9 +58,9 @@ Partial Public Class JALROVIORemittanceList
             Dim rlist As List(Of RemittanceResponse) = e.Result.response
 
             For Each r In rlist
-                ' Rows are matched on RefNum and updated in place in data, so every response row
-                ' needs a RefNum that exists in data.
-                Dim rm As ExportExcel = data.Find(Function(f) f.RefNum = r.refNum)
+                ' Rows are matched on FileNo and updated in place in data, so every response row
+                ' needs a FileNo that exists in data.
+                Dim rm As ExportExcel = data.Find(Function(f) f.FileNo = r.fileNo)
                 rm.Message = r.Message
                 rm.readyToRemit = r.readyToRemit
                 rm.orderNumber = r.orderNumber

@@ -335,9 +335,8 @@ Partial Public Class JALROVIORemittanceList
         If (e.CellElement.ColumnInfo.Name = "Select") AndAlso partner = "WestCor" Then
             Dim ExportObj = CType(e.Row.DataBoundItem, ExportExcel)
             If policyDocs IsNot Nothing Then
-                ' Documents are keyed by policy number and line number joined with a hyphen, e.g.
-                ' "P100" and "2" give "P100-2".
-                Dim docNames = policyDocs.Where(Function(i) i.Item1 = ExportObj.PolicyNumber + "-" + ExportObj.LineNumber).Select(Function(i) i.Item2).FirstOrDefault
+                ' Documents are keyed by file number, as the Docs command stores them.
+                Dim docNames = policyDocs.Where(Function(i) i.Item1 = ExportObj.FileNo).Select(Function(i) i.Item2).FirstOrDefault
                 If (docNames Is Nothing OrElse docNames.Count = 0) Then
                     ' Turns the column's header check off when this row has no documents.
                     CType(e.Column, GridViewCheckBoxColumn).Checked = Enumerations.ToggleState.Off

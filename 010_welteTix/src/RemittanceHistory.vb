@@ -169,9 +169,9 @@ Public Class RemittanceHistory
         docsInCloud = APIFunctions.AreDocsInCloudForAClient(args(0))
 
         creds = Classes.Credentials.GetLinkCredentials(args(2))
-        Dim resp As Classes.Utility.ResponseObj = Classes.Credentials.UserValidate(creds)
+        Dim resp As Models.Credentials.UserValidationResponse = Classes.Credentials.UserValidate(creds)
 
-        If resp.Result <> Classes.Utility.ResultType.Success_ Then
+        If resp.Result <> Models.Credentials.Result.Success Then
             MsgBox("Invalid Brariza Credentials")
             Me.Close()
         End If

@@ -187,10 +187,10 @@ Partial Public Class SafeEscrow
                 If result.Docs IsNot Nothing AndAlso result.Docs.Count > 0 Then
                     For Each doc In result.Docs
                         ' Date and type from the service are copied onto the saved document whose
-                        ' DocumentDetailId matches Old_DocID. Documents with no match keep their
+                        ' DocumentId matches Old_DocID. Documents with no match keep their
                         ' values.
                         Dim saveDocument As AttachDocuments = _docs.Where(Function(x)
-                                                                              Return x.DocumentDetailId = doc.Old_DocID
+                                                                              Return x.DocumentId = doc.Old_DocID
                                                                           End Function).FirstOrDefault()
                         If (saveDocument IsNot Nothing) Then
                             saveDocument.DocumentDate = doc.DocDate

@@ -453,10 +453,21 @@ Public Class SEDocument
 End Class
 
 ''' <summary>
-''' Distinct from SEDocument: this carries a name, type and date but no id.
+''' Distinct from SEDocument: this carries a name, type and date, and as Old_DocID the id the
+''' document was sent under.
 ''' </summary>
 <DataContract()>
 Public Class SEDocuments
+    Private _Old_DocID As Long
+    <DataMember()>
+    Public Property Old_DocID() As Long
+        Get
+            Return _Old_DocID
+        End Get
+        Set(ByVal value As Long)
+            _Old_DocID = value
+        End Set
+    End Property
     Private _DocName As String
     <DataMember()>
     Public Property DocName() As String

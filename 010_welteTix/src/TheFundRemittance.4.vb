@@ -107,9 +107,9 @@ Partial Public Class TheFundRemittance
                 .Zipcode = xp.PROPZIP
                 .MunicipalityName = xp.PROPCITY
 
-                ' Only the first parcel whose PARCELPRO equals the property's ATTBLKLOT supplies
-                ' the long legal. With no match, the long legal is left unset.
-                Dim parcel = (From pr In bparcels Where pr.PARCELPRO = xp.ATTBLKLOT).FirstOrDefault
+                ' Only the first legal ("LGL") parcel whose PROPID equals the property's PROPIDENT
+                ' supplies the long legal. With no match, the long legal is left unset.
+                Dim parcel = (From pr In bparcels Where pr.PROPID = xp.PROPIDENT AndAlso pr.TYPECODE = "LGL").FirstOrDefault
 
                 If parcel IsNot Nothing Then
                     .LongLegalDescription = parcel.TEXT
@@ -224,7 +224,7 @@ Partial Public Class TheFundRemittance
 
                     ' Endorsement codes missing from the valid list returned by the API are left
                     ' out of the upload.
-                    Dim sp As List(Of TheFundRemit.ValidEndorsement) = endodesc.Where(Function(m) m.Endorse_Code = ot.ENDOCODE).ToList
+                    Dim sp As List(Of TheFundRemit.ValidEndorsement) = endodesc.Where(Function(m) m.Endorse_Code = ot.ENDNUMBER).ToList
 
                     If sp.Count > 0 Then
                         Dim endor As New TheFundRemit.Endorsement
@@ -234,7 +234,7 @@ Partial Public Class TheFundRemittance
                         endor.IncludeImage = "N"
 
                         ' sp is non-empty here, so FirstOrDefault returns a match.
-                        endor.EndorsementType = (From ed In endodesc Where ed.Endorse_Code = ot.ENDOCODE).FirstOrDefault.Form_type
+                        endor.EndorsementType = (From ed In endodesc Where ed.Endorse_Code = ot.ENDNUMBER).FirstOrDefault.Form_type
 
                         endor.EndorsementCalculatedAmount = ot.PREMIUMDLR
                         endor.EndorsementChargedAmount = ot.PREMIUMDLR
@@ -298,7 +298,7 @@ Partial Public Class TheFundRemittance
 
                 For Each lt As ccLink.TIENDORSEMENT In lenderEndores
 
-                    Dim sp As List(Of TheFundRemit.ValidEndorsement) = endodesc.Where(Function(m) m.Endorse_Code = lt.ENDOCODE).ToList
+                    Dim sp As List(Of TheFundRemit.ValidEndorsement) = endodesc.Where(Function(m) m.Endorse_Code = lt.ENDNUMBER).ToList
 
                     If sp.Count > 0 Then
                         Dim endor As New TheFundRemit.Endorsement
@@ -308,7 +308,7 @@ Partial Public Class TheFundRemittance
                         endor.Process = "N"
                         endor.IncludeImage = "N"
 
-                        endor.EndorsementType = (From ed In endodesc Where ed.Endorse_Code = lt.ENDOCODE).FirstOrDefault.Form_type
+                        endor.EndorsementType = (From ed In endodesc Where ed.Endorse_Code = lt.ENDNUMBER).FirstOrDefault.Form_type
 
                         endor.EndorsementCalculatedAmount = lt.PREMIUMDLR
                         endor.EndorsementChargedAmount = lt.PREMIUMDLR

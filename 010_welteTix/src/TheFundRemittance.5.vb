@@ -143,21 +143,21 @@ Partial Public Class TheFundRemittance
                             Dim property1 = New PropertyDAL(args(2), dbEngine).GetRecord(file.FileNo, 1)
                             Dim parcels = New ParcelDAL(args(2), dbEngine).GetParcels(file.FileNo)
 
-                            ' SingleOrDefault raises an exception when more than one parcel has a
-                            ' legal description location, while the two exception lookups below
+                            ' SingleOrDefault raises an exception when the first property has more
+                            ' than one legal ("LGL") parcel, while the two exception lookups below
                             ' take the first match.
-                            Dim parcel = parcels.Where(Function(P) P.LEGAL_DESC_LOC.Trim.Length > 0).Select(Function(p) p).SingleOrDefault
+                            Dim parcel = parcels.Where(Function(P) P.PROPID = property1.PROPIDENT AndAlso P.TYPECODE = "LGL").Select(Function(p) p).SingleOrDefault
                             If parcel IsNot Nothing Then
                                 remittanceFile.LegalDesc = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                             End If
 
-                            ' Lender and owner exceptions come from the first parcel with a
-                            ' non-blank location for that kind.
-                            parcel = parcels.Where(Function(p) p.LEGAL_LENDER_EXCEPTIONS_LOC.Trim.Length > 0).Select(Function(p) p).FirstOrDefault
+                            ' Lender and owner exceptions come from the first "LE" or "OE" parcel,
+                            ' the codes the WestCor import saves them under.
+                            parcel = parcels.Where(Function(p) p.TYPECODE = "LE").Select(Function(p) p).FirstOrDefault
                             If parcel IsNot Nothing Then
                                 remittanceFile.LenderExceptions = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                             End If
-                            parcel = parcels.Where(Function(p) p.LEGAL_OWNER_EXCEPTIONS_LOC.Trim.Length > 0).Select(Function(p) p).FirstOrDefault
+                            parcel = parcels.Where(Function(p) p.TYPECODE = "OE").Select(Function(p) p).FirstOrDefault
                             If parcel IsNot Nothing Then
                                 remittanceFile.OwnerExceptions = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                             End If
@@ -292,16 +292,16 @@ Partial Public Class TheFundRemittance
                                 Dim property1 = New PropertyDAL(args(2), dbEngine).GetRecord(remitFile.FileNo, 1)
                                 Dim parcels = New ParcelDAL(args(2), dbEngine).GetParcels(remitFile.FileNo)
 
-                                Dim parcel = parcels.Where(Function(P) P.LEGAL_DESC_LOC.Trim.Length > 0).Select(Function(p) p).SingleOrDefault
+                                Dim parcel = parcels.Where(Function(P) P.PROPID = property1.PROPIDENT AndAlso P.TYPECODE = "LGL").Select(Function(p) p).SingleOrDefault
                                 If parcel IsNot Nothing Then
                                     remittanceFile.LegalDesc = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                                 End If
 
-                                parcel = parcels.Where(Function(p) p.LEGAL_LENDER_EXCEPTIONS_LOC.Trim.Length > 0).Select(Function(p) p).FirstOrDefault
+                                parcel = parcels.Where(Function(p) p.TYPECODE = "LE").Select(Function(p) p).FirstOrDefault
                                 If parcel IsNot Nothing Then
                                     remittanceFile.LenderExceptions = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                                 End If
-                                parcel = parcels.Where(Function(p) p.LEGAL_OWNER_EXCEPTIONS_LOC.Trim.Length > 0).Select(Function(p) p).FirstOrDefault
+                                parcel = parcels.Where(Function(p) p.TYPECODE = "OE").Select(Function(p) p).FirstOrDefault
                                 If parcel IsNot Nothing Then
                                     remittanceFile.OwnerExceptions = HelperFunctions.GetTextFromRTF(parcel.TEXT)
                                 End If

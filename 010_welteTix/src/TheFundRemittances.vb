@@ -77,13 +77,13 @@ Partial Public Class TheFundRemittance
 
         End If
 
-        ' Nothing changes until policyDocs is loaded. matchPolicy is Nothing when the policy
+        ' Nothing changes until policyDocs is loaded. matchPolicy is Nothing when the file
         ' number has no entry, and an entry with an empty list is treated the same way.
         If e.CellElement.ColumnInfo.Name = "Select" AndAlso partner = "WestCor" Then
             Dim dis = CType(e.Row.DataBoundItem, ExportExcel)
 
             If policyDocs IsNot Nothing Then
-                Dim matchPolicy = policyDocs.Where(Function(i) i.Item1 = dis.policyNumber).Select(Function(i) i.Item2).FirstOrDefault
+                Dim matchPolicy = policyDocs.Where(Function(i) i.Item1 = dis.FileNo).Select(Function(i) i.Item2).FirstOrDefault
 
                 If matchPolicy Is Nothing OrElse matchPolicy.Count = 0 Then
                     CType(e.Column, GridViewCheckBoxColumn).Checked = ToggleState.Off

@@ -17,7 +17,7 @@ Public Class frmEscrowOffReport
     Private WithEvents _syncThread As New BackgroundWorker
 
     Private Sub frmEscrowOffReport_Load(sender As Object, e As EventArgs) Handles Me.Load
-        If reportType = ReportType.Escrowofficer Then
+        If reportType = ReportType.ClosingOfficer Then
             uxReport.Columns("CustPhone").IsVisible = False
             uxReport.Columns("CustEmail").IsVisible = False
             uxReport.Columns("CustCode").IsVisible = False
@@ -64,7 +64,7 @@ Public Class frmEscrowOffReport
         Dim p = New With {.fromDate = Me.uxFromDate.Value.Date, .toDate = Me.uxToDate.Value.Date, .ClientID = ClientID}
         ' Cleared before rebinding so repeated searches do not stack relations.
         uxReport.Relations.Clear()
-        If reportType = ReportType.Escrowofficer Then
+        If reportType = ReportType.ClosingOfficer Then
             Dim presult As List(Of usp_PremiumReport_Result) = JsonConvert.DeserializeObject(Of List(Of usp_PremiumReport_Result))(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Reports/PremiumReport", JsonConvert.SerializeObject(p)))
 
             uxReport.DataSource = presult

@@ -131,6 +131,7 @@ Namespace TheFundRemit
     ''' exact names, underscores included.
     ''' </summary>
     Public Class ValidEndorsement
+        Public Property Endorse_Code As String
         Public Property Form_type As String
         Public Property Form_Desc As String
         Public Property Opm_Ind As String
