@@ -1,31 +1,26 @@
 Partial Public Class CcMasterDAL
 
    ''' <summary>
-   ''' GetRecord's record as a CCMASTERExtn, whose dLoanAmount keeps the LOANAMOUNT column with its
-   ''' cents (the CCMASTER property is a whole number). Nothing when no record has exactly this
-   ''' file number or the table cannot be opened.
+   ''' Returns the files with this status whose CLOSEDATE falls from fromDate through toDate (whole
+   ''' days), in FSTITLOPER tag order. A file with no CLOSEDATE is left out. The list is empty when
+   ''' nothing matches or the table cannot be opened.
    ''' </summary>
-   Public Function GetRecordExtn(ByVal fileNo As String) As CCMASTERExtn
-      Dim entItem As CCMASTERExtn = Nothing
+   Public Function GetRecordsByFileStatus(ByVal fileStatus As String, ByVal fromDate As Date, ByVal toDate As Date) As List(Of ccLink.CCMASTER)
+      Dim list As List(Of ccLink.CCMASTER) = New List(Of ccLink.CCMASTER)
 
       Try
-         fileNo = fileNo.ToUpper
-
          If Me.OpenDatabase = True Then
+            ' The tag's key starts with FILESTATUS, so the status alone finds every file with it.
+            _dbEngine.SelectTag(Me._ccMaster, "FSTITLOPER")
+            Me._retCode = _dbEngine.FindDatabase(Me._ccMaster, fileStatus.ToUpper)
+            While Me._retCode = DbRoutines.RetCode.Success
+               Dim entMaster As ccLink.CCMASTER = Me.Get_Field_Values()
 
-            _dbEngine.SelectTag(Me._ccMaster, "FILENO")
-
-            Me._retCode = _dbEngine.SeekDatabase(Me._ccMaster, Me._fileNo, fileNo)
-
-            If Me._retCode = DbRoutines.RetCode.Success Then
-               Dim record As ccLink.CCMASTER = Me.Get_Field_Values()
-               entItem = New CCMASTERExtn
-               For Each p In GetType(ccLink.CCMASTER).GetProperties()
-                  If p.CanWrite AndAlso p.GetIndexParameters().Length = 0 Then p.SetValue(entItem, p.GetValue(record))
-               Next
-               entItem.dLoanAmount = CDec(Me._dbEngine.GetFieldValue_Double(Me._loanAmount))
-            End If
-
+               If entMaster.CLOSEDATE.HasValue AndAlso entMaster.CLOSEDATE.Value.Date >= fromDate.Date AndAlso entMaster.CLOSEDATE.Value.Date <= toDate.Date Then
+                  list.Add(entMaster)
+               End If
+               Me._retCode = _dbEngine.FindDatabaseNext(Me._ccMaster, fileStatus.ToUpper)
+            End While
          End If
 
       Catch ex As Exception
@@ -36,7 +31,8 @@ Partial Public Class CcMasterDAL
          End If
       End Try
 
-      Return entItem
+      Return list
+
    End Function
 
 End Class
