@@ -74,10 +74,27 @@ namespace Telerik.WinControls.UI
             base.OnClick(e);
         }
 
+        // Mono's CheckBox raises only CheckedChanged when Checked is set (and on a click), .NET both
+        // events: whichever comes, ToggleStateChanged is raised once per change of state.
+        private ToggleState raisedState = ToggleState.Off;
+
+        protected override void OnCheckedChanged(EventArgs e)
+        {
+            base.OnCheckedChanged(e);
+            RaiseToggleStateChanged();
+        }
+
         protected override void OnCheckStateChanged(EventArgs e)
         {
             base.OnCheckStateChanged(e);
-            OnToggleStateChanged(new StateChangedEventArgs(ToggleState));
+            RaiseToggleStateChanged();
+        }
+
+        private void RaiseToggleStateChanged()
+        {
+            if (ToggleState == raisedState) return;
+            raisedState = ToggleState;
+            OnToggleStateChanged(new StateChangedEventArgs(raisedState));
         }
 
         public void BeginInit() { }
