@@ -443,6 +443,38 @@ Partial Public Class GarbeTix
     End Sub
 
     ''' <summary>
+    ''' Each selection loads the lists that hang on it; every loader returns early until its own
+    ''' selections are made. The agent gives its branches and states, the state its counties,
+    ''' agent, state and transaction type the file types, the file type the product categories,
+    ''' and the category the product types and endorsements.
+    ''' </summary>
+    Private Sub uxAgentDropDown_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxAgentDropDown.SelectedIndexChanged
+        If uxAgentDropDown.SelectedIndex < 0 Then Exit Sub
+        GetGarbeTixBranches()
+        GetGarbeTixStateList()
+        GetGarbeTixFileTypes()
+    End Sub
+
+    Private Sub uxStateDropDown_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxStateDropDown.SelectedIndexChanged
+        GetGarbeTixCountyList()
+        GetGarbeTixFileTypes()
+    End Sub
+
+    Private Sub uxTransactionTypeDropDown_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxTransactionTypeDropDown.SelectedIndexChanged
+        GetGarbeTixFileTypes()
+    End Sub
+
+    Private Sub uxFileTypeDropDown_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxFileTypeDropDown.SelectedIndexChanged
+        GetGarbeTixProductCategories()
+    End Sub
+
+    Private Sub uxProductCategoryDropDown_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxProductCategoryDropDown.SelectedIndexChanged
+        If uxProductCategoryDropDown.SelectedIndex < 0 Then Exit Sub
+        GetGarbeTixProductType()
+        GetGarbeTixEndorsements()
+    End Sub
+
+    ''' <summary>
     ''' Shows the file's CPL address when "Use CPL Address" is checked, else the lender's address,
     ''' from the record the Load read.
     ''' </summary>
