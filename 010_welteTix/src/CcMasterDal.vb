@@ -6,7 +6,7 @@ Imports welteTix
 ''' _retCode are instance fields that every call overwrites, so an instance must serve one call at a
 ''' time.
 ''' </summary>
-Public Class CcMasterDAL
+Partial Public Class CcMasterDAL
 
 #Region " Class Member Declarations "
    ''' <summary>

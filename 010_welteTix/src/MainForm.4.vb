@@ -78,7 +78,7 @@ Partial Public Class MainForm
                     Exit Sub
                 End If
 
-                If (_credsCollab.Result <> CredResult.ok) Then
+                If (_credsCollab.Result <> AgentConnectionsResult.Connected) Then
                     Exit Sub
                 End If
 
@@ -319,7 +319,7 @@ Partial Public Class MainForm
 
             'update crititems
             Dim CritDal As New CritItemsDAL(Args(2), DbEngine)
-            Dim cityItem As CRITITEM
+            Dim cityItem As ccLink.CRITITEM
 
             cityItem = CritDal.Initialize_Field_Values()
 
@@ -366,7 +366,7 @@ Partial Public Class MainForm
             request.Timeout = 60000
             request.ContentType = "application/json"
 
-            Dim tempRequest As TitleSearchGetDocumentsRequest = New Models.TitleSearch.TitleSearchGetDocumentsRequest
+            Dim tempRequest As TitleSearchGetDocumentsRequest = New TitleSearchGetDocumentsRequest
             tempRequest.ClientNo = Args(0)
             tempRequest.FileNo = Args(1).Trim
             tempRequest.TitleSearchPartner = "JALROVIO"
@@ -631,7 +631,7 @@ Partial Public Class MainForm
 
                 _credsCollab = New StoredCredentialResponse
 
-                _credsCollab.Credential = New tblCollaborationUserCredential
+                _credsCollab.Credential = New ccLink.tblCollaborationUserCredential
                 _credsCollab.Credential.CollabUserName = authReturn.wfguserid
                 _credsCollab.Credential.CollabPassword = authReturn.wfguserpassword
                 _credsCollab = HelperFunctions.ChangeCollaborationCredentials(Me.ClientId, Me.Creds, _credsCollab, "WFGTitleSearch")

@@ -17,12 +17,12 @@ Partial Public Class PartnerEmailForm
     Inherits RadForm
 
 #Region "Declarations"
-    Private section As String = String.Empty
-    Private partner As String = String.Empty
-    Private errorDesc As String = "**SUCCESS**"
-    Private clientId As Integer = 0
-    Private ccMasterId As Int64 = 0
-    Private docsInCloud As Boolean = False
+    Public section As String = String.Empty
+    Public partner As String = String.Empty
+    Public errorDesc As String = "**SUCCESS**"
+    Public clientId As Integer = 0
+    Public ccMasterId As Int64 = 0
+    Public docsInCloud As Boolean = False
     Private _docs As New List(Of AttachDocuments)
     Private daysBeforeClosing As Integer = 3
     Private daysAfterOrder As Integer = 5

@@ -1,3 +1,5 @@
+Imports Microsoft.Azure.Storage.Blob
+
 Public Class RadForm1
     Public creds As welteTix.Models.Credentials.LinkCredentials = Nothing
     Public clientId As Integer = 0

@@ -115,7 +115,7 @@ Public Class SetLinkCredentials
         Dim validationResponse As Models.Credentials.UserValidationResponse = Classes.Credentials.UserValidate(Me.creds)
 
         Select Case validationResponse.Result
-            Case Models.Credentials.UserValidationFlags.Success
+            Case Models.Credentials.Result.Success
                 ' On success the saved credentials are written and any recorded failure for this
                 ' client and user is cleared. Failures are reported in the other branch.
                 Classes.Credentials.SaveLinkCredentials(Me.creds, Me.dataPath)

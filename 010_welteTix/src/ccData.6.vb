@@ -422,7 +422,7 @@ Partial Public Class ccData
                     ' used here for "not valid".
                     If credsCollab Is Nothing Then
                         credsCollab = New StoredCredentialResponse
-                        credsCollab.Credential = New tblCollaborationUserCredential
+                        credsCollab.Credential = New ccLink.tblCollaborationUserCredential
                         credsCollab.Result = 1
                     End If
                     MessageBox.Show("Incorrect " & partner & " Credentials. Please provide valid Credentials.")

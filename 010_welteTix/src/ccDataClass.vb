@@ -24,7 +24,7 @@ Partial Public Class ccData
                 If Not APIFunctions.AreDocsInCloudForAClient(e.Argument.clientNo) Then Exit Try
 
                 'The cloud is used for storing docs
-                Dim _accountInfo As tblCloudAccountInfo
+                Dim _accountInfo As ccLink.tblCloudAccountInfo
                 Dim _clientId As Integer
                 Dim _ccMasterId As Long
 
@@ -218,7 +218,7 @@ Partial Public Class ccData
                             Else
                                 fileName = doc.DocumentName
                             End If
-                            Dim accountInfo As tblCloudAccountInfo = ccLinkClient.GetAzureAccountInfo()
+                            Dim accountInfo As ccLink.tblCloudAccountInfo = ccLinkClient.GetAzureAccountInfo()
                             Dim storageAcct As Microsoft.WindowsAzure.Storage.CloudStorageAccount = Microsoft.WindowsAzure.Storage.CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;AccountName=" + accountInfo.cloudAccountName + ";AccountKey=" + accountInfo.cloudAccountKey)
                             Dim blobClient As Microsoft.WindowsAzure.Storage.Blob.CloudBlobClient = storageAcct.CreateCloudBlobClient()
 

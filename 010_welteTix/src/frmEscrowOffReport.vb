@@ -212,7 +212,7 @@ Public Class frmEscrowOffReport
     ''' Pushes one local file to the central service. It returns "Invalid Client Number", "",
     ''' "**SUCCESS**" or "**ERROR**".
     ''' </summary>
-    Function SaveCCMaster(clientId As Integer, clientNo As String, fileNo As String, dataPath As String, dbEngine As DbRoutines) As String
+    Shared Function SaveCCMaster(clientId As Integer, clientNo As String, fileNo As String, dataPath As String, dbEngine As DbRoutines) As String
         Dim rtn As String = String.Empty
         Dim full As ccLink.FullFile = Nothing
         Dim result As Boolean = False

@@ -4,7 +4,7 @@ Imports System.Xml.Serialization
 
 
 <DataContract()> _
-Public Class Branches
+Partial Public Class Branches
 
 #Region " Properties "
 
@@ -262,7 +262,7 @@ Public Class Branches
 #Region " Classes "
 
     <DataContract()>
-    Public Class Branch
+    Partial Public Class Branch
 
         ''' <summary>
         ''' XmlSerializer calls this constructor, so elements missing from the file keep these

@@ -152,7 +152,7 @@ Namespace Classes
                             result = welteTix.Classes.Credentials.ShowCredentialsScreen(clientNo, dataPath, creds, Models.Credentials.CredentialsScreenPurpose.Login)
                         End If
                     ' A failed result that still reports NoError opens the change-password screen.
-                    Case Models.Credentials.ValidationErrors.NoError
+                    Case Models.Credentials.ValidationErrors.None
                         result = welteTix.Classes.Credentials.ShowCredentialsScreen(clientNo, dataPath, creds, Models.Credentials.CredentialsScreenPurpose.ChangePassword)
                     Case Else
                         'default to false
