@@ -75,7 +75,8 @@ namespace Telerik.WinControls.UI
         public override string Text
         {
             get => isNull ? nullText : base.Text;
-            set => base.Text = value;
+            // Parsed leniently, as WinForms on .NET does (Mono's DateTimePicker parses only its exact format).
+            set { if (string.IsNullOrEmpty(value)) base.Text = value; else Value = DateTime.Parse(value, System.Globalization.CultureInfo.CurrentCulture); }
         }
 
         public void SetToNullValue()
