@@ -234,7 +234,7 @@ Partial Public Class EPRSurvey
                     End Using
                     ' Only the SUCCESS result logs a required item. Any other result shows the
                     ' partner's error description.
-                    If submitOrderResponse.Result <> ResultCode.SUCCESS Then
+                    If submitOrderResponse.Result <> Result.SUCCESS Then
                         errorDesc = "**ERROR**"
                         MessageBox.Show("Could not submit order." + vbNewLine + submitOrderResponse.ErrorDescription)
                     Else
@@ -315,7 +315,7 @@ Partial Public Class EPRSurvey
                     End Using
                     ' On failure, only Integrity Lien Search offers to change credentials, and
                     ' only when the error mentions credentials.
-                    If tbResponse.Result <> ResultCode.SUCCESS Then
+                    If tbResponse.Result <> Result.SUCCESS Then
                         errorDesc = "**ERROR**"
                         MessageBox.Show("Could not submit order." + vbNewLine + tbResponse.ErrorDescription)
                         Select Case partner

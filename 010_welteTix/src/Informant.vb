@@ -93,7 +93,7 @@ Partial Public Class Informant
                 ' SingleOrDefault returns Nothing when no TRACKMSTR has this key, and the code
                 ' code is then kept as the name; it throws if two share the key.
                 Dim tMstr = (From m In _entTrackMstr
-                             Where m.TRAKKEY = nu.TACTKEY
+                             Where m.TRAKCODE = nu.TACTCODE
                             Select m).SingleOrDefault
 
                 ti.TrackName = nu.TACTCODE

@@ -29,6 +29,8 @@ End Class
     <DataMember> Public Property availableDataElements As availableDataElements()
     <DataMember> Public Property productItemTypeId As Int32
     <DataMember> Public Property productItemSubTypeId As Int32
+    <DataMember> Public Property productDisplaySubTypeId As Int32
+    <DataMember> Public Property productDisplaySubTypeName As String
     <DataMember> Public Property underwriterId As Int32
     <DataMember> Public Property layoutId As Int32
 End Class

@@ -62,7 +62,7 @@ Public Class JalsaLorDifference
                     doc.LoadXml(Me.theXml)
                 Else
                     ' When theXml is empty, only the last stored response is used.
-                    If Me.responses().Count = 0 Then
+                    If Me.responses.Count = 0 Then
                         MessageBox.Show("No response has been received.", "No Response")
                         Me.Close()
                         Exit Sub

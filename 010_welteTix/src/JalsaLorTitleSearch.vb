@@ -697,7 +697,7 @@ Public Class JalsaLorTitleSearch
                 MessageBox.Show(uxProducts.Text & " successfully ordered.")
 
                 Dim cdm As New CritItemsDAL(args(2), dbEngine)
-                Dim c As CRITITEM = cdm.Initialize_Field_Values
+                Dim c As ccLink.CRITITEM = cdm.Initialize_Field_Values
 
                 c.TYPE = uxProducts.Text & " Search - JalsaLor"
                 c.NAMEADDRX = "JALROVIO"

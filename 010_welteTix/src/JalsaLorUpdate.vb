@@ -169,7 +169,7 @@ Public Class JalsaLorUpdate
                 ElseIf uxUpdateType.Text.ToLower = "datedown" Then
                     'Create a required item for the order
                     Dim critDal As CritItemsDAL = New CritItemsDAL(args(2), dbEngine)
-                    Dim crit As CRITITEM = critDal.Initialize_Field_Values()
+                    Dim crit As ccLink.CRITITEM = critDal.Initialize_Field_Values()
                     crit.TYPE = "BringDown - JalsaLor"
                     crit.NAMEADDRX = "JALROVIO"
                     crit.ORDERDATE = CDate(Format(Now, "MM/dd/yyyy"))

@@ -98,9 +98,7 @@ Partial Public Class LienSearch
                  .clientId = clientId,
                  .ccMasterId = ccMasterId,
                  .DocsInCloud = docsInCloud,
-                 .OrderGuid = e.Row.Cells("OrderId").Value,
-                 .clientId = clientId,
-                 .ccMasterId = ccMasterId
+                 .OrderGuid = e.Row.Cells("OrderId").Value
              }
             AddDocumentsEPR.ShowDialog()
         End Using

@@ -1,4 +1,5 @@
 Imports System.ComponentModel
+Imports System.Web
 Imports Spire.Pdf
 Imports Spire.Pdf.Fields
 Imports Spire.Pdf.Widget

@@ -143,7 +143,7 @@ Public Class OldRepublicAddNotesDocs
                             xx = j.Deserialize(Of ClosingMarketResult)(responseFromServer)
                         End Using
 
-                        If xx.closingMarketTransactionIDField IsNot Nothing Then
+                        If xx.closingMarketTransactionIDField <> 0 Then
                         End If
                     Next
 

@@ -303,7 +303,7 @@ Partial Public Class PropLogixLienSearch
             ' raised length limit.
             Dim js As New JavaScriptSerializer With {.MaxJsonLength = Integer.MaxValue}
             Dim reqText As String = js.Serialize(dReq)
-            Dim buffer As Byte() = Text.Encoding.UTF8.GetBytes(reqText)
+            Dim buffer As Byte() = System.Text.Encoding.UTF8.GetBytes(reqText)
             request.ContentLength = buffer.Length
             Using reqstream = request.GetRequestStream()
                 reqstream.Write(buffer, 0, buffer.Length)

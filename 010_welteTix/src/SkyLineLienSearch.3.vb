@@ -221,7 +221,7 @@ Partial Public Class SkyLineLienSearch
 
                 End Using
                 ' On a non-success result no required item is added and no sync is attempted.
-                If lienSearchResponse.Result <> Models.ResultStatus.Success Then
+                If lienSearchResponse.Result <> Result.Success Then
                     errorDesc = "**ERROR**"
                     MessageBox.Show("Could not submit order." & vbNewLine & lienSearchResponse.ErrorDescription)
                 Else

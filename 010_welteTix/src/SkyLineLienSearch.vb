@@ -19,7 +19,7 @@ Partial Public Class SkyLineLienSearch
     ''' Holds the success marker until other code replaces it.
     ''' </summary>
     Public errorDesc As String = "**SUCCESS**"
-    Public logo As Image = Nothing
+    Public logo As System.Drawing.Image = Nothing
 
     'Connectivity to partner data system
     Public partner As String = String.Empty

@@ -46,7 +46,7 @@ Public Class SytatoTitleSearch
     Private updateID As Integer = 0
 
 #Region "Documents"
-    Private allDocs As New List(Of Documents)
+    Private allDocs As New List(Of Models.Simplifile.Documents)
 
 
     Private WithEvents _titleSearchDocsThread As New System.ComponentModel.BackgroundWorker
@@ -193,7 +193,7 @@ Public Class SytatoTitleSearch
 
 
                     Dim critItemsDal As CritItemsDAL = New CritItemsDAL(args(2), dbEngine)
-                    Dim entrec As CRITITEM = critItemsDal.Initialize_Field_Values()
+                    Dim entrec As ccLink.CRITITEM = critItemsDal.Initialize_Field_Values()
 
                     entrec.TYPE = "Title Search - Sytato"
                     entrec.NAMEADDRX = "Sytato"
@@ -243,7 +243,7 @@ Public Class SytatoTitleSearch
         For Each row As GridViewRowInfo In uxDocsGridView.Rows
             ' Column 0 is the Selected check box and column 4 is the hidden DocumentId.
             If row.Cells(0).Value <> 0 Then
-                Dim doc As Documents = TryCast(row.DataBoundItem, Documents)
+                Dim doc As Models.Simplifile.Documents = TryCast(row.DataBoundItem, Models.Simplifile.Documents)
                 Dim sytatoRequest As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("Title/Sytato/UpdateOrderDocuments"))
                 sytatoRequest.Method = "POST"
                 sytatoRequest.Timeout = 60000
@@ -1016,7 +1016,7 @@ Public Class SytatoTitleSearch
                             Dim extension As String = IO.Path.GetExtension(fileInfo.FullName).ToUpper
 
                             If extension = ".TIF" OrElse extension = ".TIFF" OrElse extension = ".PDF" Then
-                                Dim currentDoc As Documents = New Documents
+                                Dim currentDoc As Models.Simplifile.Documents = New Models.Simplifile.Documents
                                 currentDoc.Name = fileInfo.Name
                                 currentDoc.FullName = fullName & "\" & currentDoc.Name
                                 currentDoc.CreateDate = CStr(fileInfo.LastWriteTime)
@@ -1045,7 +1045,7 @@ Public Class SytatoTitleSearch
                             Try
                                 Dim fields As String() = parser.ReadFields()
                                 Dim field As String
-                                Dim document = New Documents
+                                Dim document = New Models.Simplifile.Documents
                                 Dim fieldCount As Integer = 0
                                 ' Fields are name, id and creation date, in that order. Extra
                                 ' fields are ignored, and missing ones leave the property unset.
@@ -1145,7 +1145,7 @@ Public Class SytatoTitleSearch
 
     Private Sub uxDocsGridView_CellFormatting(sender As Object, e As CellFormattingEventArgs) Handles uxDocsGridView.CellFormatting
         Try
-            Dim doc As Documents = TryCast(e.Row.DataBoundItem, Documents)
+            Dim doc As Models.Simplifile.Documents = TryCast(e.Row.DataBoundItem, Models.Simplifile.Documents)
             ' Opened documents are read-only, and their check box and upload button are disabled.
             uxDocsGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = doc.Opened
 
@@ -1205,7 +1205,7 @@ Public Class SytatoTitleSearch
                     If docsInCloud Then
                         Dim cloudData As New ccData
                         If Not cloudData Is Nothing Then
-                            Dim document As Documents = TryCast(uxDocsGridView.Rows(i).DataBoundItem, Documents)
+                            Dim document As Models.Simplifile.Documents = TryCast(uxDocsGridView.Rows(i).DataBoundItem, Models.Simplifile.Documents)
                             If Not document Is Nothing Then
                                 cloudData.DownloadDocumentFromCloud(args(0).Trim(), args(1).Trim(), document.Id, args(2).Trim() & "ARCHIVE DOCUMENTS\" & fileNumberStripped & "\Downloads\", args(2).Trim())
                             End If
@@ -1217,7 +1217,7 @@ Public Class SytatoTitleSearch
             ' The grid is then unbound and allDocs is replaced with an empty list, so it shows
             ' nothing until LoadDocuments runs again.
             uxDocsGridView.DataSource = Nothing
-            allDocs = New List(Of Documents)
+            allDocs = New List(Of Models.Simplifile.Documents)
         Catch ex As Exception
         End Try
 
@@ -1232,7 +1232,7 @@ Public Class SytatoTitleSearch
         For Each fileNameToOpen In OpenFileDialog1.FileNames
             Dim fileExists As Boolean = False
             ' Make sure file not already opened
-            For Each doc As Documents In allDocs
+            For Each doc As Models.Simplifile.Documents In allDocs
                 ' Duplicates are found by full path, ignoring case.
                 If doc.FullName.ToUpper() = fileNameToOpen.ToUpper() Then
                     fileExists = True
@@ -1241,7 +1241,7 @@ Public Class SytatoTitleSearch
             Next
 
             If Not fileExists Then
-                Dim newDoc As Documents = New Documents
+                Dim newDoc As Models.Simplifile.Documents = New Models.Simplifile.Documents
                 ' New files start checked with Id "0", so SubmitDocuments uploads them.
                 newDoc.Selected = True
                 newDoc.Name = IO.Path.GetFileName(fileNameToOpen)

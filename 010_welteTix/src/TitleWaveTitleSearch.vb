@@ -445,7 +445,7 @@ Public Class TitleWaveTitleSearch
 
             If (orderResponse.success = True) Then
                 Dim critItems As New CritItemsDAL(args(2), dbEngine)
-                Dim rec As CRITITEM = critItems.Initialize_Field_Values()
+                Dim rec As ccLink.CRITITEM = critItems.Initialize_Field_Values()
 
                 rec.TYPE = "Title Search - " + partner
                 rec.NAMEADDRX = partner

@@ -62,7 +62,7 @@ Partial Public Class WFGDifferences
 
                 ' The archive folder is named after the file number, made safe for use as a file
                 ' name. args(2) is expected to end with a path separator.
-                Dim archivePath As String = $"{args(2)}" + "ARCHIVE DOCUMENTS\" + $"{dalreZa.HelperFunctions.ValidFileName(args(1).Trim)}"
+                Dim archivePath As String = $"{args(2)}" + "ARCHIVE DOCUMENTS\" + $"{HelperFunctions.ValidFileName(args(1).Trim)}"
                 If Directory.Exists(archivePath) = False Then
                     Directory.CreateDirectory(archivePath)
                 End If
@@ -365,11 +365,11 @@ Partial Public Class WFGDifferences
                             differences.Description = $"Property {currentProperty.ToString} City"
                             Me.differences.Add(differences)
                         End If
-                        If Not String.Equals(dalreZa.HelperFunctions.StateInitialsToName(item.State.Trim), propToAdd.PROPSTATE, StringComparison.CurrentCultureIgnoreCase) Then
+                        If Not String.Equals(HelperFunctions.StateInitialsToName(item.State.Trim), propToAdd.PROPSTATE, StringComparison.CurrentCultureIgnoreCase) Then
                             differences = New DataDifferences()
                             differences.Code = $"PROPSTATE{currentProperty.ToString}"
                             differences.Name = $"PROPSTATE{currentProperty.ToString}"
-                            differences.NewValue = dalreZa.HelperFunctions.StateInitialsToName(item.State.Trim)
+                            differences.NewValue = HelperFunctions.StateInitialsToName(item.State.Trim)
                             differences.CurrentValue = propToAdd.PROPSTATE
                             differences.Description = $"Property {currentProperty.ToString} State"
                             Me.differences.Add(differences)
