@@ -353,7 +353,7 @@ Partial Public Class BuyerSellerImport
                     Using client As New ccLink.TelteNexClient()
                         clientNo = client.GetClientNoByClientID(_buyersellerinfo.ClientID)
                     End Using
-                    Dim docId As Integer = cloudData.UploadDocumentToCloud(clientNo, _fileNo, docName, _dataPath)
+                    cloudData.UploadDocumentToCloud(clientNo, _fileNo, docName, _dataPath)
                 End If
             End If
 

@@ -282,7 +282,7 @@ Partial Public Class CcDifferences
 
                             If _docsInCloud Then
                                 If Not cloudDocs Is Nothing Then
-                                    If cloudDocs.Exists(Function(p) p.documentTypeCode = drg.docType And p.documentName = drg.documentName) Then
+                                    If cloudDocs.Exists(Function(p) p.DocType = drg.docType And p.documentName = drg.documentName) Then
                                         drg.documentName = System.Text.RegularExpressions.Regex.Replace(drg.documentName, "." & drg.docExtension, "", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
                                         drg.documentName = String.Concat(drg.documentName, "_UpdateTSR_", Date.Today.ToString("MMddyyyy"), ".", drg.docExtension)
 
@@ -1919,6 +1919,63 @@ Partial Public Class CcDifferences
             End Try
         End Using
 
+    End Sub
+
+    ''' <summary>
+    ''' The bytes of a document the partner only links to (its URL node).
+    ''' </summary>
+    Private Shared Function GetDocBytes(docLink As String) As Byte()
+        Using webClient As New System.Net.WebClient
+            Return webClient.DownloadData(docLink)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Sytato answers that carry no CCMASTER carry documents only. Each one read from the
+    ''' responses' DOCUMENTS nodes (the node names the XML import reads) goes into the file's
+    ''' ARCHIVE DOCUMENTS folder, or is uploaded to the file when the client keeps its documents
+    ''' in the cloud.
+    ''' </summary>
+    Private Sub ImportDocuments(responses As ccLink.tblTitlePartnerResponse())
+        If responses Is Nothing Then Return
+        Dim ccFileDir As String = String.Concat(args(2), "ARCHIVE DOCUMENTS\", ValidFileName(args(1).Trim))
+        If Not IO.Directory.Exists(ccFileDir) Then IO.Directory.CreateDirectory(ccFileDir)
+        For Each rsp As ccLink.tblTitlePartnerResponse In responses
+            If rsp.TitleAgentXML = String.Empty Then Continue For
+            Dim xml As New System.Xml.XmlDocument
+            xml.XmlResolver = Nothing
+            xml.LoadXml(rsp.TitleAgentXML)
+            For Each docDet As System.Xml.XmlNode In xml.SelectNodes("//DOCUMENTS/*")
+                Dim docName As String = String.Empty
+                Dim docBytes As String = String.Empty
+                Dim docLink As String = String.Empty
+                For Each docItem As System.Xml.XmlNode In docDet.ChildNodes
+                    Select Case docItem.Name.ToUpper
+                        Case "NAME", "FILENAME", "LINKCAPTION"
+                            docName = docItem.InnerText
+                        Case "BASE64", "CONTENT"
+                            docBytes = docItem.InnerText
+                        Case "URL"
+                            docLink = docItem.InnerText
+                    End Select
+                Next
+                If Not IsWithinFolder(ccFileDir, docName) Then Continue For
+                Dim fullName As String = String.Concat(ccFileDir, "\", docName)
+                IO.File.WriteAllBytes(fullName, If(docBytes.Trim = String.Empty, GetDocBytes(docLink), Convert.FromBase64String(docBytes)))
+                If _docsInCloud AndAlso CcMasterId <> 0 AndAlso ClientId <> 0 Then
+                    Using uploadDialog As New RadForm1
+                        uploadDialog.creds = Creds
+                        uploadDialog.uploadDocumentFullName = fullName
+                        uploadDialog.uploadDocumentName = docName
+                        uploadDialog.ccMasterId = CcMasterId
+                        uploadDialog.clientId = ClientId
+                        uploadDialog.orderId = rsp.OrderId
+                        uploadDialog.ShowDialog()
+                    End Using
+                    IO.File.Delete(fullName)
+                End If
+            Next
+        Next
     End Sub
 
     Private Shared Function IsWithinFolder(folder As String, fileName As String) As Boolean

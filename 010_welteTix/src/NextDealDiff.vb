@@ -66,15 +66,15 @@ Partial Public Class NextDealDiff
                 ccFile = _cc.GetFullFileInfoByClientIDAndFileNo(args(0), args(1).Trim())
             End Using
 
-            Dim xDeserial As New Xmldata
-            Dim deserializer As New XmlSerializer(GetType(Xmldata))
+            Dim xDeserial As New Model.NextDeal.Xmldata
+            Dim deserializer As New XmlSerializer(GetType(Model.NextDeal.Xmldata))
 
             If Not deserializer Is Nothing Then
                 ' Both sources go through OuterXml so a single deserializer path handles them.
                 ' Parse errors from Load, LoadXml or Deserialize all end in the Catch below.
                 Using reader As StringReader = New StringReader(XMLresponse.OuterXml)
                     If Not reader Is Nothing Then
-                        xDeserial = DirectCast(deserializer.Deserialize(reader), Xmldata)
+                        xDeserial = DirectCast(deserializer.Deserialize(reader), Model.NextDeal.Xmldata)
                     Else
                         MessageBox.Show("An error has occurred." & vbNewLine & vbNewLine & "Could not create StringReader")
                     End If

@@ -48,7 +48,7 @@ Partial Public Class OrderExpress
                     Dim addy As String = String.Empty
                     ' Only a non-empty result from MakeAddress is added, so a user with no address
                     ' gets no blank line.
-                    addy = MakeAddress(currentUser.StreetAddress, currentUser.City, currentUser.State, currentUser.PostalCode)
+                    addy = MakeAddress(currentUser.StreetAddress, String.Empty, currentUser.City, currentUser.State, currentUser.PostalCode)
                     If addy <> String.Empty Then
                         uxOrderedBy.Text += addy & vbCrLf
                     End If
@@ -184,61 +184,61 @@ Partial Public Class OrderExpress
                     ' grid.
                     For Each item In myResponse.criticalItemsList
                         Select Case item.nameType
-                            Case CriticalItemNameType.AssumptionPackage
+                            Case criticalNameType.AssumptionPackageRequest
                                 Dim critical As New CriticalItemsClass
                                 critical.Type = "Assumption Package"
                                 critical.Name = item.name
                                 critical.Notes = item.notes
                                 criticalItems.Add(critical)
-                            Case CriticalItemNameType.FloodInsurance
+                            Case criticalNameType.FloodInsurance
                                 Dim critical As New CriticalItemsClass
                                 critical.Type = "Flood Insurance"
                                 critical.Name = item.name
                                 critical.Notes = item.notes
                                 criticalItems.Add(critical)
-                            Case CriticalItemNameType.HazardInsurance
+                            Case criticalNameType.HazardInsuranceRequest
                                 Dim critical As New CriticalItemsClass
                                 critical.Type = "Hazard Insurance"
                                 critical.Name = item.name
                                 critical.Notes = item.notes
                                 criticalItems.Add(critical)
-                            Case CriticalItemNameType.HOALetter
+                            Case criticalNameType.HOALetter
                                 Dim critical As New CriticalItemsClass
                                 critical.Type = "HOA Letter"
                                 critical.Name = item.name
                                 critical.Notes = item.notes
                                 criticalItems.Add(critical)
-                            Case CriticalItemNameType.Payoff1
+                            Case criticalNameType.Payoff1
                                 Dim critical As New CriticalItemsClass
                                 critical.Type = "Payoff 1"
                                 critical.Name = item.name
                                 critical.Notes = item.notes
                                 criticalItems.Add(critical)
-                            Case CriticalItemNameType.Payoff2
+                            Case criticalNameType.Payoff2
                                 Dim critical As New CriticalItemsClass
                                 critical.Type = "Payoff 2"
                                 critical.Name = item.name
                                 critical.Notes = item.notes
                                 criticalItems.Add(critical)
-                            Case CriticalItemNameType.PestInspection
+                            Case criticalNameType.PestInspectionRequest
                                 Dim critical As New CriticalItemsClass
                                 critical.Type = "Pest Inspection"
                                 critical.Name = item.name
                                 critical.Notes = item.notes
                                 criticalItems.Add(critical)
-                            Case CriticalItemNameType.SearchRequest
+                            Case criticalNameType.SearchRequest
                                 Dim critical As New CriticalItemsClass
                                 critical.Type = "Search Request"
                                 critical.Name = item.name
                                 critical.Notes = item.notes
                                 criticalItems.Add(critical)
-                            Case CriticalItemNameType.Survey
+                            Case criticalNameType.SurveyRequest
                                 Dim critical As New CriticalItemsClass
                                 critical.Type = "Survey Request"
                                 critical.Name = item.name
                                 critical.Notes = item.notes
                                 criticalItems.Add(critical)
-                            Case CriticalItemNameType.WarrantyofHome
+                            Case criticalNameType.HomeWarranty
                                 Dim critical As New CriticalItemsClass
                                 critical.Type = "Home Warranty"
                                 critical.Name = item.name
@@ -280,10 +280,10 @@ Partial Public Class OrderExpress
                     uxViewFees.Visible = True
                     Dim fees As New List(Of ClosingFee)
                     For Each fci As Fee In myResponse.Fees
-                        ' Each line in fci.Fees becomes one ClosingFee carrying the parent's Code
-                        ' and Name. CInt rounds to whole numbers, half to even, so 12.50 becomes
-                        ' 12 and 13.50 becomes 14. FeeType is always 1.
-                        fees.AddRange(fci.Fees.Select(Function(fee1 As Fee1) New ClosingFee With {.Code = fci.Code, .Name = fci.Name, .Amount = CInt(fee1.Amount), .BorrowershareAmount = CInt(fee1.BorrowerShareAmount), .BorrowerSharePercent = CInt(fee1.BorrowerSharePercent), .FeeType = 1}).ToList)
+                        ' Each line in fci.Fees becomes one ClosingFee carrying the parent's Name
+                        ' and the line's description, buyer and seller amounts and percents, the
+                        ' columns of the fees grid.
+                        fees.AddRange(fci.Fees.Select(Function(fee1 As Fee1) New ClosingFee With {.Name = fci.Name, .Description = fee1.Description, .BuyerAmount = fee1.BuyerAmount, .SellerAmount = fee1.SellerAmount, .BuyerPercent = fee1.BuyerPercent, .SellerPercent = fee1.SellerPercent}).ToList)
                     Next
 
                     uxFeesGrid.DataSource = fees

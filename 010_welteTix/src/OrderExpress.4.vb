@@ -1110,4 +1110,69 @@ Partial Public Class OrderExpress
 
     End Sub
 
+    ''' <summary>
+    ''' Accepts an order whose requester works in TelteNex itself (closingSoftware 1). The order
+    ''' and its documents are already on the service, so no local file is built: the file number
+    ''' typed on the form is reported back with the order, which moves it to In Progress.
+    ''' </summary>
+    Private Sub AcceptTelteNexOrder()
+        Try
+            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressReadyForUpdates?orderNumber=" & orderNumber & "&clientId=" & uwClientId & "&orderStatus=In Progress&acceptedFileNo=" & uxFileNumber.Text.Trim.ToUpper & "&actedByUser=" & creds.userName))
+            request.Method = "GET"
+            request.Timeout = 60000
+            Using reader As New StreamReader(request.GetResponse.GetResponseStream)
+                reader.ReadToEnd()
+            End Using
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Puts the master record that AddRecord has just written on the service for the office of
+    ''' clientNo and returns the id the service gives the file, or 0 when the save fails.
+    ''' </summary>
+    Private Function SaveCCMasterNew(clientNo As String, dataPath As String, fileNo As String) As Long
+        Dim newId As Long = 0
+        Try
+            Using client As New ccLink.TelteNexClient
+                Dim officeId As Integer = client.GetClientIDByClientNo(clientNo)
+                Dim full As New ccLink.FullFile
+                full.CCMaster = New CcMasterDAL(dataPath, dbEngine).GetRecord(fileNo)
+                full.CCMaster.ClientID = officeId
+                client.SaveFullFile(fileNo, clientNo, full)
+                newId = client.GetCCMasterIdByClientIdAndFileNo(officeId, fileNo)
+            End Using
+        Catch ex As Exception
+            Console.WriteLine(ex.Message)
+        End Try
+        Return newId
+    End Function
+
+    ''' <summary>
+    ''' Stores one order document with the file. A client that keeps its documents in the cloud
+    ''' gets it uploaded to the file ccmasterId and the new document id back; any other client
+    ''' gets it in the file's ARCHIVE DOCUMENTS folder and 0, which is not reported.
+    ''' </summary>
+    Private Function UploadDocument(ccmasterId As Long, doc As document, fileNo As String) As Long
+        Dim docName As String = HelperFunctions.ValidFileName(doc.DocumentName)
+        Dim bytes As Byte() = Convert.FromBase64String(doc.docBytes)
+        If docsInCloud Then
+            Using upload As New RadForm1
+                upload.creds = creds
+                upload.clientId = uwClientId
+                upload.ccMasterId = ccmasterId
+                upload.uploadDocumentFullName = docName
+                upload.uploadDocumentName = docName
+                upload.bytes = bytes
+                upload.ShowDialog()
+                Return upload.documentIDCreated
+            End Using
+        End If
+        Dim folder As String = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(fileNo)
+        If Not Directory.Exists(folder) Then Directory.CreateDirectory(folder)
+        File.WriteAllBytes(folder & "\" & docName, bytes)
+        Return 0
+    End Function
+
 End Class

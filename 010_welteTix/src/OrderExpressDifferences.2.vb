@@ -1999,7 +1999,7 @@ Partial Public Class OrderExpressDifferences
 
                     ' CritItems holds the items mapped from criticalItemsList.
                     Dim critItemDAL As New CritItemsDAL(dataPath, dbEngine)
-                    Dim critItems2 As List(Of CRITITEM) = critItemDAL.GetRecord(fileNo)
+                    Dim critItems2 As List(Of ccLink.CRITITEM) = critItemDAL.GetRecord(fileNo)
                     If critItems2.Count <> 0 Then
                         uxRequiredItemsCheckBox.ToggleState = Enumerations.ToggleState.Off
                         If CritItems.Count = 0 Then

@@ -125,8 +125,8 @@ Partial Public Class OrderExpressSubmitDocuments
                     seqNode = buyerNode.AppendChild(ccDoc.CreateElement("CORPORATENAME"))
                     ' Get Corp Name
                     Dim corpRecord = (From bscorp As ccLink.BSCORP In fullFile.Bscorp
-                                      Where bscorp.BSNO = buyer.BSNO).Select(Function(corpRec) corpRec).FirstOrDefault
-                    ' The first BSCORP row with the buyer's BSNO is used. With no match,
+                                      Where bscorp.CORPFLAG = buyer.BSFLAG AndAlso bscorp.CORPORDER = buyer.BSORDER).Select(Function(corpRec) corpRec).FirstOrDefault
+                    ' The first BSCORP row with the buyer's flag and order is used. With no match,
                     ' CORPORATENAME stays empty.
                     If corpRecord IsNot Nothing Then
                         If corpRecord.CORPNAME <> String.Empty Then
@@ -166,7 +166,7 @@ Partial Public Class OrderExpressSubmitDocuments
                     seqNode = sellerNode.AppendChild(ccDoc.CreateElement("CORPORATENAME"))
                     ' Get Corp Name
                     Dim corpRecord = (From bscorp As ccLink.BSCORP In fullFile.Bscorp
-                                      Where bscorp.BSNO = seller.BSNO).Select(Function(corpRec) corpRec).FirstOrDefault
+                                      Where bscorp.CORPFLAG = seller.BSFLAG AndAlso bscorp.CORPORDER = seller.BSORDER).Select(Function(corpRec) corpRec).FirstOrDefault
                     If corpRecord IsNot Nothing Then
                         If corpRecord.CORPNAME <> String.Empty Then
                             seqNode.InnerText = corpRecord.CORPNAME
@@ -211,10 +211,10 @@ Partial Public Class OrderExpressSubmitDocuments
             ' Requirements
             child = rootNode.AppendChild(ccDoc.CreateElement("REQUIREMENTS"))
             For Each Property1 In fullFile.Property
-                ' SingleOrDefault throws when two PARCEL rows share a PARID, and that aborts the
+                ' SingleOrDefault throws when two PARCEL rows share a PROPID, and that aborts the
                 ' whole export. A property with no parcel row adds nothing.
                 Dim requirementRecord = (From par As ccLink.PARCEL In fullFile.Parcel
-                                         Where par.PARID = Property1.PARID).Select(Function(par) par).SingleOrDefault
+                                         Where par.PROPID = Property1.PROPIDENT).Select(Function(par) par).SingleOrDefault
                 If requirementRecord IsNot Nothing Then
                     ' The single text control is reused for every parcel, so it is cleared before
                     ' each load to keep earlier text out.
@@ -233,7 +233,7 @@ Partial Public Class OrderExpressSubmitDocuments
             Next
             For Each Property1 In fullFile.Property
                 Dim amendRecord = (From par As ccLink.PARCEL In fullFile.Parcel
-                                         Where par.PARID = Property1.PARID).Select(Function(par) par).SingleOrDefault
+                                         Where par.PROPID = Property1.PROPIDENT).Select(Function(par) par).SingleOrDefault
                 ' These entries are added under the same REQUIREMENTS node as the loop above,
                 ' since child is unchanged.
                 If amendRecord IsNot Nothing Then
@@ -251,7 +251,7 @@ Partial Public Class OrderExpressSubmitDocuments
             child = rootNode.AppendChild(ccDoc.CreateElement("EXCEPTIONS"))
             For Each Property1 In fullFile.Property
                 Dim exceptionRecord = (From par As ccLink.PARCEL In fullFile.Parcel
-                                       Where par.PARID = Property1.PARID).Select(Function(par) par).SingleOrDefault
+                                       Where par.PROPID = Property1.PROPIDENT).Select(Function(par) par).SingleOrDefault
                 If exceptionRecord IsNot Nothing Then
                     _textControl.Text = String.Empty
                     _textControl.Load(exceptionRecord.TEXT, StringStreamType.RichTextFormat)
@@ -272,7 +272,7 @@ Partial Public Class OrderExpressSubmitDocuments
             Dim descriptionNode As XmlNode = child.AppendChild(ccDoc.CreateElement("DESCRIPTION"))
             For Each Property1 In fullFile.Property
                 Dim legalRecord = (From par As ccLink.PARCEL In fullFile.Parcel
-                                   Where par.PARID = Property1.PARID).Select(Function(par) par).SingleOrDefault
+                                   Where par.PROPID = Property1.PROPIDENT).Select(Function(par) par).SingleOrDefault
                 If legalRecord IsNot Nothing Then
                     _textControl.Text = String.Empty
                     _textControl.Load(legalRecord.TEXT, StringStreamType.RichTextFormat)

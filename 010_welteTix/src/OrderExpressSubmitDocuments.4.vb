@@ -31,7 +31,7 @@ Partial Public Class OrderExpressSubmitDocuments
         Dim exportOrderingFileIDs As New List(Of Long)
         Dim itemRef As XmlAttribute = Nothing
 
-        Dim fullMasterInfo As ccLink.CCMASTER = Nothing
+        Dim fullMasterInfo As ccLink.FullFile = Nothing
         Dim scheduleParcel As ccLink.PARCEL = Nothing
 
         'Get the file
@@ -300,7 +300,7 @@ Partial Public Class OrderExpressSubmitDocuments
 
                         'get data from corporations and put it here.
                         Dim corporation As ccLink.BSCORP = (From corp In fullMasterInfo.Bscorp
-                                                            Where corp.BSLINK = bs.BSIDENT
+                                                            Where corp.CORPFLAG = bs.BSFLAG AndAlso corp.CORPORDER = bs.BSORDER
                                                             Select corp).SingleOrDefault()
                         If Not corporation Is Nothing Then
                             item.InnerText = corporation.CORPNAME
@@ -418,7 +418,7 @@ Partial Public Class OrderExpressSubmitDocuments
                 ' that corporation is linked to a listed contact.
                 subgroup1 = elem.AppendChild(doc.CreateElement("borrowerSignatories"))
                 Dim signatories As List(Of ccLink.BSCORP) = (From corp In fullMasterInfo.Bscorp
-                                                             Where corp.BSFLAG = "B"
+                                                             Where corp.CORPFLAG = "B"
                                                              Order By corp.CORPORDER
                                                              Select corp).ToList()
                 ' With no corporation records, one empty name and title pair is still written,
@@ -518,7 +518,7 @@ Partial Public Class OrderExpressSubmitDocuments
 
                         'get data from corporations and put it here.
                         Dim corporation As ccLink.BSCORP = (From corp In fullMasterInfo.Bscorp
-                                                            Where corp.BSLINK = bs.BSIDENT
+                                                            Where corp.CORPFLAG = bs.BSFLAG AndAlso corp.CORPORDER = bs.BSORDER
                                                             Select corp).SingleOrDefault()
                         If Not corporation Is Nothing Then
                             item.InnerText = corporation.CORPNAME
@@ -622,7 +622,7 @@ Partial Public Class OrderExpressSubmitDocuments
                 ' Seller signatories come from every BSCORP record flagged "S", in CORPORDER.
                 ' The same empty-pair rule applies as for borrowers.
                 Dim signatories As List(Of ccLink.BSCORP) = (From corp In fullMasterInfo.Bscorp
-                                                             Where corp.BSFLAG = "S"
+                                                             Where corp.CORPFLAG = "S"
                                                              Order By corp.CORPORDER
                                                              Select corp).ToList()
                 If signatories.Count = 0 Then
@@ -745,11 +745,11 @@ Partial Public Class OrderExpressSubmitDocuments
                 'Long legal description
                 item = Nothing
                 item = subgroup1.AppendChild(doc.CreateElement("longLegalDescription"))
-                ' One legal description per property, matched by PROPLINK to PROPIDENT. A
-                ' second matching parcel throws and aborts the export. With no parcel the
-                ' element stays empty.
+                ' One legal description per property: its LGL parcel, matched by PROPID to
+                ' PROPIDENT. A second matching parcel throws and aborts the export. With no
+                ' parcel the element stays empty.
                 Dim parcel As ccLink.PARCEL = (From par In fullMasterInfo.Parcel
-                                               Where par.PROPLINK = prop.PROPIDENT
+                                               Where par.PROPID = prop.PROPIDENT AndAlso par.TYPECODE = "LGL"
                                                Select par).SingleOrDefault()
                 If Not parcel Is Nothing Then
                     ' The form's single text control is reused for every rich-text conversion
@@ -1497,12 +1497,11 @@ Partial Public Class OrderExpressSubmitDocuments
             item3 = item2.AppendChild(doc.CreateElement("commitmentRecordingRequirements"))
             'for importing special characters properly
             scheduleParcel = Nothing
-            ' Picks the parcel record that holds the schedule text: FILLER equal to "" and
-            ' PROPIDENT 0. In a VB query a string compared with "" also matches Nothing, so a
-            ' null FILLER qualifies too. SingleOrDefault throws if more than one record
-            ' matches, and that ends the whole export in the Catch.
+            ' Picks the parcel record that holds the requirements text (TYPECODE "CR").
+            ' SingleOrDefault throws if more than one record matches, and that ends the whole
+            ' export in the Catch.
             scheduleParcel = (From p In fullMasterInfo.Parcel
-                              Where p.FILLER = "" AndAlso p.PROPIDENT = 0
+                              Where p.TYPECODE = "CR"
                               Select p).SingleOrDefault()
             ' With no schedule record, or with text that becomes empty after ASCII filtering,
             ' this element is left with no text.
@@ -1533,7 +1532,7 @@ Partial Public Class OrderExpressSubmitDocuments
             ' therefore built from the same text: there as one block with the markers removed,
             ' here as one line per marker.
             scheduleParcel = (From p In fullMasterInfo.Parcel
-                              Where p.FILLER = "" AndAlso p.PROPIDENT = 0
+                              Where p.TYPECODE = "CR"
                               Select p).SingleOrDefault()
             If Not scheduleParcel Is Nothing Then
                 _textControl.Text = String.Empty
@@ -1571,10 +1570,10 @@ Partial Public Class OrderExpressSubmitDocuments
 
             'exceptions
             scheduleParcel = Nothing
-            ' Exceptions come from the single parcel record with COPYID 1. A second match
-            ' throws and ends the export in the Catch.
+            ' Exceptions come from the single parcel record with TYPECODE "CE". A second
+            ' match throws and ends the export in the Catch.
             scheduleParcel = (From p In fullMasterInfo.Parcel
-                              Where p.COPYID = 1
+                              Where p.TYPECODE = "CE"
                               Select p).SingleOrDefault()
             If Not scheduleParcel Is Nothing Then
                 _textControl.Text = String.Empty

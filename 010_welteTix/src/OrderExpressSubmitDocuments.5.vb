@@ -385,10 +385,10 @@ Partial Public Class OrderExpressSubmitDocuments
                     Case "LegalDescription"
                         ' Only the first property is used, so Property must have at least one
                         ' entry. If it is empty, this index fails and the catch ends the whole
-                        ' export. The first parcel with the same PROPID supplies the text, and no
-                        ' match leaves the field unset.
+                        ' export. The first parcel whose PROPID is the property's PROPIDENT
+                        ' supplies the text, and no match leaves the field unset.
                         Dim Prop = fullFile.Property(0)
-                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPID).Select(Function(p) p).FirstOrDefault
+                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             ' The same converted parcel text also fills SchedB, SchedBReq,
                             ' Exceptions, OwnerSchedB, MortgSchedB and MortgSchedBII.
@@ -441,7 +441,7 @@ Partial Public Class OrderExpressSubmitDocuments
                         ' Same first-property parcel lookup as LegalDescription, with the same
                         ' need for at least one property.
                         Dim Prop = fullFile.Property(0)
-                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPID).Select(Function(p) p).FirstOrDefault
+                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
                             Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
@@ -451,7 +451,7 @@ Partial Public Class OrderExpressSubmitDocuments
                     Case "SchedBReq"
                         ' Same parcel lookup and text as LegalDescription.
                         Dim Prop = fullFile.Property(0)
-                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPID).Select(Function(p) p).FirstOrDefault
+                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
                             Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
@@ -461,7 +461,7 @@ Partial Public Class OrderExpressSubmitDocuments
                     Case "Exceptions"
                         ' Same parcel lookup and text as LegalDescription.
                         Dim Prop = fullFile.Property(0)
-                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPID).Select(Function(p) p).FirstOrDefault
+                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
                             Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
@@ -488,7 +488,7 @@ Partial Public Class OrderExpressSubmitDocuments
                     Case "OwnerSchedB"
                         ' Same parcel lookup and text as LegalDescription.
                         Dim Prop = fullFile.Property(0)
-                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPID).Select(Function(p) p).FirstOrDefault
+                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
                             Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
@@ -498,7 +498,7 @@ Partial Public Class OrderExpressSubmitDocuments
                     Case "MortgSchedB"
                         ' Same parcel lookup and text as LegalDescription.
                         Dim Prop = fullFile.Property(0)
-                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPID).Select(Function(p) p).FirstOrDefault
+                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
                             Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
@@ -590,7 +590,7 @@ Partial Public Class OrderExpressSubmitDocuments
                     Case "MortgSchedBII"
                         ' Same parcel lookup and text as LegalDescription.
                         Dim Prop = fullFile.Property(0)
-                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPID).Select(Function(p) p).FirstOrDefault
+                        Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
                             Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)

@@ -184,7 +184,7 @@ Partial Public Class OrderExpressSubmitDocuments
 
 
     Private Function ExportTSS() As List(Of Long)
-        Dim fhy As ccLink.FULLFILEINFO
+        Dim fhy As ccLink.FullFile
         Dim fileids As New List(Of Long)
 
         Dim info As ccLink.PARCEL
@@ -321,7 +321,7 @@ Partial Public Class OrderExpressSubmitDocuments
 
             ' SingleOrDefault throws if two parcels share a type. The Catch then ends the export,
             ' and only the documents uploaded before that are returned.
-            info = (From p In fhy.Parcel Where p.ParcelType = "INFORMATION" Select p).SingleOrDefault
+            info = (From p In fhy.Parcel Where p.TYPECODE = "LGL" Select p).SingleOrDefault
 
             If info IsNot Nothing Then
 
@@ -356,7 +356,7 @@ Partial Public Class OrderExpressSubmitDocuments
             End If
 
 
-            bsone = (From p In fhy.Parcel Where p.ParcelType = "BSONE" Select p).SingleOrDefault
+            bsone = (From p In fhy.Parcel Where p.TYPECODE = "CE" Select p).SingleOrDefault
 
             If bsone IsNot Nothing Then
 
@@ -413,10 +413,10 @@ Partial Public Class OrderExpressSubmitDocuments
             End If
 
 
-            bsone = (From p In fhy.Parcel Where p.ParcelType = "BDONE" Select p).SingleOrDefault
-            bstwo = (From p In fhy.Parcel Where p.ParcelType = "BDTWO" Select p).SingleOrDefault
+            bsone = (From p In fhy.Parcel Where p.TYPECODE = "CR" Select p).SingleOrDefault
+            bstwo = (From p In fhy.Parcel Where p.TYPECODE = "CAR" Select p).SingleOrDefault
 
-            ' BDONE and BDTWO go into one .sb1 file, each block starting with its own "##" line.
+            ' The CR and CAR texts go into one .sb1 file, each block starting with its own "##" line.
             ' The file is written if either one exists.
             If bsone IsNot Nothing OrElse bstwo IsNot Nothing Then
 

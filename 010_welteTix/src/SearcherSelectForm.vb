@@ -75,7 +75,7 @@ Public Class SearcherSelectForm
     Private Sub GetSearchers()
         ' args needs at least three entries. The third is passed to both DAL constructors.
         Dim cardDAL As New CardsDAL(args(2), dbEngine)
-        searchersAll = cardDAL.GetRecord(4L)
+        searchersAll = cardDAL.GetRecord(4)
 
         Dim searchStDAL As New SearchStDAL(args(2), dbEngine)
         Dim srchSt As New List(Of SearcherSt)

@@ -448,9 +448,9 @@ Partial Public Class TitleSearchForm
                 orderTypesResponse = serializer.Deserialize(Of RedVisionTitleSearchOrderTypesResponse)(responseString)
 
             End Using
-            ' This partner reports status through Result and ReturnCodes instead of a success
+            ' This partner reports status through its Result enum instead of a success
             ' flag.
-            If orderTypesResponse.Result <> ReturnCodes.SUCCESS Then
+            If orderTypesResponse.Result <> Result.Success Then
 
                 ErrorDesc = "**Error**"
                 MessageBox.Show("Could Not load Order Types" + vbCrLf + orderTypesResponse.ErrorDescription)
@@ -529,7 +529,7 @@ Partial Public Class TitleSearchForm
                 orderTypesResponse = serializer.Deserialize(Of EntrustpropertyResearchTitleSearchOrderTypesResponse)(responseString)
 
             End Using
-            If orderTypesResponse.Result <> ReturnCodes.SUCCESS Then
+            If orderTypesResponse.Result <> Result.Success Then
 
                 ErrorDesc = "**Error**"
                 MessageBox.Show("Could Not load Order Types" + vbCrLf + orderTypesResponse.ErrorDescription)

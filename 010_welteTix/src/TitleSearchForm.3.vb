@@ -230,7 +230,7 @@ Partial Public Class TitleSearchForm
                     Return
                 End If
                 Dim critDal As New CritItemsDAL(Args(2), DbEngine)
-                Dim newCriteria As CRITITEM = critDal.Initialize_Field_Values()
+                Dim newCriteria As ccLink.CRITITEM = critDal.Initialize_Field_Values()
 
                 newCriteria.TYPE = "Title Search - Beacon"
                 newCriteria.NAMEADDRX = "Beacon"

@@ -125,7 +125,7 @@ Partial Public Class TitleSearchForm
                     response = serializer.Deserialize(Of TitleSearchOrderResponse)(json)
                 End Using
 
-                If response.Result <> enumTitleSearchOrderStatusResult.Success Then
+                If response.Result <> Result.Success Then
                     ErrorDesc = "**ERROR**"
                     MessageBox.Show("Could not submit order." & vbNewLine & response.ErrorDescription)
                 Else
@@ -228,7 +228,7 @@ Partial Public Class TitleSearchForm
                     response = serializer.Deserialize(Of TitleSearchOrderResponse)(json)
                 End Using
 
-                If response.Result <> enumTitleSearchOrderStatusResult.Success Then
+                If response.Result <> Result.Success Then
                     ErrorDesc = "**ERROR**"
                     MessageBox.Show("Could not submit order." & vbNewLine & response.ErrorDescription)
                 Else
