@@ -1921,6 +1921,22 @@ Partial Public Class CcDifferences
 
     End Sub
 
+    Private Sub uxCancel_Click(sender As Object, e As EventArgs) Handles uxCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub uxSelectAll_Click(sender As Object, e As EventArgs) Handles uxSelectAll.Click
+        For Each row As Telerik.WinControls.UI.GridViewRowInfo In uxLienSearchDocumentsGridView.Rows
+            row.Cells(0).Value = True
+        Next
+    End Sub
+
+    Private Sub uxUnselectAll_Click(sender As Object, e As EventArgs) Handles uxUnselectAll.Click
+        For Each row As Telerik.WinControls.UI.GridViewRowInfo In uxLienSearchDocumentsGridView.Rows
+            row.Cells(0).Value = False
+        Next
+    End Sub
+
     ''' <summary>
     ''' The bytes of a document the partner only links to (its URL node).
     ''' </summary>

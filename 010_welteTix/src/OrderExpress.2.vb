@@ -452,5 +452,38 @@ Partial Public Class OrderExpress
         uxFileNumber.Text = GetNextFileNumber()
     End Sub
 
+    ''' <summary>
+    ''' Accept stays greyed out until a file number is typed; a number already on file is offered
+    ''' for merging when Accept is clicked.
+    ''' </summary>
+    Private Sub uxFileNumber_TextChanged(sender As Object, e As EventArgs) Handles uxFileNumber.TextChanged
+        uxAcceptOrder.Enabled = uxFileNumber.Text.Trim <> String.Empty
+        uxAcceptOrder.BackColor = If(uxAcceptOrder.Enabled, Color.Green, Color.Gray)
+    End Sub
+
+    ''' <summary>
+    ''' Rejects the order with the reason typed in RejectForm and closes; cancelling that dialog
+    ''' leaves the order as it is. A blank reason is sent as "N/A".
+    ''' </summary>
+    Private Sub uxReject_Click(sender As Object, e As EventArgs) Handles uxReject.Click
+        Using f As New RejectForm
+            f.ShowDialog()
+            If f.cancel Then Return
+            Dim reason As String = If(f.reason.Trim = String.Empty, "N/A", f.reason.Trim)
+            Try
+                Dim request As Net.WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressCancelWithReason?orderNumber=" & orderNumber & "&clientId=" & uwClientId & "&orderStatus=Rejected&cancelReason=" & Uri.EscapeDataString(reason) & "&actedByUser=" & creds.userName & "&isCanceledByTitlePlant=true"))
+                request.Method = "GET"
+                request.Timeout = 60000
+                Using reader As New IO.StreamReader(request.GetResponse.GetResponseStream)
+                    reader.ReadToEnd()
+                End Using
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                Return
+            End Try
+        End Using
+        Close()
+    End Sub
+
 
 End Class

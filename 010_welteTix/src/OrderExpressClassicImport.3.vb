@@ -77,7 +77,7 @@ Partial Public Class OrderExpressClassicImport
 
         uxSellerSsn.Text = sellers(e.Position).BSSSNTAXID
     End Sub
-    Private Sub uxNextFileNumber_Click(sender As Object, e As EventArgs)
+    Private Sub uxNextFileNumber_Click(sender As Object, e As EventArgs) Handles uxNextFileNumber.Click
         uxFileNumber.Text = GetNextFileNumber()
     End Sub
     Private Function GetNextFileNumber() As String
@@ -346,7 +346,7 @@ Partial Public Class OrderExpressClassicImport
             End Try
         End Using
     End Sub
-    Private Sub uxFileNumber_TextChanged(sender As Object, e As EventArgs)
+    Private Sub uxFileNumber_TextChanged(sender As Object, e As EventArgs) Handles uxFileNumber.TextChanged
         ' The lookup uses the trimmed, upper-cased number.
         Dim fileNumber As String = uxFileNumber.Text.Trim.ToUpper
         If fileNumber = String.Empty Then
@@ -367,5 +367,9 @@ Partial Public Class OrderExpressClassicImport
 
             End If
         End If
+    End Sub
+
+    Private Sub uxReject_Click(sender As Object, e As EventArgs) Handles uxReject.Click
+        Me.Close()
     End Sub
 End Class
