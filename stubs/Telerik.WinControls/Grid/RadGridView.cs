@@ -547,7 +547,7 @@ namespace Telerik.WinControls.UI
                 hasExpander = expander;
                 shownColumns = columns;
                 if (expander)
-                    dgv.Columns.Add(new DataGridViewTextBoxColumn { Width = 22, Resizable = DataGridViewTriState.False, ReadOnly = true, SortMode = DataGridViewColumnSortMode.NotSortable, Frozen = true });
+                    dgv.Columns.Add(new DataGridViewTextBoxColumn { Width = 22, Resizable = DataGridViewTriState.False, ReadOnly = true, SortMode = DataGridViewColumnSortMode.NotSortable, Frozen = true, AutoSizeMode = DataGridViewAutoSizeColumnMode.None });
                 foreach (var column in columns)
                 {
                     DataGridViewColumn dc =
@@ -632,7 +632,7 @@ namespace Telerik.WinControls.UI
             syncing = true;
             try
             {
-                if (dgv.RowCount != display.Count)
+                if (dgv.ColumnCount > 0 && dgv.RowCount != display.Count)
                 {
                     if (dgv.RowCount > display.Count) dgv.RowCount = display.Count;
                     else dgv.RowCount = display.Count;

@@ -75,7 +75,8 @@ namespace Telerik.WinControls.UI
         public override string Text
         {
             get => isNull ? nullText : base.Text;
-            set => base.Text = value;
+            // Mono's picker takes only text in its own format: a date in any other form sets Value.
+            set { if (DateTime.TryParse(value, out var date)) Value = date; else base.Text = value; }
         }
 
         public void SetToNullValue()
