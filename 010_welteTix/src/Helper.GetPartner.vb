@@ -1,11 +1,9 @@
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' welteTix's Helper. It takes dalreZa.Helper's members (GetSettingsFolder) along, so files that
-''' import dalreZa and write Helper still find them here.
+''' This piece of Helper holds the name a form shows for a partner.
 ''' </summary>
 Partial Public Class Helper
-    Inherits dalreZa.Helper
 
     ''' <summary>
     ''' The name shown for a partner key: the "TitleSearch" ending dropped and the words split, so
