@@ -22,6 +22,7 @@ Public Class EstoppelNTS
         uxNameTextBox.Text = entCcMaster.SETLAGENT
         uxContactTextBox.Text = args(3)
         uxEmailTextBox.Text = args(4)
+        uxPhoneNumberTextBox.Text = entCcMaster.SETLPHONE
         uxFileNumberTextBox.Text = entCcMaster.FILENO
         uxSellers.Text = entCcMaster.SNAMESJOIN
         uxBuyers.Text = entCcMaster.BNAMESJOIN
