@@ -1,29 +1,38 @@
-''' <summary>
-''' The part of CcMasterDAL that ccData's order-made-date sync calls (CheckAndChangeOrderMadeDate).
-''' </summary>
 Partial Public Class CcMasterDAL
 
    ''' <summary>
-   ''' Writes the order-made date (ORDMADEDAT) of the file's record in place, under the record lock,
-   ''' leaving the other fields as they are. False when the record is missing or locked.
+   ''' Returns the files with this status whose CLOSEDATE falls from fromDate through toDate (whole
+   ''' days), in FSTITLOPER tag order. A file with no CLOSEDATE is left out. The list is empty when
+   ''' nothing matches or the table cannot be opened.
    ''' </summary>
-   Public Function UpdateOrderMadeDate(ByVal fileNo As String, ByVal orderMadeDate As Date?) As Boolean
-      Dim success As Boolean = False
+   Public Function GetRecordsByFileStatus(ByVal fileStatus As String, ByVal fromDate As Date, ByVal toDate As Date) As List(Of ccLink.CCMASTER)
+      Dim list As List(Of ccLink.CCMASTER) = New List(Of ccLink.CCMASTER)
+
       Try
          If Me.OpenDatabase = True Then
-            _dbEngine.SelectTag(Me._ccMaster, "FILENO")
-            Me._retCode = _dbEngine.SeekDatabase(Me._ccMaster, Me._fileNo, fileNo.ToUpper)
-            If Me._retCode = DbRoutines.RetCode.Success AndAlso Me._dbEngine.LockTheRecord(Me._ccMaster) = True Then
-               If orderMadeDate IsNot Nothing Then
-                  _dbEngine.SetFieldValue(Me._ordMadeDat, CDate(orderMadeDate).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
+            ' The tag's key starts with FILESTATUS, so the status alone finds every file with it.
+            _dbEngine.SelectTag(Me._ccMaster, "FSTITLOPER")
+            Me._retCode = _dbEngine.FindDatabase(Me._ccMaster, fileStatus.ToUpper)
+            While Me._retCode = DbRoutines.RetCode.Success
+               Dim entMaster As ccLink.CCMASTER = Me.Get_Field_Values()
+
+               If entMaster.CLOSEDATE.HasValue AndAlso entMaster.CLOSEDATE.Value.Date >= fromDate.Date AndAlso entMaster.CLOSEDATE.Value.Date <= toDate.Date Then
+                  list.Add(entMaster)
                End If
-               success = (Me._dbEngine.UnlockTheRecord(Me._ccMaster) = DbRoutines.RetCode.Success)
-            End If
+               Me._retCode = _dbEngine.FindDatabaseNext(Me._ccMaster, fileStatus.ToUpper)
+            End While
          End If
+
+      Catch ex As Exception
+         Throw
       Finally
-         Me.CloseDatabase()
+         If Me._ccMaster <> 0 Then
+            Me.CloseDatabase()
+         End If
       End Try
-      Return success
+
+      Return list
+
    End Function
 
 End Class

@@ -75,8 +75,8 @@ namespace Telerik.WinControls.UI
         public override string Text
         {
             get => isNull ? nullText : base.Text;
-            // Parsed leniently, as WinForms on .NET does (Mono's DateTimePicker parses only its exact format).
-            set { if (string.IsNullOrEmpty(value)) base.Text = value; else Value = DateTime.Parse(value, System.Globalization.CultureInfo.CurrentCulture); }
+            // Mono's picker takes only text in its own format: a date in any other form sets Value.
+            set { if (DateTime.TryParse(value, out var date)) Value = date; else base.Text = value; }
         }
 
         public void SetToNullValue()
