@@ -20,7 +20,7 @@ Public Class AddDocumentsSytato
     ' get order guid
     Public OrderGuid As String
     ' list to hold the documents
-    Dim allDocs As New List(Of Documents)
+    Dim allDocs As New List(Of Models.Simplifile.Documents)
     ' get the client ID
     Public clientId As Integer = 0
     ' get the ccMasterId
@@ -190,7 +190,7 @@ Public Class AddDocumentsSytato
     Private Sub uxDocsGridView_CellFormatting(sender As Object, e As CellFormattingEventArgs) Handles uxDocsGridView.CellFormatting
         ' set formatting on cells
         Try
-            Dim doc As Documents = TryCast(e.Row.DataBoundItem, Documents)
+            Dim doc As Models.Simplifile.Documents = TryCast(e.Row.DataBoundItem, Models.Simplifile.Documents)
 
             ' A document with Opened set makes every cell in its row read-only.
             uxDocsGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = doc.Opened
@@ -261,7 +261,7 @@ Public Class AddDocumentsSytato
 
                             If cDta IsNot Nothing Then
 
-                                Dim doc = TryCast(uxDocsGridView.Rows(rowITerator).DataBoundItem, Documents)
+                                Dim doc = TryCast(uxDocsGridView.Rows(rowITerator).DataBoundItem, Models.Simplifile.Documents)
 
                                 If doc IsNot Nothing Then
                                     cDta.DownloadDocumentFromCloud(ClientNo, FileNo, doc.Id, DataPath & "ARCHIVE DOCUMENTS\" & path & "\Downloads\", DataPath)
@@ -274,7 +274,7 @@ Public Class AddDocumentsSytato
             Next
             ' The grid and allDocs are emptied after downloading and are not reloaded here.
             uxDocsGridView.DataSource = Nothing
-            allDocs = New List(Of Documents)()
+            allDocs = New List(Of Models.Simplifile.Documents)()
         Catch ex As Exception
 
         End Try
@@ -305,7 +305,7 @@ Public Class AddDocumentsSytato
         For Each row In uxDocsGridView.Rows
             If row.Cells(0).Value <> 0 Then
                 ' get the row at that index for the documents list
-                Dim doc = TryCast(row.DataBoundItem, Documents)
+                Dim doc = TryCast(row.DataBoundItem, Models.Simplifile.Documents)
 
                 ' One POST is made for each checked row.
                 Dim httpRequest As System.Net.WebRequest = Net.HttpWebRequest.Create(APIFunctions.MakeRequestPath("Title/Sytato/UpdateOrderDocuments"))

@@ -42,7 +42,7 @@ Public Class AddressBookSelector
         Dim selectedCardGroup As CardGroup = CType(Me.CardGroupsListBox.SelectedValue, CardGroup)
 
         ' Cards are read from the data store again on every group change; nothing is cached.
-        Dim cardList As List(Of Card) = (New CardsDAL(_dataPath, _dbEngine)).GetRecord(selectedCardGroup.crdGrpId)
+        Dim cardList As List(Of Card) = (New CardsDAL(_dataPath, _dbEngine)).GetRecord(CInt(selectedCardGroup.crdGrpId))
         Dim list As List(Of CardSelectorClass) = New List(Of CardSelectorClass)()
         For Each card As Card In cardList
             Dim entry As New CardSelectorClass

@@ -47,7 +47,7 @@ Public Class CaltetoAir
         Dim apiModel = New With {.ClientID = _clientID, .fileNumber = _args(1), .UserName = _creds.userName, .UserPWD = _creds.userPassword, .createfile = True, .updateFile = True, .UseSampleFile = False}
         Dim response As PandoResponse = JsonConvert.DeserializeObject(Of PandoResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "QuataNor/SyncFileAndGetFileToken", JsonConvert.SerializeObject(apiModel)))
         If response.Success Then
-            Dim setting As String = Configuration.ConfigurationManager.AppSettings("BrariZaAPI").ToString()
+            Dim setting As String = System.Configuration.ConfigurationManager.AppSettings("BrariZaAPI").ToString()
             ' The token is URL-encoded because it goes into the query string. The [vendcode] and
             ' [dev] placeholders are filled in below.
             Dim strURL As String = "https://gateway.titledesktop.com?CMD=SHIP&SW=CC&Vendor=[vendcode][dev]&Token=" & HttpUtility.UrlEncode(response.Message)

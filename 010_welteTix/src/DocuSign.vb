@@ -17,7 +17,7 @@ Public Class DocuSign
     Public clientId As Integer = 0
     Public dbEngine As DbRoutines = Nothing
 
-    Public docs As List(Of Document)
+    Public docs As List(Of Models.DocuSign.Document)
     Public signers As List(Of Signer)
 
 #Region "Background Work Threads"
@@ -67,7 +67,6 @@ Public Class DocuSign
                 uxSigners.DataSource = Nothing
                 uxSigners.DataSource = signers.OrderBy(Function(i) i.RecipientId).ToList
             End If
-            win = Nothing
         End Using
     End Sub
 
@@ -85,7 +84,7 @@ Public Class DocuSign
             win.ShowDialog()
 
             If docs Is Nothing Then
-                docs = New List(Of Document)
+                docs = New List(Of Models.DocuSign.Document)
             End If
 
             If win.selDocs IsNot Nothing AndAlso win.selDocs.Count > 0 Then
@@ -111,7 +110,6 @@ Public Class DocuSign
                 uxSelDocuments.DataSource = docs.OrderBy(Function(i) i.Order).ToList
             End If
 
-            win = Nothing
         End Using
     End Sub
 
@@ -120,7 +118,7 @@ Public Class DocuSign
 #Region "Grid Methods"
 
     Private Sub uxSelDocuments_CommandCellClick(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles uxSelDocuments.CommandCellClick
-        Dim doc = DirectCast(e.Row.DataBoundItem, Document)
+        Dim doc = DirectCast(e.Row.DataBoundItem, Models.DocuSign.Document)
 
         docs.Remove(doc)
 
@@ -160,15 +158,15 @@ Public Class DocuSign
 #End Region
 
     Private Sub cmdDocUp_Click(sender As Object, e As EventArgs) Handles cmdDocUp.Click
-        Dim selectedDoc As Document
+        Dim selectedDoc As Models.DocuSign.Document
         Dim selectedOrder As String
-        Dim d As Document
+        Dim d As Models.DocuSign.Document
 
         If uxSelDocuments.SelectedRows Is Nothing OrElse uxSelDocuments.SelectedRows.Count = 0 Then
             Exit Sub
         End If
 
-        selectedDoc = DirectCast(uxSelDocuments.SelectedRows(0).DataBoundItem, Document)
+        selectedDoc = DirectCast(uxSelDocuments.SelectedRows(0).DataBoundItem, Models.DocuSign.Document)
 
         If selectedDoc.Order = 1 Then
             Exit Sub
@@ -195,15 +193,15 @@ Public Class DocuSign
 
 
     Private Sub cmdDocDown_Click(sender As Object, e As EventArgs) Handles cmdDocDown.Click
-        Dim selectedDoc As Document
+        Dim selectedDoc As Models.DocuSign.Document
         Dim selectedOrder As String
-        Dim d As Document
+        Dim d As Models.DocuSign.Document
 
         If uxSelDocuments.SelectedRows Is Nothing OrElse uxSelDocuments.SelectedRows.Count = 0 Then
             Exit Sub
         End If
 
-        selectedDoc = DirectCast(uxSelDocuments.SelectedRows(0).DataBoundItem, Document)
+        selectedDoc = DirectCast(uxSelDocuments.SelectedRows(0).DataBoundItem, Models.DocuSign.Document)
 
         ' This test for the last position holds only while orders run without gaps from 1 to
         ' docs.Count, which the add and delete handlers keep.
@@ -319,7 +317,7 @@ Public Class DocuSign
         Dim accResult As String
         Dim accountsResp As Accounts
 
-        docs = New List(Of Document)
+        docs = New List(Of Models.DocuSign.Document)
 
         popUpSessionURL.Hide()
 

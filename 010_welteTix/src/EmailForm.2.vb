@@ -281,7 +281,7 @@ Partial Public Class EmailForm
                 Dim itDal As New CritItemsDAL(args(2), dbEngine)
                 Dim lstItems As List(Of welteTix.ccLink.CRITITEM) = itDal.GetRecord(args(1).Trim())
 
-                For Each ci As CRITITEM In lstItems
+                For Each ci As welteTix.ccLink.CRITITEM In lstItems
                     If ci.TOCODE <> String.Empty Then
                         Dim cd As CARD = cDal.GetRecord(ci.TOCODE)
                         If Not cd Is Nothing AndAlso cd.CARDEMAIL <> String.Empty Then
@@ -394,7 +394,7 @@ Partial Public Class EmailForm
                             ' Each contact's ContactType must match a code in contactTypes.
                             ' Otherwise FirstOrDefault returns Nothing and reading ContactType
                             ' from it throws.
-                            dto.Type = (From c In contacts.contactTypes Where c.ContactTypeCode = contact.ContactType).FirstOrDefault.ContactType
+                            dto.Type = (From c In contacts.contactTypes Where c.ID = contact.ContactType).FirstOrDefault.ContactType
                             dto.Company = dto.Type
                             dto.Selected = False
 

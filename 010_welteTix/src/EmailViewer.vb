@@ -257,18 +257,18 @@ Public Class EmailViewer
         Dim theAttachments() As String = Nothing
         ' The three e-mail handlers differ only in EmailFormType. Each one passes the archived
         ' file and no extra attachments.
-        Call theData.ShowEmailForms(theAttachments, _clientNo, _fileNo, _dataPath, _currentBranch.name, _docsInCloud, _emailfile, ccEmailFunctions.EmailFormType.Forward, False, "", "", "")
+        Call theData.ShowEmailForms(theAttachments, _clientNo, _fileNo, _dataPath, _currentBranch.name, _docsInCloud, _emailfile, EmailType.Forward, False, "", "", "")
     End Sub
 
     Private Sub uxEmailReply_Click(sender As Object, e As EventArgs) Handles uxEmailReply.Click
         Dim theData As New ccData
         Dim theAttachments() As String = Nothing
-        Call theData.ShowEmailForms(theAttachments, _clientNo, _fileNo, _dataPath, _currentBranch.name, _docsInCloud, _emailfile, ccEmailFunctions.EmailFormType.Reply, False, "", "", "")
+        Call theData.ShowEmailForms(theAttachments, _clientNo, _fileNo, _dataPath, _currentBranch.name, _docsInCloud, _emailfile, EmailType.Reply, False, "", "", "")
     End Sub
 
     Private Sub uxEmailResend_Click(sender As Object, e As EventArgs) Handles uxEmailResend.Click
         Dim theData As New ccData
         Dim theAttachments() As String = Nothing
-        Call theData.ShowEmailForms(theAttachments, _clientNo, _fileNo, _dataPath, _currentBranch.name, _docsInCloud, _emailfile, ccEmailFunctions.EmailFormType.Resend, False, "", "", "")
+        Call theData.ShowEmailForms(theAttachments, _clientNo, _fileNo, _dataPath, _currentBranch.name, _docsInCloud, _emailfile, EmailType.Resend, False, "", "", "")
     End Sub
 End Class

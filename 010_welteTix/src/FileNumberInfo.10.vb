@@ -19,6 +19,7 @@ Imports Newtonsoft.Json.Linq
 Imports Telerik.WinControls
 Imports Telerik.WinControls.Effects
 Imports Telerik.WinControls.Primitives
+Imports Telerik.WinControls.TextPrimitiveUtils
 Imports Telerik.WinControls.UI
 Imports Telerik.WinControls.UI.Docking
 Imports Telerik.WinControls.UI.Localization

@@ -371,7 +371,7 @@ Partial Public Class FileNumberInfo
                 ' The overwrite prompt only checks the loaded document list, not the disk. The
                 ' copy below overwrites whatever is already at the target path. SingleOrDefault
                 ' throws if the list holds the same name twice.
-                If _docs.Where(Function(d As Documents) d.DocumentName = targetFileName).Select(Function(d) d).SingleOrDefault IsNot Nothing Then
+                If _docs.Where(Function(d As Documents) d.FullName = targetFileName).Select(Function(d) d).SingleOrDefault IsNot Nothing Then
                     myResponse = MessageBox.Show(Me, System.IO.Path.GetFileName(targetFileName) & " already exists. Overwrite?", "Already Exists", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 End If
 

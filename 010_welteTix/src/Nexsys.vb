@@ -454,7 +454,7 @@ Public Class Nexsys
     Private Sub uxDocuments_CommandCellClick(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles uxDocuments.CommandCellClick
 
         If e.Column.Name = "Delete" Then
-            Dim selected As document = CType(e.Row.DataBoundItem, document)
+            Dim selected As Models.Nexsys.document = CType(e.Row.DataBoundItem, Models.Nexsys.document)
             ' Rows without a positive id are ignored. Document deletion has no confirmation
             ' prompt.
             If selected.id > 0 Then
@@ -558,7 +558,7 @@ Public Class Nexsys
 
             ef.EmailDoc = String.Empty
 
-            ef.EmailType = EmailHelpers.EmailTypes.NONE
+            ef.EmailType = EmailType.Normal
             ef.Attachments = Nothing
             ef.Subject = Nothing
             ef.Message = txtSessionURL.Text

@@ -402,9 +402,9 @@ Partial Public Class PartnerEmailForm
                         End Using
 
                         ' All four response types are checked against the same
-                        ' Response2.ResultStatus.Success value. On failure no required item is
+                        ' Result.Success value. On failure no required item is
                         ' logged.
-                        If orderResponse.Result <> Response2.ResultStatus.Success Then
+                        If orderResponse.Result <> Result.Success Then
                             errorDesc = "**Error**"
                             MessageBox.Show("Could Not submit order." & vbNewLine & orderResponse.ErrorDescription)
                         Else
@@ -478,7 +478,7 @@ Partial Public Class PartnerEmailForm
                             orderResponse = serializer.Deserialize(Of SurveyEmailOrderResponse)(responseText)
                         End Using
 
-                        If orderResponse.Result <> Response2.ResultStatus.Success Then
+                        If orderResponse.Result <> Result.Success Then
                             errorDesc = "**Error**"
                             MessageBox.Show("Could Not submit order." & vbNewLine & orderResponse.ErrorDescription)
                         Else
@@ -548,7 +548,7 @@ Partial Public Class PartnerEmailForm
                             orderResponse = serializer.Deserialize(Of TitleEmailOrderResponse)(responseText)
                         End Using
 
-                        If orderResponse.Result <> Response2.ResultStatus.Success Then
+                        If orderResponse.Result <> Result.Success Then
                             errorDesc = "**Error**"
                             MessageBox.Show("Could Not submit order." & vbNewLine & orderResponse.ErrorDescription)
                         End If
@@ -614,7 +614,7 @@ Partial Public Class PartnerEmailForm
                         End Using
 
 
-                        If orderResponse.Result <> Response2.ResultStatus.Success Then
+                        If orderResponse.Result <> Result.Success Then
                             errorDesc = "**Error**"
                             MessageBox.Show("Could Not submit order." & vbNewLine & orderResponse.ErrorDescription)
                         Else

@@ -321,7 +321,7 @@ Partial Public Class PartnerEmailForm
         ' result or any other status leaves it blank, because the label was cleared first.
         credsCollab = AuthenticateCollaborationCredentials(clientId, creds, partner)
         If credsCollab IsNot Nothing Then
-            If credsCollab.Result = Models.Credentials.StatusCodes.SUCCESS Then
+            If credsCollab.Result = Models.Credentials.AgentConnectionsResult.Connected Then
                 uxPartnerLogin.Text = credsCollab.Credential.CollabUserName
             End If
         End If

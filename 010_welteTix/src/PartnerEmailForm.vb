@@ -76,7 +76,7 @@ Partial Public Class PartnerEmailForm
                 ' On failed or missing collaboration credentials the form closes and Exit Sub
                 ' stops the rest of Load. Nothing below depends on running after this.
                 Me.credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, creds, partner)
-                If credsCollab Is Nothing OrElse credsCollab.Result <> ProcessResult.Success Then
+                If credsCollab Is Nothing OrElse credsCollab.Result <> Models.Credentials.AgentConnectionsResult.Connected Then
                     Me.Close()
                     Exit Sub
                 End If
@@ -84,7 +84,7 @@ Partial Public Class PartnerEmailForm
                 uxSubmitLienSearchButton.Text = "Email Order"
                 btnCredentials.Visible = True
                 Me.credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, creds, partner)
-                If credsCollab Is Nothing OrElse credsCollab.Result <> ProcessResult.Success Then
+                If credsCollab Is Nothing OrElse credsCollab.Result <> Models.Credentials.AgentConnectionsResult.Connected Then
                     Me.Close()
                     Exit Sub
                 End If

@@ -8,7 +8,7 @@ Public Class SimplifileConfigurationForm
 
     Private Sub SimplifileConfigurationForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If (Not credsCollab Is Nothing) Then
-            If (credsCollab.Credential IsNot Nothing AndAlso credsCollab.Result = Models.Enums.Responses.Success) Then
+            If (credsCollab.Credential IsNot Nothing AndAlso credsCollab.Result = Models.Credentials.AgentConnectionsResult.Connected) Then
                 Dim tokens As String() = credsCollab.Credential.APIKey.Split("~"c)
                 If (Not tokens Is Nothing AndAlso tokens.Length = 2) Then
                     URL = tokens(0)

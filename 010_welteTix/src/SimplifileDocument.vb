@@ -6,10 +6,10 @@ Imports Telerik.WinControls.UI
 
 Public Class SimplifileDocument
     Public packageDocs As New List(Of PackageDocuments)
-    Public myDocs As New List(Of Documents)
+    Public myDocs As New List(Of Models.Simplifile.Documents)
     Public types As New List(Of String)
 
-    Public selDocs As New List(Of Documents)
+    Public selDocs As New List(Of Models.Simplifile.Documents)
 
     ''' <summary>
     ''' The combo source and the grid rows are bound once, here. Callers must fill types and myDocs
@@ -66,7 +66,7 @@ Public Class SimplifileDocument
         ' Column 0 is the Select checkbox and column 2 is DocType. Ticking an unlocked row opens
         ' its type dropdown straight away.
         If e.ColumnIndex = 0 AndAlso e.Row.Cells(0).Value = True Then
-            Dim doc = TryCast(e.Row.DataBoundItem, Documents)
+            Dim doc = TryCast(e.Row.DataBoundItem, Models.Simplifile.Documents)
             If doc.Opened = False Then
                 e.Row.Cells(2).BeginEdit()
                 Dim dropDownEditor As RadDropDownListElement = TryCast(CType(Me.uxDocsGridView.ActiveEditor, RadDropDownListEditor).EditorElement, RadDropDownListElement)
@@ -76,7 +76,7 @@ Public Class SimplifileDocument
     End Sub
     Private Sub uxDocsGridView_CellFormatting(sender As Object, e As CellFormattingEventArgs) Handles uxDocsGridView.CellFormatting
         Try
-            Dim doc As Documents = TryCast(e.Row.DataBoundItem, Documents)
+            Dim doc As Models.Simplifile.Documents = TryCast(e.Row.DataBoundItem, Models.Simplifile.Documents)
 
             ' Opened is set in RowFormatting. A row that matches a package document becomes
             ' read-only cell by cell here.
@@ -138,13 +138,13 @@ Public Class SimplifileDocument
                 Dim newfont As Font = New Font(uxDocsGridView.Font, FontStyle.Bold)
                 e.RowElement.Font = newfont
                 e.RowElement.Data.Cells(2).Value = pkgDoc.instrumentType
-                Dim doc As Documents = TryCast(e.RowElement.RowInfo.DataBoundItem, Documents)
+                Dim doc As Models.Simplifile.Documents = TryCast(e.RowElement.RowInfo.DataBoundItem, Models.Simplifile.Documents)
                 doc.Opened = True
                 ' Locked rows are forced to ticked, so Selected alone does not mean newly chosen.
                 ' uxSelect_Click filters these rows out again.
                 e.RowElement.RowInfo.Cells(0).Value = True
             Else
-                Dim doc As Documents = TryCast(e.RowElement.RowInfo.DataBoundItem, Documents)
+                Dim doc As Models.Simplifile.Documents = TryCast(e.RowElement.RowInfo.DataBoundItem, Models.Simplifile.Documents)
                 doc.Opened = False
                 e.RowElement.ResetValue(Telerik.WinControls.VisualElement.ForeColorProperty, Telerik.WinControls.ValueResetFlags.Local)
                 e.RowElement.ResetValue(Telerik.WinControls.VisualElement.FontProperty, Telerik.WinControls.ValueResetFlags.Local)
@@ -155,7 +155,7 @@ Public Class SimplifileDocument
 
     Private Sub uxSelect_Click(sender As Object, e As EventArgs) Handles uxSelect.Click
         ' A new list is made on every click, so repeated clicks never add duplicates.
-        selDocs = New List(Of Documents)
+        selDocs = New List(Of Models.Simplifile.Documents)
         For Each d In myDocs
             Dim pkgDoc = (From ds In packageDocs Where ds.name.ToLower = d.Name.ToLower).SingleOrDefault
             ' Only ticked documents that are not already in the package are returned.

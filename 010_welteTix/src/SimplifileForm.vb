@@ -27,8 +27,8 @@ Public Class SimplifileForm
     Private entBuyersCorp As New List(Of BSCORP)
     Private entSellersCorp As New List(Of BSCORP)
 
-    Private allDocs As New List(Of Documents)
-    Private myDocs As New List(Of Documents)
+    Private allDocs As New List(Of Models.Simplifile.Documents)
+    Private myDocs As New List(Of Models.Simplifile.Documents)
     Private packageDocs As New List(Of PackageDocuments)
 
     Public clientId As Integer = 0
@@ -416,7 +416,7 @@ Public Class SimplifileForm
                             Dim extension As String = Path.GetExtension(fi.FullName).ToUpper
 
                             If extension = ".TIF" Or extension = ".TIFF" Or extension = ".PDF" Then
-                                Dim doc As New Documents
+                                Dim doc As New Models.Simplifile.Documents
                                 doc.Name = fi.Name
                                 doc.FullName = folderPath & "\" & doc.Name
                                 doc.CreateDate = fi.LastWriteTime
@@ -441,7 +441,7 @@ Public Class SimplifileForm
                             Try
                                 Dim currentRow As String() = MyFile.ReadFields()
                                 Dim currentField As String
-                                Dim doc As New Documents
+                                Dim doc As New Models.Simplifile.Documents
                                 Dim index As Integer = 0
                                 For Each currentField In currentRow
                                     Select Case index
@@ -618,7 +618,7 @@ Public Class SimplifileForm
 
                 Dim critDal As New CritItemsDAL(DataPath, dbEngine)
 
-                Dim entCritItem As CRITITEM = critDal.Initialize_Field_Values()
+                Dim entCritItem As ccLink.CRITITEM = critDal.Initialize_Field_Values()
 
                 entCritItem.TYPE = "e-Recording - Simplifile"
                 entCritItem.NAMEADDRX = "Simplifile"
@@ -1073,7 +1073,7 @@ Public Class SimplifileForm
 
     Private Sub uxDocsGridView_CellFormatting(sender As Object, e As CellFormattingEventArgs) Handles uxDocsGridView.CellFormatting
         Try
-            Dim doc As Documents = TryCast(e.Row.DataBoundItem, Documents)
+            Dim doc As Models.Simplifile.Documents = TryCast(e.Row.DataBoundItem, Models.Simplifile.Documents)
             Me.uxDocsGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = doc.Opened
 
             Select Case e.Column.Name.ToLower
@@ -1125,10 +1125,10 @@ Public Class SimplifileForm
                     Dim currentCellStyleInfo As Font = New Font(Me.uxDocsGridView.Font, FontStyle.Bold)
                     e.RowElement.Font = currentCellStyleInfo
                     e.RowElement.Data.Cells(2).Value = doc.instrumentType
-                    TryCast(e.RowElement.RowInfo.DataBoundItem, Documents).Opened = True
+                    TryCast(e.RowElement.RowInfo.DataBoundItem, Models.Simplifile.Documents).Opened = True
                     e.RowElement.RowInfo.Cells(0).Value = True
                 Else
-                    TryCast(e.RowElement.RowInfo.DataBoundItem, Documents).Opened = False
+                    TryCast(e.RowElement.RowInfo.DataBoundItem, Models.Simplifile.Documents).Opened = False
                     e.RowElement.ResetValue(LightVisualElement.ForeColorProperty, Telerik.WinControls.ValueResetFlags.Local)
                     e.RowElement.ResetValue(LightVisualElement.FontProperty, Telerik.WinControls.ValueResetFlags.Local)
                 End If
@@ -1210,7 +1210,7 @@ Public Class SimplifileForm
 
     Private Sub uxDocsGridView_CellEndEdit(sender As Object, e As GridViewCellEventArgs) Handles uxDocsGridView.CellEndEdit
         If e.ColumnIndex = 0 AndAlso e.Row.Cells(0).Value = True Then
-            Dim doc As Documents = TryCast(e.Row.DataBoundItem, Documents)
+            Dim doc As Models.Simplifile.Documents = TryCast(e.Row.DataBoundItem, Models.Simplifile.Documents)
             If doc.Opened Then
                 Exit Sub
             End If
@@ -1279,7 +1279,7 @@ Public Class SimplifileForm
                     If DocsInCloud Then
                         Dim ddata As New ccData
                         If ddata IsNot Nothing Then
-                            Dim doc As Documents = TryCast(Me.uxDocsGridView.Rows(index).DataBoundItem, Documents)
+                            Dim doc As Models.Simplifile.Documents = TryCast(Me.uxDocsGridView.Rows(index).DataBoundItem, Models.Simplifile.Documents)
                             If doc IsNot Nothing Then
                                 ddata.DownloadDocumentFromCloud(Me.ClientNo, Me.FileNo, doc.Id, DataPath & "ARCHIVE DOCUMENTS\" & docFolderName & "\Downloads\", DataPath)
                             Else
@@ -1316,7 +1316,7 @@ Public Class SimplifileForm
 
             GetPackageDetails()
             Me.uxDocsGridView.DataSource = Nothing
-            Me.myDocs = New List(Of Documents)
+            Me.myDocs = New List(Of Models.Simplifile.Documents)
 
         Catch ex As Exception
             UpdateMessageLog(False, True, ex.Message.ToString)
@@ -1426,11 +1426,11 @@ Public Class SimplifileForm
         Dim sel As Boolean = Me.uxDocsGridView.SelectedRows(0).Cells(0).Value
         Dim docType As String = Me.uxDocsGridView.SelectedRows(0).Cells("DocType").Value
 
-        Dim d As List(Of Documents) = CType(Me.uxDocsGridView.DataSource, List(Of Documents))
+        Dim d As List(Of Models.Simplifile.Documents) = CType(Me.uxDocsGridView.DataSource, List(Of Models.Simplifile.Documents))
         Try
             Dim index As Integer = Me.uxDocsGridView.SelectedRows(0).Index
-            Dim docToMoveDown As Documents = d(index)
-            Dim docToMoveUp As Documents = d(index - 1)
+            Dim docToMoveDown As Models.Simplifile.Documents = d(index)
+            Dim docToMoveUp As Models.Simplifile.Documents = d(index - 1)
             d(index) = docToMoveUp
             d(index - 1) = docToMoveDown
             Me.uxDocsGridView.DataSource = Nothing
@@ -1458,11 +1458,11 @@ Public Class SimplifileForm
         Dim sel As Boolean = Me.uxDocsGridView.SelectedRows(0).Cells(0).Value
         Dim docType As String = Me.uxDocsGridView.SelectedRows(0).Cells("DocType").Value
 
-        Dim d As List(Of Documents) = CType(Me.uxDocsGridView.DataSource, List(Of Documents))
+        Dim d As List(Of Models.Simplifile.Documents) = CType(Me.uxDocsGridView.DataSource, List(Of Models.Simplifile.Documents))
         Try
             Dim index As Integer = Me.uxDocsGridView.SelectedRows(0).Index
-            Dim docToMoveDown As Documents = d(index)
-            Dim docToMoveUp As Documents = d(index + 1)
+            Dim docToMoveDown As Models.Simplifile.Documents = d(index)
+            Dim docToMoveUp As Models.Simplifile.Documents = d(index + 1)
             d(index) = docToMoveUp
             d(index + 1) = docToMoveDown
             Me.uxDocsGridView.DataSource = Nothing

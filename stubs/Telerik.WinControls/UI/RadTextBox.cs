@@ -22,7 +22,7 @@ namespace Telerik.WinControls.UI
         public string ThemeName { get; set; }
         public bool AutoScroll { get; set; }
         public RadTextBoxElement TextBoxElement => (RadTextBoxElement)tree.MainElement;
-        public bool ControlDefinesThemeForElement { get; set; }
+        public virtual bool ControlDefinesThemeForElement(RadElement element) => false;
         public string NullText { get; set; }
 
         public event TextChangingEventHandler TextChanging;
