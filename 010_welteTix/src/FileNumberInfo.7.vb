@@ -279,7 +279,7 @@ Partial Public Class FileNumberInfo
         ' other column type.
         Dim descriptionColum As GridViewComboBoxColumn = TryCast(uxEndorsementsGridView.Columns("Description"), GridViewComboBoxColumn)
         descriptionColum.DataSource = entEndorsement
-        descriptionColum.DisplayMember = "EndName"
+        descriptionColum.DisplayMember = "NAME"
 
         Dim tiEndorseDal As TiEndorsementsDAL = New TiEndorsementsDAL(_dataPath, _dbEngine)
         entTiEndorsement = tiEndorseDal.GetTiEndorsements(_fileNo)

@@ -71,7 +71,10 @@ Partial Public Class Helper
         ' cardsTable and groupsTable name.
         Dim db As New DbRoutines()
         db.InitializeCodebase(dataPath)
-        Dim groups As Dictionary(Of Long, String) = New CardGroupsDAL(dataPath, db).GetRecord().ToDictionary(Function(g) g.crdGrpId, Function(g) g.crdGrpName.Trim)
+        Dim groups As New Dictionary(Of Long, String)
+        For Each g As CardGroup In New CardGroupsDAL(dataPath, db).GetRecord()
+            groups(g.crdGrpId) = g.crdGrpName.Trim
+        Next
         Dim cards As List(Of CALMENO.DAL.EDMX.Models.Card) = New CardsDAL(dataPath, db).GetRecord()
 
         Dim contacts As New DataTable("Contact")
