@@ -1,42 +1,29 @@
+''' <summary>
+''' The part of CcMasterDAL that ccData's order-made-date sync calls (CheckAndChangeOrderMadeDate).
+''' </summary>
 Partial Public Class CcMasterDAL
 
    ''' <summary>
-   ''' GetRecord's record as a CCMASTERExtn, whose dLoanAmount keeps the LOANAMOUNT column with its
-   ''' cents (the CCMASTER property is a whole number). Nothing when no record has exactly this
-   ''' file number or the table cannot be opened.
+   ''' Writes the order-made date (ORDMADEDAT) of the file's record in place, under the record lock,
+   ''' leaving the other fields as they are. False when the record is missing or locked.
    ''' </summary>
-   Public Function GetRecordExtn(ByVal fileNo As String) As CCMASTERExtn
-      Dim entItem As CCMASTERExtn = Nothing
-
+   Public Function UpdateOrderMadeDate(ByVal fileNo As String, ByVal orderMadeDate As Date?) As Boolean
+      Dim success As Boolean = False
       Try
-         fileNo = fileNo.ToUpper
-
          If Me.OpenDatabase = True Then
-
             _dbEngine.SelectTag(Me._ccMaster, "FILENO")
-
-            Me._retCode = _dbEngine.SeekDatabase(Me._ccMaster, Me._fileNo, fileNo)
-
-            If Me._retCode = DbRoutines.RetCode.Success Then
-               Dim record As ccLink.CCMASTER = Me.Get_Field_Values()
-               entItem = New CCMASTERExtn
-               For Each p In GetType(ccLink.CCMASTER).GetProperties()
-                  If p.CanWrite AndAlso p.GetIndexParameters().Length = 0 Then p.SetValue(entItem, p.GetValue(record))
-               Next
-               entItem.dLoanAmount = CDec(Me._dbEngine.GetFieldValue_Double(Me._loanAmount))
+            Me._retCode = _dbEngine.SeekDatabase(Me._ccMaster, Me._fileNo, fileNo.ToUpper)
+            If Me._retCode = DbRoutines.RetCode.Success AndAlso Me._dbEngine.LockTheRecord(Me._ccMaster) = True Then
+               If orderMadeDate IsNot Nothing Then
+                  _dbEngine.SetFieldValue(Me._ordMadeDat, CDate(orderMadeDate).ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
+               End If
+               success = (Me._dbEngine.UnlockTheRecord(Me._ccMaster) = DbRoutines.RetCode.Success)
             End If
-
          End If
-
-      Catch ex As Exception
-         Throw
       Finally
-         If Me._ccMaster <> 0 Then
-            Me.CloseDatabase()
-         End If
+         Me.CloseDatabase()
       End Try
-
-      Return entItem
+      Return success
    End Function
 
 End Class

@@ -17,12 +17,12 @@ Partial Public Class PartnerEmailForm
     Inherits RadForm
 
 #Region "Declarations"
-    Private section As String = String.Empty
-    Private partner As String = String.Empty
-    Private errorDesc As String = "**SUCCESS**"
-    Private clientId As Integer = 0
-    Private ccMasterId As Int64 = 0
-    Private docsInCloud As Boolean = False
+    Public section As String = String.Empty
+    Public partner As String = String.Empty
+    Public errorDesc As String = "**SUCCESS**"
+    Public clientId As Integer = 0
+    Public ccMasterId As Int64 = 0
+    Public docsInCloud As Boolean = False
     Private _docs As New List(Of AttachDocuments)
     Private daysBeforeClosing As Integer = 3
     Private daysAfterOrder As Integer = 5
@@ -76,7 +76,7 @@ Partial Public Class PartnerEmailForm
                 ' On failed or missing collaboration credentials the form closes and Exit Sub
                 ' stops the rest of Load. Nothing below depends on running after this.
                 Me.credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, creds, partner)
-                If credsCollab Is Nothing OrElse credsCollab.Result <> ProcessResult.Success Then
+                If credsCollab Is Nothing OrElse credsCollab.Result <> Models.Credentials.AgentConnectionsResult.Connected Then
                     Me.Close()
                     Exit Sub
                 End If
@@ -84,7 +84,7 @@ Partial Public Class PartnerEmailForm
                 uxSubmitLienSearchButton.Text = "Email Order"
                 btnCredentials.Visible = True
                 Me.credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, creds, partner)
-                If credsCollab Is Nothing OrElse credsCollab.Result <> ProcessResult.Success Then
+                If credsCollab Is Nothing OrElse credsCollab.Result <> Models.Credentials.AgentConnectionsResult.Connected Then
                     Me.Close()
                     Exit Sub
                 End If
