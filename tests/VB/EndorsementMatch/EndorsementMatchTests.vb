@@ -7,6 +7,7 @@ Imports ccEndorsementMatch
 ''' standard and client tables are loaded into MainForm as its Browse buttons load them, the code,
 ''' state and area are picked in its drop-down lists, and the merge runs as the button runs it.
 ''' </summary>
+<Collection("Forms")>
 Public Class EndorsementMatchTests
     Implements IDisposable
 

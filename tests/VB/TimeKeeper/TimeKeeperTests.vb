@@ -9,7 +9,7 @@ Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 ''' These tests show forms, so they run apart from the other test classes (WinForms under Mono
 ''' is not safe across threads at once).
 ''' </summary>
-<Collection("TimeKeeper")>
+<Collection("Forms")>
 Public Class TimeKeeperTests
     Implements IDisposable
 
@@ -178,8 +178,4 @@ Public Class TimeKeeperTests
         Assert.True(File.Exists(dataPath & "BACKUP\TsData.DBF"))
         Assert.Equal({"F-2 2 30"}, ts.GetRecord("", 0, 0, "", "").Select(Function(e) $"{e.tsFileNo.Trim} {e.tsDataId} {e.tsElapsed}"))
     End Sub
-End Class
-
-<CollectionDefinition("TimeKeeper", DisableParallelization:=True)>
-Public Class TimeKeeperCollection
 End Class
