@@ -359,6 +359,25 @@ Public Class CombineDocumentsForm
         uxDocsAll.TableElement.Update(Telerik.WinControls.UI.GridUINotifyAction.StateChanged)
     End Sub
 
+    ''' <summary>
+    ''' The Add command (and a double click) moves every selected available document to the end of
+    ''' the selection. Written here: New hooks it up and it stood nowhere. Opened marks a document
+    ''' as taken, so it greys out and is not added twice; removing it from the selection clears it.
+    ''' </summary>
+    Private Sub uxDocsAll_CommandCellClick(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs)
+        For Each row As Telerik.WinControls.UI.GridViewRowInfo In uxDocsAll.SelectedRows
+            Dim doc As Documents = TryCast(row.DataBoundItem, Documents)
+            If doc IsNot Nothing AndAlso doc.Opened = String.Empty Then
+                doc.Opened = "Selected"
+                _myDocsSelected.Add(doc)
+            End If
+        Next
+
+        uxDocsSelected.TableElement.Update(Telerik.WinControls.UI.GridUINotifyAction.StateChanged)
+        uxDocsAll.TableElement.Update(Telerik.WinControls.UI.GridUINotifyAction.StateChanged)
+        uxCombineButton.Enabled = _myDocsSelected.Count > 1
+    End Sub
+
     Private Sub uxDocsAll_CurrentRowChanging(sender As Object, e As Telerik.WinControls.UI.CurrentRowChangingEventArgs) Handles uxDocsAll.CurrentRowChanging
         uxDocsAll.CurrentRow = e.NewRow
     End Sub

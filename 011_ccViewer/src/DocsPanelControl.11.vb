@@ -560,14 +560,14 @@ Partial Public Class DocsPanelControl
 
     Private Sub uxViewerPageView_PageRemoving(sender As Object, e As Telerik.WinControls.UI.RadPageViewCancelEventArgs) Handles uxViewerPageView.PageRemoving
 
-        ' A page's Tag holds the FullName of the item it shows. Documents are searched first, then
-        ' e-mails. SingleOrDefault throws if two items share a FullName.
-        Dim myDoc = _myDocs.Where(Function(d) d.FullName = e.Page.Tag).Select(Function(d) d).SingleOrDefault
+        ' A page's text is the Name of the item it shows (its Tag holds a document's Id). Documents
+        ' are searched first, then e-mails. SingleOrDefault throws if two items share a Name.
+        Dim myDoc = _myDocs.Where(Function(d) d.Name = e.Page.Text).Select(Function(d) d).SingleOrDefault
         If myDoc IsNot Nothing Then
             myDoc.Opened = String.Empty
             uxDocsGrid.TableElement.Update(Telerik.WinControls.UI.GridUINotifyAction.StateChanged)
         Else
-            Dim myEmail = _myEmails.Where(Function(d) d.FullName = e.Page.Tag).Select(Function(d) d).SingleOrDefault
+            Dim myEmail = _myEmails.Where(Function(d) d.Name = e.Page.Text).Select(Function(d) d).SingleOrDefault
             If myEmail IsNot Nothing Then
                 myEmail.Opened = String.Empty
                 uxEmailsGrid.TableElement.Update(Telerik.WinControls.UI.GridUINotifyAction.StateChanged)

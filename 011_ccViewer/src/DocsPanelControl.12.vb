@@ -471,7 +471,7 @@ Partial Public Class DocsPanelControl
 
 #Region "Launch Ernst"
     Private Sub uxErnst_Click(sender As Object, e As EventArgs) Handles uxErnst.Click
-        Dim brariZa As New StartProgram()
+        Dim brariZa As Object = CreateObject("IxmeFen.StartProgram")
         brariZa.Start(_clientNo)
         brariZa.ErnstRates(_fileNo, _clientNo)
     End Sub
@@ -540,7 +540,7 @@ Partial Public Class DocsPanelControl
             Dim ccMasterId As Long = 0
             Dim errorMessage As String = ""
 
-            Dim cloudInfo As tblCloudAccountInfo = Nothing
+            Dim cloudInfo As welteTix.ccLink.tblCloudAccountInfo = Nothing
 
 
             Using link = New TelteNexClient()
@@ -554,7 +554,7 @@ Partial Public Class DocsPanelControl
             Dim signingMailMergeDocs = New With {.ClientNo = _clientNo, .FileNo = _fileNo.Trim()}
 
             ' The request body is the JSON of ClientNo and the trimmed FileNo.
-            Dim docsListRespons As String = APIFunctions.CallBrariZaAPI(WebMethods.GetMethod, "documents/GetDocuments", JsonConvert.SerializeObject(signingMailMergeDocs))
+            Dim docsListRespons As String = APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "documents/GetDocuments", JsonConvert.SerializeObject(signingMailMergeDocs))
             Dim docsList As List(Of welteTix.ccLink.tblDocument) = JsonConvert.DeserializeObject(Of List(Of welteTix.ccLink.tblDocument))(docsListRespons)
 
             ' A null deserialization result throws here, and the outer Catch reports it as a

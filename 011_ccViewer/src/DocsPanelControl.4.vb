@@ -85,6 +85,7 @@ Partial Public Class DocsPanelControl
                     emControl.Dock = DockStyle.Fill
                     emControl.DataPath = _dataPaths
                     emControl.FileNo = _fileNo
+                    emControl.ClientNo = _clientNo
                     emControl.EmailFile = aDocument.FullName
                     emControl.DocsInCloud = _docsInCloud
                     emControl.SendToBack()

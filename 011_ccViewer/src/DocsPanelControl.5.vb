@@ -21,6 +21,7 @@ Imports Microsoft.Win32
 Imports System.Security.Policy
 Imports IxmeFen
 Imports welteTix.ccLink
+Imports File = System.IO.File
 Imports Microsoft.WindowsAzure.Storage
 
 Partial Public Class DocsPanelControl

@@ -73,7 +73,7 @@ Partial Public Class DocsPanelControl
 
     Private _dataPaths As DataPaths
     Private _imagePrint As Viewer
-    Private _currentBranch As Branch
+    Private _currentBranch As dalreZa.Branches.Branch
 
     Dim videoFilesExtn As List(Of String)
 End Class

@@ -2,6 +2,7 @@ Imports System.ComponentModel
 Imports System.IO
 Imports System.Net
 Imports welteTix.ccLink
+Imports File = System.IO.File
 Imports SKCLNET
 
 
@@ -108,7 +109,7 @@ Public Class MainForm
 
                 ' The user is validated only when data sync is on, otherwise Authenticated stays
                 ' False.
-                If dataSync = True Then Authenticated = cc.ValidateUser(_clientNo, dataPaths.DatabasesPath)
+                If dataSync = True Then Authenticated = welteTix.Classes.Credentials.ValidateUser(_clientNo, dataPaths.DatabasesPath)
             End If
 
             uxAuthenticated.Text = Authenticated.ToString
@@ -393,7 +394,7 @@ Public Class MainForm
     Private Sub SelectFileNumber(ByVal fileNumber As String)
         Dim db As DbRoutines = New DbRoutines
         If db.InitializeCodebase(dataPaths.DatabasesPath) = True Then
-            Dim ccMaster As New CcMasterDAL(dataPaths.DatabasesPath, db)
+            Dim ccMaster As New welteTix.CcMasterDAL(dataPaths.DatabasesPath, db)
             If ccMaster.GetRecord(fileNumber) IsNot Nothing Then
                 AddNewFile(fileNumber, True, True)
             Else
@@ -409,7 +410,7 @@ Public Class MainForm
         If fileNumberToFind <> String.Empty Then
             Dim db As DbRoutines = New DbRoutines
             If db.InitializeCodebase(dataPaths.DatabasesPath) = True Then
-                Dim ccMaster As New CcMasterDAL(dataPaths.DatabasesPath, db)
+                Dim ccMaster As New welteTix.CcMasterDAL(dataPaths.DatabasesPath, db)
                 ' This is a partial match. The grid is shown only when at least one record is
                 ' found.
                 Dim cms As List(Of CCMASTER) = ccMaster.GetRecordPartial(uxFileNumbers.Text.Trim)
@@ -438,7 +439,7 @@ Public Class MainForm
         RadGridView1.DataSource = Nothing
     End Sub
 
-    Private Sub MainForm_Closing(sender As Object, e As FormClosingEventArgs) Handles MyBase.Closing
+    Private Sub MainForm_Closing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             For Each page As Telerik.WinControls.UI.RadPageViewPage In uxMainPageView.Pages
                 ' Each open tab's Downloads folder is deleted on exit. Errors are ignored so

@@ -24,6 +24,12 @@ namespace Telerik.WinControls.UI
 
         public void BeginInit() { }
         public void EndInit() { }
+
+        // A form that its Load closed is never shown on .NET; Mono still raises Shown on it.
+        protected override void OnShown(System.EventArgs e)
+        {
+            if (!IsDisposed) base.OnShown(e);
+        }
     }
 
     public class RadFormElement : LightVisualElement

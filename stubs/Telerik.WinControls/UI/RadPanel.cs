@@ -36,6 +36,17 @@ namespace Telerik.WinControls.UI
             set { textAlignment = value; Invalidate(); }
         }
 
+        // Mono leaves a Fill-docked child out of an AutoSize panel's size (.NET counts it), so the
+        // panel shrank to nothing around it.
+        public override Size GetPreferredSize(Size proposedSize)
+        {
+            var size = base.GetPreferredSize(proposedSize);
+            foreach (Control c in Controls)
+                if (c.Visible && c.Dock == DockStyle.Fill)
+                    size = new Size(System.Math.Max(size.Width, c.Width + Padding.Horizontal), System.Math.Max(size.Height, c.Height + Padding.Vertical));
+            return size;
+        }
+
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
