@@ -39,7 +39,9 @@ Partial Public Class DocsPanelControl
                     ' With AllDialogs the shell shows progress and its own overwrite prompt, so no
                     ' MessageBox is shown here. If the user cancels, OperationCanceledException is
                     ' thrown, which ends the drop before LoadDocuments runs.
-                    My.Computer.FileSystem.CopyFile(fileLoc, newFilePath, FileIO.UIOption.AllDialogs)
+                    ' FileIO.FileSystem is what My.Computer.FileSystem hands on to; Mono's My proxy copies
+                    ' a file as a folder.
+                    FileIO.FileSystem.CopyFile(fileLoc, newFilePath, FileIO.UIOption.AllDialogs)
                 Else
                     Dim myResult = DialogResult.Yes
                     ' In cloud mode, duplicates are judged by names in the loaded documents list,
@@ -165,7 +167,7 @@ Partial Public Class DocsPanelControl
                 newFilePath = Path.Combine(importDocPath, Path.GetFileName(fileLoc))
 
                 If Not _docsInCloud Then
-                    My.Computer.FileSystem.CopyFile(fileLoc, newFilePath, FileIO.UIOption.AllDialogs)
+                    FileIO.FileSystem.CopyFile(fileLoc, newFilePath, FileIO.UIOption.AllDialogs)
                 Else
                     Dim myResult = DialogResult.Yes
                     ' The cloud clash check for file drops here compares against the document

@@ -738,13 +738,21 @@ namespace Telerik.WinControls.UI
             finally { syncing = was; }
         }
 
+        // The row a CurrentRowChanging handler is being told of: setting CurrentRow to it from the
+        // handler goes on with the change under way instead of starting it again.
+        private GridViewRowInfo changingTo;
+        private bool changing;
+
         private void ChangeCurrentRow(GridViewRowInfo row, bool select)
         {
-            if (row == currentRow) return;
+            if (row == currentRow || (changing && row == changingTo)) return;
             if (CurrentRowChanging != null)
             {
                 var e = new CurrentRowChangingEventArgs(currentRow, row);
-                CurrentRowChanging(this, e);
+                changing = true;
+                changingTo = row;
+                try { CurrentRowChanging(this, e); }
+                finally { changing = false; changingTo = null; }
                 if (e.Cancel)
                 {
                     if (currentRow != null && displayIndex.TryGetValue(currentRow, out var back)) SetDgvCurrent(back, dgv.CurrentCell?.ColumnIndex ?? FirstVisibleColumn());
