@@ -146,7 +146,8 @@ Partial Public Class HelperFunctions
     ''' page the image's size at its own resolution.
     ''' </summary>
     Public Shared Sub ConvertImagetoPDF(ByVal imagePath As String, ByVal pdfPath As String)
-        Using source As Image = Image.FromFile(imagePath)
+        ' Read through a stream: Mono's GDI+ opens a file itself and knows no backslash paths.
+        Using source As Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(imagePath)))
             ImagePagesToPdf(source, pdfPath)
         End Using
     End Sub

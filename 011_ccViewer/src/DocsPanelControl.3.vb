@@ -241,6 +241,19 @@ Partial Public Class DocsPanelControl
                                     iPdfDocument.Close()
 
                                 End Using
+                            Case ".BMP", ".DCX", ".DXF", ".EPS", ".FPX", ".FMF", ".GIF", ".IMG", ".JPG", ".JPEG", ".JP2", ".PCD", ".PCX", ".PNG", ".TGA", ".TIF", ".TIFF", ".WMF", ".WPG"
+                                ' The picture viewer that the image toolbar and the page, zoom,
+                                ' rotate, print and convert handlers work on (this branch stood
+                                ' nowhere; it opens the file as 010's DocumentViewer does).
+                                Dim iImageViewer As New DTI.ImageMan.Winforms.Viewer()
+                                iImageViewer.Name = _fileNo & "_" & oDocs.Name & "_ImageViewer"
+                                iImageViewer.Dock = DockStyle.Fill
+                                iImageViewer.Images.LoadAttributes = True
+                                UControlPage.Controls.Add(iImageViewer)
+                                iImageViewer.Load(oDocs.FullName)
+                                iImageViewer.ZoomLevel = 100
+                                iImageViewer.AutoScaleMode = DTI.ImageMan.Winforms.ScaleMode.Fit
+                                iPageCount = iImageViewer.Images.Count
                         End Select
                         ' Every tab gets its own toolbar, all named "uxDocCommandBar". Any lookup
                         ' by that name must be scoped to a single page.

@@ -125,19 +125,25 @@ Public Class ViewerTests
     End Sub
 
     <Fact>
-    Public Sub ADocumentIsMarkedOpenedWhileItsTabIsOpen()
+    Public Sub OpenedDocumentsGetATabWithTheirViewerAndAreMarkedWhileItIsOpen()
+        Using picture As New Bitmap(4, 4), png = File.Create(archive & "Plat.png")
+            picture.Save(png, Imaging.ImageFormat.Png)
+        End Using
         Dim p = Panel()
         Dim grid = CType(Member(p, "uxDocsGrid"), RadGridView)
-        Dim row = grid.Rows.First(Function(r) CType(r.DataBoundItem, welteTix.Documents).Name = "Notes.txt")
         grid.ClearSelection()
-        row.IsSelected = True
+        For Each r In grid.Rows
+            r.IsSelected = {"Notes.txt", "Plat.png"}.Contains(CType(r.DataBoundItem, welteTix.Documents).Name)
+        Next
         Run(p, "OpenSelectedDocuments", False)
         Dim viewer = CType(Member(p, "uxViewerPageView"), RadPageView)
-        Assert.Equal({"Notes.txt"}, viewer.Pages.Select(Function(page) page.Text))
-        Assert.Equal("Opened", CType(row.DataBoundItem, welteTix.Documents).Opened)
+        Assert.Equal({"Notes.txt", "Plat.png"}, viewer.Pages.Select(Function(page) page.Text).OrderBy(Function(n) n))
+        Assert.Equal(1, CType(viewer.Pages.First(Function(page) page.Text = "Plat.png").Controls(0), DTI.ImageMan.Winforms.Viewer).Images.Count)
+        Dim notes = CType(grid.Rows.First(Function(r) CType(r.DataBoundItem, welteTix.Documents).Name = "Notes.txt").DataBoundItem, welteTix.Documents)
+        Assert.Equal("Opened", notes.Opened)
 
-        viewer.Pages.Remove(viewer.Pages(0))
-        Assert.Equal("", CType(row.DataBoundItem, welteTix.Documents).Opened)
+        viewer.Pages.Remove(viewer.Pages.First(Function(page) page.Text = "Notes.txt"))
+        Assert.Equal("", notes.Opened)
     End Sub
 
     <Fact>
