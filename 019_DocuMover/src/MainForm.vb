@@ -615,6 +615,7 @@ Public Class MainForm
     Private Sub uxBranchRecentFilesDropDown_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxBranchRecentFilesDropDown.SelectedIndexChanged
         ' In cloud mode the dropdown text is looked up as a file number to get the master id used
         ' for listing and downloading. The blank item looks up an empty file number.
+        _targetPath = branchCurrent.Path & "DATA\ARCHIVE DOCUMENTS\" & uxBranchRecentFilesDropDown.Text.Trim
         If _docsInCloud Then
             Using linkClient As New welteTix.ccLink.TelteNexClient()
                 _ccMasterId = linkClient.GetCCMasterIdByClientIdAndFileNo(_clientId, uxBranchRecentFilesDropDown.Text)
@@ -622,6 +623,7 @@ Public Class MainForm
             LoadTargetDocuments()
         Else
             ' ** For non-cloud documents **
+            _targetDocs.Clear()
             Dim docPath As String = _targetPath
             If Directory.Exists(docPath) Then
                 Dim di As DirectoryInfo
@@ -1081,11 +1083,12 @@ Public Class MainForm
             Me.uxMoveButton.Enabled = False
             Return
         End If
-        Dim dbRoutines As New welteTix.DbRoutines
+        _targetPath = branchCurrent.Path & "DATA\ARCHIVE DOCUMENTS\" & Me.uxBranchRecentFilesDropDown.Text.Trim
+        Dim dbRoutines As New DbRoutines
         dbRoutines.InitializeCodebase(CStr(uxBranchTargetDropDown.SelectedValue & "DATA\"))
 
         Dim cc As New welteTix.CcMasterDAL(CStr(uxBranchTargetDropDown.SelectedValue & "DATA\"), dbRoutines)
-        Dim oldFile As welteTix.CcMaster = cc.GetRecord(search)
+        Dim oldFile As welteTix.ccLink.CCMASTER = cc.GetRecord(search)
         If oldFile Is Nothing Then
             Me.uxMoveButton.Enabled = False
             Return

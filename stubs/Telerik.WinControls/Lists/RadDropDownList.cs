@@ -115,13 +115,25 @@ namespace Telerik.WinControls.UI
 
         public override string Text
         {
-            get => base.Text;
+            get => DropDownStyle == RadDropDownStyle.DropDownList && base.SelectedIndex < 0 ? DropDownListElement.Text : base.Text;
             set
             {
                 DropDownListElement.Text = value;
                 if (DropDownStyle == RadDropDownStyle.DropDown && base.Text != (value ?? string.Empty))
                     Sync(() => base.Text = value);
+                // A DropDownList combo box draws only its selected item: a text no item has is drawn here.
+                DrawMode = DropDownStyle == RadDropDownStyle.DropDownList && base.SelectedIndex < 0 && Text != string.Empty ? DrawMode.OwnerDrawFixed : DrawMode.Normal;
+                Invalidate();
             }
+        }
+
+        protected override void OnDrawItem(DrawItemEventArgs e)
+        {
+            e.DrawBackground();
+            var text = e.Index < 0 ? Text : GetItemText(base.Items[e.Index]);
+            TextRenderer.DrawText(e.Graphics, text, Font, e.Bounds, e.ForeColor, TextFormatFlags.VerticalCenter | TextFormatFlags.Left);
+            e.DrawFocusRectangle();
+            base.OnDrawItem(e);
         }
 
         /// <summary>The user can't change the selection: the list doesn't open and keys don't edit.</summary>

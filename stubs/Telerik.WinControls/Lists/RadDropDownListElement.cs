@@ -23,6 +23,7 @@ namespace Telerik.WinControls.UI
     {
         private RadDropDownStyle dropDownStyle = RadDropDownStyle.DropDown;
         private bool popupOpen;
+        private string listText = string.Empty;
 
         public RadDropDownListElement()
         {
@@ -116,12 +117,14 @@ namespace Telerik.WinControls.UI
         }
 
         /// <summary>
-        /// DropDownList: the selected item's text; setting it selects the item with that text (none
-        /// where no item has it). DropDown: the typed text; an item with exactly that text is selected.
+        /// DropDownList: the selected item's text; setting it selects the item with that text, and
+        /// where no item has it the text set is kept and shown with no item selected (programs use such
+        /// a list as a read-only text, e.g. a folder picked through PopupOpening). DropDown: the typed
+        /// text; an item with exactly that text is selected.
         /// </summary>
         public override string Text
         {
-            get => dropDownStyle == RadDropDownStyle.DropDownList ? SelectedItem?.Text ?? string.Empty : TextBox.Text;
+            get => dropDownStyle == RadDropDownStyle.DropDownList ? SelectedItem?.Text ?? listText : TextBox.Text;
             set
             {
                 value = value ?? string.Empty;
@@ -134,6 +137,7 @@ namespace Telerik.WinControls.UI
                             if (Items[i].Text == value) { index = i; break; }
                     ListElement.SelectedIndex = index;
                 }
+                listText = SelectedItem == null ? value : string.Empty;
                 if (dropDownStyle == RadDropDownStyle.DropDown) TextBox.Text = value;
             }
         }
