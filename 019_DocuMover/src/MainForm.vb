@@ -693,8 +693,10 @@ Public Class MainForm
         End If
 
         Dim edited As Documents = TryCast(e.Row.DataBoundItem, Documents)
-        ' After a successful rename, validation has already updated fullName, so the display text
-        ' follows the real file name on disk.
+        ' After a successful rename, validation has already updated fullName, so the name shown
+        ' and the display text follow the real file name on disk (the grid has just stored the
+        ' typed text, which may lack the extension, as the name).
+        edited.name = Path.GetFileName(edited.fullName)
         edited.displayText = Path.GetFileName(edited.fullName)
         SendKeys.Send("{ENTER}")
         Me.uxDocumentsSourceGridView.TableElement.Update(GridUINotifyAction.RowsChanged)
