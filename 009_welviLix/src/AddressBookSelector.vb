@@ -26,7 +26,7 @@ Public Class AddressBookSelector
             Dim selectedCardGroup As CardGroup = CardGroupsListBox.SelectedValue
             Dim cards As List(Of Card) = Nothing
             Dim cardsDAL As New CardsDAL(MainForm1.dataPaths.DatabasesPath, MainForm1.dbEngine)
-            cards = cardsDAL.GetRecord(selectedCardGroup.crdGrpId)
+            cards = cardsDAL.GetRecord(CInt(selectedCardGroup.crdGrpId))
             Dim cardListForGrid As New List(Of CardSelectorClass)
             For Each c As Card In cards
                 Dim cardAdd As New CardSelectorClass

@@ -34,13 +34,7 @@ Public Class EmailViewer
     ''' The viewer is built on Load, so printing depends on this having run first.
     ''' </summary>
     Private Sub EmailViewer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        viewer = New EmailUserControl()
-        ' set the viewer's properties
-        viewer.DataPath = _dataPaths
-        viewer.FileNo = _fileNo
-        viewer.EmailFile = _emailFile
-        viewer.DocsInCloud = _docsInCloud
-        viewer.ClientNo = _clientNo
+        viewer = New EmailUserControl(_clientNo, _fileNo, _dataPaths.DatabasesPath, _docsInCloud, _emailFile)
 
         viewer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Controls.Add(viewer)

@@ -10,12 +10,5 @@ Partial Public Class FileNumberInfo
     ''' </summary>
     Private WithEvents _rowSearch As Telerik.WinControls.UI.GridViewSearchRowInfo
 
-    ''' <summary>
-    ''' BindingList raises ListChanged on add and remove, so bound views update for edits to the
-    ''' list. Assigning a new list raises no notification, so anything bound must be rebound. The
-    ''' list is Nothing until assigned.
-    ''' </summary>
-    Public Property FileTracking As BindingList(Of TRACKACT)
-    Public Property FileRequired As BindingList(Of CRITITEM)
 
 End Class

@@ -1,6 +1,8 @@
 Imports System.ComponentModel
 Imports welteTix
 Imports welteTix.ccLink
+Imports TRACKACT = welteTix.TRACKACT
+Imports CRITITEM = welteTix.CRITITEM
 Imports Telerik.WinControls.UI
 Imports welteTix.clsCreditLetterTemplateFileInfo
 Imports Telerik.WinControls

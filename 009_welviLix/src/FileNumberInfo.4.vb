@@ -249,7 +249,7 @@ Partial Public Class FileNumberInfo
             Next
             LoadDocuments()
         Else 'from outlook
-            Dim dataObject As New OutlookDataObject(e.Data)
+            Dim dataObject As New welteTix.OutlookDataObject(e.Data)
             Dim filenames As String()
             If (e.Data.GetDataPresent("FileGroupDescriptor")) Then 'outlook2003 and earlier
                 filenames = dataObject.GetData("FileGroupDescriptor")
@@ -363,7 +363,7 @@ Partial Public Class FileNumberInfo
             Next
             LoadDocuments()
         Else 'from outlook
-            Dim dataObject As New OutlookDataObject(e.Data)
+            Dim dataObject As New welteTix.OutlookDataObject(e.Data)
             Dim filenames As String()
             If (e.Data.GetDataPresent("FileGroupDescriptor")) Then 'outlook2003 and earlier
                 filenames = dataObject.GetData("FileGroupDescriptor")

@@ -5,6 +5,9 @@ Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
 Imports welteTix.ccLink
 Imports System.IO
+Imports TRACKACT = welteTix.TRACKACT
+Imports CRITITEM = welteTix.CRITITEM
+Imports File = System.IO.File
 
 
 Partial Public Class FileNumberInfo
@@ -313,7 +316,7 @@ Partial Public Class FileNumberInfo
 
             'get our record in mainform's item list so we can remove it from the list 
             Dim recToRemove = (From c In MainForm1.criticalItemsAll
-                               Where c.CRITITEMID = rec.CRITITEMID
+                               Where c.ID = rec.ID
                                Select c).SingleOrDefault()
 
             If Not recToRemove Is Nothing Then
@@ -388,7 +391,7 @@ Partial Public Class FileNumberInfo
 
             'get our record in mainform's item list so we can remove it from the list 
             Dim recToRemove = (From c In MainForm1.trackingAll
-                               Where c.TACTID = rec.TACTID
+                               Where c.TACTFILENO = rec.TACTFILENO AndAlso c.TACTCODE = rec.TACTCODE
                                Select c).SingleOrDefault()
 
             If Not recToRemove Is Nothing Then

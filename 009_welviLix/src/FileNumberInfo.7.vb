@@ -137,7 +137,7 @@ Partial Public Class FileNumberInfo
                                 RefreshGatewayItems()
 
                             Case "uxNotificationsPageViewPage"
-                                Dim notResponse = JsonConvert.DeserializeObject(Of NotificationResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GET, "Notifications/GetFileNotifications?ClientID=" & _clientId & "&ccMasterid=" & _ccMasterId, ""))
+                                Dim notResponse = JsonConvert.DeserializeObject(Of NotificationResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Notifications/GetFileNotifications?ClientID=" & _clientId & "&ccMasterid=" & _ccMasterId, ""))
                                 If notResponse.showNotification = True Then
                                     uxNotificationsPageViewPage.Item.Visibility = Telerik.WinControls.ElementVisibility.Visible
                                     If Not notResponse.notifications Is Nothing Then
@@ -344,7 +344,7 @@ Partial Public Class FileNumberInfo
     Private Sub UploadArchivedDocuments(clientNo As String, clientId As Integer, ccMasterId As Long, fileNo As String, dataPath As String)
 
         Try
-            Dim cfg As Classes.Credentials = Classes.Credentials.GetLinkCredentials(_dataPaths.DatabasesPath)
+            Dim cfg As Models.Credentials.LinkCredentials = Classes.Credentials.GetLinkCredentials(_dataPaths.DatabasesPath)
             ' Nothing is uploaded unless the credentials load.
             If cfg Is Nothing Then
                 MessageBox.Show("Could not load Credentials.")

@@ -40,7 +40,7 @@ Partial Public Class FileNumberInfo
             ' The StartProgram instance is shared on MainForm1. Start runs only when it is first
             ' created here, with this panel's client number, and later clicks reuse it as started.
             If (MainForm1.ccNet Is Nothing) Then
-                MainForm1.ccNet = New IxmeFen.StartProgram()
+                MainForm1.ccNet = CreateObject("IxmeFen.StartProgram")
                 MainForm1.ccNet.Start(_clientNo)
             End If
             ' Passing Me.Handle gives the search this control's window handle.
@@ -201,7 +201,7 @@ Partial Public Class FileNumberInfo
     Private Function IsFileLocked() As Boolean
         Dim isLock As Boolean = False
         Try
-            Dim dbr = New welteTix.DbRoutines()
+            Dim dbr = New DbRoutines()
             ' The codebase is set up for this data path before the master record is opened.
             dbr.InitializeCodebase(_dataPaths.DatabasesPath)
             Dim ma = New welteTix.CcMasterDAL(_dataPaths.DatabasesPath, dbr)
@@ -221,7 +221,7 @@ Partial Public Class FileNumberInfo
     Private Sub uxErnst_Click(sender As Object, e As EventArgs) Handles uxErnst.Click
         ' This makes a new StartProgram on every click instead of the shared one. No Try is around
         ' it, so errors reach the caller.
-        Dim startProgram = New IxmeFen.StartProgram()
+        Dim startProgram As Object = CreateObject("IxmeFen.StartProgram")
         startProgram.Start(_clientNo)
         startProgram.ErnstRates(_fileNo, _clientNo)
 

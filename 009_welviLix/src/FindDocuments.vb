@@ -30,7 +30,7 @@ Public Class FindDocuments
     Private Sub _UpdateThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _UpdateThread.DoWork
         ' The date is sent as the picker's short-format text, not as a Date value.
         Dim paramsList = New With {.orderMadeDate = uxOrderDate.Text, .UWCode = txtUWCode.Text, .ClientID = clientiD}
-        Dim result = APIFunctions.CallBrariZaAPI(WebMethods.POST, "CCData/GetFilesByUnderwriter", JsonConvert.SerializeObject(paramsList))
+        Dim result = APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "CCData/GetFilesByUnderwriter", JsonConvert.SerializeObject(paramsList))
         Dim response = JsonConvert.DeserializeObject(Of FilesByUnderwriterResponse)(result)
         errors = New StringBuilder
         ' On failure the list stays empty, so the grid is cleared.

@@ -15,9 +15,9 @@ Partial Public Class MainForm1
     Friend WithEvents RadLabel13 As New Telerik.WinControls.UI.RadLabel()
     Friend WithEvents uxNotificationFromDate As New Telerik.WinControls.UI.RadDateTimePicker()
 
-    Private operators As New List(Of welteTix.[OPERATOR])
-    Private trackingAll As New BindingList(Of TRACKACT)
-    Private criticalItemsAll As New BindingList(Of CRITITEM)
+    Friend operators As New List(Of welteTix.[OPERATOR])
+    Friend trackingAll As New BindingList(Of TRACKACT)
+    Friend criticalItemsAll As New BindingList(Of CRITITEM)
     Private _files As New List(Of DashboardFiles)
     Private _trackingRunOnce As Boolean = False
     Private _criticalItemsRunOnce As Boolean = False
@@ -31,12 +31,11 @@ Partial Public Class MainForm1
     Private args(17) As String
     Private workflowEdit As New WorkFlowEdit()
     Private workflowAdminEdit As New WorkflowAdminEdit()
-    Private CalendarItems As New List(Of CalendarItemsClass)
     Private _formLoaded As Boolean = False
-    Private dbEngine As New welteTix.DbRoutines()
-    Private dbEngine1 As New welteTix.DbRoutines()
-    Private dbEngine2 As New welteTix.DbRoutines()
-    Private dbEngineDataLink As New welteTix.DbRoutines()
+    Friend dbEngine As New DbRoutines()
+    Private dbEngine1 As New DbRoutines()
+    Private dbEngine2 As New DbRoutines()
+    Friend dbEngineDataLink As New DbRoutines()
     Private LastIndex As Integer = -1
     Private openFile As String = ""
 
@@ -328,7 +327,7 @@ Partial Public Class MainForm1
 
             ' This web-service call runs on the UI thread and blocks the form until it returns.
             ' The reply must be a JSON array of strings.
-            uxNotificationTypes.DataSource = JsonConvert.DeserializeObject(Of List(Of String))(APIFunctions.CallBrariZaAPI(WebMethods.GET, "CCData/GetDashboardNotificationTypes", ""))
+            uxNotificationTypes.DataSource = JsonConvert.DeserializeObject(Of List(Of String))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "CCData/GetDashboardNotificationTypes", ""))
             uxNotificationTypes.DropDownListElement.DropDownWidth = 300
 
             ' The "" key stands for All, meaning no status filter. DisplayMember and ValueMember
@@ -373,7 +372,7 @@ Partial Public Class MainForm1
                     uxByTask.IsChecked = True
                 End If
                 ' The permission lookup is keyed by the user's email address and client id.
-                Dim permission As WF.WorkFlowpermissionResponse = JsonConvert.DeserializeObject(Of WF.WorkFlowpermissionResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GET, "/WorkFlow/GetWorkFlowpermission?emailAddress=" & creds.userName & "&ClientID=" & CStr(_clientId), ""))
+                Dim permission As WF.WorkFlowpermissionResponse = JsonConvert.DeserializeObject(Of WF.WorkFlowpermissionResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "/WorkFlow/GetWorkFlowpermission?emailAddress=" & creds.userName & "&ClientID=" & CStr(_clientId), ""))
                 ' Either admin flag shows the supervisor tab. Only client admins get the workflow
                 ' admin button.
                 If permission.isWorkFlowAdmin OrElse permission.isClientAdmin Then

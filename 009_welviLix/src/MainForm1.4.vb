@@ -92,7 +92,7 @@ Partial Public Class MainForm1
         Dim notifications As List(Of Notification)
 
         Try
-            strResult = welteTix.APIFunctions.CallBrariZaAPI(welteTix.WebMethods.GET, "Notifications/GetAllNotifications?ClientID=" + clientId.ToString(), "")
+            strResult = welteTix.APIFunctions.CallBrariZaAPI(welteTix.WebMethods.GETMethod, "Notifications/GetAllNotifications?ClientID=" + clientId.ToString(), "")
 
             result = JsonConvert.DeserializeObject(Of NotificationResponse)(strResult)
 
@@ -271,7 +271,7 @@ Partial Public Class MainForm1
         Try
             ' On an exception e.Result stays Nothing. The completed handler then keeps the
             ' previous bringdowns and leaves the waiting bar running.
-            e.Result = JsonConvert.DeserializeObject(Of List(Of BringDown))(welteTix.APIFunctions.CallBrariZaAPI(welteTix.WebMethods.GET, "TitleSearch/GetAllTitleSearchTWWestCor?ClientID=" & _clientId, ""))
+            e.Result = JsonConvert.DeserializeObject(Of List(Of BringDown))(welteTix.APIFunctions.CallBrariZaAPI(welteTix.WebMethods.GETMethod, "TitleSearch/GetAllTitleSearchTWWestCor?ClientID=" & _clientId, ""))
 
         Catch ex As Exception
             MsgBox("Error loading bringdowns " & ex.Message, vbCritical, "BringDown")
@@ -324,7 +324,7 @@ Partial Public Class MainForm1
                 Dim ta As Integer = 0
 
                 If Not trackingAll Is Nothing Then
-                    ta = trackingAll.Where(Function(c) (c.TACTFILEN = DashboardFile.FILEID)).Select(Function(c) c).Count
+                    ta = trackingAll.Where(Function(c) (c.TACTFILENO = DashboardFile.fileNo)).Select(Function(c) c).Count
                 End If
 
                 If ta > 0 Then
@@ -333,7 +333,7 @@ Partial Public Class MainForm1
                     Dim ci As Integer = 0
 
                     If Not criticalItemsAll Is Nothing Then
-                        Dim criticalItemsActive = criticalItemsAll.Where(Function(c) (c.FILEID = DashboardFile.FILEID)).Select(Function(c) c)
+                        Dim criticalItemsActive = criticalItemsAll.Where(Function(c) (c.FILENO = DashboardFile.fileNo)).Select(Function(c) c)
                         ci = criticalItemsActive.Count
                     End If
 
@@ -544,7 +544,7 @@ Partial Public Class MainForm1
                 Dim ci As Integer = 0
 
                 If Not criticalItemsAll Is Nothing Then
-                    Dim criticalItemsActive = criticalItemsAll.Where(Function(c) (c.FILEID = dashFile.FILEID)).Select(Function(c) c)
+                    Dim criticalItemsActive = criticalItemsAll.Where(Function(c) (c.FILENO = dashFile.fileNo)).Select(Function(c) c)
                     ci = criticalItemsActive.Count
                 End If
 
@@ -554,7 +554,7 @@ Partial Public Class MainForm1
                     Dim ta As Integer = 0
 
                     If Not trackingAll Is Nothing Then
-                        ta = trackingAll.Where(Function(c) (c.TACTFILEN = dashFile.FILEID)).Select(Function(c) c).Count
+                        ta = trackingAll.Where(Function(c) (c.TACTFILENO = dashFile.fileNo)).Select(Function(c) c).Count
                     End If
 
                     If ta > 0 Then

@@ -4,6 +4,8 @@ Imports dalreZa
 Imports ccTables
 Imports welteTix.ccLink
 Imports welteTix
+Imports TRACKACT = welteTix.TRACKACT
+Imports CRITITEM = welteTix.CRITITEM
 Imports Telerik.WinControls.UI
 Imports Telerik.WinControls.Data
 Imports Telerik.WinControls

@@ -15,7 +15,6 @@ Partial Public Class MainForm1
     Inherits RadForm
 
 #Region " class wide dimensions"
-    Public Property CalendarItems As List(Of CalendarItemsClass)
 
 #End Region
 
@@ -99,7 +98,7 @@ Partial Public Class MainForm1
                 If userName = "-- All --" Then userName = ""
                 Dim data =
                         JsonConvert.DeserializeObject(Of
-                        DashboardFilesResponse)(welteTix.APIFunctions.CallBrariZaAPI(welteTix.WebMethods.Get,
+                        DashboardFilesResponse)(welteTix.APIFunctions.CallBrariZaAPI(welteTix.WebMethods.GETMethod,
                                 String.Format(
                                     "/ccData/GetDashBoardFiles?ClientID={0}&Days={1}&fileStatus={2}&user={3}&OperatorID={4}",
                                     _clientId, days, "O", userName, uxFileNumberUserDropdown.SelectedValue), ""))
@@ -110,7 +109,7 @@ Partial Public Class MainForm1
                 If userName = "-- All --" Then userName = ""
                 Dim data =
                         JsonConvert.DeserializeObject(Of
-                        DashboardFilesResponse)(welteTix.APIFunctions.CallBrariZaAPI(welteTix.WebMethods.Get,
+                        DashboardFilesResponse)(welteTix.APIFunctions.CallBrariZaAPI(welteTix.WebMethods.GETMethod,
                                 String.Format(
                                     "/ccData/GetDashboardbyFileNumber?ClientID={0}&fileStatus={1}&filenum={2}&days={3}&userName={4}&OperatorID={5}",
                                     _clientId, "P", fileNumber, days, userName, uxFileNumberUserDropdown.SelectedValue), ""))

@@ -16,7 +16,7 @@ Partial Public Class MainForm1
 
         ' Dates go out as MM/dd/yyyy. uxItemStatus needs a selected item, because its Value is
         ' read directly.
-        Dim result1 = JsonConvert.DeserializeObject(Of NotificationResponse)(APIFunctions.CallBrariZaAPI(WebMethods.brariza, "Notifications/GetNotificationsForDateRangeAndTypeAndStatus?ClientID=" & _clientId & "&FromDate=" & uxNotificationFromDate.Value.ToString("MM/dd/yyyy") & "&ToDate=" & uxNotificationThruDate.Value.ToString("MM/dd/yyyy") & "&notificationType=" & uxNotificationTypes.Text & "&status=" & uxItemStatus.SelectedItem.Value & "&fileNo=" & uxFileNum4.Text, ""))
+        Dim result1 = JsonConvert.DeserializeObject(Of NotificationResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Notifications/GetNotificationsForDateRangeAndTypeAndStatus?ClientID=" & _clientId & "&FromDate=" & uxNotificationFromDate.Value.ToString("MM/dd/yyyy") & "&ToDate=" & uxNotificationThruDate.Value.ToString("MM/dd/yyyy") & "&notificationType=" & uxNotificationTypes.Text & "&status=" & uxItemStatus.SelectedItem.Value & "&fileNo=" & uxFileNum4.Text, ""))
         Dim query As List(Of Notification) = result1.notifications.OrderByDescending(Function(i) i.CreatedDatetime).ToList()
         lblHIstoryCount.Text = "Total : " & query.Count()
         If (result1.showNotification = True AndAlso result1 IsNot Nothing) Then
@@ -170,7 +170,7 @@ Partial Public Class MainForm1
             MsgBox("Please enter File Number", vbCritical + vbOKOnly, Me.Text)
             Exit Sub
         End If
-        Dim searchAttempt = JsonConvert.DeserializeObject(Of BringDownResponse)(APIFunctions.CallBrariZaAPI(WebMethods.brariza, "TitleSearch/GetAllTitleSearchTWWestCorByFileNumber?ClientID=" & _clientId & "&fileNo=" & System.Web.HttpUtility.UrlDecode(txtFileNum.Text), ""))
+        Dim searchAttempt = JsonConvert.DeserializeObject(Of BringDownResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TitleSearch/GetAllTitleSearchTWWestCorByFileNumber?ClientID=" & _clientId & "&fileNo=" & System.Web.HttpUtility.UrlDecode(txtFileNum.Text), ""))
         ' A missing bringDown means the lookup gave nothing usable, and the response Message is
         ' shown instead.
         If searchAttempt.bringDown Is Nothing Then
@@ -297,17 +297,17 @@ Partial Public Class MainForm1
     Private Sub AssignedTasksThread_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles AssignedTasksThread.DoWork
         Try
             If uxMyCompletedFiles.IsChecked = True Then
-                e.Result = JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(APIFunctions.CallBrariZaAPI(WebMethods.brariza, $"/WorkFlow/GetCompletedFiles?emailAddress={creds.userName}&ClientID={_clientId}", ""))
+                e.Result = JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"/WorkFlow/GetCompletedFiles?emailAddress={creds.userName}&ClientID={_clientId}", ""))
             ElseIf uxReassignFiles.IsChecked = True Then
-                e.Result = JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(APIFunctions.CallBrariZaAPI(WebMethods.brariza, "WorkFlow/GetAssignedFiles?emailAddress=" & creds.userName & "&ClientID=" & _clientId & "&byUser=True", ""))
+                e.Result = JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetAssignedFiles?emailAddress=" & creds.userName & "&ClientID=" & _clientId & "&byUser=True", ""))
             ElseIf uxAllTasks.IsChecked = True Then
-                e.Result = JsonConvert.DeserializeObject(Of WF.GetTasksAssignedToUserresponse)(APIFunctions.CallBrariZaAPI(WebMethods.brariza, $"/WorkFlow/GetAllTasks?ClientID={_clientId}", ""))
+                e.Result = JsonConvert.DeserializeObject(Of WF.GetTasksAssignedToUserresponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"/WorkFlow/GetAllTasks?ClientID={_clientId}", ""))
             Else
-                e.Result = JsonConvert.DeserializeObject(Of WF.GetTasksAssignedToUserresponse)(APIFunctions.CallBrariZaAPI(WebMethods.brariza, $"/WorkFlow/GetTasksAssignedToUser?emailAddress={creds.userName}&ClientID={_clientId}", ""))
+                e.Result = JsonConvert.DeserializeObject(Of WF.GetTasksAssignedToUserresponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"/WorkFlow/GetTasksAssignedToUser?emailAddress={creds.userName}&ClientID={_clientId}", ""))
             End If
             ' The users-by-area list is fetched only while it is still Nothing, then reused for
             ' the life of the form.
-            If userstoArea Is Nothing Then userstoArea = JsonConvert.DeserializeObject(Of WF.UsersByAreaResponse)(APIFunctions.CallBrariZaAPI(WebMethods.brariza, $"/WorkFlow/GetUsersByArea?ClientID={_clientId}", ""))
+            If userstoArea Is Nothing Then userstoArea = JsonConvert.DeserializeObject(Of WF.UsersByAreaResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"/WorkFlow/GetUsersByArea?ClientID={_clientId}", ""))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -27,14 +27,12 @@ Partial Class MainForm1
     Friend WithEvents RadMenuItem3 As Telerik.WinControls.UI.RadMenuItem
     Friend WithEvents RadLabel28 As Telerik.WinControls.UI.RadLabel
     Friend WithEvents uxRequiredFilter As Telerik.WinControls.UI.RadDropDownList
-    Private WithEvents CriticalItemsOpenThread As System.ComponentModel.BackgroundWorker
     Private WithEvents FilesOpenThread As System.ComponentModel.BackgroundWorker
     Private WithEvents NotificationsThread As System.ComponentModel.BackgroundWorker
     Private WithEvents BringdownsThread As System.ComponentModel.BackgroundWorker
-    Private WithEvents AssignedTasksThread As System.ComponentModel.BackgroundWorker
     Private WithEvents _supervisorViewThread As System.ComponentModel.BackgroundWorker
 #Disable Warning IDE1006 ' Naming Styles
-    Private _CalendarItems As List(Of CalendarItemsClass)
+    Private _CalendarItems As New List(Of CalendarItemsClass)
 #Enable Warning IDE1006 ' Naming Styles
     Public Property CalendarItems As List(Of CalendarItemsClass)
         Get

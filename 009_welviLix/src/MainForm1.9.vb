@@ -66,19 +66,19 @@ Partial Public Class MainForm1
 
 
         If uxShowAssignedFiles.IsChecked Then
-            Dim assignedFilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.Get, "WorkFlow/GetAssignedFiles?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString + "&byUser=" + "false", "")
+            Dim assignedFilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetAssignedFiles?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString + "&byUser=" + "false", "")
             Dim assignedFilesReponse As WF.AssignedFilesResponse =
                 Json.JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(assignedFilesResponseJson)
 
             e.Result = assignedFilesReponse
 
         ElseIf uxShowUnassignedFiles.IsChecked Then
-            Dim unassignedFilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.Get, "WorkFlow/GetUnAssignedFiles?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString, "")
+            Dim unassignedFilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetUnAssignedFiles?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString, "")
             Dim unAssignedFilesReponse As WF.AssignedFilesResponse =
                 Json.JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(unassignedFilesResponseJson)
             e.Result = unAssignedFilesReponse
         ElseIf uxSVCompletedFiles.IsChecked Then
-            Dim completedfilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.Get, "WorkFlow/GetCompletedFiles?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString, "")
+            Dim completedfilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetCompletedFiles?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString, "")
             Dim completedFilesReponse As WF.AssignedFilesResponse =
                 Json.JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(completedfilesResponseJson)
             e.Result = completedFilesReponse
@@ -231,7 +231,7 @@ Partial Public Class MainForm1
             Dim selectedTask As WF.Task = uxMyAssignedFiles.CurrentRow.DataBoundItem
 
             ' The task's ignoreTask value is sent as the new ignore state through a GET call.
-            Dim resp As WF.Response = Json.JsonConvert.DeserializeObject(Of WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.Get, "/Workflow/IgnoreTask?TaskID=" + selectedTask.TaskID.ToString + "&ignore=" + selectedTask.ignoreTask.ToString, ""))
+            Dim resp As WF.Response = Json.JsonConvert.DeserializeObject(Of WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "/Workflow/IgnoreTask?TaskID=" + selectedTask.TaskID.ToString + "&ignore=" + selectedTask.ignoreTask.ToString, ""))
 
             If resp.success Then
                 uxMyAssignedFiles.BeginUpdate()
@@ -254,7 +254,7 @@ Partial Public Class MainForm1
         If e.Column.Name.ToLower = "ignoretask" Then
             Dim selectedTask As WF.Task = uxMyAssignedTasks.CurrentRow.DataBoundItem
 
-            Dim resp As WF.Response = Json.JsonConvert.DeserializeObject(Of WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.Get, "/Workflow/IgnoreTask?TaskID=" + selectedTask.TaskID.ToString + "&ignore=" + selectedTask.ignoreTask.ToString, ""))
+            Dim resp As WF.Response = Json.JsonConvert.DeserializeObject(Of WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "/Workflow/IgnoreTask?TaskID=" + selectedTask.TaskID.ToString + "&ignore=" + selectedTask.ignoreTask.ToString, ""))
 
             If resp.success Then
                 uxMyAssignedTasks.BeginUpdate()
@@ -390,7 +390,7 @@ Partial Public Class MainForm1
     Private Sub uxTasksCreatedbyme_ToggleStateChanged(ByVal sender As Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles uxTasksCreatedbyme.ToggleStateChanged
         If uxTasksCreatedbyme.IsChecked Then
             ' This view loads its data directly instead of through the refresh button.
-            Dim tasksByMeResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.Get, "Workflow/GetTasksCreatedBy?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString, "")
+            Dim tasksByMeResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Workflow/GetTasksCreatedBy?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString, "")
             Dim taskResponse As WF.GetTasksAssignedToUserresponse = Json.JsonConvert.DeserializeObject(Of WF.GetTasksAssignedToUserresponse)(tasksByMeResponseJson)
 
             uxMyAssignedTasks.DataSource = taskResponse.tasks
@@ -457,7 +457,7 @@ Partial Public Class MainForm1
         ' CreatenewTask call receives. Renaming one changes the request body.
         Dim newTask = New With {.fileNo = txtFileNumOtherTask.Text.Trim, .ccMasterID = ccmasterID, .ClientID = _clientId, .TaskDesc = txtTaskDescOthertask.Text.Trim, .NeedBy = uxONeedBy.Value, .CreatedBy = creds.userName, .AssignedTo = uxAssignedToOtherTask.Text}
 
-        Dim response As WF.Response = Json.JsonConvert.DeserializeObject(Of WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.Post, "Workflow/CreatenewTask", Json.JsonConvert.SerializeObject(newTask)))
+        Dim response As WF.Response = Json.JsonConvert.DeserializeObject(Of WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Workflow/CreatenewTask", Json.JsonConvert.SerializeObject(newTask)))
 
         If response.success Then
             MsgBox("Task Added", MsgBoxStyle.Information, "Add Task")
@@ -519,7 +519,7 @@ Partial Public Class MainForm1
             ElseIf e.Column.Name = "Cancel" Then
                 ' The reply is read as a bare JSON Boolean. Anything other than true shows the
                 ' error and leaves the list as it was.
-                Dim resp As Boolean = Json.JsonConvert.DeserializeObject(APIFunctions.CallBrariZaAPI(WebMethods.Get, String.Format("WorkFlow\CancelWFFile?emailAddress={0}&ClientID={1}&ccMasterID={2}", creds.userName, _clientId, row.ccmasterid), ""))
+                Dim resp As Boolean = Json.JsonConvert.DeserializeObject(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, String.Format("WorkFlow\CancelWFFile?emailAddress={0}&ClientID={1}&ccMasterID={2}", creds.userName, _clientId, row.ccmasterid), ""))
                 If resp Then
                     btnRefreshSupervisorView.PerformClick()
                 Else

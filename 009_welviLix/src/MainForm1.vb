@@ -21,7 +21,7 @@ Partial Public Class MainForm1
     ''' </summary>
     Private _foreColor As Color
     Private signalrConnected As Boolean
-    Public ccNet As IxmeFen.StartProgram
+    Public ccNet As Object  ' an IxmeFen.StartProgram, made with CreateObject (009 does not reference 013)
     Private bringDowns As List(Of BringDown)
     Private userstoArea As UsersByAreaResponse
 End Class

@@ -113,8 +113,8 @@ Public Class RequiredItemsEditForm
         uxToDropDown.Tag = CritItem.TOCODE
         uxToDropDown.Text = CritItem.TOCODE
         If CritItem.TOCODE <> String.Empty Then
-            Dim card As welteTix.Card
-            Dim cardDAL As New welteTix.CardsDAL(MainForm1.dataPaths.DatabasesPath, MainForm1.dbEngine)
+            Dim card As Card
+            Dim cardDAL As New CardsDAL(MainForm1.dataPaths.DatabasesPath, MainForm1.dbEngine)
             card = cardDAL.GetRecord(CritItem.TOCODE)
             If card IsNot Nothing Then
                 uxToDropDown.Text = card.CARDNAME

@@ -1,5 +1,6 @@
 Imports welteTix
 Imports welteTix.ccLink
+Imports TRACKACT = welteTix.TRACKACT
 Imports System.ComponentModel
 
 Imports Telerik.WinControls.UI.Data
@@ -59,7 +60,7 @@ Public Class TrackingEditForm
                 ' Runs a database query on every call that enables the list, which includes each
                 ' activity text change. Activities already tracked for this file are disabled to
                 ' prevent a second entry with the same code.
-                Dim valFound = New TrackActDAL(MainForm1.dataPaths.DatabasesPath, MainForm1.dbEngine).GetTrackAct(FileNumberDropDown.Text.Trim())
+                Dim valFound = New TrackActDAL(MainForm1.dataPaths.DatabasesPath, MainForm1.dbEngine).Get_Field_Values(MainForm1.dataPaths.DatabasesPath, FileNumberDropDown.Text.Trim())
                 For Each vactivity In valFound
                     For Each li In ActivitiesDropDown.Items
                         If vactivity.TACTCODE = li.Value Then

@@ -8,6 +8,7 @@ Imports System.Threading
 Imports Telerik.WinControls.UI
 Imports welteTix
 Imports welteTix.ccLink
+Imports tblCloudAccountInfo = welteTix.ccLink.tblCloudAccountInfo
 Imports welteTix.Models.Credentials
 Imports dalreZa
 Imports Microsoft.Azure.Storage

@@ -89,7 +89,7 @@ Public Class WorkFlowEdit
     ''' </summary>
     ''' <returns></returns>
     Public Function IgnoreTask(row As welviLix.WF.Task, ignore As Boolean) As String
-        Dim preturn As String = APIFunctions.CallBrariZaAPI(WebMethods.GET, "/Workflow/IgnoreTask?taskID=" + row.TaskID.ToString + "&ignore=" + ignore.ToString, "")
+        Dim preturn As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "/Workflow/IgnoreTask?taskID=" + row.TaskID.ToString + "&ignore=" + ignore.ToString, "")
 
         Dim retVal As welviLix.WF.Response
 
@@ -117,7 +117,7 @@ Public Class WorkFlowEdit
         ' An already started task is left alone. On success only the local start date is set to
         ' today.
         If row.startDate Is Nothing Then 'Not started, so start it.
-            Dim preturn As String = APIFunctions.CallBrariZaAPI(WebMethods.GET, "/Workflow/StartATask?TaskID=" + row.TaskID.ToString, "")
+            Dim preturn As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "/Workflow/StartATask?TaskID=" + row.TaskID.ToString, "")
 
             Dim retVal As welviLix.WF.Response
 
@@ -190,10 +190,10 @@ Public Class WorkFlowEdit
         ' no file number was typed. Other rows use their own TaskID and ccmasterid.
         If (Updaterow.OtherTaskID <> 0) Then
             Dim compRecord = New With {.ccMasterID = updateCCMasterID, .emailAddress = creds.userName, .ClientID = clientID, .taskID = Updaterow.OtherTaskID, .NeedByDate = uxNeedBy.Value, .updateNeedBy = notifyChange, .completionDate = uxCompletionDate.Value, .notes = notes, .OtherTask = True}
-            rval = JsonConvert.DeserializeObject(Of welviLix.WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.POST, "Workflow/CompleteATask", JsonConvert.SerializeObject(compRecord)))
+            rval = JsonConvert.DeserializeObject(Of welviLix.WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Workflow/CompleteATask", JsonConvert.SerializeObject(compRecord)))
         Else
             Dim compRecord = New With {.ccMasterID = Updaterow.ccmasterid, .emailAddress = creds.userName, .ClientID = clientID, .taskID = Updaterow.TaskID, .NeedByDate = uxNeedBy.Value, .updateNeedBy = notifyChange, .completionDate = uxCompletionDate.Value, .notes = notes, .OtherTask = False}
-            rval = JsonConvert.DeserializeObject(Of welviLix.WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.POST, "Workflow/CompleteATask", JsonConvert.SerializeObject(compRecord)))
+            rval = JsonConvert.DeserializeObject(Of welviLix.WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Workflow/CompleteATask", JsonConvert.SerializeObject(compRecord)))
         End If
 
         If rval.success Then

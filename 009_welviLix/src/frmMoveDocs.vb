@@ -11,7 +11,7 @@ Public Class frmMoveDocs
   Public clientNo As String = String.Empty
   Public docsInCloud As Boolean = False
   Public dataPaths As welteTix.DataPaths = Nothing
-  Public dbEngine As New welteTix.DbRoutines
+  Public dbEngine As New DbRoutines
   Public creds As New welteTix.Models.Credentials.LinkCredentials
 
   Private Sub uxSourceImportPath_PopupOpening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles uxSourceImportPath.PopupOpening
@@ -70,16 +70,16 @@ Public Class frmMoveDocs
           If Directory.Exists(dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\" & hardCopyFileFolderNo) Then
             ' File.Copy without overwrite throws when the target exists, so an earlier copy of the
             ' same name is deleted first.
-            If File.Exists(dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\" & hardCopyFileFolderNo & "\" & selectedDoc.name) Then
-              File.Delete(dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\" & hardCopyFileFolderNo & "\" & selectedDoc.name)
+            If IO.File.Exists(dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\" & hardCopyFileFolderNo & "\" & selectedDoc.name) Then
+              IO.File.Delete(dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\" & hardCopyFileFolderNo & "\" & selectedDoc.name)
             End If
             ' Copies and does not move: the source file stays in the import folder.
-            File.Copy(selectedDoc.fullName, dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\" & hardCopyFileFolderNo & "\" & selectedDoc.name)
+            IO.File.Copy(selectedDoc.fullName, dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\" & hardCopyFileFolderNo & "\" & selectedDoc.name)
             If docsInCloud Then
               UploadDocumentToCloud(ccMasterId, dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\" & hardCopyFileFolderNo & "\" & selectedDoc.name, dataPaths.DatabasesPath)
               ' The local archive copy is removed once the upload dialog has closed, including
               ' when the upload was skipped or failed.
-              File.Delete(dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\" & hardCopyFileFolderNo & "\" & selectedDoc.name)
+              IO.File.Delete(dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\" & hardCopyFileFolderNo & "\" & selectedDoc.name)
             End If
           End If
 

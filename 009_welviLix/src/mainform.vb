@@ -237,7 +237,7 @@ Partial Public Class MainForm1
         Using frm As New frmEscrowOffReport()
             frm.ClientID = _clientId
             frm.args = args
-            frm.reportType = welteTix.ReportType.EoReport
+            frm.reportType = welteTix.ReportType.ClosingOfficer
             frm.ShowDialog()
         End Using
     End Sub
@@ -246,7 +246,7 @@ Partial Public Class MainForm1
         Using frm As New frmEscrowOffReport()
             frm.ClientID = _clientId
             frm.args = args
-            frm.reportType = welteTix.ReportType.CustomerTracker
+            frm.reportType = welteTix.ReportType.Realtor
             frm.ShowDialog()
         End Using
     End Sub
