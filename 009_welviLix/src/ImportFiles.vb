@@ -267,7 +267,7 @@ Public Class ImportFiles
                                     End If
                                 Next
                             End If
-                            If String.IsNullOrEmpty(newCard.CARDCITY.Trim) Then
+                            If String.IsNullOrWhiteSpace(newCard.CARDCITY) Then
                                 newCard.CARDCITY = address(address.Length - 2).Trim
                             End If
 

@@ -242,7 +242,7 @@ Public Class UploadDownloadProgressForm
                 End Sub)
 
             Dim uopts As New UploadOptions
-            uopts.DestinationAccessCondition = AccessCondition.GenerateIfExistsCondition()
+            uopts.DestinationAccessCondition = AccessCondition.GenerateIfNotExistsCondition()
 
             Dim uploadTask As Task
             If Me.bytes Is Nothing Then

@@ -1,0 +1,117 @@
+Imports System.ComponentModel
+Imports System.Reflection
+Imports ClosedXML.Excel
+Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
+
+''' <summary>
+''' 009's jobs that run without the back end, on a temporary copy of the sample company
+''' (data/Company): the Excel imports of closing files and of address book cards (ImportFiles), and
+''' the file screen's notes (Model.FileNotes).
+''' </summary>
+<Collection("Forms")>
+Public Class DashboardTests
+    Implements IDisposable
+
+    Private ReadOnly company As String = Path.Combine(Path.GetTempPath(), "dash-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly dataPath As String = company & "\DATA\"
+    Private ReadOnly engine As New DbRoutines
+
+    Public Sub New()
+        Dim sample = Path.Combine(Path.GetDirectoryName(GetType(DashboardTests).Assembly.Location), "..", "data", "Company")
+        For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
+            Dim target = company & f.Substring(sample.Length)
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.Copy(f, target)
+        Next
+        Assert.True(engine.InitializeCodebase(dataPath))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        engine.FinishCodebase()
+        Directory.Delete(company, True)
+    End Sub
+
+    ' A workbook of one sheet: the header row, then the rows given.
+    Private Function Workbook(header As String(), ParamArray rows As String()()) As String
+        Dim file = Path.Combine(company, "import.xlsx")
+        Using wb As New XLWorkbook()
+            Dim ws = wb.Worksheets.Add("Sheet1")
+            For c = 0 To header.Length - 1
+                ws.Cell(1, c + 1).Value = header(c)
+            Next
+            For r = 0 To rows.Length - 1
+                For c = 0 To rows(r).Length - 1
+                    If rows(r)(c) <> "" Then ws.Cell(r + 2, c + 1).Value = rows(r)(c)
+                Next
+            Next
+            wb.SaveAs(file)
+        End Using
+        Return file
+    End Function
+
+    ' Runs the import as its Import button's worker does, on the file last picked in its dialog.
+    Private Function Import(type As welviLix.ImportFileType, file As String) As String
+        Using frm As New welviLix.ImportFiles()
+            frm.args(2) = dataPath
+            frm.dbEngine = engine
+            frm.formType = type
+            Dim dialog = CType(frm.GetType().GetProperty("OpenFileDialog1", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), OpenFileDialog)
+            dialog.FileName = file
+            Dim e As New DoWorkEventArgs(Nothing)
+            frm.GetType().GetMethod("_importThread_DoWork", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, {frm, e})
+            Return CStr(e.Result)
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ImportFilesCreatesEachNewFileWithItsSellerAndReportsBlankAndExistingNumbers()
+        Dim header = Enumerable.Range(0, 18).Select(Function(i) "C" & i).ToArray()
+        Dim row = {"IMP-1", "$250000.00", "", "4", "12", "Oak Glen", "Smith sale", "John", "A", "Smith", "1 Elm St", "Tampa", "FL", "33601", "", "8135551234", "js@example.com", "N"}
+        Dim blank = {"", "", "", "", "", "", "no number"}
+        Dim result = Import(welviLix.ImportFileType.Files, Workbook(header, row, blank))
+        Assert.Contains("File IMP-1 imported successfully.", result)
+        Assert.Contains("File Number is blank.Row- 2", result)
+
+        Dim closing = New welteTix.CcMasterDAL(dataPath, engine).GetRecord("IMP-1")
+        Assert.Equal("Smith sale", closing.TRACKNAME.Trim())
+        Assert.Equal("John A Smith", closing.BNAMES.Trim())
+        Assert.Equal(250000D, CDec(closing.SALESPRICE))
+        Dim seller = New welteTix.BsInfoDAL(dataPath, engine).GetRecord("IMP-1", "S", 1)
+        Assert.Equal("Tampa", seller.BSCITY.Trim())
+
+        Assert.Contains("File IMP-1 already exists. Cannot Import file.", Import(welviLix.ImportFileType.Files, Workbook(header, row)))
+    End Sub
+
+    <Fact>
+    Public Sub ImportAddressBookPutsCardsInTheCoaHoaGroupAndFormatsTenDigitPhones()
+        Dim header = {"Name", "Unused", "Contact", "Address", "Phone", "Fax", "Email"}
+        Dim result = Import(welviLix.ImportFileType.AddressBook, Workbook(header,
+            {"Palm HOA", "", "Mary Lee", "12 Main St, Springfield, 62701", "555-123 4567", "12345", "hoa@example.com"}))
+        Assert.Contains("Row 1 imported successfully.", result)
+
+        Dim cards As New CALMENO.DAL.DBF.CardsDAL(dataPath, engine)
+        Dim card = cards.GetRecord("PALM HOA")
+        Assert.Equal("Palm HOA", card.CARDNAME.Trim())
+        Assert.Equal("(555) 123-4567", card.CARDPHONE1.Trim())
+        Assert.Equal("12 Main St", card.CARDSTRET1.Trim())
+        Assert.Equal("Springfield", card.CARDCITY.Trim())
+        Dim group = New welteTix.CardGroupsDAL(dataPath, engine).GetRecord("COA-HOA")
+        Assert.Equal(CInt(group.crdGrpId), card.CARDGROUP)
+
+        Assert.Contains("Row- 1 Exists. Data updated", Import(welviLix.ImportFileType.AddressBook, Workbook(header,
+            {"Palm HOA", "", "Mary Lee", "12 Main St", "", "", ""})))
+    End Sub
+
+    <Fact>
+    Public Sub FileNotesAreKeptPerFileAndReadBackByType()
+        Dim notes As New welviLix.Model.FileNotes(dataPath, engine)
+        Assert.True(notes.AddRecord(New welviLix.Model.FILENOTE With {.NOTETYPE = "G", .NOTEDESC = "Survey", .TEXT = "Ordered survey"}, "N-1"))
+        Assert.True(notes.AddRecord(New welviLix.Model.FILENOTE With {.NOTETYPE = "E", .NOTEDESC = "Escrow", .TEXT = "Wire in"}, "N-1"))
+        notes.AddRecord(New welviLix.Model.FILENOTE With {.NOTETYPE = "G", .NOTEDESC = "Other", .TEXT = "Other file"}, "N-2")
+
+        Assert.Equal(2, notes.GetRecord("N-1").Count)
+        Dim general = notes.GetRecord("N-1", "G")
+        Assert.Equal("Ordered survey", Assert.Single(general).TEXT.Trim())
+    End Sub
+
+End Class
