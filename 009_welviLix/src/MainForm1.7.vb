@@ -37,6 +37,7 @@ Partial Public Class MainForm1
         Using frm As New frmDownloadDocs
             frm._ClientID = _clientId
             frm._ClientNo = Me._clientNo
+            frm._dataPaths = Me.dataPaths
             frm.creds = Me.creds
             frm.StartPosition = FormStartPosition.CenterParent
             frm.ShowDialog()

@@ -1,72 +1,80 @@
-Imports Newtonsoft.Json
 Imports welteTix.Models.Credentials
 
 ''' <summary>
-''' Downloads the cloud documents of the typed file numbers (separated by commas) into a folder,
-''' one subfolder per file: by default the company's ARCHIVE DOCUMENTS folder when the caller gives
-''' _dataPaths (011), else My Documents (009). Each document goes through RadForm1's progress
-''' window. Written from its callers (009's and 011's Download menus); it stood nowhere.
+''' Download All Documents, written from its callers (009's dashboard and 011's viewer; it stood
+''' nowhere). It lists the company's file numbers from CCMASTER under _dataPaths and, for the
+''' checked ones, downloads every document the back end keeps for the file into the file's
+''' ARCHIVE DOCUMENTS folder, each through RadForm1's progress form. The caller sets _ClientNo,
+''' _dataPaths and, when it knows it, _ClientID (0 asks the back end); creds left Nothing is the
+''' company's stored sign-in.
 ''' </summary>
 Public Class frmDownloadDocs
     Inherits Telerik.WinControls.UI.RadForm
 
-    Public _ClientID As Integer
-    Public _ClientNo As String
-    Public _dataPaths As DataPaths
-    Public creds As LinkCredentials
+    Public _ClientID As Integer = 0
+    Public _ClientNo As String = String.Empty
+    Public _dataPaths As DataPaths = Nothing
+    Public creds As LinkCredentials = Nothing
 
-    Private ReadOnly uxFileNumbers As New TextBox With {.Location = New Point(100, 12), .Width = 330}
-    Private ReadOnly uxFolder As New TextBox With {.Location = New Point(100, 42), .Width = 250}
-    Private ReadOnly uxBrowse As New Telerik.WinControls.UI.RadButton With {.Text = "Browse", .Location = New Point(356, 41), .Size = New Size(75, 24)}
-    Private ReadOnly uxDownload As New Telerik.WinControls.UI.RadButton With {.Text = "Download", .Location = New Point(275, 226), .Size = New Size(75, 24)}
-    Private ReadOnly uxClose As New Telerik.WinControls.UI.RadButton With {.Text = "Close", .Location = New Point(356, 226), .Size = New Size(75, 24), .DialogResult = DialogResult.Cancel}
-    Private ReadOnly uxLog As New ListBox With {.Location = New Point(12, 74), .Size = New Size(419, 144)}
+    Private ReadOnly uxFiles As New CheckedListBox With {.Dock = DockStyle.Fill, .CheckOnClick = True, .IntegralHeight = False}
+    Private ReadOnly uxStatus As New Label With {.Dock = DockStyle.Bottom, .Height = 24, .TextAlign = ContentAlignment.MiddleLeft}
+    Private WithEvents uxDownload As New Telerik.WinControls.UI.RadButton With {.Text = "Download", .Size = New Size(100, 24), .Location = New Point(196, 6)}
+    Private WithEvents uxClose As New Telerik.WinControls.UI.RadButton With {.Text = "Close", .Size = New Size(100, 24), .Location = New Point(302, 6)}
 
     Public Sub New()
-        Text = "Download Documents from the Cloud"
-        ClientSize = New Size(443, 262)
+        Dim buttons As New Panel With {.Dock = DockStyle.Bottom, .Height = 36}
+        buttons.Controls.AddRange(New Control() {uxDownload, uxClose})
+        Text = "Download All Documents"
+        ClientSize = New Size(410, 400)
         FormBorderStyle = FormBorderStyle.FixedDialog
         MaximizeBox = False
-        Controls.AddRange(New Control() {New Label With {.Text = "File numbers", .Location = New Point(12, 15), .AutoSize = True}, uxFileNumbers,
-                                         New Label With {.Text = "Save to", .Location = New Point(12, 45), .AutoSize = True}, uxFolder, uxBrowse, uxLog, uxDownload, uxClose})
-        CancelButton = uxClose
-        AddHandler Load, Sub() uxFolder.Text = If(_dataPaths IsNot Nothing, _dataPaths.DatabasesPath & "ARCHIVE DOCUMENTS\", Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\")
-        AddHandler uxBrowse.Click, AddressOf uxBrowse_Click
-        AddHandler uxDownload.Click, AddressOf uxDownload_Click
+        MinimizeBox = False
+        Controls.AddRange(New Control() {uxFiles, uxStatus, buttons})
     End Sub
 
-    Private Sub uxBrowse_Click(sender As Object, e As EventArgs)
-        Using dlg As New FolderBrowserDialog With {.SelectedPath = uxFolder.Text}
-            If dlg.ShowDialog() = DialogResult.OK Then uxFolder.Text = dlg.SelectedPath.TrimEnd("\"c) & "\"
-        End Using
+    Private Sub frmDownloadDocs_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        uxDownload.Enabled = False
+        If _dataPaths Is Nothing Then
+            uxStatus.Text = "No company folder."
+            Return
+        End If
+        Dim db As New DbRoutines
+        If db.InitializeCodebase(_dataPaths.DatabasesPath) Then
+            For Each file As ccLink.CCMASTER In New CcMasterDAL(_dataPaths.DatabasesPath, db).GetRecordPartial(String.Empty)
+                uxFiles.Items.Add(file.FILENO.Trim, True)
+            Next
+            db.FinishCodebase()
+        End If
+        uxStatus.Text = uxFiles.Items.Count & " files"
+        uxDownload.Enabled = uxFiles.Items.Count > 0
     End Sub
 
-    Private Sub uxDownload_Click(sender As Object, e As EventArgs)
-        If creds Is Nothing AndAlso _dataPaths IsNot Nothing Then creds = Classes.Credentials.GetLinkCredentials(_dataPaths.DatabasesPath)
-        For Each fileNo In uxFileNumbers.Text.Split(","c).Select(Function(f) f.Trim().ToUpper()).Where(Function(f) f <> String.Empty)
-            Try
-                Dim ccMasterId As Long
-                Using client As New ccLink.TelteNexClient
-                    ccMasterId = client.GetCCMasterIdByClientIdAndFileNo(_ClientID, fileNo)
-                End Using
-                Dim docs = JsonConvert.DeserializeObject(Of List(Of ccLink.tblDocument))(
-                    APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "documents/GetDocuments", JsonConvert.SerializeObject(New With {.ClientNo = _ClientNo, .FileNo = fileNo})))
-                If docs Is Nothing OrElse ccMasterId = 0 Then
-                    uxLog.Items.Add(fileNo & ": no documents in the cloud")
-                    Continue For
-                End If
-                Dim folder As String = uxFolder.Text & HelperFunctions.ValidFileName(fileNo) & "\"
-                IO.Directory.CreateDirectory(folder)
-                For Each doc In docs
-                    Using frm As New RadForm1 With {.creds = creds, .docId = doc.DocumentID, .archivePath = folder, .ccMasterId = ccMasterId, .clientId = _ClientID}
-                        frm.ShowDialog(Me)
-                    End Using
+    Private Sub uxDownload_Click(sender As Object, e As EventArgs) Handles uxDownload.Click
+        If creds Is Nothing Then creds = welteTix.Classes.Credentials.GetLinkCredentials(_dataPaths.DatabasesPath)
+        Dim count As Integer = 0
+        Try
+            Using link As New ccLink.TelteNexClient
+                If _ClientID = 0 Then _ClientID = link.GetClientIDByClientNo(_ClientNo)
+                For Each fileNo As String In uxFiles.CheckedItems
+                    Dim ccMasterId As Long = link.GetCCMasterIdByClientIdAndFileNo(_ClientID, fileNo)
+                    If ccMasterId = 0 Then Continue For
+                    Dim archivePath As String = _dataPaths.ArchivedDocumentsPath & HelperFunctions.ValidFileName(fileNo) & "\"
+                    If Not IO.Directory.Exists(archivePath) Then IO.Directory.CreateDirectory(archivePath)
+                    For Each doc In link.GetDocumentsByCCMasterID(ccMasterId, _ClientID, String.Empty)
+                        uxStatus.Text = fileNo & ": " & doc.DocumentName
+                        uxStatus.Refresh()
+                        HelperFunctions.DownloadDocumentFromCloud({_ClientNo, fileNo, _dataPaths.DatabasesPath}, _ClientID, ccMasterId, creds, doc.DocumentID, archivePath)
+                        count += 1
+                    Next
                 Next
-                uxLog.Items.Add(fileNo & ": " & docs.Count & " document(s) to " & folder)
-            Catch ex As Exception
-                uxLog.Items.Add(fileNo & ": " & ex.Message)
-            End Try
-        Next
+            End Using
+        Catch ex As Exception
+            MessageBox.Show(Me, ex.Message, "Download All Documents")
+        End Try
+        uxStatus.Text = count & " documents downloaded"
     End Sub
 
+    Private Sub uxClose_Click(sender As Object, e As EventArgs) Handles uxClose.Click
+        Close()
+    End Sub
 End Class
