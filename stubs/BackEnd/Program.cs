@@ -1,0 +1,119 @@
+// Plain stand-in for the product's back end, which can't be had: one HttpListener on the address in
+// BackEnd.exe.config (http://127.0.0.1:5080/) serving
+//   /TelteNex.svc  the TelteNex WCF service (SOAP 1.1, basicHttpBinding, contract ccLink.ITelteNex): Soap, TelteNex
+//   /api/          the BrariZaAPI web API (JSON): BrariZa
+//   /weblink/      the WebLink pages: a plain page saying there are none here
+// over a store folder given on the command line (Store). Usage: mono bin/BackEnd.exe <store folder> [address]
+// (the address, e.g. http://127.0.0.1:5181/, replaces the configured one).
+// Each request is logged on the console with what it was answered.
+using System;
+using System.Configuration;
+using System.IO;
+using System.Linq;
+using System.Net;
+using System.Text;
+using Newtonsoft.Json;
+using Newtonsoft.Json.Linq;
+
+namespace BackEnd
+{
+    public static class Program
+    {
+        public static int Main(string[] args)
+        {
+            if (args.Length < 1 || args.Length > 2)
+            {
+                Console.Error.WriteLine("usage: mono BackEnd.exe <store folder> [address]");
+                return 1;
+            }
+            TelteNex.Store = new Store(args[0]);
+            var address = args.Length > 1 ? args[1] : ConfigurationManager.AppSettings["Address"] ?? "http://127.0.0.1:5080/";
+            var listener = new HttpListener();
+            listener.Prefixes.Add(address);
+            listener.Start();
+            Console.WriteLine("back end stand-in on " + address + ", store " + TelteNex.Store.Root);
+            while (true)
+            {
+                var context = listener.GetContext();
+                try
+                {
+                    Serve(context);
+                }
+                catch (Exception ex)
+                {
+                    Console.Error.WriteLine(context.Request.Url + ": " + ex);
+                    try { Reply(context, 500, "text/plain", ex.Message); } catch (Exception) { }
+                }
+            }
+        }
+
+        private static void Serve(HttpListenerContext context)
+        {
+            var request = context.Request;
+            var path = request.Url.AbsolutePath;
+            string body;
+            using (var reader = new StreamReader(request.InputStream, Encoding.UTF8))
+                body = reader.ReadToEnd();
+
+            if (path.Equals("/TelteNex.svc", StringComparison.OrdinalIgnoreCase) && request.HttpMethod == "POST")
+            {
+                bool fault;
+                string op = null;
+                var answered = false;
+                var envelope = Soap.Handle(request.Headers["SOAPAction"], body, (o, a) =>
+                {
+                    op = o;
+                    var result = TelteNex.Answer(o, a);
+                    answered = result != null;
+                    return result;
+                }, out fault);
+                Console.WriteLine("SOAP " + op + (fault ? " fault" : answered ? "" : " (empty)"));
+                Reply(context, fault ? 500 : 200, "text/xml; charset=utf-8", envelope);
+            }
+            else if (path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase))
+            {
+                var route = Uri.UnescapeDataString(path.Substring(5));
+                var args = new Args();
+                foreach (var key in request.QueryString.AllKeys.Where(k => k != null)) args[key] = request.QueryString[key];
+                if (body.Trim().Length > 0)
+                {
+                    var json = Store.ParseAny(body) as JObject;
+                    if (json != null)
+                    {
+                        args["$body"] = json;
+                        foreach (var p in json.Properties())
+                            args[p.Name] = p.Value is JValue ? ((JValue)p.Value).Value : p.Value;
+                    }
+                }
+                var answer = BrariZa.Answer(route, args);
+                Console.WriteLine(request.HttpMethod + " /api/" + route + " -> " + Shorten(answer.ToString(Formatting.None)));
+                Reply(context, 200, "application/json; charset=utf-8", answer.ToString(Formatting.None));
+            }
+            else if (path.StartsWith("/weblink", StringComparison.OrdinalIgnoreCase))
+            {
+                Console.WriteLine("GET " + request.Url.PathAndQuery);
+                Reply(context, 200, "text/html; charset=utf-8", "<html><body><p>The WebLink pages are not part of the back end stand-in.</p></body></html>");
+            }
+            else
+            {
+                Console.WriteLine(request.HttpMethod + " " + path + " -> 404");
+                Reply(context, 404, "text/plain", "not found");
+            }
+        }
+
+        private static string Shorten(string text)
+        {
+            return text.Length <= 120 ? text : text.Substring(0, 117) + "...";
+        }
+
+        private static void Reply(HttpListenerContext context, int status, string contentType, string text)
+        {
+            var bytes = Encoding.UTF8.GetBytes(text);
+            context.Response.StatusCode = status;
+            context.Response.ContentType = contentType;
+            context.Response.ContentLength64 = bytes.Length;
+            context.Response.OutputStream.Write(bytes, 0, bytes.Length);
+            context.Response.Close();
+        }
+    }
+}
