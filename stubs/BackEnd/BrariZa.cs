@@ -5,7 +5,8 @@
 // templates, a file's extra contacts and shared notes, client and file settings) is filed in the store
 // and comes back when they read it; a document record deleted here is gone for the TelteNex side too.
 // The licence route always refuses. Every other route has no answer here: a yes/no question
-// (is..., does..., can..., has...) answers false, anything else null.
+// (is..., does..., can..., has..., show...) answers false, anything else null, sent as an empty body (Mono's
+// JavaScriptSerializer reads an empty body as Nothing, False or 0 but throws on the text "null").
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -20,12 +21,14 @@ namespace BackEnd
         /// <summary>The JSON answer of a route (path after /api/, any case, '\' or '/').</summary>
         public static JToken Answer(string route, Args a)
         {
-            route = route.Replace('\\', '/').Trim('/').ToLowerInvariant();
+            route = route.Replace('\\', '/').Trim('/');
             Func<Args, JToken> answer;
-            if (Routes.TryGetValue(route, out answer)) return answer(a);
+            if (Routes.TryGetValue(route.ToLowerInvariant(), out answer)) return answer(a);
+            // A question: the last segment is is/does/can/did/has/should/show and a capitalised word.
             var last = route.Substring(route.LastIndexOf('/') + 1);
-            var question = new[] { "is", "does", "do", "can", "did", "has", "have", "should", "show", "verify", "validate" };
-            return question.Any(q => last.StartsWith(q, StringComparison.Ordinal)) ? (JToken)false : JValue.CreateNull();
+            var question = new[] { "is", "does", "do", "can", "did", "has", "have", "should", "show" };
+            return question.Any(q => last.Length > q.Length && last.StartsWith(q, StringComparison.OrdinalIgnoreCase) && char.IsUpper(last[q.Length]))
+                ? (JToken)false : JValue.CreateNull();
         }
 
         // ---- users (put in the store by hand) ----

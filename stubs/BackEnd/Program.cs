@@ -1,7 +1,7 @@
 // Plain stand-in for the product's back end, which can't be had: one HttpListener on the address in
 // BackEnd.exe.config (http://127.0.0.1:5080/) serving
 //   /TelteNex.svc  the TelteNex WCF service (SOAP 1.1, basicHttpBinding, contract ccLink.ITelteNex): Soap, TelteNex
-//   /api/          the BrariZaAPI web API (JSON): BrariZa
+//   /api/          the BrariZaAPI web API (JSON; no answer is an empty body): BrariZa
 //   /weblink/      the WebLink pages: a plain page saying there are none here
 // over a store folder given on the command line (Store). Usage: mono bin/BackEnd.exe <store folder> [address]
 // (the address, e.g. http://127.0.0.1:5181/, replaces the configured one).
@@ -77,17 +77,19 @@ namespace BackEnd
                 foreach (var key in request.QueryString.AllKeys.Where(k => k != null)) args[key] = request.QueryString[key];
                 if (body.Trim().Length > 0)
                 {
-                    var json = Store.ParseAny(body) as JObject;
-                    if (json != null)
+                    JObject posted = null;
+                    try { posted = Store.ParseAny(body) as JObject; } catch (JsonException) { }
+                    if (posted != null)
                     {
-                        args["$body"] = json;
-                        foreach (var p in json.Properties())
+                        args["$body"] = posted;
+                        foreach (var p in posted.Properties())
                             args[p.Name] = p.Value is JValue ? ((JValue)p.Value).Value : p.Value;
                     }
                 }
                 var answer = BrariZa.Answer(route, args);
-                Console.WriteLine(request.HttpMethod + " /api/" + route + " -> " + Shorten(answer.ToString(Formatting.None)));
-                Reply(context, 200, "application/json; charset=utf-8", answer.ToString(Formatting.None));
+                var json = answer.Type == JTokenType.Null ? "" : answer.ToString(Formatting.None);
+                Console.WriteLine(request.HttpMethod + " /api/" + route + " -> " + (json == "" ? "(empty)" : Shorten(json)));
+                Reply(context, 200, "application/json; charset=utf-8", json);
             }
             else if (path.StartsWith("/weblink", StringComparison.OrdinalIgnoreCase))
             {
