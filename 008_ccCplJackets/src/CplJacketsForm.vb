@@ -1,5 +1,6 @@
 Imports System.ComponentModel
 Imports System.IO
+Imports File = System.IO.File
 Imports System.Text.RegularExpressions
 Imports welteTix
 Imports welteTix.Classes
@@ -68,7 +69,7 @@ Public Class CplJacketsForm
         ' match.
         If branchCurrent Is Nothing Then
             Dim branches As dalreZa.Branches = dalreZa.Branches.GetSettings
-            branchCurrent = branches.Branches.Item(0)
+            branchCurrent = branches.Branches(0)
         End If
         ' Path is concatenated directly, so it must end with a separator, e.g. "C:\Branch\" gives
         ' "C:\Branch\DATA\".
@@ -84,7 +85,7 @@ Public Class CplJacketsForm
         _foreColor = uxMessagesStatusPanel.ForeColor
         uxMessagesStatusPanel.Text = String.Empty
         uxUserNameLabel.Text = String.Empty
-        If welteTix.Classes.Credentials.AuthenticateLinkUser(creds).Result = Result.error Then
+        If welteTix.Classes.Credentials.AuthenticateLinkUser(creds).Result = Models.Credentials.Result.Failure Then
             uxMessagesStatusPanel.ForeColor = Color.Red
             uxFilesGridView.Enabled = False
             RadDropDownList1.Enabled = False
@@ -378,7 +379,7 @@ Public Class CplJacketsForm
     Private Sub uxCredentialsButton_Click(sender As Object, e As EventArgs) Handles uxCredentialsButton.Click
         welteTix.Classes.Credentials.ChangeCredentials(companyNo, dataPath)
         Dim uv As New Models.Credentials.UserValidationResponse
-        If welteTix.Classes.Credentials.AuthenticateLinkUser(creds).Result = Result.error Then
+        If welteTix.Classes.Credentials.AuthenticateLinkUser(creds).Result = Models.Credentials.Result.Failure Then
             uxMessagesStatusPanel.ForeColor = Color.Red
             uxFilesGridView.Enabled = False
             RadDropDownList1.Enabled = False

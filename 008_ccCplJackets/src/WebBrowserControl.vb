@@ -346,9 +346,9 @@ Public Class WebBrowserControl
             ccMasterDB.INTRATE = New Decimal(0)
             If ccm.INTRATE IsNot Nothing Then ccMasterDB.INTRATE = ccm.INTRATE
             ccMasterDB.LOANYEARS = New Decimal(0)
-            If ccm.LOANYEARS IsNot Nothing Then ccMasterDB.LOANYEARS = New Decimal(ccm.LOANYEARS)
+            If ccm.LOANYEARS IsNot Nothing Then ccMasterDB.LOANYEARS = New Decimal(ccm.LOANYEARS.Value)
             ccMasterDB.LOANMONTHS = New Decimal(0)
-            If ccm.LOANMONTHS IsNot Nothing Then ccMasterDB.LOANMONTHS = New Decimal(ccm.LOANMONTHS)
+            If ccm.LOANMONTHS IsNot Nothing Then ccMasterDB.LOANMONTHS = New Decimal(ccm.LOANMONTHS.Value)
             ccMasterDB.PIINITIAL = New Decimal(0)
             If ccm.PIINITIAL IsNot Nothing Then ccMasterDB.PIINITIAL = ccm.PIINITIAL
             ccMasterDB.PIADJMENT = New Decimal(0)
@@ -362,7 +362,7 @@ Public Class WebBrowserControl
             ccMasterDB.INTBEGDATE = String.Empty
             If ccm.INTBEGDATE IsNot Nothing Then ccMasterDB.INTBEGDATE = ccm.INTBEGDATE.Value.ToString("MM/dd/yyyy")
             ccMasterDB.PAYSCHEDUL = New Decimal(0)
-            If ccm.PAYSCHEDUL IsNot Nothing Then ccMasterDB.PAYSCHEDUL = New Decimal(ccm.PAYSCHEDUL)
+            If ccm.PAYSCHEDUL IsNot Nothing Then ccMasterDB.PAYSCHEDUL = New Decimal(ccm.PAYSCHEDUL.Value)
             ccMasterDB.PMTADJMENT = New Decimal(0)
             If ccm.PMTADJMENT IsNot Nothing Then ccMasterDB.PMTADJMENT = ccm.PMTADJMENT
             ccMasterDB.INTERTYPE = New Decimal(0)
@@ -617,7 +617,7 @@ Public Class WebBrowserControl
             ccBsInfoDB.BSFILENO = _fileNo
             ccBsInfoDB.BSFLAG = bs.BSFLAG
             ccBsInfoDB.BSORDER = New Decimal(0)
-            If bs.BSORDER IsNot Nothing Then ccBsInfoDB.BSORDER = New Decimal(bs.BSORDER)
+            If bs.BSORDER IsNot Nothing Then ccBsInfoDB.BSORDER = New Decimal(bs.BSORDER.Value)
             ccBsInfoDB.BSTYPE = bs.BSTYPE
             ccBsInfoDB.BSPREFIX = bs.BSPREFIX
             ccBsInfoDB.BSNAME = bs.BSNAME
@@ -687,7 +687,7 @@ Public Class WebBrowserControl
             ccParcelDB.COMPANYID = _clientNo
             ccParcelDB.FILENO = _fileNo
             ccParcelDB.PROPID = New Decimal(0)
-            If Parcel.PROPID IsNot Nothing Then ccParcelDB.PROPID = New Decimal(Parcel.PROPID)
+            If Parcel.PROPID IsNot Nothing Then ccParcelDB.PROPID = New Decimal(Parcel.PROPID.Value)
             ccParcelDB.TYPECODE = Parcel.TYPECODE
             Dim txt As String = String.Empty
             Dim iPos As Integer 'position of marker [#]
@@ -729,7 +729,7 @@ Public Class WebBrowserControl
             ccPropertyDB.COMPANYID = _clientNo
             ccPropertyDB.PFILENO = _fileNo
             ccPropertyDB.PROPIDENT = New Decimal(0)
-            If Prop.PROPIDENT IsNot Nothing Then ccPropertyDB.PROPIDENT = New Decimal(Prop.PROPIDENT)
+            If Prop.PROPIDENT IsNot Nothing Then ccPropertyDB.PROPIDENT = New Decimal(Prop.PROPIDENT.Value)
             ccPropertyDB.PROPSTREET = Prop.PROPSTREET
             ccPropertyDB.PROPCITY = Prop.PROPCITY
             ccPropertyDB.PROPSTATE = Prop.PROPSTATE
@@ -838,7 +838,7 @@ Public Class WebBrowserControl
             ccTiOwnersDB.SIGNED = Ti.SIGNED
             ccTiOwnersDB.INFO = Ti.INFO
             ccTiOwnersDB.REISSUEYRS = New Decimal(0)
-            If Ti.REISSUEYRS IsNot Nothing Then ccTiOwnersDB.REISSUEYRS = New Decimal(Ti.REISSUEYRS)
+            If Ti.REISSUEYRS IsNot Nothing Then ccTiOwnersDB.REISSUEYRS = New Decimal(Ti.REISSUEYRS.Value)
             ccTiOwnersDB.OWN2COVER = New Decimal(0)
             If Ti.OWN2COVER IsNot Nothing Then ccTiOwnersDB.OWN2COVER = Ti.OWN2COVER
             ccTiOwnersDB.HOMECOVER = New Decimal(0)
@@ -866,7 +866,7 @@ Public Class WebBrowserControl
             End If
 
             ccTiOwnersDB.CALCTECODE = New Decimal(0)
-            If Ti.CALCTECODE IsNot Nothing Then ccTiOwnersDB.CALCTECODE = New Decimal(Ti.CALCTECODE)
+            If Ti.CALCTECODE IsNot Nothing Then ccTiOwnersDB.CALCTECODE = New Decimal(Ti.CALCTECODE.Value)
             ccTiOwnersDB.BATCHID = Ti.BATCHID
             ccTiOwnersDB.AGENTCODE = Ti.AGENTCODE
             ccTiOwnersDB.PREVUWAREA = Ti.PREVUWAREA
@@ -878,7 +878,7 @@ Public Class WebBrowserControl
             ccTiOwnersDB.RECDATE2 = String.Empty
             If Ti.RECDATE2 IsNot Nothing Then ccTiOwnersDB.RECDATE2 = Ti.RECDATE2.Value.ToString("MM/dd/yyyy")
             ccTiOwnersDB.RECTIME2 = New Decimal(-1)
-            If Ti.RECTIME2 IsNot Nothing Then ccTiOwnersDB.RECTIME2 = New Decimal(Ti.RECTIME2)
+            If Ti.RECTIME2 IsNot Nothing Then ccTiOwnersDB.RECTIME2 = New Decimal(Ti.RECTIME2.Value)
             ccTiOwnersDB.BOOKNO2 = Ti.BOOKNO2
             ccTiOwnersDB.PAGENO2 = Ti.PAGENO2
             ccTiOwnersDB.INSTRNAME3 = Ti.INSTRNAME3
@@ -889,7 +889,7 @@ Public Class WebBrowserControl
             ccTiOwnersDB.RECDATE3 = String.Empty
             If Ti.RECDATE3 IsNot Nothing Then ccTiOwnersDB.RECDATE3 = Ti.RECDATE3.Value.ToString("MM/dd/yyyy")
             ccTiOwnersDB.RECTIME3 = New Decimal(-1)
-            If Ti.RECTIME3 IsNot Nothing Then ccTiOwnersDB.RECTIME3 = New Decimal(Ti.RECTIME3)
+            If Ti.RECTIME3 IsNot Nothing Then ccTiOwnersDB.RECTIME3 = New Decimal(Ti.RECTIME3.Value)
             ccTiOwnersDB.BOOKNO3 = Ti.BOOKNO3
             ccTiOwnersDB.PAGENO3 = Ti.PAGENO3
 
@@ -936,23 +936,23 @@ Public Class WebBrowserControl
             ccTiLendersDB.RECDATE = String.Empty
             If Ti.RECDATE IsNot Nothing Then ccTiLendersDB.RECDATE = Ti.RECDATE.Value.ToString("MM/dd/yyyy")
             ccTiLendersDB.RECTIME = New Decimal(-1)
-            If Ti.RECTIME IsNot Nothing Then ccTiLendersDB.RECTIME = New Decimal(Ti.RECTIME)
+            If Ti.RECTIME IsNot Nothing Then ccTiLendersDB.RECTIME = New Decimal(Ti.RECTIME.Value)
             ccTiLendersDB.BOOKNO = Ti.BOOKNO
             ccTiLendersDB.PAGENO = Ti.PAGENO
             ccTiLendersDB.SIGNED = Ti.SIGNED
             ccTiLendersDB.INFO = Ti.INFO
             ccTiLendersDB.REISSUEYRS = New Decimal(0)
-            If Ti.REISSUEYRS IsNot Nothing Then ccTiLendersDB.REISSUEYRS = New Decimal(Ti.REISSUEYRS)
+            If Ti.REISSUEYRS IsNot Nothing Then ccTiLendersDB.REISSUEYRS = New Decimal(Ti.REISSUEYRS.Value)
             ccTiLendersDB.REISSUEAMT = New Decimal(0)
             If Ti.REISSUEAMT IsNot Nothing Then ccTiLendersDB.REISSUEAMT = Ti.REISSUEAMT
             ccTiLendersDB.SUBSTYRS = New Decimal(0)
-            If Ti.SUBSTYRS IsNot Nothing Then ccTiLendersDB.SUBSTYRS = New Decimal(Ti.SUBSTYRS)
+            If Ti.SUBSTYRS IsNot Nothing Then ccTiLendersDB.SUBSTYRS = New Decimal(Ti.SUBSTYRS.Value)
             ccTiLendersDB.SUBSTAMT = New Decimal(0)
             If Ti.SUBSTAMT IsNot Nothing Then ccTiLendersDB.SUBSTAMT = Ti.SUBSTAMT
             ccTiLendersDB.EXTENINC = New Decimal(0)
             If Ti.EXTENINC IsNot Nothing Then ccTiLendersDB.EXTENINC = Ti.EXTENINC
             ccTiLendersDB.EXTENDIS = New Decimal(0)
-            If Ti.EXTENDIS IsNot Nothing Then ccTiLendersDB.EXTENDIS = New Decimal(Ti.EXTENDIS)
+            If Ti.EXTENDIS IsNot Nothing Then ccTiLendersDB.EXTENDIS = New Decimal(Ti.EXTENDIS.Value)
             ccTiLendersDB.MTGSECOND = Ti.MTGSECOND
             ccTiLendersDB.LEASEAMT = New Decimal(0)
             If Ti.LEASEAMT IsNot Nothing Then ccTiLendersDB.LEASEAMT = Ti.LEASEAMT
@@ -966,7 +966,7 @@ Public Class WebBrowserControl
             ccTiLendersDB.RSKPREMIUM = New Decimal(0)
             If Ti.RSKPREMIUM IsNot Nothing Then ccTiLendersDB.RSKPREMIUM = Ti.RSKPREMIUM
             ccTiLendersDB.CALCTECODE = New Decimal(0)
-            If Ti.CALCTECODE IsNot Nothing Then ccTiLendersDB.CALCTECODE = New Decimal(Ti.CALCTECODE)
+            If Ti.CALCTECODE IsNot Nothing Then ccTiLendersDB.CALCTECODE = New Decimal(Ti.CALCTECODE.Value)
             ccTiLendersDB.BATCHID = Ti.BATCHID
             ccTiLendersDB.AGENTCODE = Ti.AGENTCODE
             ccTiLendersDB.PREVUWAREA = Ti.PREVUWAREA
@@ -978,7 +978,7 @@ Public Class WebBrowserControl
             ccTiLendersDB.RECDATE2 = String.Empty
             If Ti.RECDATE2 IsNot Nothing Then ccTiLendersDB.RECDATE2 = Ti.RECDATE2.Value.ToString("MM/dd/yyyy")
             ccTiLendersDB.RECTIME2 = New Decimal(-1)
-            If Ti.RECTIME2 IsNot Nothing Then ccTiLendersDB.RECTIME2 = New Decimal(Ti.RECTIME2)
+            If Ti.RECTIME2 IsNot Nothing Then ccTiLendersDB.RECTIME2 = New Decimal(Ti.RECTIME2.Value)
             ccTiLendersDB.BOOKNO2 = Ti.BOOKNO2
             ccTiLendersDB.PAGENO2 = Ti.PAGENO2
             ccTiLendersDB.INSTRNAME3 = Ti.INSTRNAME3
@@ -989,7 +989,7 @@ Public Class WebBrowserControl
             ccTiLendersDB.RECDATE3 = String.Empty
             If Ti.RECDATE3 IsNot Nothing Then ccTiLendersDB.RECDATE3 = Ti.RECDATE3.Value.ToString("MM/dd/yyyy")
             ccTiLendersDB.RECTIME3 = New Decimal(-1)
-            If Ti.RECTIME3 IsNot Nothing Then ccTiLendersDB.RECTIME3 = New Decimal(Ti.RECTIME3)
+            If Ti.RECTIME3 IsNot Nothing Then ccTiLendersDB.RECTIME3 = New Decimal(Ti.RECTIME3.Value)
             ccTiLendersDB.BOOKNO3 = Ti.BOOKNO3
             ccTiLendersDB.PAGENO3 = Ti.PAGENO3
 
@@ -1012,7 +1012,7 @@ Public Class WebBrowserControl
             ccBsCorpDB.CORPFILENO = Bs.CORPFILENO
             ccBsCorpDB.CORPFLAG = Bs.CORPFLAG
             ccBsCorpDB.CORPORDER = New Decimal(0)
-            If Bs.CORPORDER IsNot Nothing Then ccBsCorpDB.CORPORDER = New Decimal(Bs.CORPORDER)
+            If Bs.CORPORDER IsNot Nothing Then ccBsCorpDB.CORPORDER = New Decimal(Bs.CORPORDER.Value)
             ccBsCorpDB.CORPNAME = Bs.CORPNAME
             ccBsCorpDB.CORPSIGN1 = Bs.CORPSIGN1
             ccBsCorpDB.CORPSIGN2 = Bs.CORPSIGN2

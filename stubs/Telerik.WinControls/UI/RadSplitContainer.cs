@@ -1,7 +1,8 @@
 // Stands in for Telerik UI for WinForms: RadSplitContainer lays its SplitPanels side by side
 // (Orientation Vertical) or one above the other (Horizontal), with a splitter between each pair that
 // the mouse can drag. A panel of SizeMode Absolute keeps its AbsoluteSize; the others share what is
-// left: an equal part, moved by AutoSizeScale (a fraction) and SplitterCorrection (pixels).
+// left: an equal part, moved by AutoSizeScale (a fraction of it). SplitterCorrection is the Designer's
+// record in pixels of the same move, already held in the scale, so it is not added again.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -70,7 +71,7 @@ namespace Telerik.WinControls.UI
                 else
                 {
                     var scale = Across ? p.SizeInfo.AutoSizeScale.Width : p.SizeInfo.AutoSizeScale.Height;
-                    len = (int)(free * (1.0 / fill.Count + scale)) + Length(p.SizeInfo.SplitterCorrection);
+                    len = (int)(free * (1.0 / fill.Count + scale));
                 }
                 len = Math.Max(0, len);
                 p.Bounds = Across ? new Rectangle(pos, 0, len, ClientSize.Height) : new Rectangle(0, pos, ClientSize.Width, len);
@@ -108,18 +109,21 @@ namespace Telerik.WinControls.UI
             if (dragIndex < 0) return;
             int delta = (Across ? e.X : e.Y) - dragStart;
             var shown = Shown;
-            Move(shown[dragIndex], delta);
-            Move(shown[dragIndex + 1], -delta);
+            int free = Length(ClientSize) - splitterWidth * (shown.Count - 1)
+                - shown.Where(p => p.SizeInfo.SizeMode == SplitPanelSizeMode.Absolute).Sum(p => Length(p.SizeInfo.AbsoluteSize));
+            Move(shown[dragIndex], delta, free);
+            Move(shown[dragIndex + 1], -delta, free);
             dragIndex = -1;
             PerformLayout();
             SplitterMoved?.Invoke(this, new SplitterEventArgs(e.X, e.Y, e.X, e.Y));
         }
 
-        private void Move(SplitPanel p, int delta)
+        private void Move(SplitPanel p, int delta, int free)
         {
             var d = Across ? new Size(delta, 0) : new Size(0, delta);
+            float f = (float)delta / Math.Max(1, free);
             if (p.SizeInfo.SizeMode == SplitPanelSizeMode.Absolute) p.SizeInfo.AbsoluteSize += d;
-            else p.SizeInfo.SplitterCorrection += d;
+            else p.SizeInfo.AutoSizeScale += Across ? new SizeF(f, 0) : new SizeF(0, f);
         }
     }
 
