@@ -12,6 +12,11 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThrough()>
         Protected Overrides Sub OnCreateMainForm()
+            ' Under Mono, WCF clients first made on several threads at once can fail while Mono reads
+            ' their configuration (a NullReferenceException in its ConfigUtil). A file's page makes three
+            ' at once (WebBrowserControl), so one is made here first; it opens no connection.
+            Using warmUp As New Global.welteTix.WCFAtoms.WCFAtomsClient("BasicHttpBinding_IWCFAtoms")
+            End Using
             Me.MainForm = Global.ccCplJackets.CplJacketsForm
         End Sub
     End Class
