@@ -50,6 +50,8 @@ Public Module CodeBase
         Public Data As Data4, Handle As Integer, Name, ExprText, FilterText As String
         Public Expr, Filter As Func(Of Ctx, Object)
         Public Unique, Descending, Numeric As Boolean, KeyLen As Integer
+        ''' <summary>A unique tag marked 25 (r4uniqueContinue): a duplicate key is kept out of the tag, the record is written.</summary>
+        Public KeepsDuplicates As Boolean
         Public Entries As List(Of Entry), Stamp As String
     End Class
 
@@ -343,10 +345,12 @@ Public Module CodeBase
             For Each line In File.ReadAllLines(cdx, Latin1)
                 Dim parts = line.Split(ControlChars.Tab)
                 If parts.Length < 5 OrElse line.StartsWith("*") Then Continue For
-                If AddTag(d, parts(0), parts(1), parts(2), parts(3) <> "0", parts(4) <> "0") Is Nothing Then
+                Dim tag = AddTag(d, parts(0), parts(1), parts(2), parts(3) <> "0", parts(4) <> "0")
+                If tag Is Nothing Then
                     d4close(d.Handle)
                     Return SetError(c, e4expr)
                 End If
+                tag.KeepsDuplicates = parts(3) = "25"
             Next
         End If
         Return d.Handle
@@ -416,7 +420,7 @@ Public Module CodeBase
         Dim cdx = Sibling(p, ".CDX")
         If tags IsNot Nothing AndAlso tags.Length > 0 Then
             File.WriteAllLines(cdx, {"* CodeBase stand-in tags: name, expression, FOR filter, unique, descending"}.Concat(tags.Select(Function(t) String.Join(ControlChars.Tab,
-                t.name, t.expression, If(t.filter_Renamed, String.Empty), If(t.unique <> 0, "1", "0"), If(t.descending <> 0, "1", "0")))), Latin1)
+                t.name, t.expression, If(t.filter_Renamed, String.Empty), If(t.unique = 25, "25", If(t.unique <> 0, "1", "0")), If(t.descending <> 0, "1", "0")))), Latin1)
         ElseIf File.Exists(cdx) Then
             File.Delete(cdx)
         End If
@@ -663,7 +667,7 @@ Public Module CodeBase
             If RecordLocks.TryGetValue(d.Key & "|" & rec, owner) AndAlso owner IsNot d Then Return r4locked
         End SyncLock
         Dim ctx As New Ctx With {.Data = d, .Buf = d.Buf}
-        For Each t In d.Tags.Where(Function(x) x.Unique)
+        For Each t In d.Tags.Where(Function(x) x.Unique AndAlso Not x.KeepsDuplicates)
             If t.Filter IsNot Nothing AndAlso Not CBool(t.Filter(ctx)) Then Continue For
             Dim k = KeyOf(t.Expr(ctx))
             k.Rec = rec
