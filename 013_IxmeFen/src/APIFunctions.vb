@@ -1,3 +1,4 @@
+Imports welteTix.Models.Credentials
 Imports dalreZa.CompanyOptions
 Imports System.Web.Script.Serialization
 Imports Newtonsoft.Json
@@ -12,7 +13,7 @@ Public Class APIFunctions
     Public Shared Function GetStoredCredentials(ByVal clientId As Integer, ByVal creds As LinkCredentials, ByVal partner As String) As StoredCredentialResponse
         Dim jsSerializer As JavaScriptSerializer = New JavaScriptSerializer()
         Dim responseCredentials As StoredCredentialResponse = New StoredCredentialResponse
-        responseCredentials.Credential = New tblCollaborationUserCredential()
+        responseCredentials.Credential = New ccLink.tblCollaborationUserCredential()
         responseCredentials.Result = 1
 
         ' PropLogix is sent as ProLienSearch. SaveStoredCredentials applies the same mapping, so
@@ -28,7 +29,7 @@ Public Class APIFunctions
 
         ' Ensure Credential isn't null
         If responseCredentials.Credential Is Nothing Then
-            responseCredentials.Credential = New tblCollaborationUserCredential()
+            responseCredentials.Credential = New ccLink.tblCollaborationUserCredential()
         End If
 
         Return responseCredentials

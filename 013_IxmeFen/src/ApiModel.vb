@@ -133,7 +133,9 @@ Public Class ItemArray
 
 End Class
 
+#If LINKCREDENTIALS_REPEAT Then ' a repeat of welteTix.Models.Credentials.LinkCredentials (010), which is built
 Public Class LinkCredentials
     Public Property userName As String
     Public Property userPassword As String
 End Class
+#End If

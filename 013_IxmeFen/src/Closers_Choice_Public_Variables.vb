@@ -11,7 +11,7 @@ Module Closers_Choice_Public_Variables
     Public branchesAll As dalreZa.Branches = Nothing
     Public ccBranch As dalreZa.Branches.Branch = Nothing
     Public mybranch As Branch = Nothing
-    Public launcherAll As Launcher = Nothing
+    Public launcherAll As dalreZa.Launcher = Nothing
     Public ccLauncher As LauncherAppName = Nothing
     Public bMenuFromClick As Boolean
     Public iDisclosureLineNo As Short

@@ -1,3 +1,4 @@
+Imports welteTix.Models.Credentials
 Imports dalreZa
 Public Class CredsHelper
     ''' <summary>

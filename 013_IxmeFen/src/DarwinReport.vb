@@ -27,7 +27,7 @@ Public Class DarwinReport
     Private Sub _InitialLoadThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _InitialLoadThread.DoWork
         Try
             If reportType = reportType.Personnel Then
-                e.Result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DarwinReportResponse)(Helper.SendBrariZaWebRequest(WebMethods.GET, $"client/Darwin/getPersonReport?ClientID={ClientID}", ""))
+                e.Result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DarwinReportResponse)(Helper.SendBrariZaWebRequest(WebMethods.GETMethod, $"client/Darwin/getPersonReport?ClientID={ClientID}", ""))
             Else
 
             End If
@@ -161,7 +161,7 @@ Public Class DarwinReport
     Private WithEvents _PropertyThread As New System.ComponentModel.BackgroundWorker
     Private Sub _PropertyThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _PropertyThread.DoWork
         Try
-            Dim report As DarwinReportResponse = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DarwinReportResponse)(Helper.SendBrariZaWebRequest(WebMethods.GET, $"client/Darwin/getPropertyReport?ClientID={ClientID}&propertystreet={txtPropertySearch.Text}", ""))
+            Dim report As DarwinReportResponse = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DarwinReportResponse)(Helper.SendBrariZaWebRequest(WebMethods.GETMethod, $"client/Darwin/getPropertyReport?ClientID={ClientID}&propertystreet={txtPropertySearch.Text}", ""))
             e.Result = report
         Catch ex As Exception
             MsgBox("Error getting report from Darwin: " & ex.Message, vbCritical, "Property Report")
@@ -205,7 +205,7 @@ Public Class DarwinReport
         Dim selPropReport As PropReport = e.Row.DataBoundItem
 
         'get the full property details 
-        Dim results As DarwinReportResponse = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DarwinReportResponse)(Helper.SendBrariZaWebRequest(WebMethods.GET, $"client/Darwin/getPropertyByID?ClientID={ClientID}&PropertyID={selPropReport.propertyId}", ""))
+        Dim results As DarwinReportResponse = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DarwinReportResponse)(Helper.SendBrariZaWebRequest(WebMethods.GETMethod, $"client/Darwin/getPropertyByID?ClientID={ClientID}&PropertyID={selPropReport.propertyId}", ""))
         If results.success = True Then
             selProperty = Newtonsoft.Json.JsonConvert.DeserializeObject(Of PropertyReport)(results.report)
         Else

@@ -1,4 +1,7 @@
-Imports welteTix.ccLink
+Imports tblClient = welteTix.ccLink.tblClient
+Imports CARD = CALMENO.DAL.EDMX.CARD
+Imports TILENDER = CALMENO.DAL.EDMX.TILENDER
+Imports TIOWNER = CALMENO.DAL.EDMX.TIOWNER
 Imports CALMENO.BLL
 Imports CALMENO.DAL.EDMX
 Imports CALMENO.DAL.EDMX.Models
@@ -29,9 +32,9 @@ Public Class FileInfo
     Private _entTIOwners As TIOWNER
     Private _entDisclosure As DISCLOSURE
     Private _setlChrgs As List(Of SetlChrgs)
-    Private _entUWCode As UWCodes
+    Private _entUWCode As CALMENO.DAL.EDMX.Models.UWCodes
     Private _response As CALMENO.COM.Model.PostCloseResponse
-    Private _premCalc As PremCalc
+    Private _premCalc As PremCalcRates
     Private _premCalcData As CALMENO.DAL.EDMX.Models.PremCalculatorData
     Private _remitCalc As RemittanceCalc
     Private _entCards As CARD
@@ -55,7 +58,7 @@ Public Class FileInfo
         BSINFO = New List(Of BSINFO)()
         UWRemittanceRates = New UWRemittance()
         premCalcData = New CALMENO.DAL.EDMX.Models.PremCalculatorData()
-        premCalc = New PremCalc()
+        premCalc = New PremCalcRates()
     End Sub
 
     Public Shared ReadOnly Property Instance() As FileInfo
@@ -211,11 +214,11 @@ Public Class FileInfo
         End Set
     End Property
 
-    Public Property entUWCode As UWCodes
+    Public Property entUWCode As CALMENO.DAL.EDMX.Models.UWCodes
         Get
             Return _entUWCode
         End Get
-        Set(ByVal value As UWCodes)
+        Set(ByVal value As CALMENO.DAL.EDMX.Models.UWCodes)
             _entUWCode = value
         End Set
     End Property
@@ -229,11 +232,11 @@ Public Class FileInfo
         End Set
     End Property
 
-    Public Property premCalc As PremCalc
+    Public Property premCalc As PremCalcRates
         Get
             Return _premCalc
         End Get
-        Set(value As PremCalc)
+        Set(value As PremCalcRates)
             _premCalc = value
         End Set
     End Property

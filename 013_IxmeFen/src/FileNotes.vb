@@ -77,7 +77,7 @@ Public Class FileNotes
         'look for "User Flags"
         i = CShort(InStr(1, sName, "["))
         If i <> 0 Then
-            j = CShort(InStr(CDbl(i), sName, "]"))
+            j = CShort(InStr(i, sName, "]"))
             If j <> 0 Then
                 sFlagReturn = Mid(sName, i + 1, CShort(j - i) - 1)
             End If
@@ -92,7 +92,7 @@ Public Class FileNotes
             Exit Sub
         End If
 
-        j = CShort(InStr(CDbl(i), sName, ")"))
+        j = CShort(InStr(i, sName, ")"))
         If j = 0 Then
             sDateReturn = sTempDate
             sUserReturn = String.Empty

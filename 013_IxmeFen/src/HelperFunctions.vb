@@ -1,4 +1,5 @@
 Imports System.IO
+Imports welteTix.Models.Credentials
 
 
 Public Class HelperFunctions

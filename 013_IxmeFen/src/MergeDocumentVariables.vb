@@ -4,6 +4,7 @@ Imports System.Linq
 Imports CALMENO.DAL.EDMX
 Imports TXTextControl
 Imports CALMENO.DAL.EDMX.Models
+Imports CARD = CALMENO.DAL.EDMX.CARD
 
 
 Partial Public Class MergeDocumentVariables
@@ -180,7 +181,7 @@ Partial Public Class MergeDocumentVariables
 
             Else
 
-                Dim uservar As USERVAR
+                Dim uservar As USER_VARIABLES
                 uservar = New User_VariablesBLL(dataPath.VariablesPath, dbEngine).GetRecordByUserVarNB(variable)
 
                 If uservar IsNot Nothing Then
@@ -634,7 +635,7 @@ Partial Public Class MergeDocumentVariables
                                 Case "W"
                                     BuyerSeller1.BSPREFIX = "Ms."
                             End Select
-                            BuyerSeller1.BSLASTNAME = LastNameOnly(BuyerSeller1.BSLASTNAME)
+                            BuyerSeller1.BSLASTNAME = IxmeFen.BuyerSeller.LastNameOnly(BuyerSeller1.BSLASTNAME)
                             itemsList.Add(New ItemArray(BuyerSeller1.BSPREFIX, BuyerSeller1.BSLASTNAME))
 
                         End If
@@ -1458,7 +1459,7 @@ Partial Public Class MergeDocumentVariables
         frmINB.sPrompt = Prompt
         frmINB.sFormCaption = caption
         frmINB.sDefault = sDefault
-        frmINB.StartPosition = Windows.Forms.FormStartPosition.CenterParent
+        frmINB.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         frmINB.ShowDialog()
         bCancel = frmINB.bCancel
 

@@ -1,3 +1,4 @@
+Imports welteTix.Models.Credentials
 Imports dalreZa
 Imports CALMENO.DAL.EDMX
 
@@ -81,7 +82,7 @@ Public Class SetCredentials
                 ' A new object replaces the one passed in, holding only the user name, password
                 ' and APIKey, so the caller must read credsCollab after the dialog.
                 credsCollab = New StoredCredentialResponse
-                credsCollab.Credential = New tblCollaborationUserCredential
+                credsCollab.Credential = New ccLink.tblCollaborationUserCredential
                 credsCollab.Credential.CollabUserName = uxUserNameTextBox.Text.Trim
                 credsCollab.Credential.CollabPassword = uxPasswordTextBox.Text.Trim
                 ' Partners not listed below save an empty APIKey.

@@ -397,8 +397,8 @@ Public Class SpeedText
     ''' </summary>
     Private Function DrawText(
     ByVal text As String,
-    ByVal font As String) As Image
-        Dim img As Image = New Bitmap(1, 1)
+    ByVal font As String) As System.Drawing.Image
+        Dim img As System.Drawing.Image = New Bitmap(1, 1)
         Dim drawing As Graphics = Graphics.FromImage(img)
         Dim myFont As Font = New Font(font, 11)
         Dim width As Integer = 400

@@ -1,6 +1,7 @@
 Imports System.Text.RegularExpressions
 Imports CC.Data.Model
 Imports CALMENO.DAL.EDMX
+Imports MessageTemplateType = CALMENO.COM.Model.MessageTemplateType
 
 ''' <summary>
 ''' Lists, edits and reorders message templates of one type for ClientID. The caller sets ClientID,

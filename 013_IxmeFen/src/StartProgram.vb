@@ -6,6 +6,8 @@ Imports CALMENO.COM.Model
 Imports CALMENO.DAL.EDMX
 Imports welteTix.ccLink
 Imports System.Windows.Forms
+Imports TILENDER = CALMENO.DAL.EDMX.TILENDER
+Imports TIOWNER = CALMENO.DAL.EDMX.TIOWNER
 
 ''' <summary>
 ''' The ComClass attribute builds the COM class, its interface and its events interface from these

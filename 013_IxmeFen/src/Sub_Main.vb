@@ -74,7 +74,7 @@ Module Sub_Main
                         Dim City = ""
                         Dim State = ""
                         Dim Zip = ""
-                        DecodeCityStateZIP(City, State, Zip, .CompanyCityStateZip)
+                        StateNamesRoutines.DecodeCityStateZIP(City, State, Zip, .CompanyCityStateZip)
                         companySerial = SerialNumber
                     End With
                 End If

@@ -1,3 +1,4 @@
+Imports BLL = CALMENO.BLL
 ''' <summary>
 ''' Holds one closing file's 1099-S data in ten99, reads and writes it as a line-per-field .IRS text
 ''' file, and offers to refresh seller fields from the current seller records.

@@ -1,4 +1,5 @@
 Imports System.Runtime.Serialization
+Imports welteTix
 
 ''' <summary>
 ''' Serialized names come from each DataMember Name, so renaming a property keeps the wire format.

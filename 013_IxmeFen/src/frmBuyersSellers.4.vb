@@ -572,7 +572,7 @@ Partial Friend Class frmBuyersSellers
             ccamended = String_Routines.StringStrippedTrailing(sBNotes.Trim, vbCrLf).Trim
             'UpdateNotes repository
             Dim noteBLL As New FileNoteBLL(dataPath.DatabasesPath, dbEngine)
-            Dim newFileNote As New FileNotes()
+            Dim newFileNote As New CALMENO.DAL.EDMX.Models.FileNotes()
 
             ' Both notes are added on every commit, even when empty, under the fixed types BPHN
             ' and SPHN.
@@ -586,7 +586,7 @@ Partial Friend Class frmBuyersSellers
             ' Unlike the buyer note, this result is not trimmed again after the trailing breaks
             ' are removed.
             ccamended = String_Routines.StringStrippedTrailing(Trim(sSNotes), vbCrLf)
-            Dim SfileNote As New FileNotes()
+            Dim SfileNote As New CALMENO.DAL.EDMX.Models.FileNotes()
 
             SfileNote.NOTETYPE = "SPHN"
             SfileNote.KEY = String.Empty

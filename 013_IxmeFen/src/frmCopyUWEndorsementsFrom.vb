@@ -81,7 +81,7 @@ Friend Class frmCopyUWEndorsementsFrom
 
     Private Sub cmdOk_Click(eventSender As System.Object, eventArgs As System.EventArgs) Handles cmdOk.Click
         Dim sMessage As String
-        Dim copyFromList As List(Of EndorsementJunction)
+        Dim copyFromList As List(Of Endorsement)
 
         Dim uwJunctionBLL = New EndorsementBLL(dataPath.UnderwriterPath, dbEngine)
 

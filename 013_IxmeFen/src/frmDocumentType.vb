@@ -1,4 +1,5 @@
 Imports Newtonsoft.Json
+Imports IxmeFen.Helper
 
 Public Class frmDocumentType
 

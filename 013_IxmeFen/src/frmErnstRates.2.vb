@@ -1,6 +1,6 @@
 Imports welteTix.ccLink
 Imports CALMENO.DAL.EDMX
-Imports IxmeFen.Model.Ernst
+Imports welteTix.CC.Models
 Imports IxmeFen.UserControls
 Imports CALMENO.DAL
 Imports CALMENO.DAL.DBF
@@ -9,6 +9,7 @@ Imports CALMENO.BLL
 Imports Newtonsoft.Json
 Imports CALMENO.DAL.EDMX.Models
 Imports Telerik.WinControls.UI
+Imports welteTix.Models.Credentials
 
 
 Partial Public Class frmErnstRates
@@ -100,7 +101,7 @@ Partial Public Class frmErnstRates
 
                 ' The loaded disclosure is kept, and SaveDiscItems starts empty.
                 SaveDisclosure = FileInfo.Instance.entDisclosure
-                SaveDiscItems = New List(Of DISCITEM)
+                SaveDiscItems = New List(Of CALMENO.DAL.EDMX.DISCITEM)
             End If
         End If
 
@@ -370,7 +371,7 @@ Partial Public Class frmErnstRates
     Private Sub GetRates()
         Dim txt As String = String.Empty
         Dim answer As String = String.Empty
-        Dim questions As New IxmeFen.Model.Ernst.PropertyStateQuestions
+        Dim questions As New welteTix.CC.Models.PropertyStateQuestions
 
         For i As Integer = 0 To tableQuestions.RowCount - 1
 

@@ -5,9 +5,10 @@ Imports CALMENO.DAL.EDMX
 Imports CALMENO.DAL.EDMX.Models
 Imports welteTix
 Imports Newtonsoft.Json
-Imports IxmeFen.Model.Ernst
+Imports welteTix.CC.Models
 Imports IxmeFen.Model.Response
 Imports CALMENO.BLL
+Imports Request = welteTix.CC.Models.Request
 
 Partial Public Class frmErnstRates
     Inherits Telerik.WinControls.UI.RadForm
@@ -23,7 +24,7 @@ Partial Public Class frmErnstRates
         With er
             ' Location and amounts come from the file's first property, so the file must have at
             ' least one property. The loan amount and sales price are passed as the text typed in.
-            .[Property] = New IxmeFen.Model.Ernst.[Property] With {.City = FileInfo.Instance.Properties(0).PROPCITY,
+            .[Property] = New welteTix.CC.Models.[Property] With {.City = FileInfo.Instance.Properties(0).PROPCITY,
                                                         .County = FileInfo.Instance.Properties(0).PROPCOUNTY,
                                                         .Page = uxJurisdiction.SelectedValue,
                                                         .State = Helper.GetStateAbbr(FileInfo.Instance.Properties(0).PROPSTATE),

@@ -6,53 +6,53 @@ Partial Public Class frmErnstRates
   ''' <summary>
   ''' Maps a tax type, and for DeedTax and MortgageTax its jurisdiction, to a fee description.
   ''' </summary>
-  Public Function GetTaxType(ByVal t As Response.CFPB2015CFPBTaxTaxType,
-                             ByVal Jurisdiction As Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction) As String
+  Public Function GetTaxType(ByVal t As Model.Response.CFPB2015CFPBTaxTaxType,
+                             ByVal Jurisdiction As Model.Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction) As String
 
     Select Case t
-      Case Response.CFPB2015CFPBTaxTaxType.AuditorTransferFee
+      Case Model.Response.CFPB2015CFPBTaxTaxType.AuditorTransferFee
         Return "Transfer Taxes - Auditor Transfer Fee"
-      Case Response.CFPB2015CFPBTaxTaxType.DeedConservationFund
+      Case Model.Response.CFPB2015CFPBTaxTaxType.DeedConservationFund
         Return "Transfer Taxes - Deed Conservation Fund"
-      Case Response.CFPB2015CFPBTaxTaxType.DeedIntangibleTax
+      Case Model.Response.CFPB2015CFPBTaxTaxType.DeedIntangibleTax
         ' The deed and mortgage intangible labels differ ("Intangible" vs "Intangible Tax"), so
         ' the two types stay distinct.
         Return "Transfer Taxes - Intangible"
-      Case Response.CFPB2015CFPBTaxTaxType.DeedRecordationTax
+      Case Model.Response.CFPB2015CFPBTaxTaxType.DeedRecordationTax
         Return "Transfer Taxes - Deed Recordation"
-      Case Response.CFPB2015CFPBTaxTaxType.DeedTax
+      Case Model.Response.CFPB2015CFPBTaxTaxType.DeedTax
         ' For DeedTax only the City label has no jurisdiction suffix, unlike the State and County
         ' labels.
-        If Jurisdiction = Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.City Then
+        If Jurisdiction = Model.Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.City Then
           Return "Transfer Taxes - Deed"
-        ElseIf Jurisdiction = Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.State Then
+        ElseIf Jurisdiction = Model.Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.State Then
           Return "Transfer Taxes - Deed State"
-        ElseIf Jurisdiction = Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.County Then
+        ElseIf Jurisdiction = Model.Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.County Then
           Return "Transfer Taxes - Deed County"
         End If
-      Case Response.CFPB2015CFPBTaxTaxType.GranteeTax
+      Case Model.Response.CFPB2015CFPBTaxTaxType.GranteeTax
         Return "Transfer Taxes - Grantee "
-      Case Response.CFPB2015CFPBTaxTaxType.GrantorTax
+      Case Model.Response.CFPB2015CFPBTaxTaxType.GrantorTax
         Return "Transfer Taxes - Grantor"
-      Case Response.CFPB2015CFPBTaxTaxType.LandBankTax
+      Case Model.Response.CFPB2015CFPBTaxTaxType.LandBankTax
         Return "Transfer Taxes - Land Bank"
-      Case Response.CFPB2015CFPBTaxTaxType.MansionTax
+      Case Model.Response.CFPB2015CFPBTaxTaxType.MansionTax
         Return "Transfer Taxes - Mansion"
-      Case Response.CFPB2015CFPBTaxTaxType.MortgageConservationFund
+      Case Model.Response.CFPB2015CFPBTaxTaxType.MortgageConservationFund
         Return "Transfer Taxes - Mortgage Conservation Fund"
-      Case Response.CFPB2015CFPBTaxTaxType.MortgageIntangibleTax
+      Case Model.Response.CFPB2015CFPBTaxTaxType.MortgageIntangibleTax
         Return "Transfer Taxes - Intangible Tax"
-      Case Response.CFPB2015CFPBTaxTaxType.MortgageRecordationTax
+      Case Model.Response.CFPB2015CFPBTaxTaxType.MortgageRecordationTax
         Return "Transfer Taxes - Mortgage Recordation"
-      Case Response.CFPB2015CFPBTaxTaxType.MortgageTax
-        If Jurisdiction = Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.City Then
+      Case Model.Response.CFPB2015CFPBTaxTaxType.MortgageTax
+        If Jurisdiction = Model.Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.City Then
           Return "Transfer Taxes - Mortgage City"
-        ElseIf Jurisdiction = Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.State Then
+        ElseIf Jurisdiction = Model.Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.State Then
           Return "Transfer Taxes - Mortgage State"
-        ElseIf Jurisdiction = Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.County Then
+        ElseIf Jurisdiction = Model.Response.CFPB2015CFPBTaxTaxingEntityTaxingEntityJurisdiction.County Then
           Return "Transfer Taxes - Mortgage County"
         End If
-      Case Response.CFPB2015CFPBTaxTaxType.SalesDisclosureFormFee
+      Case Model.Response.CFPB2015CFPBTaxTaxType.SalesDisclosureFormFee
         Return "Transfer Taxes - Sales DisclosureForm Fee"
 
     End Select

@@ -7,7 +7,7 @@ Partial Public Class frmErnstRates
     ''' other code is ignored without an error, and the answer is stored exactly as passed. A
     ''' question of Nothing makes Trim throw.
     ''' </summary>
-    Private Sub SetAnswer(ByRef questions As IxmeFen.Model.Ernst.PropertyStateQuestions, question As String, answer As String)
+    Private Sub SetAnswer(ByRef questions As welteTix.CC.Models.PropertyStateQuestions, question As String, answer As String)
         ' Trimming only strips surrounding spaces. "Q07" or "Q 7" still matches no case.
         Dim fld As String = question.Trim()
         Select Case fld

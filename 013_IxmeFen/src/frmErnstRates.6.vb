@@ -161,6 +161,16 @@ Public Class ErnstQuestions
     <DataMember()> Public Value As String
     <DataMember()> Public Page As String
     <DataMember()> Public Amount As String
+
+    ''' <summary>
+    ''' What Type says the answer is: a Yes/No or a number (this code's numbering; the back end's
+    ''' GetQuestions sends it).
+    ''' </summary>
+    Public Enum ValueTypes
+        [String] = 0
+        [Boolean] = 1
+        FloatingPoint = 2
+    End Enum
 End Class
 
 Public Class ErnstRatesRequest

@@ -1,3 +1,4 @@
+Imports welteTix.Models.Credentials
 Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
 Imports CALMENO.BLL

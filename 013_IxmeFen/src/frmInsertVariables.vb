@@ -340,7 +340,7 @@ Public Class frmInsertVariables
         ' checked. Load disables it when no file is open or the file is a base file.
         If chkMerge.Enabled = True And chkMerge.Checked = True Then
             Dim doc_Var As MergeDocumentVariables = New MergeDocumentVariables
-            doc_Var.MergeVariables(txtCtlInsertVariables, txtCtlMdiMain, False, String.Empty, 0)
+            doc_Var.gv(txtCtlInsertVariables, txtCtlMdiMain, False, String.Empty, 0)
         End If
 
     End Sub

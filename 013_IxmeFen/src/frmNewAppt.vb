@@ -75,7 +75,7 @@ Public Class frmNewAppt
             timeAppt.Value = Nothing
         Else
             ' ItemTime is stored as an HHMMSS number and is converted back to a time here.
-            timeAppt.Value = FormatHHMMSS(CalItem.ItemTime, False)
+            timeAppt.Value = HelperFunctions.FormatHHMMSS(CalItem.ItemTime, False)
         End If
 
         bLoading = False
@@ -184,7 +184,7 @@ Public Class frmNewAppt
         If CalItem.ItemEvent = 1 Then
             Dim ExistingClosing = oCalendarDb.GetRecord(CalItem.ItemFileNo, CalItem.ItemEvent)
             If ExistingClosing IsNot Nothing Then
-                Prompt = CalItem.ItemFileNo & " is scheduled for closing on " & ExistingClosing.ItemDate & " at " & FormatHHMMSS(ExistingClosing.ItemTime, False) & vbCr & vbCr & "Re-Schedule?"
+                Prompt = CalItem.ItemFileNo & " is scheduled for closing on " & ExistingClosing.ItemDate & " at " & HelperFunctions.FormatHHMMSS(ExistingClosing.ItemTime, False) & vbCr & vbCr & "Re-Schedule?"
                 nResponse = MsgBox(Prompt, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, Text)
                 If nResponse = MsgBoxResult.Yes Then
                     oCalendarDb.DeleteRecord(ExistingClosing.ItemFileNo, ExistingClosing.ItemEvent)

@@ -10,6 +10,7 @@ Imports System.Data.OleDb
 Imports Microsoft.VisualBasic.FileIO
 Imports System.IO
 Imports Telerik.WinControls
+Imports BLL = CALMENO.BLL
 
 Partial Public Class frmPlayersQuickEdit
   Inherits Telerik.WinControls.UI.RadForm

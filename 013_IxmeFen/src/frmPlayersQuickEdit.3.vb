@@ -278,7 +278,7 @@ Partial Public Class frmPlayersQuickEdit
 
     Private Sub btnExportAddressBook_Click(sender As Object, e As EventArgs) Handles btnExportAddressBook.Click
         Dim cardsBll = New CardsBLL(TelteNex_Public_Variables.dataPath.DatabasesPath, TelteNex_Public_Variables.dbEngine)
-        Dim gridData As List(Of Card) = cardsBll.GetRecord()
+        Dim gridData As List(Of CALMENO.DAL.EDMX.Models.Card) = cardsBll.GetRecord()
         ' The grid is rebound to every card so that the export holds the whole address book.
         RadGridView1.DataSource = Nothing
         RadGridView1.DataSource = gridData
@@ -405,5 +405,5 @@ Public Class GetFileAdditionalContactsResponse
     ''' Json.NET fills these by name, so the field names must match the service response.
     ''' </summary>
     Public contacts As List(Of tblFileAdditionalContact)
-    Public contactTypes As List(Of tlkpContactType)
+    Public contactTypes As List(Of welteTix.tlkpContactType)
 End Class

@@ -11,7 +11,6 @@ Partial Public Class frmPropertyInfo
     Inherits Telerik.WinControls.UI.RadForm
 
 #Region "Variables"
-    Private prop As [PROPERTY]
 
 #End Region
 
@@ -107,7 +106,7 @@ Partial Public Class frmPropertyInfo
         Dim selProp As PropertyReport = Nothing
         Dim newStreet As String
         frmDarwin.ClientID = FileInfo.Instance.tblclient.ClientId
-        frmDarwin.reportType = cc.COM.reportType.properties
+        frmDarwin.reportType = reportType.properties
         frmDarwin.ShowDialog()
         selProp = frmDarwin.selProperty
         If selProp IsNot Nothing Then

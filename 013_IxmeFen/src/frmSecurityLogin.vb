@@ -3,6 +3,7 @@ Option Explicit On
 
 Imports CALMENO.COM.Model
 Imports Newtonsoft.Json
+Imports ValidationResult = welteTix.Result
 
 Friend Class frmSecurityLogin
     Inherits Telerik.WinControls.UI.RadForm

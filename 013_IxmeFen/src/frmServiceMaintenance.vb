@@ -4,6 +4,7 @@ Imports IxmeFen.Closers_Choice_Routines
 Imports CALMENO.BLL
 Imports CALMENO.DAL.EDMX
 Imports CALMENO.DAL.EDMX.Models
+Imports Card = CALMENO.DAL.EDMX.Models.Card
 Imports Telerik.WinControls.Data
 #End Region
 ''' <summary>

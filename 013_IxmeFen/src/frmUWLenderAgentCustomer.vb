@@ -4,6 +4,7 @@ Imports CALMENO.DAL.EDMX.Models
 Imports CALMENO.DAL.EDMX
 Imports CALMENO.BLL
 Imports CALMENO.COM.Model
+Imports CARD = CALMENO.DAL.EDMX.CARD
 Imports Telerik.WinControls.UI
 
 Partial Friend Class frmUWLenderAgentCustomer
@@ -32,7 +33,7 @@ Partial Friend Class frmUWLenderAgentCustomer
     ''' names not on file are appended here.
     ''' </summary>
     Dim staff As List(Of [OPERATOR])
-    Private UWAll As List(Of UWCodes)
+    Private UWAll As List(Of CALMENO.DAL.EDMX.Models.UWCodes)
     Private UWAreas As List(Of String)
     ''' <summary>
     ''' Pairs of code and name. Tuple equality is by value, so Distinct folds the

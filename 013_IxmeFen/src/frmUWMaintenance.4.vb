@@ -85,7 +85,7 @@ Partial Friend Class frmUWMaintenance
 
             ' This must run after the FileInfo percentages above are set, and it uses the code,
             ' state and area as they stand on the entity.
-            SetUWRemittanceRates(.MUWCODE, .UWSTUSE, .UWAREA)
+            UWCodes.SetUWRemittanceRates(.MUWCODE, .UWSTUSE, .UWAREA)
 
         End With
 
@@ -390,7 +390,7 @@ Partial Friend Class frmUWMaintenance
                     ' area never removes its sibling folders.
                     If System.IO.Directory.GetDirectories(sTargetFolder).Count = 0 Then
                         'delete the particular folder
-                        If Not VerifyAndDeleteDirectory(sTargetFolder, False) Then
+                        If Not UWCodes.VerifyAndDeleteDirectory(sTargetFolder, False) Then
                             HandleErrorRemoveUWFolder()
                         End If
                     End If
@@ -402,7 +402,7 @@ Partial Friend Class frmUWMaintenance
 
                             'Delete the particular folder
                             If System.IO.Directory.GetDirectories(sTargetFolder).Count = 0 Then
-                                If Not VerifyAndDeleteDirectory(sTargetFolder, False) Then
+                                If Not UWCodes.VerifyAndDeleteDirectory(sTargetFolder, False) Then
                                     HandleErrorRemoveUWFolder()
                                 End If
                             End If

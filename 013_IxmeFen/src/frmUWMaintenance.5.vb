@@ -469,10 +469,10 @@ Partial Friend Class frmUWMaintenance
 		
 		' The remittance rate file is deleted only after the premium table is gone, and each label
 		' is cleared only after the delete before it succeeds.
-		If VerifyAndDeleteFile(premiumRateFileName, False) = False Then Exit Sub
+		If UWCodes.VerifyAndDeleteFile(premiumRateFileName, False) = False Then Exit Sub
 		
 		Me.lblRemittanceRateFileMsg.Text = String.Empty
-        If VerifyAndDeleteFile(FileInfo.Instance.UWRemittanceRates.sFileName, False) = False Then Exit Sub
+        If UWCodes.VerifyAndDeleteFile(FileInfo.Instance.UWRemittanceRates.sFileName, False) = False Then Exit Sub
 
 		Me.lblPremiumRateFileCaption.Text = String.Empty
 	End Sub

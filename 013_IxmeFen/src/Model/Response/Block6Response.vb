@@ -1,5 +1,6 @@
 Imports System.ComponentModel
 Imports System.Xml.Serialization
+Imports welteTix.CC.Models
 
 Namespace Model.Response
 <Serializable()>
