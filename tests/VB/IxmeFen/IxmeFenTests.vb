@@ -1,0 +1,130 @@
+Imports System.Reflection
+Imports CALMENO.DAL.DBF
+Imports IxmeFen
+
+''' <summary>
+''' 013's dialogs as StartProgram opens them, on a temporary copy of the sample company (data/Company):
+''' what LoadApplication would set (the company's paths and the DBF engine) is set in 013's module,
+''' and a timer fills a dialog and presses its button while it is shown.
+''' </summary>
+<Collection("Forms")>
+Public Class IxmeFenTests
+    Implements IDisposable
+
+    Private ReadOnly company As String = Path.Combine(Path.GetTempPath(), "ix-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly engine As New DbRoutines
+
+    Public Sub New()
+        Dim sample = Path.Combine(Path.GetDirectoryName(GetType(IxmeFenTests).Assembly.Location), "..", "data", "Company")
+        For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
+            Dim target = company & f.Substring(sample.Length)
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.Copy(f, target)
+        Next
+        Dim globals = GetType(StartProgram).Assembly.GetType("IxmeFen.Closers_Choice_Public_Variables")
+        Dim paths As New welteTix.DataPaths(company & "\")
+        Assert.True(engine.InitializeCodebase(paths.DatabasesPath))
+        globals.GetField("dataPath").SetValue(Nothing, paths)
+        globals.GetField("dbEngine").SetValue(Nothing, engine)
+        globals.GetField("ccApp").SetValue(Nothing, New dalreZa.CompanyOptions)
+        FileInfo.Instance.CurrentFileNo = "CC-1001"
+        FileInfo.Instance.ccMaster = Nothing
+        Dim files As New CcMasterDAL(paths.DatabasesPath, engine)
+        Dim closing = files.Initialize_Field_Values()
+        closing.CUSTNAME = "Acme Title"
+        closing.CLOSEDATE = #5/1/2024#
+        Assert.True(files.AddRecord(closing, "CC-1001"))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        engine.FinishCodebase()
+        Directory.Delete(company, True)
+    End Sub
+
+    ''' <summary>Once the dialog of type T shows, sets the named boxes' text and presses the button.</summary>
+    Private Shared Sub WhenShown(Of T As Form)(button As String, ParamArray boxes As String())
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog = Application.OpenForms.OfType(Of T).FirstOrDefault
+                                   If dialog Is Nothing Then Return
+                                   timer.Stop()
+                                   For i = 0 To boxes.Length - 1 Step 2
+                                       dialog.Controls.Find(boxes(i), True)(0).Text = boxes(i + 1)
+                                   Next
+                                   CType(dialog.GetType.GetProperty(button, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(dialog), Telerik.WinControls.UI.RadButton).PerformClick()
+                               End Sub
+        timer.Start()
+    End Sub
+
+    <Fact>
+    Public Sub SpeedOrderAnswersWithTheEnteredPropertyAndSellersOnlyForAClientThatOffersIt()
+        Dim starter As New StartProgram
+        FileInfo.Instance.tblclient = New welteTix.ccLink.tblClient With {.ShowGooglePropAddress = False}
+        Assert.False(starter.SpeedOrder(IntPtr.Zero).response.Success)
+
+        FileInfo.Instance.tblclient.ShowGooglePropAddress = True
+        WhenShown(Of SpeedOrder)("cmdOK", "txtPROPSTREET", "12 Main St", "txtPROPCITY", "Newark", "txtPROPSTATE", "NJ",
+                                 "txtSellerFirst1", "Sam", "txtSellerLast1", "Seller")
+        Dim answer = starter.SpeedOrder(IntPtr.Zero)
+        Assert.True(answer.response.Success)
+        Assert.Equal({"12 Main St", "Newark", "NJ"}, {answer.prop.sPROPSTREET, answer.prop.sPROPCITY, answer.prop.sPROPSTATE})
+        Assert.Equal(0, answer.prop.cASESTOTAL)
+        Assert.Equal({"Sam Seller S"}, answer.Sellers.Select(Function(s) $"{s.sBSFIRST} {s.sBSLASTNAME} {s.sBSFLAG}"))
+    End Sub
+
+    <Fact>
+    Public Sub MergingReplacesEachVariableWithTheFilesValue()
+        ' The company's VARIABLES\ folder holds the variable definitions (VariablesPath).
+        Dim folder = company & "\VARIABLES\"
+        For Each ext In {".DBF", ".CDX"}
+            File.Copy(company & "/DATA/VARIABLES" & ext, folder & "VARIABLES" & ext)
+        Next
+        Dim table = CodeBase.d4open(engine.Cb, folder & "VARIABLES.DBF")
+        ' Each in its own group: the stand-in's GRPUNIQUE tag takes one variable per group.
+        For Each v In {({"CustomerName", "CUSTNAME", "C", "File Information"}), ({"ClosingDate", "CLOSEDATE", "D", "Dates"})}
+            CodeBase.d4appendStart(table, 0)
+            CodeBase.d4blank(table)
+            For Each field In {("LONGNAME", v(0)), ("SHORTNAME", v(1)), ("DATATYPE", v(2)), ("DATANAME", "CCMASTER"), ("GROUPNAME", v(3))}
+                CodeBase.f4assign(CodeBase.d4field(table, field.Item1), field.Item2)
+            Next
+            CodeBase.d4append(table)
+        Next
+        CodeBase.d4close(table)
+
+        Using document As New TXTextControl.TextControl
+            document.Text = "Ordered by [CustomerName] to close [closingdate AS MMMM]; [NoSuchName] stays."
+            Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
+            Assert.Equal("Ordered by Acme Title to close May; [NoSuchName] stays.", document.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PostCloseSavesThePoliciesRecordingData()
+        WhenShown(Of frmPostClose)("cmdSave", "txtLenderPOLICYNO", "L-77", "txtLenderRECDATE", "06/03/2024", "txtLenderBOOKNO", "512",
+                                   "txtOwnerPOLICYNO", "O-88")
+        Assert.True(New StartProgram().PostClose("CC-1001", "C-1"))
+
+        Dim lender = New CALMENO.BLL.TILendersBLL(company & "\DATA\", engine).GetRecord("CC-1001")
+        Dim owner = New CALMENO.BLL.TIOwnersBLL(company & "\DATA\", engine).GetRecord("CC-1001")
+        Assert.Equal({"L-77", "512", "O-88"}, {lender.POLICYNO, lender.BOOKNO, owner.POLICYNO})
+        Assert.Equal(#6/3/2024#, lender.RECDATE.Value)
+        Assert.True(FileInfo.Instance.response.response.Success)
+    End Sub
+
+    <Fact>
+    Public Sub RemittanceRatesComeFromTheMostSpecificUnderwriterFolderThatHasThem()
+        Directory.CreateDirectory(company & "/UNDERWRITERS/FNT/FL")
+        FileInfo.Instance.UWRemittanceRates = New UWRemittance With {.dLoanRemitPercent = 12.5, .dEndorsementRemitPercent = 20,
+            .dEndorseEach1 = 3, .cEndorseEach2 = 4.5D, .cEndorseEach3 = 6, .dOwnerRemitPercent = 15}
+        UWCodes.SetUWRemittanceRates("FNT", "FL", "")
+
+        ' Area 05 has no file of its own, so the state's applies.
+        Dim rates = UWCodes.GetUWRemittanceRates("FNT", "FL", "05")
+        Assert.Equal({12.5, 20, 3, 15}, {rates.dLoanRemitPercent, rates.dEndorsementRemitPercent, rates.dEndorseEach1, rates.dOwnerRemitPercent})
+        Assert.Equal({4.5D, 6D}, {rates.cEndorseEach2, rates.cEndorseEach3})
+        ' An underwriter with no rates file keeps the 30 percent defaults.
+        Dim none = UWCodes.GetUWRemittanceRates("ABC", "TX", "")
+        Assert.Equal({30.0, 30.0, 30.0}, {none.dLoanRemitPercent, none.dOwnerRemitPercent, none.dEndorsementRemitPercent})
+        Assert.Equal(String.Empty, none.sFileName)
+    End Sub
+End Class
