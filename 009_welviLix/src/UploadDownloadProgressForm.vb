@@ -8,6 +8,7 @@ Imports System.Threading
 Imports Telerik.WinControls.UI
 Imports welteTix
 Imports welteTix.ccLink
+Imports tblCloudAccountInfo = welteTix.ccLink.tblCloudAccountInfo
 Imports welteTix.Models.Credentials
 Imports dalreZa
 Imports Microsoft.Azure.Storage
@@ -241,7 +242,7 @@ Public Class UploadDownloadProgressForm
                 End Sub)
 
             Dim uopts As New UploadOptions
-            uopts.DestinationAccessCondition = AccessCondition.GenerateIfExistsCondition()
+            uopts.DestinationAccessCondition = AccessCondition.GenerateIfNotExistsCondition()
 
             Dim uploadTask As Task
             If Me.bytes Is Nothing Then
