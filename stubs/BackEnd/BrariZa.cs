@@ -202,6 +202,12 @@ namespace BackEnd
 
             // document records (the TelteNex side's)
             ["client/deletedocument"] = a => { var d = TelteNex.Document(a.L("documentID"), a.I("ClientID")); return d != null && Store.Delete(d); },
+            ["documents/getdocuments"] = a =>
+            {
+                var clientId = (int)(TelteNex.ClientByNo(a.S("ClientNo")) ?? new JObject()).Num("ClientId");
+                var file = TelteNex.File(clientId, a.S("FileNo"));
+                return file == null ? new JArray() : Rows(Store.Where("documents", d => d.Num("ClientID") == clientId && d.Num("CCMasterId") == long.Parse(file.Key)));
+            },
             ["user/documents/getdocumentidbyname"] = a =>
             {
                 var clientId = (int)(TelteNex.ClientByNo(a.S("ClientNo")) ?? new JObject()).Num("ClientId");
