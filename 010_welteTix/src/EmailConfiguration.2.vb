@@ -204,7 +204,7 @@ Partial Public Class EmailConfiguration
         Me.uxEmailPersonalTextBox.Text = Me.currentBranch.EmailAddress
 
         Dim emailTextDetail = New StringBuilder()
-        If Me.currentBranch.EmailAuthenticationMode = dalreZa.Branches.Branch.EmailAuthenticationModes.ModernAuth Then
+        If Me.currentBranch.EmailAuthenticationMode = dalreZa.Branches.AuthenticationMode.OAuth Then
             Me.uxModernAuth.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
             ' The handler is called directly with Nothing as its event args, so it must not read
             ' them.
@@ -239,7 +239,7 @@ Partial Public Class EmailConfiguration
             Me.uxAuthenticationPasswordPersonalTextBox.Text = Me.currentBranch.EmailAuthenticationPassword
 
             Me.uxEmailCompanyTextBox.Text = Me.companyEmailOptions.EmailAddress
-            If Me.companyEmailOptions.AuthenticationMode <> dalreZa.Branches.Branch.EmailAuthenticationModes.None Then
+            If Me.companyEmailOptions.AuthenticationMode <> dalreZa.Branches.AuthenticationMode.Disabled Then
                 Me.uxAuthenticationCompanyCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
                 Me.uxAuthenticationUserCompanyTextBox.Text = Me.companyEmailOptions.AuthenticationLogin
                 ' The company password is decrypted with an empty second argument. The personal
@@ -249,7 +249,7 @@ Partial Public Class EmailConfiguration
             End If
         Else
             Me.uxUseSMTP.IsChecked = True
-            If Me.currentBranch.EmailAuthenticationMode <> dalreZa.Branches.Branch.EmailAuthenticationModes.None Then
+            If Me.currentBranch.EmailAuthenticationMode <> dalreZa.Branches.AuthenticationMode.Disabled Then
                 Me.uxUseSMTP.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
                 Me.uxAuthenticationPersonalCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
                 Me.uxAuthenticationUserPersonalTextBox.Text = Me.currentBranch.EmailAuthenticationLogin
@@ -260,7 +260,7 @@ Partial Public Class EmailConfiguration
 
             ' company section
             Me.uxEmailCompanyTextBox.Text = Me.companyEmailOptions.EmailAddress
-            If Me.companyEmailOptions.AuthenticationMode <> dalreZa.Branches.Branch.EmailAuthenticationModes.None Then
+            If Me.companyEmailOptions.AuthenticationMode <> dalreZa.Branches.AuthenticationMode.Disabled Then
                 Me.uxAuthenticationCompanyCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
                 Me.uxAuthenticationUserCompanyTextBox.Text = Me.companyEmailOptions.AuthenticationLogin
                 Me.uxAuthenticationPasswordCompanyTextBox.Text = Me.ccData.Decrypt(Me.companyEmailOptions.AuthenticationPassword, String.Empty)

@@ -90,8 +90,8 @@ Partial Public Class Informant
 
                 Dim ti As New TrackingInfo
 
-                ' SingleOrDefault returns Nothing when no TRACKMSTR has this key, and the code
-                ' code is then kept as the name; it throws if two share the key.
+                ' SingleOrDefault returns Nothing when no TRACKMSTR has this code, and the code
+                ' is then kept as the name; it throws if two share the code.
                 Dim tMstr = (From m In _entTrackMstr
                              Where m.TRAKCODE = nu.TACTCODE
                             Select m).SingleOrDefault

@@ -4,9 +4,10 @@ Imports System.Web
 ''' <summary>
 ''' An OAuth 2.0 provider for modern-auth email (Microsoft 365 or Gmail), as oAuthWrapper uses it:
 ''' the token address, the app's client id and scopes, the tokens it holds, and how the sign-in
-''' runs (system browser, HTTP listener on the loopback redirect). The app's client id and secret
-''' are read from the program's App.config appSettings (Office365ClientId, GmailClientId,
-''' GmailClientSecret).
+''' runs (system browser, HTTP listener on the loopback redirect). The provider's sign-in and token
+''' addresses and the app's client id and secret are read from the program's App.config appSettings
+''' (Office365AuthUri, Office365TokenUri, Office365ClientId, GmailAuthUri, GmailTokenUri,
+''' GmailClientId, GmailClientSecret); none is set here, so no run signs in to an outside provider.
 ''' </summary>
 Public Class OauthProvider
     Private _accessToken As String = String.Empty
@@ -66,16 +67,16 @@ Public Class OauthProvider
 
     Public Shared Function CreateMsOffice365Provider() As OauthProvider
         Return New OauthProvider With {
-            .AuthUri = "https://login.microsoftonline.com/common/oauth2/v2.0/authorize",
-            .TokenUri = "https://login.microsoftonline.com/common/oauth2/v2.0/token",
+            .AuthUri = If(ConfigurationManager.AppSettings("Office365AuthUri"), String.Empty),
+            .TokenUri = If(ConfigurationManager.AppSettings("Office365TokenUri"), String.Empty),
             .ClientId = If(ConfigurationManager.AppSettings("Office365ClientId"), String.Empty),
             .Scope = "openid profile email offline_access https://outlook.office.com/EWS.AccessAsUser.All https://outlook.office.com/SMTP.Send"}
     End Function
 
     Public Shared Function CreateGoogleSmtpProvider() As OauthProvider
         Return New OauthProvider With {
-            .AuthUri = "https://accounts.google.com/o/oauth2/v2/auth",
-            .TokenUri = "https://oauth2.googleapis.com/token",
+            .AuthUri = If(ConfigurationManager.AppSettings("GmailAuthUri"), String.Empty),
+            .TokenUri = If(ConfigurationManager.AppSettings("GmailTokenUri"), String.Empty),
             .ClientId = If(ConfigurationManager.AppSettings("GmailClientId"), String.Empty),
             .ClientSecret = If(ConfigurationManager.AppSettings("GmailClientSecret"), String.Empty),
             .Scope = "openid profile email https://mail.google.com/"}

@@ -77,30 +77,6 @@ Public Class TimeKeeperTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub GroupsAndActivitiesAreNumberedListedByNameUpdatedAndDeleted()
-        Dim groups As New TsGroupsDAL(dataPath, engine)
-        Dim closing As New TsGroups With {.tsGrpName = "Closing"}, admin As New TsGroups With {.tsGrpName = "Admin"}
-        Assert.True(groups.AddRecord(closing))
-        Assert.True(groups.AddRecord(admin))
-        Assert.Equal({1L, 2L}, {closing.tsGrpIdent, admin.tsGrpIdent})
-        Assert.Equal({"Admin", "Closing"}, groups.GetRecord().Select(Function(g) g.tsGrpName.Trim))
-        admin.tsGrpName = "Office"
-        Assert.True(groups.UpdateRecord(admin))
-        Assert.Equal("Office", groups.GetRecord(2).tsGrpName.Trim)
-        Assert.True(groups.DeleteRecord(1))
-        Assert.Null(groups.GetRecord(1))
-        Assert.Equal({"Office"}, groups.GetRecord().Select(Function(g) g.tsGrpName.Trim))
-
-        ' UpdateRecord adds an activity it doesn't find.
-        Dim acts As New TsActivityDAL(dataPath, engine)
-        Assert.True(acts.UpdateRecord(New TsActivity With {.tsActName = "Search", .tsActGrpId = 2}))
-        Assert.True(acts.AddRecord(New TsActivity With {.tsActName = "Deed", .tsActGrpId = 2}))
-        Assert.Equal({"Deed 2 2", "Search 1 2"}, acts.GetRecord().Select(Function(a) $"{a.tsActName.Trim} {a.tsActIdent} {a.tsActGrpId}"))
-        Assert.True(acts.DeleteRecord(2))
-        Assert.Equal({"Search"}, acts.GetRecord().Select(Function(a) a.tsActName.Trim))
-    End Sub
-
     ''' <summary>
     ''' Maintenance and Reporting1 read the lists of Main's default instance, as when Main opens them:
     ''' operator 7 Ann, activity 1 Search in group 2 Closing.

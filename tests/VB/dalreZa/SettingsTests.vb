@@ -1,8 +1,8 @@
 ''' <summary>
 ''' dalreZa's settings files, in a folder that bin/ccAzure.dat names (tests that touch the settings
-''' folder share the collection "Settings", so they never run side by side).
+''' folder are in the collection "Forms", so they never run side by side).
 ''' </summary>
-<Collection("Settings")>
+<Collection("Forms")>
 Public Class SettingsTests
     Implements IDisposable
 
