@@ -357,3 +357,27 @@ NextTrack:
 #End Region
 
 End Class
+#If TRACKACT_REPEAT Then ' 009's copy of welteTix.TRACKACT, which 010 builds from TRACKACT.vb
+''' <summary>
+''' Table fields plus values computed on read: ISCRITICAL, RECORDID and the looked-up names.
+''' </summary>
+Public Class TRACKACT
+	Public Property TACTFILENO As String
+	Public Property RECORDID As System.Guid
+    Public Property ISCRITICAL As Boolean
+	Public Property TACTOPERNM As String
+	Public Property TACTMANGNM As String
+	Public Property TACTNAME As String
+	Public Property TACTCODE As String
+    Public Property TACTOPER As Integer?
+    Public Property TACTSTDATE As Date?
+    Public Property TACTSTTIME As Integer?
+    Public Property TACTNDDATE As Date?
+    Public Property TACTNDTIME As Integer?
+    Public Property TACTEDDATE As Date?
+    Public Property TACTEDTIME As Integer?
+    Public Property TACTELAPSD As String
+    Public Property TACTMANGER As Integer?
+    Public Property TACTNOTES As String
+End Class
+#End If
