@@ -10,11 +10,12 @@
 using System;
 using System.Collections.Generic;
 using System.Linq;
+using System.Reflection;
 using Newtonsoft.Json.Linq;
 
 namespace BackEnd
 {
-    public static class BrariZa
+    public static partial class BrariZa
     {
         private static Store Store { get { return TelteNex.Store; } }
 
@@ -23,12 +24,27 @@ namespace BackEnd
         {
             route = route.Replace('\\', '/').Trim('/');
             Func<Args, JToken> answer;
-            if (Routes.TryGetValue(route.ToLowerInvariant(), out answer)) return answer(a);
+            foreach (var table in Tables)
+                if (table.TryGetValue(route.ToLowerInvariant(), out answer)) return answer(a);
             // A question: the last segment is is/does/can/did/has/should/show and a capitalised word.
             var last = route.Substring(route.LastIndexOf('/') + 1);
             var question = new[] { "is", "does", "do", "can", "did", "has", "have", "should", "show" };
             return question.Any(q => last.Length > q.Length && last.StartsWith(q, StringComparison.OrdinalIgnoreCase) && char.IsUpper(last[q.Length]))
                 ? (JToken)false : JValue.CreateNull();
+        }
+
+        private static Dictionary<string, Func<Args, JToken>>[] tables;
+
+        /// <summary>The route tables: Routes below and one per family of routes in the files beside this one
+        /// (every static field of this type; keys in lower case).</summary>
+        private static Dictionary<string, Func<Args, JToken>>[] Tables
+        {
+            get
+            {
+                return tables ?? (tables = typeof(BrariZa).GetFields(BindingFlags.NonPublic | BindingFlags.Public | BindingFlags.Static)
+                    .Where(f => f.FieldType == typeof(Dictionary<string, Func<Args, JToken>>))
+                    .Select(f => (Dictionary<string, Func<Args, JToken>>)f.GetValue(null)).ToArray());
+            }
         }
 
         // ---- users (put in the store by hand) ----

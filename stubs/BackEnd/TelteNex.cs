@@ -7,12 +7,13 @@ using System;
 using System.Collections.Generic;
 using System.Configuration;
 using System.Linq;
+using System.Reflection;
 using Newtonsoft.Json.Linq;
 using welteTix.ccLink;
 
 namespace BackEnd
 {
-    public static class TelteNex
+    public static partial class TelteNex
     {
         public static Store Store;
 
@@ -20,7 +21,23 @@ namespace BackEnd
         public static object Answer(string op, Args a)
         {
             Func<Args, object> answer;
-            return Operations.TryGetValue(op, out answer) ? answer(a) : null;
+            foreach (var table in Tables)
+                if (table.TryGetValue(op, out answer)) return answer(a);
+            return null;
+        }
+
+        private static Dictionary<string, Func<Args, object>>[] tables;
+
+        /// <summary>The operation tables: Operations below and one per family in the files beside this one
+        /// (every static field of this type).</summary>
+        private static Dictionary<string, Func<Args, object>>[] Tables
+        {
+            get
+            {
+                return tables ?? (tables = typeof(TelteNex).GetFields(BindingFlags.NonPublic | BindingFlags.Public | BindingFlags.Static)
+                    .Where(f => f.FieldType == typeof(Dictionary<string, Func<Args, object>>))
+                    .Select(f => (Dictionary<string, Func<Args, object>>)f.GetValue(null)).ToArray());
+            }
         }
 
         // ---- clients (put in the store by hand) ----
