@@ -23,6 +23,13 @@ namespace Telerik.WinControls.UI
         }
 
         public RadItemCollection<CommandBarRowElement> Rows { get; }
+
+        /// <summary>
+        /// As in Telerik's bar, the controls its hosted items show (text boxes, lists), in item order;
+        /// the ToolStrips that show the strips here are not among them.
+        /// </summary>
+        public new IList<Control> Controls => Rows.SelectMany(r => r.Strips).SelectMany(s => s.Strip.Items.OfType<ToolStripControlHost>())
+            .Select(h => h.Control).Where(c => c is TextBoxBase || c is ComboBox).ToList().AsReadOnly();
         public RadDropDownMenu CustomizeContextMenu { get; }
         public bool ShowItemToolTips { get; set; } = true;
 
@@ -35,11 +42,11 @@ namespace Telerik.WinControls.UI
                 foreach (var strip in row.Strips)
                 {
                     shown.Add(strip.Strip);
-                    if (!Controls.Contains(strip.Strip)) Controls.Add(strip.Strip);
+                    if (!base.Controls.Contains(strip.Strip)) base.Controls.Add(strip.Strip);
                 }
             }
-            foreach (var old in Controls.OfType<ToolStrip>().Where(c => !shown.Contains(c)).ToList())
-                Controls.Remove(old);
+            foreach (var old in base.Controls.OfType<ToolStrip>().Where(c => !shown.Contains(c)).ToList())
+                base.Controls.Remove(old);
             PerformLayout();
         }
 

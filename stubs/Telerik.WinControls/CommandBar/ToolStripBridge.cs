@@ -86,6 +86,12 @@ namespace Telerik.WinControls.UI
                     ctb.TextChanged += (s, e) => TakeText(commandText, ctb);
                     t = ctb;
                     break;
+                case RadDropDownListElement list:
+                    var width = Math.Max(list.MinSize.Width, list.Bounds.Width);
+                    var shownList = new RadDropDownList(list);
+                    if (width > 0) shownList.Width = width;
+                    t = new ToolStripControlHost(shownList);
+                    break;
                 case CommandBarLabel _:
                 case RadLabelElement _:
                     t = new ToolStripStatusLabel();

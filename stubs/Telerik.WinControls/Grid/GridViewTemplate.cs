@@ -165,9 +165,12 @@ namespace Telerik.WinControls.UI
                 if (itemProperties.Count == 0 && boundList.Count > 0 && boundList[0] != null)
                     itemProperties = TypeDescriptor.GetProperties(boundList[0]);
             }
+            // Columns are generated for a template bound with none of its own (as the Designer's are);
+            // one that got them on an earlier binding gets them again.
+            bool generate = AutoGenerateColumns && (generatedColumns.Count > 0 || Columns.Count == 0);
             foreach (var c in generatedColumns) Columns.Remove(c);
             generatedColumns.Clear();
-            if (boundList != null && AutoGenerateColumns) GenerateColumns();
+            if (boundList != null && generate) GenerateColumns();
             if (boundList is IBindingList bl) bl.ListChanged += OnListChanged;
             foreach (var r in Rows.List) r.ViewInfo = null;
             Rows.List.Clear();

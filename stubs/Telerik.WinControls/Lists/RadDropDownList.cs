@@ -17,9 +17,12 @@ namespace Telerik.WinControls.UI
         private bool syncing;
         private bool readOnly;
 
-        public RadDropDownList()
+        public RadDropDownList() : this(new RadDropDownListElement()) { }
+
+        /// <summary>Shows a drop-down list element made elsewhere (one a command bar item hosts).</summary>
+        internal RadDropDownList(RadDropDownListElement element)
         {
-            var element = new RadDropDownListElement { Host = this };
+            element.Host = this;
             tree = new RadElementTree(this, element);
             base.DropDownStyle = ComboBoxStyle.DropDown;
             element.ListElement.ItemsChanged += (s, e) => SyncItems();
@@ -204,14 +207,22 @@ namespace Telerik.WinControls.UI
             base.Items.Clear();
             base.Items.AddRange(DropDownListElement.Items.Cast<object>().ToArray());
             base.SelectedIndex = DropDownListElement.SelectedIndex;
-            if (DropDownStyle == RadDropDownStyle.DropDown && base.SelectedIndex < 0) base.Text = text;
+            // The typed text stays. Setting Text would select an item of that text, which adding
+            // items doesn't do in Telerik's list: the text goes in as the edit box's selected text.
+            if (DropDownStyle == RadDropDownStyle.DropDown && base.SelectedIndex < 0 && base.Text != text)
+            {
+                Select(0, base.Text.Length);
+                SelectedText = text;
+            }
             base.EndUpdate();
         });
 
+        /// <summary>A selection made while BeginUpdate holds the items back is shown as they come (SyncItems).</summary>
         private void SyncSelection()
         {
-            if (base.SelectedIndex != DropDownListElement.SelectedIndex)
-                Sync(() => base.SelectedIndex = DropDownListElement.SelectedIndex);
+            var index = DropDownListElement.SelectedIndex;
+            if (base.SelectedIndex != index && index < base.Items.Count)
+                Sync(() => base.SelectedIndex = index);
         }
 
         /// <summary>
@@ -246,6 +257,7 @@ namespace Telerik.WinControls.UI
         {
             if (syncing) return;
             SyncFromCombo();
+            if (DropDownStyle == RadDropDownStyle.DropDown) DropDownListElement.TextBox.Text = base.Text;
             base.OnTextChanged(e);
         }
 
@@ -277,6 +289,10 @@ namespace Telerik.WinControls.UI
         protected override void OnKeyPress(KeyPressEventArgs e)
         {
             if (readOnly) e.Handled = true;
+            // The text box item's casing applies to what is typed in the combo box's edit box.
+            var casing = DropDownListElement.TextBox.TextBoxItem.CharacterCasing;
+            if (casing == CharacterCasing.Upper) e.KeyChar = char.ToUpper(e.KeyChar);
+            else if (casing == CharacterCasing.Lower) e.KeyChar = char.ToLower(e.KeyChar);
             base.OnKeyPress(e);
             DropDownListElement.RaiseKeyPress(e);
         }

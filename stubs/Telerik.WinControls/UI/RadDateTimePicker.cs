@@ -102,6 +102,8 @@ namespace Telerik.WinControls.UI
                     base.CustomFormat = customFormat;
                     base.Format = format;
                 }
+                // Mono's picker redraws on a new Format only, not on a new CustomFormat.
+                Invalidate();
             }
             finally { showing = false; }
         }

@@ -1,6 +1,7 @@
 // Stands in for Telerik UI for WinForms: RadForm is a real Form with the element members the code uses.
 using System.ComponentModel;
 using System.Drawing;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace Telerik.WinControls.UI
@@ -29,6 +30,39 @@ namespace Telerik.WinControls.UI
         protected override void OnShown(System.EventArgs e)
         {
             if (!IsDisposed) base.OnShown(e);
+        }
+
+        // A modal dialog that hides itself ends ShowDialog on .NET, with a FormClosing of reason None and
+        // a FormClosed only where a DialogResult was set. Mono ends it too, but reports UserClosing and
+        // enables the windows that ShowDialog disabled again only in FormClosed. Here, as on .NET, the
+        // result starts as None, a dialog hidden by itself closes with reason None, and the windows
+        // disabled for it are enabled when it ends.
+        public new DialogResult ShowDialog() => ShowDialog(null);
+
+        public new DialogResult ShowDialog(IWin32Window owner)
+        {
+            var disabled = Application.OpenForms.Cast<Form>().Where(f => f != this && f.Enabled).ToList();
+            DialogResult = DialogResult.None;
+            try { return base.ShowDialog(owner); }
+            finally { foreach (var f in disabled) if (!f.IsDisposed) f.Enabled = true; }
+        }
+
+        private CloseReason MonoCloseReason(CloseReason reason) =>
+            Modal && !Visible && reason == CloseReason.UserClosing ? CloseReason.None : reason;
+
+        // .NET raises Closing with the FormClosingEventArgs of FormClosing; Mono with a CancelEventArgs.
+        protected override void OnClosing(CancelEventArgs e)
+        {
+            var args = e as FormClosingEventArgs ?? new FormClosingEventArgs(MonoCloseReason(CloseReason.UserClosing), e.Cancel);
+            base.OnClosing(args);
+            e.Cancel = args.Cancel;
+        }
+
+        protected override void OnFormClosing(FormClosingEventArgs e)
+        {
+            var args = MonoCloseReason(e.CloseReason) == e.CloseReason ? e : new FormClosingEventArgs(CloseReason.None, e.Cancel);
+            base.OnFormClosing(args);
+            e.Cancel = args.Cancel;
         }
     }
 
