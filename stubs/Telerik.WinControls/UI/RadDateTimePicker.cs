@@ -1,6 +1,7 @@
 // Stands in for Telerik UI for WinForms: RadDateTimePicker is a real DateTimePicker that can also
 // hold no date. SetToNullValue (or a date at or below NullDate) empties it: it then shows NullText
-// and Value reads NullDate, NullableValue Nothing. Picking a date fills it again.
+// and Value reads NullDate, NullableValue Nothing. Picking a date, a key or the up-down buttons fill
+// it again.
 using System;
 using System.ComponentModel;
 using System.Drawing;
@@ -92,17 +93,14 @@ namespace Telerik.WinControls.UI
             showing = true;
             try
             {
-                if (isNull)
-                {
-                    base.Format = DateTimePickerFormat.Custom;
-                    base.CustomFormat = "'" + (nullText.Length == 0 ? " " : nullText.Replace("'", "")) + "'";
-                }
-                else
-                {
-                    base.CustomFormat = customFormat;
-                    base.Format = format;
-                }
-                // Mono's picker redraws on a new Format only, not on a new CustomFormat.
+                // Always a custom format: Mono's picker makes its window anew on a new Format, which
+                // loses the focus, and doesn't redraw on a new CustomFormat.
+                var dates = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat;
+                base.CustomFormat = isNull ? "'" + (nullText.Length == 0 ? " " : nullText.Replace("'", "")) + "'"
+                    : format == DateTimePickerFormat.Long ? dates.LongDatePattern
+                    : format == DateTimePickerFormat.Short ? dates.ShortDatePattern
+                    : format == DateTimePickerFormat.Time ? dates.LongTimePattern : customFormat;
+                base.Format = DateTimePickerFormat.Custom;
                 Invalidate();
             }
             finally { showing = false; }
@@ -125,6 +123,18 @@ namespace Telerik.WinControls.UI
             Opening?.Invoke(this, new CancelEventArgs());
             DateTimePickerElement.Calendar.FocusedDate = base.Value;
             base.OnDropDown(e);
+        }
+
+        /// <summary>A click on the up-down buttons of an empty picker fills it, as a key does.</summary>
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            if (isNull && ShowUpDown && !ReadOnly && e.X >= ClientSize.Width - SystemInformation.VerticalScrollBarWidth)
+            {
+                isNull = false;
+                Show();
+                OnValueChanged(e);
+            }
+            base.OnMouseDown(e);
         }
 
         protected override void OnKeyDown(KeyEventArgs e)
