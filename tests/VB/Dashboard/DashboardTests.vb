@@ -5,8 +5,9 @@ Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 
 ''' <summary>
 ''' 009's jobs that run without the back end, on a temporary copy of the sample company
-''' (data/Company): the Excel imports of closing files and of address book cards (ImportFiles), and
-''' the file screen's notes (Model.FileNotes).
+''' (data/Company): the Excel imports of closing files and of address book cards (ImportFiles), the
+''' file screen's notes (Model.FileNotes), and the workflow tab's forms: the files grid bound to the
+''' tasks and the area assignment dialog closed through its Closing handler.
 ''' </summary>
 <Collection("Forms")>
 Public Class DashboardTests
@@ -112,6 +113,52 @@ Public Class DashboardTests
         Assert.Equal(2, notes.GetRecord("N-1").Count)
         Dim general = notes.GetRecord("N-1", "G")
         Assert.Equal("Ordered survey", Assert.Single(general).TEXT.Trim())
+    End Sub
+
+    <Fact>
+    Public Sub TheWorkflowFilesGridShowsItsOwnColumnsForTheTasksItIsBoundTo()
+        Using main As New welviLix.MainForm1
+            Dim t = GetType(welviLix.MainForm1)
+            t.GetField("userstoArea", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, New welviLix.WF.UsersByAreaResponse With {.allUsers = New List(Of String) From {"ann@example.com"}})
+            t.GetField("creds", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(main, New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com"})
+            Dim task As New welviLix.WF.Task With {.TaskID = 7, .ccmasterid = 11, .TaskName = "Order title", .Status = "Yellow"}
+            Dim answer As New welviLix.WF.GetTasksAssignedToUserresponse With {.success = True, .tasks = New List(Of welviLix.WF.Task) From {task},
+                .tfiles = New List(Of welviLix.WF.files) From {New welviLix.WF.files With {.ccmasterid = 11, .fileno = "CC-1001", .FileStatus = "Green"}}}
+            t.GetMethod("AssignedTasksThread_RunWorkerCompleted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, {Nothing, New RunWorkerCompletedEventArgs(answer, Nothing, False)})
+
+            ' Its CellFormatting reads a FileStatus cell's row as a file: the task rows get no such column.
+            Dim grid = CType(t.GetProperty("uxMyAssignedFiles", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main), Telerik.WinControls.UI.RadGridView)
+            Assert.Equal({"fileno", "propertyAddress", "closingDate", "AreaName", "ignoreTask", "TaskName", "startDate", "needByDate", "completionDate", "Start", "Complete"},
+                         grid.Columns.Select(Function(c) c.Name))
+            Assert.Equal("CC-1001", CType(grid.Rows(0).DataBoundItem, welviLix.WF.Task).fileno)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheAreaAssignmentDialogClosesThroughItsClosingHandler()
+        Using dialog As New welviLix.WorkflowAdminEdit
+            ' Its Load asks the back end for the file's areas; only the way out is tried here.
+            RemoveHandler dialog.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), dialog,
+                GetType(welviLix.WorkflowAdminEdit).GetMethod("WorkflowAdminEdit_Load", BindingFlags.Instance Or BindingFlags.NonPublic)), EventHandler)
+            Dim failure As Exception = Nothing
+            Using user As New Timer With {.Interval = 50}
+                AddHandler user.Tick,
+                    Sub()
+                        If Not dialog.Visible Then Return
+                        user.Stop()
+                        Try
+                            CType(GetType(welviLix.WorkflowAdminEdit).GetProperty("btnCancel", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), Telerik.WinControls.UI.RadButton).PerformClick()
+                        Catch ex As Exception
+                            failure = ex
+                            dialog.Hide()
+                        End Try
+                    End Sub
+                user.Start()
+                dialog.ShowDialog()
+            End Using
+            Assert.Null(failure)
+            Assert.False(dialog.updateData)
+        End Using
     End Sub
 
 End Class

@@ -105,6 +105,18 @@ Public Class DocuMoverTests
     End Sub
 
     <Fact>
+    Public Sub AFileNumberTypedInTheFilesBoxComesOutInCapitals()
+        Using form As New MainForm
+            Run(form, "MainForm_Load")
+            Dim typed = "dm-3001".Select(Function(c) New KeyPressEventArgs(c)).ToList()
+            For Each key In typed
+                GetType(RadDropDownList).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Member(form, "uxBranchRecentFilesDropDown"), {key})
+            Next
+            Assert.Equal("DM-3001", String.Concat(typed.Select(Function(k) k.KeyChar)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MoveFilesEachDocumentUnderTheFileNumberItsNameOrTheFilesListGives()
         Using form As New MainForm
             Run(form, "MainForm_Load")

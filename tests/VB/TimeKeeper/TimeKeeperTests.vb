@@ -121,6 +121,26 @@ Public Class TimeKeeperTests
     End Sub
 
     <Fact>
+    Public Sub AfterAddTheEmptyPickersTakeAKeyOrTheUpDownButtons()
+        SetUpMain()
+        Using edit As New Maintenance()
+            edit.Show()
+            Run(edit, "uxAddRecordButton_Click")
+            Dim startDate = CType(Member(edit, "uxStartDatePicker"), Telerik.WinControls.UI.RadDateTimePicker)
+            Dim startTime = CType(Member(edit, "uxStartTimePicker"), Telerik.WinControls.UI.RadDateTimePicker)
+            Assert.Equal({"", ""}, {startDate.Text, startTime.Text})
+            Dim window = startDate.Handle
+
+            ' A key in the date box; a click on the time box's up-down buttons.
+            GetType(Telerik.WinControls.UI.RadDateTimePicker).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(startDate, {New KeyEventArgs(Keys.Down)})
+            GetType(Telerik.WinControls.UI.RadDateTimePicker).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(startTime, {New MouseEventArgs(MouseButtons.Left, 1, startTime.Width - 4, 5, 0)})
+            Assert.Equal(Today, CDate(startDate.Text))
+            Assert.Equal(startTime.NullableValue.Value.ToString("hh:mm tt"), startTime.Text)
+            Assert.Equal(window, startDate.Handle)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheReportListsThePeriodsEntriesWithTheirNames()
         Dim ts As New TsDataDAL(dataPath, engine)
         Assert.True(ts.AddRecord(Entry("F-1", 7, 1, "03/02/2026", 93015, 135)))

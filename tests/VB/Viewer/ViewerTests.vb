@@ -92,6 +92,13 @@ Public Class ViewerTests
     End Sub
 
     <Fact>
+    Public Sub ANumberTypedInLowerCaseAndEnteredOpensOneTab()
+        CType(Member(main, "uxFileNumbers"), CommandBarDropDownList).Text = "cc-1002"
+        Run(main, "uxFileNumbers_KeyPress", Nothing, New KeyPressEventArgs(ChrW(13)))
+        Assert.Equal({"CC-1002"}, CType(Member(main, "uxMainPageView"), RadPageView).Pages.Select(Function(p) p.Text))
+    End Sub
+
+    <Fact>
     Public Sub SearchListsTheFilesThatStartWithTheTypedText()
         CType(Member(main, "uxFileNumbers"), CommandBarDropDownList).Text = "CC-100"
         Run(main, "uxSearchButton_Click", Nothing, EventArgs.Empty)
@@ -144,6 +151,18 @@ Public Class ViewerTests
 
         viewer.Pages.Remove(viewer.Pages.First(Function(page) page.Text = "Notes.txt"))
         Assert.Equal("", notes.Opened)
+    End Sub
+
+    <Fact>
+    Public Sub ZoomingADocumentShowsTheZoomInTheBarsZoomBox()
+        Dim p = Panel()
+        Dim grid = CType(Member(p, "uxDocsGrid"), RadGridView)
+        grid.ClearSelection()
+        grid.Rows.First(Function(r) CType(r.DataBoundItem, welteTix.Documents).Name = "Notes.txt").IsSelected = True
+        Run(p, "OpenSelectedDocuments", False)
+        Run(p, "uxDocZoomOutPage_Click", Nothing, EventArgs.Empty)
+        Dim bar = CType(CType(Member(p, "uxViewerPageView"), RadPageView).SelectedPage.Controls(1), RadCommandBar)
+        Assert.Equal({"1", "67"}, {bar.Controls(0).Text, bar.Controls(1).Text})
     End Sub
 
     <Fact>

@@ -1,0 +1,68 @@
+Imports System.ComponentModel
+Imports System.Reflection
+Imports Telerik.WinControls.UI
+
+''' <summary>
+''' 010's forms as a user drives them: RejectForm, a dialog its own buttons hide, hands back what was
+''' typed and gives the calling window back; PropLogixLienSearch picks its default order type in the
+''' list it binds under BeginUpdate.
+''' </summary>
+<Collection("Forms")>
+Public Class DialogTests
+
+    Private Shared Function Member(o As Object, name As String) As Object
+        Return o.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
+    End Function
+
+    ''' <summary>Shows the dialog over the caller; once it is up, types the reason and clicks the button.</summary>
+    Private Shared Sub Answer(caller As Form, dialog As welteTix.RejectForm, reason As String, button As String)
+        Using typist As New Timer With {.Interval = 50}
+            AddHandler typist.Tick,
+                Sub()
+                    If Not dialog.Visible Then Return
+                    typist.Stop()
+                    CType(Member(dialog, "uxRejectReason"), RadTextBoxControl).Text = reason
+                    CType(Member(dialog, button), RadButton).PerformClick()
+                End Sub
+            typist.Start()
+            dialog.ShowDialog(caller)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RejectFormHiddenByItsButtonsHandsBackTheReasonAndTheCallingWindow()
+        Using caller As New Form, dialog As New welteTix.RejectForm
+            caller.Show()
+            Answer(caller, dialog, " Buyer backed out ", "uxReject")
+            Assert.Equal({"False", "Buyer backed out", "True"}, {dialog.cancel.ToString(), dialog.reason, caller.Enabled.ToString()})
+
+            ' The same dialog shown again and cancelled.
+            Answer(caller, dialog, "", "uxCancel")
+            Assert.Equal({"True", "True"}, {dialog.cancel.ToString(), caller.Enabled.ToString()})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PropLogixLienSearchSelectsTheDefaultOrderTypeOfTheListItBinds()
+        Using form As New welteTix.PropLogixLienSearch With {.PropLogixSelection = 1}
+            Dim orderTypes As New Dictionary(Of String, String) From {{"Lien Search", "1"}, {"HOA ID", "31"}, {"Tax Lookup", "29"}}
+            Dim shown As New List(Of String)
+            Using answerer As New Timer With {.Interval = 50}
+                AddHandler answerer.Tick,
+                    Sub()
+                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                            shown.Add(String.Join(" ", box.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                            box.Close()
+                        Next
+                    End Sub
+                answerer.Start()
+                form.GetType().GetMethod("_orderTypesPropLogix_RunWorkerCompleted", BindingFlags.Instance Or BindingFlags.NonPublic).
+                    Invoke(form, {Nothing, New RunWorkerCompletedEventArgs(orderTypes, Nothing, False)})
+            End Using
+            Assert.Empty(shown)
+            Dim list = CType(Member(form, "uxOrderTypesDropDown"), RadDropDownList)
+            Assert.Equal({"31", "HOA ID"}, {CStr(list.SelectedValue), list.Text})
+        End Using
+    End Sub
+
+End Class
