@@ -30,6 +30,7 @@ namespace Telerik.WinControls.UI
         /// </summary>
         public new IList<Control> Controls => Rows.SelectMany(r => r.Strips).SelectMany(s => s.Strip.Items.OfType<ToolStripControlHost>())
             .Select(h => h.Control).Where(c => c is TextBoxBase || c is ComboBox).ToList().AsReadOnly();
+
         public RadDropDownMenu CustomizeContextMenu { get; }
         public bool ShowItemToolTips { get; set; } = true;
 

@@ -47,20 +47,20 @@ namespace Telerik.WinControls.UI
             finally { foreach (var f in disabled) if (!f.IsDisposed) f.Enabled = true; }
         }
 
-        private CloseReason MonoCloseReason(CloseReason reason) =>
+        private CloseReason ReasonAsOnNet(CloseReason reason) =>
             Modal && !Visible && reason == CloseReason.UserClosing ? CloseReason.None : reason;
 
         // .NET raises Closing with the FormClosingEventArgs of FormClosing; Mono with a CancelEventArgs.
         protected override void OnClosing(CancelEventArgs e)
         {
-            var args = e as FormClosingEventArgs ?? new FormClosingEventArgs(MonoCloseReason(CloseReason.UserClosing), e.Cancel);
+            var args = e as FormClosingEventArgs ?? new FormClosingEventArgs(ReasonAsOnNet(CloseReason.UserClosing), e.Cancel);
             base.OnClosing(args);
             e.Cancel = args.Cancel;
         }
 
         protected override void OnFormClosing(FormClosingEventArgs e)
         {
-            var args = MonoCloseReason(e.CloseReason) == e.CloseReason ? e : new FormClosingEventArgs(CloseReason.None, e.Cancel);
+            var args = ReasonAsOnNet(e.CloseReason) == e.CloseReason ? e : new FormClosingEventArgs(CloseReason.None, e.Cancel);
             base.OnFormClosing(args);
             e.Cancel = args.Cancel;
         }
