@@ -390,6 +390,22 @@ Partial Public Class CplJackets
                         Me.rdLoading.StartWaiting()
                         Me._optionsAlliantNationalThread.RunWorkerAsync()
                     End If
+                Case "Investors"
+                    ' Investors' CPLs (its only orders): the xml column shows an order's request
+                    ' and response; the products follow the issuing office picked at Load.
+                    Me.uxOrdersGridView.Columns.Item("xml").IsVisible = True
+                    If Not Me._cplJacketsOrdersThread.IsBusy Then
+                        Me.uxOrdersWaitingBar.Visible = True
+                        Me.uxOrdersWaitingBar.StartWaiting()
+                        Me._cplJacketsOrdersThread.RunWorkerAsync()
+                    End If
+                Case "TheFundCPLJacket"
+                    If Not Me._cplJacketsOrdersThread.IsBusy Then
+                        Me.uxOrdersWaitingBar.Visible = True
+                        Me.uxOrdersWaitingBar.StartWaiting()
+                        Me._cplJacketsOrdersThread.RunWorkerAsync()
+                    End If
+                    LoadTheFundOptions()
 
             End Select
 
@@ -526,6 +542,13 @@ Partial Public Class CplJackets
                     If Not Me._optionsAlliantNationalThread.IsBusy Then
                         Me._optionsAlliantNationalThread.RunWorkerAsync()
                     End If
+                Case "TheFundCPLJacket"
+                    If Not Me._cplJacketsOrdersThread.IsBusy Then
+                        Me.uxOrdersWaitingBar.Visible = True
+                        Me.uxOrdersWaitingBar.StartWaiting()
+                        Me._cplJacketsOrdersThread.RunWorkerAsync()
+                    End If
+                    LoadTheFundOptions()
 
             End Select
 

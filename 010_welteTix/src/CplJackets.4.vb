@@ -152,7 +152,8 @@ Partial Public Class CplJackets
         End Try
     End Sub
 
-    Private Sub uxDocumentsGridView_CellFormatting(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.CellFormattingEventArgs) Handles uxDocumentsGridView.CellFormatting, uxDocumentsGarbeTixGridView.CellFormatting
+    Private Sub uxDocumentsGridView_CellFormatting(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.CellFormattingEventArgs) Handles uxDocumentsGridView.CellFormatting, uxDocumentsGarbeTixGridView.CellFormatting,
+            uxOrdersGridView.CellFormatting, uxCompletedGridView.CellFormatting
         Select Case e.Column.Name.ToLower()
             Case "size"
                 ' Header cells carry the column caption, not a size, so they are left alone.
@@ -307,7 +308,10 @@ Partial Public Class CplJackets
         args.VisualItem.Font = Me.uxCoverageTypesCaticDropDown.Font
     End Sub
 
-    Private Sub uxPolicyTypesDropDown_VisualListItemFormatting(ByVal sender As Object, ByVal args As Telerik.WinControls.UI.VisualItemFormattingEventArgs) Handles uxPolicyTypesCaticDropDown.VisualListItemFormatting
+    Private Sub uxPolicyTypesDropDown_VisualListItemFormatting(ByVal sender As Object, ByVal args As Telerik.WinControls.UI.VisualItemFormattingEventArgs) Handles uxPolicyTypesCaticDropDown.VisualListItemFormatting,
+            uxAttorneys.VisualListItemFormatting, uxBranchesFirstNationalDropDown.VisualListItemFormatting, uxCPLJacketTypesAlliant.VisualListItemFormatting,
+            uxCplPolicyTypesFirstNationalDropDown.VisualListItemFormatting, uxIssuingOffice.VisualListItemFormatting, uxOffices.VisualListItemFormatting,
+            uxProductSuffixInvestors.VisualListItemFormatting, uxProductsInvestors.VisualListItemFormatting, uxSettlementProvider.VisualListItemFormatting
         args.VisualItem.Font = Me.uxPolicyTypesCaticDropDown.Font
     End Sub
 

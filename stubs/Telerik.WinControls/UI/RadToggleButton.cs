@@ -75,18 +75,24 @@ namespace Telerik.WinControls.UI
         }
 
         // Mono's CheckBox raises only CheckedChanged when Checked is set (and on a click), .NET both
-        // events: whichever comes, ToggleStateChanged is raised once per change of state.
+        // events: whichever comes, CheckStateChanged and ToggleStateChanged are raised once per
+        // change of state.
         private ToggleState raisedState = ToggleState.Off;
+        private CheckState raisedCheckState = CheckState.Unchecked;
 
         protected override void OnCheckedChanged(EventArgs e)
         {
             base.OnCheckedChanged(e);
-            RaiseToggleStateChanged();
+            OnCheckStateChanged(e);
         }
 
         protected override void OnCheckStateChanged(EventArgs e)
         {
-            base.OnCheckStateChanged(e);
+            if (CheckState != raisedCheckState)
+            {
+                raisedCheckState = CheckState;
+                base.OnCheckStateChanged(e);
+            }
             RaiseToggleStateChanged();
         }
 
