@@ -1,6 +1,5 @@
 Imports System.ComponentModel
 Imports System.IO
-Imports System.Web
 Imports System.Web.Script.Serialization
 Imports Telerik.WinControls
 Imports Telerik.WinControls.Enumerations
@@ -342,7 +341,7 @@ Partial Public Class CplJackets
         If office IsNot Nothing Then
             uxCoverageAmountInvestors.Text = office.defaultCPLCoverageAmount.ToString
             Dim products = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}.Deserialize(Of InvestorsProductsResponse)(
-                CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/Investors/GetListOfProducts?emailAddress=" & creds.userName & "&CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId.ToString & "&issuingOfficeValue=" & HttpUtility.UrlEncode(office.id)))
+                CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/Investors/GetListOfProducts?emailAddress=" & creds.userName & "&CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId.ToString & "&issuingOfficeValue=" & QueryValue(office.id)))
             If products IsNot Nothing AndAlso products.hasErrors Then
                 MsgBox(products.errorDescription, MsgBoxStyle.Critical, Me.Text)
             ElseIf products IsNot Nothing Then

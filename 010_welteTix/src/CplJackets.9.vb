@@ -1,4 +1,3 @@
-Imports System.Web
 Imports System.Web.Script.Serialization
 Imports Newtonsoft.Json
 Imports Telerik.WinControls.Enumerations
@@ -15,7 +14,7 @@ Partial Public Class CplJackets
     Private Sub uxGetCplJacket_Click(sender As Object, e As EventArgs) Handles uxGetCplJacket.Click
         Dim cpl As Boolean = uxCplRadioButton.IsChecked
         If partner = "AlliantNational" AndAlso Not ValidateAlliant() Then Exit Sub
-        Dim query As String = "?emailAddress=" & HttpUtility.UrlEncode(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString
+        Dim query As String = "?emailAddress=" & QueryValue(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString
         Try
             If entccMaster Is Nothing Then entccMaster = New CcMasterDAL(args(2), dbEngine).GetRecord(args(1).Trim)
             If prop Is Nothing Then prop = New PropertyDAL(args(2), dbEngine).GetRecord(args(1).Trim, 1)
@@ -27,7 +26,7 @@ Partial Public Class CplJackets
                 Case "WestcorTitleSearch"
                     Dim type As String = CStr(uxCplTypesWestcorDropdown.SelectedValue)
                     Dim order = Deserialize(Of EWOrderResponse)(CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/Westcor/" & If(cpl, "createCPL", "createJacket") & query &
-                        "&type=" & HttpUtility.UrlEncode(type) & "&useCPLAddress=" & (cpl AndAlso ckWCUseCPLAddress.Checked).ToString))
+                        "&type=" & QueryValue(type) & "&useCPLAddress=" & (cpl AndAlso ckWCUseCPLAddress.Checked).ToString))
                     If Not String.Equals(order.Success, "True", StringComparison.OrdinalIgnoreCase) Then
                         MsgBox(order.Message, MsgBoxStyle.Critical, Me.Text)
                     Else
@@ -37,8 +36,8 @@ Partial Public Class CplJackets
                     OrderPribetor(cpl, query)
                 Case "Investors"
                     Dim order = Deserialize(Of InvestorsCreateProductResponse)(CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/Investors/CreateProduct" & query &
-                        "&issuingOfficeValue=" & HttpUtility.UrlEncode(CStr(uxIssuingOffice.SelectedValue)) & "&settlementProviderKey=" & HttpUtility.UrlEncode(CStr(uxSettlementProvider.SelectedValue)) &
-                        "&productId=" & uxProductsInvestors.SelectedValue & "&productSuffix=" & uxProductSuffixInvestors.Text & "&coverageAmount=" & HttpUtility.UrlEncode(uxCoverageAmountInvestors.Text) &
+                        "&issuingOfficeValue=" & QueryValue(uxIssuingOffice.SelectedValue) & "&settlementProviderKey=" & QueryValue(uxSettlementProvider.SelectedValue) &
+                        "&productId=" & uxProductsInvestors.SelectedValue & "&productSuffix=" & uxProductSuffixInvestors.Text & "&coverageAmount=" & QueryValue(uxCoverageAmountInvestors.Text) &
                         "&useCPLAddress=" & uxInvestorUseCPL.Checked.ToString))
                     If order.hasErrors Then
                         MsgBox(order.errorDescription, MsgBoxStyle.Critical, Me.Text)
@@ -47,10 +46,10 @@ Partial Public Class CplJackets
                     End If
                 Case "AlliantNational"
                     Dim order = Deserialize(Of AlliantOrderCPLResponse)(CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/AlliantNational/" & If(cpl, "OrderCPL", "OrderJacket") & query &
-                        "&officeId=" & uxOffices.SelectedValue & "&type=" & HttpUtility.UrlEncode(CStr(If(cpl, uxCPLJacketTypesAlliant.SelectedValue, uxAttorneys.SelectedValue))) &
-                        If(cpl, "&attorneyId=" & uxAttorneys.SelectedValue & "&lenderClause=" & HttpUtility.UrlEncode(ddlLenderClause.Text) & "&useCPLAddress=" & ckUseCPLAddress.Checked.ToString &
-                                "&buyers=" & HttpUtility.UrlEncode(uxBuyers.Text) & "&sellers=" & HttpUtility.UrlEncode(uxSellers.Text),
-                            "&signatory=" & HttpUtility.UrlEncode(CStr(uxSignatory.SelectedValue)))))
+                        "&officeId=" & uxOffices.SelectedValue & "&type=" & QueryValue(If(cpl, uxCPLJacketTypesAlliant.SelectedValue, uxAttorneys.SelectedValue)) &
+                        If(cpl, "&attorneyId=" & uxAttorneys.SelectedValue & "&lenderClause=" & QueryValue(ddlLenderClause.Text) & "&useCPLAddress=" & ckUseCPLAddress.Checked.ToString &
+                                "&buyers=" & QueryValue(uxBuyers.Text) & "&sellers=" & QueryValue(uxSellers.Text),
+                            "&signatory=" & QueryValue(uxSignatory.SelectedValue))))
                     If Not order.success Then
                         MsgBox(order.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
                     Else
@@ -70,6 +69,11 @@ Partial Public Class CplJackets
         End Try
         uxRefreshOrders.PerformClick()
     End Sub
+
+    ' A query value escaped as APIFunctions does (Nothing gives an empty value).
+    Private Shared Function QueryValue(value As Object) As String
+        Return Uri.EscapeDataString(If(CStr(value), String.Empty))
+    End Function
 
     Private Shared Function Deserialize(Of T)(json As String) As T
         Return New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}.Deserialize(Of T)(json)
@@ -100,8 +104,8 @@ Partial Public Class CplJackets
     End Function
 
     Private Sub OrderFirstNational(cpl As Boolean, query As String)
-        Dim path As String = "Client/CPLJacket/FirstNational/" & If(cpl, "FNTIGetCPL", "FNTIGetJacket") & query & "&fileNumber=" & HttpUtility.UrlEncode(args(1).Trim) &
-            "&branchCode=" & HttpUtility.UrlEncode(CStr(uxBranchesFirstNationalDropDown.SelectedValue)) & "&typeCode=" & HttpUtility.UrlEncode(CStr(uxCplPolicyTypesFirstNationalDropDown.SelectedValue))
+        Dim path As String = "Client/CPLJacket/FirstNational/" & If(cpl, "FNTIGetCPL", "FNTIGetJacket") & query & "&fileNumber=" & QueryValue(args(1).Trim) &
+            "&branchCode=" & QueryValue(uxBranchesFirstNationalDropDown.SelectedValue) & "&typeCode=" & QueryValue(CStr(uxCplPolicyTypesFirstNationalDropDown.SelectedValue))
         If cpl Then
             Dim letter = Deserialize(Of ReturnFNTICPLClass)(CallBrariZaAPI(WebMethods.GETMethod, path))
             If Not String.IsNullOrEmpty(letter.Errors) Then
@@ -136,7 +140,7 @@ Partial Public Class CplJackets
         Else
             Dim jacket = Deserialize(Of EJacketsRequestEnvelope)(CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetCATICJacket" & query &
                 "&policyTypeId=" & uxPolicyTypesCaticDropDown.SelectedValue & "&coverageTypeId=" & uxCoverageTypesCaticDropDown.SelectedValue &
-                "&propertyTypeId=" & uxPropertyTypesCaticDropDown.SelectedValue & "&coverageAmount=" & HttpUtility.UrlEncode(uxCoverageAmountCatic.Text)))
+                "&propertyTypeId=" & uxPropertyTypesCaticDropDown.SelectedValue & "&coverageAmount=" & QueryValue(uxCoverageAmountCatic.Text)))
             Dim errors As String = EnvelopeErrors(jacket.Messages)
             If errors <> String.Empty OrElse jacket.JacketDocuments Is Nothing Then
                 MsgBox(errors, MsgBoxStyle.Critical, Me.Text)
