@@ -1,6 +1,7 @@
 // Plain stand-in for the product's back end, which can't be had: one HttpListener on the address in
 // BackEnd.exe.config (http://127.0.0.1:5080/) serving
 //   /TelteNex.svc  the TelteNex WCF service (SOAP 1.1, basicHttpBinding, contract ccLink.ITelteNex): Soap, TelteNex
+//   /WCFAtoms.svc  the WCFAtoms service (SOAP 1.1, contract WCFAtoms.IWCFAtoms): Soap, WCFAtoms.cs
 //   /api/          the BrariZaAPI web API (JSON; no answer is an empty body): BrariZa
 //   /weblink/      the WebLink pages: a plain page saying there are none here
 // over a store folder given on the command line (Store). Usage: mono bin/BackEnd.exe <store folder> [address]
@@ -68,6 +69,14 @@ namespace BackEnd
                     return result;
                 }, out fault);
                 Console.WriteLine("SOAP " + op + (fault ? " fault" : answered ? "" : " (empty)"));
+                Reply(context, fault ? 500 : 200, "text/xml; charset=utf-8", envelope);
+            }
+            else if (path.Equals("/WCFAtoms.svc", StringComparison.OrdinalIgnoreCase) && request.HttpMethod == "POST")
+            {
+                bool fault;
+                string op = null;
+                var envelope = Soap.Handle(request.Headers["SOAPAction"], body, (o, a) => TelteNex.AtomsAnswer(op = o, a), out fault, typeof(welteTix.WCFAtoms.IWCFAtoms));
+                Console.WriteLine("WCFAtoms " + op + (fault ? " fault" : ""));
                 Reply(context, fault ? 500 : 200, "text/xml; charset=utf-8", envelope);
             }
             else if (path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase))

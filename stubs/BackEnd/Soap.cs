@@ -70,13 +70,25 @@ namespace BackEnd
         public const string Tempuri = "http://tempuri.org/";
         private const string Envelope = "http://schemas.xmlsoap.org/soap/envelope/";
 
-        private static readonly Dictionary<string, MethodInfo> operations = typeof(welteTix.ccLink.ITelteNex).GetMethods()
-            .Where(m => !m.Name.EndsWith("Async", StringComparison.Ordinal))
-            .ToDictionary(m => m.Name, StringComparer.Ordinal);
+        private static readonly Dictionary<Type, Dictionary<string, MethodInfo>> contracts = new Dictionary<Type, Dictionary<string, MethodInfo>>();
 
-        /// <summary>Answers one SOAP request: the response envelope, and whether it is a fault.</summary>
-        public static string Handle(string soapAction, string body, Func<string, Args, object> answer, out bool fault)
+        private static Dictionary<string, MethodInfo> Operations(Type contract)
         {
+            lock (contracts)
+            {
+                Dictionary<string, MethodInfo> operations;
+                if (!contracts.TryGetValue(contract, out operations))
+                    contracts[contract] = operations = contract.GetMethods().Where(m => !m.Name.EndsWith("Async", StringComparison.Ordinal))
+                        .ToDictionary(m => m.Name, StringComparer.Ordinal);
+                return operations;
+            }
+        }
+
+        /// <summary>Answers one SOAP request: the response envelope, and whether it is a fault. The contract
+        /// is ITelteNex unless another (with its operations in the tempuri.org namespace) is given.</summary>
+        public static string Handle(string soapAction, string body, Func<string, Args, object> answer, out bool fault, Type contract = null)
+        {
+            contract = contract ?? typeof(welteTix.ccLink.ITelteNex);
             fault = false;
             string op = null;
             try
@@ -85,8 +97,8 @@ namespace BackEnd
                 op = (soapAction ?? "").Trim('"');
                 op = op.Length > 0 ? op.Substring(op.LastIndexOf('/') + 1) : wrapper.Name.LocalName;
                 MethodInfo method;
-                if (!operations.TryGetValue(op, out method))
-                    throw new InvalidOperationException("ITelteNex has no operation " + op);
+                if (!Operations(contract).TryGetValue(op, out method))
+                    throw new InvalidOperationException(contract.Name + " has no operation " + op);
 
                 var args = new Args { Returns = method.ReturnType };
                 var parameters = method.GetParameters();
