@@ -8,8 +8,9 @@
 //   in the store, partnerlists/<route>.json (the route after /api/ with '/' as '_', e.g.
 //   partnerlists/trgc_gettrgcinitialvalues.json), holding the members of the route's answer (a route that
 //   answers a bare list takes "Items"); items carrying a member named as one of the route's arguments
-//   (state, agent, instrument type ...) are answered only where it matches; without a record the lists
-//   are empty;
+//   (state, agent, instrument type ...) are answered only where it matches; an answer that depends on a
+//   picked value (an office's types) takes "Items", one object per value, and answers the first that
+//   matches; without a record the lists are empty;
 // - an order (CPL, jacket, commitment, revision) is filed in cplorders/<Id>.json with its number and status,
 //   and answered with a plain PDF made here that says what was ordered (kept as an atom of the file, so
 //   008 lists it); a void sets the order's status.
@@ -84,6 +85,8 @@ namespace BackEnd
             var refused = partner == null ? null : SignedOut(a, partner);
             if (ok == null) return refused != null ? new JArray() : Matching(record["Items"] ?? new JArray(), a);
             if (refused != null) return Failed(ok, refused);
+            // An answer that depends on a picked value (an office ...): the first of "Items" that matches.
+            if (record["Items"] is JArray) record = ((JArray)Matching(record["Items"], a)).OfType<JObject>().FirstOrDefault() ?? new JObject();
             var answer = (JObject)ok.DeepClone();
             foreach (var p in record.Properties()) answer[p.Name] = Matching(p.Value, a);
             return answer;
@@ -129,12 +132,13 @@ namespace BackEnd
             var order = new JObject
             {
                 ["Partner"] = partner, ["Kind"] = kind, ["Product"] = product, ["ClientID"] = clientId, ["CCMasterID"] = ccMasterId,
-                ["FileNo"] = fileNo, ["User"] = First(a, "emailAddress", "userName", "EmailAddress"), ["Status"] = "Issued", ["CreatedDateTime"] = DateTime.Now,
+                ["FileNo"] = fileNo, ["User"] = First(a, "emailAddress", "userName", "EmailAddress"), ["CreatedDateTime"] = DateTime.Now,
                 ["Request"] = a["$body"] as JObject ?? new JObject()
             };
             if (extra != null) order.Merge(extra);
             var id = Store.NextId("cplorders");
             order["Id"] = id;
+            order["Status"] = order.Str("Status") == "" ? "Issued" : order["Status"];
             order["Number"] = number ?? (kind == "CPL" ? "L" : kind == "Commitment" ? "C" : "P") + "-" + id.ToString("D6", CultureInfo.InvariantCulture);
             order["DocumentName"] = kind + "_" + order.Str("Number");
             var content = Pdf(partner + " " + kind, new[]

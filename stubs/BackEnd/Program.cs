@@ -20,6 +20,9 @@ namespace BackEnd
 {
     public static class Program
     {
+        /// <summary>The address listened on (ends with '/').</summary>
+        public static string Address;
+
         public static int Main(string[] args)
         {
             if (args.Length < 1 || args.Length > 2)
@@ -28,7 +31,7 @@ namespace BackEnd
                 return 1;
             }
             TelteNex.Store = new Store(args[0]);
-            var address = args.Length > 1 ? args[1] : ConfigurationManager.AppSettings["Address"] ?? "http://127.0.0.1:5080/";
+            var address = Address = args.Length > 1 ? args[1] : ConfigurationManager.AppSettings["Address"] ?? "http://127.0.0.1:5080/";
             var listener = new HttpListener();
             listener.Prefixes.Add(address);
             listener.Start();
@@ -75,9 +78,23 @@ namespace BackEnd
             {
                 bool fault;
                 string op = null;
-                var envelope = Soap.Handle(request.Headers["SOAPAction"], body, (o, a) => TelteNex.AtomsAnswer(op = o, a), out fault, typeof(welteTix.WCFAtoms.IWCFAtoms));
+                var envelope = Soap.Handle(request.Headers["SOAPAction"], body, (o, a) =>
+                {
+                    var result = TelteNex.AtomsAnswer(op = o, a);
+                    var token = result as welteTix.WCFAtoms.msToken;
+                    if (token != null) op += " " + token.Command + " -> " + token.ResultsNumber + (token.ResultsNumber == "-1" ? " " + token.ResultsDescription : "");
+                    return result;
+                }, out fault, typeof(welteTix.WCFAtoms.IWCFAtoms));
                 Console.WriteLine("WCFAtoms " + op + (fault ? " fault" : ""));
                 Reply(context, fault ? 500 : 200, "text/xml; charset=utf-8", envelope);
+            }
+            else if (path.StartsWith("/WCFAtoms.svc/atoms/", StringComparison.OrdinalIgnoreCase))
+            {
+                // An atom's content, for the document links the partners' orders carry.
+                var atom = TelteNex.Store.Get("atoms", path.Substring(20));
+                Console.WriteLine("GET " + path + (atom == null ? " -> 404" : ""));
+                if (atom == null) Reply(context, 404, "text/plain", "not found");
+                else Reply(context, 200, "application/pdf", Convert.FromBase64String(atom.Data.Str("VBlob")));
             }
             else if (path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase))
             {
@@ -119,8 +136,14 @@ namespace BackEnd
 
         private static void Reply(HttpListenerContext context, int status, string contentType, string text)
         {
-            var bytes = Encoding.UTF8.GetBytes(text);
+            Reply(context, status, contentType, Encoding.UTF8.GetBytes(text));
+        }
+
+        private static void Reply(HttpListenerContext context, int status, string contentType, byte[] bytes)
+        {
             context.Response.StatusCode = status;
+            // No kept-alive connections: Mono's clients reuse one the listener has since closed and wait out their timeout.
+            context.Response.KeepAlive = false;
             context.Response.ContentType = contentType;
             context.Response.ContentLength64 = bytes.Length;
             context.Response.OutputStream.Write(bytes, 0, bytes.Length);

@@ -10,7 +10,8 @@
 // failure, told in ResultsDescription and Results. Every command first signs the token's user in (users/).
 // The client is the one whose ClientNo has the digits of the token's CompanyId, else the user's ClientId.
 // Atoms: atoms/<Seed>.json { Seed, AtomID, ClientID, CCMasterID, Description, VBlob (base64), VDateTime },
-// made by the partners' CPL and jacket routes (BrariZa.CplJackets.cs) for the documents they return.
+// made by the partners' CPL and jacket routes (BrariZa.CplJackets.cs) for the documents they return;
+// GET /WCFAtoms.svc/atoms/<Seed> serves an atom's content (the links in GarbeTix's completed orders).
 using System;
 using System.Collections.Generic;
 using System.Globalization;
@@ -42,7 +43,6 @@ namespace BackEnd
             {
                 Fail(token, ex.Message);
             }
-            Console.WriteLine("  " + token.Command + " -> " + token.ResultsNumber + (token.ResultsNumber == "-1" ? " " + token.ResultsDescription : ""));
             return token;
         }
 
