@@ -221,17 +221,19 @@ Partial Public Class CplJackets
     End Sub
 
     ''' <summary>
-    ''' Checked shows the file's CPL name and address, unchecked the lender's; the Alliant and The
-    ''' Fund box and the Investors box each have one.
+    ''' Checked shows the file's CPL name and address, unchecked the lender's, on one line (as
+    ''' CplJacketsTRGC does); the Alliant and The Fund box and the Investors box each have one.
     ''' </summary>
     Private Sub UseCPLAddress_CheckStateChanged(sender As Object, e As EventArgs) Handles ckUseCPLAddress.CheckStateChanged, uxInvestorUseCPL.CheckStateChanged
         If entccMaster Is Nothing Then Exit Sub
         Dim address As String
-        If DirectCast(sender, RadCheckBox).Checked Then
-            address = entccMaster.CPLNAME + vbNewLine + MakeAddress(entccMaster.CPLSTRET1, entccMaster.CPLSTRET2, entccMaster.CPLCITY, entccMaster.CPLSTATE, entccMaster.CPLZIP)
-        Else
-            address = entccMaster.LENDNAME + vbNewLine + MakeAddress(entccMaster.LENDSTRET1, entccMaster.LENDSTRET2, entccMaster.LENDCITY, entccMaster.LENDSTATE, entccMaster.LENDZIP)
-        End If
+        With entccMaster
+            If DirectCast(sender, RadCheckBox).Checked Then
+                address = .CPLNAME & " " & .CPLSTRET1 & If(String.IsNullOrEmpty(.CPLSTRET2), "", " " & .CPLSTRET2) & " " & .CPLCITY & ", " & .CPLSTATE & " " & .CPLZIP
+            Else
+                address = .LENDNAME & " " & .LENDSTRET1 & If(String.IsNullOrEmpty(.LENDSTRET2), "", " " & .LENDSTRET2) & " " & .LENDCITY & ", " & .LENDSTATE & " " & .LENDZIP
+            End If
+        End With
         If sender Is ckUseCPLAddress Then uxCPLAddress.Text = address Else uxInvestorCPLAddress.Text = address
     End Sub
 

@@ -216,9 +216,9 @@ Public Class CplJacketsFormTests
         Assert.True(Requested("/api/Client/CPLJacket/Investors/GetListOfProducts"))
         Assert.Contains("250", job.Text("uxCoverageAmountInvestors"))
         ' Unchecked, the box shows the lender; checked, the file's CPL addressee.
-        Assert.Equal("Home Lender" & vbNewLine & "5 Loan St" & Environment.NewLine & "Dallas, TX 75201", job.Text("uxInvestorCPLAddress"))
+        Assert.Equal("Home Lender 5 Loan St Dallas, TX 75201", job.Text("uxInvestorCPLAddress"))
         job.Check("uxInvestorUseCPL", True)
-        Assert.Equal("First Bank" & vbNewLine & "9 CPL Way" & Environment.NewLine & "Austin, TX 78701", job.Text("uxInvestorCPLAddress"))
+        Assert.Equal("First Bank 9 CPL Way Austin, TX 78701", job.Text("uxInvestorCPLAddress"))
         ' The archive's CPL_ PDFs are the documents; the orders come from the back end.
         Assert.Equal({"CPL_101.pdf"}, job.Cells("uxDocumentsGridView", "DocumentName"))
         Assert.Equal({"CPL"}, job.Cells("uxDocumentsGridView", "DocType"))
