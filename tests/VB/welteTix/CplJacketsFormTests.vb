@@ -4,9 +4,9 @@ Imports Telerik.WinControls.UI
 Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 
 ''' <summary>
-''' 010's general CPL and jacket form (CplJackets) for Investors, as ccData.StartCplJackets opens
-''' it, on a temporary copy of data/Company and the back end's stand-in (bin/BackEnd.exe on a temp
-''' store). The form runs in an application domain whose config points the BrariZaAPI and TelteNex
+''' 010's general CPL and jacket form (CplJackets) for Investors and First National, as
+''' ccData.StartCplJackets opens it, on a temporary copy of data/Company and the back end's stand-in
+''' (bin/BackEnd.exe on a temp store holding the partners' accounts, the stored credentials and lists). The form runs in an application domain whose config points the BrariZaAPI and TelteNex
 ''' addresses at the stand-in, as a program's App.config does; message boxes are closed by a timer.
 ''' </summary>
 <Collection("Forms")>
@@ -44,11 +44,11 @@ Public Class CplJacketsFormTests
 
         ''' <summary>Called by each test, so that the thread that works the form is the one that made it.</summary>
         ''' <summary>Called by each test, so that the thread that works the form is the one that made it.</summary>
-        Public Sub Open(dataPath As String)
+        Public Sub Open(dataPath As String, partner As String)
             engine = New DbRoutines
             engine.InitializeCodebase(dataPath)
             form = New welteTix.CplJackets With {
-                .args = {"1001", "CC-1001", dataPath}, .partner = "Investors", .clientId = 1, .ccMasterId = 1, .dbEngine = engine,
+                .args = {"1001", "CC-1001", dataPath}, .partner = partner, .clientId = 1, .ccMasterId = 1, .dbEngine = engine,
                 .creds = New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com", .userPassword = "s3cret"},
                 .invResponse = New welteTix.InvestorsAuthenticationResponse With {
                     .invTitleAvailableIssuingOfficeList = New List(Of welteTix.TalveRiaAvailableissuingoffice) From {
@@ -83,6 +83,15 @@ Public Class CplJacketsFormTests
 
         Public Function ColumnShown(grid As String, column As String) As Boolean
             Return CType(Member(grid), RadGridView).Columns(column).IsVisible
+        End Function
+
+        Public Sub Toggle(name As String)
+            CType(Member(name), RadRadioButton).ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+            Idle()
+        End Sub
+
+        Public Function OwnersPolicyNumber() As String
+            Return New welteTix.TiOwnersDAL(form.args(2), engine).GetRecord("CC-1001").POLICYNO
         End Function
 
         Public Sub Check(name As String, value As Boolean)
@@ -149,6 +158,8 @@ Public Class CplJacketsFormTests
             .LENDNAME = "Home Lender" : .LENDSTRET1 = "5 Loan St" : .LENDCITY = "Dallas" : .LENDSTATE = "TX" : .LENDZIP = "75201"
         End With
         Assert.True(files.AddRecord(closing, "CC-1001"))
+        Dim owners As New welteTix.TiOwnersDAL(dataPath, engine)
+        Assert.True(owners.AddRecord(owners.Initialize_Field_Values(), "CC-1001"))
         engine.FinishCodebase()
         Archive("CPL_101.pdf")
         Archive("Survey.pdf")
@@ -158,6 +169,18 @@ Public Class CplJacketsFormTests
         Directory.CreateDirectory(store & "files")
         File.WriteAllText(store & "clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"" }")
         File.WriteAllText(store & "files/1.json", "{ ""CCMaster"": { ""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": ""CC-1001"" } }")
+        ' The partners' accounts, the credentials the suite stored for them, and their lists.
+        For Each kind In {"collabcredentials", "partneraccounts", "partnerlists"}
+            Directory.CreateDirectory(store & kind)
+        Next
+        For Each partner In {"Investors", "FirstNational"}
+            File.WriteAllText($"{store}collabcredentials/{partner}.json", $"{{ ""CollabCredentialsID"": ""{partner}"", ""ClientID"": 1, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""{partner}"", ""CollabUserName"": ""ann"", ""CollabPassword"": ""pw"" }}")
+            File.WriteAllText($"{store}partneraccounts/{partner}.json", $"{{ ""Partner"": ""{partner}"", ""UserName"": ""ann"", ""Password"": ""pw"" }}")
+        Next
+        File.WriteAllText(store & "partnerlists/client_cpljacket_investors_getlistofproducts.json", "{ ""lInvTitleGetproductsList"": [ { ""productId"": 3, ""productName"": ""CPL - Lender"" } ] }")
+        File.WriteAllText(store & "partnerlists/client_cpljacket_firstnational_getfntiprerequisites.json",
+            "{ ""BranchOfficeCodeList"": [ { ""BranchOfficeName"": ""BranchOfficeCode"", ""BranchOfficeValue"": ""01"" }, { ""BranchOfficeName"": ""BranchOfficeName"", ""BranchOfficeValue"": ""Austin"" } ]," &
+            " ""PolicyTypeCodeList"": [ { ""PolicyTypeName"": ""PolicyTypeCode"", ""PolicyTypeValue"": ""OW"" }, { ""PolicyTypeName"": ""PolicyTypeName"", ""PolicyTypeValue"": ""Owner Policy"" } ] }")
         server = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(bin, "BackEnd.exe")}"" ""{store}"" {address}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         ' Its first line says it listens; each later line is a request it answered.
         Dim listening As New Threading.ManualResetEventSlim
@@ -204,7 +227,7 @@ Public Class CplJacketsFormTests
 
     <Fact>
     Public Sub LoadShowsInvestorsOptionsTheFilesAddressesAndItsCplDocuments()
-        job.Open(dataPath)
+        job.Open(dataPath, "Investors")
         Assert.Equal("Services Gateway - CPLs & Jackets - CC-1001", job.Title())
         Assert.True(job.Shown("uxInvestorsGroupBox"))
         Assert.False(job.Shown("uxJacketsRadioButton"))
@@ -214,6 +237,7 @@ Public Class CplJacketsFormTests
         Assert.Contains("Oak Title", job.Items("uxSettlementProvider")(0))
         ' The first office is picked: its products are asked for and its default coverage shown.
         Assert.True(Requested("/api/Client/CPLJacket/Investors/GetListOfProducts"))
+        Assert.Equal({"CPL - Lender"}, job.Items("uxProductsInvestors"))
         Assert.Contains("250", job.Text("uxCoverageAmountInvestors"))
         ' Unchecked, the box shows the lender; checked, the file's CPL addressee.
         Assert.Equal("Home Lender 5 Loan St Dallas, TX 75201", job.Text("uxInvestorCPLAddress"))
@@ -226,17 +250,31 @@ Public Class CplJacketsFormTests
     End Sub
 
     <Fact>
-    Public Sub GetCplSendsTheOrderToInvestorsAndListsTheOrdersAgain()
-        job.Open(dataPath)
-        SyncLock requests : requests.Clear() : End SyncLock
+    Public Sub GetCplOrdersFromInvestorsAndFilesTheLetterAndItsOrder()
+        job.Open(dataPath, "Investors")
         job.Click("uxGetCplJacket")
         Assert.True(Requested("/api/Client/CPLJacket/Investors/CreateProduct"))
-        Assert.True(Requested("SOAP GetCPLsByUnderwriterAndCCMasterID"))
+        ' The partner's number names the order row and the letter filed in the archive.
+        Dim number = Assert.Single(job.Cells("uxOrdersGridView", "PolicyNumber"))
+        Assert.Contains($"CPL_{number}.pdf", job.Cells("uxDocumentsGridView", "DocumentName"))
+        Assert.True(File.Exists($"{root}Company/DATA/ARCHIVE DOCUMENTS/CC-1001/CPL_{number}.pdf"))
+    End Sub
+
+    <Fact>
+    Public Sub GetPolicyJacketOrdersFromFirstNationalAndPutsItsNumberOnTheOwnersPolicy()
+        job.Open(dataPath, "FirstNational")
+        job.Toggle("uxJacketsRadioButton")
+        Assert.Equal({"Owner Policy"}, job.Items("uxCplPolicyTypesFirstNationalDropDown"))
+        job.Click("uxGetCplJacket")
+        Assert.True(Requested("/api/Client/CPLJacket/FirstNational/FNTIGetJacket"))
+        Dim number = Assert.Single(job.Cells("uxOrdersGridView", "PolicyNumber"))
+        Assert.Contains($"Jacket_{number}.pdf", job.Cells("uxDocumentsGridView", "DocumentName"))
+        Assert.Equal(number, job.OwnersPolicyNumber())
     End Sub
 
     <Fact>
     Public Sub RefreshListsTheOrdersAndDocumentsAddedSinceLoad()
-        job.Open(dataPath)
+        job.Open(dataPath, "Investors")
         Assert.Empty(job.Cells("uxOrdersGridView", "PolicyNumber"))
         job.AddOrder("INV-555")
         Archive("CPL_555.pdf")
@@ -247,7 +285,7 @@ Public Class CplJacketsFormTests
 
     <Fact>
     Public Sub ClosingWaitsForTheListsToLoad()
-        job.Open(dataPath)
+        job.Open(dataPath, "Investors")
         Assert.Equal({False, True}, job.CloseWhileRefreshing())
     End Sub
 
