@@ -6,7 +6,8 @@ Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 ''' <summary>
 ''' 010's general CPL and jacket form (CplJackets) for Investors and First National, as
 ''' ccData.StartCplJackets opens it, on a temporary copy of data/Company and the back end's stand-in
-''' (bin/BackEnd.exe on a temp store holding the partners' accounts, the stored credentials and lists). The form runs in an application domain whose config points the BrariZaAPI and TelteNex
+''' (bin/BackEnd.exe on a temp store holding the partners' accounts, the stored credentials and
+''' lists). The form runs in an application domain whose config points the BrariZaAPI and TelteNex
 ''' addresses at the stand-in, as a program's App.config does; message boxes are closed by a timer.
 ''' </summary>
 <Collection("Forms")>
