@@ -70,6 +70,14 @@ namespace BackEnd
                 Console.WriteLine("SOAP " + op + (fault ? " fault" : answered ? "" : " (empty)"));
                 Reply(context, fault ? 500 : 200, "text/xml; charset=utf-8", envelope);
             }
+            else if (System.Text.RegularExpressions.Regex.IsMatch(path, "^/api/auth/tokens/[^/]+/consume$", System.Text.RegularExpressions.RegexOptions.IgnoreCase))
+            {
+                // A token from token/acquire opens the WebLink page (here the plain one), once.
+                var used = BrariZa.ConsumeToken(path.Split('/')[4]);
+                Console.WriteLine("GET " + path + (used ? " -> /weblink/" : " -> 404"));
+                if (used) context.Response.Redirect("/weblink/");
+                Reply(context, used ? 302 : 404, "text/plain", used ? "" : "no such token");
+            }
             else if (path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase))
             {
                 var route = Uri.UnescapeDataString(path.Substring(5));
@@ -77,12 +85,12 @@ namespace BackEnd
                 foreach (var key in request.QueryString.AllKeys.Where(k => k != null)) args[key] = request.QueryString[key];
                 if (body.Trim().Length > 0)
                 {
-                    JObject posted = null;
-                    try { posted = Store.ParseAny(body) as JObject; } catch (JsonException) { }
-                    if (posted != null)
+                    JToken posted = null;
+                    try { posted = Store.ParseAny(body); } catch (JsonException) { }
+                    if (posted is JObject || posted is JArray) args["$body"] = posted;
+                    if (posted is JObject)
                     {
-                        args["$body"] = posted;
-                        foreach (var p in posted.Properties())
+                        foreach (var p in ((JObject)posted).Properties())
                             args[p.Name] = p.Value is JValue ? ((JValue)p.Value).Value : p.Value;
                     }
                 }
@@ -114,6 +122,10 @@ namespace BackEnd
             context.Response.StatusCode = status;
             context.Response.ContentType = contentType;
             context.Response.ContentLength64 = bytes.Length;
+            // Every answer closes its connection. Mono's listener drops a kept-alive connection that
+            // stays idle 15 s, while a program's client keeps it for reuse much longer: a call sent
+            // on it then waited out its whole timeout (60 s) for an answer that never came back.
+            context.Response.KeepAlive = false;
             context.Response.OutputStream.Write(bytes, 0, bytes.Length);
             context.Response.Close();
         }

@@ -74,13 +74,14 @@ namespace BackEnd
 
         public static Row File(long ccMasterId) { return ccMasterId == 0 ? null : Store.Get("files", ccMasterId.ToString()); }
 
-        /// <summary>Saves a closing file (the members given replace the stored ones) and returns its CCMasterID.</summary>
+        /// <summary>Saves a closing file (the members given, but for nulls, replace the stored ones) and returns its CCMasterID.</summary>
         private static long SaveFile(int clientId, string fileNo, JObject parts, string renamedFrom = "")
         {
             var row = File(clientId, renamedFrom.Length > 0 ? renamedFrom : fileNo) ?? File(clientId, fileNo);
             var id = row == null ? Store.NextId("files") : long.Parse(row.Key);
             var data = row == null ? new JObject() : row.Data;
-            foreach (var p in parts.Properties()) data.Set(p.Name, p.Value);
+            // A member sent as Nothing (the sync leaves BSInfo, ExistMtg, Parcel out that way) keeps what was stored.
+            foreach (var p in parts.Properties().Where(p => p.Value.Type != JTokenType.Null)) data.Set(p.Name, p.Value);
             var master = Master(data);
             master.Set("CCMasterID", id);
             master.Set("ClientID", clientId);
