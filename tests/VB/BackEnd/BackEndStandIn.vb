@@ -86,4 +86,18 @@ Public Module Privates
         Return t.GetMethod(name, flags).Invoke(If(TypeOf target Is Type, Nothing, target), args)
     End Function
 
+    ''' <summary>Runs an action; each message box (any form opened meanwhile) is closed as it shows.</summary>
+    Public Sub Answering(action As Action)
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using answerer As New Timer With {.Interval = 50}
+            AddHandler answerer.Tick, Sub()
+                                          For Each box In Application.OpenForms.Cast(Of Form)().Except(before).ToList()
+                                              box.Close()
+                                          Next
+                                      End Sub
+            answerer.Start()
+            action()
+        End Using
+    End Sub
+
 End Module

@@ -1,0 +1,147 @@
+Imports CALMENO.DAL.DBF
+Imports IxmeFen
+
+''' <summary>
+''' 013's dialogs that keep their data in the back end, through its stand-in: the security users and a
+''' user's settings (StartProgram.UserEdit, frmSecurityUsers), the document types (frmDocumentType) and
+''' Speed Text. The job sets what StartProgram.Start and LoadApplication set: the client from the back
+''' end, the company's paths and DBF engine, the branch.
+''' </summary>
+<Collection("Forms")>
+Public Class IxmeFenRoutesTests
+
+    Public Class IxmeFenJob
+        Inherits MarshalByRefObject
+
+        Private ReadOnly engine As New DbRoutines
+
+        Public Sub Start(company As String)
+            Dim globals = GetType(StartProgram).Assembly.GetType("IxmeFen.Closers_Choice_Public_Variables")
+            Dim paths As New welteTix.DataPaths(company.TrimEnd("/"c) & "\")
+            engine.InitializeCodebase(paths.DatabasesPath)
+            globals.GetField("dataPath").SetValue(Nothing, paths)
+            globals.GetField("dbEngine").SetValue(Nothing, engine)
+            globals.GetField("ccApp").SetValue(Nothing, New dalreZa.CompanyOptions)
+            globals.GetField("ccBranch").SetValue(Nothing, New dalreZa.Branches.Branch With {.BrariZaUser = "ann@example.com"})
+            FileInfo.Instance.ClientNo = "1007"
+            FileInfo.Instance.CurrentFileNo = "CC-1"
+            Using c As New welteTix.ccLink.TelteNexClient
+                FileInfo.Instance.tblclient = c.GetClientByClientNo("1007")
+            End Using
+        End Sub
+
+        ''' <summary>UserEdit for a new user, filled and saved once it shows.</summary>
+        Public Sub AddUser(email As String, first As String, last As String, role As String)
+            Dim timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       Dim dialog = Application.OpenForms.OfType(Of frmSecurityUserSettings).FirstOrDefault
+                                       If dialog Is Nothing Then Return
+                                       timer.Stop()
+                                       dialog.txtUserName.Text = email
+                                       dialog.txtFirstName.Text = first
+                                       dialog.txtLastName.Text = last
+                                       CType(Member(dialog, "cboGroups"), Telerik.WinControls.UI.RadDropDownList).Text = role
+                                       dialog.cmdSave.PerformClick()
+                                   End Sub
+            timer.Start()
+            Call New StartProgram().UserEdit("")
+        End Sub
+
+        ''' <summary>The security users list: e-mail, name and role of each.</summary>
+        Public Function Users() As String()
+            Using form = CType(Activator.CreateInstance(GetType(StartProgram).Assembly.GetType("IxmeFen.frmSecurityUsers"), True), Form)
+                Invoke(form, "LoadUsers")
+                Return CType(CType(Member(form, "uxUsers"), Telerik.WinControls.UI.RadGridView).DataSource, List(Of User)).Select(Function(u) $"{u.emailAddress} {u.Name} {u.Role}").ToArray()
+            End Using
+        End Function
+
+        ''' <summary>A user's settings as the dialog loads them, after pressing its enable/disable button when asked.</summary>
+        Public Function UserSettings(email As String, toggle As Boolean) As String
+            Using form As New frmSecurityUserSettings With {.emailAddress = email}
+                Invoke(form, "LoadTreeviewControl")
+                Invoke(form, "LoadUserDetails")
+                If toggle Then Answering(Sub() Invoke(form, "btnEnableDisableUser_Click", form, EventArgs.Empty))
+                Return $"{form.txtFirstName.Text} {form.txtLastName.Text}: {form.btnEnableDisableUser.Text}, unlock {form.uxUnlockUser.Enabled}"
+            End Using
+        End Function
+
+        ''' <summary>frmDocumentType for a folder: each document with its type; the first gets typeId when given.</summary>
+        Public Function DocumentTypes(folder As String, typeId As Integer) As String()
+            Using form As New frmDocumentType With {.FolderSelected = folder}
+                Invoke(form, "frmDocumentType_Load", form, EventArgs.Empty)
+                Dim grid = CType(Member(form, "uxDocuments"), Telerik.WinControls.UI.RadGridView)
+                Dim docs = CType(grid.DataSource, List(Of DocumentConfig))
+                If typeId <> 0 Then
+                    Dim first = grid.Rows.First(Function(r) CType(r.DataBoundItem, DocumentConfig).documentName = docs.Min(Function(d) d.documentName))
+                    CType(first.DataBoundItem, DocumentConfig).lkpDocumentID = typeId
+                    Invoke(form, "uxDocuments_CellEndEdit", grid, New Telerik.WinControls.UI.GridViewCellEventArgs(first, grid.Columns(1), Nothing))
+                End If
+                Dim types = CType(CType(grid.Columns(1), Telerik.WinControls.UI.GridViewComboBoxColumn).DataSource, List(Of KeyValuePair(Of Integer, String)))
+                Return docs.OrderBy(Function(d) d.documentName).Select(Function(d) $"{d.documentName} {types.Where(Function(t) t.Key = d.lkpDocumentID).Select(Function(t) t.Value).FirstOrDefault()}").ToArray()
+            End Using
+        End Function
+
+        ''' <summary>Speed Text sent to a typed number without a file note; the dialog's message after.</summary>
+        Public Function SendText(phone As String, text As String) As String
+            Using form As New SpeedText
+                CType(Member(form, "txtOtherPhone"), Control).Text = phone
+                CType(Member(form, "txtMessage"), Control).Text = text
+                Invoke(form, "btnSend_Click", Member(form, "btnSendNoFileNotes"), EventArgs.Empty)
+                Return CType(Member(form, "ErrMessage"), Control).Text
+            End Using
+        End Function
+
+        Public Sub Finish()
+            engine.FinishCodebase()
+        End Sub
+    End Class
+
+    Private Shared Function Started(backEnd As BackEndStandIn) As IxmeFenJob
+        backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+        backEnd.Put("users", "ann@example.com", "{ ""Email"": ""ann@example.com"", ""Password"": ""pw"", ""Active"": true, ""ClientID"": 7, ""Role"": ""Administrator"", ""FirstName"": ""Ann"", ""LastName"": ""Closer"" }")
+        Dim job = backEnd.Job(Of IxmeFenJob)()
+        job.Start(backEnd.Company)
+        Return job
+    End Function
+
+    <Fact>
+    Public Sub AUserAddedIsListedForTheClientAndCanBeDisabled()
+        Using backEnd As New BackEndStandIn(5196)
+            Dim job = Started(backEnd)
+            job.AddUser("bob@example.com", "Bob", "Baker", "User")
+            Assert.Equal({"ann@example.com Ann Closer Administrator", "bob@example.com Bob Baker User"}, job.Users())
+            Assert.Equal("Bob Baker: Disable User, unlock False", job.UserSettings("bob@example.com", False))
+            Assert.Equal("Bob Baker: Enable User, unlock False", job.UserSettings("bob@example.com", True))
+            job.Finish()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ADocumentsTypeIsKeptForTheClient()
+        Using backEnd As New BackEndStandIn(5197)
+            backEnd.Put("documenttypes", "1", "{ ""lkpDocumentID"": 1, ""DocumentType"": ""Deed"" }")
+            backEnd.Put("documenttypes", "2", "{ ""lkpDocumentID"": 2, ""DocumentType"": ""Survey"" }")
+            Dim folder = Path.Combine(backEnd.Store, "docs")
+            Directory.CreateDirectory(folder)
+            File.WriteAllText(Path.Combine(folder, "a.pdf"), "a")
+            File.WriteAllText(Path.Combine(folder, "b.pdf"), "b")
+            Dim job = Started(backEnd)
+            Assert.Equal({"a.pdf ", "b.pdf "}, job.DocumentTypes(folder, 0))
+            Assert.Equal({"a.pdf Survey", "b.pdf "}, job.DocumentTypes(folder, 2))
+            Assert.Equal({"a.pdf Survey", "b.pdf "}, job.DocumentTypes(folder, 0))
+            job.Finish()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SpeedTextSendsAndTheMessageIsKept()
+        Using backEnd As New BackEndStandIn(5198)
+            Dim job = Started(backEnd)
+            Assert.Equal("Message Sent Successfully!", job.SendText("5551234567", "Closing moved to Friday"))
+            Dim sent = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(Path.Combine(backEnd.Store, "textmessages", "1.json")))
+            Assert.Equal({"Closing moved to Friday", "5551234567", "1007"}, {CStr(sent("Message")), CStr(sent("SendToPhoneNumbers")(0)), CStr(sent("ClientNumber"))})
+            job.Finish()
+        End Using
+    End Sub
+
+End Class
