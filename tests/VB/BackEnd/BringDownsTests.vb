@@ -1,0 +1,65 @@
+Imports System.ComponentModel
+Imports CALMENO.DAL.DBF
+
+''' <summary>
+''' Bring-downs through the back end's stand-in: 009's list of the client's TitleWave/WestCor/Old
+''' Republic title searches (MainForm1's bring-down worker) and a WestCor bring-down ordered on one
+''' through 010's BringDown dialog, which then shows it in its history.
+''' </summary>
+<Collection("Forms")>
+Public Class BringDownsTests
+
+    Public Class BringDownsJob
+        Inherits MarshalByRefObject
+
+        Public Function SaveFile(fileNo As String) As Long
+            Using c As New welteTix.ccLink.TelteNexClient
+                c.SaveFullFile(fileNo, "1007", New welteTix.ccLink.FullFile With {.CCMaster = New welteTix.ccLink.CCMASTER With {.FILENO = fileNo, .TRACKNAME = "Sale " & fileNo}})
+                Return c.GetCCMasterIdByClientIdAndFileNo(7, fileNo)
+            End Using
+        End Function
+
+        ''' <summary>The dashboard's bring-down list: file, partner, order and whether one was ordered.</summary>
+        Public Function Dashboard() As String
+            Using form As New welviLix.MainForm1
+                SetMember(form, "_clientId", 7)
+                Dim e As New DoWorkEventArgs(Nothing)
+                Invoke(form, "BringdownsThread_DoWork", form, e)
+                Return String.Join(",", CType(e.Result, List(Of welviLix.BringDown)).Select(Function(b) $"{b.fileNo} {b.TrackingName} {b.partnerName} {b.orderID} {b.bringDownOrdered}"))
+            End Using
+        End Function
+
+        ''' <summary>010's BringDown dialog for a WestCor order: loads, submits its first product, shows its history.</summary>
+        Public Function OrderWestCor(dataPath As String, fileNo As String, ccMasterId As Long, orderId As String) As String
+            Dim engine As New DbRoutines
+            engine.InitializeCodebase(dataPath)
+            Using form As New welteTix.BringDown With {.args = {"1007", fileNo, dataPath}, .partner = "WestcorTitleSearch", .OrderID = orderId, .clientId = 7,
+                .ccMasterId = ccMasterId, .dbEngine = engine, .creds = New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}}
+                Invoke(form, "BringDown_Load", form, EventArgs.Empty)
+                CType(Member(form, "uxClosingDate"), Telerik.WinControls.UI.RadDateTimePicker).Value = #6/15/2024#
+                CType(Member(form, "cboProduct"), Telerik.WinControls.UI.RadDropDownList).SelectedIndex = 0
+                Answering(Sub() Invoke(form, "WestCorBringDownSubmit"))
+                Dim history = CType(CType(Member(form, "rgBringdownHistory"), Telerik.WinControls.UI.RadGridView).DataSource, List(Of welteTix.WCBringDownRequest))
+                engine.FinishCodebase()
+                Return String.Join(",", history.Select(Function(h) $"{h.ProductType} {h.closingDate:MM/dd/yyyy} {h.emailID}"))
+            End Using
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub ABringDownOrderedOnATitleSearchIsInItsHistoryAndTheDashboardsList()
+        Using backEnd As New BackEndStandIn(5199)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            backEnd.Put("westcorbringdowntypes", "3", "{ ""ID"": 3, ""Name"": ""Bringdown Search"" }")
+            Dim job = backEnd.Job(Of BringDownsJob)()
+            Dim id = job.SaveFile("BD-1")
+            Assert.Equal("", job.Dashboard())
+            backEnd.Put("titlesearches", "1", $"{{ ""ClientID"": 7, ""CCMasterID"": {id}, ""Partner"": ""WestCor"", ""OrderID"": ""WC-55"" }}")
+            Assert.Equal("BD-1 Sale BD-1 WestCor WC-55 False", job.Dashboard())
+
+            Assert.Equal("Bringdown Search 06/15/2024 ann@example.com", job.OrderWestCor(backEnd.DataPath, "BD-1", id, "WC-55"))
+            Assert.Equal("BD-1 Sale BD-1 WestCor WC-55 True", job.Dashboard())
+        End Using
+    End Sub
+
+End Class
