@@ -86,13 +86,14 @@ Public Module Privates
         Return t.GetMethod(name, flags).Invoke(If(TypeOf target Is Type, Nothing, target), args)
     End Function
 
-    ''' <summary>Runs an action; each message box (any form opened meanwhile) is closed as it shows.</summary>
-    Public Sub Answering(action As Action)
+    ''' <summary>Runs an action; each message box (any form opened meanwhile) is answered with the button named answer, else closed.</summary>
+    Public Sub Answering(action As Action, Optional answer As String = "")
         Dim before = Application.OpenForms.Cast(Of Form)().ToList()
         Using answerer As New Timer With {.Interval = 50}
             AddHandler answerer.Tick, Sub()
                                           For Each box In Application.OpenForms.Cast(Of Form)().Except(before).ToList()
-                                              box.Close()
+                                              Dim button = box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
+                                              If button IsNot Nothing Then button.PerformClick() Else box.Close()
                                           Next
                                       End Sub
             answerer.Start()

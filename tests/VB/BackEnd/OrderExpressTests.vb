@@ -1,0 +1,84 @@
+Imports System.ComponentModel
+
+''' <summary>
+''' Order Express orders and buyer/seller sheets put in the back end's stand-in by hand, as 010 lists and
+''' works them: OrderExpressOrders' new and rejected tabs and their Revert command, a sheet deleted from
+''' BuyerSeller's list.
+''' </summary>
+<Collection("Forms")>
+Public Class OrderExpressTests
+
+    Public Class OrderExpressJob
+        Inherits MarshalByRefObject
+
+        Private ReadOnly ann As New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com", .userPassword = "pw"}
+
+        ''' <summary>The order numbers on the new orders tab and on the rejected orders tab.</summary>
+        Public Function Orders() As String()
+            Using form As New welteTix.OrderExpressOrders With {.clientId = 7, .creds = ann}
+                Invoke(form, "_newOrdersThread_DoWork", form, New DoWorkEventArgs(Nothing))
+                Invoke(form, "_rejectedOrdersThread_DoWork", form, New DoWorkEventArgs(Nothing))
+                Return {"new " & String.Join(",", CType(Member(form, "newOrders"), List(Of welteTix.tblTitlePlantRequest)).Select(Function(o) o.OrderNumber).OrderBy(Function(n) n)),
+                        "rejected " & String.Join(",", CType(Member(form, "rejectedOrders"), List(Of welteTix.tblTitlePlantRequest)).Select(Function(o) $"{o.OrderNumber} {o.AcceptRejectReason}"))}
+            End Using
+        End Function
+
+        ''' <summary>The rejected orders tab's Revert command on an order, then the reload of every tab.</summary>
+        Public Sub Revert(orderNumber As String)
+            Using form As New welteTix.OrderExpressOrders With {.clientId = 7, .creds = ann}
+                Invoke(form, "_rejectedOrdersThread_DoWork", form, New DoWorkEventArgs(Nothing))
+                Dim grid = CType(Member(form, "uxRejectedOrdersGrid"), Telerik.WinControls.UI.RadGridView)
+                grid.DataSource = CType(Member(form, "rejectedOrders"), List(Of welteTix.tblTitlePlantRequest))
+                Dim row = grid.Rows.First(Function(r) CType(r.DataBoundItem, welteTix.tblTitlePlantRequest).OrderNumber = orderNumber)
+                Invoke(form, "uxRejectedOrdersGrid_CommandCellClick", grid, New Telerik.WinControls.UI.GridViewCellEventArgs(row, grid.Columns("Revert"), Nothing))
+                For Each worker In {"_inProgressOrdersThread", "_updateOrdersThread", "_checkdownOrdersThread", "_completedOrdersThread", "_rejectedOrdersThread", "_canceledOrdersThread", "_reviewOrdersThread"}
+                    While CType(Member(form, worker), BackgroundWorker).IsBusy
+                        Application.DoEvents()
+                    End While
+                Next
+            End Using
+        End Sub
+
+        ''' <summary>BuyerSeller's list of sheets (name and type); with delete, the first is deleted first.</summary>
+        Public Function Sheets(delete As Boolean) As String
+            Using form As New welteTix.BuyerSeller With {.clientId = 7, .creds = ann}
+                Invoke(form, "GetUnprocessedBuyerSellerInfoByClientID")
+                Dim grid = CType(Member(form, "uxBuyerSellerGrid"), Telerik.WinControls.UI.RadGridView)
+                If delete Then Answering(Sub() Invoke(form, "uxBuyerSellerGrid_CommandCellClick", grid,
+                                                      New Telerik.WinControls.UI.GridViewCellEventArgs(grid.Rows(0), grid.Columns("Delete"), Nothing)), "Yes")
+                Return String.Join(",", grid.Rows.Select(Function(r) CStr(Member(r.DataBoundItem, "BsName")) & " " & CStr(Member(r.DataBoundItem, "BsType"))))
+            End Using
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub OrdersPutInTheStoreAreListedByStatusAndARevertedOneIsNewAgain()
+        Using backEnd As New BackEndStandIn(5192)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            For Each order In {"1 Created", "2 Rejected"}
+                Dim n = order.Split(" "c)
+                backEnd.Put("orderexpressorders", n(0), $"{{ ""TitlePlantRequestID"": {n(0)}, ""OrderNumber"": ""OE-{n(0)}"", ""UnderWriterClientID"": 7, ""ClientID"": 9, ""OrderStatus"": ""{n(1)}"",
+                    ""AcceptRejectReason"": ""No such parcel"", ""CreatedBy"": ""agent@example.com"", ""CreatedDateTime"": ""2024-05-01T09:00:00"", ""RequestContent"": {{ ""orderTypeDescription"": ""Search"" }} }}")
+            Next
+            backEnd.Put("orderexpressorders", "3", "{ ""TitlePlantRequestID"": 3, ""OrderNumber"": ""OE-3"", ""UnderWriterClientID"": 8, ""OrderStatus"": ""Created"", ""CreatedDateTime"": ""2024-05-01T09:00:00"" }")
+            Dim job = backEnd.Job(Of OrderExpressJob)()
+            Assert.Equal({"new OE-1", "rejected OE-2 No such parcel"}, job.Orders())
+
+            job.Revert("OE-2")
+            Assert.Equal({"new OE-1,OE-2", "rejected "}, job.Orders())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ADeletedBuyerSellerSheetLeavesTheList()
+        Using backEnd As New BackEndStandIn(5193)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            backEnd.Put("buyersellersheets", "1", "{ ""id"": 1, ""ClientID"": 7, ""CCMasterID"": 0, ""PlayerType"": ""buyer"", ""PlayerFirstName"": ""Sam"", ""PlayerLastName"": ""Buyer"", ""sortOrder"": 1, ""CreatedDateTime"": ""2024-05-01T09:00:00"" }")
+            backEnd.Put("buyersellersheets", "2", "{ ""id"": 2, ""ClientID"": 7, ""CCMasterID"": 0, ""PlayerType"": ""seller"", ""PlayerFirstName"": ""Sue"", ""PlayerLastName"": ""Seller"", ""sortOrder"": 0, ""CreatedDateTime"": ""2024-04-01T09:00:00"" }")
+            Dim job = backEnd.Job(Of OrderExpressJob)()
+            Assert.Equal("Sam Buyer Buyer 1,Sue Seller Seller", job.Sheets(False))
+            Assert.Equal("Sue Seller Seller", job.Sheets(True))
+        End Using
+    End Sub
+
+End Class
