@@ -84,7 +84,8 @@ Partial Public Class ccBillingReport
                 Dim responseBatchList As New BindingList(Of OpenFilesReportByClientResponse)
                 Using Response As System.IO.StreamReader = New System.IO.StreamReader(request.GetResponse.GetResponseStream)
                     Dim responseData As String = Response.ReadToEnd()
-                    responseBatchList = serializer.Deserialize(Of BindingList(Of OpenFilesReportByClientResponse))(responseData)
+                    ' Read as a List: Mono's JavaScriptSerializer makes no BindingList.
+                    responseBatchList = New BindingList(Of OpenFilesReportByClientResponse)(serializer.Deserialize(Of List(Of OpenFilesReportByClientResponse))(responseData))
                 End Using
 
                 ' Files are listed in ascending ORDMADEDAT order.
