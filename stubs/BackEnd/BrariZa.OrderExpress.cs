@@ -8,7 +8,11 @@
 //   GetNumberOfPropertiesByOrderID, updateOrderExpressReadyForUpdates (accept), updateOrderExpressCancelWithReason
 //   (reject, cancel), revertOrderFromRejectedToCreated, revertOrderToInProgress,
 //   revertOrderFromCompletedToInProcessWithUser, TitlePlant/GetRequestContentByOrderNumber, TitlePlant/completeOrder,
-//   client/doesClientHaveOrderExpressVisibleForSponsorsOnly (the client's OrderExpressVisibleForSponsorsOnly)
+//   client/doesClientHaveOrderExpressVisibleForSponsorsOnly (the client's OrderExpressVisibleForSponsorsOnly),
+//   client/titleplant/get{checkdown,update,completed,canceled}ordersbydaterange (the report tab),
+//   TitlePlant/GetRequestContentByTitlePlantRequestID (the order's Contents: its updates, tblTitlePlantRequestContent)
+//   closingsoftware/<id>.json  tlkpClosingSoftware (by hand): client/orderexpress/getClosingSoftware,
+//       TitlePlant/getTelteNexSoftwareByID (the name for a ClosingSoftwareValue)
 //   buyersellersheets/<id>.json  tblBuyerSellerInformationSheet: Client/GetUnprocessedBuyerSellerInfoByClientID
 //       lists those not Processed; Client/UpdateBuyerSellerInfoByID marks one Processed
 //   TelteNexApi/GetFilesByPropertyAddress   the client's saved files whose property has that street
@@ -26,6 +30,17 @@ namespace BackEnd
             return Store.Where("orderexpressorders", o => o.Num("UnderWriterClientID") == a.I("clientid") && o.Is("OrderStatus", status)
                     && (special == null || o.Is("inProcessSpecialStatus", special)) && (!sponsor || o.Is("CreatedBy", a.S("agentEmailAddress"))))
                 .Select(r => { var o = (JObject)r.Data.DeepClone(); o.Remove("RequestContent"); return o; });
+        }
+
+        private static Args Client(Args a) { a["clientid"] = a["underwriterclientid"]; return a; }
+
+        /// <summary>Orders whose date (the member named) falls within fromDate and toDate (the caller's culture's text).</summary>
+        private static IEnumerable<JObject> Between(Args a, IEnumerable<JObject> orders, string member)
+        {
+            DateTime from, to;
+            var hasFrom = DateTime.TryParse(a.S("fromDate"), out from);
+            var hasTo = DateTime.TryParse(a.S("toDate"), out to);
+            return orders.Where(o => { var d = TelteNex.Date(o.Get(member)); return d.HasValue && (!hasFrom || d >= from.Date) && (!hasTo || d < to.Date.AddDays(1)); });
         }
 
         private static Row Order(string orderNumber) { return Store.Where("orderexpressorders", o => o.Is("OrderNumber", orderNumber)).FirstOrDefault(); }
@@ -81,6 +96,13 @@ namespace BackEnd
                 var moved = (bool)MoveOrder(a, "Completed", o => { o["CompletedDateTime"] = DateTime.Now; o["AgentFileNum"] = a.S("AgentFileNumber"); o["CompletedBy"] = a.S("emailID"); });
                 return new JObject { ["success"] = moved, ["errormessage"] = moved ? "" : "No such order" };
             },
+            ["client/titleplant/getcheckdownordersbydaterange"] = a => new JArray(Between(a, Orders(Client(a), "In Progress", "CheckDown"), "CreatedDateTime")),
+            ["client/titleplant/getupdateordersbydaterange"] = a => new JArray(Between(a, Orders(Client(a), "In Progress", "Update"), "CreatedDateTime")),
+            ["client/titleplant/getcompletedordersbydaterange"] = a => new JArray(Between(a, Orders(Client(a), "Completed"), "CompletedDateTime")),
+            ["client/titleplant/getcanceledordersbydaterange"] = a => new JArray(Between(a, Orders(Client(a), "Canceled"), "CreatedDateTime")),
+            ["titleplant/getrequestcontentbytitleplantrequestid"] = a => { var row = Store.Get("orderexpressorders", a.S("titlePlantRequestID")); return row == null ? new JArray() : row.Data.Get("Contents") ?? new JArray(); },
+            ["client/orderexpress/getclosingsoftware"] = a => Rows(Store.All("closingsoftware")),
+            ["titleplant/getteltenexsoftwarebyid"] = a => { var s = Store.Where("closingsoftware", c => c.Num("ClosingSoftwareValue") == a.L("SoftwareID")).FirstOrDefault(); return s == null ? JValue.CreateNull() : (JToken)s.Data.Str("ClosingSoftwareName"); },
             ["client/doesclienthaveorderexpressvisibleforsponsorsonly"] = a =>
             {
                 var c = TelteNex.ClientById(a.I("clientID"));

@@ -47,6 +47,7 @@ namespace BackEnd
 
         private static readonly Dictionary<string, Func<Args, JToken>> UserRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.Ordinal)
         {
+            ["teltenexapi/getallusersbyclientid"] = a => new JArray(Store.Where("users", u => u.Num("ClientID") == a.I("ClientID")).Select(r => r.Data.Str("Email"))),
             ["users/admin/getusersbyclientid"] = a => Wrap("users", Store.Where("users", u => u.Num("ClientID") == a.I("ClientID")).Select(r => UserEntry(r.Data))),
             ["ccdata/getuserinfo"] = a =>
             {
