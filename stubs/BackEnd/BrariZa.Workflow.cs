@@ -6,7 +6,7 @@
 //   wffiletasks/<TaskID>.json  a file's tasks, made from its areas' tasks when the area is assigned, and the
 //                              tasks added by hand in the dashboard (OtherTaskID, with or without a file)
 // Standard tasks are put in the store by hand (wfstandardtasks/<ID>.json: ID, Name): the product's web
-// site makes them. A user's workflow rights are the user record's ClientAdministrator and WorkflowAdmin.
+// site makes them; they follow the placeholder 0 that the admin form reads as none. A user's workflow rights are the user record's ClientAdministrator and WorkflowAdmin.
 // Unassigned files are the client's open files (files/, saved by the sync) with no area assigned; a file is
 // completed when each of its tasks is completed or ignored. Need-by dates count weekdays from the file's
 // closing or order date (no holiday calendar is kept here).
@@ -195,7 +195,9 @@ namespace BackEnd
                 answer["AllUsers"] = new JArray(ClientUsers(a.I("ClientID")).Select(u => u.Str("Email")));
                 return answer;
             },
-            ["workflow/getstandardtasks"] = a => new JObject(Store.All("wfstandardtasks").Select(t => new JProperty(t.Data.Str("ID"), t.Data.Str("Name")))),
+            // The admin form takes the first entry as "no standard task" (a task of its own wording).
+            ["workflow/getstandardtasks"] = a => new JObject(new[] { new JProperty("0", "--Please Select--") }
+                .Concat(Store.All("wfstandardtasks").Select(t => new JProperty(t.Data.Str("ID"), t.Data.Str("Name"))))),
             ["workflow/addupdatearea"] = a =>
             {
                 foreach (var request in ((JObject)a["$body"]).Get("areas").Children<JObject>())
