@@ -122,9 +122,9 @@ namespace BackEnd
             context.Response.StatusCode = status;
             context.Response.ContentType = contentType;
             context.Response.ContentLength64 = bytes.Length;
-            // Every answer closes its connection. Mono's listener drops a kept-alive connection that
-            // stays idle 15 s, while a program's client keeps it for reuse much longer: a call sent
-            // on it then waited out its whole timeout (60 s) for an answer that never came back.
+            // Every answer closes its connection. Mono's listener closes a kept-alive connection that
+            // stays idle 15 s (it answers "Keep-Alive: timeout=15"), while a program's client keeps it
+            // for reuse up to 100 s: a call sent on it as it closes waited out its whole timeout (60 s).
             context.Response.KeepAlive = false;
             context.Response.OutputStream.Write(bytes, 0, bytes.Length);
             context.Response.Close();

@@ -37,7 +37,8 @@ namespace BackEnd
             DateTime d;
             long ms;
             var text = value == null || value.Type == JTokenType.Null ? "" : value.ToString();
-            if (text.StartsWith("/Date(", StringComparison.Ordinal) && long.TryParse(text.Substring(6).Split(')', '+', '-')[0], out ms))
+            var ticks = System.Text.RegularExpressions.Regex.Match(text, @"^/Date\((-?\d+)");
+            if (ticks.Success && long.TryParse(ticks.Groups[1].Value, out ms))
                 return new DateTime(1970, 1, 1, 0, 0, 0, DateTimeKind.Utc).AddMilliseconds(ms).ToLocalTime();
             return DateTime.TryParse(text, System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, out d) ? d : (DateTime?)null;
         }
