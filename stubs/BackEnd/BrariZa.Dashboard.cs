@@ -27,12 +27,12 @@ namespace BackEnd
 {
     public static partial class BrariZa
     {
-        private static JObject Wrap(string listName, IEnumerable<JToken> items, string errorName = "ErrorMessage")
+        private static JObject Listed(string listName, IEnumerable<JToken> items, string errorName = "ErrorMessage")
         {
             return new JObject { [listName] = new JArray(items), ["success"] = true, [errorName] = "" };
         }
 
-        private static DateTime? Day(string text)
+        private static DateTime? DayOf(string text)
         {
             DateTime d;
             return DateTime.TryParseExact(text, "MM/dd/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, out d)
@@ -42,36 +42,36 @@ namespace BackEnd
 
         // ---- the dashboard's file list ----
 
-        private static IEnumerable<JObject> Masters(int clientId)
+        private static IEnumerable<JObject> ClientMasters(int clientId)
         {
             return TelteNex.ClientFiles(clientId).Select(f => TelteNex.FileMaster(f.Data));
         }
 
         /// <summary>A file's operators (closing officer, operator, title operator) hold the user picked (name or number).</summary>
-        private static bool OfOperator(JObject m, string user, string operatorId)
+        private static bool OfOperators(JObject m, string user, string operatorId)
         {
             if ((user == "" || user == "-- All --") && (operatorId == "" || operatorId == "-1")) return true;
             return new[] { "CLOSEOFCR", "OPERATOR", "TITLEOPER" }.Select(n => m.Str(n).Trim())
                 .Any(v => v != "" && (v.Equals(user, StringComparison.OrdinalIgnoreCase) || v == operatorId));
         }
 
-        private static bool Within(JObject m, int days)
+        private static bool OrderedWithin(JObject m, int days)
         {
-            var made = TelteNex.Date(m.Get("ORDMADEDAT"));
+            var made = TelteNex.StoredDate(m.Get("ORDMADEDAT"));
             return days <= 0 || made.HasValue && made.Value.Date >= DateTime.Today.AddDays(-days);
         }
 
         private static JToken DashboardFiles(Args a, string userArg, string numberArg)
         {
-            var files = Masters(a.I("ClientID")).Where(m => m.Is("FILESTATUS", a.S("fileStatus")) && Within(m, a.I("Days"))
-                && OfOperator(m, a.S(userArg), a.S("OperatorID")) && m.Str("FILENO").IndexOf(a.S(numberArg), StringComparison.OrdinalIgnoreCase) >= 0);
-            return Wrap("files", files.OrderBy(m => m.Str("FILENO")).Select(m => new JObject
+            var files = ClientMasters(a.I("ClientID")).Where(m => m.Is("FILESTATUS", a.S("fileStatus")) && OrderedWithin(m, a.I("Days"))
+                && OfOperators(m, a.S(userArg), a.S("OperatorID")) && m.Str("FILENO").IndexOf(a.S(numberArg), StringComparison.OrdinalIgnoreCase) >= 0);
+            return Listed("files", files.OrderBy(m => m.Str("FILENO")).Select(m => new JObject
             {
                 ["fileNo"] = m.Str("FILENO"), ["TRACKNAME"] = m.Str("TRACKNAME"), ["CloseDate"] = m.Get("CLOSEDATE")
             }));
         }
 
-        private static string PropertyAddress(JObject file)
+        private static string FileAddress(JObject file)
         {
             var p = TelteNex.FileParts(file, "Property").FirstOrDefault();
             return p == null ? "" : string.Join(", ", new[] { p.Str("PROPSTREET"), p.Str("PROPCITY"), (p.Str("PROPSTATE") + " " + p.Str("PROPZIP")).Trim() }.Where(s => s.Trim() != ""));
@@ -79,7 +79,7 @@ namespace BackEnd
 
         // ---- notifications ----
 
-        private static IEnumerable<JObject> Notifications(int clientId)
+        private static IEnumerable<JObject> NotificationsOf(int clientId)
         {
             return Store.Where("notifications", n => n.Num("ClientID") == clientId).Select(r => r.Data);
         }
@@ -87,16 +87,16 @@ namespace BackEnd
         private static JToken NotificationList(int clientId, IEnumerable<JObject> list)
         {
             var client = TelteNex.ClientById(clientId);
-            var answer = Wrap("notifications", list, "errormessage");
+            var answer = Listed("notifications", list, "errormessage");
             answer["showNotification"] = client != null && client.Get("ShowNotification") != null && (bool)client.Get("ShowNotification");
             return answer;
         }
 
-        private static bool InRange(JObject n, Args a)
+        private static bool NotificationInRange(JObject n, Args a)
         {
-            var made = TelteNex.Date(n.Get("CreatedDatetime"));
-            var from = Day(a.S("FromDate"));
-            var to = Day(a.S("ToDate"));
+            var made = TelteNex.StoredDate(n.Get("CreatedDatetime"));
+            var from = DayOf(a.S("FromDate"));
+            var to = DayOf(a.S("ToDate"));
             var status = a.S("status").Replace(" ", "");
             var file = TelteNex.File(n.Num("CCMasterID"));
             return made.HasValue && (!from.HasValue || made >= from) && (!to.HasValue || made < to.Value.AddDays(1))
@@ -113,21 +113,21 @@ namespace BackEnd
         {
             var file = TelteNex.File(search.Num("CCMasterID"));
             var m = file == null ? new JObject() : TelteNex.FileMaster(file.Data);
-            var last = BringDowns(search.Str("OrderID")).Select(b => TelteNex.Date(b.Get("CreatedDateTime"))).Max();
+            var last = BringDownsOf(search.Str("OrderID")).Select(b => TelteNex.StoredDate(b.Get("CreatedDateTime"))).Max();
             return new JObject
             {
                 ["ccMasterID"] = search.Num("CCMasterID"), ["fileNo"] = m.Str("FILENO"), ["CloseDate"] = m.Get("CLOSEDATE"),
                 ["partnerName"] = search.Str("Partner"), ["orderID"] = search.Str("OrderID"), ["BringDownOrderDate"] = last,
-                ["bringDownOrdered"] = last.HasValue, ["TrackingName"] = m.Str("TRACKNAME"), ["PropertyAddress"] = file == null ? "" : PropertyAddress(file.Data)
+                ["bringDownOrdered"] = last.HasValue, ["TrackingName"] = m.Str("TRACKNAME"), ["PropertyAddress"] = file == null ? "" : FileAddress(file.Data)
             };
         }
 
-        private static IEnumerable<JObject> TitleSearches(int clientId)
+        private static IEnumerable<JObject> TitleSearchesOf(int clientId)
         {
             return Store.Where("titlesearches", t => t.Num("ClientID") == clientId && BringDownPartners.Any(p => t.Is("Partner", p))).Select(r => r.Data);
         }
 
-        private static IEnumerable<JObject> BringDowns(string orderId)
+        private static IEnumerable<JObject> BringDownsOf(string orderId)
         {
             return Store.Where("bringdowns", b => b.Is("OrderID", orderId)).Select(r => r.Data);
         }
@@ -148,7 +148,7 @@ namespace BackEnd
 
         // ---- a token for the services page ----
 
-        private static JToken Token(Args a)
+        private static JToken ServicesToken(Args a)
         {
             var check = (JObject)SignIn(a.S("EmailID"), a.S("Password"));
             if ((int)check["Result"] != 0) return new JObject { ["Result"] = 1, ["Token"] = "", ["errors"] = 3, ["ErrorDescription"] = check["ErrorDescription"] };
@@ -170,9 +170,9 @@ namespace BackEnd
             ["ccdata/getdashboardbyfilenumber"] = a => DashboardFiles(a, "userName", "filenum"),
             ["ccdata/getfilesbyunderwriter"] = a =>
             {
-                var since = Day(a.S("orderMadeDate"));
-                return Wrap("files", Masters(a.I("ClientID")).Where(m => (a.S("UWCode") == "" || m.Is("UWCODE", a.S("UWCode")))
-                        && (!since.HasValue || TelteNex.Date(m.Get("ORDMADEDAT")) >= since))
+                var since = DayOf(a.S("orderMadeDate"));
+                return Listed("files", ClientMasters(a.I("ClientID")).Where(m => (a.S("UWCode") == "" || m.Is("UWCODE", a.S("UWCode")))
+                        && (!since.HasValue || TelteNex.StoredDate(m.Get("ORDMADEDAT")) >= since))
                     .Select(m => new JObject { ["fileNo"] = m.Str("FILENO"), ["FindString"] = m.Str("UWNAME") }));
             },
 
@@ -183,24 +183,24 @@ namespace BackEnd
                 Store.Add("notifications", "NotificationID", n);
                 return Done(true);
             },
-            ["notifications/getallnotifications"] = a => NotificationList(a.I("ClientID"), Notifications(a.I("ClientID"))),
-            ["notifications/getfilenotifications"] = a => NotificationList(a.I("ClientID"), Notifications(a.I("ClientID")).Where(n => n.Num("CCMasterID") == a.L("ccMasterid"))),
-            ["notifications/getnotificationsfordaterangeandtypeandstatus"] = a => NotificationList(a.I("ClientID"), Notifications(a.I("ClientID")).Where(n => InRange(n, a))),
+            ["notifications/getallnotifications"] = a => NotificationList(a.I("ClientID"), NotificationsOf(a.I("ClientID"))),
+            ["notifications/getfilenotifications"] = a => NotificationList(a.I("ClientID"), NotificationsOf(a.I("ClientID")).Where(n => n.Num("CCMasterID") == a.L("ccMasterid"))),
+            ["notifications/getnotificationsfordaterangeandtypeandstatus"] = a => NotificationList(a.I("ClientID"), NotificationsOf(a.I("ClientID")).Where(n => NotificationInRange(n, a))),
             ["ccdata/getdashboardnotificationtypes"] = a => new JArray(Store.All("notifications").Select(n => n.Data.Str("notificationType")).Where(t => t != "")
                 .Distinct(StringComparer.OrdinalIgnoreCase).OrderBy(t => t)),
 
-            ["titlesearch/getalltitlesearchtwwestcor"] = a => new JArray(TitleSearches(a.I("ClientID")).Select(BringDownOf)),
+            ["titlesearch/getalltitlesearchtwwestcor"] = a => new JArray(TitleSearchesOf(a.I("ClientID")).Select(BringDownOf)),
             ["titlesearch/getalltitlesearchtwwestcorbyfilenumber"] = a =>
             {
                 var file = TelteNex.File(a.I("ClientID"), a.S("fileNo"));
-                var search = file == null ? null : TitleSearches(a.I("ClientID")).LastOrDefault(t => t.Num("CCMasterID") == long.Parse(file.Key));
+                var search = file == null ? null : TitleSearchesOf(a.I("ClientID")).LastOrDefault(t => t.Num("CCMasterID") == long.Parse(file.Key));
                 return new JObject
                 {
                     ["Message"] = search != null ? "" : file == null ? "File " + a.S("fileNo") + " is not in the back end." : "No TitleWave, WestCor or Old Republic title search was ordered for file " + a.S("fileNo") + ".",
                     ["bringDown"] = search == null ? null : BringDownOf(search)
                 };
             },
-            ["title/bringdown/getorderbringdownhistory"] = a => new JArray(BringDowns(a.S("orderNumber"))),
+            ["title/bringdown/getorderbringdownhistory"] = a => new JArray(BringDownsOf(a.S("orderNumber"))),
             ["titlesearch/wcsendbringdown"] = a => OrderBringDown(a, "WestCor", a.S("orderID")),
             ["titlesearch/oldrepublic/orderbringdown"] = a => OrderBringDown(a, "OldRepublicTitleSearch", a.S("OrderId")),
             ["title/titlewave/jwt/submitbringdown"] = a => OrderBringDown(a, "TitleWave", a.S("orderNumber")),
@@ -208,21 +208,21 @@ namespace BackEnd
 
             ["client/getopenfilesreportbyclient"] = a =>
             {
-                var from = TelteNex.Date(a.S("fromDate"));
-                var to = TelteNex.Date(a.S("toDate"));
+                var from = TelteNex.StoredDate(a.S("fromDate"));
+                var to = TelteNex.StoredDate(a.S("toDate"));
                 return new JArray(TelteNex.ClientFiles(a.I("clientId")).Where(f =>
                 {
-                    var made = TelteNex.Date(TelteNex.FileMaster(f.Data).Get("ORDMADEDAT"));
+                    var made = TelteNex.StoredDate(TelteNex.FileMaster(f.Data).Get("ORDMADEDAT"));
                     return made.HasValue && (!from.HasValue || made.Value.Date >= from.Value.Date) && (!to.HasValue || made.Value.Date <= to.Value.Date);
                 }).Select(f => new JObject { ["ccmaster"] = TelteNex.FileMaster(f.Data), ["prop"] = TelteNex.FileParts(f.Data, "Property").FirstOrDefault() }));
             },
-            ["bullseye/getbillingmonthdisplaybyclient"] = a => Wrap("data", new JToken[0]),
-            ["bullseye/getbillingdatabyclient"] = a => Wrap("data", new JToken[0]),
-            ["bullseye/getbillingreportbyclientcurrentmonth"] = a => Wrap("billingDetail", new JToken[0]),
+            ["bullseye/getbillingmonthdisplaybyclient"] = a => Listed("data", new JToken[0]),
+            ["bullseye/getbillingdatabyclient"] = a => Listed("data", new JToken[0]),
+            ["bullseye/getbillingreportbyclientcurrentmonth"] = a => Listed("billingDetail", new JToken[0]),
 
-            ["docusign/getaccounts"] = a => Wrap("accounts", Store.Where("docusignaccounts", d => d.Num("ClientID") == a.I("ClientID")).Select(r => r.Data)),
+            ["docusign/getaccounts"] = a => Listed("accounts", Store.Where("docusignaccounts", d => d.Num("ClientID") == a.I("ClientID")).Select(r => r.Data)),
 
-            ["token/acquire"] = Token,
+            ["token/acquire"] = ServicesToken,
         };
     }
 }

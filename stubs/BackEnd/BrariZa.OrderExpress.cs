@@ -25,29 +25,29 @@ namespace BackEnd
 {
     public static partial class BrariZa
     {
-        private static IEnumerable<JObject> Orders(Args a, string status, string special = null, bool sponsor = false)
+        private static IEnumerable<JObject> OeOrders(Args a, string status, string special = null, bool sponsor = false)
         {
             return Store.Where("orderexpressorders", o => o.Num("UnderWriterClientID") == a.I("clientid") && o.Is("OrderStatus", status)
                     && (special == null || o.Is("inProcessSpecialStatus", special)) && (!sponsor || o.Is("CreatedBy", a.S("agentEmailAddress"))))
                 .Select(r => { var o = (JObject)r.Data.DeepClone(); o.Remove("RequestContent"); return o; });
         }
 
-        private static Args Client(Args a) { a["clientid"] = a["underwriterclientid"]; return a; }
+        private static Args OeClient(Args a) { a["clientid"] = a["underwriterclientid"]; return a; }
 
         /// <summary>Orders whose date (the member named) falls within fromDate and toDate (the caller's culture's text).</summary>
-        private static IEnumerable<JObject> Between(Args a, IEnumerable<JObject> orders, string member)
+        private static IEnumerable<JObject> OeBetween(Args a, IEnumerable<JObject> orders, string member)
         {
             DateTime from, to;
             var hasFrom = DateTime.TryParse(a.S("fromDate"), out from);
             var hasTo = DateTime.TryParse(a.S("toDate"), out to);
-            return orders.Where(o => { var d = TelteNex.Date(o.Get(member)); return d.HasValue && (!hasFrom || d >= from.Date) && (!hasTo || d < to.Date.AddDays(1)); });
+            return orders.Where(o => { var d = TelteNex.StoredDate(o.Get(member)); return d.HasValue && (!hasFrom || d >= from.Date) && (!hasTo || d < to.Date.AddDays(1)); });
         }
 
-        private static Row Order(string orderNumber) { return Store.Where("orderexpressorders", o => o.Is("OrderNumber", orderNumber)).FirstOrDefault(); }
+        private static Row OeOrder(string orderNumber) { return Store.Where("orderexpressorders", o => o.Is("OrderNumber", orderNumber)).FirstOrDefault(); }
 
-        private static JToken MoveOrder(Args a, string status, Action<JObject> change = null)
+        private static JToken MoveOeOrder(Args a, string status, Action<JObject> change = null)
         {
-            var row = Order(a.S("orderNumber"));
+            var row = OeOrder(a.S("orderNumber"));
             if (row == null) return false;
             row.Data["OrderStatus"] = status;
             if (a.Has("actedByUser")) row.Data["OrderAcceptedOrRejectedBy"] = a.S("actedByUser");
@@ -58,48 +58,48 @@ namespace BackEnd
 
         private static readonly Dictionary<string, Func<Args, JToken>> OrderExpressRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.Ordinal)
         {
-            ["client/orderexpress/getunworkedorderexpressordersbyclientid"] = a => new JArray(Orders(a, "Created")),
-            ["client/orderexpress/getsponsorunworkedorderexpressordersbyagentemailaddress"] = a => new JArray(Orders(a, "Created", null, true)),
-            ["client/orderexpress/getacceptedorderexpressordersbyclientid"] = a => new JArray(Orders(a, "In Progress")),
-            ["client/orderexpress/getsponsoracceptedorderexpressordersbyagentemailaddress"] = a => new JArray(Orders(a, "In Progress", null, true)),
-            ["client/orderexpress/getinprogressorderexpressordersupdatestatusbyclientid"] = a => new JArray(Orders(a, "In Progress", "Update")),
-            ["client/orderexpress/getinprogressorderexpresscheckdownstatusordersbyclientid"] = a => new JArray(Orders(a, "In Progress", "CheckDown")),
-            ["client/orderexpress/getcompletedorderexpressordersbyclientid"] = a => new JArray(Orders(a, "Completed")),
-            ["client/orderexpress/getsponsorcompletedorderexpressordersbyagentemailaddress"] = a => new JArray(Orders(a, "Completed", null, true)),
-            ["client/orderexpress/getrejectedorderexpressordersbyclientid"] = a => new JArray(Orders(a, "Rejected")),
-            ["client/orderexpress/getsponsorrejectedorderexpressordersbyagentemailaddress"] = a => new JArray(Orders(a, "Rejected", null, true)),
-            ["client/orderexpress/getcanceledorderexpressordersbyclientid"] = a => new JArray(Orders(a, "Canceled")),
-            ["client/orderexpress/getmarkedforcancelationorderexpressordersbyclientid"] = a => new JArray(Orders(a, "Marked For Cancelation")),
+            ["client/orderexpress/getunworkedorderexpressordersbyclientid"] = a => new JArray(OeOrders(a, "Created")),
+            ["client/orderexpress/getsponsorunworkedorderexpressordersbyagentemailaddress"] = a => new JArray(OeOrders(a, "Created", null, true)),
+            ["client/orderexpress/getacceptedorderexpressordersbyclientid"] = a => new JArray(OeOrders(a, "In Progress")),
+            ["client/orderexpress/getsponsoracceptedorderexpressordersbyagentemailaddress"] = a => new JArray(OeOrders(a, "In Progress", null, true)),
+            ["client/orderexpress/getinprogressorderexpressordersupdatestatusbyclientid"] = a => new JArray(OeOrders(a, "In Progress", "Update")),
+            ["client/orderexpress/getinprogressorderexpresscheckdownstatusordersbyclientid"] = a => new JArray(OeOrders(a, "In Progress", "CheckDown")),
+            ["client/orderexpress/getcompletedorderexpressordersbyclientid"] = a => new JArray(OeOrders(a, "Completed")),
+            ["client/orderexpress/getsponsorcompletedorderexpressordersbyagentemailaddress"] = a => new JArray(OeOrders(a, "Completed", null, true)),
+            ["client/orderexpress/getrejectedorderexpressordersbyclientid"] = a => new JArray(OeOrders(a, "Rejected")),
+            ["client/orderexpress/getsponsorrejectedorderexpressordersbyagentemailaddress"] = a => new JArray(OeOrders(a, "Rejected", null, true)),
+            ["client/orderexpress/getcanceledorderexpressordersbyclientid"] = a => new JArray(OeOrders(a, "Canceled")),
+            ["client/orderexpress/getmarkedforcancelationorderexpressordersbyclientid"] = a => new JArray(OeOrders(a, "Marked For Cancelation")),
             ["client/orderexpress/getnumberofpropertiesbyorderid"] = a =>
             {
-                var row = Order(a.S("orderNumber"));
+                var row = OeOrder(a.S("orderNumber"));
                 var content = row == null ? null : row.Data.Get("RequestContent") as JObject;
                 return (content == null || content.Get("propertyAddress") == null || content.Get("propertyAddress").Type == JTokenType.Null ? 0 : 1).ToString();
             },
-            ["client/orderexpress/updateorderexpressreadyforupdates"] = a => MoveOrder(a, a.S("orderStatus"), o => o["AgentFileNum"] = a.S("acceptedFileNo")),
-            ["client/orderexpress/updateorderexpresscancelwithreason"] = a => MoveOrder(a, a.S("orderStatus"), o =>
+            ["client/orderexpress/updateorderexpressreadyforupdates"] = a => MoveOeOrder(a, a.S("orderStatus"), o => o["AgentFileNum"] = a.S("acceptedFileNo")),
+            ["client/orderexpress/updateorderexpresscancelwithreason"] = a => MoveOeOrder(a, a.S("orderStatus"), o =>
             {
                 o["CancelReason"] = a.S("cancelReason");
                 if (a.S("orderStatus") == "Rejected") o["AcceptRejectReason"] = a.S("cancelReason");
             }),
-            ["client/orderexpress/revertorderfromrejectedtocreated"] = a => MoveOrder(a, "Created"),
-            ["client/orderexpress/revertordertoinprogress"] = a => MoveOrder(a, "In Progress"),
-            ["client/orderexpress/revertorderfromcompletedtoinprocesswithuser"] = a => MoveOrder(a, "In Progress", o => o["CompletedDateTime"] = null),
+            ["client/orderexpress/revertorderfromrejectedtocreated"] = a => MoveOeOrder(a, "Created"),
+            ["client/orderexpress/revertordertoinprogress"] = a => MoveOeOrder(a, "In Progress"),
+            ["client/orderexpress/revertorderfromcompletedtoinprocesswithuser"] = a => MoveOeOrder(a, "In Progress", o => o["CompletedDateTime"] = null),
             ["titleplant/getrequestcontentbyordernumber"] = a =>
             {
-                var row = Order(a.S("orderNumber"));
+                var row = OeOrder(a.S("orderNumber"));
                 var content = row == null ? null : row.Data.Get("RequestContent");
                 return content == null ? JValue.CreateNull() : (JToken)content.ToString(Newtonsoft.Json.Formatting.None);
             },
             ["titleplant/completeorder"] = a =>
             {
-                var moved = (bool)MoveOrder(a, "Completed", o => { o["CompletedDateTime"] = DateTime.Now; o["AgentFileNum"] = a.S("AgentFileNumber"); o["CompletedBy"] = a.S("emailID"); });
+                var moved = (bool)MoveOeOrder(a, "Completed", o => { o["CompletedDateTime"] = DateTime.Now; o["AgentFileNum"] = a.S("AgentFileNumber"); o["CompletedBy"] = a.S("emailID"); });
                 return new JObject { ["success"] = moved, ["errormessage"] = moved ? "" : "No such order" };
             },
-            ["client/titleplant/getcheckdownordersbydaterange"] = a => new JArray(Between(a, Orders(Client(a), "In Progress", "CheckDown"), "CreatedDateTime")),
-            ["client/titleplant/getupdateordersbydaterange"] = a => new JArray(Between(a, Orders(Client(a), "In Progress", "Update"), "CreatedDateTime")),
-            ["client/titleplant/getcompletedordersbydaterange"] = a => new JArray(Between(a, Orders(Client(a), "Completed"), "CompletedDateTime")),
-            ["client/titleplant/getcanceledordersbydaterange"] = a => new JArray(Between(a, Orders(Client(a), "Canceled"), "CreatedDateTime")),
+            ["client/titleplant/getcheckdownordersbydaterange"] = a => new JArray(OeBetween(a, OeOrders(OeClient(a), "In Progress", "CheckDown"), "CreatedDateTime")),
+            ["client/titleplant/getupdateordersbydaterange"] = a => new JArray(OeBetween(a, OeOrders(OeClient(a), "In Progress", "Update"), "CreatedDateTime")),
+            ["client/titleplant/getcompletedordersbydaterange"] = a => new JArray(OeBetween(a, OeOrders(OeClient(a), "Completed"), "CompletedDateTime")),
+            ["client/titleplant/getcanceledordersbydaterange"] = a => new JArray(OeBetween(a, OeOrders(OeClient(a), "Canceled"), "CreatedDateTime")),
             ["titleplant/getrequestcontentbytitleplantrequestid"] = a => { var row = Store.Get("orderexpressorders", a.S("titlePlantRequestID")); return row == null ? new JArray() : row.Data.Get("Contents") ?? new JArray(); },
             ["client/orderexpress/getclosingsoftware"] = a => Rows(Store.All("closingsoftware")),
             ["titleplant/getteltenexsoftwarebyid"] = a => { var s = Store.Where("closingsoftware", c => c.Num("ClosingSoftwareValue") == a.L("SoftwareID")).FirstOrDefault(); return s == null ? JValue.CreateNull() : (JToken)s.Data.Str("ClosingSoftwareName"); },
@@ -119,7 +119,7 @@ namespace BackEnd
                 Store.Save(row);
                 return true;
             },
-            ["teltenexapi/getfilesbypropertyaddress"] = a => Wrap("files", TelteNex.ClientFiles(a.I("ClientID"))
+            ["teltenexapi/getfilesbypropertyaddress"] = a => Listed("files", TelteNex.ClientFiles(a.I("ClientID"))
                 .Where(f => TelteNex.FileParts(f.Data, "Property").Any(p => p.Str("PROPSTREET").Trim() != "" && p.Is("PROPSTREET", a.S("PropStreet"))))
                 .Select(f => new JObject
                 {

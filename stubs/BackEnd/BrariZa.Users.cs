@@ -22,7 +22,7 @@ namespace BackEnd
     public static partial class BrariZa
     {
         /// <summary>A user record whether active or not (User() leaves out disabled users).</summary>
-        private static Row AnyUser(string email) { return Store.Where("users", u => u.Is("Email", email)).FirstOrDefault(); }
+        private static Row StoredUser(string email) { return Store.Where("users", u => u.Is("Email", email)).FirstOrDefault(); }
 
         private static JObject UserEntry(JObject u)
         {
@@ -35,9 +35,9 @@ namespace BackEnd
             };
         }
 
-        private static JToken ChangeUser(Args a, Action<JObject> change)
+        private static JToken ChangeStoredUser(Args a, Action<JObject> change)
         {
-            var row = AnyUser(a.S("emailAddress"));
+            var row = StoredUser(a.S("emailAddress"));
             if (row == null) return Done(false, "No such user");
             change(row.Data);
             row.Data["LastUpdated"] = DateTime.Now;
@@ -48,11 +48,11 @@ namespace BackEnd
         private static readonly Dictionary<string, Func<Args, JToken>> UserRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.Ordinal)
         {
             ["teltenexapi/getallusersbyclientid"] = a => new JArray(Store.Where("users", u => u.Num("ClientID") == a.I("ClientID")).Select(r => r.Data.Str("Email"))),
-            ["users/admin/getusersbyclientid"] = a => Wrap("users", Store.Where("users", u => u.Num("ClientID") == a.I("ClientID")).Select(r => UserEntry(r.Data))),
+            ["users/admin/getusersbyclientid"] = a => Listed("users", Store.Where("users", u => u.Num("ClientID") == a.I("ClientID")).Select(r => UserEntry(r.Data))),
             ["ccdata/getuserinfo"] = a =>
             {
                 var features = Store.All("securityfeatures").Select(r => r.Data).ToList();
-                var row = a.S("emailAddress") == "" ? null : AnyUser(a.S("emailAddress"));
+                var row = a.S("emailAddress") == "" ? null : StoredUser(a.S("emailAddress"));
                 var flags = (row == null ? "" : row.Data.Str("Features")).PadRight(features.Select(f => (int)f.Num("FeatureID")).DefaultIfEmpty(0).Max(), '0');
                 return new JObject
                 {
@@ -68,7 +68,7 @@ namespace BackEnd
             },
             ["ccdata/addupdateuser"] = a =>
             {
-                var row = AnyUser(a.S("emailAddress"));
+                var row = StoredUser(a.S("emailAddress"));
                 if (a.B("NewUser") && row != null) return Done(false, "The user " + a.S("emailAddress") + " already exists.");
                 if (!a.B("NewUser") && row == null) return Done(false, "No such user");
                 var u = row == null ? new JObject { ["Email"] = a.S("emailAddress"), ["Active"] = true, ["ClientID"] = a.I("ClientID"), ["CreatedBy"] = a.S("currentUserEmail") } : row.Data;
@@ -83,10 +83,10 @@ namespace BackEnd
                 if (row == null) Store.Put("users", a.S("emailAddress"), u); else Store.Save(row);
                 return Done(true);
             },
-            ["ccdata/lockunlockuser"] = a => ChangeUser(a, u => u["Locked"] = a.I("requestType") != 1),
-            ["ccdata/enabledisableuser"] = a => ChangeUser(a, u => u["Active"] = a.I("requestType") == 0),
+            ["ccdata/lockunlockuser"] = a => ChangeStoredUser(a, u => u["Locked"] = a.I("requestType") != 1),
+            ["ccdata/enabledisableuser"] = a => ChangeStoredUser(a, u => u["Active"] = a.I("requestType") == 0),
             ["ccdata/resetpassword"] = a => Done(false, "The back end stand-in sends no e-mail: a user's password is set in its store."),
-            ["ccdata/associateuserwithclient"] = a => ChangeUser(a, u => u["ClientID"] = a.I("ClientID")),
+            ["ccdata/associateuserwithclient"] = a => ChangeStoredUser(a, u => u["ClientID"] = a.I("ClientID")),
 
             ["ccdata/getdocumenttypes"] = a => new JArray(Store.All("documenttypes").Select(t => new JObject { ["Key"] = t.Data.Num("lkpDocumentID"), ["Value"] = t.Data.Str("DocumentType") })),
             ["ccdata/getdocumentconfig"] = a => new JArray(Store.Where("documentconfigs", c => c.Num("ClientID") == a.I("ClientID"))

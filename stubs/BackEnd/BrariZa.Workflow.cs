@@ -23,70 +23,70 @@ namespace BackEnd
 {
     public static partial class BrariZa
     {
-        private static IEnumerable<JObject> Areas(int clientId)
+        private static IEnumerable<JObject> WfAreas(int clientId)
         {
             return Store.Where("wfareas", r => r.Num("ClientID") == clientId).Select(r => r.Data).OrderBy(r => r.Num("SortOrder"));
         }
 
-        private static IEnumerable<JObject> AreaTasks(int clientId)
+        private static IEnumerable<JObject> WfAreaTasks(int clientId)
         {
-            var areas = Areas(clientId).Select(r => r.Num("lkpAreaID")).ToList();
+            var areas = WfAreas(clientId).Select(r => r.Num("lkpAreaID")).ToList();
             return Store.All("wftasks").Select(r => r.Data).Where(t => areas.Contains(t.Num("lkpAreaID"))).OrderBy(t => t.Num("SortOrder"));
         }
 
-        private static IEnumerable<Row> FileAreas(int clientId, long ccMasterId = 0)
+        private static IEnumerable<Row> WfFileAreas(int clientId, long ccMasterId = 0)
         {
             return Store.Where("wffileareas", r => r.Num("ClientID") == clientId && (ccMasterId == 0 || r.Num("ccMasterID") == ccMasterId));
         }
 
-        private static IEnumerable<Row> FileTasks(int clientId)
+        private static IEnumerable<Row> WfFileTasks(int clientId)
         {
             return Store.Where("wffiletasks", r => r.Num("ClientID") == clientId);
         }
 
-        private static bool Done(JObject task) { return TelteNex.Date(task.Get("completionDate")).HasValue || task.Get("ignoreTask") != null && (bool)task.Get("ignoreTask"); }
+        private static bool TaskDone(JObject task) { return TelteNex.StoredDate(task.Get("completionDate")).HasValue || task.Get("ignoreTask") != null && (bool)task.Get("ignoreTask"); }
 
-        private static bool Canceled(long ccMasterId) { var v = TelteNex.Setting("filesettings", ccMasterId, "WorkflowCanceled"); return v != null && (bool)v; }
+        private static bool WfCanceled(long ccMasterId) { var v = TelteNex.Setting("filesettings", ccMasterId, "WorkflowCanceled"); return v != null && (bool)v; }
 
-        private static IEnumerable<JObject> ClientUsers(int clientId)
+        private static IEnumerable<JObject> UsersOfClient(int clientId)
         {
             return Store.Where("users", u => u.Num("ClientID") == clientId).Select(r => r.Data);
         }
 
         /// <summary>A file of the workflow lists (WF.files).</summary>
-        private static JObject WfFile(Row file)
+        private static JObject WfFileOf(Row file)
         {
             var m = TelteNex.FileMaster(file.Data);
             return new JObject
             {
-                ["ccmasterid"] = long.Parse(file.Key), ["fileno"] = m.Str("FILENO"), ["propertyAddress"] = PropertyAddress(file.Data),
-                ["closingDate"] = m.Get("CLOSEDATE"), ["fileCreationDate"] = m.Get("ORDMADEDAT"), ["FileStatus"] = Canceled(long.Parse(file.Key)) ? "Canceled" : m.Str("FILESTATUS")
+                ["ccmasterid"] = long.Parse(file.Key), ["fileno"] = m.Str("FILENO"), ["propertyAddress"] = FileAddress(file.Data),
+                ["closingDate"] = m.Get("CLOSEDATE"), ["fileCreationDate"] = m.Get("ORDMADEDAT"), ["FileStatus"] = WfCanceled(long.Parse(file.Key)) ? "Canceled" : m.Str("FILESTATUS")
             };
         }
 
         /// <summary>A task as the workflow lists show it (WF.Task), with its file's and area's names.</summary>
-        private static JObject WfTask(JObject t)
+        private static JObject WfTaskOf(JObject t)
         {
             var task = (JObject)t.DeepClone();
             var file = TelteNex.File(t.Num("ccMasterID"));
             var area = Store.Get("wfareas", t.Str("lkpAreaID"));
-            if (file != null) foreach (var p in WfFile(file).Properties()) task[p.Name] = p.Value;
+            if (file != null) foreach (var p in WfFileOf(file).Properties()) task[p.Name] = p.Value;
             task["ccmasterid"] = t.Num("ccMasterID");
             task["AreaName"] = area == null ? "" : area.Data.Str("AreaName");
             task["AreaSortOrder"] = area == null ? 0 : area.Data.Num("SortOrder");
-            var needBy = TelteNex.Date(t.Get("needByDate"));
-            task["Status"] = TelteNex.Date(t.Get("completionDate")).HasValue ? "Green" : t.Get("ignoreTask") != null && (bool)t.Get("ignoreTask") ? "None"
+            var needBy = TelteNex.StoredDate(t.Get("needByDate"));
+            task["Status"] = TelteNex.StoredDate(t.Get("completionDate")).HasValue ? "Green" : t.Get("ignoreTask") != null && (bool)t.Get("ignoreTask") ? "None"
                 : needBy.HasValue && needBy.Value.Date < DateTime.Today ? "Red" : "Yellow";
             return task;
         }
 
         /// <summary>"ClosingDate - 5": five weekdays before the file's closing date; OrderMadeDate counts from its order date.</summary>
-        private static DateTime? NeedBy(string rule, JObject master)
+        private static DateTime? WfNeedBy(string rule, JObject master)
         {
             var parts = (rule ?? "").Split(' ');
             int days;
             if (parts.Length != 3 || !int.TryParse(parts[2], out days)) return null;
-            var date = TelteNex.Date(master.Get(parts[0] == "ClosingDate" ? "CLOSEDATE" : "ORDMADEDAT"));
+            var date = TelteNex.StoredDate(master.Get(parts[0] == "ClosingDate" ? "CLOSEDATE" : "ORDMADEDAT"));
             if (!date.HasValue) return null;
             var d = date.Value.Date;
             for (var step = parts[1] == "-" ? -1 : 1; days > 0; )
@@ -97,12 +97,12 @@ namespace BackEnd
             return d;
         }
 
-        private static JToken FilesResponse(int clientId, IEnumerable<Row> files, bool withTasks)
+        private static JToken WfFilesResponse(int clientId, IEnumerable<Row> files, bool withTasks)
         {
             var list = files.ToList();
             var ids = list.Select(f => long.Parse(f.Key)).ToList();
-            var answer = Wrap("files", list.Select(WfFile));
-            answer["areas"] = new JArray(FileAreas(clientId).Where(r => ids.Contains(r.Data.Num("ccMasterID"))).Select(r =>
+            var answer = Listed("files", list.Select(WfFileOf));
+            answer["areas"] = new JArray(WfFileAreas(clientId).Where(r => ids.Contains(r.Data.Num("ccMasterID"))).Select(r =>
             {
                 var area = Store.Get("wfareas", r.Data.Str("lkpAreaID"));
                 return new JObject
@@ -111,31 +111,31 @@ namespace BackEnd
                     ["ccMasterID"] = r.Data.Num("ccMasterID"), ["AreaID"] = r.Data.Num("AreaID"), ["sortOrder"] = area == null ? 0 : area.Data.Num("SortOrder")
                 };
             }));
-            answer["tasks"] = new JArray(withTasks ? FileTasks(clientId).Where(t => ids.Contains(t.Data.Num("ccMasterID"))).Select(t => WfTask(t.Data)) : new JObject[0]);
+            answer["tasks"] = new JArray(withTasks ? WfFileTasks(clientId).Where(t => ids.Contains(t.Data.Num("ccMasterID"))).Select(t => WfTaskOf(t.Data)) : new JObject[0]);
             return answer;
         }
 
-        private static IEnumerable<Row> AssignedFiles(int clientId)
+        private static IEnumerable<Row> WfAssignedFiles(int clientId)
         {
-            var assigned = FileAreas(clientId).Select(r => r.Data.Num("ccMasterID")).Distinct().ToList();
-            return TelteNex.ClientFiles(clientId).Where(f => assigned.Contains(long.Parse(f.Key)) && !Canceled(long.Parse(f.Key)));
+            var assigned = WfFileAreas(clientId).Select(r => r.Data.Num("ccMasterID")).Distinct().ToList();
+            return TelteNex.ClientFiles(clientId).Where(f => assigned.Contains(long.Parse(f.Key)) && !WfCanceled(long.Parse(f.Key)));
         }
 
-        private static bool Completed(int clientId, Row file)
+        private static bool WfCompleted(int clientId, Row file)
         {
-            var tasks = FileTasks(clientId).Where(t => t.Data.Num("ccMasterID") == long.Parse(file.Key)).ToList();
-            return tasks.Count > 0 && tasks.All(t => Done(t.Data));
+            var tasks = WfFileTasks(clientId).Where(t => t.Data.Num("ccMasterID") == long.Parse(file.Key)).ToList();
+            return tasks.Count > 0 && tasks.All(t => TaskDone(t.Data));
         }
 
-        private static JToken TaskList(int clientId, Func<JObject, bool> which)
+        private static JToken WfTaskList(int clientId, Func<JObject, bool> which)
         {
-            var tasks = FileTasks(clientId).Select(t => t.Data).Where(which).ToList();
-            var answer = Wrap("tasks", tasks.Select(WfTask));
-            answer["tfiles"] = new JArray(tasks.Select(t => t.Num("ccMasterID")).Distinct().Select(id => TelteNex.File(id)).Where(f => f != null).Select(WfFile));
+            var tasks = WfFileTasks(clientId).Select(t => t.Data).Where(which).ToList();
+            var answer = Listed("tasks", tasks.Select(WfTaskOf));
+            answer["tfiles"] = new JArray(tasks.Select(t => t.Num("ccMasterID")).Distinct().Select(id => TelteNex.File(id)).Where(f => f != null).Select(WfFileOf));
             return answer;
         }
 
-        private static JToken UpdateTask(Args a, Action<JObject> change)
+        private static JToken WfUpdateTask(Args a, Action<JObject> change)
         {
             var row = Store.Get("wffiletasks", a.S("TaskID"));
             if (row == null) return Done(false, "No such task");
@@ -144,9 +144,9 @@ namespace BackEnd
             return Done(true);
         }
 
-        private static void AssignArea(int clientId, long ccMasterId, JObject area, string user, string by)
+        private static void WfAssignArea(int clientId, long ccMasterId, JObject area, string user, string by)
         {
-            var row = FileAreas(clientId, ccMasterId).FirstOrDefault(r => r.Data.Num("lkpAreaID") == area.Num("lkpAreaID"));
+            var row = WfFileAreas(clientId, ccMasterId).FirstOrDefault(r => r.Data.Num("lkpAreaID") == area.Num("lkpAreaID"));
             if (row == null)
                 row = Store.Add("wffileareas", "AreaID", new JObject { ["ClientID"] = clientId, ["ccMasterID"] = ccMasterId, ["lkpAreaID"] = area.Num("lkpAreaID") });
             row.Data["AssignedTo"] = user;
@@ -154,16 +154,16 @@ namespace BackEnd
             row.Data["AssignedDate"] = DateTime.Now;
             Store.Save(row);
             var file = TelteNex.File(ccMasterId);
-            var tasks = FileTasks(clientId).Where(t => t.Data.Num("ccMasterID") == ccMasterId && t.Data.Num("lkpAreaID") == area.Num("lkpAreaID")).ToList();
+            var tasks = WfFileTasks(clientId).Where(t => t.Data.Num("ccMasterID") == ccMasterId && t.Data.Num("lkpAreaID") == area.Num("lkpAreaID")).ToList();
             if (tasks.Count == 0)
-                foreach (var t in AreaTasks(clientId).Where(t => t.Num("lkpAreaID") == area.Num("lkpAreaID")))
+                foreach (var t in WfAreaTasks(clientId).Where(t => t.Num("lkpAreaID") == area.Num("lkpAreaID")))
                     Store.Add("wffiletasks", "TaskID", new JObject
                     {
                         ["ClientID"] = clientId, ["ccMasterID"] = ccMasterId, ["lkpAreaID"] = t.Num("lkpAreaID"), ["lkpTaskID"] = t.Num("lkpTaskID"),
                         ["TaskName"] = t.Str("TaskName"), ["sortOrder"] = t.Num("SortOrder"), ["AssignedUser"] = user, ["CreatedBy"] = by, ["OtherTaskID"] = 0,
-                        ["needByDate"] = file == null ? null : NeedBy(t.Str("NeedByDate"), TelteNex.FileMaster(file.Data)), ["ignoreTask"] = false, ["Notes"] = ""
+                        ["needByDate"] = file == null ? null : WfNeedBy(t.Str("NeedByDate"), TelteNex.FileMaster(file.Data)), ["ignoreTask"] = false, ["Notes"] = ""
                     });
-            foreach (var t in tasks.Where(t => !Done(t.Data))) { t.Data["AssignedUser"] = user; Store.Save(t); }
+            foreach (var t in tasks.Where(t => !TaskDone(t.Data))) { t.Data["AssignedUser"] = user; Store.Save(t); }
         }
 
         private static readonly Dictionary<string, Func<Args, JToken>> WorkflowRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.Ordinal)
@@ -180,19 +180,19 @@ namespace BackEnd
             },
             ["workflow/getusersbyarea"] = a =>
             {
-                var areas = Areas(a.I("ClientID")).ToList();
-                var answer = Wrap("users", areas.SelectMany(r => (r.Get("Users") as JArray ?? new JArray()).Select(u => new JObject { ["ID"] = 0, ["lkpAreaID"] = r.Num("lkpAreaID"), ["User"] = u })));
+                var areas = WfAreas(a.I("ClientID")).ToList();
+                var answer = Listed("users", areas.SelectMany(r => (r.Get("Users") as JArray ?? new JArray()).Select(u => new JObject { ["ID"] = 0, ["lkpAreaID"] = r.Num("lkpAreaID"), ["User"] = u })));
                 answer["defaults"] = new JObject(areas.Where(r => r.Str("DefaultAssigneduser") != "").Select(r => new JProperty(r.Str("lkpAreaID"), r.Str("DefaultAssigneduser"))));
-                answer["allUsers"] = new JArray(ClientUsers(a.I("ClientID")).Select(u => u.Str("Email")));
+                answer["allUsers"] = new JArray(UsersOfClient(a.I("ClientID")).Select(u => u.Str("Email")));
                 return answer;
             },
             ["workflow/getareasandtasksbyclientid"] = a =>
             {
-                var areas = Areas(a.I("ClientID")).ToList();
-                var answer = Wrap("tasks", AreaTasks(a.I("ClientID")));
+                var areas = WfAreas(a.I("ClientID")).ToList();
+                var answer = Listed("tasks", WfAreaTasks(a.I("ClientID")));
                 answer["areas"] = new JArray(areas.Select(r => { var c = (JObject)r.DeepClone(); c.Remove("Users"); return c; }));
                 answer["userassignedtoArea"] = new JArray(areas.SelectMany(r => (r.Get("Users") as JArray ?? new JArray()).Select(u => new JObject { ["ID"] = 0, ["lkpAreaID"] = r.Num("lkpAreaID"), ["User"] = u })));
-                answer["AllUsers"] = new JArray(ClientUsers(a.I("ClientID")).Select(u => u.Str("Email")));
+                answer["AllUsers"] = new JArray(UsersOfClient(a.I("ClientID")).Select(u => u.Str("Email")));
                 return answer;
             },
             // The admin form takes the first entry as "no standard task" (a task of its own wording).
@@ -233,8 +233,8 @@ namespace BackEnd
             },
             ["workflow/getareasbyclientidccmasterid"] = a =>
             {
-                var assigned = FileAreas(a.I("clientID"), a.L("ccMasterID")).Select(r => r.Data).ToList();
-                return Wrap("areas", Areas(a.I("clientID")).Select(r =>
+                var assigned = WfFileAreas(a.I("clientID"), a.L("ccMasterID")).Select(r => r.Data).ToList();
+                return Listed("areas", WfAreas(a.I("clientID")).Select(r =>
                 {
                     var mine = assigned.FirstOrDefault(f => f.Num("lkpAreaID") == r.Num("lkpAreaID"));
                     return new JObject
@@ -248,21 +248,21 @@ namespace BackEnd
             {
                 if (TelteNex.File(a.L("ccMasterID")) == null) return Done(false, "No such file");
                 foreach (var area in ((JObject)a["$body"]).Get("areas").Children<JObject>().Where(r => r.Str("AssignedUser") != ""))
-                    AssignArea(a.I("ClientID"), a.L("ccMasterID"), area, area.Str("AssignedUser"), a.S("emailAddress"));
+                    WfAssignArea(a.I("ClientID"), a.L("ccMasterID"), area, area.Str("AssignedUser"), a.S("emailAddress"));
                 return Done(true);
             },
             ["workflow/getunassignedfiles"] = a =>
             {
-                var assigned = FileAreas(a.I("ClientID")).Select(r => r.Data.Num("ccMasterID")).ToList();
-                return FilesResponse(a.I("ClientID"), TelteNex.ClientFiles(a.I("ClientID")).Where(f => !assigned.Contains(long.Parse(f.Key)) && !Canceled(long.Parse(f.Key))
+                var assigned = WfFileAreas(a.I("ClientID")).Select(r => r.Data.Num("ccMasterID")).ToList();
+                return WfFilesResponse(a.I("ClientID"), TelteNex.ClientFiles(a.I("ClientID")).Where(f => !assigned.Contains(long.Parse(f.Key)) && !WfCanceled(long.Parse(f.Key))
                     && TelteNex.FileMaster(f.Data).Is("FILESTATUS", "O")), false);
             },
-            ["workflow/getassignedfiles"] = a => FilesResponse(a.I("ClientID"), AssignedFiles(a.I("ClientID")).Where(f => !Completed(a.I("ClientID"), f)
-                && (!a.B("byUser") || FileAreas(a.I("ClientID"), long.Parse(f.Key)).Any(r => r.Data.Is("AssignedTo", a.S("emailAddress"))))), true),
-            ["workflow/getcompletedfiles"] = a => FilesResponse(a.I("ClientID"), AssignedFiles(a.I("ClientID")).Where(f => Completed(a.I("ClientID"), f)), true),
-            ["workflow/gettasksassignedtouser"] = a => TaskList(a.I("ClientID"), t => t.Is("AssignedUser", a.S("emailAddress")) && !Done(t) && !Canceled(t.Num("ccMasterID"))),
-            ["workflow/getalltasks"] = a => TaskList(a.I("ClientID"), t => !Done(t) && !Canceled(t.Num("ccMasterID"))),
-            ["workflow/gettaskscreatedby"] = a => TaskList(a.I("ClientID"), t => t.Is("CreatedBy", a.S("emailAddress"))),
+            ["workflow/getassignedfiles"] = a => WfFilesResponse(a.I("ClientID"), WfAssignedFiles(a.I("ClientID")).Where(f => !WfCompleted(a.I("ClientID"), f)
+                && (!a.B("byUser") || WfFileAreas(a.I("ClientID"), long.Parse(f.Key)).Any(r => r.Data.Is("AssignedTo", a.S("emailAddress"))))), true),
+            ["workflow/getcompletedfiles"] = a => WfFilesResponse(a.I("ClientID"), WfAssignedFiles(a.I("ClientID")).Where(f => WfCompleted(a.I("ClientID"), f)), true),
+            ["workflow/gettasksassignedtouser"] = a => WfTaskList(a.I("ClientID"), t => t.Is("AssignedUser", a.S("emailAddress")) && !TaskDone(t) && !WfCanceled(t.Num("ccMasterID"))),
+            ["workflow/getalltasks"] = a => WfTaskList(a.I("ClientID"), t => !TaskDone(t) && !WfCanceled(t.Num("ccMasterID"))),
+            ["workflow/gettaskscreatedby"] = a => WfTaskList(a.I("ClientID"), t => t.Is("CreatedBy", a.S("emailAddress"))),
             ["workflow/createnewtask"] = a =>
             {
                 var row = Store.Add("wffiletasks", "TaskID", new JObject
@@ -274,12 +274,12 @@ namespace BackEnd
                 Store.Save(row);
                 return Done(true);
             },
-            ["workflow/startatask"] = a => UpdateTask(a, t => t["startDate"] = DateTime.Today),
-            ["workflow/unstartatask"] = a => Store.Get("wffiletasks", a.S("TaskID")) != null && (bool)UpdateTask(a, t => t["startDate"] = null)["success"],
-            ["workflow/ignoretask"] = a => UpdateTask(a, t => t["ignoreTask"] = a.B("ignore")),
-            ["workflow/completeatask"] = a => UpdateTask(a, t =>
+            ["workflow/startatask"] = a => WfUpdateTask(a, t => t["startDate"] = DateTime.Today),
+            ["workflow/unstartatask"] = a => Store.Get("wffiletasks", a.S("TaskID")) != null && (bool)WfUpdateTask(a, t => t["startDate"] = null)["success"],
+            ["workflow/ignoretask"] = a => WfUpdateTask(a, t => t["ignoreTask"] = a.B("ignore")),
+            ["workflow/completeatask"] = a => WfUpdateTask(a, t =>
             {
-                var completed = TelteNex.Date(a.S("completionDate"));
+                var completed = TelteNex.StoredDate(a.S("completionDate"));
                 if (completed.HasValue && completed.Value.Year > 1) t["completionDate"] = completed.Value;
                 if (a.B("updateNeedBy")) t["needByDate"] = a.S("NeedByDate");
                 if (a.L("ccMasterID") != 0) t["ccMasterID"] = a.L("ccMasterID");

@@ -32,7 +32,7 @@ namespace BackEnd
         }
 
         /// <summary>A date as the store keeps it (ISO text) or as JavaScriptSerializer sends it (/Date(ms)/), or null.</summary>
-        public static DateTime? Date(JToken value)
+        public static DateTime? StoredDate(JToken value)
         {
             DateTime d;
             long ms;
