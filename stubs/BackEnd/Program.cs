@@ -96,6 +96,14 @@ namespace BackEnd
                 if (atom == null) Reply(context, 404, "text/plain", "not found");
                 else Reply(context, 200, "application/pdf", Convert.FromBase64String(atom.Data.Str("VBlob")));
             }
+            else if (System.Text.RegularExpressions.Regex.IsMatch(path, "^/api/auth/tokens/[^/]+/consume$", System.Text.RegularExpressions.RegexOptions.IgnoreCase))
+            {
+                // A token from token/acquire opens the WebLink page (here the plain one), once.
+                var used = BrariZa.ConsumeToken(path.Split('/')[4]);
+                Console.WriteLine("GET " + path + (used ? " -> /weblink/" : " -> 404"));
+                if (used) context.Response.Redirect("/weblink/");
+                Reply(context, used ? 302 : 404, "text/plain", used ? "" : "no such token");
+            }
             else if (path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase))
             {
                 var route = Uri.UnescapeDataString(path.Substring(5));
@@ -103,12 +111,12 @@ namespace BackEnd
                 foreach (var key in request.QueryString.AllKeys.Where(k => k != null)) args[key] = request.QueryString[key];
                 if (body.Trim().Length > 0)
                 {
-                    JObject posted = null;
-                    try { posted = Store.ParseAny(body) as JObject; } catch (JsonException) { }
-                    if (posted != null)
+                    JToken posted = null;
+                    try { posted = Store.ParseAny(body); } catch (JsonException) { }
+                    if (posted is JObject || posted is JArray) args["$body"] = posted;
+                    if (posted is JObject)
                     {
-                        args["$body"] = posted;
-                        foreach (var p in posted.Properties())
+                        foreach (var p in ((JObject)posted).Properties())
                             args[p.Name] = p.Value is JValue ? ((JValue)p.Value).Value : p.Value;
                     }
                 }
@@ -142,10 +150,12 @@ namespace BackEnd
         private static void Reply(HttpListenerContext context, int status, string contentType, byte[] bytes)
         {
             context.Response.StatusCode = status;
-            // No kept-alive connections: Mono's clients reuse one the listener has since closed and wait out their timeout.
-            context.Response.KeepAlive = false;
             context.Response.ContentType = contentType;
             context.Response.ContentLength64 = bytes.Length;
+            // Every answer closes its connection. Mono's listener closes a kept-alive connection that
+            // stays idle 15 s (it answers "Keep-Alive: timeout=15"), while a program's client keeps it
+            // for reuse up to 100 s: a call sent on it as it closes waited out its whole timeout (60 s).
+            context.Response.KeepAlive = false;
             context.Response.OutputStream.Write(bytes, 0, bytes.Length);
             context.Response.Close();
         }
