@@ -46,7 +46,7 @@ Partial Public Class LienSearch
                     request = WebRequest.Create(APIFunctions.MakeRequestPath("User/LienSearch/TargetPropertyResearch/GetOrderTypes"))
                 Case "EntrustPropertyResearch"
                     request = WebRequest.Create(APIFunctions.MakeRequestPath("User/LienSearch/EntrustPropertyResearch/GetOrderTypes"))
-                Case "IntegrityLienSearch", "ILS"
+                Case "Integrity Lien Search", "ILS"
                     request = WebRequest.Create(APIFunctions.MakeRequestPath("User/LienSearch/IntegrityLienSearch/GetOrderTypes"))
                 Case "Elite Property Research"
                     ' Elite Property Research gets a fixed list with no web request. The IDs 1 to

@@ -1,0 +1,29 @@
+''' <summary>
+''' The services gateway's partner families through ccData.StartProgram as 009 starts them (GatewayRun),
+''' against the back end stand-in with the partners and their lists put in its store.
+''' </summary>
+<Collection("Forms")>
+Public Class GatewayPartnersTests
+
+    <Fact>
+    Public Sub LienSectionListsTheStatesPartnersAndIntegrityOrdersWithTheTypePicked()
+        Using run As New GatewayRun("GW-1", "FL", "Pinellas")
+            run.Put("gatewaypartners/ils.json", "{ ""Section"": ""Lien"", ""ShortName"": ""Integrity Lien Search"", ""States"": [""FL""] }")
+            run.Put("gatewaypartners/sky.json", "{ ""Section"": ""Lien"", ""ShortName"": ""Skyline Lien Search"", ""States"": ""GA, FL"" }")
+            run.Put("gatewaypartners/ga.json", "{ ""Section"": ""Lien"", ""ShortName"": ""PropLogix"", ""States"": [""GA""] }")
+            run.Put("partnerlists/ils.json", "{ ""Partner"": ""Integrity Lien Search"", ""List"": ""OrderTypes"", ""Items"": [ { ""OrderTypeID"": 4, ""OrderTypeDescription"": ""Municipal"" }, { ""OrderTypeID"": 7, ""OrderTypeDescription"": ""Permits"" } ] }")
+            run.Credentials("Integrity Lien Search", "cust-9")
+
+            Dim noted = run.Start(1, "GW-1",
+                "MainForm|partners", "MainForm|partner|Integrity Lien Search",
+                "LienSearch|note|uxStreetTextBox", "LienSearch|pick|uxOrderTypesDropDown|1", "LienSearch|set|uxInstructionsTextBox|Gate 12",
+                "LienSearch|press|uxGetLienSearchButton", "LienSearch|rows|uxLienSearchDocumentsGridView|1|OrderID,DocumentType,OrderStatus", "LienSearch|close")
+
+            Assert.Equal({"partners: Integrity Lien Search, Skyline Lien Search", "uxStreetTextBox: 12 Main St", "row: 1 Permits Ordered", "result: **SUCCESS**"}, noted)
+            Dim order = run.Records("liensearches").Single()
+            Assert.Equal({"Integrity Lien Search", "Gate 12", "ann@example.com"}, {order("Partner").ToString(), order("UserNote").ToString(), order("Userid").ToString()})
+            Assert.Contains("""OrderType"":7", order("Request").ToString())
+        End Using
+    End Sub
+
+End Class

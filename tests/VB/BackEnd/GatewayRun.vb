@@ -1,0 +1,193 @@
+Imports System.Reflection
+Imports CALMENO.DAL.DBF
+
+''' <summary>
+''' The services gateway as 009's file screen starts it: ccData.StartProgram(code, args) for a file of
+''' a temporary company (under a path in capitals, as the forms upper-case it), with the branch's
+''' Closers' Link user in a settings folder that bin/ccAzure.dat points at, against the back end
+''' stand-in (bin/BackEnd.exe on a temporary store and port 5210). The program runs in an
+''' application domain whose config is 009's App.config pointed at that port. A timer plays the
+''' user: each step waits for its form and acts on it; every message box is noted and closed.
+''' </summary>
+Public NotInheritable Class GatewayRun
+    Implements IDisposable
+
+    Public Const Address As String = "http://127.0.0.1:5210/"
+    Public ReadOnly Store As String = Path.Combine(Path.GetTempPath(), "gw-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Company As String = "/ENTERPRISETESTS/" & Guid.NewGuid().ToString("N").ToUpperInvariant() & "/"
+    Private ReadOnly bin As String = Path.GetDirectoryName(GetType(GatewayRun).Assembly.Location)
+    Private ReadOnly azureFile As String = Path.Combine(bin, "ccAzure.dat")
+    Private ReadOnly savedAzureFile As String = If(File.Exists(azureFile), File.ReadAllText(azureFile), Nothing)
+    Private ReadOnly server As Process
+
+    ''' <summary>The company's DATA folder as 009 passes it (Windows-style).</summary>
+    Public ReadOnly Property DataPath As String
+        Get
+            Return Company.TrimEnd("/"c) & "\DATA\"
+        End Get
+    End Property
+
+    ''' <summary>A client 1001 with the user ann@example.com, and file fileNo of a property in the state and county.</summary>
+    Public Sub New(fileNo As String, state As String, county As String)
+        Dim sample = Path.Combine(bin, "..", "data", "Company")
+        For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
+            Dim target = Company & f.Substring(sample.Length + 1)
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.Copy(f, target)
+        Next
+        Dim engine As New DbRoutines
+        engine.InitializeCodebase(DataPath)
+        Dim files As New welteTix.CcMasterDAL(DataPath, engine)
+        Dim closing = files.Initialize_Field_Values()
+        closing.BNAMES = "Ann Buyer"
+        closing.SNAMES = "Sam Seller"
+        closing.CLOSEDATE = Today.AddDays(20)
+        files.AddRecord(closing, fileNo)
+        Dim properties As New welteTix.PropertyDAL(DataPath, engine)
+        Dim lot = properties.Initialize_Field_Values()
+        lot.PROPSTREET = "12 Main St"
+        lot.PROPCITY = "Clearwater"
+        lot.PROPSTATE = state
+        lot.PROPCOUNTY = county
+        lot.PROPZIP = "33755"
+        lot.PROPTYPE = "Single Family"
+        properties.AddRecord(lot, fileNo)
+        engine.FinishCodebase()
+
+        Dim settings = Store & "/settings/" & Environment.UserName & "/"
+        Directory.CreateDirectory(settings)
+        File.WriteAllText(azureFile, Store & "/settings/" & Environment.NewLine)
+        File.WriteAllText(settings & "Branches.xml",
+            $"<Branches><Branch name=""Main""><Path>{Company.TrimEnd("/"c)}\</Path><EmailAddress>ann@example.com</EmailAddress>
+              <BrariZaUser>ann@example.com</BrariZaUser><BrariZaPassword>{New welteTix.ccData().Encrypt("s3cret", "ann@example.com")}</BrariZaPassword><Files /></Branch></Branches>")
+        File.WriteAllText(settings & "TelteNex.xml", "<TelteNex><MRUCompany>Main</MRUCompany></TelteNex>")
+        Put("clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""FL"" }")
+        Put("users/ann.json", "{ ""Email"": ""ann@example.com"", ""Password"": ""s3cret"", ""Active"": true }")
+        File.WriteAllText(Store & "/job.config", File.ReadAllText(Path.Combine(bin, "welviLix.exe.config")).Replace("http://127.0.0.1:5080/", Address))
+        server = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(bin, "BackEnd.exe")}"" ""{Store}"" {Address}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        ' Its first line says it listens.
+        Assert.NotNull(server.StandardOutput.ReadLine())
+    End Sub
+
+    ''' <summary>Puts a record in the store as a person would (path under the store, JSON text).</summary>
+    Public Sub Put(record As String, json As String)
+        Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(Store, record)))
+        File.WriteAllText(Path.Combine(Store, record), json)
+    End Sub
+
+    ''' <summary>Partner credentials kept for ann (as the credentials dialog saves them).</summary>
+    Public Sub Credentials(partner As String, Optional apiKey As String = "")
+        Dim n = Guid.NewGuid().ToString("N")
+        Put($"collabcredentials/{n}.json", $"{{ ""ClientID"": 1, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""{partner}"", ""CollabUserName"": ""ann-{partner}"", ""CollabPassword"": ""pw"", ""APIKey"": ""{apiKey}"" }}")
+    End Sub
+
+    ''' <summary>The records of a kind in the store.</summary>
+    Public Function Records(kind As String) As Newtonsoft.Json.Linq.JObject()
+        Dim folder = Path.Combine(Store, kind)
+        If Not Directory.Exists(folder) Then Return {}
+        Return Directory.GetFiles(folder, "*.json").Select(Function(f) Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(f))).ToArray()
+    End Function
+
+    ''' <summary>Runs StartProgram(code) for the file with 009's arguments and the steps; what the job noted.</summary>
+    Public Function Start(code As Integer, fileNo As String, ParamArray steps As String()) As String()
+        Dim domain = AppDomain.CreateDomain("Gateway", Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = Store & "/job.config"})
+        Try
+            Dim job = CType(domain.CreateInstanceAndUnwrap(GetType(GatewayJob).Assembly.FullName, GetType(GatewayJob).FullName), GatewayJob)
+            Return job.Run(code, {"1001", fileNo, DataPath, "Ann Closer", "ann@example.com", "True"}, steps)
+        Finally
+            AppDomain.Unload(domain)
+        End Try
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        server.Kill()
+        server.WaitForExit()
+        If savedAzureFile Is Nothing Then File.Delete(azureFile) Else File.WriteAllText(azureFile, savedAzureFile)
+        Directory.Delete(Store, True)
+        Directory.Delete(Company, True)
+    End Sub
+
+End Class
+
+''' <summary>
+''' Runs in the gateway's domain. A step is "Form|action|control|value": it waits until a visible form
+''' of that type is open (and, for rows, until the grid holds that many rows), then acts:
+''' partners (notes the partner buttons), partner (clicks one), set (a control's text), pick (a list's
+''' index, once the list has it), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
+''' ',' between them), note (notes a control's text), close.
+''' </summary>
+Public Class GatewayJob
+    Inherits MarshalByRefObject
+
+    Public Function Run(code As Integer, args As String(), steps As String()) As String()
+        Dim noted As New List(Of String)
+        Dim i = 0
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick,
+            Sub()
+                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                    noted.Add("message: " & CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
+                    box.Close()
+                Next
+                If i >= steps.Length Then Return
+                Dim s = steps(i).Split("|"c)
+                Dim form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.GetType().Name = s(0) AndAlso f.Visible AndAlso f.Opacity > 0)
+                If form Is Nothing Then Return
+                Dim control = If(s.Length > 2, Find(form, s(2)), Nothing)
+                Try
+                Select Case s(1)
+                    Case "partners"
+                        noted.Add("partners: " & String.Join(", ", Buttons(form).Select(Function(b) b.Name)))
+                    Case "partner"
+                        Dim button = Buttons(form).First(Function(b) b.Name = s(2))
+                        form.BeginInvoke(New Action(AddressOf button.PerformClick))
+                    Case "set"
+                        control.Text = s(3)
+                    Case "pick"
+                        Dim list = CType(control, Telerik.WinControls.UI.RadDropDownList)
+                        If list.Items.Count <= CInt(s(3)) Then Return
+                        Try
+                            list.SelectedIndex = CInt(s(3))
+                        Catch ex As ArgumentOutOfRangeException
+                            Return ' the list's box is still being filled: the next tick picks again
+                        End Try
+                    Case "press"
+                        form.BeginInvoke(New Action(AddressOf CType(control, Telerik.WinControls.UI.RadButton).PerformClick))
+                    Case "rows"
+                        Dim grid = CType(control, Telerik.WinControls.UI.RadGridView)
+                        If grid.Rows.Count < CInt(s(3)) Then Return
+                        For Each row In grid.Rows
+                            noted.Add("row: " & String.Join(" ", s(4).Split(","c).Select(Function(c) CStr(row.Cells(c).Value))))
+                        Next
+                    Case "note"
+                        noted.Add(s(2) & ": " & control.Text)
+                    Case "close"
+                        form.Close()
+                End Select
+                Catch ex As Exception
+                    noted.Add("error: " & ex.ToString())
+                End Try
+                i += 1
+            End Sub
+        timer.Start()
+        Try
+            noted.Add("result: " & New welteTix.ccData().StartProgram(code, args))
+        Finally
+            timer.Stop()
+        End Try
+        If i < steps.Length Then noted.Add("not reached: " & steps(i))
+        Return noted.ToArray()
+    End Function
+
+    Private Shared Function Find(form As Form, name As String) As Control
+        Dim field = form.GetType().GetField("_" & name, BindingFlags.Instance Or BindingFlags.NonPublic)
+        If field IsNot Nothing Then Return CType(field.GetValue(form), Control)
+        Return form.Controls.Find(name, True).FirstOrDefault()
+    End Function
+
+    Private Shared Function Buttons(form As Form) As IEnumerable(Of Telerik.WinControls.UI.CommandBarButton)
+        Return form.Controls.Find("RadCommandBar1", True).Concat(form.Controls.Find("RadCommandBar2", True)).Cast(Of Telerik.WinControls.UI.RadCommandBar)().
+            SelectMany(Function(bar) bar.Rows.SelectMany(Function(r) r.Strips.SelectMany(Function(st) st.Items.OfType(Of Telerik.WinControls.UI.CommandBarButton)())))
+    End Function
+
+End Class
