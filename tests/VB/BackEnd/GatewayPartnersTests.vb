@@ -26,4 +26,22 @@ Public Class GatewayPartnersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SurveyOrderFormAsksForThePhoneThenFilesTheOrderThatTheNextVisitLists()
+        Using run As New GatewayRun("GW-2", "FL", "Pinellas")
+            run.Put("gatewaypartners/williams.json", "{ ""Section"": ""Survey"", ""ShortName"": ""Williams Surveying"", ""States"": [""FL""], ""Counties"": [""Pinellas""] }")
+            run.Put("gatewaypartners/other.json", "{ ""Section"": ""Survey"", ""ShortName"": ""BamaSurvey"", ""States"": [""FL""], ""Counties"": [""Dade""] }")
+
+            Dim noted = run.Start(10, "GW-2",
+                "MainForm|partners", "MainForm|partner|Williams Surveying", "PartnerEmailForm|note|uxCountyTextBox",
+                "PartnerEmailForm|press|uxSubmitLienSearchButton", "PartnerEmailForm|set|uxPhoneNumberTextBox|727-555-0100", "PartnerEmailForm|press|uxSubmitLienSearchButton")
+            Assert.Equal({"partners: Williams Surveying", "uxCountyTextBox: Pinellas", "message: Contact Name, Email, And Phone must be entered To submit the order.", "result: **SUCCESS**"}, noted)
+
+            noted = run.Start(10, "GW-2", "MainForm|partner|Williams Surveying",
+                "PartnerEmailForm|rows|uxLienSearchDocumentsGridView|1|OrderID,OrderStatus", "PartnerEmailForm|close")
+            Assert.Equal({"row: 1 Ordered", "result: **SUCCESS**"}, noted)
+            Assert.Equal("Williams Surveying", run.Records("surveys").Single()("Partner").ToString())
+        End Using
+    End Sub
+
 End Class
