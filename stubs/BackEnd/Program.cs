@@ -2,6 +2,7 @@
 // BackEnd.exe.config (http://127.0.0.1:5080/) serving
 //   /TelteNex.svc  the TelteNex WCF service (SOAP 1.1, basicHttpBinding, contract ccLink.ITelteNex): Soap, TelteNex
 //   /api/          the BrariZaAPI web API (JSON; no answer is an empty body): BrariZa
+//   /Sytato.asmx   Sytato's order web service (SOAP 1.1, contract Sytato.WebServicesSoap): Sytato
 //   /weblink/      the WebLink pages: a plain page saying there are none here
 // over a store folder given on the command line (Store). Usage: mono bin/BackEnd.exe <store folder> [address]
 // (the address, e.g. http://127.0.0.1:5181/, replaces the configured one).
@@ -68,6 +69,12 @@ namespace BackEnd
                     return result;
                 }, out fault);
                 Console.WriteLine("SOAP " + op + (fault ? " fault" : answered ? "" : " (empty)"));
+                Reply(context, fault ? 500 : 200, "text/xml; charset=utf-8", envelope);
+            }
+            else if (path.Equals("/Sytato.asmx", StringComparison.OrdinalIgnoreCase) && request.HttpMethod == "POST")
+            {
+                bool fault;
+                var envelope = Sytato.Handle(request.Headers["SOAPAction"], body, out fault);
                 Reply(context, fault ? 500 : 200, "text/xml; charset=utf-8", envelope);
             }
             else if (path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase))

@@ -4,6 +4,8 @@
 // contract in welteTix declares them, asks TelteNex for the answer and writes <Op>Response by hand.
 // An operation the stand-in has no answer for gets the empty response its contract allows: an empty
 // list for a list, 0 or False for a number or a yes/no, otherwise no result element (Nothing).
+// Another contract (Sytato's) is served the same way when its type is given; its unwrapped
+// messages carry their one body member as the message's element.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -70,13 +72,25 @@ namespace BackEnd
         public const string Tempuri = "http://tempuri.org/";
         private const string Envelope = "http://schemas.xmlsoap.org/soap/envelope/";
 
-        private static readonly Dictionary<string, MethodInfo> operations = typeof(welteTix.ccLink.ITelteNex).GetMethods()
-            .Where(m => !m.Name.EndsWith("Async", StringComparison.Ordinal))
-            .ToDictionary(m => m.Name, StringComparer.Ordinal);
+        private static readonly Dictionary<Type, Dictionary<string, MethodInfo>> contracts = new Dictionary<Type, Dictionary<string, MethodInfo>>();
 
-        /// <summary>Answers one SOAP request: the response envelope, and whether it is a fault.</summary>
-        public static string Handle(string soapAction, string body, Func<string, Args, object> answer, out bool fault)
+        private static Dictionary<string, MethodInfo> Operations(Type contract)
         {
+            lock (contracts)
+            {
+                Dictionary<string, MethodInfo> ops;
+                if (!contracts.TryGetValue(contract, out ops))
+                    contracts[contract] = ops = contract.GetMethods().Where(m => !m.Name.EndsWith("Async", StringComparison.Ordinal)).ToDictionary(m => m.Name, StringComparer.Ordinal);
+                return ops;
+            }
+        }
+
+        /// <summary>Answers one SOAP request: the response envelope, and whether it is a fault. The
+        /// contract is ITelteNex unless another is given.</summary>
+        public static string Handle(string soapAction, string body, Func<string, Args, object> answer, out bool fault, Type contract = null)
+        {
+            contract = contract ?? typeof(welteTix.ccLink.ITelteNex);
+            var operations = Operations(contract);
             fault = false;
             string op = null;
             try
@@ -86,12 +100,22 @@ namespace BackEnd
                 op = op.Length > 0 ? op.Substring(op.LastIndexOf('/') + 1) : wrapper.Name.LocalName;
                 MethodInfo method;
                 if (!operations.TryGetValue(op, out method))
-                    throw new InvalidOperationException("ITelteNex has no operation " + op);
+                    throw new InvalidOperationException(contract.Name + " has no operation " + op);
 
                 var args = new Args { Returns = method.ReturnType };
                 var parameters = method.GetParameters();
                 var request = parameters.Length == 1 ? MessageContract(parameters[0].ParameterType) : null;
-                if (request != null)
+                if (request != null && !request.IsWrapped)
+                {
+                    // An unwrapped message: its one body member is the element itself; its fields are the arguments.
+                    var member = BodyMembers(parameters[0].ParameterType).First();
+                    object value;
+                    using (var reader = wrapper.CreateReader())
+                        value = new DataContractSerializer(member.FieldType, wrapper.Name.LocalName, wrapper.Name.NamespaceName).ReadObject(reader);
+                    args[member.Name] = value;
+                    foreach (var f in member.FieldType.GetFields()) args[f.Name] = f.GetValue(value);
+                }
+                else if (request != null)
                 {
                     foreach (var f in BodyMembers(parameters[0].ParameterType))
                         args[f.Name] = Read(wrapper, f.Name, f.FieldType);
@@ -142,7 +166,16 @@ namespace BackEnd
                 w.WriteStartElement("s", "Envelope", Envelope);
                 w.WriteStartElement("s", "Body", Envelope);
                 var response = MessageContract(returns);
-                if (response != null)
+                if (response != null && !response.IsWrapped)
+                {
+                    if (result == null) result = Activator.CreateInstance(returns);
+                    foreach (var f in BodyMembers(returns))
+                    {
+                        var a = f.GetCustomAttribute<MessageBodyMemberAttribute>();
+                        new DataContractSerializer(f.FieldType, a.Name ?? f.Name, a.Namespace ?? Tempuri).WriteObject(w, f.GetValue(result) ?? Activator.CreateInstance(f.FieldType));
+                    }
+                }
+                else if (response != null)
                 {
                     w.WriteStartElement((response.WrapperName ?? op + "Response").Trim(), Tempuri);
                     if (result == null) result = Activator.CreateInstance(returns);

@@ -107,6 +107,17 @@ namespace BackEnd
                 });
                 return true;
             },
+            ["SaveTitleSearchOrderForACCMasterID"] = a =>
+            {
+                if (File(a.L("ccMasterID")) == null) return false;
+                SaveOrder("titlesearches", a.I("ClientID"), a.L("ccMasterID"), a.S("partner"), a.S("orderID"), a.S("status"), new JObject
+                {
+                    ["Userid"] = a.S("userEmail"), ["DocumentType"] = a.S("docType"), ["DocumentID"] = a.S("docIdentifier"), ["UserNote"] = a.S("userNote"),
+                    ["NeedByDate"] = a.S("needByDate"), ["ParentOrderID"] = a.S("parentOrderID"), ["RequestType"] = a.S("requestType"),
+                    ["AttachedDocStorageID"] = a.L("attachedDocStorageID"), ["OrderNumber"] = a.S("orderNumber"), ["Request"] = a.S("titleSearchRequestContent")
+                });
+                return true;
+            },
             ["UpdateLienSearchOrderForACCMasterIDAndOrderID"] = a =>
             {
                 var rows = Store.Where("liensearches", o => o.Num("CCMasterID") == a.L("ccMasterID") && o.Is("OrderID", a.S("orderID"))).ToList();

@@ -44,4 +44,31 @@ Public Class GatewayPartnersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TitlePartnersOrderThroughCaticAfterItsEulaAndThroughSytatosService()
+        Using run As New GatewayRun("GW-3", "FL", "Pinellas")
+            run.Put("gatewaypartners/catic.json", "{ ""Section"": ""Title"", ""ShortName"": ""CATIC"", ""States"": [""FL""] }")
+            run.Put("gatewaypartners/sytato.json", "{ ""Section"": ""Title"", ""ShortName"": ""Sytato"", ""States"": [""FL""] }")
+            run.Put("partnerlists/catic.json", "{ ""Partner"": ""CATIC"", ""List"": ""States"", ""Items"": { ""FL"": { ""StateID"": 12, ""town"": [ { ""townKey"": ""T-1"", ""townName"": ""Clearwater"" } ], " &
+                """propertyTypes"": [ { ""id"": 1, ""description"": ""Single Family"" } ], ""municipalTypes"": [ { ""id"": 1, ""description"": ""City"" } ], ""TransactionTypes"": [ { ""id"": 1, ""description"": ""Purchase"" } ] } } }")
+            run.Put("partnerlists/caticrt.json", "{ ""Partner"": ""CATIC"", ""List"": ""RequestTypes"", ""Items"": [ { ""id"": 10, ""description"": ""Full Search"" } ] }")
+            run.Put("partnerlists/sytato.json", "{ ""Partner"": ""Sytato"", ""List"": ""Products"", ""Items"": { ""FL"": [ { ""Name"": ""Searches"", ""Items"": [ { ""Id"": 501, ""Name"": ""Full Title Search"" } ] } ] } }")
+            run.Credentials("CATIC")
+            run.Credentials("Sytato")
+            run.ZipCode("FL", "Pinellas", "103")
+
+            Dim noted = run.Start(3, "GW-3", "MainForm|partners", "MainForm|partner|CATIC", "CATICTitleSearch|press|btnAcceptEULA",
+                "CATICTitleSearch|pick|uxTown|0", "CATICTitleSearch|press|ucSubmitTitleSearch", "CATICTitleSearch|pick|uxTown|1", "CATICTitleSearch|press|ucSubmitTitleSearch",
+                "CATICTitleSearch|rows|uxTitleSearchDocumentsGridView|1|OrderID,OrderStatus", "CATICTitleSearch|close")
+            Assert.Equal({"partners: CATIC, Sytato", "message: Please select the property town", "message: Title Search Submitted successfully", "row: 1 Ordered", "result: **SUCCESS**"}, noted)
+
+            noted = run.Start(3, "GW-3", "MainForm|partner|Sytato", "SytatoTitleSearch|note|RadDropDownList1", "SytatoTitleSearch|press|uxExport",
+                "SytatoTitleSearch|rows|uxTitleSearchDocumentsGridView|1|OrderStatus", "SytatoTitleSearch|close")
+            Assert.Equal({"RadDropDownList1: Searches", "message: No documents are checked...", "row: OrderPlaced", "result: **SUCCESS**"}, noted)
+            Dim sent = run.Records("sytatoorders").Single()
+            Assert.Equal("GW-3", sent("FileNumber").ToString())
+            Assert.Equal(sent("OrderGuid").ToString(), run.Records("titlesearches").Single(Function(o) o("Partner").ToString() = "Sytato")("OrderID").ToString())
+        End Using
+    End Sub
+
 End Class

@@ -65,8 +65,9 @@ Public NotInheritable Class GatewayRun
         Put("users/ann.json", "{ ""Email"": ""ann@example.com"", ""Password"": ""s3cret"", ""Active"": true }")
         File.WriteAllText(Store & "/job.config", File.ReadAllText(Path.Combine(bin, "welviLix.exe.config")).Replace("http://127.0.0.1:5080/", Address))
         server = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(bin, "BackEnd.exe")}"" ""{Store}"" {Address}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        ' Its first line says it listens.
+        ' Its first line says it listens; the log after it is read away, so that it never waits on a full pipe.
         Assert.NotNull(server.StandardOutput.ReadLine())
+        Task.Run(Function() server.StandardOutput.ReadToEnd())
     End Sub
 
     ''' <summary>Puts a record in the store as a person would (path under the store, JSON text).</summary>
@@ -79,6 +80,14 @@ Public NotInheritable Class GatewayRun
     Public Sub Credentials(partner As String, Optional apiKey As String = "")
         Dim n = Guid.NewGuid().ToString("N")
         Put($"collabcredentials/{n}.json", $"{{ ""ClientID"": 1, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""{partner}"", ""CollabUserName"": ""ann-{partner}"", ""CollabPassword"": ""pw"", ""APIKey"": ""{apiKey}"" }}")
+    End Sub
+
+    ''' <summary>A ZIPCODE record of the company (a county and its FIPS code, as Sytato's form reads it).</summary>
+    Public Sub ZipCode(state As String, county As String, fips As String)
+        Dim engine As New DbRoutines
+        engine.InitializeCodebase(DataPath)
+        Call New welteTix.ZipCodeDAL(DataPath, engine).AddRecord(New welteTix.ZIPCODE With {.STATE = state, .COUNTY = county, .COUNTYFIP = fips, .CITY = "Clearwater", .ZIP = "33755"})
+        engine.FinishCodebase()
     End Sub
 
     ''' <summary>The records of a kind in the store.</summary>
