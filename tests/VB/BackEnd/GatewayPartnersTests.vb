@@ -71,4 +71,27 @@ Public Class GatewayPartnersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ERecordingMakesASimplifilePackageForTheCountysFipsAndCscFindsTheCounty()
+        Using run As New GatewayRun("GW-4", "FL", "Pinellas")
+            run.Put("gatewaypartners/sf.json", "{ ""Section"": ""eRecording"", ""ShortName"": ""Simplifile"", ""States"": [""FL""] }")
+            run.Put("gatewaypartners/csc.json", "{ ""Section"": ""eRecording"", ""ShortName"": ""CSC"", ""States"": [""FL""] }")
+            run.Put("partnerlists/sf.json", "{ ""Partner"": ""Simplifile"", ""List"": ""Counties"", ""Items"": { ""12103"": [ ""Deed"", ""Mortgage"" ] } }")
+            run.Put("partnerlists/csc.json", "{ ""Partner"": ""CSC"", ""List"": ""Counties"", ""Items"": { ""FL"": [ { ""County"": ""Pinellas"", ""FipsCode"": ""12103"" } ] } }")
+            run.Credentials("Simplifile", "https://simplifile.example/api/~ORG1")
+            run.Credentials("CSC")
+            run.ZipCode("FL", "Pinellas", "103", "12103")
+
+            Dim noted = run.Start(4, "GW-4", "MainForm|partners", "MainForm|partner|Simplifile", "SimplifileForm|await|uxStatusLabel|No Packages Found",
+                "SimplifileForm|press|uxAddPackage", "SimplifileForm|await|uxStatusLabel|Draft", "SimplifileForm|note|uxSidsDropDown", "SimplifileForm|close")
+            Assert.Equal({"partners: CSC, Simplifile", "uxStatusLabel: No Packages Found", "uxStatusLabel: Draft", "uxSidsDropDown: A - SFP1", "result: **SUCCESS**"}, noted)
+            Dim package = run.Records("simplifilepackages").Single()
+            Assert.Equal({"GW-4", "12103"}, {package("name").ToString(), package("recipient_id").ToString()})
+
+            ' CSC's form opens on the county's FIPS code once CSC says it records there.
+            noted = run.Start(4, "GW-4", "MainForm|partner|CSC", "eRecordingForm|close")
+            Assert.Equal({"result: **SUCCESS**"}, noted)
+        End Using
+    End Sub
+
 End Class

@@ -83,10 +83,10 @@ Public NotInheritable Class GatewayRun
     End Sub
 
     ''' <summary>A ZIPCODE record of the company (a county and its FIPS code, as Sytato's form reads it).</summary>
-    Public Sub ZipCode(state As String, county As String, fips As String)
+    Public Sub ZipCode(state As String, county As String, fips As String, Optional stateCountyFips As String = "")
         Dim engine As New DbRoutines
         engine.InitializeCodebase(DataPath)
-        Call New welteTix.ZipCodeDAL(DataPath, engine).AddRecord(New welteTix.ZIPCODE With {.STATE = state, .COUNTY = county, .COUNTYFIP = fips, .CITY = "Clearwater", .ZIP = "33755"})
+        Call New welteTix.ZipCodeDAL(DataPath, engine).AddRecord(New welteTix.ZIPCODE With {.STATE = state, .COUNTY = county, .COUNTYFIP = fips, .STCNTYFIP = stateCountyFips, .CITY = "Clearwater", .ZIP = "33755"})
         engine.FinishCodebase()
     End Sub
 
@@ -123,7 +123,8 @@ End Class
 ''' of that type is open (and, for rows, until the grid holds that many rows), then acts:
 ''' partners (notes the partner buttons), partner (clicks one), set (a control's text), pick (a list's
 ''' index, once the list has it), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
-''' ',' between them), note (notes a control's text), close.
+''' ',' between them), note (notes a control's text), await (waits until a control shows the text, then notes
+''' it), close.
 ''' </summary>
 Public Class GatewayJob
     Inherits MarshalByRefObject
@@ -134,11 +135,13 @@ Public Class GatewayJob
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick,
             Sub()
-                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                Dim boxes = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                For Each box In boxes
                     noted.Add("message: " & CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
                     box.Close()
                 Next
-                If i >= steps.Length Then Return
+                ' A step waits until the boxes closed have returned to their callers.
+                If boxes.Count > 0 OrElse i >= steps.Length Then Return
                 Dim s = steps(i).Split("|"c)
                 Dim form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.GetType().Name = s(0) AndAlso f.Visible AndAlso f.Opacity > 0)
                 If form Is Nothing Then Return
@@ -169,6 +172,9 @@ Public Class GatewayJob
                             noted.Add("row: " & String.Join(" ", s(4).Split(","c).Select(Function(c) CStr(row.Cells(c).Value))))
                         Next
                     Case "note"
+                        noted.Add(s(2) & ": " & control.Text)
+                    Case "await"
+                        If control.Text <> s(3) Then Return
                         noted.Add(s(2) & ": " & control.Text)
                     Case "close"
                         form.Close()
