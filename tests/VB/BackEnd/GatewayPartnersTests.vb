@@ -94,4 +94,23 @@ Public Class GatewayPartnersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RequireTakesThePayoffFileOnceForACourtAndShowsItsOrderOnTheCurativeVisit()
+        Using run As New GatewayRun("GW-5", "FL", "Pinellas")
+            run.Put("gatewaypartners/pt.json", "{ ""Section"": ""PaymentTracking"", ""ShortName"": ""reQuire"", ""States"": [""FL""] }")
+            run.Put("gatewaypartners/tc.json", "{ ""Section"": ""TitleCurative"", ""ShortName"": ""reQuire"", ""States"": [""FL""] }")
+            run.Put("partnerlists/courts.json", "{ ""Partner"": ""reQuire"", ""List"": ""Courts"", ""Items"": { ""FL"": [ { ""CourtGUID"": ""6f1c2b9e-0000-4000-8000-000000000001"", ""CourtID"": 7, ""CourtName"": ""Pinellas Clerk"" } ] } }")
+            run.Credentials("reQuire")
+
+            Dim noted = run.Start(31, "GW-5", "MainForm|partners", "MainForm|partner|reQuire", "RequireForm|note|uxGuidGrid", "RequireForm|press|uxSelect")
+            Assert.Equal({"partners: reQuire", "uxGuidGrid: Pinellas Clerk", "message: Order successfully saved to reQuire.", "result: **SUCCESS**"}, noted)
+            Dim order = run.Records("requireorders").Single()
+            Assert.Equal({"GW-5", "6f1c2b9e-0000-4000-8000-000000000001", "PaymentTracking"}, {order("fileNumber").ToString(), order("courtGuid").ToString(), order("section").ToString()})
+
+            ' The file is no longer new to reQuire: its order is shown instead of the courts.
+            noted = run.Start(32, "GW-5", "MainForm|partner|reQuire", "RequireOrderForm|close")
+            Assert.Equal({"result: **SUCCESS**"}, noted)
+        End Using
+    End Sub
+
 End Class
