@@ -113,4 +113,19 @@ Public Class GatewayPartnersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PatriotSearchOfTheFilesPartiesIsFiledAndListedForJalrovio()
+        Using run As New GatewayRun("GW-6", "FL", "Pinellas")
+            run.Put("partnerlists/offices.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": { ""FL"": { ""offices"": { ""OF1"": ""Tampa"" }, ""underWriters"": { ""FNT"": ""Fidelity National"" } } } }")
+            run.Credentials("JALROVIO")
+
+            Dim noted = run.Start(40, "GW-6", "MainForm|partners", "MainForm|partner|JALROVIO", "RennoMexPatriotSearch|rows|uxParties|2|Type",
+                "RennoMexPatriotSearch|press|btnGetSearch", "RennoMexPatriotSearch|rows|uxOrdersGridView|1|OrderedBy", "RennoMexPatriotSearch|close")
+            Assert.Equal({"partners: Fidelity, JALROVIO", "row: Buyer 1", "row: Seller 1", "row: ann@example.com", "result: **SUCCESS**"}, noted)
+            Dim search = run.Records("patriotsearches").Single()
+            Assert.Equal("JALROVIO", search("Partner").ToString())
+            Assert.Contains("""includeParties"":[""Buyer 1"",""Seller 1""]", search("Request").ToString())
+        End Using
+    End Sub
+
 End Class

@@ -43,6 +43,15 @@ Public NotInheritable Class GatewayRun
         closing.SNAMES = "Sam Seller"
         closing.CLOSEDATE = Today.AddDays(20)
         files.AddRecord(closing, fileNo)
+        Dim parties As New welteTix.BsInfoDAL(DataPath, engine)
+        For Each party In {({"B", "Ann", "Buyer"}), ({"S", "Sam", "Seller"})}
+            Dim person = parties.Initialize_Field_Values()
+            person.BSFLAG = party(0)
+            person.BSORDER = 1
+            person.BSFIRST = party(1)
+            person.BSLASTNAME = party(2)
+            parties.AddRecord(person, fileNo)
+        Next
         Dim properties As New welteTix.PropertyDAL(DataPath, engine)
         Dim lot = properties.Initialize_Field_Values()
         lot.PROPSTREET = "12 Main St"
