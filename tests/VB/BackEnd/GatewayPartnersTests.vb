@@ -128,4 +128,15 @@ Public Class GatewayPartnersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ShippingLabelsSyncTheFileForTheCarrierPageWithTheSignedInUser()
+        Using run As New GatewayRun("GW-7", "FL", "Pinellas")
+            Dim noted = run.Start(42, "GW-7", "MainForm|partners", "MainForm|partner|UPS", "CaltetoAir|close")
+            Assert.Equal({"partners: FedEx, UPS", "result: **SUCCESS**"}, noted)
+            Dim synced = run.Records("quatanorfiles").Single()
+            Assert.Equal({"GW-7", "ann@example.com"}, {synced("fileNumber").ToString(), synced("UserName").ToString()})
+            Assert.Equal(32, synced("Token").ToString().Length)
+        End Using
+    End Sub
+
 End Class
