@@ -139,4 +139,20 @@ Public Class GatewayPartnersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RemittanceListsTheJacketedFileRemitsItWithItsPremiumAndThenNoLongerListsIt()
+        Using run As New GatewayRun("GW-8", "FL", "Pinellas")
+            ' The file as the sync stored it, and the jacket ordered through JALROVIO.
+            run.Put("files/1.json", "{ ""CCMaster"": { ""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": ""GW-8"" }, ""Property"": [ { ""PROPSTREET"": ""12 Main St"" } ] }")
+            run.Put("cpljackets/1.json", $"{{ ""Id"": 1, ""CPLorJacket"": ""Jacket"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""JALROVIO"", ""CreatedDateTIme"": ""{Date.Now:s}"" }}")
+            run.LenderPolicy("GW-8", 850D)
+
+            Dim steps = {"MainForm|partners", "MainForm|partner|JALROVIO", "JALROVIORemittanceList|press|btnList", "JALROVIORemittanceList|tick|uxFilesList|0|Select",
+                "JALROVIORemittanceList|press|btnSubmit", "JALROVIORemittanceList|rows|rgMessage|1|FileNo,Message,orderNumber", "JALROVIORemittanceList|press|btnList", "JALROVIORemittanceList|close"}
+            Dim noted = run.Start(38, "", steps)
+            Assert.Equal({"partners: JALROVIO, WestcorTitleSearch", "row: GW-8 Remitted JALR-1", "message: No files found", "result: **SUCCESS**"}, noted)
+            Assert.Equal("850", run.Records("remittances").Single()("Premium").ToString())
+        End Using
+    End Sub
+
 End Class

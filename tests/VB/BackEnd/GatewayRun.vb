@@ -99,6 +99,17 @@ Public NotInheritable Class GatewayRun
         engine.FinishCodebase()
     End Sub
 
+    ''' <summary>The file's lender policy (TILENDER) with its premium.</summary>
+    Public Sub LenderPolicy(fileNo As String, premium As Decimal)
+        Dim engine As New DbRoutines
+        engine.InitializeCodebase(DataPath)
+        Dim policies As New welteTix.TiLendersDAL(DataPath, engine)
+        Dim policy = policies.Initialize_Field_Values()
+        policy.PREMIUM = premium
+        policies.AddRecord(policy, fileNo)
+        engine.FinishCodebase()
+    End Sub
+
     ''' <summary>The records of a kind in the store.</summary>
     Public Function Records(kind As String) As Newtonsoft.Json.Linq.JObject()
         Dim folder = Path.Combine(Store, kind)
@@ -131,7 +142,7 @@ End Class
 ''' Runs in the gateway's domain. A step is "Form|action|control|value": it waits until a visible form
 ''' of that type is open (and, for rows, until the grid holds that many rows), then acts:
 ''' partners (notes the partner buttons), partner (clicks one), set (a control's text), pick (a list's
-''' index, once the list has it), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
+''' index, once the list has it), tick (checks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
 ''' ',' between them), note (notes a control's text), await (waits until a control shows the text, then notes
 ''' it), close.
 ''' </summary>
@@ -180,6 +191,10 @@ Public Class GatewayJob
                         For Each row In grid.Rows
                             noted.Add("row: " & String.Join(" ", s(4).Split(","c).Select(Function(c) CStr(row.Cells(c).Value))))
                         Next
+                    Case "tick"
+                        Dim grid = CType(control, Telerik.WinControls.UI.RadGridView)
+                        If grid.Rows.Count <= CInt(s(3)) Then Return
+                        grid.Rows(CInt(s(3))).Cells(s(4)).Value = True
                     Case "note"
                         noted.Add(s(2) & ": " & control.Text)
                     Case "await"
