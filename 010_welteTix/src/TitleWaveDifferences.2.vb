@@ -515,5 +515,21 @@ Partial Public Class TitleWaveDifferences
         End Using
     End Sub
 
+    Private Sub uxCancel_Click(sender As Object, e As EventArgs) Handles uxCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub uxSelectAll_Click(sender As Object, e As EventArgs) Handles uxSelectAll.Click
+        For Each row In uxLienSearchDocumentsGridView.Rows
+            row.Cells(0).Value = True
+        Next
+    End Sub
+
+    Private Sub uxUnselectAll_Click(sender As Object, e As EventArgs) Handles uxUnselectAll.Click
+        For Each row In uxLienSearchDocumentsGridView.Rows
+            row.Cells(0).Value = False
+        Next
+    End Sub
+
 #End Region
 End Class

@@ -1,0 +1,111 @@
+Imports System.Reflection
+Imports Telerik.WinControls.UI
+Imports welteTix
+Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
+
+''' <summary>
+''' 010's accept-differences forms, each through the form itself as its title search opens it: Load
+''' fills the grid from the partner's reply and the file the back end's stand-in holds, Unselect All
+''' and Select All untick and tick every row, Accept Changes writes the ticked rows to the company's
+''' DBF tables and closes, Cancel closes writing nothing.
+''' </summary>
+<Collection("Forms")>
+Public Class DifferencesFormsTests
+
+    ''' <summary>Runs in the host's domain, on its company copy.</summary>
+    Public Class DifferencesJob
+        Inherits MarshalByRefObject
+
+        Private engine As DbRoutines
+        Private dataPath As String
+
+        Private Sub Open(data As String)
+            dataPath = data
+            engine = New DbRoutines
+            engine.InitializeCodebase(dataPath)
+        End Sub
+
+        Private Shared Function Control(Of T)(form As System.Windows.Forms.Form, name As String) As T
+            Return CType(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form), T)
+        End Function
+
+        Private Shared Function Ticks(form As System.Windows.Forms.Form) As String
+            Return String.Concat(Control(Of RadGridView)(form, "uxLienSearchDocumentsGridView").Rows.Select(Function(r) If(CBool(r.Cells(0).Value), "1", "0")))
+        End Function
+
+        ''' <summary>Shows the form (Load), then Unselect All, Select All, unticks the rows of the codes given, and clicks the button.</summary>
+        Private Shared Function Drive(form As System.Windows.Forms.Form, button As String, ParamArray untick As String()) As String()
+            Dim messages = PartnerFormHost.Answering(form, AddressOf form.Show)
+            Dim grid = Control(Of RadGridView)(form, "uxLienSearchDocumentsGridView")
+            Dim rows = String.Join(";", grid.Rows.Select(Function(r) $"{r.Cells("Code").Value}={r.Cells("Current").Value}>{r.Cells("New").Value}"))
+            Control(Of RadButton)(form, "uxUnselectAll").PerformClick()
+            Dim none = Ticks(form)
+            Control(Of RadButton)(form, "uxSelectAll").PerformClick()
+            Dim all = Ticks(form)
+            For Each row In grid.Rows.Where(Function(r) untick.Contains(CStr(r.Cells("Code").Value)))
+                row.Cells(0).Value = False
+            Next
+            messages.AddRange(PartnerFormHost.Answering(form, AddressOf Control(Of RadButton)(form, button).PerformClick))
+            Return {rows, none, all, form.IsDisposed.ToString(), String.Join("|", messages)}
+        End Function
+
+        Public Function Investors(data As String, reply As String, button As String) As String()
+            Open(data)
+            Dim shown As String()
+            Using form As New InvestorTitleDifferences With {
+                .args = {"1001", "IT-1", dataPath}, .dbEngine = engine, .orderId = 77,
+                .responses = {New ccLink.tblTitlePartnerResponse With {.id = 5, .OrderId = "77", .TitleAgentXML = reply}}}
+                shown = Drive(form, button, "OwnershipInterest")
+            End Using
+            Dim commit = New TiCommitsDAL(dataPath, engine).GetRecord("IT-1")
+            Dim owner = New TiOwnersDAL(dataPath, engine).GetRecord("IT-1")
+            Dim parcels = New ParcelDAL(dataPath, engine).GetParcels("IT-1")
+            Dim written = {New CcMasterDAL(dataPath, engine).GetRecord("IT-1").TITLEVEST, commit?.COMMITNO, commit?.EFFDATE?.ToString("MM/dd/yyyy"),
+                           owner?.POLICYNO, owner?.COVERAGE.ToString(), owner?.ESTATETYP,
+                           String.Join(",", parcels.Select(Function(p) p.TYPECODE.Trim() & ":" & p.TEXT.Contains("Pay the 2023 taxes.").ToString()))}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
+    End Class
+
+    Private Shared Sub AddFile(host As PartnerFormHost, fileNo As String)
+        Dim engine As New DbRoutines
+        engine.InitializeCodebase(host.DataPath)
+        Dim files As New CcMasterDAL(host.DataPath, engine)
+        Dim master = files.Initialize_Field_Values()
+        master.TITLEVEST = "Old Vesting"
+        Assert.True(files.AddRecord(master, fileNo))
+        engine.FinishCodebase()
+        host.Put("files", "1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": """ & fileNo & """, ""TITLEVEST"": ""Old Vesting"", ""REFINANCE"": false}," &
+                 """Property"": [{""PROPIDENT"": 1, ""PROPSTREET"": ""1 Main St""}], ""Parcel"": []}")
+    End Sub
+
+    Private Const InvestorsReply As String = "{""SearchResponse"": {""ITCTrackingNumber"": ""T-1"", ""Order"": {""VendorOrderNumber"": ""77"", " &
+        """Commitments"": {""CommitmentNumber"": ""C-500"", ""EffectiveDateUtc"": ""2024-05-01T00:00:00"", ""OwnershipInterest"": ""Fee Simple"", ""CommitmentTitleVesting"": ""Ann Seller"", " &
+        """CommitmentRequirements"": {""CommitmentRequirement"": [{""Text"": ""Pay the 2023 taxes.""}, {""Text"": ""Record the deed.""}]}}, " &
+        """PolicyInfo"": {""Policies"": {""Policy"": [{""PolicyTypeId"": ""Owner"", ""Insured"": ""Bob Buyer"", ""PolicyNumber"": ""OP-1"", ""PolicyCoverageAmount"": ""250000""}]}}}}}"
+
+    <Fact>
+    Public Sub InvestorsAcceptWritesTheTickedRowsPoliciesAndTextsToTheFilesTables()
+        Using host As New PartnerFormHost(5250)
+            AddFile(host, "IT-1")
+            Dim job = host.Job(Of DifferencesJob)()
+            Dim result = job.Investors(host.DataPath, InvestorsReply, "uxAcceptChanges")
+            Assert.Equal("CommitmentNumber=>C-500;CommitmentEffectiveDate=>05/01/2024;TitleVesting=Old Vesting>Ann Seller;OwnershipInterest=>Fee Simple", result(0))
+            Assert.Equal({"0000", "1111", "True", ""}, result.Skip(1).Take(4))
+            ' The unticked estate type stays; the owner's policy and the requirements (CAR) and insured (CR) texts are written.
+            Assert.Equal({"Ann Seller", "C-500", "05/01/2024", "OP-1", "250000", "", "CAR:True,CR:False"}, result.Skip(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InvestorsCancelClosesWritingNothing()
+        Using host As New PartnerFormHost(5251)
+            AddFile(host, "IT-1")
+            Dim result = host.Job(Of DifferencesJob)().Investors(host.DataPath, InvestorsReply, "uxCancel")
+            Assert.Equal("True", result(3))
+            Assert.Equal({"Old Vesting", Nothing, Nothing, Nothing, Nothing, Nothing, ""}, result.Skip(5))
+        End Using
+    End Sub
+
+End Class
