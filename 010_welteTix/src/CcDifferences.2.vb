@@ -1921,6 +1921,159 @@ Partial Public Class CcDifferences
 
     End Sub
 
+    ''' <summary>
+    ''' Writes the ticked rows to the file's tables and closes, as the other differences forms do.
+    ''' A row's code is the field it changes: a CCMASTER field, a TICOMMITS, TILENDERS or TIOWNERS
+    ''' field (its description names which), a PROPERTY field followed by the property's number, or
+    ''' BUYERn/SELLERn with the part of the party (the reply's party n gives the values). The ticked
+    ''' imports write the reply's parcels of their types, its deeds, existing mortgages and
+    ''' judgments. The partner's response is then marked read.
+    ''' </summary>
+    Private Sub uxAcceptChanges_Click(sender As Object, e As EventArgs) Handles uxAcceptChanges.Click
+        Dim fileNo As String = args(1).Trim
+        Dim saveMaster As Boolean = False
+        Dim saveCommit As Boolean = False
+        Dim saveLender As Boolean = False
+        Dim saveOwner As Boolean = False
+        Dim saveProperties As New List(Of ccLink.PROPERTY)
+        Dim parties As New Dictionary(Of String, ccLink.BSINFO)
+        Dim policyFields() As String = {"COMMITNO", "POLICYNO", "ESTATETYP", "COVERAGE", "ISSUEDATE", "ISSUETIME", "EFFDATE", "EFFTIME"}
+
+        Using New WaitCursor()
+            Try
+                For Each row In uxLienSearchDocumentsGridView.Rows
+                    If row.Cells(0).Value <> True OrElse row.Cells("New").Value Is Nothing Then Continue For
+                    Dim code As String = row.Cells("Code").Value.ToString
+                    Dim value As String = row.Cells("New").Value.ToString
+                    Dim description As String = row.Cells("Description").Value.ToString
+                    Dim party = System.Text.RegularExpressions.Regex.Match(code, "^(BUYER|SELLER)(\d+)(\w*)$")
+                    If party.Success Then
+                        Dim flag As String = party.Groups(1).Value.Substring(0, 1)
+                        Dim order As Integer = CInt(party.Groups(2).Value)
+                        Dim reply As BuyersSellers = If(flag = "B", buyerInfo, sellerInfo)(order - 1)
+                        If Not parties.ContainsKey(flag & order) Then
+                            parties(flag & order) = If(ccFile.BSInfo.FirstOrDefault(Function(b) b.BSFLAG = flag AndAlso b.BSORDER = order),
+                                                       New ccLink.BSINFO With {.BSFLAG = flag, .BSORDER = order})
+                        End If
+                        Dim bs As ccLink.BSINFO = parties(flag & order)
+                        Select Case party.Groups(3).Value
+                            Case String.Empty
+                                bs.BSFIRST = reply.firstName
+                                bs.BSMIDDLE = reply.middleName
+                                bs.BSLASTNAME = reply.lastName
+                                bs.BSSUFFIX = reply.suffixName
+                                bs.BSNAME = reply.fullName
+                            Case "ADDRESS"
+                                bs.BSSTREET = reply.street
+                            Case "CITY"
+                                bs.BSCITY = reply.city
+                            Case "STATE"
+                                bs.BSSTATE = reply.state
+                            Case "ZIP"
+                                bs.BSZIP = reply.zip
+                            Case "JOINING"
+                                bs.BSJOINING = reply.joining
+                            Case "AKA"
+                                bs.BSATTACH = reply.attach
+                        End Select
+                    ElseIf policyFields.Contains(code) AndAlso description.StartsWith("Commitment") Then
+                        SetField(ccFile.TiCommit, code, value)
+                        saveCommit = True
+                    ElseIf policyFields.Contains(code) AndAlso description.StartsWith("Lender") Then
+                        SetField(ccFile.TiLender, code, value)
+                        saveLender = True
+                    ElseIf policyFields.Contains(code) AndAlso description.StartsWith("Owner") Then
+                        SetField(ccFile.TiOwner, code, value)
+                        saveOwner = True
+                    ElseIf description.StartsWith("Property ") Then
+                        ' "Property 2 Street" has the code PROPSTREET2.
+                        Dim number As String = description.Split(" "c)(1)
+                        Dim prop As ccLink.PROPERTY = ccFile.Property(CInt(number) - 1)
+                        SetField(prop, code.Substring(0, code.Length - number.Length), value)
+                        If Not saveProperties.Contains(prop) Then saveProperties.Add(prop)
+                    Else
+                        SetField(ccFile.CCMaster, code, value)
+                        saveMaster = True
+                    End If
+                Next
+
+                If saveMaster Then Call New CcMasterDAL(args(2), DbEngine).UpdateRecord(ccFile.CCMaster, fileNo)
+                If saveCommit Then Call New TiCommitsDAL(args(2), DbEngine).UpdateRecord(ccFile.TiCommit, fileNo)
+                If saveLender Then Call New TiLendersDAL(args(2), DbEngine).UpdateRecord(ccFile.TiLender, fileNo)
+                If saveOwner Then Call New TiOwnersDAL(args(2), DbEngine).UpdateRecord(ccFile.TiOwner, fileNo)
+                For Each prop In saveProperties
+                    Call New PropertyDAL(args(2), DbEngine).UpdateRecord(prop, fileNo)
+                Next
+                For Each bs In parties.Values
+                    Call New BsInfoDAL(args(2), DbEngine).UpdateRecord(bs, fileNo)
+                Next
+
+                Dim types As New List(Of String)
+                If uxLegalCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then types.Add("LGL")
+                If uxInsuredInstrumentsCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then types.Add("CR")
+                If uxRequirementsCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then types.Add("CAR")
+                If uxExceptionsCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then types.AddRange({"CE", "OE", "LE"})
+                For Each parcel In parcels.Where(Function(p) types.Contains(p.TYPECODE))
+                    ' Plain text (the "[#]" clauses) goes in as RTF in the company's text font.
+                    If Not parcel.TEXT.StartsWith("{\rtf") Then
+                        _textControl.Text = parcel.TEXT
+                        _textControl.SelectAll()
+                        If fontName <> String.Empty Then _textControl.Selection.FontName = fontName
+                        If IsNumeric(fontSize) Then _textControl.Selection.FontSize = CInt(fontSize) * 20
+                        _textControl.ParagraphFormat.TabPositions = tabStops.ToArray
+                        _textControl.Save(parcel.TEXT, TXTextControl.StringStreamType.RichTextFormat)
+                    End If
+                    Call New ParcelDAL(args(2), DbEngine).SaveParcel(parcel, fileNo, parcel.PROPID, parcel.TYPECODE)
+                Next
+                ' The reply's deeds and mortgages replace those of their properties, its judgments the file's.
+                If uxDeedsCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On AndAlso Deeds.Count > 0 Then
+                    Dim deedsDal As New DeedsDAL(args(2), DbEngine)
+                    For Each propId In Deeds.Select(Function(d) d.PROPID).Distinct.ToList
+                        deedsDal.DeleteRecord(fileNo, propId)
+                    Next
+                    deedsDal.AddRecord(Deeds, fileNo)
+                End If
+                If uxExistingMortgagesCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On AndAlso ExistMtgs.Count > 0 Then
+                    Dim mtgDal As New ExistMtgDAL(args(2), DbEngine)
+                    For Each propId In ExistMtgs.Select(Function(m) m.EMTGPROPID).Distinct.ToList
+                        mtgDal.DeleteAllRecords(fileNo, propId)
+                    Next
+                    mtgDal.AddNewRecords(ExistMtgs, fileNo)
+                End If
+                If uxJudgmentsCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On AndAlso Judgments.Count > 0 Then
+                    Dim judgmentsDal As New JudgmentsDAL(args(2), DbEngine)
+                    judgmentsDal.DeleteAllRecords(fileNo)
+                    judgmentsDal.AddNewRecords(Judgments, fileNo)
+                End If
+
+                If responseId > 0 Then
+                    Using client As New ccLink.TelteNexClient
+                        client.SetTblTitlePartnerResponseStatusForThatResponse(OrderId, ccFile.CCMaster.CCMasterID, ccFile.CCMaster.ClientID, PartnerName, False, responseId)
+                    End Using
+                End If
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+        End Using
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Sets a record's field from a grid value: text as it is, dates as the grid shows them
+    ''' (MM/dd/yyyy), times shown as hh:mm:ss as the number hhmmss, amounts and codes as numbers.
+    ''' </summary>
+    Private Shared Sub SetField(record As Object, field As String, value As String)
+        Dim member = record.GetType().GetProperty(field)
+        Dim type As Type = If(Nullable.GetUnderlyingType(member.PropertyType), member.PropertyType)
+        If type Is GetType(String) Then
+            member.SetValue(record, value)
+        ElseIf type Is GetType(Date) Then
+            member.SetValue(record, Date.ParseExact(value, "MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+        Else
+            member.SetValue(record, Convert.ChangeType(CDec(value.Replace(":", String.Empty)), type))
+        End If
+    End Sub
+
     Private Sub uxCancel_Click(sender As Object, e As EventArgs) Handles uxCancel.Click
         Me.Close()
     End Sub

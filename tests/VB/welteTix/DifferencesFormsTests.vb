@@ -66,18 +66,47 @@ Public Class DifferencesFormsTests
             engine.FinishCodebase()
             Return shown.Concat(written).ToArray()
         End Function
+
+        Public Function Closers(data As String, reply As String, button As String) As String()
+            Open(data)
+            Dim shown As String()
+            Using form As New CcDifferences With {.args = {"1001", "CD-1", dataPath}, .DbEngine = engine, .Response = reply, .PartnerName = "CATIC", .OrderId = "9"}
+                shown = Drive(form, button, "LOANAMOUNT")
+            End Using
+            Dim master = New CcMasterDAL(dataPath, engine).GetRecord("CD-1")
+            Dim buyer = New BsInfoDAL(dataPath, engine).GetRecord("CD-1", "B", 1)
+            Dim commit = New TiCommitsDAL(dataPath, engine).GetRecord("CD-1")
+            Dim parcels = New ParcelDAL(dataPath, engine).GetParcels("CD-1")
+            Dim written = {master.TITLEVEST, master.LOANAMOUNT.ToString(), New PropertyDAL(dataPath, engine).GetRecord("CD-1", 1).PROPSTREET,
+                           commit?.COMMITNO, commit?.EFFDATE?.ToString("MM/dd/yyyy"), New TiOwnersDAL(dataPath, engine).GetRecord("CD-1")?.POLICYNO,
+                           buyer?.BSNAME, buyer?.BSCITY,
+                           String.Join(",", parcels.Select(Function(p) p.TYPECODE.Trim() & ":" & p.TEXT.Contains("Pay the 2023 taxes.").ToString()))}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
     End Class
 
+    ''' <summary>
+    ''' A closing file in the company's tables and the same in the back end's store: title vested in
+    ''' "Old Vesting", a loan of 100,000 and one property, 1 Main St (after another file's, so that its
+    ''' PROPIDENT is 2: PropertyDAL.UpdateRecord adds a record for an ident of 1 or less).
+    ''' </summary>
     Private Shared Sub AddFile(host As PartnerFormHost, fileNo As String)
         Dim engine As New DbRoutines
         engine.InitializeCodebase(host.DataPath)
         Dim files As New CcMasterDAL(host.DataPath, engine)
         Dim master = files.Initialize_Field_Values()
         master.TITLEVEST = "Old Vesting"
+        master.LOANAMOUNT = 100000D
         Assert.True(files.AddRecord(master, fileNo))
+        Dim props As New PropertyDAL(host.DataPath, engine)
+        Assert.True(props.AddRecord(props.Initialize_Field_Values(), "OTHER"))
+        Dim prop = props.Initialize_Field_Values()
+        prop.PROPSTREET = "1 Main St"
+        Assert.True(props.AddRecord(prop, fileNo))
         engine.FinishCodebase()
-        host.Put("files", "1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": """ & fileNo & """, ""TITLEVEST"": ""Old Vesting"", ""REFINANCE"": false}," &
-                 """Property"": [{""PROPIDENT"": 1, ""PROPSTREET"": ""1 Main St""}], ""Parcel"": []}")
+        host.Put("files", "1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": """ & fileNo & """, ""TITLEVEST"": ""Old Vesting"", ""LOANAMOUNT"": 100000, ""REFINANCE"": false}," &
+                 """Property"": [{""PROPIDENT"": " & prop.PROPIDENT & ", ""PROPSTREET"": ""1 Main St""}], ""Parcel"": [], ""BSInfo"": [], ""TiCommit"": {}, ""TiOwner"": {}, ""TiLender"": {}}")
     End Sub
 
     Private Const InvestorsReply As String = "{""SearchResponse"": {""ITCTrackingNumber"": ""T-1"", ""Order"": {""VendorOrderNumber"": ""77"", " &
@@ -95,6 +124,25 @@ Public Class DifferencesFormsTests
             Assert.Equal({"0000", "1111", "True", ""}, result.Skip(1).Take(4))
             ' The unticked estate type stays; the owner's policy and the requirements (CAR) and insured (CR) texts are written.
             Assert.Equal({"Ann Seller", "C-500", "05/01/2024", "OP-1", "250000", "", "CAR:True,CR:False"}, result.Skip(5))
+        End Using
+    End Sub
+
+    Private Const ClosersReply As String = "<CC_Export><CC_File><CCMASTER><TITLEVEST>Ann Seller</TITLEVEST><LOANAMOUNT>150000</LOANAMOUNT></CCMASTER>" &
+        "<PROPERTY><PROPSTREET>2 Oak Ave</PROPSTREET><PARCEL><TYPECODE>CAR</TYPECODE><TEXT>Pay the 2023 taxes.</TEXT></PARCEL></PROPERTY>" &
+        "<TICOMMITS><COMMITNO>C-9</COMMITNO><EFFDATE>05/01/2024</EFFDATE></TICOMMITS><TIOWNERS><POLICYNO>OP-9</POLICYNO></TIOWNERS>" &
+        "<BSINFO><BSFIRST>Bob</BSFIRST><BSLASTNAME>Buyer</BSLASTNAME><BSNAME>Bob Buyer</BSNAME><BSCITY>Austin</BSCITY><BSFLAG>B</BSFLAG><BSORDER>1</BSORDER></BSINFO>" &
+        "</CC_File></CC_Export>"
+
+    <Fact>
+    Public Sub ClosersChoiceAcceptWritesEachTickedRowToItsTable()
+        Using host As New PartnerFormHost(5252)
+            AddFile(host, "CD-1")
+            Dim result = host.Job(Of DifferencesJob)().Closers(host.DataPath, ClosersReply, "uxAcceptChanges")
+            Assert.Equal("TITLEVEST=Old Vesting>Ann Seller;LOANAMOUNT=100,000.00>150,000.00;PROPSTREET1=1 Main St>2 Oak Ave;COMMITNO=>C-9;EFFDATE=>05/01/2024;" &
+                         "POLICYNO=>OP-9;BUYER1=>Bob Buyer;BUYER1CITY=>Austin", result(0))
+            Assert.Equal({"00000000", "11111111", "True", ""}, result.Skip(1).Take(4))
+            ' The unticked loan amount stays.
+            Assert.Equal({"Ann Seller", "100000", "2 Oak Ave", "C-9", "05/01/2024", "OP-9", "Bob Buyer", "Austin", "CAR:True"}, result.Skip(5))
         End Using
     End Sub
 

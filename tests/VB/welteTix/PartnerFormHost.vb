@@ -25,6 +25,9 @@ Public NotInheritable Class PartnerFormHost
             Directory.CreateDirectory(Path.GetDirectoryName(target))
             File.Copy(f, target)
         Next
+        ' The company's text font, which the forms put imported texts in.
+        File.WriteAllText(Company & "Options.xml", File.ReadAllText(Company & "Options.xml").Replace("</CompanyOptions>",
+            "<FontsMargins><TextFontName>Arial</TextFontName><TextFontSize>10</TextFontSize><TextTabStops>.5</TextTabStops></FontsMargins></CompanyOptions>"))
         Put("clients", "1", "{""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""FL""}")
         Dim address = $"http://127.0.0.1:{port}/"
         server = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(bin, "BackEnd.exe")}"" ""{Store}"" {address}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
