@@ -84,6 +84,38 @@ Public Class DifferencesFormsTests
             engine.FinishCodebase()
             Return shown.Concat(written).ToArray()
         End Function
+
+        Public Function OrderExpress(data As String, button As String) As String()
+            Open(data)
+            Dim shown As String()
+            Dim update As New OrderExpressUpdateDiff With {.LendName = "First Bank", .PurchasePrice = 300000D,
+                .prop = New ccLink.PROPERTY With {.PROPSTREET = "2 Oak Ave"},
+                .BuyerSeller = {New ccLink.BSINFO With {.BSFLAG = "B", .BSORDER = 1, .BSNAME = "Bob Buyer", .BSFIRST = "Bob"}}}
+            Using form As New OrderExpressDifferences With {.fileNo = "OE-1", .dataPath = dataPath, .dbEngine = engine, .userName = "ann",
+                .entCCMaster = New CcMasterDAL(dataPath, engine).GetRecord("OE-1"), .UpdateDifferences = update, .AlreadyExists = True}
+                shown = Drive(form, button, "SALESPRICE")
+            End Using
+            Dim master = New CcMasterDAL(dataPath, engine).GetRecord("OE-1")
+            Dim buyer = New BsInfoDAL(dataPath, engine).GetRecord("OE-1", "B", 1)
+            Dim written = {master.LENDNAME, If(master.SALESPRICE, 0D).ToString(), New PropertyDAL(dataPath, engine).GetRecord("OE-1", 1).PROPSTREET, buyer?.BSNAME, buyer?.BSFIRST}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
+
+        ''' <summary>The TitleWave or Westcor form on a reply, driven to its Cancel; then what the tables hold.</summary>
+        Public Function Cancelled(data As String, partner As String, reply As String) As String()
+            Open(data)
+            Dim shown As String()
+            Dim responses = {New ccLink.tblTitlePartnerResponse With {.id = 3, .OrderId = "12", .Partner = partner, .TitleAgentXML = reply}}
+            Using form As System.Windows.Forms.Form = If(partner = "TitleWave",
+                    CType(New TitleWaveDifferences With {.args = {"1001", "TW-1", dataPath}, .dbEngine = engine, .responses = responses}, System.Windows.Forms.Form),
+                    New WestcorDifferences With {.args = {"1001", "TW-1", dataPath}, .dbEngine = engine, .responses = responses})
+                shown = Drive(form, "uxCancel")
+            End Using
+            Dim written = {New CcMasterDAL(dataPath, engine).GetRecord("TW-1").TITLEVEST, New TiCommitsDAL(dataPath, engine).GetRecord("TW-1")?.COMMITNO}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
     End Class
 
     ''' <summary>
@@ -106,7 +138,7 @@ Public Class DifferencesFormsTests
         Assert.True(props.AddRecord(prop, fileNo))
         engine.FinishCodebase()
         host.Put("files", "1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": """ & fileNo & """, ""TITLEVEST"": ""Old Vesting"", ""LOANAMOUNT"": 100000, ""REFINANCE"": false}," &
-                 """Property"": [{""PROPIDENT"": " & prop.PROPIDENT & ", ""PROPSTREET"": ""1 Main St""}], ""Parcel"": [], ""BSInfo"": [], ""TiCommit"": {}, ""TiOwner"": {}, ""TiLender"": {}}")
+                 """Property"": [{""PROPIDENT"": " & prop.PROPIDENT & ", ""PROPSTREET"": ""1 Main St""}], ""Parcel"": [], ""BSInfo"": [], ""Bscorp"": [], ""TiCommit"": {}, ""TiOwner"": {}, ""TiLender"": {}}")
     End Sub
 
     Private Const InvestorsReply As String = "{""SearchResponse"": {""ITCTrackingNumber"": ""T-1"", ""Order"": {""VendorOrderNumber"": ""77"", " &
@@ -143,6 +175,38 @@ Public Class DifferencesFormsTests
             Assert.Equal({"00000000", "11111111", "True", ""}, result.Skip(1).Take(4))
             ' The unticked loan amount stays.
             Assert.Equal({"Ann Seller", "100000", "2 Oak Ave", "C-9", "05/01/2024", "OP-9", "Bob Buyer", "Austin", "CAR:True"}, result.Skip(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OrderExpressAcceptWritesTheTickedUpdateToTheFilesTables()
+        Using host As New PartnerFormHost(5253)
+            AddFile(host, "OE-1")
+            Dim result = host.Job(Of DifferencesJob)().OrderExpress(host.DataPath, "uxAcceptChanges")
+            Assert.Equal("BBSFIRST1=>Bob;BBSNAME1=>Bob Buyer;LENDNAME=>First Bank;PROPSTREET=1 Main St>2 Oak Ave;SALESPRICE=.00>300,000.00", result(0))
+            Assert.Equal({"00000", "11111", "True", ""}, result.Skip(1).Take(4))
+            ' The unticked sales price stays.
+            Assert.Equal({"First Bank", "0", "2 Oak Ave", "Bob Buyer", "Bob"}, result.Skip(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TitleWaveSelectsUnselectsAndCancelsWritingNothing()
+        Using host As New PartnerFormHost(5254)
+            AddFile(host, "TW-1")
+            Dim result = host.Job(Of DifferencesJob)().Cancelled(host.DataPath, "TitleWave",
+                "<ns0:CloserChoiceUpdateOrderRequest xmlns:ns0=""http://fnf.messaging.net/ordermanagement/schemas/closerchoice/""><OrderIdentity><OrderNumber>TW-9</OrderNumber></OrderIdentity>" &
+                "<Buyers/><Sellers/><Products><Product/></Products><Properties/><LegalDescription/><Requirements/><Exceptions/></ns0:CloserChoiceUpdateOrderRequest>")
+            Assert.Equal({"COMMITNO=>TW-9", "0", "1", "True", "", "Old Vesting", Nothing}, result)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WestcorSelectsUnselectsAndCancelsWritingNothing()
+        Using host As New PartnerFormHost(5255)
+            AddFile(host, "TW-1")
+            Dim result = host.Job(Of DifferencesJob)().Cancelled(host.DataPath, "WestcorTitleSearch", "{""tvDTO"": {""COMMITNO"": ""W-1"", ""TITLEVESTED"": ""Ann Seller""}}")
+            Assert.Equal({"COMMITNO=>W-1;TITLEVESTED=Old Vesting>Ann Seller", "00", "11", "True", "", "Old Vesting", Nothing}, result)
         End Using
     End Sub
 

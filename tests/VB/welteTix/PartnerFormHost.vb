@@ -27,7 +27,8 @@ Public NotInheritable Class PartnerFormHost
         Next
         ' The company's text font, which the forms put imported texts in.
         File.WriteAllText(Company & "Options.xml", File.ReadAllText(Company & "Options.xml").Replace("</CompanyOptions>",
-            "<FontsMargins><TextFontName>Arial</TextFontName><TextFontSize>10</TextFontSize><TextTabStops>.5</TextTabStops></FontsMargins></CompanyOptions>"))
+            "<FontsMargins><TextFontName>Arial</TextFontName><TextFontSize>10</TextFontSize><TextTabStops>.5</TextTabStops>" &
+            "<TextMarginLeft>1</TextMarginLeft><TextMarginRight>1</TextMarginRight><TextMarginTop>1</TextMarginTop><TextMarginBottom>1</TextMarginBottom></FontsMargins></CompanyOptions>"))
         Put("clients", "1", "{""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""FL""}")
         Dim address = $"http://127.0.0.1:{port}/"
         server = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(bin, "BackEnd.exe")}"" ""{Store}"" {address}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
@@ -69,7 +70,9 @@ Public NotInheritable Class PartnerFormHost
             AddHandler answerer.Tick,
                 Sub()
                     For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form AndAlso f.Visible).ToList()
-                        seen.Add(String.Join(" ", box.Controls.Cast(Of Control)().Select(Function(c) c.Text)).Trim())
+                        ' Mono's message box paints its text, kept in a field of its own.
+                        Dim text = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                        seen.Add(If(text Is Nothing, box.Text, CStr(text.GetValue(box))))
                         box.Close()
                     Next
                 End Sub
