@@ -72,7 +72,10 @@ Partial Public Class FidelityJackets
                 ' Both panels take part in the layout, so this keeps Old Republic on top.
                 panelOldRepublic.BringToFront()
 
-                OldRepublicEndorsementsandTaxes()
+                ' The lists come from the service on the worker; they fill the form when it ends.
+                rgOldRepublicwaitingbar.Visible = True
+                rgOldRepublicwaitingbar.StartWaiting()
+                _oldRepublicLoadThread.RunWorkerAsync()
         End Select
         bLoading = False
     End Sub

@@ -27,9 +27,7 @@ Partial Public Class FidelityJackets
             rgOROwnergroupBox.Enabled = False
             ' The service looks up endorsements by state and policy date. The loan branch sends
             ' the lender effective date, and the owner branch sends the owner date.
-            Dim endosementsData = New With {.emailAddress = creds.userName, .ClientID = clientId, .state = prop.PROPSTATE, .PolicyDate = ORlenderEffectiveDate}
-
-            Dim EndorsementResponse = JsonConvert.DeserializeObject(Of OldRepublic.OldRepublicEndorsementsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Client/CPLJacket/OldRepublic/OldRepublicGetEndorsementsandTaxes", JsonConvert.SerializeObject(endosementsData)))
+            Dim EndorsementResponse = EndorsementsAndTaxes(prop.PROPSTATE, ORlenderEffectiveDate)
             ' If the call fails, the error is shown and the grids and ORloanEndorsemetns keep
             ' whatever the previous run left in them.
             If EndorsementResponse.success = True Then
@@ -128,9 +126,7 @@ Partial Public Class FidelityJackets
             rgORLenderGroupBox.Enabled = False
             rgOROwnergroupBox.Enabled = True
             ' Owner policies are looked up with the owner effective date.
-            Dim endosementsData = New With {.emailAddress = creds.userName, .ClientID = clientId, .state = prop.PROPSTATE, .PolicyDate = OROwnerEffectiveDate}
-
-            Dim EndorsementResponse = JsonConvert.DeserializeObject(Of OldRepublic.OldRepublicEndorsementsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Client/CPLJacket/OldRepublic/OldRepublicGetEndorsementsandTaxes", JsonConvert.SerializeObject(endosementsData)))
+            Dim EndorsementResponse = EndorsementsAndTaxes(prop.PROPSTATE, OROwnerEffectiveDate)
             If EndorsementResponse.success = True Then
                 uxOwnerTaxesAndFees.DataSource = EndorsementResponse.feesandtaxes
                 uxOwnerEndorsements.DataSource = EndorsementResponse.endorsements
@@ -207,11 +203,9 @@ Partial Public Class FidelityJackets
             rgORLenderGroupBox.Enabled = True
             rgOROwnergroupBox.Enabled = True
             'get owner ENDORSEMENTS
-            Dim endosementsData = New With {.emailAddress = creds.userName, .ClientID = clientId, .state = prop.PROPSTATE, .PolicyDate = OROwnerEffectiveDate}
-
             ' This owner lookup runs first. Its GetTIendorsements call is the only reload of
             ' tiEndorsements in this branch.
-            Dim EndorsementResponse = JsonConvert.DeserializeObject(Of OldRepublic.OldRepublicEndorsementsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Client/CPLJacket/OldRepublic/OldRepublicGetEndorsementsandTaxes", JsonConvert.SerializeObject(endosementsData)))
+            Dim EndorsementResponse = EndorsementsAndTaxes(prop.PROPSTATE, OROwnerEffectiveDate)
             If EndorsementResponse.success = True Then
                 uxOwnerEndorsements.DataSource = EndorsementResponse.endorsements
                 uxOwnerTaxesAndFees.DataSource = EndorsementResponse.feesandtaxes
@@ -281,11 +275,9 @@ Partial Public Class FidelityJackets
 
             End If
             'Then loan endosements
-            Dim LoanendosementsData = New With {.emailAddress = creds.userName, .ClientID = clientId, .state = prop.PROPSTATE, .PolicyDate = ORlenderEffectiveDate}
-
             ' The second call uses the lender effective date. Its result is handled on its own, so
             ' the loan grids can fill even when the owner call failed.
-            Dim LoanEndorsementResponse = JsonConvert.DeserializeObject(Of OldRepublic.OldRepublicEndorsementsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Client/CPLJacket/OldRepublic/OldRepublicGetEndorsementsandTaxes", JsonConvert.SerializeObject(LoanendosementsData)))
+            Dim LoanEndorsementResponse = EndorsementsAndTaxes(prop.PROPSTATE, ORlenderEffectiveDate)
             If LoanEndorsementResponse.success = True Then
                 uxLoanEndorsements.DataSource = LoanEndorsementResponse.endorsements
                 uxLoanTaxesandfees.DataSource = LoanEndorsementResponse.feesandtaxes
@@ -371,6 +363,42 @@ Partial Public Class FidelityJackets
             ' Miscellaneous policies make no service call and leave both grids and both lists
             ' unchanged.
             MsgBox("not Implemented")
+        End If
+    End Sub
+
+    ''' <summary>The underwriter's lists a lookup gave, one for each state and policy date.</summary>
+    Private ReadOnly orLookups As New Dictionary(Of String, OldRepublic.OldRepublicEndorsementsResponse)
+
+    ''' <summary>
+    ''' The underwriter's endorsements and fees for a state on a policy date: asked of the service
+    ''' once, then kept for OldRepublicEndorsementsandTaxes.
+    ''' </summary>
+    Private Function EndorsementsAndTaxes(state As String, policyDate As Date) As OldRepublic.OldRepublicEndorsementsResponse
+        Dim key As String = state & "|" & policyDate.ToString("o")
+        If Not orLookups.ContainsKey(key) Then
+            Dim request = New With {.emailAddress = creds.userName, .ClientID = clientId, .state = state, .PolicyDate = policyDate}
+            orLookups(key) = JsonConvert.DeserializeObject(Of OldRepublic.OldRepublicEndorsementsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Client/CPLJacket/OldRepublic/OldRepublicGetEndorsementsandTaxes", JsonConvert.SerializeObject(request)))
+        End If
+        Return orLookups(key)
+    End Function
+
+    ''' <summary>
+    ''' Asks the service for the lists on the policy dates the policy type needs, away from the
+    ''' form's thread; RunWorkerCompleted then fills the form from them.
+    ''' </summary>
+    Private Sub _oldRepublicLoadThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _oldRepublicLoadThread.DoWork
+        Dim state As String = New PropertyDAL(args(2), dbEngine).GetRecord(args(1).Trim(), 1).PROPSTATE
+        If ORPolicyType = "loan" OrElse ORPolicyType = "simultaneous" Then EndorsementsAndTaxes(state, ORlenderEffectiveDate)
+        If ORPolicyType = "owners" OrElse ORPolicyType = "simultaneous" Then EndorsementsAndTaxes(state, OROwnerEffectiveDate)
+    End Sub
+
+    Private Sub _oldRepublicLoadThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _oldRepublicLoadThread.RunWorkerCompleted
+        rgOldRepublicwaitingbar.StopWaiting()
+        rgOldRepublicwaitingbar.Visible = False
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, Text)
+        Else
+            OldRepublicEndorsementsandTaxes()
         End If
     End Sub
 #End Region

@@ -165,6 +165,7 @@ Partial Class FidelityJackets
         Place(Me.uxEndorsements, "", 100, 22, 290, 24)
         Place(Me.btnAddEndorsements, "Add", 400, 21, 70, 26)
         Place(Me.rgEndorsements, "", 10, 55, 460, 185)
+        Me.rgEndorsements.MasterTemplate.Columns.Add(New Telerik.WinControls.UI.GridViewCommandColumn With {.Name = "Remove", .HeaderText = String.Empty, .DefaultText = "Remove", .UseDefaultText = True})
         Box(Me.RadGroupBox2, "Other Fees", 492, 217, 500, 250)
         Me.RadGroupBox2.Controls.AddRange(New System.Windows.Forms.Control() {Me.RadLabel2, Me.uxOtherFees, Me.btnAddOtherFees, Me.uxCPLOtherFees})
         Place(Me.RadLabel2, "Other Fee:", 10, 25, 85, 20)

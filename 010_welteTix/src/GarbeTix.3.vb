@@ -244,6 +244,30 @@ Partial Public Class GarbeTix
 
     End Sub
 
+    ''' <summary>The partner's CPLs and jackets on this file, for the orders list.</summary>
+    Private Sub CplJacketsOrdersThread_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles CplJacketsOrdersThread.DoWork
+        Using client As New TelteNexClient
+            orders = client.GetCPLsByUnderwriterAndCCMasterID(CcMasterId, ClientId, Partner).Concat(client.GetJacketsByUnderwriterAndCCMasterID(CcMasterId, ClientId, Partner)).ToList
+        End Using
+    End Sub
+
+    Private Sub CplJacketsOrdersThread_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CplJacketsOrdersThread.RunWorkerCompleted
+        uxOrdersWaitingBar.Visible = False
+        uxOrdersWaitingBar.StopWaiting()
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("An Error has occurred loading Orders." & vbNewLine & vbNewLine & e.Error.Message)
+            Return
+        End If
+        uxOrdersGridView.TableElement.BeginUpdate()
+        uxOrdersGridView.SortDescriptors.Clear()
+        uxOrdersGridView.SortDescriptors.Add(New SortDescriptor("CreatedDateTime", System.ComponentModel.ListSortDirection.Descending))
+        uxOrdersGridView.EnableSorting = True
+        uxOrdersGridView.DataSource = orders
+        If orders.Count > 0 Then uxOrdersGridView.ChildRows(0).IsCurrent = True
+        uxOrdersGridView.TableElement.EndUpdate()
+        ResizeGridColumns(uxOrdersGridView)
+    End Sub
+
     Private Sub uxGetCplJacket_Click(ByVal sender As Object, ByVal e As EventArgs) Handles uxGetCplJacket.Click
 
         ' All eight selections are required before posting. The same late-bound test treats 0 or

@@ -361,6 +361,157 @@ Partial Public Class JALROVIOCplJackets
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The firms with their offices and underwriters (argument "0") or the chosen firm's offices and
+    ''' underwriters ("1"); the completed handler fills the lists from them.
+    ''' </summary>
+    Private Sub _loadFirmOfficeThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _loadFirmOfficeThread.DoWork
+        Dim req As New JALROVIOBusTransRequest With {.ccmasterid = ccMasterId, .clientID = clientId, .emailID = creds.userName, .propertyState = propertyState}
+        If e.Argument.ToString = "0" Then
+            firms = JsonConvert.DeserializeObject(Of JALROVIOBusTransResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "JALROVIO/Title/GetFirms", JsonConvert.SerializeObject(req)))
+            offices = firms
+        Else
+            req.firmID = UxFirm.SelectedValue.ToString
+            offices = JsonConvert.DeserializeObject(Of JALROVIOBusTransResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "JALROVIO/Title/GetOfficeUW", JsonConvert.SerializeObject(req)))
+        End If
+        e.Result = offices
+    End Sub
+
+    ''' <summary>
+    ''' Fills the firm, office and underwriter lists as the JALROVIO title search does, selecting
+    ''' (and, when the answer locks them, fixing) the firm's office and underwriter; the office
+    ''' then loads the letter or jacket types.
+    ''' </summary>
+    Private Sub _loadFirmOfficeThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _loadFirmOfficeThread.RunWorkerCompleted
+        uxInitializeWaitingBar.StopWaiting()
+        uxInitializeWaitingBar.Visible = False
+        Dim response = TryCast(e.Result, JALROVIOBusTransResponse)
+        If e.Error IsNot Nothing OrElse response Is Nothing OrElse Not response.success Then
+            MsgBox(If(e.Error?.Message, response?.ErrorMessage), MsgBoxStyle.Critical, Text)
+            Return
+        End If
+        bLoading = True
+        If response.firmloaded Then
+            UxFirm.DisplayMember = "Value"
+            UxFirm.ValueMember = "Key"
+            UxFirm.DataSource = response.firms
+            If response.firmID <> Nothing Then UxFirm.SelectedValue = response.firmID
+            UxFirm.Enabled = Not response.lockinOfficeandUnderwriterCode
+            uxUWR.Visible = response.enableUWR
+        End If
+        Dim officeList As List(Of NameValue) = DictionaryToNameValue(If(response.offices, New Dictionary(Of String, String)))
+        If officeList.Count > 1 Then officeList.Insert(0, New NameValue("-1", "-- Please Select --"))
+        uxOffice.DisplayMember = "Value"
+        uxOffice.ValueMember = "Name"
+        uxOffice.DataSource = officeList
+        uxUnderwriter.DisplayMember = "Value"
+        uxUnderwriter.ValueMember = "Key"
+        uxUnderwriter.DataSource = response.underWriters
+        Dim selectedOffice As String = "-1"
+        If response.officeID <> String.Empty Then
+            selectedOffice = response.officeID
+        ElseIf officeList.Count = 1 Then
+            selectedOffice = officeList(0).Name
+        End If
+        uxOffice.Enabled = Not response.lockinOfficeandUnderwriterCode
+        uxUnderwriter.Enabled = Not response.lockinOfficeandUnderwriterCode
+        bLoading = False
+        ' The underwriter goes first, so that the office's change finds one chosen and loads the types.
+        If response.UnderwriterCode <> String.Empty Then
+            uxUnderwriter.SelectedValue = response.UnderwriterCode
+        ElseIf response.underWriters IsNot Nothing AndAlso response.underWriters.Count > 0 Then
+            uxUnderwriter.SelectedValue = response.underWriters.Keys.First
+        End If
+        uxOffice.SelectedValue = selectedOffice
+    End Sub
+
+    ''' <summary>
+    ''' What a CPL and a jacket order both send: the file, its office, underwriter and firm, the
+    ''' chosen type with the values entered for it, the closing date, loan number and lender.
+    ''' </summary>
+    Private Function OrderRequest(type As services.rennomex.com.entity.agentnet.v2._0.AGENTNET_TYPE_DATA, namedValues As List(Of services.rennomex.com.entity.agentnet.v2._0.AGENTNET_NAME_VALUE)) As JALROVIOGetCplRequest
+        Return New JALROVIOGetCplRequest With {.fileNo = args(1).Trim, .ccMasterID = ccMasterId, .ClientID = clientId, .emailAddress = creds.userName,
+            .username = credsCollab.Credential.CollabUserName, .password = credsCollab.Credential.CollabPassword,
+            .OfficeID = CStr(uxOffice.SelectedValue), .UWCode = CStr(uxUnderwriter.SelectedValue), .firmID = CStr(UxFirm.SelectedValue), .firmName = UxFirm.Text,
+            .propState = If(ckMissouriCPL.Checked, "MO", propertyState), .cplType = type, .namedValues = namedValues,
+            .ClosingDate = uxClosingDate.Value, .loanNumber = txtLoanNum.Text, .UseCPLAddress = ckUseCPLAddress.Checked,
+            .UseFileLender = uxLenderParty.SelectedValue Is Nothing, .savetoMyLender = clSavetoAgentNet.Checked,
+            .SelectedLender = TryCast(uxLenderParty.SelectedValue, services.rennomex.com.entity.agentnet.v2._0.AGENTNET_PARTY)}
+    End Function
+
+    ''' <summary>
+    ''' Sends the order and files what comes back: each document with the file's documents, and
+    ''' the order (with its second document) in the orders list, which is then loaded again.
+    ''' </summary>
+    Private Sub PlaceOrder(route As String, request As JALROVIOGetCplRequest, kind As String, typeName As String)
+        Dim response As JALROVIOGetCplResponse = Nothing
+        Using New WaitCursor
+            response = JsonConvert.DeserializeObject(Of JALROVIOGetCplResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, route, JsonConvert.SerializeObject(request)))
+        End Using
+        If response Is Nothing OrElse Not response.success Then
+            MsgBox(If(response?.ErrorMessage, "The order could not be placed."), MsgBoxStyle.Critical, Text)
+            Return
+        End If
+        Dim docIds = If(response.documents, New List(Of AgentNetDocument)).Select(Function(d) HelperFunctions.UploadDocumentToCloud(args, clientId, ccMasterId, creds, d.documentName, kind, d.base64, docsInCloud)).ToList
+        Using client As New TelteNexClient
+            client.InsertIntoTblCPLJackettwoDocuments(kind, ccMasterId, clientId, docIds.FirstOrDefault, partner, creds.userName, response.policyNumber, typeName, response.JacketID, docIds.Skip(1).FirstOrDefault)
+        End Using
+        If Not _cplJacketsOrdersThread.IsBusy Then
+            uxOrdersWaitingBar.Visible = True
+            uxOrdersWaitingBar.StartWaiting()
+            _cplJacketsOrdersThread.RunWorkerAsync()
+        End If
+        If Not _cplJacketDocumentsThread.IsBusy Then
+            uxDocsWaitingBar.Visible = True
+            uxDocsWaitingBar.StartWaiting()
+            _cplJacketDocumentsThread.RunWorkerAsync()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Orders the chosen letter: the letter type's own names carry what was picked for it (each
+    ''' checked covered party as CoveredPartyType, each checked signatory, the second party, the
+    ''' approved attorney, the closing attorney).
+    ''' </summary>
+    Private Sub btnGetCPL_Click(sender As Object, e As EventArgs) Handles btnGetCPL.Click
+        If uxLetterType.SelectedItem Is Nothing OrElse uxOffice.SelectedItem Is Nothing OrElse CStr(uxOffice.SelectedValue) = "-1" Then
+            MsgBox("Please select an Office and a Letter Type", MsgBoxStyle.Critical, Text)
+            Return
+        End If
+        Dim values As New List(Of services.rennomex.com.entity.agentnet.v2._0.AGENTNET_NAME_VALUE)
+        Dim add = Sub(name As String, value As String) values.Add(New services.rennomex.com.entity.agentnet.v2._0.AGENTNET_NAME_VALUE With {.name = name, .value = value})
+        For Each party In uxCoveredParties.Items.Where(Function(i) i.CheckState = Telerik.WinControls.Enumerations.ToggleState.On)
+            add("CoveredPartyType", party.Text)
+        Next
+        For Each signatory In uxSignatories.Items.Where(Function(i) i.CheckState = Telerik.WinControls.Enumerations.ToggleState.On)
+            add(signatory.Text, "True")
+        Next
+        If secondParty IsNot Nothing Then add("SecondParty", secondParty.PartyId)
+        If approvedAttorney IsNot Nothing Then
+            add("ApprovedAttorney", approvedAttorney.PartyId)
+        ElseIf defaultApprovedAtty <> 0 Then
+            add("ApprovedAttorney", defaultApprovedAtty.ToString)
+        End If
+        If uxClosingAttorney.SelectedItem IsNot Nothing Then add(m_ClosingAttorney, CStr(uxClosingAttorney.SelectedValue))
+        Dim request = OrderRequest(uxLetterType.SelectedItem.DataBoundItem, values)
+        request.multiplecplforCovParty = values.Where(Function(v) v.name = "CoveredPartyType").Count > 1
+        PlaceOrder("JALROVIO/CPLJacket/JALROVIOGetCPL", request, "CPL", uxLetterType.Text)
+    End Sub
+
+    ''' <summary>Orders the chosen jacket with the endorsements entered on its page and its signatory.</summary>
+    Private Sub btnGetJacket_Click(sender As Object, e As EventArgs) Handles btnGetJacket.Click
+        If uxJacketTypes.SelectedItem Is Nothing OrElse uxOffice.SelectedItem Is Nothing OrElse CStr(uxOffice.SelectedValue) = "-1" Then
+            MsgBox("Please select an Office and a Jacket Type", MsgBoxStyle.Critical, Text)
+            Return
+        End If
+        Dim values As New List(Of services.rennomex.com.entity.agentnet.v2._0.AGENTNET_NAME_VALUE)
+        GetEndorsementValues(values)
+        If uxJacketSignatory.Text <> String.Empty Then
+            values.Add(New services.rennomex.com.entity.agentnet.v2._0.AGENTNET_NAME_VALUE With {.name = "ScheduleASignatory", .value = uxJacketSignatory.Text})
+        End If
+        PlaceOrder("JALROVIO/CPLJacket/JALROVIOGetJacket", OrderRequest(uxJacketTypes.SelectedItem.DataBoundItem, values), "PolicyJacket", uxJacketTypes.Text)
+    End Sub
+
 End Class
 
 ''' <summary>

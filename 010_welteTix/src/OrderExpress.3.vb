@@ -129,5 +129,44 @@ Partial Public Class OrderExpress
         Return ret
     End Function
 
+    Private widestSearcher As Integer = 0
+
+    Private Sub uxSearcherDropDown_PopupOpening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles uxSearcherDropDown.PopupOpening
+        If widestSearcher = 0 Then widestSearcher = HelperFunctions.ResizeDropDownWindow(uxSearcherDropDown.DropDownListElement)
+    End Sub
+
+    ''' <summary>Each document's name shows beside its file type's icon, as in the CPL and jacket documents grid.</summary>
+    Private Sub uxDocumentGrid_CellFormatting(sender As Object, e As Telerik.WinControls.UI.CellFormattingEventArgs) Handles uxDocumentGrid.CellFormatting
+        Dim cell = CType(e.CellElement, Telerik.WinControls.UI.LightVisualElement)
+        If e.Column.Name = "DocumentName" Then
+            Dim extension As String = "." & Path.GetExtension(e.CellElement.Text).TrimStart("."c)
+            If Not ImageList1.Images.ContainsKey(extension) Then
+                ImageList1.Images.Add(extension, IconClass.GetSmallIconFromExtension(extension).ToBitmap())
+            End If
+            cell.Image = ImageList1.Images(extension)
+            cell.ImageAlignment = ContentAlignment.MiddleLeft
+            cell.TextImageRelation = TextImageRelation.ImageBeforeText
+        Else
+            e.CellElement.ResetValue(Telerik.WinControls.UI.LightVisualElement.ImageProperty, Telerik.WinControls.ValueResetFlags.Local)
+        End If
+    End Sub
+
+    ''' <summary>View shows the order's document: it is written to the temporary folder and opened in the document viewer.</summary>
+    Private Sub uxDocumentGrid_CommandCellClick(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles uxDocumentGrid.CommandCellClick
+        If e.Column.Name <> "View" Then Return
+        Try
+            Dim doc As document = DirectCast(e.Row.DataBoundItem, document)
+            Dim bytes As Byte() = Convert.FromBase64String(doc.docBytes)
+            Dim shown As New Documents With {.name = doc.DocumentName, .displayText = doc.DocumentName,
+                .fullName = Path.Combine(Path.GetTempPath(), HelperFunctions.ValidFileName(doc.DocumentName)), .fileSize = bytes.Length}
+            IO.File.WriteAllBytes(shown.fullName, bytes)
+            Using viewer As New DocumentViewer(uxFileNumber.Text.Trim, False, args(0), args(2), shown, String.Empty, bytes)
+                viewer.ShowDialog()
+            End Using
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
 
 End Class

@@ -9,7 +9,7 @@ Partial Friend Class frmUWMaintenance
         ' checked option acts. The Tag holds the option index 0 to 2.
         If eventSender.Checked Then
 
-            Dim Index As Short = CType(eventSender, RadioButton).Tag
+            Dim Index As Short = CType(eventSender, Telerik.WinControls.UI.RadRadioButton).Tag
             NotifyUserChanged()
 
             ' Both remittance fields are greyed first and only options 1 and 2 turn them back

@@ -1,77 +1,40 @@
-// Stands in for Telerik UI for WinForms: RadRadioButton is a real RadioButton (one per container is
-// on). ToggleStateChanging comes before a click or a set state takes effect and can cancel it.
+// Stands in for Telerik UI for WinForms: RadRadioButton is a RadToggleButton, as Telerik's is (a real
+// CheckBox underneath), that acts as a radio button: one per container is on, checking it turns the
+// others off and a click on it while on leaves it on. ToggleStateChanging comes before a click or a
+// set state takes effect and can cancel it.
 using System;
-using System.ComponentModel;
-using System.Drawing;
+using System.Linq;
 using System.Windows.Forms;
 using Telerik.WinControls.Enumerations;
 
 namespace Telerik.WinControls.UI
 {
-    public class RadRadioButton : RadioButton, ISupportInitialize
+    public class RadRadioButton : RadToggleButton
     {
-        private readonly RadElementTree tree;
+        public RadRadioButton() : base(new RadRadioButtonElement()) { }
 
-        public RadRadioButton()
+        public new RadRadioButtonElement ButtonElement => (RadRadioButtonElement)base.ButtonElement;
+
+        public new event EventHandler CheckStateChanged;
+
+        public new CheckState CheckState
         {
-            tree = new RadElementTree(this, new RadRadioButtonElement());
-        }
-
-        public RootRadElement RootElement => tree.RootElement;
-        public RadElementTree ElementTree => tree;
-        public RadElement GetChildAt(int index) => tree.RootElement.GetChildAt(index);
-        public string ThemeName { get; set; }
-        public RadRadioButtonElement ButtonElement => (RadRadioButtonElement)tree.MainElement;
-        public bool ReadOnly { get; set; }
-        public ContentAlignment TextAlignment { get => TextAlign; set => TextAlign = value; }
-
-        public event StateChangingEventHandler ToggleStateChanging;
-        public event StateChangedEventHandler ToggleStateChanged;
-        public event EventHandler CheckStateChanged;
-
-        public ToggleState ToggleState
-        {
-            get => Checked ? ToggleState.On : ToggleState.Off;
-            set
-            {
-                if (value == ToggleState || !Allow(value)) return;
-                Checked = value == ToggleState.On;
-            }
-        }
-
-        public bool IsChecked
-        {
-            get => Checked;
-            set => ToggleState = value ? ToggleState.On : ToggleState.Off;
-        }
-
-        public CheckState CheckState
-        {
-            get => Checked ? CheckState.Checked : CheckState.Unchecked;
+            get => base.CheckState;
             set => ToggleState = value == CheckState.Checked ? ToggleState.On : ToggleState.Off;
-        }
-
-        private bool Allow(ToggleState next)
-        {
-            var e = new StateChangingEventArgs(ToggleState, next, false);
-            ToggleStateChanging?.Invoke(this, e);
-            return !e.Cancel;
         }
 
         protected override void OnClick(EventArgs e)
         {
-            if (ReadOnly || (!Checked && !Allow(ToggleState.On))) return;
-            base.OnClick(e);
+            if (!Checked) base.OnClick(e);
         }
 
         protected override void OnCheckedChanged(EventArgs e)
         {
+            if (Checked && Parent != null)
+                foreach (var other in Parent.Controls.OfType<RadRadioButton>().Where(r => r != this && r.Checked).ToList())
+                    other.Checked = false;
             base.OnCheckedChanged(e);
             CheckStateChanged?.Invoke(this, e);
-            ToggleStateChanged?.Invoke(this, new StateChangedEventArgs(ToggleState));
         }
-
-        public void BeginInit() { }
-        public void EndInit() { }
     }
 }

@@ -152,6 +152,7 @@ Public Class DifferencesFormsTests
             AddFile(host, "IT-1")
             Dim job = host.Job(Of DifferencesJob)()
             Dim result = job.Investors(host.DataPath, InvestorsReply, "uxAcceptChanges")
+            Assert.Equal("", result(4))
             Assert.Equal("CommitmentNumber=>C-500;CommitmentEffectiveDate=>05/01/2024;TitleVesting=Old Vesting>Ann Seller;OwnershipInterest=>Fee Simple", result(0))
             Assert.Equal({"0000", "1111", "True", ""}, result.Skip(1).Take(4))
             ' The unticked estate type stays; the owner's policy and the requirements (CAR) and insured (CR) texts are written.
@@ -170,6 +171,7 @@ Public Class DifferencesFormsTests
         Using host As New PartnerFormHost(5252)
             AddFile(host, "CD-1")
             Dim result = host.Job(Of DifferencesJob)().Closers(host.DataPath, ClosersReply, "uxAcceptChanges")
+            Assert.Equal("", result(4))
             Assert.Equal("TITLEVEST=Old Vesting>Ann Seller;LOANAMOUNT=100,000.00>150,000.00;PROPSTREET1=1 Main St>2 Oak Ave;COMMITNO=>C-9;EFFDATE=>05/01/2024;" &
                          "POLICYNO=>OP-9;BUYER1=>Bob Buyer;BUYER1CITY=>Austin", result(0))
             Assert.Equal({"00000000", "11111111", "True", ""}, result.Skip(1).Take(4))
@@ -183,6 +185,7 @@ Public Class DifferencesFormsTests
         Using host As New PartnerFormHost(5253)
             AddFile(host, "OE-1")
             Dim result = host.Job(Of DifferencesJob)().OrderExpress(host.DataPath, "uxAcceptChanges")
+            Assert.Equal("", result(4))
             Assert.Equal("BBSFIRST1=>Bob;BBSNAME1=>Bob Buyer;LENDNAME=>First Bank;PROPSTREET=1 Main St>2 Oak Ave;SALESPRICE=.00>300,000.00", result(0))
             Assert.Equal({"00000", "11111", "True", ""}, result.Skip(1).Take(4))
             ' The unticked sales price stays.
