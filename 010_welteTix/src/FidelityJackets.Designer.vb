@@ -202,6 +202,14 @@ Partial Class FidelityJackets
         For Each pick In New Telerik.WinControls.UI.RadDropDownList() {Me.uxLoanEndorsements, Me.uxLoanTaxesandfees, Me.uxOwnerEndorsements, Me.uxOwnerTaxesAndFees}
             Place(pick, "", 8, 22, 370, 24)
         Next
+        For Each endorsements In New Telerik.WinControls.UI.RadDropDownList() {Me.uxLoanEndorsements, Me.uxOwnerEndorsements}
+            endorsements.DisplayMember = "agentDescription"
+            endorsements.ValueMember = "endorsementCode"
+        Next
+        For Each fees In New Telerik.WinControls.UI.RadDropDownList() {Me.uxLoanTaxesandfees, Me.uxOwnerTaxesAndFees}
+            fees.DisplayMember = "FeeName"
+            fees.ValueMember = "FeeID"
+        Next
         For Each add In New Telerik.WinControls.UI.RadButton() {Me.uxLoanAddEndo, Me.uxLoanAddTaxesandfees, Me.uxOwnerAddEndo, Me.uxOwnerAddTaxesandFees}
             Place(add, "Add", 386, 21, 80, 26)
         Next

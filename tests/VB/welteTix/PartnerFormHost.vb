@@ -1,8 +1,9 @@
 ''' <summary>
 ''' What 010's partner forms run on in a test: a copy of the sample company under a path wholly in
 ''' capitals (the forms upper-case the company path), the back end's stand-in (bin/BackEnd.exe) on the
-''' given port over a temporary store, and an application domain whose config points BrariZaAPI and
-''' the TelteNex endpoint there, as a program's App.config does. Jobs run in that domain.
+''' given port over a temporary store, and an application domain whose config points BrariZaAPI (or
+''' api, a partner's answers) and the TelteNex endpoint there, as a program's App.config does. Jobs
+''' run in that domain.
 ''' </summary>
 Public NotInheritable Class PartnerFormHost
     Implements IDisposable
@@ -17,7 +18,7 @@ Public NotInheritable Class PartnerFormHost
     Private ReadOnly server As Process
     Private ReadOnly domain As AppDomain
 
-    Public Sub New(port As Integer)
+    Public Sub New(port As Integer, Optional api As String = Nothing)
         Dim bin = Path.GetDirectoryName(GetType(PartnerFormHost).Assembly.Location)
         Dim sample = Path.Combine(bin, "..", "data", "Company")
         For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
@@ -38,7 +39,7 @@ Public NotInheritable Class PartnerFormHost
         server.BeginOutputReadLine()
         Assert.True(listening.WaitOne(30000))
         Dim config = Path.Combine(Store, "job.config")
-        File.WriteAllText(config, $"<configuration><appSettings><add key=""BrariZaAPI"" value=""{address}api/"" /></appSettings>" &
+        File.WriteAllText(config, $"<configuration><appSettings><add key=""BrariZaAPI"" value=""{If(api, address & "api/")}"" /></appSettings>" &
             "<system.serviceModel><bindings><basicHttpBinding><binding name=""big"" maxReceivedMessageSize=""2147483647"" /></basicHttpBinding></bindings>" &
             $"<client><endpoint address=""{address}TelteNex.svc"" binding=""basicHttpBinding"" bindingConfiguration=""big"" contract=""ccLink.ITelteNex"" name=""BasicHttpBinding_ITelteNex"" /></client>" &
             "</system.serviceModel></configuration>")

@@ -1,0 +1,222 @@
+Imports System.Reflection
+Imports Telerik.WinControls.UI
+Imports welteTix
+Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
+
+''' <summary>
+''' 010's jacket and order forms through the form itself, as the CPL/jacket forms and Order Express
+''' open them, on the back end's stand-in; what a partner answers that the stand-in can't is given
+''' by PartnerAnswers.
+''' </summary>
+<Collection("Forms")>
+Public Class CplJacketFormsTests
+
+    ''' <summary>Runs in the host's domain, on its company copy.</summary>
+    Public Class FormsJob
+        Inherits MarshalByRefObject
+
+        Private Shared Function Member(Of T)(form As System.Windows.Forms.Form, name As String) As T
+            Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+            Dim prop = form.GetType().GetProperty(name, flags)
+            Return CType(If(prop IsNot Nothing, prop.GetValue(form), form.GetType().GetField(name, flags).GetValue(form)), T)
+        End Function
+
+        ''' <summary>Lets queued work (a worker's completion) run until the test holds, for up to 20 seconds.</summary>
+        Private Shared Sub Until(done As Func(Of Boolean))
+            Dim limit = Date.Now.AddSeconds(20)
+            While Not done() AndAlso Date.Now < limit
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+        End Sub
+
+        ''' <summary>A click on a grid cell (the command cells' buttons among them) of the row whose key column shows key.</summary>
+        Private Shared Sub ClickCell(grid As RadGridView, keyColumn As String, key As String, column As String)
+            Dim view = grid.Controls.OfType(Of DataGridView)().First()
+            Dim columns = view.Columns.Cast(Of DataGridViewColumn)()
+            Dim keyIndex = columns.First(Function(c) c.Name = keyColumn).Index
+            Dim row = view.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(keyIndex).FormattedValue) = key).Index
+            GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(view, {New DataGridViewCellEventArgs(columns.First(Function(c) c.Name = column).Index, row)})
+        End Sub
+
+        Private Shared Sub Pick(list As RadDropDownList, text As String)
+            list.SelectedIndex = list.Items.IndexOf(list.Items.First(Function(i) i.Text = text))
+        End Sub
+
+        Private Shared Function Engine(data As String) As DbRoutines
+            Dim db As New DbRoutines
+            db.InitializeCodebase(data)
+            Return db
+        End Function
+
+        Public Function OrderExpressDocuments(data As String) As String()
+            Dim doc As New document With {.DocumentName = "Deed.txt", .docBytes = Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("deed text"))}
+            Using form As New OrderExpress With {.args = {"1001", "", data}, .dbEngine = Engine(data), .email = "ann@example.com",
+                .creds = New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}, .myResponse = New TitlePlantCreate With {.documents = New List(Of document) From {doc}}}
+                Dim seen = PartnerFormHost.Answering(form, AddressOf form.Show)
+                Dim grid = Member(Of RadGridView)(form, "uxDocumentGrid")
+                Dim name = grid.Controls.OfType(Of DataGridView)().First().Rows(0).Cells(0).FormattedValue
+                Dim icons = Member(Of ImageList)(form, "ImageList1").Images.Keys.Cast(Of String)().ToArray()
+                seen.AddRange(PartnerFormHost.Answering(form, Sub() ClickCell(grid, "DocumentName", "Deed.txt", "View")))
+                Dim viewed = IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetTempPath(), "Deed.txt"))
+                Dim searcher = Member(Of RadDropDownList)(form, "uxSearcherDropDown")
+                searcher.Items.Add("A searcher whose name is longer than the box")
+                searcher.DropDownListElement.ShowPopup()
+                Return {CStr(name), String.Join(",", icons), String.Join("|", seen), viewed, (searcher.DropDownListElement.DropDownWidth > searcher.Width).ToString()}
+            End Using
+        End Function
+
+        ''' <summary>
+        ''' A lender jacket as FidelityCPLJackets opens it: pick the form, add two endorsements and a
+        ''' fee, remove the second endorsement, submit.
+        ''' </summary>
+        Public Function FidelityJacket(data As String) As String()
+            Dim db = Engine(data)
+            Dim master = New CcMasterDAL(data, db).GetRecord("FJ-1")
+            master.BNAMESJOIN = "Ann Buyer"
+            Dim seen As List(Of String)
+            Dim closed As Boolean
+            Dim grids As String
+            Using form As New FidelityJackets With {.args = {"1001", "FJ-1", data}, .dbEngine = db, .docsInCloud = False, .effectiveDate = "05/01/2024", .jacketType = "L",
+                .creds = New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}, .partner = "Fidelity", .clientId = 1, .ccMasterId = 1,
+                .userInfo = New FidelityUserInfo With {.user_token = "tok"}, .userToken = "tok", .propertyTYpe = "1", .NameForDocument = "Sample Title",
+                .agent = New JacketAgent With {.agentNumber = "A-1"}, .ccM = master, .tiOwner = New ccLink.TIOWNER,
+                .tiLender = New ccLink.TILENDER With {.COVERAGE = 200000D, .PREMIUM = 800D, .EFFDATE = #5/1/2024#},
+                .formFields = New JacketAgentFormDropdowns With {.forms = New List(Of Form) From {New Form With {.formCode = "LP1", .formName = "Loan Policy", .policyTypeCode = "LOAN"}}},
+                .formText = "Fidelity CPL/Jackets - Lender Policy"}
+                seen = PartnerFormHost.Answering(form, AddressOf form.Show)
+                Pick(Member(Of RadDropDownList)(form, "uxFormSelection"), "Loan Policy")
+                For Each endorsement In {"ALTA 8.1", "ALTA 9"}
+                    Pick(Member(Of RadDropDownList)(form, "uxEndorsements"), endorsement)
+                    Member(Of RadButton)(form, "btnAddEndorsements").PerformClick()
+                Next
+                Pick(Member(Of RadDropDownList)(form, "uxOtherFees"), "Recording")
+                Member(Of RadButton)(form, "btnAddOtherFees").PerformClick()
+                Dim endorsements = Member(Of RadGridView)(form, "rgEndorsements")
+                ClickCell(endorsements, "endorsementCode", "E9", "Remove")
+                grids = $"{endorsements.Rows.Count} {Member(Of RadGridView)(form, "uxCPLOtherFees").Rows.Count} {Member(Of RadTextBox)(form, "txtCheckNumber").Text}"
+                AddHandler form.FormClosed, Sub() closed = True
+                seen.AddRange(PartnerFormHost.Answering(form, AddressOf Member(Of RadButton)(form, "btnSubmit").PerformClick))
+            End Using
+            db.FinishCodebase()
+            Return {grids, String.Join("|", seen), closed.ToString(), Archived(data, "FJ-1", "LP-555.pdf")}
+        End Function
+
+        ''' <summary>
+        ''' Simultaneous Old Republic jackets as FidelityCPLJackets opens them: the lists load on the
+        ''' worker, a loan and an owner endorsement and a loan fee are added, Get Jacket.
+        ''' </summary>
+        Public Function OldRepublicJacket(data As String) As String()
+            Dim db = Engine(data)
+            Dim seen As List(Of String)
+            Dim closed As Boolean
+            Dim lists As String
+            Using form As New FidelityJackets With {.args = {"1001", "FJ-1", data}, .dbEngine = db, .partner = "OldRepublicCPLJacket", .ORPolicyType = "simultaneous",
+                .creds = New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}, .emailAddress = "ann@example.com", .clientId = 1, .ccMasterId = 1,
+                .ORlenderEffectiveDate = #5/1/2024#, .OROwnerEffectiveDate = #5/1/2024#, .formText = "Old Republic",
+                .ORLoanPolicy = New OldRepublic.wsPolicyType With {.PolicyPK = 7, .Description = "Loan Policy"}, .OROwnerPolicy = New OldRepublic.wsPolicyType With {.PolicyPK = 8, .Description = "Owner Policy"}}
+                seen = PartnerFormHost.Answering(form, AddressOf form.Show)
+                Until(Function() Member(Of RadDropDownList)(form, "uxOwnerEndorsements").Items.Count > 0 AndAlso Member(Of RadDropDownList)(form, "uxLoanEndorsements").Items.Count > 0)
+                For Each side In {"Loan", "Owner"}
+                    Pick(Member(Of RadDropDownList)(form, $"ux{side}Endorsements"), "ALTA 8.1")
+                    Member(Of RadButton)(form, $"ux{side}AddEndo").PerformClick()
+                Next
+                Pick(Member(Of RadDropDownList)(form, "uxLoanTaxesandfees"), "Recording Tax")
+                Member(Of RadButton)(form, "uxLoanAddTaxesandfees").PerformClick()
+                lists = $"{Member(Of RadGridView)(form, "rgORLoanEndorsements").Rows.Count} {Member(Of RadGridView)(form, "rgOROwnerEndorsements").Rows.Count} {Member(Of RadGridView)(form, "rgORLoanTaxesAndFees").Rows.Count}"
+                AddHandler form.FormClosed, Sub() closed = True
+                seen.AddRange(PartnerFormHost.Answering(form, AddressOf Member(Of RadButton)(form, "rgORGetJacket").PerformClick))
+            End Using
+            db.FinishCodebase()
+            Return {lists, String.Join("|", seen), closed.ToString(), Archived(data, "FJ-1", "ORJ-1.pdf")}
+        End Function
+
+        Private Shared Function Archived(data As String, fileNo As String, name As String) As String
+            Dim path = data & "ARCHIVE DOCUMENTS\" & fileNo & "\" & name
+            Return If(IO.File.Exists(path), IO.File.ReadAllText(path), "(none)")
+        End Function
+    End Class
+
+    ''' <summary>A closing file in the company's tables with one property, and the same in the back end's store.</summary>
+    Private Shared Sub AddFile(host As PartnerFormHost, fileNo As String)
+        Dim engine As New DbRoutines
+        engine.InitializeCodebase(host.DataPath)
+        Dim files As New CcMasterDAL(host.DataPath, engine)
+        Assert.True(files.AddRecord(files.Initialize_Field_Values(), fileNo))
+        Dim props As New PropertyDAL(host.DataPath, engine)
+        Dim prop = props.Initialize_Field_Values()
+        prop.PROPSTREET = "1 Main St"
+        prop.PROPSTATE = "Florida"
+        Assert.True(props.AddRecord(prop, fileNo))
+        engine.FinishCodebase()
+        host.Put("files", "1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": """ & fileNo & """}}")
+    End Sub
+
+    Private Shared Function Stored(host As PartnerFormHost, kind As String) As String()
+        Dim folder = Path.Combine(host.Store, kind)
+        Return If(Directory.Exists(folder), Directory.GetFiles(folder).Select(Function(f) File.ReadAllText(f)).ToArray(), {})
+    End Function
+
+    <Fact>
+    Public Sub OrderExpressShowsEachDocumentWithItsIconAndViewOpensIt()
+        Using host As New PartnerFormHost(5256)
+            Dim result = host.Job(Of FormsJob)().OrderExpressDocuments(host.DataPath)
+            Assert.Equal({"Deed.txt", ".txt", "Deed.txt", "deed text", "True"}, result)
+        End Using
+    End Sub
+
+    Private Shared ReadOnly JacketPdf As String = Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("%PDF jacket"))
+
+    <Fact>
+    Public Sub FidelityJacketIsOrderedWithTheChosenFormEndorsementsAndFeesAndFiled()
+        Using api As New PartnerAnswers(5258, New Dictionary(Of String, String) From {
+                {"Fidelity/CPLJacket/getJacketOptions", "{""success"": true, " &
+                    """endorsements"": [{""endorsementCode"": ""E8"", ""description"": ""ALTA 8.1"", ""flatFee"": 50, ""flatFeeApplicable"": true}, " &
+                                      "{""endorsementCode"": ""E9"", ""description"": ""ALTA 9"", ""value"": 75}], " &
+                    """otherFees"": [{""otherFeeCode"": ""F1"", ""description"": ""Recording"", ""flatFee"": 25, ""value"": ""25""}], " &
+                    """formFields"": [{""key"": ""Borrowers"", ""name"": ""Borrowers"", ""required"": true, ""dataType"": ""Text""}], " &
+                    """checks"": [{""CheckNo"": ""1001"", ""CheckAmount"": ""500""}]}"},
+                {"Fidelity/CPLJacket/CreateJacket", "{""success"": true, ""jacketId"": ""J-77"", ""policies"": [{""policyNumber"": ""LP-555"", ""policyType"": ""Loan""}], ""content"": """ & JacketPdf & """}"}}),
+              host As New PartnerFormHost(5257, api.Address)
+            AddFile(host, "FJ-1")
+            Dim result = host.Job(Of FormsJob)().FidelityJacket(host.DataPath)
+            ' The removed endorsement stays off; the one check fills the check number.
+            Assert.Equal({"1 1 1001", "", "True", "%PDF jacket"}, result)
+            Dim sent = api.Received("Fidelity/CPLJacket/CreateJacket")
+            For Each part In {"""agentNumber"":""A-1""", """code"":""LP1""", """value"":""Ann Buyer""", """code"":""E8"",""fields"":[],""grossPremium"":50.0",
+                              """code"":""F1""", """checkNumber"":""1001""", """policyAmount"":200000.0", """fileno"":""FJ-1"""}
+                Assert.Contains(part, sent)
+            Next
+            Assert.DoesNotContain("""E9""", sent)
+            Dim order = Assert.Single(Stored(host, "cpljackets"))
+            For Each part In {"""CPLorJacket"": ""PolicyJacket""", """PolicyNumber"": ""LP-555""", """PolicyId"": ""J-77""", """CheckNumber"": ""1001""", """UnderWriter"": ""Fidelity"""}
+                Assert.Contains(part, order)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OldRepublicJacketsAreOrderedWithBothSidesEndorsementsAndFeesAndFiled()
+        Using api As New PartnerAnswers(5258, New Dictionary(Of String, String) From {
+                {"Client/CPLJacket/OldRepublic/OldRepublicGetEndorsementsandTaxes", "{""success"": true, " &
+                    """endorsements"": [{""endorsementCode"": ""OR1"", ""agentDescription"": ""ALTA 8.1"", ""netPremiumAmount"": 10, ""premiumAmount"": 25}], " &
+                    """feesandtaxes"": [{""FeeID"": ""T1"", ""FeeName"": ""Recording Tax"", ""FeeAmount"": 5}]}"},
+                {"Client/CPLJacket/OldRepublic/OldRepublicGetJacket", "{""success"": true, ""jackets"": [{""policynumber"": ""ORJ-1"", ""documentname"": ""ORJ-1.pdf"", " &
+                    """docBase64"": """ & JacketPdf & """, ""policyPK"": 42, ""productSuffix"": ""S"", ""productPrefix"": ""P""}]}"}}),
+              host As New PartnerFormHost(5257, api.Address)
+            AddFile(host, "FJ-1")
+            Dim result = host.Job(Of FormsJob)().OldRepublicJacket(host.DataPath)
+            Assert.Equal({"1 1 1", "", "True", "%PDF jacket"}, result)
+            Dim sent = api.Received("Client/CPLJacket/OldRepublic/OldRepublicGetJacket")
+            For Each part In {"""policyType"":""simultaneous""", """loanEndos"":[{""EndorsementCode"":""OR1""", """ownerEndos"":[{""EndorsementCode"":""OR1""",
+                              """loanfeesandTaxes"":[{""FeeID"":""T1""", """PolicyPK"":7", """fileNo"":""FJ-1"""}
+                Assert.Contains(part, sent)
+            Next
+            Dim order = Assert.Single(Stored(host, "cpljackets"))
+            For Each part In {"""CPLorJacket"": ""PolicyJacket""", """PolicyNumber"": ""ORJ-1""", """PolicyId"": ""42""", """UnderWriter"": ""OldRepublicCPLJacket"""}
+                Assert.Contains(part, order)
+            Next
+        End Using
+    End Sub
+
+End Class
