@@ -416,13 +416,14 @@ Partial Public Class JALROVIOCplJackets
         uxOffice.Enabled = Not response.lockinOfficeandUnderwriterCode
         uxUnderwriter.Enabled = Not response.lockinOfficeandUnderwriterCode
         bLoading = False
-        ' The underwriter goes first, so that the office's change finds one chosen and loads the types.
         If response.UnderwriterCode <> String.Empty Then
             uxUnderwriter.SelectedValue = response.UnderwriterCode
         ElseIf response.underWriters IsNot Nothing AndAlso response.underWriters.Count > 0 Then
             uxUnderwriter.SelectedValue = response.underWriters.Keys.First
         End If
         uxOffice.SelectedValue = selectedOffice
+        ' A list bound with one item has it chosen already, so no change of selection loads the types.
+        uxOffice_SelectedIndexChanged(uxOffice, Nothing)
     End Sub
 
     ''' <summary>
@@ -509,7 +510,10 @@ Partial Public Class JALROVIOCplJackets
         If uxJacketSignatory.Text <> String.Empty Then
             values.Add(New services.rennomex.com.entity.agentnet.v2._0.AGENTNET_NAME_VALUE With {.name = "ScheduleASignatory", .value = uxJacketSignatory.Text})
         End If
-        PlaceOrder("JALROVIO/CPLJacket/JALROVIOGetJacket", OrderRequest(uxJacketTypes.SelectedItem.DataBoundItem, values), "PolicyJacket", uxJacketTypes.Text)
+        Dim jacket As jacketType = uxJacketTypes.SelectedItem.DataBoundItem
+        Dim type As New services.rennomex.com.entity.agentnet.v2._0.AGENTNET_TYPE_DATA With {.TypeId = jacket.TypeId, .TypeCode = jacket.TypeCode,
+                                                                                            .Description = jacket.Description, .AGENTNET_NAME_VALUES = jacket.nameValues}
+        PlaceOrder("JALROVIO/CPLJacket/JALROVIOGetJacket", OrderRequest(type, values), "PolicyJacket", uxJacketTypes.Text)
     End Sub
 
 End Class

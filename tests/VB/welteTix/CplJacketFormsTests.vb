@@ -131,6 +131,49 @@ Public Class CplJacketFormsTests
             Return {lists, String.Join("|", seen), closed.ToString(), Archived(data, "FJ-1", "ORJ-1.pdf")}
         End Function
 
+        ''' <summary>GarbeTix as StartCplJackets opens it, with the partner's sign-in stored: the orders list loads.</summary>
+        Public Function GarbeTixOrders(data As String) As String()
+            Dim creds As New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}
+            APIFunctions.SaveStoredCredentials(1, creds, New Models.Credentials.StoredCredentialResponse With {
+                .Credential = New ccLink.tblCollaborationUserCredential With {.CollabUserName = "annG", .CollabPassword = "pw"}}, "GarbeTix")
+            Dim db = Engine(data)
+            Using form As New GarbeTix With {.Args = {"1001", "GT-1", data}, .Partner = "GarbeTix", .Creds = creds, .CcMasterId = 1, .ClientId = 1, .DbEngine = db}
+                Dim seen = PartnerFormHost.Answering(form, AddressOf form.Show)
+                Dim orders = Member(Of RadGridView)(form, "uxOrdersGridView")
+                Until(Function() orders.Rows.Count > 0)
+                Return {String.Join(",", orders.Rows.Select(Function(r) $"{r.Cells("CPLorJacket").Value} {r.Cells("PolicyNumber").Value}").OrderBy(Function(o) o)), String.Join("|", seen)}
+            End Using
+        End Function
+
+        ''' <summary>
+        ''' JALROVIO as StartCplJackets opens it: the firm, office and underwriter load and give the
+        ''' letter types; Get CPL; then Jackets (the letter's radio button goes off) gives the jacket
+        ''' types; Get Jacket. Each order is filed with the file's documents and orders.
+        ''' </summary>
+        Public Function JalrovioOrders(data As String) As String()
+            Dim db = Engine(data)
+            Using form As New JALROVIOCplJackets With {.args = {"1001", "JR-1", data}, .partner = "JALROVIO", .ccMasterId = 1, .clientId = 1, .dbEngine = db,
+                .creds = New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"},
+                .credsCollab = New Models.Credentials.StoredCredentialResponse With {.Credential = New ccLink.tblCollaborationUserCredential With {.CollabUserName = "annJ", .CollabPassword = "pw"}}}
+                Dim seen = PartnerFormHost.Answering(form, AddressOf form.Show)
+                Dim letters = Member(Of RadDropDownList)(form, "uxLetterType")
+                Until(Function() letters.Items.Count > 0)
+                Dim picked = $"{Member(Of RadDropDownList)(form, "UxFirm").Text}/{Member(Of RadDropDownList)(form, "uxOffice").Text}/{Member(Of RadDropDownList)(form, "uxUnderwriter").Text}/{letters.Text}"
+                Dim busy = Function() {"_cplJacketsOrdersThread", "_cplJacketDocumentsThread", "_cplInitializeThread"}.Any(Function(w) Member(Of ComponentModel.BackgroundWorker)(form, w).IsBusy)
+                Until(Function() Not busy())
+                seen.AddRange(PartnerFormHost.Answering(form, AddressOf Member(Of RadButton)(form, "btnGetCPL").PerformClick))
+                Until(Function() Not busy())
+                Dim jackets = Member(Of RadRadioButton)(form, "uxJacketsRadioButton")
+                GetType(RadRadioButton).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(jackets, {EventArgs.Empty})
+                Dim cplOn = Member(Of RadRadioButton)(form, "uxCplRadioButton").IsChecked
+                Dim types = Member(Of RadDropDownList)(form, "uxJacketTypes")
+                Until(Function() types.Items.Count > 0 AndAlso Not busy())
+                seen.AddRange(PartnerFormHost.Answering(form, AddressOf Member(Of RadButton)(form, "btnGetJacket").PerformClick))
+                Until(Function() Not busy())
+                Return {picked, $"{jackets.IsChecked} {cplOn} {types.Text}", String.Join("|", seen), Archived(data, "JR-1", "CPL_9.pdf"), Archived(data, "JR-1", "Jacket_LP-1.pdf")}
+            End Using
+        End Function
+
         Private Shared Function Archived(data As String, fileNo As String, name As String) As String
             Dim path = data & "ARCHIVE DOCUMENTS\" & fileNo & "\" & name
             Return If(IO.File.Exists(path), IO.File.ReadAllText(path), "(none)")
@@ -216,6 +259,44 @@ Public Class CplJacketFormsTests
             For Each part In {"""CPLorJacket"": ""PolicyJacket""", """PolicyNumber"": ""ORJ-1""", """PolicyId"": ""42""", """UnderWriter"": ""OldRepublicCPLJacket"""}
                 Assert.Contains(part, order)
             Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GarbeTixListsTheFilesOrders()
+        Using host As New PartnerFormHost(5259)
+            AddFile(host, "GT-1")
+            host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""GarbeTix"", ""PolicyNumber"": ""G-1"", ""CreatedDateTIme"": ""2024-05-01T10:00:00""}")
+            host.Put("cpljackets", "2", "{""Id"": 2, ""CPLorJacket"": ""PolicyJacket"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""GarbeTix"", ""PolicyNumber"": ""G-2"", ""CreatedDateTIme"": ""2024-05-02T10:00:00""}")
+            host.Put("cpljackets", "3", "{""Id"": 3, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""Fidelity"", ""PolicyNumber"": ""F-1"", ""CreatedDateTIme"": ""2024-05-03T10:00:00""}")
+            ' Another underwriter's order is not the partner's.
+            Assert.Equal({"CPL G-1,PolicyJacket G-2", ""}, host.Job(Of FormsJob)().GarbeTixOrders(host.DataPath))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JalrovioOrdersALetterAndAJacketForTheFirmsOfficeAndLists()
+        Using api As New PartnerAnswers(5258, New Dictionary(Of String, String) From {
+                {"JALROVIO/Title/GetFirms", "{""success"": true, ""firmloaded"": true, ""firms"": {""F1"": ""First Firm""}, ""firmID"": ""F1"", ""offices"": {""101"": ""Main Office""}, " &
+                    """officeID"": ""101"", ""underWriters"": {""U1"": ""Underwriter One""}, ""UnderwriterCode"": ""U1"", ""enableUWR"": true}"},
+                {"JALROVIO/CPLJacket/JALROVIOGetCPLTypes", "{""success"": true, ""CPlTypes"": [{""TypeId"": ""T1"", ""Description"": ""Closing Protection Letter"", " &
+                    """AGENTNET_NAME_VALUES"": {""AGENTNET_NAME_VALUE"": [{""Name"": ""CoveredPartyType"", ""Value"": ""LENDER""}, {""Name"": ""CoveredPartyType"", ""Value"": ""BORROWER""}]}}]}"},
+                {"JALROVIO/CPLJacket/JALROVIOGetCPL", "{""success"": true, ""policyNumber"": ""CPL-9"", ""documents"": [{""documentName"": ""CPL_9.pdf"", ""base64"": """ & JacketPdf & """}]}"},
+                {"JALROVIO/CPLJacket/JALROVIOGetJacketTypes", "{""success"": true, ""types"": [{""TypeId"": ""J1"", ""TypeCode"": ""LP"", ""Description"": ""Loan Policy""}]}"},
+                {"JALROVIO/CPLJacket/JALROVIOGetJacket", "{""success"": true, ""policyNumber"": ""LP-1"", ""JacketID"": ""JK-1"", ""documents"": [{""documentName"": ""Jacket_LP-1.pdf"", ""base64"": """ & JacketPdf & """}]}"}}),
+              host As New PartnerFormHost(5257, api.Address)
+            AddFile(host, "JR-1")
+            Dim result = host.Job(Of FormsJob)().JalrovioOrders(host.DataPath)
+            Assert.Equal({"First Firm/Main Office/Underwriter One/Closing Protection Letter", "True False Loan Policy", "", "%PDF jacket", "%PDF jacket"}, result)
+            Dim letter = api.Received("JALROVIO/CPLJacket/JALROVIOGetCPL")
+            For Each part In {"""OfficeID"":""101""", """UWCode"":""U1""", """firmID"":""F1""", """TypeId"":""T1""", """namedValues"":[{""Name"":""CoveredPartyType"",""Value"":""LENDER""}]", """fileNo"":""JR-1"""}
+                Assert.Contains(part, letter)
+            Next
+            Assert.Contains("""TypeId"":""J1""", api.Received("JALROVIO/CPLJacket/JALROVIOGetJacket"))
+            Dim orders = Stored(host, "cpljackets")
+            Assert.Equal(2, orders.Length)
+            Assert.Contains(orders, Function(o) o.Contains("""CPLorJacket"": ""CPL""") AndAlso o.Contains("""PolicyNumber"": ""CPL-9"""))
+            Assert.Contains(orders, Function(o) o.Contains("""CPLorJacket"": ""PolicyJacket""") AndAlso o.Contains("""PolicyId"": ""JK-1"""))
         End Using
     End Sub
 
