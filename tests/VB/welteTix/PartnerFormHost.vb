@@ -35,7 +35,7 @@ Public NotInheritable Class PartnerFormHost
         server = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(bin, "BackEnd.exe")}"" ""{Store}"" {address}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         ' Its first line says it listens; the rest (a line a request) is read away so that it never blocks.
         Dim listening As New Threading.ManualResetEvent(False)
-        AddHandler server.OutputDataReceived, Sub() listening.Set()
+        AddHandler server.OutputDataReceived, Sub(s, e) If e.Data IsNot Nothing Then listening.Set()
         server.BeginOutputReadLine()
         Assert.True(listening.WaitOne(30000))
         Dim config = Path.Combine(Store, "job.config")
