@@ -1,6 +1,7 @@
 // Plain stand-in for the product's back end, which can't be had: one HttpListener on the address in
 // BackEnd.exe.config (http://127.0.0.1:5080/) serving
 //   /TelteNex.svc  the TelteNex WCF service (SOAP 1.1, basicHttpBinding, contract ccLink.ITelteNex): Soap, TelteNex
+//   /WCFAtoms.svc  the WCFAtoms service (SOAP 1.1, contract WCFAtoms.IWCFAtoms): Soap, WCFAtoms.cs
 //   /api/          the BrariZaAPI web API (JSON; no answer is an empty body): BrariZa
 //   /weblink/      the WebLink pages: a plain page saying there are none here
 // over a store folder given on the command line (Store). Usage: mono bin/BackEnd.exe <store folder> [address]
@@ -19,6 +20,9 @@ namespace BackEnd
 {
     public static class Program
     {
+        /// <summary>The address listened on (ends with '/').</summary>
+        public static string Address;
+
         public static int Main(string[] args)
         {
             if (args.Length < 1 || args.Length > 2)
@@ -27,7 +31,7 @@ namespace BackEnd
                 return 1;
             }
             TelteNex.Store = new Store(args[0]);
-            var address = args.Length > 1 ? args[1] : ConfigurationManager.AppSettings["Address"] ?? "http://127.0.0.1:5080/";
+            var address = Address = args.Length > 1 ? args[1] : ConfigurationManager.AppSettings["Address"] ?? "http://127.0.0.1:5080/";
             var listener = new HttpListener();
             listener.Prefixes.Add(address);
             listener.Start();
@@ -70,6 +74,36 @@ namespace BackEnd
                 Console.WriteLine("SOAP " + op + (fault ? " fault" : answered ? "" : " (empty)"));
                 Reply(context, fault ? 500 : 200, "text/xml; charset=utf-8", envelope);
             }
+            else if (path.Equals("/WCFAtoms.svc", StringComparison.OrdinalIgnoreCase) && request.HttpMethod == "POST")
+            {
+                bool fault;
+                string op = null;
+                var envelope = Soap.Handle(request.Headers["SOAPAction"], body, (o, a) =>
+                {
+                    var result = TelteNex.AtomsAnswer(op = o, a);
+                    var token = result as welteTix.WCFAtoms.msToken;
+                    if (token != null) op += " " + token.Command + " -> " + token.ResultsNumber + (token.ResultsNumber == "-1" ? " " + token.ResultsDescription : "");
+                    return result;
+                }, out fault, typeof(welteTix.WCFAtoms.IWCFAtoms));
+                Console.WriteLine("WCFAtoms " + op + (fault ? " fault" : ""));
+                Reply(context, fault ? 500 : 200, "text/xml; charset=utf-8", envelope);
+            }
+            else if (path.StartsWith("/WCFAtoms.svc/atoms/", StringComparison.OrdinalIgnoreCase))
+            {
+                // An atom's content, for the document links the partners' orders carry.
+                var atom = TelteNex.Store.Get("atoms", path.Substring(20));
+                Console.WriteLine("GET " + path + (atom == null ? " -> 404" : ""));
+                if (atom == null) Reply(context, 404, "text/plain", "not found");
+                else Reply(context, 200, "application/pdf", Convert.FromBase64String(atom.Data.Str("VBlob")));
+            }
+            else if (System.Text.RegularExpressions.Regex.IsMatch(path, "^/api/auth/tokens/[^/]+/consume$", System.Text.RegularExpressions.RegexOptions.IgnoreCase))
+            {
+                // A token from token/acquire opens the WebLink page (here the plain one), once.
+                var used = BrariZa.ConsumeToken(path.Split('/')[4]);
+                Console.WriteLine("GET " + path + (used ? " -> /weblink/" : " -> 404"));
+                if (used) context.Response.Redirect("/weblink/");
+                Reply(context, used ? 302 : 404, "text/plain", used ? "" : "no such token");
+            }
             else if (path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase))
             {
                 var route = Uri.UnescapeDataString(path.Substring(5));
@@ -77,12 +111,12 @@ namespace BackEnd
                 foreach (var key in request.QueryString.AllKeys.Where(k => k != null)) args[key] = request.QueryString[key];
                 if (body.Trim().Length > 0)
                 {
-                    JObject posted = null;
-                    try { posted = Store.ParseAny(body) as JObject; } catch (JsonException) { }
-                    if (posted != null)
+                    JToken posted = null;
+                    try { posted = Store.ParseAny(body); } catch (JsonException) { }
+                    if (posted is JObject || posted is JArray) args["$body"] = posted;
+                    if (posted is JObject)
                     {
-                        args["$body"] = posted;
-                        foreach (var p in posted.Properties())
+                        foreach (var p in ((JObject)posted).Properties())
                             args[p.Name] = p.Value is JValue ? ((JValue)p.Value).Value : p.Value;
                     }
                 }
@@ -110,10 +144,18 @@ namespace BackEnd
 
         private static void Reply(HttpListenerContext context, int status, string contentType, string text)
         {
-            var bytes = Encoding.UTF8.GetBytes(text);
+            Reply(context, status, contentType, Encoding.UTF8.GetBytes(text));
+        }
+
+        private static void Reply(HttpListenerContext context, int status, string contentType, byte[] bytes)
+        {
             context.Response.StatusCode = status;
             context.Response.ContentType = contentType;
             context.Response.ContentLength64 = bytes.Length;
+            // Every answer closes its connection. Mono's listener closes a kept-alive connection that
+            // stays idle 15 s (it answers "Keep-Alive: timeout=15"), while a program's client keeps it
+            // for reuse up to 100 s: a call sent on it as it closes waited out its whole timeout (60 s).
+            context.Response.KeepAlive = false;
             context.Response.OutputStream.Write(bytes, 0, bytes.Length);
             context.Response.Close();
         }
