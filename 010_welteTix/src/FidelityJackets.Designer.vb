@@ -165,6 +165,12 @@ Partial Class FidelityJackets
         Place(Me.uxEndorsements, "", 100, 22, 290, 24)
         Place(Me.btnAddEndorsements, "Add", 400, 21, 70, 26)
         Place(Me.rgEndorsements, "", 10, 55, 460, 185)
+        Me.rgEndorsements.MasterTemplate.Columns.AddRange(New Telerik.WinControls.UI.GridViewDataColumn() {
+            New Telerik.WinControls.UI.GridViewTextBoxColumn With {.FieldName = "endorsementCode", .Name = "endorsementCode", .HeaderText = "Code", .ReadOnly = True},
+            New Telerik.WinControls.UI.GridViewTextBoxColumn With {.FieldName = "description", .Name = "description", .HeaderText = "Endorsement", .ReadOnly = True},
+            New Telerik.WinControls.UI.GridViewDecimalColumn With {.FieldName = "value", .Name = "value", .HeaderText = "Premium"},
+            New Telerik.WinControls.UI.GridViewDecimalColumn With {.FieldName = "flatFee", .Name = "flatFee", .HeaderText = "Flat Fee"},
+            New Telerik.WinControls.UI.GridViewCommandColumn With {.Name = "Remove", .HeaderText = String.Empty, .DefaultText = "Remove", .UseDefaultText = True}})
         Box(Me.RadGroupBox2, "Other Fees", 492, 217, 500, 250)
         Me.RadGroupBox2.Controls.AddRange(New System.Windows.Forms.Control() {Me.RadLabel2, Me.uxOtherFees, Me.btnAddOtherFees, Me.uxCPLOtherFees})
         Place(Me.RadLabel2, "Other Fee:", 10, 25, 85, 20)
@@ -200,6 +206,14 @@ Partial Class FidelityJackets
         Me.RadGroupBox7.Controls.AddRange(New System.Windows.Forms.Control() {Me.uxOwnerTaxesAndFees, Me.uxOwnerAddTaxesandFees, Me.rgOROwnerTaxesAndFees})
         For Each pick In New Telerik.WinControls.UI.RadDropDownList() {Me.uxLoanEndorsements, Me.uxLoanTaxesandfees, Me.uxOwnerEndorsements, Me.uxOwnerTaxesAndFees}
             Place(pick, "", 8, 22, 370, 24)
+        Next
+        For Each endorsements In New Telerik.WinControls.UI.RadDropDownList() {Me.uxLoanEndorsements, Me.uxOwnerEndorsements}
+            endorsements.DisplayMember = "agentDescription"
+            endorsements.ValueMember = "endorsementCode"
+        Next
+        For Each fees In New Telerik.WinControls.UI.RadDropDownList() {Me.uxLoanTaxesandfees, Me.uxOwnerTaxesAndFees}
+            fees.DisplayMember = "FeeName"
+            fees.ValueMember = "FeeID"
         Next
         For Each add In New Telerik.WinControls.UI.RadButton() {Me.uxLoanAddEndo, Me.uxLoanAddTaxesandfees, Me.uxOwnerAddEndo, Me.uxOwnerAddTaxesandFees}
             Place(add, "Add", 386, 21, 80, 26)

@@ -1,0 +1,226 @@
+Imports System.Reflection
+Imports Telerik.WinControls.UI
+Imports welteTix
+Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
+
+''' <summary>
+''' 010's accept-differences forms, each through the form itself as its title search opens it: Load
+''' fills the grid from the partner's reply and the file the back end's stand-in holds, Unselect All
+''' and Select All untick and tick every row, Accept Changes writes the ticked rows to the company's
+''' DBF tables and closes, Cancel closes writing nothing.
+''' </summary>
+<Collection("Forms")>
+Public Class DifferencesFormsTests
+
+    ''' <summary>Runs in the host's domain, on its company copy.</summary>
+    Public Class DifferencesJob
+        Inherits MarshalByRefObject
+
+        Private engine As DbRoutines
+        Private dataPath As String
+
+        Private Sub Open(data As String)
+            dataPath = data
+            engine = New DbRoutines
+            engine.InitializeCodebase(dataPath)
+        End Sub
+
+        Private Shared Function Control(Of T)(form As System.Windows.Forms.Form, name As String) As T
+            Return CType(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form), T)
+        End Function
+
+        Private Shared Function Ticks(form As System.Windows.Forms.Form) As String
+            Return String.Concat(Control(Of RadGridView)(form, "uxLienSearchDocumentsGridView").Rows.Select(Function(r) If(CBool(r.Cells(0).Value), "1", "0")))
+        End Function
+
+        ''' <summary>Shows the form (Load), then Unselect All, Select All, unticks the rows of the codes given, and clicks the button.</summary>
+        Private Shared Function Drive(form As System.Windows.Forms.Form, button As String, ParamArray untick As String()) As String()
+            Dim messages = PartnerFormHost.Answering(form, AddressOf form.Show)
+            Dim grid = Control(Of RadGridView)(form, "uxLienSearchDocumentsGridView")
+            Dim rows = String.Join(";", grid.Rows.Select(Function(r) $"{r.Cells("Code").Value}={r.Cells("Current").Value}>{r.Cells("New").Value}"))
+            Control(Of RadButton)(form, "uxUnselectAll").PerformClick()
+            Dim none = Ticks(form)
+            Control(Of RadButton)(form, "uxSelectAll").PerformClick()
+            Dim all = Ticks(form)
+            For Each row In grid.Rows.Where(Function(r) untick.Contains(CStr(r.Cells("Code").Value)))
+                row.Cells(0).Value = False
+            Next
+            messages.AddRange(PartnerFormHost.Answering(form, AddressOf Control(Of RadButton)(form, button).PerformClick))
+            Return {rows, none, all, form.IsDisposed.ToString(), String.Join("|", messages)}
+        End Function
+
+        Public Function Investors(data As String, reply As String, button As String) As String()
+            Open(data)
+            Dim shown As String()
+            Using form As New InvestorTitleDifferences With {
+                .args = {"1001", "IT-1", dataPath}, .dbEngine = engine, .orderId = 77,
+                .responses = {New ccLink.tblTitlePartnerResponse With {.id = 5, .OrderId = "77", .TitleAgentXML = reply}}}
+                shown = Drive(form, button, "OwnershipInterest")
+            End Using
+            Dim commit = New TiCommitsDAL(dataPath, engine).GetRecord("IT-1")
+            Dim owner = New TiOwnersDAL(dataPath, engine).GetRecord("IT-1")
+            Dim parcels = New ParcelDAL(dataPath, engine).GetParcels("IT-1")
+            Dim written = {New CcMasterDAL(dataPath, engine).GetRecord("IT-1").TITLEVEST, commit?.COMMITNO, commit?.EFFDATE?.ToString("MM/dd/yyyy"),
+                           owner?.POLICYNO, owner?.COVERAGE.ToString(), owner?.ESTATETYP,
+                           String.Join(",", parcels.Select(Function(p) p.TYPECODE.Trim() & ":" & p.TEXT.Contains("Pay the 2023 taxes.").ToString()))}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
+
+        Public Function Closers(data As String, reply As String, button As String) As String()
+            Open(data)
+            Dim shown As String()
+            Using form As New CcDifferences With {.args = {"1001", "CD-1", dataPath}, .DbEngine = engine, .Response = reply, .PartnerName = "CATIC", .OrderId = "9"}
+                shown = Drive(form, button, "LOANAMOUNT")
+            End Using
+            Dim master = New CcMasterDAL(dataPath, engine).GetRecord("CD-1")
+            Dim buyer = New BsInfoDAL(dataPath, engine).GetRecord("CD-1", "B", 1)
+            Dim commit = New TiCommitsDAL(dataPath, engine).GetRecord("CD-1")
+            Dim parcels = New ParcelDAL(dataPath, engine).GetParcels("CD-1")
+            Dim written = {master.TITLEVEST, master.LOANAMOUNT.ToString(), New PropertyDAL(dataPath, engine).GetRecord("CD-1", 1).PROPSTREET,
+                           commit?.COMMITNO, commit?.EFFDATE?.ToString("MM/dd/yyyy"), New TiOwnersDAL(dataPath, engine).GetRecord("CD-1")?.POLICYNO,
+                           buyer?.BSNAME, buyer?.BSCITY,
+                           String.Join(",", parcels.Select(Function(p) p.TYPECODE.Trim() & ":" & p.TEXT.Contains("Pay the 2023 taxes.").ToString()))}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
+
+        Public Function OrderExpress(data As String, button As String) As String()
+            Open(data)
+            Dim shown As String()
+            Dim update As New OrderExpressUpdateDiff With {.LendName = "First Bank", .PurchasePrice = 300000D,
+                .prop = New ccLink.PROPERTY With {.PROPSTREET = "2 Oak Ave"},
+                .BuyerSeller = {New ccLink.BSINFO With {.BSFLAG = "B", .BSORDER = 1, .BSNAME = "Bob Buyer", .BSFIRST = "Bob"}}}
+            Using form As New OrderExpressDifferences With {.fileNo = "OE-1", .dataPath = dataPath, .dbEngine = engine, .userName = "ann",
+                .entCCMaster = New CcMasterDAL(dataPath, engine).GetRecord("OE-1"), .UpdateDifferences = update, .AlreadyExists = True}
+                shown = Drive(form, button, "SALESPRICE")
+            End Using
+            Dim master = New CcMasterDAL(dataPath, engine).GetRecord("OE-1")
+            Dim buyer = New BsInfoDAL(dataPath, engine).GetRecord("OE-1", "B", 1)
+            Dim written = {master.LENDNAME, If(master.SALESPRICE, 0D).ToString(), New PropertyDAL(dataPath, engine).GetRecord("OE-1", 1).PROPSTREET, buyer?.BSNAME, buyer?.BSFIRST}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
+
+        ''' <summary>The TitleWave or Westcor form on a reply, driven to its Cancel; then what the tables hold.</summary>
+        Public Function Cancelled(data As String, partner As String, reply As String) As String()
+            Open(data)
+            Dim shown As String()
+            Dim responses = {New ccLink.tblTitlePartnerResponse With {.id = 3, .OrderId = "12", .Partner = partner, .TitleAgentXML = reply}}
+            Using form As System.Windows.Forms.Form = If(partner = "TitleWave",
+                    CType(New TitleWaveDifferences With {.args = {"1001", "TW-1", dataPath}, .dbEngine = engine, .responses = responses}, System.Windows.Forms.Form),
+                    New WestcorDifferences With {.args = {"1001", "TW-1", dataPath}, .dbEngine = engine, .responses = responses})
+                shown = Drive(form, "uxCancel")
+            End Using
+            Dim written = {New CcMasterDAL(dataPath, engine).GetRecord("TW-1").TITLEVEST, New TiCommitsDAL(dataPath, engine).GetRecord("TW-1")?.COMMITNO}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' A closing file in the company's tables and the same in the back end's store: title vested in
+    ''' "Old Vesting", a loan of 100,000 and one property, 1 Main St (after another file's, so that its
+    ''' PROPIDENT is 2: PropertyDAL.UpdateRecord adds a record for an ident of 1 or less).
+    ''' </summary>
+    Private Shared Sub AddFile(host As PartnerFormHost, fileNo As String)
+        Dim engine As New DbRoutines
+        engine.InitializeCodebase(host.DataPath)
+        Dim files As New CcMasterDAL(host.DataPath, engine)
+        Dim master = files.Initialize_Field_Values()
+        master.TITLEVEST = "Old Vesting"
+        master.LOANAMOUNT = 100000D
+        Assert.True(files.AddRecord(master, fileNo))
+        Dim props As New PropertyDAL(host.DataPath, engine)
+        Assert.True(props.AddRecord(props.Initialize_Field_Values(), "OTHER"))
+        Dim prop = props.Initialize_Field_Values()
+        prop.PROPSTREET = "1 Main St"
+        Assert.True(props.AddRecord(prop, fileNo))
+        engine.FinishCodebase()
+        host.Put("files", "1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": """ & fileNo & """, ""TITLEVEST"": ""Old Vesting"", ""LOANAMOUNT"": 100000, ""REFINANCE"": false}," &
+                 """Property"": [{""PROPIDENT"": " & prop.PROPIDENT & ", ""PROPSTREET"": ""1 Main St""}], ""Parcel"": [], ""BSInfo"": [], ""Bscorp"": [], ""TiCommit"": {}, ""TiOwner"": {}, ""TiLender"": {}}")
+    End Sub
+
+    Private Const InvestorsReply As String = "{""SearchResponse"": {""ITCTrackingNumber"": ""T-1"", ""Order"": {""VendorOrderNumber"": ""77"", " &
+        """Commitments"": {""CommitmentNumber"": ""C-500"", ""EffectiveDateUtc"": ""2024-05-01T00:00:00"", ""OwnershipInterest"": ""Fee Simple"", ""CommitmentTitleVesting"": ""Ann Seller"", " &
+        """CommitmentRequirements"": {""CommitmentRequirement"": [{""Text"": ""Pay the 2023 taxes.""}, {""Text"": ""Record the deed.""}]}}, " &
+        """PolicyInfo"": {""Policies"": {""Policy"": [{""PolicyTypeId"": ""Owner"", ""Insured"": ""Bob Buyer"", ""PolicyNumber"": ""OP-1"", ""PolicyCoverageAmount"": ""250000""}]}}}}}"
+
+    <Fact>
+    Public Sub InvestorsAcceptWritesTheTickedRowsPoliciesAndTextsToTheFilesTables()
+        Using host As New PartnerFormHost(5250)
+            AddFile(host, "IT-1")
+            Dim job = host.Job(Of DifferencesJob)()
+            Dim result = job.Investors(host.DataPath, InvestorsReply, "uxAcceptChanges")
+            Assert.Equal("", result(4))
+            Assert.Equal("CommitmentNumber=>C-500;CommitmentEffectiveDate=>05/01/2024;TitleVesting=Old Vesting>Ann Seller;OwnershipInterest=>Fee Simple", result(0))
+            Assert.Equal({"0000", "1111", "True", ""}, result.Skip(1).Take(4))
+            ' The unticked estate type stays; the owner's policy and the requirements (CAR) and insured (CR) texts are written.
+            Assert.Equal({"Ann Seller", "C-500", "05/01/2024", "OP-1", "250000", "", "CAR:True,CR:False"}, result.Skip(5))
+        End Using
+    End Sub
+
+    Private Const ClosersReply As String = "<CC_Export><CC_File><CCMASTER><TITLEVEST>Ann Seller</TITLEVEST><LOANAMOUNT>150000</LOANAMOUNT></CCMASTER>" &
+        "<PROPERTY><PROPSTREET>2 Oak Ave</PROPSTREET><PARCEL><TYPECODE>CAR</TYPECODE><TEXT>Pay the 2023 taxes.</TEXT></PARCEL></PROPERTY>" &
+        "<TICOMMITS><COMMITNO>C-9</COMMITNO><EFFDATE>05/01/2024</EFFDATE></TICOMMITS><TIOWNERS><POLICYNO>OP-9</POLICYNO></TIOWNERS>" &
+        "<BSINFO><BSFIRST>Bob</BSFIRST><BSLASTNAME>Buyer</BSLASTNAME><BSNAME>Bob Buyer</BSNAME><BSCITY>Austin</BSCITY><BSFLAG>B</BSFLAG><BSORDER>1</BSORDER></BSINFO>" &
+        "</CC_File></CC_Export>"
+
+    <Fact>
+    Public Sub ClosersChoiceAcceptWritesEachTickedRowToItsTable()
+        Using host As New PartnerFormHost(5252)
+            AddFile(host, "CD-1")
+            Dim result = host.Job(Of DifferencesJob)().Closers(host.DataPath, ClosersReply, "uxAcceptChanges")
+            Assert.Equal("", result(4))
+            Assert.Equal("TITLEVEST=Old Vesting>Ann Seller;LOANAMOUNT=100,000.00>150,000.00;PROPSTREET1=1 Main St>2 Oak Ave;COMMITNO=>C-9;EFFDATE=>05/01/2024;" &
+                         "POLICYNO=>OP-9;BUYER1=>Bob Buyer;BUYER1CITY=>Austin", result(0))
+            Assert.Equal({"00000000", "11111111", "True", ""}, result.Skip(1).Take(4))
+            ' The unticked loan amount stays.
+            Assert.Equal({"Ann Seller", "100000", "2 Oak Ave", "C-9", "05/01/2024", "OP-9", "Bob Buyer", "Austin", "CAR:True"}, result.Skip(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OrderExpressAcceptWritesTheTickedUpdateToTheFilesTables()
+        Using host As New PartnerFormHost(5253)
+            AddFile(host, "OE-1")
+            Dim result = host.Job(Of DifferencesJob)().OrderExpress(host.DataPath, "uxAcceptChanges")
+            Assert.Equal("", result(4))
+            Assert.Equal("BBSFIRST1=>Bob;BBSNAME1=>Bob Buyer;LENDNAME=>First Bank;PROPSTREET=1 Main St>2 Oak Ave;SALESPRICE=.00>300,000.00", result(0))
+            Assert.Equal({"00000", "11111", "True", ""}, result.Skip(1).Take(4))
+            ' The unticked sales price stays.
+            Assert.Equal({"First Bank", "0", "2 Oak Ave", "Bob Buyer", "Bob"}, result.Skip(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TitleWaveSelectsUnselectsAndCancelsWritingNothing()
+        Using host As New PartnerFormHost(5254)
+            AddFile(host, "TW-1")
+            Dim result = host.Job(Of DifferencesJob)().Cancelled(host.DataPath, "TitleWave",
+                "<ns0:CloserChoiceUpdateOrderRequest xmlns:ns0=""http://fnf.messaging.net/ordermanagement/schemas/closerchoice/""><OrderIdentity><OrderNumber>TW-9</OrderNumber></OrderIdentity>" &
+                "<Buyers/><Sellers/><Products><Product/></Products><Properties/><LegalDescription/><Requirements/><Exceptions/></ns0:CloserChoiceUpdateOrderRequest>")
+            Assert.Equal({"COMMITNO=>TW-9", "0", "1", "True", "", "Old Vesting", Nothing}, result)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WestcorSelectsUnselectsAndCancelsWritingNothing()
+        Using host As New PartnerFormHost(5255)
+            AddFile(host, "TW-1")
+            Dim result = host.Job(Of DifferencesJob)().Cancelled(host.DataPath, "WestcorTitleSearch", "{""tvDTO"": {""COMMITNO"": ""W-1"", ""TITLEVESTED"": ""Ann Seller""}}")
+            Assert.Equal({"COMMITNO=>W-1;TITLEVESTED=Old Vesting>Ann Seller", "00", "11", "True", "", "Old Vesting", Nothing}, result)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InvestorsCancelClosesWritingNothing()
+        Using host As New PartnerFormHost(5251)
+            AddFile(host, "IT-1")
+            Dim result = host.Job(Of DifferencesJob)().Investors(host.DataPath, InvestorsReply, "uxCancel")
+            Assert.Equal("True", result(3))
+            Assert.Equal({"Old Vesting", Nothing, Nothing, Nothing, Nothing, Nothing, ""}, result.Skip(5))
+        End Using
+    End Sub
+
+End Class
