@@ -83,15 +83,17 @@ Public Class DashboardTests
     End Sub
 
     <Fact>
-    Public Sub ImportAddressBookPutsCardsInTheCoaHoaGroupAndFormatsTenDigitPhones()
+    Public Sub ImportAddressBookPutsCardsInTheCoaHoaGroupAndAReImportUpdatesThem()
         Dim header = {"Name", "Unused", "Contact", "Address", "Phone", "Fax", "Email"}
+        Dim name = "Palm Grove Homeowners Association"
         Dim result = Import(welviLix.ImportFileType.AddressBook, Workbook(header,
-            {"Palm HOA", "", "Mary Lee", "12 Main St, Springfield, 62701", "555-123 4567", "12345", "hoa@example.com"}))
+            {name, "", "Mary Lee", "12 Main St, Springfield, 62701", "555-123 4567", "12345", "hoa@example.com"}))
         Assert.Contains("Row 1 imported successfully.", result)
 
+        ' The card code is the name's first 20 characters.
         Dim cards As New CALMENO.DAL.DBF.CardsDAL(dataPath, engine)
-        Dim card = cards.GetRecord("PALM HOA")
-        Assert.Equal("Palm HOA", card.CARDNAME.Trim())
+        Dim card = cards.GetRecord("PALM GROVE HOMEOWNER")
+        Assert.Equal(name, card.CARDNAME.Trim())
         Assert.Equal("(555) 123-4567", card.CARDPHONE1.Trim())
         Assert.Equal("12 Main St", card.CARDSTRET1.Trim())
         Assert.Equal("Springfield", card.CARDCITY.Trim())
@@ -99,7 +101,39 @@ Public Class DashboardTests
         Assert.Equal(CInt(group.crdGrpId), card.CARDGROUP)
 
         Assert.Contains("Row- 1 Exists. Data updated", Import(welviLix.ImportFileType.AddressBook, Workbook(header,
-            {"Palm HOA", "", "Mary Lee", "12 Main St", "", "", ""})))
+            {name, "", "Ann New", "99 Oak Ave", "", "", ""})))
+        Dim updated = Assert.Single(cards.GetRecord(CInt(group.crdGrpId)))
+        Assert.Equal({"Ann New", "99 Oak Ave"}, {updated.CARDCONTCT.Trim(), updated.CARDSTRET1.Trim()})
+    End Sub
+
+    <Fact>
+    Public Sub AddNoteSavesANoteInTheCompanysTextFont()
+        ' What the file screen hands the dashboard's note window, with the company's options.
+        Dim forms = GetType(welviLix.AddNote).Assembly.GetType("welviLix.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim dashboard = CType(forms.GetType().GetProperty("MainForm1").GetValue(forms), welviLix.MainForm1)
+        dashboard.companyOptions = dalreZa.CompanyOptions.GetSettings(company & "/")
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each box In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If TypeOf box IsNot welviLix.AddNote Then
+                                           box.Close() ' "Notes added successfully", or an error
+                                       ElseIf box.Controls.Find("txtNotes", True)(0).Text = "" Then
+                                           box.Controls.Find("txtNotes", True)(0).Text = "Survey ordered"
+                                           Dim add = CType(box.Controls.Find("btnAdd", True)(0), Button)
+                                           box.BeginInvoke(New Action(AddressOf add.PerformClick)) ' outside the tick: its box needs the next ticks
+                                       ElseIf Application.OpenForms.Count = 1 Then
+                                           box.Close() ' the note was not added
+                                       End If
+                                   Next
+                               End Sub
+        Using note As New welviLix.AddNote With {._fileNo = "N-1", .dataPath = New welteTix.DataPaths(company & "/"), .dbEngine = engine, .BrariZaUser = "ann@example.com"}
+            timer.Start()
+            note.ShowDialog()
+            timer.Stop()
+        End Using
+        Dim saved = Assert.Single(New welteTix.FileNotesDAL(dataPath, engine).GetRecord("N-1"))
+        Assert.Equal("Survey ordered", saved.NOTEDESC.Trim())
+        Assert.Contains("Times New Roman", saved.TEXT)
     End Sub
 
     <Fact>

@@ -112,6 +112,35 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub AddressBookSelectorListsAGroupsCardsInTheOrderTheCompanysOptionsGive()
+        Dim data = company & "\DATA\"
+        Dim groups As New welteTix.CardGroupsDAL(data, engine)
+        groups.AddRecord(New welteTix.CardGroup With {.crdGrpName = "LENDERS"})
+        Dim group = groups.GetRecord("LENDERS").crdGrpId
+        Dim cards As New CardsDAL(data, engine)
+        For Each c In {({"ZEN", "Alpha Shores Bank"}), ({"ABC", "Marina Point Lending"})}
+            cards.UpdateRecord(New CALMENO.DAL.EDMX.Models.Card With {.MCARDCODE = c(0), .CARDNAME = c(1), .CARDGROUP = CInt(group)})
+        Next
+        ' The sample's ShowQuickNameFirst (False): rows by name, not by quick name.
+        GetType(StartProgram).Assembly.GetType("IxmeFen.Closers_Choice_Public_Variables").GetField("ccApp").SetValue(Nothing, dalreZa.CompanyOptions.GetSettings(company & "/"))
+
+        Dim listed As String() = Nothing
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog = Application.OpenForms.OfType(Of frmAddressBookSelector).FirstOrDefault
+                                   If dialog Is Nothing OrElse dialog.lstAddressMembers.Rows.Count = 0 Then Return
+                                   timer.Stop()
+                                   listed = dialog.lstAddressMembers.Rows.Select(Function(r) CStr(r.Cells("CARDNAME").Value).Trim()).ToArray()
+                                   dialog.cmdCancel.PerformClick()
+                               End Sub
+        timer.Start()
+        Dim cancelled As Boolean
+        Call New StartProgram().AddressBookSelector("", CInt(group), "CC-1001", cancelled)
+        Assert.True(cancelled)
+        Assert.Equal({"Alpha Shores Bank", "Marina Point Lending"}, listed)
+    End Sub
+
+    <Fact>
     Public Sub RemittanceRatesComeFromTheMostSpecificUnderwriterFolderThatHasThem()
         Directory.CreateDirectory(company & "/UNDERWRITERS/FNT/FL")
         FileInfo.Instance.UWRemittanceRates = New UWRemittance With {.dLoanRemitPercent = 12.5, .dEndorsementRemitPercent = 20,
