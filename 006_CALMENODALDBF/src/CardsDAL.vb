@@ -331,9 +331,11 @@ Public Class CardsDAL
     End Function
 
     ''' <summary>
-    ''' The cards of one group, in name order; an empty list when the group has none.
+    ''' The cards of one group, in name order; an empty list when the group has none. -1 (the
+    ''' selector's "&lt;&lt; All &gt;&gt;") gives every card.
     ''' </summary>
     Public Function GetRecord(cardGrpID As Integer) As List(Of Card)
+        If cardGrpID = -1 Then Return GetRecord()
         Dim arr As New List(Of Card)
         Try
             If OpenDatabase() Then

@@ -747,10 +747,12 @@ Public Class DbRoutines
                     Case GetStringMethodTypes.StringType
                         CodeBase.f4assign(fieldPtr, sValue)
                     Case GetStringMethodTypes.DateType
-                        ' The masked blank "  /  /    " is stored as empty. Other text is parsed
-                        ' by CDate under the current culture, and text that is not a date throws.
+                        ' The masked blank "  /  /    " is stored as empty, and so is the default
+                        ' Date (00010101), as the Date? overload stores it. Other text is parsed by
+                        ' CDate under the current culture, and text that is not a date throws.
                         If sValue = "  /  /    " Then sValue = String.Empty
                         If sValue <> String.Empty Then sValue = Format(CDate(sValue), "yyyyMMdd")
+                        If sValue = "00010101" Then sValue = String.Empty
                         CodeBase.f4assign(fieldPtr, sValue)
                     Case GetStringMethodTypes.MemoType
                         CodeBase.f4memoAssign(fieldPtr, sValue)

@@ -343,9 +343,9 @@ Public Class UwCodesDAL
             _dbEngine.SetFieldValue(_chkLPolNos, entItem.CHKLPOLNOS)
             _dbEngine.SetFieldValue(_chkOPolNos, entItem.CHKOPOLNOS)
             _dbEngine.SetFieldValue(_emailAddr, entItem.EMAILADDR)
-            ' ENDREMIT, POLREMIT and SIMOCHRG are written as Double and read back with
-            ' GetFieldValue_Double.
-            _dbEngine.SetFieldValue(_endRemit, CDbl(entItem.ENDREMIT))
+            ' ENDREMIT, POLREMIT and SIMOCHRG are written as numbers (an empty one as 0) and read
+            ' back with GetFieldValue_Double.
+            _dbEngine.SetFieldValue(_endRemit, entItem.ENDREMIT)
             _dbEngine.SetFieldValue(_lPolNosF1, entItem.LPOLNOSF1)
             _dbEngine.SetFieldValue(_lPolNosF2, entItem.LPOLNOSF2)
             _dbEngine.SetFieldValue(_lPolNosF3, entItem.LPOLNOSF3)
@@ -359,10 +359,10 @@ Public Class UwCodesDAL
             _dbEngine.SetFieldValue(_oPolNosT1, entItem.OPOLNOST1)
             _dbEngine.SetFieldValue(_oPolNosT2, entItem.OPOLNOST2)
             _dbEngine.SetFieldValue(_oPolNosT3, entItem.OPOLNOST3)
-            _dbEngine.SetFieldValue(_polRemit, CDbl(entItem.POLREMIT))
+            _dbEngine.SetFieldValue(_polRemit, entItem.POLREMIT)
             _dbEngine.SetFieldValue(_remitOpt, entItem.REMITOPT)
             _dbEngine.SetFieldValue(_remitPayee, entItem.REMITPAYEE)
-            _dbEngine.SetFieldValue(_simoChrg, CDbl(entItem.SIMOCHRG))
+            _dbEngine.SetFieldValue(_simoChrg, entItem.SIMOCHRG)
             _dbEngine.SetFieldValue(_uwAgntCode, entItem.UWAGNTCODE)
             _dbEngine.SetFieldValue(_uwArea, entItem.UWAREA)
             _dbEngine.SetFieldValue(_uwAutoCNum, entItem.UWAUTOCNUM)

@@ -125,10 +125,9 @@ Public Class Calendar
                                 MainForm1.CalendarItems.Add(_ci)
                                 Dim _appntmnt As New Appointment()
                                 _appntmnt.Description = frmTrackingEditForm.Activity.TACTNAME
-                                ' Both dates must have values or .Value throws. This spans need-by
-                                ' to end date, while bound items use the need-by date for both
-                                ' ends.
-                                _appntmnt.[End] = frmTrackingEditForm.Activity.TACTEDDATE.Value
+                                ' This spans need-by to end date; an open activity has no end date
+                                ' and ends on its need-by date, as bound items do at both ends.
+                                _appntmnt.[End] = If(frmTrackingEditForm.Activity.TACTEDDATE, frmTrackingEditForm.Activity.TACTNDDATE).Value
                                 _appntmnt.Start = frmTrackingEditForm.Activity.TACTNDDATE.Value
                                 _appntmnt.Summary = frmTrackingEditForm.Activity.TACTFILENO
                                 _appntmnt.Location = frmTrackingEditForm.Activity.TACTOPERNM

@@ -39,6 +39,8 @@ Public Class DocumentViewer
 
         ' This call is required by the designer.
         InitializeComponent()
+        ' Exposes the e-mail drop-down so callers can reach its menu before the form shows.
+        DocEmail = uxDocEmail
 
         ' Add any initialization after the InitializeComponent() call.
         _fileNo = fileNo
@@ -170,9 +172,6 @@ Public Class DocumentViewer
         ' the strip reads "[page box] of N pages". The host item must go into the strip, because a
         ' row does not accept it.
         CommandBarStripElement1.Items.Insert(7, _hostedItem)
-
-        ' Exposes the e-mail drop-down so callers can reach its menu after the form loads.
-        DocEmail = uxDocEmail
     End Sub
 
     Private Sub uxDocPage1_Click(sender As Object, e As EventArgs) Handles uxDocPage1.Click

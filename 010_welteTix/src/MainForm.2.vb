@@ -240,8 +240,8 @@ Partial Public Class MainForm
                     Me.Close()              'Close
                     Exit Sub
                 Case "EliteSurvey1"
-                    ' Credentials are checked under this name, but the survey form below is given
-                    ' the original tooltip text "EliteSurvey1" as its partner.
+                    ' Credentials are checked under this name; the survey form knows the partner as
+                    ' "EliteSurvey".
                     prtnr = "Elite Property Research"
                     'Authenticate credentials
                     _credsCollab = AuthenticateCollaborationCredentials(ClientId, Creds, prtnr)
@@ -268,7 +268,7 @@ Partial Public Class MainForm
                         'Set the form variables to pass to the form
                         f.args = Args
                         f.logo = logo
-                        f.partner = cmd.ToolTipText
+                        f.partner = "EliteSurvey"
                         f.creds = Creds
                         f.credsCollab = _credsCollab
                         f.dbEngine = DbEngine

@@ -629,7 +629,7 @@ Partial Public Class MainForm
                     AddHandler btn.Click, AddressOf btnErecording_Click
                 Case "PaymentTracking"
                     AddHandler btn.Click, AddressOf btnPaymentTracking_Click
-                Case "TitleCurative"
+                Case "TitleCurative", "DocumentDeed"
                     AddHandler btn.Click, AddressOf btnTitleCurative_Click
 
                 Case "TaxCertificate"

@@ -350,6 +350,12 @@ Partial Public Class MainForm
                     Next
                     uxVideos.Visibility = ElementVisibility.Collapsed '2021.11.18
                     LoadPartnerButtons(PartnerList, False)
+                ' Deeds go to reQuire, whose form has the DocumentDeed order (RequireForm).
+                Case Is = "DocumentDeed"
+                    Me.Text = "Services Gateway - Document Deed Partners (" & Args(1).Trim & ")"
+                    PartnerList.Add(New PartnerInfo With {.LongName = "reQuire", .ShortName = "reQuire", .Section = SelectedSection})
+                    uxVideos.Visibility = ElementVisibility.Collapsed
+                    LoadPartnerButtons(PartnerList, False)
                 ' This section uses neither the property record nor Args(1), so the title has no
                 ' file key.
                 Case Is = "Remittance"

@@ -284,7 +284,6 @@ Public Class RadForm1
                     End If
                 End Sub)
             Dim uOpt As New Microsoft.Azure.Storage.DataMovement.UploadOptions
-            uOpt.DestinationAccessCondition = Microsoft.Azure.Storage.AccessCondition.GenerateIfNotExistsCondition()
             'Call the Upload Method on the TransferManager and pass in the FileName.
             Dim uTask As Task
             If Me.bytes Is Nothing Then

@@ -153,11 +153,10 @@ Public Class Main
                             ' In case nothing was entered for the time, then assign something...
                             '------------------------------------------------------------------------
                             Dim strWork As String = String.Empty
-                            strWork = .tsEndTime.ToString()
+                            strWork = .tsEndTime.ToString("000000")
                             If strWork.Length < 5 Then
                                 tmpEnd = CType(entTsData.tsEndDate, Date)
                             Else
-                                If strWork.Length = 5 Then strWork = "0" & strWork
                                 tmpEnd = CType(String.Format("{0} {1}:{2}:{3}", entTsData.tsEndDate, strWork.Substring(0, 2), strWork.Substring(2, 2), strWork.Substring(4, 2)), Date)
                             End If
                             Dim timeSpan As TimeSpan = tmpEnd - _started
@@ -278,12 +277,11 @@ Public Class Main
         uxCurrentActivityLabel.Text = entTsData.tsFileNo & " - " & _entActivityCurrent.tsActName
         uxElapsedLabel.Text = String.Empty
         started = String.Empty
-        started = entTsData.tsStartTim.ToString()
+        started = entTsData.tsStartTim.ToString("000000")
 
         If started.Length < 5 Then
             _started = CType(entTsData.tsStartDat, Date)
         Else
-            If started.Length = 5 Then started = "0" & started
             ' Builds "MM/dd/yyyy HH:mm:ss" from the stored date and the six-digit time. The result
             ' must match the way the end time is parsed, or the elapsed minutes will be skewed.
             _started = CType(String.Format("{0} {1}:{2}:{3}", entTsData.tsStartDat, started.Substring(0, 2),
@@ -475,12 +473,11 @@ Public Class Main
 
             Dim started As String
             started = String.Empty
-            started = ent1.tsStartTim.ToString()
+            started = ent1.tsStartTim.ToString("000000")
 
             If started.Length < 5 Then
                 _started = CType(ent1.tsStartDat, Date)
             Else
-                If started.Length = 5 Then started = "0" & started
                 _started = CType(String.Format("{0} {1}:{2}:{3}", ent1.tsStartDat, started.Substring(0, 2), started.Substring(2, 2), started.Substring(4, 2)), Date)
             End If
 
@@ -522,14 +519,12 @@ Public Class Main
                 ' In case nothing was entered for the time, then assign something...
                 '------------------------------------------------------------------------
                 Dim strWork As String = String.Empty
-                strWork = .tsEndTime.ToString()
+                strWork = .tsEndTime.ToString("000000")
                 If strWork.Length < 5 Then
                     tmpEnd = CType(entTsData.tsEndDate, Date)
                 Else
-                    ' Stored times can lose their leading zero. In that case 93015 is padded to
-                    ' "093015" and read as 09:30:15. A string shorter than 5 characters falls back
-                    ' to midnight of the date.
-                    If strWork.Length = 5 Then strWork = "0" & strWork
+                    ' Stored times lose their leading zeros as numbers, so they are padded back to
+                    ' six digits: 93015 gives "093015" (09:30:15) and 600 gives "000600" (00:06:00).
                     tmpEnd = CType(String.Format("{0} {1}:{2}:{3}", entTsData.tsEndDate, strWork.Substring(0, 2), strWork.Substring(2, 2), strWork.Substring(4, 2)), Date)
                 End If
                 Dim timeSpan As TimeSpan = tmpEnd - _started
@@ -677,12 +672,12 @@ Public Class Main
         If _DataPaths Is Nothing Then Exit Sub
 
         ' An empty file number always disables Start, so no record is written without one.
-        If uxFileNumbersDropDown.Text.Trim() = String.Empty Then
+        If fileNumber.Trim() = String.Empty Then
             uxStartTimerButton.Enabled = False
         Else
             uxStartTimerButton.Enabled = Not _needsRebuild
             Dim dalCcMaster = New CcMasterDAL(_DataPaths.DatabasesPath, _DbEngine)
-            Dim entCcMaster = dalCcMaster.GetRecord(uxFileNumbersDropDown.Text)
+            Dim entCcMaster = dalCcMaster.GetRecord(fileNumber)
             If entCcMaster Is Nothing Then
                 uxReferenceTextBox.Text = String.Empty
             Else
@@ -726,7 +721,8 @@ Public Class Main
 
     Private Sub RadGridView1_CellDoubleClick(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles RadGridView1.CellDoubleClick
         Dim selectedFile As CCMASTER = CType(e.Row.DataBoundItem, CCMASTER)
-        SelectFileNumber(selectedFile.FILENO)
+        ' The picked number goes into the box, whose TextChanged runs SelectFileNumber.
+        uxFileNumbersDropDown.Text = selectedFile.FILENO.Trim()
         RadGridView1.Visible = False
         RadGridView1.DataSource = Nothing
     End Sub

@@ -666,17 +666,15 @@ Public Class Maintenance
     End Sub
 
     ''' <summary>
-    ''' Turns a stored HHmmss number back into "HH:mm:ss" and restores the leading zero lost when it
-    ''' was saved as a number: 90530 becomes "090530", then "09:05:30". Zero or less gives an empty
-    ''' string. Fewer than five digits land in the Catch and also give an empty string, so the entry
-    ''' shows its date only.
+    ''' Turns a stored HHmmss number back into "HH:mm:ss" and restores the leading zeros lost when
+    ''' it was saved as a number: 90530 becomes "090530", then "09:05:30", and 600 "00:06:00". Zero
+    ''' or less gives an empty string, so the entry shows its date only.
     ''' </summary>
     Private Function ValidateTime(theTime As Integer) As String
         Dim myTime As String = String.Empty
         Try
             If theTime > 0 Then
-                Dim str As String = theTime.ToString()
-                If str.Length = 5 Then str = "0" & str
+                Dim str As String = theTime.ToString("000000")
                 myTime = String.Format("{0}:{1}:{2}", str.Substring(0, 2), str.Substring(2, 2), str.Substring(4, 2))
             End If
         Catch ex As Exception

@@ -41,11 +41,9 @@ Public Class Reporting1
         ' Zero or a negative value means no time was logged; the empty result makes the caller
         ' keep only the date.
         If theTime > 0 Then
-            Dim interimTime As String = theTime.ToString
-
-            ' A 5-digit value has lost its leading zero, so 93015 becomes "093015" and formats as
-            ' "09:30:15".
-            If interimTime.Length = 5 Then interimTime = "0" & interimTime
+            ' A stored value has lost its leading zeros, so 93015 becomes "093015" and formats as
+            ' "09:30:15", and 600 as "00:06:00".
+            Dim interimTime As String = theTime.ToString("000000")
 
             retval = String.Format("{0}:{1}:{2}", interimTime.Substring(0, 2),
                                    interimTime.Substring(2, 2),

@@ -34,11 +34,11 @@ Public Class Helper
     End Function
 
     ''' <summary>
-    ''' The states for a drop-down bound on "Value": abbreviation to name ("NJ" to "New Jersey"),
-    ''' in name order; addBlank puts an empty entry first.
+    ''' The states for a drop-down bound on "Value", whose value is the abbreviation the files keep
+    ''' ("NJ" to "NJ"), in name order; addBlank puts an empty entry first.
     ''' </summary>
     Public Shared Function GetStates(ByVal addBlank As Boolean) As Dictionary(Of String, String)
-        Return StateRoutinesClass.LoadStates(addBlank).ToDictionary(Function(s) s.abbreviation, Function(s) s.name)
+        Return StateRoutinesClass.LoadStates(addBlank).ToDictionary(Function(s) s.abbreviation, Function(s) s.abbreviation)
     End Function
 
     ''' <summary>

@@ -113,7 +113,7 @@ Partial Public Class MergeDocumentVariables
         If TypeOf value Is Date OrElse (If(dataType, String.Empty).Trim.ToUpper = "D" AndAlso IsDate(value)) Then
             Return CDate(value).ToString(If(formatPicture = String.Empty, "MM/dd/yyyy", formatPicture))
         End If
-        If TypeOf value Is Decimal OrElse TypeOf value Is Double OrElse TypeOf value Is Single Then
+        If TypeOf value Is Decimal OrElse TypeOf value Is Double OrElse TypeOf value Is Single OrElse (If(dataType, String.Empty).Trim.ToUpper = "N" AndAlso IsNumeric(value)) Then
             Return CDec(value).ToString(If(formatPicture = String.Empty, "#,##0.00", formatPicture))
         End If
         If TypeOf value Is Boolean Then Return If(CBool(value), "Yes", "No")

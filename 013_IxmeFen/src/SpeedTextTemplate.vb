@@ -217,7 +217,7 @@ Public Class SpeedTextTemplate
                     Case "CLOSINGPREPAROR"
                         Val = ccRecord.CLOSEPREP
                     Case "DATAFILENUMBER", "FILENUMBER"
-                        Val = fileNo
+                        Val = sFileNo
                     Case "SELLINGBROKERCOMPANY"
                         Val = ccRecord.RLT2NAME
                     Case "SETTLEMENTOFFICEREMAIL"

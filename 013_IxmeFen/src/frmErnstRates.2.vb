@@ -387,7 +387,7 @@ Partial Public Class frmErnstRates
                 Else
                     answer = "0"
                 End If
-            ElseIf ctl.GetType() = GetType(RadMaskedEditBox) Then
+            ElseIf TypeOf ctl Is RadMaskedEditBox Then
                 answer = DirectCast(ctl, RadMaskedEditBox).Value
             End If
             SetAnswer(questions, txt, answer)

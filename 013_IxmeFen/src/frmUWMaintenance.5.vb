@@ -40,7 +40,7 @@ Partial Friend Class frmUWMaintenance
                 Exit Sub
             End If
         End If
-        entItemUWCode = New CALMENO.DAL.EDMX.UWCODE
+        entItemUWCode = New CALMENO.DAL.EDMX.Models.UWCodes
         With entItemUWCode
             .MUWCODE = txtUWCode.Text
             .UWNAME = txtUWName.Text
