@@ -210,7 +210,8 @@ namespace Telerik.WinControls.UI
 
         private void SyncSelection()
         {
-            if (base.SelectedIndex != DropDownListElement.SelectedIndex)
+            // Inside BeginUpdate the combo box gets the items only at EndUpdate, which selects then.
+            if (base.SelectedIndex != DropDownListElement.SelectedIndex && DropDownListElement.SelectedIndex < base.Items.Count)
                 Sync(() => base.SelectedIndex = DropDownListElement.SelectedIndex);
         }
 
