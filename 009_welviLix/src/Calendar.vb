@@ -177,7 +177,7 @@ Public Class Calendar
                         If frmTrackingEditForm.DialogResult = DialogResult.OK Then
                             With e.Appointment
                                 .Description = frmTrackingEditForm.Activity.TACTNAME
-                                .[End] = frmTrackingEditForm.Activity.TACTEDDATE.Value
+                                .[End] = If(frmTrackingEditForm.Activity.TACTEDDATE, frmTrackingEditForm.Activity.TACTNDDATE).Value
                                 .Start = frmTrackingEditForm.Activity.TACTSTDATE.Value
                                 .Summary = frmTrackingEditForm.Activity.TACTFILENO
                                 .Location = frmTrackingEditForm.Activity.TACTOPERNM

@@ -241,6 +241,8 @@ namespace Telerik.WinControls.UI
         {
             SyncFromCombo();
             base.OnSelectedIndexChanged(e);
+            // Mono's combo box raises no TextChanged for a pick in a DropDownList; the list's text changed.
+            if (!syncing && base.DropDownStyle == ComboBoxStyle.DropDownList) OnTextChanged(EventArgs.Empty);
         }
 
         protected override void OnTextChanged(EventArgs e)
