@@ -34,6 +34,9 @@ Public Class DbfTests
         closing.BNAMES = "Ann Buyer" : closing.LOANAMOUNT = 250000 : closing.CLOSEDATE = #5/1/2024#
         Assert.True(dal.AddRecord(closing, "cc-1001"))
         Assert.True(dal.AddRecord(dal.Initialize_Field_Values(), "CC-1002"))
+        ' A new record's unset dates (the default Date) are stored blank: 010's DAL, which the title
+        ' searches read the need-by date through, finds no date.
+        Assert.Null(New welteTix.CcMasterDAL(dataPath, engine).GetRecord("CC-1002").ORDBACKDAT)
 
         Dim back = dal.GetRecord("cc-1001")
         Assert.Equal("CC-1001", back.FILENO)
@@ -93,6 +96,27 @@ Public Class DbfTests
         Dim third = dal.Initialize_Field_Values()
         Assert.True(dal.UpdateRecord(third, "CC-7"))
         Assert.Equal(2, third.PROPIDENT)
+    End Sub
+
+    <Fact>
+    Public Sub CardsAreListedByGroupAndAllOfThemForGroupMinusOne()
+        Dim dal As New CardsDAL(dataPath, engine)
+        For Each c In {("ZED", "Zed Realty", 2), ("ACME", "Acme Title", 1), ("BEST", "Best Bank", 2)}
+            Dim card = CALMENO.BLL.CardsBLL.Initalize()
+            card.MCARDCODE = c.Item1 : card.CARDNAME = c.Item2 : card.CARDGROUP = c.Item3
+            Assert.True(dal.UpdateRecord(card))
+        Next
+        Assert.Equal({"Best Bank", "Zed Realty"}, dal.GetRecord(2).Select(Function(c) c.CARDNAME.Trim()))
+        Assert.Equal({"Acme Title", "Best Bank", "Zed Realty"}, dal.GetRecord(-1).Select(Function(c) c.CARDNAME.Trim()))
+    End Sub
+
+    <Fact>
+    Public Sub AnUnderwriterAddedWithoutRemittanceAmountsKeepsItsValues()
+        Dim dal As New UwCodesDAL(company & "\UNDERWRITERS\", engine)
+        Assert.True(dal.AddRecord(New Models.UWCodes With {.MUWCODE = "ABC", .UWNAME = "Abc Title", .UWSTUSE = "FL", .UWAREA = ""}))
+        Dim back = dal.GetRecord("ABC", "FL", "")
+        Assert.Equal({"ABC", "Abc Title", "FL"}, {back.MUWCODE.Trim(), back.UWNAME.Trim(), back.UWSTUSE.Trim()})
+        Assert.Equal(0D, back.POLREMIT.Value)
     End Sub
 
     <Fact>

@@ -102,6 +102,56 @@ Public Class DashboardTests
             {"Palm HOA", "", "Mary Lee", "12 Main St", "", "", ""})))
     End Sub
 
+    Private Shared Function Member(owner As Object, name As String) As Object
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+        Dim field = owner.GetType().GetField(name, flags)
+        Return If(field IsNot Nothing, field.GetValue(owner), owner.GetType().GetProperty(name, flags).GetValue(owner))
+    End Function
+
+    <Fact>
+    Public Sub AnOpenActivityAddedFromTheCalendarShowsOnItsNeedByDate()
+        Dim files As New welteTix.CcMasterDAL(dataPath, engine)
+        Assert.True(files.AddRecord(files.Initialize_Field_Values(), "CAL-1"))
+        Dim activities = CodeBase.d4open(engine.Cb, dataPath & "TRACKMSTR.DBF")
+        CodeBase.d4appendStart(activities, 0)
+        CodeBase.d4blank(activities)
+        CodeBase.f4assign(CodeBase.d4field(activities, "TRAKCODE"), "TS")
+        CodeBase.f4assign(CodeBase.d4field(activities, "TRAKNAME"), "Title Search")
+        CodeBase.d4append(activities)
+        CodeBase.d4close(activities)
+        ' What MainForm1 holds once it has loaded the branch (its first operator is the empty one).
+        Dim forms = GetType(welviLix.Calendar).Assembly.GetType("welviLix.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim main = forms.GetType().GetProperty("MainForm1").GetValue(forms)
+        main.GetType().GetField("dataPaths").SetValue(main, New welteTix.DataPaths(company & "\"))
+        main.GetType().GetField("dbEngine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, engine)
+        main.GetType().GetField("branchCurrent").SetValue(main, New dalreZa.Branches.Branch With {.Files = New dalreZa.Branches.BranchFiles})
+        CType(Member(main, "operators"), List(Of welteTix.OPERATOR)).Add(New welteTix.OPERATOR With {.operName = ""})
+
+        Using calendar As New welviLix.Calendar(), answerer As New Timer With {.Interval = 100}
+            AddHandler answerer.Tick,
+                Sub()
+                    For Each dialog In Application.OpenForms.OfType(Of welviLix.SelectNewType)().ToList()
+                        CType(Member(dialog, "OkButton"), Telerik.WinControls.UI.RadButton).PerformClick()
+                    Next
+                    For Each edit In Application.OpenForms.OfType(Of welviLix.TrackingEditForm)().ToList()
+                        Member(edit, "FileNumberDropDown").Text = "CAL-1"
+                        CType(Member(edit, "ActivitiesDropDown"), Telerik.WinControls.UI.RadDropDownList).SelectedIndex = 0
+                        CType(Member(edit, "NeedByDatePicker"), Telerik.WinControls.UI.RadDateTimePicker).Value = #12/20/2026#
+                        CType(Member(edit, "SaveButton"), Telerik.WinControls.UI.RadButton).PerformClick()
+                    Next
+                End Sub
+            calendar.Show()
+            answerer.Start()
+            ' A double click on an empty day asks for a new item.
+            Dim scheduler = CType(Member(calendar, "RadScheduler1"), Telerik.WinControls.UI.RadScheduler)
+            calendar.GetType().GetMethod("RadScheduler1_AppointmentEditDialogShowing", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(calendar,
+                {scheduler, New Telerik.WinControls.UI.AppointmentEditDialogShowingEventArgs(New Telerik.WinControls.UI.Appointment())})
+            Dim added = scheduler.Appointments.Single()
+            Assert.Equal({"CAL-1", "12/20/2026", "12/20/2026"}, {added.Summary, added.Start.ToString("MM/dd/yyyy"), added.End.ToString("MM/dd/yyyy")})
+        End Using
+        Assert.Equal("TS", New welteTix.TrackActDAL(dataPath, engine).Get_Field_Values(dataPath, "CAL-1").Single().TACTCODE)
+    End Sub
+
     <Fact>
     Public Sub FileNotesAreKeptPerFileAndReadBackByType()
         Dim notes As New welviLix.Model.FileNotes(dataPath, engine)

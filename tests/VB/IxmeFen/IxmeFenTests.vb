@@ -33,6 +33,7 @@ Public Class IxmeFenTests
         Dim closing = files.Initialize_Field_Values()
         closing.CUSTNAME = "Acme Title"
         closing.CLOSEDATE = #5/1/2024#
+        closing.SALESPRICE = 1500.5D
         Assert.True(files.AddRecord(closing, "CC-1001"))
     End Sub
 
@@ -81,7 +82,7 @@ Public Class IxmeFenTests
         Next
         Dim table = CodeBase.d4open(engine.Cb, folder & "VARIABLES.DBF")
         ' Each in its own group: the stand-in's GRPUNIQUE tag takes one variable per group.
-        For Each v In {({"CustomerName", "CUSTNAME", "C", "File Information"}), ({"ClosingDate", "CLOSEDATE", "D", "Dates"})}
+        For Each v In {({"CustomerName", "CUSTNAME", "C", "File Information"}), ({"ClosingDate", "CLOSEDATE", "D", "Dates"}), ({"SalesPrice", "SALESPRICE", "N", "Amounts"})}
             CodeBase.d4appendStart(table, 0)
             CodeBase.d4blank(table)
             For Each field In {("LONGNAME", v(0)), ("SHORTNAME", v(1)), ("DATATYPE", v(2)), ("DATANAME", "CCMASTER"), ("GROUPNAME", v(3))}
@@ -92,10 +93,45 @@ Public Class IxmeFenTests
         CodeBase.d4close(table)
 
         Using document As New TXTextControl.TextControl
-            document.Text = "Ordered by [CustomerName] to close [closingdate AS MMMM]; [NoSuchName] stays."
+            document.Text = "Ordered by [CustomerName] to close [closingdate AS MMMM] for [SalesPrice as $###,##0.00]; [NoSuchName] stays."
             Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
-            Assert.Equal("Ordered by Acme Title to close May; [NoSuchName] stays.", document.Text)
+            Assert.Equal("Ordered by Acme Title to close May for $1,500.50; [NoSuchName] stays.", document.Text)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEmailTemplateTakesTheFileNumberItIsMergedFor()
+        Using speedText As New SpeedTextTemplate()
+            speedText.GetType().GetMethod("MergeVariables", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(speedText, {"File [FileNumber] closes [ClosingDate].", "CC-1001", Nothing})
+            Assert.Equal("File CC-1001 closes May 01, 2024.", speedText.SelectedTemplate)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnUnderwriterAddedInMaintenanceIsWrittenWithItsCodeAndName()
+        Dim form = CType(Activator.CreateInstance(GetType(StartProgram).Assembly.GetType("IxmeFen.frmUWMaintenance")), Form)
+        Using form
+            form.Show()
+            For Each box In {("txtUWCode", "ABC"), ("txtUWName", "Abc Title"), ("cboAddState", "FL")}
+                form.Controls.Find(box.Item1, True)(0).Text = box.Item2
+            Next
+            form.GetType().GetMethod("cmdOKAdd_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+        End Using
+        Dim added = New CALMENO.DAL.DBF.UwCodesDAL(company & "\UNDERWRITERS\", engine).GetRecord("ABC", "FL", "")
+        Assert.Equal({"Abc Title", "FL"}, {added.UWNAME.Trim(), added.UWSTUSE.Trim()})
+        Assert.True(Directory.Exists(company & "/UNDERWRITERS/ABC/FL"))
+    End Sub
+
+    <Fact>
+    Public Sub ThePropertyScreenKeepsTheStatesAbbreviation()
+        Dim properties As New CALMENO.BLL.PropertyBLL(company & "\DATA\", engine)
+        Dim prop = New CALMENO.DAL.DBF.PropertyDAL(company & "\DATA\", engine).Initialize_Field_Values()
+        prop.PROPSTREET = "9 Bay Rd" : prop.PROPSTATE = "FL"
+        Assert.True(properties.UpdateRecord(prop, "CC-1001"))
+        FileInfo.Instance.tblclient = New welteTix.ccLink.tblClient
+        WhenShown(Of frmPropertyInfo)("cmdFinished")
+        Call New StartProgram().PropertyInfo("CC-1001", "C-1", False, 0)
+        Assert.Equal("FL", properties.GetRecord("CC-1001").Single().PROPSTATE)
     End Sub
 
     <Fact>

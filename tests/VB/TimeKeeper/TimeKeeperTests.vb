@@ -77,6 +77,46 @@ Public Class TimeKeeperTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AnOpenEntryStartedBeforeOneInTheMorningIsTimedFromItsStart()
+        Dim ts As New TsDataDAL(dataPath, engine)
+        Dim started = Today.AddDays(-1).AddMinutes(6)
+        Dim open = ts.Initialize_Field_Values()
+        open.tsFileNo = "T-2" : open.tsUserId = 7 : open.tsActId = 3 : open.tsStartDat = started.ToString("MM/dd/yyyy") : open.tsStartTim = 600 : open.tsEndDate = ""
+        Assert.True(ts.AddRecord(open))
+        Using main As New Main()
+            main.DataPaths = New Classes.DataPathClass(company & "\")
+            main.DbEngine = engine
+            ' Choosing the operator restores the operator's open entry; Finish closes it.
+            Dim operators = CType(Member(main, "uxOperatorDropDown"), Telerik.WinControls.UI.CommandBarDropDownList)
+            operators.Items.Add(New Telerik.WinControls.UI.RadListDataItem("Ann", New welteTix.OPERATOR With {.operNumber = 7, .operName = "Ann"}))
+            operators.SelectedItem = operators.Items(0)
+            Run(main, "uxFinishButton_Click")
+        End Using
+        Dim expected = (Now - started).TotalMinutes
+        Assert.InRange(ts.GetRecord("T-2").Single().tsElapsed, CLng(expected) - 1, CLng(expected) + 1)
+    End Sub
+
+    <Fact>
+    Public Sub AFileNumberPickedFromTheSearchListGoesIntoTheBoxWithItsReference()
+        Dim files As New welteTix.CcMasterDAL(dataPath, engine)
+        For Each f In {("S-1", "Smith sale"), ("S-2", "Jones refinance")}
+            Dim closing = files.Initialize_Field_Values()
+            closing.TRACKNAME = f.Item2
+            Assert.True(files.AddRecord(closing, f.Item1))
+        Next
+        Using main As New Main()
+            main.DataPaths = New Classes.DataPathClass(company & "\")
+            main.DbEngine = engine
+            Member(main, "uxFileNumbersDropDown").Text = "S-"
+            Run(main, "uxSearchButton_Click")
+            Dim found = CType(Member(main, "RadGridView1"), Telerik.WinControls.UI.RadGridView)
+            main.GetType().GetMethod("RadGridView1_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main,
+                {found, New Telerik.WinControls.UI.GridViewCellEventArgs(found.Rows(1), found.Columns(0), Nothing)})
+            Assert.Equal({"S-2", "Jones refinance"}, {Member(main, "uxFileNumbersDropDown").Text, Member(main, "uxReferenceTextBox").Text})
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Maintenance and Reporting1 read the lists of Main's default instance, as when Main opens them:
     ''' operator 7 Ann, activity 1 Search in group 2 Closing.
@@ -95,14 +135,14 @@ Public Class TimeKeeperTests
 
     <Fact>
     Public Sub EditRecordsListsAFilesEntriesAndAddsOne()
-        Assert.True(New TsDataDAL(dataPath, engine).AddRecord(Entry("F-1", 7, 1, "03/02/2026", 93015, 135)))
+        Assert.True(New TsDataDAL(dataPath, engine).AddRecord(Entry("F-1", 7, 1, "03/02/2026", 615, 135)))
         Dim main = SetUpMain()
         Using edit As New Maintenance()
             edit.Show()
             Member(edit, "RadDropDownList1").Text = "F-1"
             edit.GetFileActivities()
             Dim rows = Function() CType(edit.GetType().GetField("_myCustomList", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(edit), List(Of ActivitiesClass))
-            Assert.Equal({"Closing Search Ann 135 02:15 03/02/2026 09:30:15"},
+            Assert.Equal({"Closing Search Ann 135 02:15 03/02/2026 00:06:15"},
                          rows().Select(Function(r) $"{r.GroupName} {r.ActivityName} {r.UserName} {r.ElapsedTime} {r.ElapsedTimePretty} {r.StartDate:MM/dd/yyyy HH:mm:ss}"))
 
             ' Add, then Update saves a new entry for the file; the elapsed time is hours and minutes.
@@ -123,7 +163,7 @@ Public Class TimeKeeperTests
     <Fact>
     Public Sub TheReportListsThePeriodsEntriesWithTheirNames()
         Dim ts As New TsDataDAL(dataPath, engine)
-        Assert.True(ts.AddRecord(Entry("F-1", 7, 1, "03/02/2026", 93015, 135)))
+        Assert.True(ts.AddRecord(Entry("F-1", 7, 1, "03/02/2026", 615, 135)))
         Assert.True(ts.AddRecord(Entry("F-2", 8, 9, "03/05/2026", 140000, 5)))
         Assert.True(ts.AddRecord(Entry("F-1", 7, 1, "04/01/2026", 80000, 1)))
 
@@ -136,7 +176,7 @@ Public Class TimeKeeperTests
             Dim rows = report._myCustomList.OrderBy(Function(r) r.FileNumber).ToList()
             Assert.Equal({"F-1 Search Closing Ann 02:15", "F-2 (Not Found) (Not Found)  00:05"},
                          rows.Select(Function(r) $"{r.FileNumber.Trim} {r.ActivityName} {r.GroupName} {r.UserName} {r.ElapsedTimePretty}"))
-            Assert.Equal(#3/2/2026 9:30:15 AM#, rows(0).StartDate)
+            Assert.Equal(#3/2/2026 12:06:15 AM#, rows(0).StartDate)
         End Using
     End Sub
 

@@ -1,0 +1,165 @@
+Imports System.ComponentModel
+Imports System.Reflection
+Imports welteTix
+Imports welteTix.Models.Credentials
+Imports Telerik.WinControls.UI
+Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
+Imports Form = System.Windows.Forms.Form
+
+''' <summary>
+''' 010's services gateway and partner forms on a file of a copy of data/Company (CC-1001: closing
+''' 05/20/2026, property 12 Oak Lane Unit 3, Springfield, Florida). Forms that call the back end run in
+''' a domain pointed at bin/BackEnd.exe (BackEndDomain); every message box is closed by a timer.
+''' </summary>
+<Collection("Forms")>
+Public Class GatewayTests
+
+    ''' <summary>Runs in the test's domain or the back end's: the forms' jobs, each answering "name|value|...".</summary>
+    Public Class GatewayJob
+        Inherits MarshalByRefObject
+
+        Protected Company As String
+        Protected Engine As DbRoutines
+        Private ReadOnly ann As New LinkCredentials With {.userName = "ann@example.com", .userPassword = "s3cret"}
+
+        Public Sub Open(companyFolder As String)
+            Company = companyFolder
+            engine = New DbRoutines
+            engine.InitializeCodebase(company & "DATA\")
+            Dim files As New CcMasterDAL(company & "DATA\", engine)
+            Dim closing = files.Initialize_Field_Values()
+            closing.CLOSEDATE = #5/20/2026#
+            files.AddRecord(closing, "CC-1001")
+            Dim properties As New PropertyDAL(company & "DATA\", engine)
+            Dim prop = properties.Initialize_Field_Values()
+            prop.PROPSTREET = "12 Oak Lane Unit 3" : prop.PROPCITY = "Springfield" : prop.PROPSTATE = "Florida" : prop.PROPCOUNTY = "Leon" : prop.PROPZIP = "32301"
+            properties.AddRecord(prop, "CC-1001")
+        End Sub
+
+        Private ReadOnly Property Args As String()
+            Get
+                Return {"1001", "CC-1001", company & "DATA\", "", "ann@example.com"}
+            End Get
+        End Property
+
+        Private Shared Function Member(owner As Object, name As String) As Object
+            Return owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(owner)
+        End Function
+
+        ''' <summary>
+        ''' Runs action; every other window that opens meanwhile is closed, and once a T shows, look
+        ''' is asked (each tick, for 20 seconds) until it answers, then the T is closed once its
+        ''' background workers are done (the domain can't be unloaded under a busy one).
+        ''' </summary>
+        Private Shared Function Seen(Of T As Form)(action As Action, look As Func(Of T, String)) As String
+            Dim answer As String = Nothing
+            Dim deadline = Now.AddSeconds(20)
+            Using timer As New Timer With {.Interval = 100}
+                AddHandler timer.Tick,
+                    Sub()
+                        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                            If TypeOf f Is T Then
+                                If answer Is Nothing Then answer = look(CType(f, T))
+                                Dim busy = f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(w) w.FieldType Is GetType(BackgroundWorker)).
+                                    Any(Function(w) CType(w.GetValue(f), BackgroundWorker).IsBusy)
+                                If (answer IsNot Nothing AndAlso Not busy) OrElse Now > deadline Then f.Close()
+                            ElseIf f.Modal Then
+                                f.Close()
+                            End If
+                        Next
+                    End Sub
+                timer.Start()
+                action()
+            End Using
+            Return answer
+        End Function
+
+        ''' <summary>Shows the form, answering once look does, as a modal partner form is shown.</summary>
+        Private Shared Function Shown(Of T As Form)(form As T, look As Func(Of T, String)) As String
+            Return Seen(Of T)(Sub() form.ShowDialog(), look)
+        End Function
+
+        Public Function CurativeOrderType() As String
+            Using form As New PropLogixLienSearch() With {.PropLogixSelection = 4}
+                Dim orderTypes As New Dictionary(Of String, String) From {{"Lien Search", "1"}, {"Title Curative", "33"}}
+                Seen(Of Form)(Sub() form.GetType().GetMethod("_orderTypesPropLogix_RunWorkerCompleted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, New RunWorkerCompletedEventArgs(orderTypes, Nothing, False)}), Function(f) "")
+                Return CStr(CType(Member(form, "uxOrderTypesDropDown"), RadDropDownList).SelectedValue)
+            End Using
+        End Function
+
+        Public Function DocumentDeedPartners() As String
+            Using gateway As New MainForm() With {.SelectedSection = "DocumentDeed", .Args = Args, .DbEngine = engine, .CcMasterId = 1, .ClientId = 1, .Creds = ann}
+                gateway.GetType().GetMethod("GetPartners", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(gateway, {False})
+                Dim bar = CType(Member(gateway, "RadCommandBar1"), RadCommandBar)
+                Dim partners = bar.Rows.SelectMany(Function(r) r.Strips).SelectMany(Function(s) s.Items).OfType(Of CommandBarButton)().Select(Function(b) b.ToolTipText)
+                Return gateway.Text & "|" & String.Join(",", partners)
+            End Using
+        End Function
+
+        Public Function EliteSurveyOrderTypes() As String
+            APIFunctions.SaveStoredCredentials(1, ann, New StoredCredentialResponse With {
+                .Credential = New ccLink.tblCollaborationUserCredential With {.CollabUserName = "annEPR", .CollabPassword = "pw", .APIKey = "key-1"}}, "Elite Property Research")
+            Using gateway As New MainForm() With {.SelectedSection = "Survey", .Args = Args, .DbEngine = engine, .CcMasterId = 1, .ClientId = 1, .Creds = ann}
+                Return Seen(Of EPRSurvey)(
+                    Sub() gateway.GetType().GetMethod("btnSurvey_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(gateway, {New CommandBarButton With {.ToolTipText = "EliteSurvey1"}, EventArgs.Empty}),
+                    Function(survey)
+                        Dim orderTypes = CType(Member(survey, "uxOrderTypesDropDown"), RadDropDownList).Items
+                        Return If(orderTypes.Count = 0, Nothing, String.Join(",", orderTypes.Select(Function(i) i.Text)))
+                    End Function)
+            End Using
+        End Function
+
+        Public Function PropLogixSurvey() As String
+            Using form As New PropLogixSurvey With {.args = Args, .creds = ann, .dbEngine = engine, .partner = "PropLogix"}
+                Return Shown(form, Function(f)
+                                       Dim street = Member(f, "uxStreetTextBox").Text
+                                       If street = "" Then Return Nothing
+                                       Return String.Join("|", f.Text, street, Member(f, "uxCountyTextBox").Text,
+                                                          CType(Member(f, "uxNeedBy"), RadDateTimePicker).Value.ToString("MM/dd/yyyy"), Member(f, "uxTitleCommitFileName").Text)
+                                   End Function)
+            End Using
+        End Function
+
+        Public Function JalsaLorTitleSearch() As String
+            Using form As New JalsaLorTitleSearch With {.args = Args, .creds = ann, .dbEngine = engine, .partner = "JALROVIO"}
+                Return Shown(form, Function(f) String.Join("|", f.Text, Member(f, "txtStreetNum").Text, Member(f, "txtStreetName").Text, Member(f, "txtCity").Text,
+                                                           Member(f, "uxEmail").Text, CType(Member(f, "uxNeedByDatePicker"), RadDateTimePicker).Value.ToString("MM/dd/yyyy")))
+            End Using
+        End Function
+    End Class
+
+    Private Shared Function InBackEnd(port As Integer, job As Func(Of GatewayJob, String), Optional startBackEnd As Boolean = True) As String
+        Using backEnd As New BackEndDomain(port, startBackEnd)
+            Dim gateway = backEnd.Job(Of GatewayJob)()
+            gateway.Open(backEnd.Company)
+            Return job(gateway)
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub PropLogixTitleCurativeIsOrderedAsTheCurativeOrderType()
+        Assert.Equal("33", InBackEnd(5285, Function(job) job.CurativeOrderType(), False))
+    End Sub
+
+    <Fact>
+    Public Sub TheDocumentDeedSectionOffersReQuire()
+        Assert.Equal("Services Gateway - Document Deed Partners (CC-1001)|reQuire", InBackEnd(5285, Function(job) job.DocumentDeedPartners(), False))
+    End Sub
+
+    <Fact>
+    Public Sub EliteSurveyOpensTheSurveyFormOnItsOrderType()
+        Assert.Equal("Survey", InBackEnd(5286, Function(job) job.EliteSurveyOrderTypes()))
+    End Sub
+
+    <Fact>
+    Public Sub PropLogixSurveyOpensOnTheFilesPropertyAndDates()
+        Assert.Equal("Services Gateway - Survey (PropLogix) - CC-1001|12 Oak Lane Unit 3|Leon|05/17/2026|-- Please Select --",
+                     InBackEnd(5286, Function(job) job.PropLogixSurvey()))
+    End Sub
+
+    <Fact>
+    Public Sub JalsaLorTitleSearchOpensOnTheFilesStreetAndNeedByDate()
+        Assert.Equal("Services Gateway - Title Search (JALROVIO) - CC-1001|12|Oak Lane|Springfield|ann@example.com|05/17/2026",
+                     InBackEnd(5286, Function(job) job.JalsaLorTitleSearch()))
+    End Sub
+End Class
