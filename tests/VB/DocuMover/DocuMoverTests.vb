@@ -150,6 +150,32 @@ Public Class DocuMoverTests
         End Using
     End Sub
 
+    ''' <summary>Runs in the back end's domain (the viewer asks the back end for the client): Open on a document.</summary>
+    Public Class ViewerJob
+        Inherits MarshalByRefObject
+
+        ''' <summary>The viewer's title and whether its e-mail button is on.</summary>
+        Public Function Open(name As String) As String
+            Using form As New MainForm
+                Run(form, "MainForm_Load")
+                Dim source = CType(Member(form, "uxDocumentsSourceGridView"), RadGridView)
+                source.Rows.ToList().ForEach(Sub(r) r.IsSelected = CType(r.DataBoundItem, welteTix.Documents).name = name)
+                Run(form, "uxOpenDocument_Click")
+                Using viewer = Application.OpenForms.OfType(Of welteTix.DocumentViewer)().Single()
+                    Return viewer.Text & "|" & viewer.DocEmail.Enabled
+                End Using
+            End Using
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub OpenShowsTheDocumentInTheViewerWithoutEmail()
+        File.WriteAllText(import & "Letter.txt", "Dear Ann")
+        Using backEnd As New BackEndDomain(5288)
+            Assert.Equal("Letter.txt|False", backEnd.Job(Of ViewerJob)().Open("Letter.txt"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RenameKeepsTheExtensionAndRefusesATakenNameDeleteAsksFirst()
         Using form As New MainForm

@@ -134,6 +134,54 @@ Public Class IxmeFenTests
         Assert.Equal("FL", properties.GetRecord("CC-1001").Single().PROPSTATE)
     End Sub
 
+    ''' <summary>Runs in a domain whose BrariZaAPI is the test's listener: the rates request of frmErnstRates.</summary>
+    Public Class ErnstJob
+        Inherits MarshalByRefObject
+
+        ''' <summary>A yes/no and a number question answered, as the questions page shows them; then Get Rates.</summary>
+        Public Sub GetRates(yes As Boolean, count As String)
+            FileInfo.Instance.CurrentFileNo = "CC-1001"
+            FileInfo.Instance.tblclient = New welteTix.ccLink.tblClient With {.ClientId = 1}
+            FileInfo.Instance.Properties = New List(Of CALMENO.DAL.EDMX.PROPERTY) From {New CALMENO.DAL.EDMX.PROPERTY With {.PROPCITY = "Tampa", .PROPCOUNTY = "Hillsborough", .PROPSTATE = "FL"}}
+            Using form As New frmErnstRates With {.creds = New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}}
+                Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+                form.GetType().GetField("credsCollab", flags).SetValue(form, New welteTix.Models.Credentials.StoredCredentialResponse With {
+                    .Credential = New welteTix.ccLink.tblCollaborationUserCredential With {.CollabUserName = "annErnst", .CollabPassword = "pw"}})
+                form.GetType().GetMethod("SetQuestions", flags).Invoke(form, {New List(Of ErnstQuestions) From {
+                    New ErnstQuestions With {.Element = "Q1", .Question = "Is the buyer a first time buyer?", .Type = ErnstQuestions.ValueTypes.Boolean},
+                    New ErnstQuestions With {.Element = "Q2", .Question = "How many parcels?", .Type = ErnstQuestions.ValueTypes.FloatingPoint}}})
+                Dim table = CType(form.GetType().GetProperty("tableQuestions", flags Or BindingFlags.Public).GetValue(form), TableLayoutPanel)
+                CType(table.GetControlFromPosition(1, 0), Telerik.WinControls.UI.RadToggleSwitch).Value = yes
+                table.GetControlFromPosition(1, 1).Text = count
+                ' The refused answer's message is closed.
+                Using closer As New Timer With {.Interval = 100}
+                    AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close())
+                    closer.Start()
+                    form.GetType().GetMethod("GetRates", flags).Invoke(form, Nothing)
+                End Using
+            End Using
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub ErnstRatesAreAskedWithEachQuestionsAnswer()
+        Using listener As New Net.HttpListener, backEnd As New BackEndDomain(5287, False)
+            listener.Prefixes.Add("http://127.0.0.1:5287/api/")
+            listener.Start()
+            Dim request = listener.GetContextAsync().ContinueWith(
+                Function(t)
+                    Dim body = New StreamReader(t.Result.Request.InputStream).ReadToEnd()
+                    Dim answer = Text.Encoding.UTF8.GetBytes("{""success"":false}")
+                    t.Result.Response.OutputStream.Write(answer, 0, answer.Length)
+                    t.Result.Response.Close()
+                    Return Newtonsoft.Json.Linq.JObject.Parse(body)("xmlRequest").ToString()
+                End Function)
+            backEnd.Job(Of ErnstJob)().GetRates(True, "3")
+            Assert.Contains("<Q1>1</Q1>", request.Result)
+            Assert.Contains("<Q2>3</Q2>", request.Result)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub PostCloseSavesThePoliciesRecordingData()
         WhenShown(Of frmPostClose)("cmdSave", "txtLenderPOLICYNO", "L-77", "txtLenderRECDATE", "06/03/2024", "txtLenderBOOKNO", "512",
