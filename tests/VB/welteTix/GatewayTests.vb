@@ -47,9 +47,9 @@ Public Class GatewayTests
         End Function
 
         ''' <summary>
-        ''' Runs action; every other window that opens meanwhile is closed, and once a T shows, look
-        ''' is asked (each tick, for 20 seconds) until it answers, then the T is closed once its
-        ''' background workers are done (the domain can't be unloaded under a busy one).
+        ''' Runs action; every other window that opens meanwhile is closed, and once a T shows and its
+        ''' background workers are done (the domain can't be unloaded under a busy one), look is asked
+        ''' (each tick, for 20 seconds) until it answers; then the T is closed.
         ''' </summary>
         Private Shared Function Seen(Of T As Form)(action As Action, look As Func(Of T, String)) As String
             Dim answer As String = Nothing
@@ -59,10 +59,10 @@ Public Class GatewayTests
                     Sub()
                         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
                             If TypeOf f Is T Then
-                                If answer Is Nothing Then answer = look(CType(f, T))
                                 Dim busy = f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(w) w.FieldType Is GetType(BackgroundWorker)).
                                     Any(Function(w) CType(w.GetValue(f), BackgroundWorker).IsBusy)
-                                If (answer IsNot Nothing AndAlso Not busy) OrElse Now > deadline Then f.Close()
+                                If answer Is Nothing AndAlso Not busy Then answer = look(CType(f, T))
+                                If answer IsNot Nothing OrElse Now > deadline Then f.Close()
                             ElseIf f.Modal Then
                                 f.Close()
                             End If
@@ -79,11 +79,17 @@ Public Class GatewayTests
             Return Seen(Of T)(Sub() form.ShowDialog(), look)
         End Function
 
+        ''' <summary>
+        ''' The back end's stand-in knows no PropLogix order types: once the form has loaded, the list
+        ''' PropLogix gives is handed to it as its worker hands it on.
+        ''' </summary>
         Public Function CurativeOrderType() As String
-            Using form As New PropLogixLienSearch() With {.PropLogixSelection = 4}
-                Dim orderTypes As New Dictionary(Of String, String) From {{"Lien Search", "1"}, {"Title Curative", "33"}}
-                Seen(Of Form)(Sub() form.GetType().GetMethod("_orderTypesPropLogix_RunWorkerCompleted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, New RunWorkerCompletedEventArgs(orderTypes, Nothing, False)}), Function(f) "")
-                Return CStr(CType(Member(form, "uxOrderTypesDropDown"), RadDropDownList).SelectedValue)
+            Dim orderTypes As New Dictionary(Of String, String) From {{"Lien Search", "1"}, {"Title Curative", "33"}}
+            Using form As New PropLogixLienSearch() With {.PropLogixSelection = 4, .args = Args, .creds = ann, .dbEngine = engine, .partner = "PropLogix"}
+                Return Shown(form, Function(f)
+                                       f.GetType().GetMethod("_orderTypesPropLogix_RunWorkerCompleted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {Nothing, New RunWorkerCompletedEventArgs(orderTypes, Nothing, False)})
+                                       Return CStr(CType(Member(f, "uxOrderTypesDropDown"), RadDropDownList).SelectedValue)
+                                   End Function)
             End Using
         End Function
 
@@ -138,7 +144,7 @@ Public Class GatewayTests
 
     <Fact>
     Public Sub PropLogixTitleCurativeIsOrderedAsTheCurativeOrderType()
-        Assert.Equal("33", InBackEnd(5285, Function(job) job.CurativeOrderType(), False))
+        Assert.Equal("33", InBackEnd(5286, Function(job) job.CurativeOrderType()))
     End Sub
 
     <Fact>
