@@ -33,6 +33,7 @@ Public Class IxmeFenTests
         Dim closing = files.Initialize_Field_Values()
         closing.CUSTNAME = "Acme Title"
         closing.CLOSEDATE = #5/1/2024#
+        closing.SALESPRICE = 1500.5D
         Assert.True(files.AddRecord(closing, "CC-1001"))
     End Sub
 
@@ -81,7 +82,7 @@ Public Class IxmeFenTests
         Next
         Dim table = CodeBase.d4open(engine.Cb, folder & "VARIABLES.DBF")
         ' Each in its own group: the stand-in's GRPUNIQUE tag takes one variable per group.
-        For Each v In {({"CustomerName", "CUSTNAME", "C", "File Information"}), ({"ClosingDate", "CLOSEDATE", "D", "Dates"})}
+        For Each v In {({"CustomerName", "CUSTNAME", "C", "File Information"}), ({"ClosingDate", "CLOSEDATE", "D", "Dates"}), ({"SalesPrice", "SALESPRICE", "N", "Amounts"})}
             CodeBase.d4appendStart(table, 0)
             CodeBase.d4blank(table)
             For Each field In {("LONGNAME", v(0)), ("SHORTNAME", v(1)), ("DATATYPE", v(2)), ("DATANAME", "CCMASTER"), ("GROUPNAME", v(3))}
@@ -92,9 +93,92 @@ Public Class IxmeFenTests
         CodeBase.d4close(table)
 
         Using document As New TXTextControl.TextControl
-            document.Text = "Ordered by [CustomerName] to close [closingdate AS MMMM]; [NoSuchName] stays."
+            document.Text = "Ordered by [CustomerName] to close [closingdate AS MMMM] for [SalesPrice as $###,##0.00]; [NoSuchName] stays."
             Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
-            Assert.Equal("Ordered by Acme Title to close May; [NoSuchName] stays.", document.Text)
+            Assert.Equal("Ordered by Acme Title to close May for $1,500.50; [NoSuchName] stays.", document.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEmailTemplateTakesTheFileNumberItIsMergedFor()
+        Using speedText As New SpeedTextTemplate()
+            speedText.GetType().GetMethod("MergeVariables", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(speedText, {"File [FileNumber] closes [ClosingDate].", "CC-1001", Nothing})
+            Assert.Equal("File CC-1001 closes May 01, 2024.", speedText.SelectedTemplate)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnUnderwriterAddedInMaintenanceIsWrittenWithItsCodeAndName()
+        Dim form = CType(Activator.CreateInstance(GetType(StartProgram).Assembly.GetType("IxmeFen.frmUWMaintenance")), Form)
+        Using form
+            form.Show()
+            For Each box In {("txtUWCode", "ABC"), ("txtUWName", "Abc Title"), ("cboAddState", "FL")}
+                form.Controls.Find(box.Item1, True)(0).Text = box.Item2
+            Next
+            form.GetType().GetMethod("cmdOKAdd_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+        End Using
+        Dim added = New CALMENO.DAL.DBF.UwCodesDAL(company & "\UNDERWRITERS\", engine).GetRecord("ABC", "FL", "")
+        Assert.Equal({"Abc Title", "FL"}, {added.UWNAME.Trim(), added.UWSTUSE.Trim()})
+        Assert.True(Directory.Exists(company & "/UNDERWRITERS/ABC/FL"))
+    End Sub
+
+    <Fact>
+    Public Sub ThePropertyScreenKeepsTheStatesAbbreviation()
+        Dim properties As New CALMENO.BLL.PropertyBLL(company & "\DATA\", engine)
+        Dim prop = New CALMENO.DAL.DBF.PropertyDAL(company & "\DATA\", engine).Initialize_Field_Values()
+        prop.PROPSTREET = "9 Bay Rd" : prop.PROPSTATE = "FL"
+        Assert.True(properties.UpdateRecord(prop, "CC-1001"))
+        FileInfo.Instance.tblclient = New welteTix.ccLink.tblClient
+        WhenShown(Of frmPropertyInfo)("cmdFinished")
+        Call New StartProgram().PropertyInfo("CC-1001", "C-1", False, 0)
+        Assert.Equal("FL", properties.GetRecord("CC-1001").Single().PROPSTATE)
+    End Sub
+
+    ''' <summary>Runs in a domain whose BrariZaAPI is the test's listener: the rates request of frmErnstRates.</summary>
+    Public Class ErnstJob
+        Inherits MarshalByRefObject
+
+        ''' <summary>A yes/no and a number question answered, as the questions page shows them; then Get Rates.</summary>
+        Public Sub GetRates(yes As Boolean, count As String)
+            FileInfo.Instance.CurrentFileNo = "CC-1001"
+            FileInfo.Instance.tblclient = New welteTix.ccLink.tblClient With {.ClientId = 1}
+            FileInfo.Instance.Properties = New List(Of CALMENO.DAL.EDMX.PROPERTY) From {New CALMENO.DAL.EDMX.PROPERTY With {.PROPCITY = "Tampa", .PROPCOUNTY = "Hillsborough", .PROPSTATE = "FL"}}
+            Using form As New frmErnstRates With {.creds = New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}}
+                Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+                form.GetType().GetField("credsCollab", flags).SetValue(form, New welteTix.Models.Credentials.StoredCredentialResponse With {
+                    .Credential = New welteTix.ccLink.tblCollaborationUserCredential With {.CollabUserName = "annErnst", .CollabPassword = "pw"}})
+                form.GetType().GetMethod("SetQuestions", flags).Invoke(form, {New List(Of ErnstQuestions) From {
+                    New ErnstQuestions With {.Element = "Q1", .Question = "Is the buyer a first time buyer?", .Type = ErnstQuestions.ValueTypes.Boolean},
+                    New ErnstQuestions With {.Element = "Q2", .Question = "How many parcels?", .Type = ErnstQuestions.ValueTypes.FloatingPoint}}})
+                Dim table = CType(form.GetType().GetProperty("tableQuestions", flags Or BindingFlags.Public).GetValue(form), TableLayoutPanel)
+                CType(table.GetControlFromPosition(1, 0), Telerik.WinControls.UI.RadToggleSwitch).Value = yes
+                table.GetControlFromPosition(1, 1).Text = count
+                ' The refused answer's message is closed.
+                Using closer As New Timer With {.Interval = 100}
+                    AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close())
+                    closer.Start()
+                    form.GetType().GetMethod("GetRates", flags).Invoke(form, Nothing)
+                End Using
+            End Using
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub ErnstRatesAreAskedWithEachQuestionsAnswer()
+        Using listener As New Net.HttpListener, backEnd As New BackEndDomain(5287, False)
+            listener.Prefixes.Add("http://127.0.0.1:5287/api/")
+            listener.Start()
+            Dim request = listener.GetContextAsync().ContinueWith(
+                Function(t)
+                    Dim body = New StreamReader(t.Result.Request.InputStream).ReadToEnd()
+                    Dim answer = Text.Encoding.UTF8.GetBytes("{""success"":false}")
+                    t.Result.Response.OutputStream.Write(answer, 0, answer.Length)
+                    t.Result.Response.Close()
+                    Return Newtonsoft.Json.Linq.JObject.Parse(body)("xmlRequest").ToString()
+                End Function)
+            backEnd.Job(Of ErnstJob)().GetRates(True, "3")
+            Assert.Contains("<Q1>1</Q1>", request.Result)
+            Assert.Contains("<Q2>3</Q2>", request.Result)
         End Using
     End Sub
 
