@@ -42,7 +42,8 @@ namespace BackEnd
         // A partner named two ways by the forms (the order's name and its list's name).
         private static readonly Dictionary<string, string> PartnerAliases = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase)
         {
-            ["PDR"] = "PropertyDebtResearch", ["ILS"] = "Integrity Lien Search", ["ProLienSearch"] = "PropLogix"
+            ["PDR"] = "PropertyDebtResearch", ["ILS"] = "Integrity Lien Search", ["ProLienSearch"] = "PropLogix",
+            ["EliteSurvey"] = "Elite Property Research"
         };
 
         private static string PartnerName(string partner)

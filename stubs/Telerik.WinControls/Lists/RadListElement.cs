@@ -99,6 +99,9 @@ namespace Telerik.WinControls.UI
             get => SelectedItem?.Value;
             set
             {
+                // Telerik takes no value as no choice made: the list keeps its selection (a bound
+                // list its first item), as callers that set a value the server may not send expect.
+                if (value == null) return;
                 var index = -1;
                 for (int i = 0; i < Items.Count && index < 0; i++)
                     if (Equals(Items[i].Value, value)) index = i;
