@@ -75,7 +75,8 @@ namespace Telerik.WinControls.UI
 
         public override string Text
         {
-            get => isNull ? nullText : base.Text;
+            // Telerik's text is the formatted date also while the picker has no window (Mono's is empty then).
+            get => isNull ? nullText : IsHandleCreated ? base.Text : base.Value.ToString(base.CustomFormat);
             // Mono's picker takes only text in its own format: a date in any other form sets Value.
             set { if (DateTime.TryParse(value, out var date)) Value = date; else base.Text = value; }
         }

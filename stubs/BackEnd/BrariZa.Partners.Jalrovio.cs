@@ -1,0 +1,90 @@
+// Part of the plain stand-in for the product's back end: JALROVIO's title search routes (the
+// gateway's JalsaLorTitleSearch form). JALROVIO's firms, offices, transaction types, products,
+// disclaimers, counties and back titles are its lists a person puts in the store (partnerlists,
+// README); a user without JALROVIO credentials stored is refused. A search ordered is filed
+// (titlesearches) as its own parent order with an order number and the status "Ordered", listed by
+// GetTitleSearchDocumentsByPartner; a person may edit its OrderStatus to stand for JALROVIO's progress.
+using System;
+using System.Collections.Generic;
+using System.Linq;
+using Newtonsoft.Json.Linq;
+
+namespace BackEnd
+{
+    public static partial class BrariZa
+    {
+        /// <summary>JALROVIOBusTransResponse: the firms (with firmsToo), and the state's offices and underwriters.</summary>
+        private static JToken JalrovioFirmOffices(Args a, bool firmsToo)
+        {
+            if (TelteNex.CollabCredential(a.I("clientID"), a.S("emailID"), "JALROVIO") == null)
+                return new JObject { ["success"] = false, ["ErrorMessage"] = "No JALROVIO credentials are stored for " + a.S("emailID") + "." };
+            var lists = Keyed("JALROVIO", "Offices", a.S("propertyState")) as JObject ?? new JObject();
+            return new JObject
+            {
+                ["success"] = true, ["ErrorMessage"] = "", ["firmloaded"] = firmsToo, ["firms"] = Keyed("JALROVIO", "Firms", a.S("propertyState")) as JObject ?? new JObject(),
+                ["firmID"] = null, ["offices"] = lists["offices"] ?? new JObject(), ["underWriters"] = lists["underWriters"] ?? new JObject(),
+                ["officeID"] = null, ["UnderwriterCode"] = null, ["lockinOfficeandUnderwriterCode"] = false
+            };
+        }
+
+        /// <summary>A list that is a whole answer, with the members the form reads as dictionaries or lists made empty where missing.</summary>
+        private static JObject AnsweredWith(JToken stored, string[] objects, string[] arrays)
+        {
+            var answer = Answered(stored.DeepClone());
+            foreach (var name in objects) if (!(answer[name] is JObject)) answer[name] = new JObject();
+            foreach (var name in arrays) if (!(answer[name] is JArray)) answer[name] = new JArray();
+            return answer;
+        }
+
+        private static readonly Dictionary<string, Func<Args, JToken>> JalrovioTitleRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
+        {
+            ["jalrovio/title/getfirms"] = a => JalrovioFirmOffices(a, true),
+            ["jalrovio/title/getofficeuw"] = a => JalrovioFirmOffices(a, false),
+            ["jalrovio/title/gettransactionbussegments"] = a =>
+                AnsweredWith(Keyed("JALROVIO", "TransactionBusSegments", a.S("propertyState")), new[] { "transactionType", "businessSegment" }, new string[0]),
+            ["teltenexapi/getjalrovioproductproptypes"] = a =>
+                AnsweredWith(Keyed("JALROVIO", "ProductPropTypes", a.S("propertyState")), new[] { "propTypes" }, new[] { "productTypes" }),
+            ["teltenexapi/jalroviogetdisclaimer"] = a =>
+            {
+                var disclaimer = Keyed("JALROVIO", "Disclaimers", a.S("productIDCode")) as JObject ?? new JObject();
+                return new JObject
+                {
+                    ["success"] = true, ["ErrorMessage"] = "", ["disclaimer"] = disclaimer.Str("disclaimer"),
+                    ["disclaimerCheckbox"] = disclaimer.Is("disclaimerCheckbox", true), ["disclaimercheckboxText"] = disclaimer.Str("disclaimercheckboxText")
+                };
+            },
+            ["teltenexapi/jalroviorequestsearch"] = a =>
+            {
+                if (TelteNex.CollabCredential(ClientOf(a), a.S("emailID"), "JALROVIO") == null)
+                    return new JObject { ["success"] = false, ["ErrorMessage"] = "No JALROVIO credentials are stored for " + a.S("emailID") + "." };
+                var order = PlaceOrder("titlesearches", a, "JALROVIO", "Ordered", new JObject
+                {
+                    ["RequestType"] = a.S("productDescr"), ["DocumentType"] = a.S("productDescr"), ["NeedByDate"] = a.S("dueDate"), ["UserNote"] = a.S("Notes"), ["Userid"] = a.S("emailID")
+                });
+                if (order == null) return new JObject { ["success"] = false, ["ErrorMessage"] = "The file " + a.S("fileNo") + " is not in the back end." };
+                var row = Store.Get("titlesearches", order.Str("id"));
+                row.Data["ParentOrderID"] = order.Str("OrderID");
+                row.Data["OrderNumber"] = "JAL-" + order.Str("OrderID");
+                Store.Save(row);
+                return new JObject { ["success"] = true, ["ErrorMessage"] = "", ["orderId"] = order.Str("OrderID"), ["orderNumber"] = "JAL-" + order.Str("OrderID"), ["orderStatus"] = "Ordered" };
+            },
+            ["file/titlesearch/gettitleordernumberbyorderid"] = a =>
+                (Store.Where("titlesearches", o => o.Is("OrderID", a.S("orderID")) && o.Num("ClientID") == a.I("clientId")).Select(o => o.Data.Str("OrderNumber")).FirstOrDefault() ?? ""),
+            // A Clear2Go order's result is JALROVIO's XML, which a person may add to the order as ClearToGoData.
+            ["remittance/getcleartogodata"] = a =>
+            {
+                var data = Store.Where("titlesearches", o => o.Num("id") == a.L("TitleSearchID") && o.Num("ClientID") == a.I("ClientID")).Select(o => o.Data.Str("ClearToGoData")).FirstOrDefault() ?? "";
+                return new JObject { ["success"] = data != "", ["ErrorMessage"] = data == "" ? "No Clear2Go result for this order." : "", ["orderId"] = data };
+            },
+            ["title/jalrovio/getcountiesbystate"] = a => Keyed("JALROVIO", "Counties", a.S("StateCode")),
+            ["title/jalrovio/getbacktitle"] = a =>
+            {
+                var property = StoredFileProperty(a.L("ccMasterID"));
+                var found = Keyed("JALROVIO", "BackTitles", property.Str("PROPSTATE")) as JArray ?? new JArray();
+                return found.Count == 0
+                    ? new JObject { ["success"] = false, ["ErrorMessage"] = "No back titles were found." }
+                    : new JObject { ["success"] = true, ["ErrorMessage"] = "", ["backTitles"] = found, ["backTitleTRDs"] = new JArray() };
+            },
+        };
+    }
+}
