@@ -11,7 +11,7 @@ namespace BackEnd
     public static partial class BrariZa
     {
         private static readonly Dictionary<string, Func<Args, JToken>> GeneralLists = Lists(
-            "FirstNational", new JObject { ["errorCode"] = "", ["Errors"] = "" }, "Client/CPLJacket/FirstNational/getFNTIPreRequisites",
+            "FirstNational", With(new JObject { ["errorCode"] = "", ["Errors"] = "" }, "BranchOfficeCodeList", "LetterTypeeCodeList", "PolicyTypeCodeList"), "Client/CPLJacket/FirstNational/getFNTIPreRequisites",
             "CATIC", null, "Client/CPLJacket/CATIC/GetAvailableCPLTypes",
             "CATIC", null, "Client/CPLJacket/CATIC/GetCATICAvailableJacketTypes",
             "CATIC", null, "Client/CPLJacket/CATIC/GetAllPropertyTypes",
@@ -19,17 +19,17 @@ namespace BackEnd
             "CATIC", null, "Client/CPLJacket/CATIC/GetAllVoidReasons",
             "WestcorTitleSearch", null, "Client/CPLJacket/Westcor/getJacketTypes",
             null, null, "Client/CPLJacket/Westcor/getCPLTypes",
-            "PRIBETOR", NoErrors, "Client/CPLJacket/PRIBETOR/GetPRIBETORBranches",
-            "PRIBETOR", NoErrors, "Client/CPLJacket/PRIBETOR/GetPRIBETORPropertyTypes",
-            "PRIBETOR", new JObject { ["hasErrors"] = false, ["errorString"] = "" }, "Client/CPLJacket/PRIBETOR/GetPRIBETORPolicyJacketTypes",
-            "PRIBETOR", new JObject { ["hasErrors"] = false, ["errorString"] = "" }, "Client/CPLJacket/PRIBETOR/GetPRIBETOREndorsementCategories",
-            "Investors", new JObject { ["success"] = true, ["hasErrors"] = false, ["errorDescription"] = "" }, "Client/CPLJacket/Investors/GetListOfProducts",
-            "AlliantNational", Success, "Client/CPLJacket/AlliantNational/GetCPLInfo",
-            "AlliantNational", Success, "Client/CPLJacket/AlliantNational/InitializeJacket",
-            "AlliantNational", Success, "Client/CPLJacket/AlliantNational/ChangeCPLOffice",
-            "AlliantNational", Success, "Client/CPLJacket/AlliantNational/ChangeJacketOffice",
-            "TheFundCPLJacket", Success, "Client/CPLJacket/TheFund/GetCPLBranches",
-            "TheFundCPLJacket", Success, "Client/CPLJacket/TheFund/GetJacketBranches");
+            "PRIBETOR", With(NoErrors, "branchAgencyList"), "Client/CPLJacket/PRIBETOR/GetPRIBETORBranches",
+            "PRIBETOR", With(NoErrors, "propertyTypeList"), "Client/CPLJacket/PRIBETOR/GetPRIBETORPropertyTypes",
+            "PRIBETOR", With(new JObject { ["hasErrors"] = false, ["errorString"] = "" }, "PRIBETORPolicyJacketTypes"), "Client/CPLJacket/PRIBETOR/GetPRIBETORPolicyJacketTypes",
+            "PRIBETOR", With(new JObject { ["hasErrors"] = false, ["errorString"] = "" }, "EndorsementCategories"), "Client/CPLJacket/PRIBETOR/GetPRIBETOREndorsementCategories",
+            "Investors", With(new JObject { ["success"] = true, ["hasErrors"] = false, ["errorDescription"] = "" }, "lInvTitleGetproductsList"), "Client/CPLJacket/Investors/GetListOfProducts",
+            "AlliantNational", new JObject { ["success"] = true, ["ErrorMessage"] = "", ["attorneys"] = new JArray(), ["offices"] = With(Success, "offices") }, "Client/CPLJacket/AlliantNational/GetCPLInfo",
+            "AlliantNational", With(Success, "Offices"), "Client/CPLJacket/AlliantNational/InitializeJacket",
+            "AlliantNational", With(Success, "cplTypes{}"), "Client/CPLJacket/AlliantNational/ChangeCPLOffice",
+            "AlliantNational", With(Success, "policyTypesList{}", "signatoryList{}"), "Client/CPLJacket/AlliantNational/ChangeJacketOffice",
+            "TheFundCPLJacket", With(Success, "theFundBranchList"), "Client/CPLJacket/TheFund/GetCPLBranches",
+            "TheFundCPLJacket", With(Success, "theFundJacketBranchAddressList", "theFundJacketPolicyTypesList"), "Client/CPLJacket/TheFund/GetJacketBranches");
 
         /// <summary>CATIC's envelope: Status 1 (Success) and no messages, else Status 3 (Failure) with the message.</summary>
         private static JObject Envelope(string refused)

@@ -43,7 +43,7 @@ namespace BackEnd
             },
             ["client/cpljacket/investors/authentication"] = a =>
             {
-                var answer = Listed("Client/CPLJacket/Investors/Authentication", a, "Investors", NoErrors);
+                var answer = Listed("Client/CPLJacket/Investors/Authentication", a, "Investors", With(NoErrors, "invTitleAvailableIssuingOfficeList", "lInvTitleSettlementProviderList", "lTalveRiaAvailableunderwriterList"));
                 answer["authenticationToken"] = (bool)answer["hasErrors"] ? "" : Token();
                 return answer;
             },
@@ -54,8 +54,8 @@ namespace BackEnd
         // ---- TRGC (partner TRGCCPLJacket) ----
 
         private static readonly Dictionary<string, Func<Args, JToken>> TrgcLists = Lists(
-            "TRGCCPLJacket", NoErrors, "TRGC/GetTRGCInitialValues",
-            "TRGCCPLJacket", NoErrors, "TRGC/PolicyJacket/TRGCGetPolicyDetails");
+            "TRGCCPLJacket", With(NoErrors, "CPLAgent", "JacketAgent"), "TRGC/GetTRGCInitialValues",
+            "TRGCCPLJacket", With(NoErrors, "nameValues"), "TRGC/PolicyJacket/TRGCGetPolicyDetails");
 
         private static readonly Dictionary<string, Func<Args, JToken>> Trgc = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
         {
@@ -123,12 +123,12 @@ namespace BackEnd
         // ---- Sytato (partner SytatoCPLJacket) ----
 
         private static readonly Dictionary<string, Func<Args, JToken>> SytatoLists = Lists(
-            "SytatoCPLJacket", Success, "Sytato/CPLJacket/GetAllSettlementAgencies",
-            "SytatoCPLJacket", Success, "Sytato/CPLJacket/GetAllMetadataByAgencyID",
-            "SytatoCPLJacket", Success, "Sytato/CPLJacket/GetSuccessorLanguageList",
-            "SytatoCPLJacket", Success, "Sytato/CPLJacket/GetSearchdataForApprovedAttorney",
-            "SytatoCPLJacket", new JObject { ["hasErrors"] = false, ["errorMessage"] = "" }, "Sytato/CPLJacket/GetSearchdataForSecondaryAgency",
-            "SytatoCPLJacket", new JObject { ["hasErrors"] = false, ["errorMessage"] = "" }, "Sytato/CPLJacket/GetSearchdataForSettlementCompany");
+            "SytatoCPLJacket", With(Success, "settlementAgencyList"), "Sytato/CPLJacket/GetAllSettlementAgencies",
+            "SytatoCPLJacket", With(Success, "lAgency"), "Sytato/CPLJacket/GetAllMetadataByAgencyID",
+            "SytatoCPLJacket", With(Success, "lSuccessorLanguageList"), "Sytato/CPLJacket/GetSuccessorLanguageList",
+            "SytatoCPLJacket", With(Success, "sytatoApprovedAttorneyList"), "Sytato/CPLJacket/GetSearchdataForApprovedAttorney",
+            "SytatoCPLJacket", With(new JObject { ["hasErrors"] = false, ["errorMessage"] = "" }, "sytatoSecondaryAgencyList"), "Sytato/CPLJacket/GetSearchdataForSecondaryAgency",
+            "SytatoCPLJacket", With(new JObject { ["hasErrors"] = false, ["errorMessage"] = "" }, "sytatoSecondaryAgencyList"), "Sytato/CPLJacket/GetSearchdataForSettlementCompany");
 
         private static readonly JObject SytatoOk = new JObject { ["success"] = true, ["errorMessage"] = "" };
 
@@ -214,11 +214,11 @@ namespace BackEnd
             "Fidelity", null, "Fidelity/CPLJacket/getFidelityCPLAgentList",
             "Fidelity", null, "Fidelity/CPLJacket/getFidelityCPLApprovedAttorneyList",
             "Fidelity", null, "Fidelity/CPLJacket/getFidelityCPLSettlementAgentList",
-            "Fidelity", Success, "Fidelity/CPLJacket/GetJacketAgents",
-            "Fidelity", Success, "Fidelity/CPLJacket/GetCPLTypes",
-            "Fidelity", Success, "Fidelity/CPLJacket/GetJacketTypes",
-            "Fidelity", Success, "Fidelity/CPLJacket/GetCPLFormFields",
-            "Fidelity", Success, "Fidelity/CPLJacket/getJacketOptions");
+            "Fidelity", With(Success, "agents"), "Fidelity/CPLJacket/GetJacketAgents",
+            "Fidelity", With(Success, "cplJacketTypes"), "Fidelity/CPLJacket/GetCPLTypes",
+            "Fidelity", With(Success, "cplJacketTypes"), "Fidelity/CPLJacket/GetJacketTypes",
+            "Fidelity", With(Success, "formFields", "lenderClauses", "LastSubmittedFormFields"), "Fidelity/CPLJacket/GetCPLFormFields",
+            "Fidelity", With(Success, "endorsements", "formFields", "otherFees", "checks"), "Fidelity/CPLJacket/getJacketOptions");
 
         private static readonly Dictionary<string, Func<Args, JToken>> Fidelity = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
         {
@@ -247,7 +247,7 @@ namespace BackEnd
             ["fidelity/cpljacket/voidcpl"] = a => Voided(a, "Fidelity", Success, a.S("documentID")),
             ["fidelity/cpljacket/voidjacket"] = a => Voided(a, "Fidelity", Success, a.S("policyNumber")),
             // An agent's underwriter options, or (with an endorsement code) the endorsement's liability fields, a bare list.
-            ["fidelity/cpljacket/getunderwriteroptions"] = a => Listed("Fidelity/CPLJacket/GetUnderwriterOptions", a, "Fidelity", a.Has("endorsementCode") ? null : Success),
+            ["fidelity/cpljacket/getunderwriteroptions"] = a => Listed("Fidelity/CPLJacket/GetUnderwriterOptions", a, "Fidelity", a.Has("endorsementCode") ? null : With(Success, "counties", "policyTypes", "propertyTypes")),
             // Documents sent for a policy (remittance) and the list of them.
             ["fidelity/cpljacket/uploadpolicydocument"] = a =>
             {
@@ -276,9 +276,9 @@ namespace BackEnd
         // ---- Old Republic (partner OldRepublicCPLJacket) ----
 
         private static readonly Dictionary<string, Func<Args, JToken>> OldRepublicLists = Lists(
-            "OldRepublicCPLJacket", Success, "Client/CPLJacket/OldRepublic/OldRepublicGetCPLBranches",
-            "OldRepublicCPLJacket", Success, "Client/CPLJacket/OldRepublic/OldRepublicJacketInitalize",
-            "OldRepublicCPLJacket", Success, "Client/CPLJacket/OldRepublic/OldRepublicGetEndorsementsandTaxes");
+            "OldRepublicCPLJacket", With(Success, "cplBranchesList", "closingAttorneysList", "letterTypes"), "Client/CPLJacket/OldRepublic/OldRepublicGetCPLBranches",
+            "OldRepublicCPLJacket", With(Success, "jacketTypesList", "policyTypes"), "Client/CPLJacket/OldRepublic/OldRepublicJacketInitalize",
+            "OldRepublicCPLJacket", With(Success, "feesandtaxes", "endorsements"), "Client/CPLJacket/OldRepublic/OldRepublicGetEndorsementsandTaxes");
 
         private static readonly Dictionary<string, Func<Args, JToken>> OldRepublic = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
         {

@@ -105,6 +105,14 @@ namespace BackEnd
         private static JObject NoErrors { get { return new JObject { ["hasErrors"] = false, ["errorDescription"] = "" }; } }
         private static JObject WfgOk { get { return new JObject { ["HasErrors"] = false, ["ErrorDescription"] = "", ["PairsList"] = new JArray() }; } }
 
+        /// <summary>An answer's success members with its lists empty ("name") and its dictionaries empty ("name{}").</summary>
+        private static JObject With(JObject ok, params string[] lists)
+        {
+            foreach (var list in lists)
+                if (list.EndsWith("{}")) ok[list.Substring(0, list.Length - 2)] = new JObject(); else ok[list] = new JArray();
+            return ok;
+        }
+
         /// <summary>Routes answering lists, from (partner, answer's success members or null for a bare list, route) triples.</summary>
         private static Dictionary<string, Func<Args, JToken>> Lists(params object[] spec)
         {

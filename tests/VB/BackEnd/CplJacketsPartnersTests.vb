@@ -1,0 +1,195 @@
+Imports System.Net
+Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
+
+''' <summary>
+''' 010's CPL and jacket partners through ccData.StartCplJackets, as 009's file screen calls it, against
+''' the back end's stand-in (bin/BackEnd.exe on a temp store and its own port): the form opens past the
+''' partner's sign-in with the credentials the suite stored, its lists fill from the partner's lists in the
+''' store, and a CPL (or jacket) ordered with its button is in the form's orders and documents. Company
+''' folder, settings (bin/ccAzure.dat) and store are temporary; PartnerJob plays the user in an application
+''' domain whose config points at the stand-in.
+''' </summary>
+<Collection("Forms")>
+Public Class CplJacketsPartnersTests
+    Implements IDisposable
+
+    Private Const Address As String = "http://127.0.0.1:5221/"
+    Private ReadOnly bin As String = Path.GetDirectoryName(GetType(CplJacketsPartnersTests).Assembly.Location)
+    Private ReadOnly root As String = "/ENTERPRISETESTS/" & Guid.NewGuid().ToString("N").ToUpperInvariant() & "/"
+    Private ReadOnly store As String
+    Private ReadOnly azureFile As String = Path.Combine(bin, "ccAzure.dat")
+    Private ReadOnly savedAzureFile As String = If(File.Exists(azureFile), File.ReadAllText(azureFile), Nothing)
+    Private ReadOnly server As Process
+    Private ReadOnly domain As AppDomain
+    Private ReadOnly job As PartnerJob
+    Private ReadOnly args As String()
+
+    Public Sub New()
+        store = root & "STORE/"
+        Dim sample = Path.Combine(bin, "..", "data", "Company")
+        For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
+            Dim target = root & "CO" & f.Substring(sample.Length)
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.Copy(f, target)
+        Next
+        Dim dataPath = root & "CO\DATA\"
+        Dim engine As New DbRoutines
+        Assert.True(engine.InitializeCodebase(dataPath))
+        Dim files As New welteTix.CcMasterDAL(dataPath, engine)
+        Dim closing = files.Initialize_Field_Values()
+        closing.TRACKNAME = "Oak Sale" : closing.BNAMES = "Ann Buyer" : closing.SNAMES = "Sam Seller" : closing.SALESPRICE = 250000D
+        closing.LENDNAME = "First Bank" : closing.LENDSTRET1 = "9 Bank St" : closing.LENDCITY = "Austin" : closing.LENDSTATE = "TX" : closing.LENDZIP = "78701"
+        Assert.True(files.AddRecord(closing, "CC-1001"))
+        Dim props As New welteTix.PropertyDAL(dataPath, engine)
+        Dim prop = props.Initialize_Field_Values()
+        prop.PROPSTREET = "1 Main St" : prop.PROPCITY = "Austin" : prop.PROPSTATE = "TX" : prop.PROPZIP = "78701" : prop.PROPTYPE = "Residential"
+        Assert.True(props.AddRecord(prop, "CC-1001"))
+        engine.FinishCodebase()
+        args = {"1001", "CC-1001", dataPath}
+
+        Dim settings = root & "SETTINGS/" & Environment.UserName & "/"
+        Directory.CreateDirectory(settings)
+        File.WriteAllText(azureFile, root & "SETTINGS/" & Environment.NewLine)
+        File.WriteAllText(settings & "Branches.xml",
+            $"<Branches><Branch name=""Main""><Path>{root}CO\</Path><BrariZaUser>ann@example.com</BrariZaUser>
+              <BrariZaPassword>{New welteTix.ccData().Encrypt("s3cret", "ann@example.com")}</BrariZaPassword><Files><LastFile_1>CC-1001</LastFile_1></Files></Branch></Branches>")
+        File.WriteAllText(settings & "TelteNex.xml", "<TelteNex><MRUCompany>Main</MRUCompany></TelteNex>")
+
+        Put("clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""TX"" }")
+        Put("users/ann@example.com.json", "{ ""Email"": ""ann@example.com"", ""Password"": ""s3cret"", ""Active"": true, ""ClientId"": 1 }")
+
+        server = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(bin, "BackEnd.exe")}"" ""{store}"" {Address}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        ' Its first line says it listens; without it the job would stop at a message box.
+        Assert.NotNull(server.StandardOutput.ReadLine())
+        Dim config = root & "job.config"
+        File.WriteAllText(config,
+            $"<configuration><appSettings><add key=""BrariZaAPI"" value=""{Address}api/"" /></appSettings><system.serviceModel><bindings><basicHttpBinding>
+              <binding name=""big"" maxReceivedMessageSize=""2147483647"" maxBufferSize=""2147483647""><readerQuotas maxStringContentLength=""2147483647"" maxArrayLength=""2147483647"" /></binding>
+              </basicHttpBinding></bindings><client>
+              <endpoint address=""{Address}TelteNex.svc"" binding=""basicHttpBinding"" bindingConfiguration=""big"" contract=""ccLink.ITelteNex"" name=""BasicHttpBinding_ITelteNex"" />
+              <endpoint address=""{Address}WCFAtoms.svc"" binding=""basicHttpBinding"" bindingConfiguration=""big"" contract=""WCFAtoms.IWCFAtoms"" name=""BasicHttpBinding_IWCFAtoms"" />
+              </client></system.serviceModel></configuration>")
+        domain = AppDomain.CreateDomain("CplJackets", Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = config})
+        job = CType(domain.CreateInstanceAndUnwrap(GetType(PartnerJob).Assembly.FullName, GetType(PartnerJob).FullName), PartnerJob)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AppDomain.Unload(domain)
+        server.Kill()
+        server.WaitForExit()
+        If savedAzureFile Is Nothing Then File.Delete(azureFile) Else File.WriteAllText(azureFile, savedAzureFile)
+        Directory.Delete(root, True)
+    End Sub
+
+    ''' <summary>Puts a record in the store by hand, as a person would.</summary>
+    Private Sub Put(name As String, json As String)
+        Directory.CreateDirectory(Path.GetDirectoryName(store & name))
+        File.WriteAllText(store & name, json)
+    End Sub
+
+    ''' <summary>The partner's account (its record in the store) and the credentials the suite stored for the user.</summary>
+    Private Sub Account(partner As String, Optional entered As String = "pw")
+        Put("partneraccounts/" & partner & ".json", $"{{ ""Partner"": ""{partner}"", ""UserName"": ""ann-{partner}"", ""Password"": ""pw"" }}")
+        job.SaveCredentials(partner, "ann-" & partner, entered)
+    End Sub
+
+    <Fact>
+    Public Sub TrgcListsItsAgentsAndOrdersALetterAndAJacket()
+        Account("TRGCCPLJacket")
+        Put("partnerlists/trgc_gettrgcinitialvalues.json",
+            "{ ""CPLAgent"": [ { ""AgentNo"": ""A1"", ""AgentName"": ""Lone Star Title"", ""CPLTemplates"": [ { ""CPLTemplateCode"": ""T1"", ""TemplateDescription"": ""CPL - Lender"" } ],
+                ""lTRGCCPLDefaultsClassDetails"": [ { ""CPLDefaultID"": ""D1"", ""DefaultName"": ""Austin"", ""AgentEmail"": ""cpl@example.com"" } ] } ],
+               ""JacketAgent"": [ { ""AgentNo"": ""A1"", ""AgentName"": ""Lone Star Title"", ""PolicyTemplates"": [ { ""PolicyTemplateID"": ""P1"", ""TemplateDescription"": ""Owner Policy"", ""ShortForm"": ""No"" } ] } ] }")
+        Dim seen = job.Run(args, "TRGCCPLJacket",
+            "wait uxCplTemplates", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+            "click uxJacketsRadioButton", "wait uxJacketTemplates", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+            "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+        Assert.Equal("%PDF", File.ReadAllText(args(2).Replace("\", "/") & "ARCHIVE DOCUMENTS/CC-1001/CPL_L-000001.pdf").Substring(0, 4))
+    End Sub
+
+    <Fact>
+    Public Sub WfgListsFollowThePickedAgencyAndStateAndACplIsOrdered()
+        Account("WFGTitleSearch")
+        Put("partnerlists/client_cpljacket_wfg_wfggetagencies.json", "{ ""PairsList"": [ { ""Name"": ""Acme Title"", ""Value"": ""AG1"" } ] }")
+        Put("partnerlists/client_cpljacket_wfg_wfggetagentstates.json", "{ ""PairsList"": [ { ""Name"": ""Florida"", ""Value"": ""FL"", ""AgentID"": ""AG2"" }, { ""Name"": ""Texas"", ""Value"": ""TX"", ""AgentID"": ""AG1"" } ] }")
+        Put("partnerlists/client_cpljacket_wfg_wfggetagentlettertypes.json", "{ ""PairsList"": [ { ""Name"": ""Owner Policy"", ""Value"": ""OO"", ""instrumentType"": ""Jacket"" }, { ""Name"": ""Lender CPL"", ""Value"": ""LET"", ""instrumentType"": ""CPL"" } ] }")
+        Dim seen = job.Run(args, "WFGTitleSearch", "wait uxCplLetterTypes", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "read uxOrdersGridView.PolicyType", "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
+        ' Only Texas is AG1's state, and only the CPL letter type is offered for a CPL.
+        Assert.Equal({"L-000001", "Lender CPL", "CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub SytatoMetadataOfThePickedAgencyFillsTheFormAndACplIsOrdered()
+        Account("SytatoCPLJacket")
+        Put("partnerlists/sytato_cpljacket_getallsettlementagencies.json", "{ ""settlementAgencyList"": [ { ""agencyName"": ""Hill Country Title"", ""agencyID"": ""S1"" } ] }")
+        Put("partnerlists/sytato_cpljacket_getallmetadatabyagencyid.json",
+            "{ ""lAgency"": [ { ""agencyID"": ""S1"", ""lBranches"": [ ""Austin"" ], ""lLocations"": [ ""Main office"" ], ""lPropertyTypes"": [ ""Residential"" ], ""lProductsJacketFormNames"": [ ""Owner Policy"" ],
+                ""lProductsCPLCoveredParties"": [ { ""CoveredPartyType"": ""Lender"", ""ApprovedAttorney"": ""NotAllowed"", ""SecondaryAgency"": ""NotAllowed"", ""SettlementCompany"": ""NotAllowed"", ""PrintAttorney"": ""NotAllowed"", ""CPLForms"": [ ""Standard CPL"" ] } ] } ] }")
+        Dim seen = job.Run(args, "SytatoCPLJacket", "wait uxCplCoveredParty", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyId",
+                           "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
+        Assert.Equal({"L-000001", "CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub AmTrustListsFillItsDropDownsAndACplIsOrdered()
+        Account("Amtrust")
+        Put("partnerlists/underwriter_amtrust_titlesearch_gettransactiontypes.json", "{ ""Items"": [ { ""Name"": ""Sale/Purchase"", ""Value"": ""1"" } ] }")
+        Put("partnerlists/underwriter_amtrust_titlesearch_getpropertytypes.json", "{ ""Items"": [ { ""Name"": ""Single Family"", ""Value"": ""10"" } ] }")
+        Put("partnerlists/underwriter_amtrust_cpl_getlettertypes.json", "{ ""Items"": [ { ""Name"": ""Closing Protection Letter"", ""Value"": ""CPL1"" } ] }")
+        Put("partnerlists/underwriter_amtrust_cpl_getlenders.json", "{ ""Items"": [ { ""Text"": ""First Bank"", ""Value"": ""LB1"" } ] }")
+        Dim seen = job.Run(args, "AmTrust", "wait uxLenderDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "read uxOrdersGridView.PolicyType", "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
+        ' The letter's name is the letter type's, from the partner's list.
+        Assert.Equal({"L-000001", "Closing Protection Letter", "CPL_Closing Protection Letter L-000001.pdf", "result: True"}, seen.Where(Function(l) Not l.StartsWith("box:")))
+    End Sub
+
+    <Fact>
+    Public Sub FidelityCplIsOrderedWithTheFormFieldsTheDialogCollects()
+        Account("Fidelity")
+        Put("partnerlists/fidelity_cpljacket_getfidelitycplagentlist.json", "{ ""Items"": [ { ""agentNumber"": ""F1"", ""customerBusinessName"": ""Lone Star Title"", ""underwriterCode"": ""FNT"" } ] }")
+        Put("partnerlists/fidelity_cpljacket_getcpltypes.json", "{ ""cplJacketTypes"": [ { ""Name"": ""Standard Lender CPL (Available 3)"", ""Value"": ""STD"", ""Type"": ""Lender"" } ] }")
+        Dim seen = job.Run(args, "Fidelity", "wait uxCPLTypes", "click btnGetCPL", "click JALROVIOSecondParty.btnFidelityFormFieldsSubmit", "wait uxOrdersGridView",
+                           "read uxOrdersGridView.PolicyNumber", "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
+        Assert.Equal({"1", "CPL_1.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub OldRepublicIsPickedInTheFundSelectorAndACplIsOrderedFromItsBranch()
+        Account("OldRepublicCPLJacket")
+        Put("partnerlists/client_cpljacket_oldrepublic_oldrepublicgetcplbranches.json",
+            "{ ""cplBranchesList"": [ { ""ID"": 1, ""Name"": ""Austin Branch"" } ], ""closingAttorneysList"": [], ""letterTypes"": [ { ""Name"": ""Lender CPL"", ""Value"": ""L"" } ] }")
+        Dim seen = job.Run(args, "OldRepublicCPLJacket", "click FundSelector.uxOldRepublic", "wait uxORCPLPolicyType", "click uxOPGetCPL", "wait uxOrdersGridView",
+                           "read uxOrdersGridView.PolicyNumber", "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
+        Assert.Equal({"L-000001", "CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub FirstNationalWithAWrongPasswordAsksForItAgainAndThenOrdersACpl()
+        Account("FirstNational", "wrong")
+        Put("partnerlists/client_cpljacket_firstnational_getfntiprerequisites.json",
+            "{ ""BranchOfficeCodeList"": [ { ""BranchOfficeName"": ""BranchOfficeCode"", ""BranchOfficeValue"": ""01"" }, { ""BranchOfficeName"": ""BranchOfficeName"", ""BranchOfficeValue"": ""Austin"" } ],
+               ""LetterTypeeCodeList"": [ { ""LetterTypeName"": ""LetterTypeCode"", ""LetterTypeValue"": ""C1"" }, { ""LetterTypeName"": ""LetterTypeName"", ""LetterTypeValue"": ""Lender CPL"" } ],
+               ""PolicyTypeCodeList"": [] }")
+        Dim seen = job.Run(args, "FirstNational", "type SetCollaborationCredentials.uxPasswordTextBox pw", "click SetCollaborationCredentials.uxSaveCredentialsButton",
+                           "wait uxCplPolicyTypesFirstNationalDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
+        ' The wrong password is refused by the partner (its sign-in check), the right one opens the form.
+        Assert.Equal({"box: Incorrect FirstNational Credentials. Please provide valid Credentials.", "L-000001", "CPL_L-000001.pdf", "result: False"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub GarbeTixOrdersArePendingUntilGarbeTixCompletesThem()
+        Account("GarbeTix")
+        Dim placed = job.Run(args, "GarbeTix", "click uxGetCplJacket", "wait uxPendingGridView", "read uxPendingGridView.TransactionExternalRef", "close")
+        Assert.Equal({"L-000001", "result: True"}, placed)
+        ' GarbeTix completes it (a person sets its status in the store); it moves to the completed list with its document's link.
+        Dim order = store & "cplorders/1.json"
+        File.WriteAllText(order, File.ReadAllText(order).Replace("""Pending""", """Completed"""))
+        Dim completed = job.Run(args, "GarbeTix", "wait uxCompletedGridView", "read uxCompletedGridView.TransactionExternalRef", "read uxCompletedGridView.URL", "read uxPendingGridView.URL", "close")
+        Assert.Equal({"L-000001", Address & "WCFAtoms.svc/atoms/1", "", "result: True"}, completed)
+        Assert.Equal("%PDF", New WebClient().DownloadString(completed(1)).Substring(0, 4))
+    End Sub
+
+End Class

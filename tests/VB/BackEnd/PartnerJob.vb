@@ -1,0 +1,131 @@
+Imports System.Reflection
+Imports Telerik.WinControls.UI
+Imports welteTix
+Imports welteTix.Models.Credentials
+
+''' <summary>
+''' Plays the user of a CPL and jacket partner's form in an application domain whose config points at the
+''' back end's stand-in (see CplJacketsPartnersTests): the credentials are saved as the credentials dialog
+''' saves them, then ccData.StartCplJackets runs as 009's file screen calls it while a timer works through
+''' the steps on the form it opens, reads its grids and answers every message box.
+''' </summary>
+Public Class PartnerJob
+    Inherits MarshalByRefObject
+
+    Private ReadOnly creds As New LinkCredentials With {.userName = "ann@example.com", .userPassword = "s3cret"}
+
+    ''' <summary>
+    ''' Mono's System.Web, first used in a domain other than the default one, puts its own (web)
+    ''' configuration in place of the domain's config file, and the forms' settings are gone. It is
+    ''' used once here and the domain's configuration put back, as a program's own domain keeps it.
+    ''' </summary>
+    Public Sub New()
+        Dim configSystem = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)
+        Dim own = configSystem.GetValue(Nothing)
+        System.Web.HttpUtility.UrlEncode("a b")
+        configSystem.SetValue(Nothing, own)
+    End Sub
+
+    Public Sub SaveCredentials(partner As String, user As String, password As String)
+        Dim entered As New StoredCredentialResponse With {
+            .Credential = New ccLink.tblCollaborationUserCredential With {.CollabUserName = user, .CollabPassword = password, .APIKey = ""}}
+        Assert.True(APIFunctions.SaveStoredCredentials(1, creds, entered, partner))
+    End Sub
+
+    Public Function CallRoute(route As String) As String
+        Return APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, route)
+    End Function
+
+    ''' <summary>
+    ''' Steps, each done once the one before it is: "click name" presses a button (or checks a radio
+    ''' button) of the partner's form, "click Dialog.name" one of an open dialog of that type; "type
+    ''' Dialog.name text" fills a box; "wait name [n]" waits for n rows (or items) in a grid or list;
+    ''' "read grid.Member" gives the rows' values; "close" closes the form. Returns what was read, each
+    ''' message box ("box: text") and StartCplJackets' result.
+    ''' </summary>
+    Public Function Run(args As String(), partner As String, ParamArray steps As String()) As String()
+        Dim seen As New List(Of String)
+        Dim index = 0
+        Dim started = DateTime.Now
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                For Each box In Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Where(Function(f) f.GetType().Name.Contains("MessageBox")).ToList()
+                    seen.Add("box: " & BoxText(box))
+                    box.Close()
+                Next
+                If index >= steps.Length Then Return
+                If DateTime.Now - started > TimeSpan.FromSeconds(30) Then
+                    seen.Add("timed out at " & steps(index))
+                    index = steps.Length
+                    For Each f In Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Reverse().ToList()
+                        f.Close()
+                    Next
+                    Return
+                End If
+                Dim form = Application.OpenForms.Cast(Of System.Windows.Forms.Form)().FirstOrDefault(Function(f) Member(f, "uxOrdersGridView") IsNot Nothing AndAlso f.Visible)
+                Dim parts = steps(index).Split({" "c}, 3)
+                Dim target As Object = form
+                If parts.Length > 1 Then
+                    Dim names = parts(1).Split("."c)
+                    If names.Length > 1 AndAlso parts(0) <> "read" Then
+                        target = Application.OpenForms.Cast(Of System.Windows.Forms.Form)().FirstOrDefault(Function(f) f.GetType().Name = names(0) AndAlso f.Visible)
+                        names = {names(1)}
+                    End If
+                    If target IsNot Nothing Then target = Member(target, names(0))
+                End If
+                If target Is Nothing Then Return
+                Select Case parts(0)
+                    Case "wait"
+                        Dim count = If(TypeOf target Is RadGridView, CType(target, RadGridView).Rows.Count, CType(target, RadDropDownList).Items.Count)
+                        If count < If(parts.Length > 2, CInt(parts(2)), 1) Then Return
+                        index += 1
+                    Case "read"
+                        index += 1
+                        Dim member = parts(1).Split("."c)(1)
+                        seen.Add(String.Join(",", CType(target, RadGridView).Rows.Select(Function(r) CStr(CallByName(r.DataBoundItem, member, CallType.Get)))))
+                    Case "click"
+                        ' As a user waits for the form's lists: a click while a worker runs finds its later refresh skipped.
+                        If form IsNot Nothing AndAlso Busy(form) Then Return
+                        ' After this tick: the click may show a dialog, in which the timer goes on.
+                        index += 1
+                        Dim control = CType(target, Control)
+                        control.BeginInvoke(New Action(Sub() If TypeOf control Is RadRadioButton Then CType(control, RadRadioButton).IsChecked = True Else CType(control, RadButton).PerformClick()))
+                    Case "type"
+                        index += 1
+                        CType(target, Control).Text = parts(2)
+                    Case "close"
+                        index += 1
+                        form.Close()
+                End Select
+            End Sub
+        timer.Start()
+        Try
+            seen.Add("result: " & New ccData().StartCplJackets(args, False, "Main", partner).ToString())
+        Finally
+            timer.Stop()
+        End Try
+        Return seen.ToArray()
+    End Function
+
+    ''' <summary>A form's control (a field or a property, public or not), else Nothing.</summary>
+    Private Shared Function Member(owner As Object, name As String) As Object
+        Dim flags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+        Dim p = owner.GetType().GetProperty(name, flags)
+        If p IsNot Nothing Then Return p.GetValue(owner)
+        Dim f = owner.GetType().GetField(name, flags)
+        Return If(f Is Nothing, Nothing, f.GetValue(owner))
+    End Function
+
+    ''' <summary>Whether one of the form's workers is running.</summary>
+    Private Shared Function Busy(form As System.Windows.Forms.Form) As Boolean
+        Return form.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).
+            Any(Function(f) f.FieldType Is GetType(ComponentModel.BackgroundWorker) AndAlso CType(f.GetValue(form), ComponentModel.BackgroundWorker)?.IsBusy)
+    End Function
+
+    Private Shared Function BoxText(box As System.Windows.Forms.Form) As String
+        Dim text = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return If(text Is Nothing, box.Text, CStr(text.GetValue(box))).Replace(vbCr, "").Replace(vbLf, " ")
+    End Function
+
+End Class
