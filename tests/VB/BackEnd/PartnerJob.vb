@@ -123,7 +123,8 @@ Public Class PartnerJob
             Any(Function(f) f.FieldType Is GetType(ComponentModel.BackgroundWorker) AndAlso CType(f.GetValue(form), ComponentModel.BackgroundWorker)?.IsBusy)
     End Function
 
-    Private Shared Function BoxText(box As System.Windows.Forms.Form) As String
+    ''' <summary>A message box's text, on one line.</summary>
+    Friend Shared Function BoxText(box As System.Windows.Forms.Form) As String
         Dim text = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
         Return If(text Is Nothing, box.Text, CStr(text.GetValue(box))).Replace(vbCr, "").Replace(vbLf, " ")
     End Function

@@ -6,8 +6,8 @@ Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 ''' <summary>
 ''' 008's file search on a temporary copy of the sample company (data/Company): CplJacketsForm lists
 ''' the closing files whose number starts with the typed text and shows the current one's details;
-''' its credentials check decides whether the form is enabled. Opening a file's page needs the back
-''' end (WCFAtoms) and is not tested here.
+''' its credentials check decides whether the form is enabled. Opening a file's page against the back
+''' end's stand-in is CplJacketsTabTests.
 ''' </summary>
 <Collection("Forms")>
 Public Class CplJacketsTests
