@@ -3,6 +3,7 @@
 //   /TelteNex.svc  the TelteNex WCF service (SOAP 1.1, basicHttpBinding, contract ccLink.ITelteNex): Soap, TelteNex
 //   /WCFAtoms.svc  the WCFAtoms service (SOAP 1.1, contract WCFAtoms.IWCFAtoms): Soap, WCFAtoms.cs
 //   /api/          the BrariZaAPI web API (JSON; no answer is an empty body): BrariZa
+//   /Sytato.asmx   Sytato's order web service (SOAP 1.1, contract Sytato.WebServicesSoap): Sytato
 //   /weblink/      the WebLink pages: a plain page saying there are none here
 // over a store folder given on the command line (Store). Usage: mono bin/BackEnd.exe <store folder> [address]
 // (the address, e.g. http://127.0.0.1:5181/, replaces the configured one).
@@ -96,6 +97,20 @@ namespace BackEnd
                 if (atom == null) Reply(context, 404, "text/plain", "not found");
                 else Reply(context, 200, "application/pdf", Convert.FromBase64String(atom.Data.Str("VBlob")));
             }
+            else if (System.Text.RegularExpressions.Regex.IsMatch(path, "^/api/auth/tokens/[^/]+/consume$", System.Text.RegularExpressions.RegexOptions.IgnoreCase))
+            {
+                // A token from token/acquire opens the WebLink page (here the plain one), once.
+                var used = BrariZa.ConsumeToken(path.Split('/')[4]);
+                Console.WriteLine("GET " + path + (used ? " -> /weblink/" : " -> 404"));
+                if (used) context.Response.Redirect("/weblink/");
+                Reply(context, used ? 302 : 404, "text/plain", used ? "" : "no such token");
+            }
+            else if (path.Equals("/Sytato.asmx", StringComparison.OrdinalIgnoreCase) && request.HttpMethod == "POST")
+            {
+                bool fault;
+                var envelope = Sytato.Handle(request.Headers["SOAPAction"], body, out fault);
+                Reply(context, fault ? 500 : 200, "text/xml; charset=utf-8", envelope);
+            }
             else if (path.StartsWith("/api/", StringComparison.OrdinalIgnoreCase))
             {
                 var route = Uri.UnescapeDataString(path.Substring(5));
@@ -103,12 +118,12 @@ namespace BackEnd
                 foreach (var key in request.QueryString.AllKeys.Where(k => k != null)) args[key] = request.QueryString[key];
                 if (body.Trim().Length > 0)
                 {
-                    JObject posted = null;
-                    try { posted = Store.ParseAny(body) as JObject; } catch (JsonException) { }
-                    if (posted != null)
+                    JToken posted = null;
+                    try { posted = Store.ParseAny(body); } catch (JsonException) { }
+                    if (posted is JObject || posted is JArray) args["$body"] = posted;
+                    if (posted is JObject)
                     {
-                        args["$body"] = posted;
-                        foreach (var p in posted.Properties())
+                        foreach (var p in ((JObject)posted).Properties())
                             args[p.Name] = p.Value is JValue ? ((JValue)p.Value).Value : p.Value;
                     }
                 }
@@ -142,10 +157,12 @@ namespace BackEnd
         private static void Reply(HttpListenerContext context, int status, string contentType, byte[] bytes)
         {
             context.Response.StatusCode = status;
-            // No kept-alive connections: Mono's clients reuse one the listener has since closed and wait out their timeout.
-            context.Response.KeepAlive = false;
             context.Response.ContentType = contentType;
             context.Response.ContentLength64 = bytes.Length;
+            // Every answer closes its connection. Mono's listener closes a kept-alive connection that
+            // stays idle 15 s (it answers "Keep-Alive: timeout=15"), while a program's client keeps it
+            // for reuse up to 100 s: a call sent on it as it closes waited out its whole timeout (60 s).
+            context.Response.KeepAlive = false;
             context.Response.OutputStream.Write(bytes, 0, bytes.Length);
             context.Response.Close();
         }

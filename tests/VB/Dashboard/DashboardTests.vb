@@ -5,8 +5,9 @@ Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 
 ''' <summary>
 ''' 009's jobs that run without the back end, on a temporary copy of the sample company
-''' (data/Company): the Excel imports of closing files and of address book cards (ImportFiles), and
-''' the file screen's notes (Model.FileNotes).
+''' (data/Company): the Excel imports of closing files and of address book cards (ImportFiles), the
+''' file screen's notes (Model.FileNotes), and the workflow tab's forms: the files grid bound to the
+''' tasks and the area assignment dialog closed through its Closing handler.
 ''' </summary>
 <Collection("Forms")>
 Public Class DashboardTests
@@ -83,15 +84,17 @@ Public Class DashboardTests
     End Sub
 
     <Fact>
-    Public Sub ImportAddressBookPutsCardsInTheCoaHoaGroupAndFormatsTenDigitPhones()
+    Public Sub ImportAddressBookPutsCardsInTheCoaHoaGroupAndAReImportUpdatesThem()
         Dim header = {"Name", "Unused", "Contact", "Address", "Phone", "Fax", "Email"}
+        Dim name = "Palm Grove Homeowners Association"
         Dim result = Import(welviLix.ImportFileType.AddressBook, Workbook(header,
-            {"Palm HOA", "", "Mary Lee", "12 Main St, Springfield, 62701", "555-123 4567", "12345", "hoa@example.com"}))
+            {name, "", "Mary Lee", "12 Main St, Springfield, 62701", "555-123 4567", "12345", "hoa@example.com"}))
         Assert.Contains("Row 1 imported successfully.", result)
 
+        ' The card code is the name's first 20 characters.
         Dim cards As New CALMENO.DAL.DBF.CardsDAL(dataPath, engine)
-        Dim card = cards.GetRecord("PALM HOA")
-        Assert.Equal("Palm HOA", card.CARDNAME.Trim())
+        Dim card = cards.GetRecord("PALM GROVE HOMEOWNER")
+        Assert.Equal(name, card.CARDNAME.Trim())
         Assert.Equal("(555) 123-4567", card.CARDPHONE1.Trim())
         Assert.Equal("12 Main St", card.CARDSTRET1.Trim())
         Assert.Equal("Springfield", card.CARDCITY.Trim())
@@ -99,7 +102,39 @@ Public Class DashboardTests
         Assert.Equal(CInt(group.crdGrpId), card.CARDGROUP)
 
         Assert.Contains("Row- 1 Exists. Data updated", Import(welviLix.ImportFileType.AddressBook, Workbook(header,
-            {"Palm HOA", "", "Mary Lee", "12 Main St", "", "", ""})))
+            {name, "", "Ann New", "99 Oak Ave", "", "", ""})))
+        Dim updated = Assert.Single(cards.GetRecord(CInt(group.crdGrpId)))
+        Assert.Equal({"Ann New", "99 Oak Ave"}, {updated.CARDCONTCT.Trim(), updated.CARDSTRET1.Trim()})
+    End Sub
+
+    <Fact>
+    Public Sub AddNoteSavesANoteInTheCompanysTextFont()
+        ' What the file screen hands the dashboard's note window, with the company's options.
+        Dim forms = GetType(welviLix.AddNote).Assembly.GetType("welviLix.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim dashboard = CType(forms.GetType().GetProperty("MainForm1").GetValue(forms), welviLix.MainForm1)
+        dashboard.companyOptions = dalreZa.CompanyOptions.GetSettings(company & "/")
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each box In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If TypeOf box IsNot welviLix.AddNote Then
+                                           box.Close() ' "Notes added successfully", or an error
+                                       ElseIf box.Controls.Find("txtNotes", True)(0).Text = "" Then
+                                           box.Controls.Find("txtNotes", True)(0).Text = "Survey ordered"
+                                           Dim add = CType(box.Controls.Find("btnAdd", True)(0), Button)
+                                           box.BeginInvoke(New Action(AddressOf add.PerformClick)) ' outside the tick: its box needs the next ticks
+                                       ElseIf Application.OpenForms.Count = 1 Then
+                                           box.Close() ' the note was not added
+                                       End If
+                                   Next
+                               End Sub
+        Using note As New welviLix.AddNote With {._fileNo = "N-1", .dataPath = New welteTix.DataPaths(company & "/"), .dbEngine = engine, .BrariZaUser = "ann@example.com"}
+            timer.Start()
+            note.ShowDialog()
+            timer.Stop()
+        End Using
+        Dim saved = Assert.Single(New welteTix.FileNotesDAL(dataPath, engine).GetRecord("N-1"))
+        Assert.Equal("Survey ordered", saved.NOTEDESC.Trim())
+        Assert.Contains("Times New Roman", saved.TEXT)
     End Sub
 
     <Fact>
@@ -112,6 +147,52 @@ Public Class DashboardTests
         Assert.Equal(2, notes.GetRecord("N-1").Count)
         Dim general = notes.GetRecord("N-1", "G")
         Assert.Equal("Ordered survey", Assert.Single(general).TEXT.Trim())
+    End Sub
+
+    <Fact>
+    Public Sub TheWorkflowFilesGridShowsItsOwnColumnsForTheTasksItIsBoundTo()
+        Using main As New welviLix.MainForm1
+            Dim t = GetType(welviLix.MainForm1)
+            t.GetField("userstoArea", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, New welviLix.WF.UsersByAreaResponse With {.allUsers = New List(Of String) From {"ann@example.com"}})
+            t.GetField("creds", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(main, New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com"})
+            Dim task As New welviLix.WF.Task With {.TaskID = 7, .ccmasterid = 11, .TaskName = "Order title", .Status = "Yellow"}
+            Dim answer As New welviLix.WF.GetTasksAssignedToUserresponse With {.success = True, .tasks = New List(Of welviLix.WF.Task) From {task},
+                .tfiles = New List(Of welviLix.WF.files) From {New welviLix.WF.files With {.ccmasterid = 11, .fileno = "CC-1001", .FileStatus = "Green"}}}
+            t.GetMethod("AssignedTasksThread_RunWorkerCompleted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, {Nothing, New RunWorkerCompletedEventArgs(answer, Nothing, False)})
+
+            ' Its CellFormatting reads a FileStatus cell's row as a file: the task rows get no such column.
+            Dim grid = CType(t.GetProperty("uxMyAssignedFiles", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main), Telerik.WinControls.UI.RadGridView)
+            Assert.Equal({"fileno", "propertyAddress", "closingDate", "AreaName", "ignoreTask", "TaskName", "startDate", "needByDate", "completionDate", "Start", "Complete"},
+                         grid.Columns.Select(Function(c) c.Name))
+            Assert.Equal("CC-1001", CType(grid.Rows(0).DataBoundItem, welviLix.WF.Task).fileno)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheAreaAssignmentDialogClosesThroughItsClosingHandler()
+        Using dialog As New welviLix.WorkflowAdminEdit
+            ' Its Load asks the back end for the file's areas; only the way out is tried here.
+            RemoveHandler dialog.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), dialog,
+                GetType(welviLix.WorkflowAdminEdit).GetMethod("WorkflowAdminEdit_Load", BindingFlags.Instance Or BindingFlags.NonPublic)), EventHandler)
+            Dim failure As Exception = Nothing
+            Using user As New Timer With {.Interval = 50}
+                AddHandler user.Tick,
+                    Sub()
+                        If Not dialog.Visible Then Return
+                        user.Stop()
+                        Try
+                            CType(GetType(welviLix.WorkflowAdminEdit).GetProperty("btnCancel", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), Telerik.WinControls.UI.RadButton).PerformClick()
+                        Catch ex As Exception
+                            failure = ex
+                            dialog.Hide()
+                        End Try
+                    End Sub
+                user.Start()
+                dialog.ShowDialog()
+            End Using
+            Assert.Null(failure)
+            Assert.False(dialog.updateData)
+        End Using
     End Sub
 
 End Class

@@ -1,0 +1,158 @@
+''' <summary>
+''' The services gateway's partner families through ccData.StartProgram as 009 starts them (GatewayRun),
+''' against the back end stand-in with the partners and their lists put in its store.
+''' </summary>
+<Collection("Forms")>
+Public Class GatewayPartnersTests
+
+    <Fact>
+    Public Sub LienSectionListsTheStatesPartnersAndIntegrityOrdersWithTheTypePicked()
+        Using run As New GatewayRun("GW-1", "FL", "Pinellas")
+            run.Put("gatewaypartners/ils.json", "{ ""Section"": ""Lien"", ""ShortName"": ""Integrity Lien Search"", ""States"": [""FL""] }")
+            run.Put("gatewaypartners/sky.json", "{ ""Section"": ""Lien"", ""ShortName"": ""Skyline Lien Search"", ""States"": ""GA, FL"" }")
+            run.Put("gatewaypartners/ga.json", "{ ""Section"": ""Lien"", ""ShortName"": ""PropLogix"", ""States"": [""GA""] }")
+            run.Put("partnerlists/ils.json", "{ ""Partner"": ""Integrity Lien Search"", ""List"": ""OrderTypes"", ""Items"": [ { ""OrderTypeID"": 4, ""OrderTypeDescription"": ""Municipal"" }, { ""OrderTypeID"": 7, ""OrderTypeDescription"": ""Permits"" } ] }")
+            run.Credentials("Integrity Lien Search", "cust-9")
+
+            Dim noted = run.Start(1, "GW-1",
+                "MainForm|partners", "MainForm|partner|Integrity Lien Search",
+                "LienSearch|note|uxStreetTextBox", "LienSearch|pick|uxOrderTypesDropDown|1", "LienSearch|set|uxInstructionsTextBox|Gate 12",
+                "LienSearch|press|uxGetLienSearchButton", "LienSearch|rows|uxLienSearchDocumentsGridView|1|OrderID,DocumentType,OrderStatus", "LienSearch|close")
+
+            Assert.Equal({"partners: Integrity Lien Search, Skyline Lien Search", "uxStreetTextBox: 12 Main St", "row: 1 Permits Ordered", "result: **SUCCESS**"}, noted)
+            Dim order = run.Records("liensearches").Single()
+            Assert.Equal({"Integrity Lien Search", "Gate 12", "ann@example.com"}, {order("Partner").ToString(), order("UserNote").ToString(), order("Userid").ToString()})
+            Assert.Contains("""OrderType"":7", order("Request").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SurveyOrderFormAsksForThePhoneThenFilesTheOrderThatTheNextVisitLists()
+        Using run As New GatewayRun("GW-2", "FL", "Pinellas")
+            run.Put("gatewaypartners/williams.json", "{ ""Section"": ""Survey"", ""ShortName"": ""Williams Surveying"", ""States"": [""FL""], ""Counties"": [""Pinellas""] }")
+            run.Put("gatewaypartners/other.json", "{ ""Section"": ""Survey"", ""ShortName"": ""BamaSurvey"", ""States"": [""FL""], ""Counties"": [""Dade""] }")
+
+            Dim noted = run.Start(10, "GW-2",
+                "MainForm|partners", "MainForm|partner|Williams Surveying", "PartnerEmailForm|note|uxCountyTextBox",
+                "PartnerEmailForm|press|uxSubmitLienSearchButton", "PartnerEmailForm|set|uxPhoneNumberTextBox|727-555-0100", "PartnerEmailForm|press|uxSubmitLienSearchButton")
+            Assert.Equal({"partners: Williams Surveying", "uxCountyTextBox: Pinellas", "message: Contact Name, Email, And Phone must be entered To submit the order.", "result: **SUCCESS**"}, noted)
+
+            noted = run.Start(10, "GW-2", "MainForm|partner|Williams Surveying",
+                "PartnerEmailForm|rows|uxLienSearchDocumentsGridView|1|OrderID,OrderStatus", "PartnerEmailForm|close")
+            Assert.Equal({"row: 1 Ordered", "result: **SUCCESS**"}, noted)
+            Assert.Equal("Williams Surveying", run.Records("surveys").Single()("Partner").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TitlePartnersOrderThroughCaticAfterItsEulaAndThroughSytatosService()
+        Using run As New GatewayRun("GW-3", "FL", "Pinellas")
+            run.Put("gatewaypartners/catic.json", "{ ""Section"": ""Title"", ""ShortName"": ""CATIC"", ""States"": [""FL""] }")
+            run.Put("gatewaypartners/sytato.json", "{ ""Section"": ""Title"", ""ShortName"": ""Sytato"", ""States"": [""FL""] }")
+            run.Put("partnerlists/catic.json", "{ ""Partner"": ""CATIC"", ""List"": ""States"", ""Items"": { ""FL"": { ""StateID"": 12, ""town"": [ { ""townKey"": ""T-1"", ""townName"": ""Clearwater"" } ], " &
+                """propertyTypes"": [ { ""id"": 1, ""description"": ""Single Family"" } ], ""municipalTypes"": [ { ""id"": 1, ""description"": ""City"" } ], ""TransactionTypes"": [ { ""id"": 1, ""description"": ""Purchase"" } ] } } }")
+            run.Put("partnerlists/caticrt.json", "{ ""Partner"": ""CATIC"", ""List"": ""RequestTypes"", ""Items"": [ { ""id"": 10, ""description"": ""Full Search"" } ] }")
+            run.Put("partnerlists/sytato.json", "{ ""Partner"": ""Sytato"", ""List"": ""Products"", ""Items"": { ""FL"": [ { ""Name"": ""Searches"", ""Items"": [ { ""Id"": 501, ""Name"": ""Full Title Search"" } ] } ] } }")
+            run.Credentials("CATIC")
+            run.Credentials("Sytato")
+            run.ZipCode("FL", "Pinellas", "103")
+
+            Dim noted = run.Start(3, "GW-3", "MainForm|partners", "MainForm|partner|CATIC", "CATICTitleSearch|press|btnAcceptEULA",
+                "CATICTitleSearch|pick|uxTown|0", "CATICTitleSearch|press|ucSubmitTitleSearch", "CATICTitleSearch|pick|uxTown|1", "CATICTitleSearch|press|ucSubmitTitleSearch",
+                "CATICTitleSearch|rows|uxTitleSearchDocumentsGridView|1|OrderID,OrderStatus", "CATICTitleSearch|close")
+            Assert.Equal({"partners: CATIC, Sytato", "message: Please select the property town", "message: Title Search Submitted successfully", "row: 1 Ordered", "result: **SUCCESS**"}, noted)
+
+            noted = run.Start(3, "GW-3", "MainForm|partner|Sytato", "SytatoTitleSearch|note|RadDropDownList1", "SytatoTitleSearch|press|uxExport",
+                "SytatoTitleSearch|rows|uxTitleSearchDocumentsGridView|1|OrderStatus", "SytatoTitleSearch|close")
+            Assert.Equal({"RadDropDownList1: Searches", "message: No documents are checked...", "row: OrderPlaced", "result: **SUCCESS**"}, noted)
+            Dim sent = run.Records("sytatoorders").Single()
+            Assert.Equal("GW-3", sent("FileNumber").ToString())
+            Assert.Equal(sent("OrderGuid").ToString(), run.Records("titlesearches").Single(Function(o) o("Partner").ToString() = "Sytato")("OrderID").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ERecordingMakesASimplifilePackageForTheCountysFipsAndCscFindsTheCounty()
+        Using run As New GatewayRun("GW-4", "FL", "Pinellas")
+            run.Put("gatewaypartners/sf.json", "{ ""Section"": ""eRecording"", ""ShortName"": ""Simplifile"", ""States"": [""FL""] }")
+            run.Put("gatewaypartners/csc.json", "{ ""Section"": ""eRecording"", ""ShortName"": ""CSC"", ""States"": [""FL""] }")
+            run.Put("partnerlists/sf.json", "{ ""Partner"": ""Simplifile"", ""List"": ""Counties"", ""Items"": { ""12103"": [ ""Deed"", ""Mortgage"" ] } }")
+            run.Put("partnerlists/csc.json", "{ ""Partner"": ""CSC"", ""List"": ""Counties"", ""Items"": { ""FL"": [ { ""County"": ""Pinellas"", ""FipsCode"": ""12103"" } ] } }")
+            run.Credentials("Simplifile", "https://simplifile.example/api/~ORG1")
+            run.Credentials("CSC")
+            run.ZipCode("FL", "Pinellas", "103", "12103")
+
+            Dim noted = run.Start(4, "GW-4", "MainForm|partners", "MainForm|partner|Simplifile", "SimplifileForm|await|uxStatusLabel|No Packages Found",
+                "SimplifileForm|press|uxAddPackage", "SimplifileForm|await|uxStatusLabel|Draft", "SimplifileForm|note|uxSidsDropDown", "SimplifileForm|close")
+            Assert.Equal({"partners: CSC, Simplifile", "uxStatusLabel: No Packages Found", "uxStatusLabel: Draft", "uxSidsDropDown: A - SFP1", "result: **SUCCESS**"}, noted)
+            Dim package = run.Records("simplifilepackages").Single()
+            Assert.Equal({"GW-4", "12103"}, {package("name").ToString(), package("recipient_id").ToString()})
+
+            ' CSC's form opens on the county's FIPS code once CSC says it records there.
+            noted = run.Start(4, "GW-4", "MainForm|partner|CSC", "eRecordingForm|close")
+            Assert.Equal({"result: **SUCCESS**"}, noted)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RequireTakesThePayoffFileOnceForACourtAndShowsItsOrderOnTheCurativeVisit()
+        Using run As New GatewayRun("GW-5", "FL", "Pinellas")
+            run.Put("gatewaypartners/pt.json", "{ ""Section"": ""PaymentTracking"", ""ShortName"": ""reQuire"", ""States"": [""FL""] }")
+            run.Put("gatewaypartners/tc.json", "{ ""Section"": ""TitleCurative"", ""ShortName"": ""reQuire"", ""States"": [""FL""] }")
+            run.Put("partnerlists/courts.json", "{ ""Partner"": ""reQuire"", ""List"": ""Courts"", ""Items"": { ""FL"": [ { ""CourtGUID"": ""6f1c2b9e-0000-4000-8000-000000000001"", ""CourtID"": 7, ""CourtName"": ""Pinellas Clerk"" } ] } }")
+            run.Credentials("reQuire")
+
+            Dim noted = run.Start(31, "GW-5", "MainForm|partners", "MainForm|partner|reQuire", "RequireForm|note|uxGuidGrid", "RequireForm|press|uxSelect")
+            Assert.Equal({"partners: reQuire", "uxGuidGrid: Pinellas Clerk", "message: Order successfully saved to reQuire.", "result: **SUCCESS**"}, noted)
+            Dim order = run.Records("requireorders").Single()
+            Assert.Equal({"GW-5", "6f1c2b9e-0000-4000-8000-000000000001", "PaymentTracking"}, {order("fileNumber").ToString(), order("courtGuid").ToString(), order("section").ToString()})
+
+            ' The file is no longer new to reQuire: its order is shown instead of the courts.
+            noted = run.Start(32, "GW-5", "MainForm|partner|reQuire", "RequireOrderForm|close")
+            Assert.Equal({"result: **SUCCESS**"}, noted)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PatriotSearchOfTheFilesPartiesIsFiledAndListedForJalrovio()
+        Using run As New GatewayRun("GW-6", "FL", "Pinellas")
+            run.Put("partnerlists/offices.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": { ""FL"": { ""offices"": { ""OF1"": ""Tampa"" }, ""underWriters"": { ""FNT"": ""Fidelity National"" } } } }")
+            run.Credentials("JALROVIO")
+
+            Dim noted = run.Start(40, "GW-6", "MainForm|partners", "MainForm|partner|JALROVIO", "RennoMexPatriotSearch|rows|uxParties|2|Type",
+                "RennoMexPatriotSearch|press|btnGetSearch", "RennoMexPatriotSearch|rows|uxOrdersGridView|1|OrderedBy", "RennoMexPatriotSearch|close")
+            Assert.Equal({"partners: Fidelity, JALROVIO", "row: Buyer 1", "row: Seller 1", "row: ann@example.com", "result: **SUCCESS**"}, noted)
+            Dim search = run.Records("patriotsearches").Single()
+            Assert.Equal("JALROVIO", search("Partner").ToString())
+            Assert.Contains("""includeParties"":[""Buyer 1"",""Seller 1""]", search("Request").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ShippingLabelsSyncTheFileForTheCarrierPageWithTheSignedInUser()
+        Using run As New GatewayRun("GW-7", "FL", "Pinellas")
+            Dim noted = run.Start(42, "GW-7", "MainForm|partners", "MainForm|partner|UPS", "CaltetoAir|close")
+            Assert.Equal({"partners: FedEx, UPS", "result: **SUCCESS**"}, noted)
+            Dim synced = run.Records("quatanorfiles").Single()
+            Assert.Equal({"GW-7", "ann@example.com"}, {synced("fileNumber").ToString(), synced("UserName").ToString()})
+            Assert.Equal(32, synced("Token").ToString().Length)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RemittanceListsTheJacketedFileRemitsItWithItsPremiumAndThenNoLongerListsIt()
+        Using run As New GatewayRun("GW-8", "FL", "Pinellas")
+            ' The file as the sync stored it, and the jacket ordered through JALROVIO.
+            run.Put("files/1.json", "{ ""CCMaster"": { ""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": ""GW-8"" }, ""Property"": [ { ""PROPSTREET"": ""12 Main St"" } ] }")
+            run.Put("cpljackets/1.json", $"{{ ""Id"": 1, ""CPLorJacket"": ""Jacket"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""JALROVIO"", ""CreatedDateTIme"": ""{Date.Now:s}"" }}")
+            run.LenderPolicy("GW-8", 850D)
+
+            Dim steps = {"MainForm|partners", "MainForm|partner|JALROVIO", "JALROVIORemittanceList|press|btnList", "JALROVIORemittanceList|tick|uxFilesList|0|Select",
+                "JALROVIORemittanceList|press|btnSubmit", "JALROVIORemittanceList|rows|rgMessage|1|FileNo,Message,orderNumber", "JALROVIORemittanceList|press|btnList", "JALROVIORemittanceList|close"}
+            Dim noted = run.Start(38, "", steps)
+            Assert.Equal({"partners: JALROVIO, WestcorTitleSearch", "row: GW-8 Remitted JALR-1", "message: No files found", "result: **SUCCESS**"}, noted)
+            Assert.Equal("850", run.Records("remittances").Single()("Premium").ToString())
+        End Using
+    End Sub
+
+End Class
