@@ -18,7 +18,7 @@ namespace BackEnd
             "CATIC", null, "Client/CPLJacket/CATIC/GetCoverageTypes",
             "CATIC", null, "Client/CPLJacket/CATIC/GetAllVoidReasons",
             "WestcorTitleSearch", null, "Client/CPLJacket/Westcor/getJacketTypes",
-            null, null, "Client/CPLJacket/Westcor/getCPLTypes",
+            "WestcorTitleSearch", null, "Client/CPLJacket/Westcor/getCPLTypes",
             "PRIBETOR", With(NoErrors, "branchAgencyList"), "Client/CPLJacket/PRIBETOR/GetPRIBETORBranches",
             "PRIBETOR", With(NoErrors, "propertyTypeList"), "Client/CPLJacket/PRIBETOR/GetPRIBETORPropertyTypes",
             "PRIBETOR", With(new JObject { ["hasErrors"] = false, ["errorString"] = "" }, "PRIBETORPolicyJacketTypes"), "Client/CPLJacket/PRIBETOR/GetPRIBETORPolicyJacketTypes",
@@ -44,7 +44,7 @@ namespace BackEnd
             if (refused == null && replaces != null && old == null) refused = "CATIC: there is no letter " + replaces + ".";
             var answer = Envelope(refused);
             if (refused != null) return answer;
-            var order = Order(a, "CATIC", "CPL", NameOf("Client/CPLJacket/CATIC/GetAvailableCPLTypes", "Items", a.S("cplType"), "ICLTypeId", "ICLTypeName"));
+            var order = Order(a, "CATIC", "CPL", NameOf("CATIC", "GetAvailableCPLTypes", null, a.S("cplType"), "ICLTypeId", "ICLTypeName"));
             answer["ICLDocuments"] = new JArray(new JObject { ["Document"] = order["Content"], ["DocumentName"] = order.Str("Number") + ".pdf", ["ICLId"] = order["Id"], ["ICLNumber"] = order["Number"], ["Id"] = order["Id"] });
             if (old != null) { old.Data["Status"] = status; Store.Save(old); }
             return answer;
@@ -77,7 +77,7 @@ namespace BackEnd
                 var refused = SignedOut(a, "CATIC");
                 var answer = Envelope(refused);
                 if (refused != null) return answer;
-                var order = Order(a, "CATIC", "Jacket", NameOf("Client/CPLJacket/CATIC/GetCATICAvailableJacketTypes", "Items", a.S("policyTypeId"), "jacketID", "jacketName"));
+                var order = Order(a, "CATIC", "Jacket", NameOf("CATIC", "GetCATICAvailableJacketTypes", null, a.S("policyTypeId"), "jacketID", "jacketName"));
                 answer["JacketDocuments"] = new JArray(new JObject { ["Document"] = order["Content"], ["DocumentName"] = order.Str("Number") + ".pdf", ["PolicyNumber"] = order["Number"], ["JacketID"] = order["Id"], ["ID"] = order["Id"] });
                 return answer;
             },
@@ -119,7 +119,7 @@ namespace BackEnd
 
             // Investors
             ["client/cpljacket/investors/createproduct"] = a => Issue(a, "Investors", NoErrors, "CPL",
-                NameOf("Client/CPLJacket/Investors/GetListOfProducts", "lInvTitleGetproductsList", a.S("productId"), "productId", "productName"), (r, o) =>
+                NameOf("Investors", "GetListOfProducts", "lInvTitleGetproductsList", a.S("productId"), "productId", "productName"), (r, o) =>
                 {
                     r["productNumber"] = o["Number"]; r["orderProductId"] = o["Id"].ToString(); r["documentBytes"] = o["Content"]; r["filename"] = o.Str("Number") + ".pdf";
                     r["underwriterFileNumber"] = o["FileNo"]; r["itcTrackingNumber"] = o["Id"].ToString(); r["ofacMatches"] = "";

@@ -161,11 +161,10 @@ namespace BackEnd
             answer["xml"] = "";
         }
 
-        // ---- AmTrust (partner Amtrust): bare lists ----
+        // ---- AmTrust (partner Amtrust): bare lists (its transaction and property types are the title
+        // search's, BrariZa.Partners.Title.cs) ----
 
         private static readonly Dictionary<string, Func<Args, JToken>> AmTrustLists = Lists(
-            "Amtrust", null, "Underwriter/Amtrust/TitleSearch/GetTransactionTypes",
-            "Amtrust", null, "Underwriter/Amtrust/TitleSearch/GetPropertyTypes",
             "Amtrust", null, "Underwriter/Amtrust/CPL/GetLenders",
             "Amtrust", null, "Underwriter/Amtrust/CPL/GetLetterTypes",
             "Amtrust", null, "Underwriter/Amtrust/CPL/GetCPLAdditionalFields",
@@ -176,7 +175,7 @@ namespace BackEnd
 
         private static readonly Dictionary<string, Func<Args, JToken>> AmTrust = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
         {
-            ["underwriter/amtrust/cpl/getcpl"] = a => Issue(a, "Amtrust", AmTrustOk, "CPL", NameOf("Underwriter/Amtrust/CPL/GetLetterTypes", "Items", a.S("letterTypeID")), (r, o) =>
+            ["underwriter/amtrust/cpl/getcpl"] = a => Issue(a, "Amtrust", AmTrustOk, "CPL", NameOf("Amtrust", "GetLetterTypes", null, a.S("letterTypeID")), (r, o) =>
             {
                 r["Id"] = o["Id"].ToString(); r["FileId"] = o.Str("FileNo"); r["ReferenceNumber"] = o["Number"]; r["Name"] = o["Product"];
                 r["ExpirationDate"] = DateTime.Today.AddDays(90); r["ContentType"] = "application/pdf"; r["Content"] = o["Content"];
@@ -189,7 +188,7 @@ namespace BackEnd
                 if (refused != null) return Failed(AmTrustOk, refused);
                 var policies = new[] { a.S("ownersPolicyValue"), a.B("isSimultaneous") || a.S("ownersPolicyValue") == "" ? a.S("loanPolicyValue") : "" }.Where(p => p != "");
                 var answer = AmTrustOk;
-                answer["policyJackets"] = new JArray(policies.Select(p => Order(a, "Amtrust", "Jacket", NameOf("Underwriter/Amtrust/Jacket/GetPolicyTypes", "Items", p, "Value", "Text"))).Select(o => new JObject
+                answer["policyJackets"] = new JArray(policies.Select(p => Order(a, "Amtrust", "Jacket", NameOf("Amtrust", "GetPolicyTypes", null, p, "Value", "Text"))).Select(o => new JObject
                 {
                     ["Id"] = o["Id"].ToString(), ["FileId"] = o["Id"].ToString(), ["Name"] = o["Product"], ["PolicyNumber"] = o["Number"], ["FileName"] = o.Str("Number") + ".pdf",
                     ["ContentType"] = "application/pdf", ["ContentSize"] = Convert.FromBase64String(o.Str("Content")).Length, ["Content"] = o["Content"]
@@ -246,8 +245,11 @@ namespace BackEnd
             }, Store.NextId("cplorders").ToString()),
             ["fidelity/cpljacket/voidcpl"] = a => Voided(a, "Fidelity", Success, a.S("documentID")),
             ["fidelity/cpljacket/voidjacket"] = a => Voided(a, "Fidelity", Success, a.S("policyNumber")),
-            // An agent's underwriter options, or (with an endorsement code) the endorsement's liability fields, a bare list.
-            ["fidelity/cpljacket/getunderwriteroptions"] = a => Listed("Fidelity/CPLJacket/GetUnderwriterOptions", a, "Fidelity", a.Has("endorsementCode") ? null : With(Success, "counties", "policyTypes", "propertyTypes")),
+            // An agent's underwriter options, or (with an endorsement code) the endorsement's liability fields (the
+            // options' "liabilityFields" of that endorsement code), a bare list.
+            ["fidelity/cpljacket/getunderwriteroptions"] = a => a.Has("endorsementCode")
+                ? Matching((RouteList("Fidelity", "GetUnderwriterOptions") as JObject ?? new JObject())["liabilityFields"] ?? new JArray(), a)
+                : Listed("Fidelity/CPLJacket/GetUnderwriterOptions", a, "Fidelity", With(Success, "counties", "policyTypes", "propertyTypes")),
             // Documents sent for a policy (remittance) and the list of them.
             ["fidelity/cpljacket/uploadpolicydocument"] = a =>
             {

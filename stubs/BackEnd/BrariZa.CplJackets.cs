@@ -1,16 +1,15 @@
 // Part of the plain stand-in for the product's back end: the routes of the CPL and policy jacket partners
 // (010's ccData.StartCplJackets and the partner forms it opens). The partners can't be had, so:
-// - a partner's accounts are records a person puts in the store, partneraccounts/<any>.json
-//   { "Partner": <the name the suite files its credentials under, e.g. "TRGCCPLJacket">, "UserName", "Password" };
-//   every route first checks the credentials the suite stored for the user (collabcredentials) against
-//   them and answers the partner's message when they don't match;
+// - every route that names a user signs in with the credentials the suite stored for the user
+//   (collabcredentials); where a person put the partner's accounts in the store, partneraccounts/<any>.json
+//   { "Partner": <the name the credentials are filed under, e.g. "TRGCCPLJacket">, "UserName", "Password" },
+//   they must match one, else the route answers the partner's message;
 // - the partner's lists (agents, offices, letter and jacket types, clauses, ...) are records a person puts
-//   in the store, partnerlists/<route>.json (the route after /api/ with '/' as '_', e.g.
-//   partnerlists/trgc_gettrgcinitialvalues.json), holding the members of the route's answer (a route that
-//   answers a bare list takes "Items"); items carrying a member named as one of the route's arguments
-//   (state, agent, instrument type ...) are answered only where it matches; an answer that depends on a
-//   picked value (an office's types) takes "Items", one object per value, and answers the first that
-//   matches; without a record the lists are empty;
+//   in the store as the services gateway's are (BrariZa.Partners.cs), partnerlists/*.json { "Partner",
+//   "List": the route's last part, "Items" }: the route's answer members (an object), or a bare list, or
+//   for an answer that depends on a picked value (an office) a list of answers; list items carrying a
+//   member named as one of the route's arguments (agent, state, instrument type ...) are answered only
+//   where it matches; without a record the lists are empty;
 // - an order (CPL, jacket, commitment, revision) is filed in cplorders/<Id>.json with its number and status,
 //   and answered with a plain PDF made here that says what was ordered (kept as an atom of the file, so
 //   008 lists it); a void sets the order's status.
@@ -28,15 +27,19 @@ namespace BackEnd
     {
         // ---- partner accounts ----
 
-        /// <summary>The partner's message when the user's stored credentials don't sign in to it; null when they do.</summary>
+        /// <summary>The partner's message when the user's stored credentials don't sign in to it; null when they do.
+        /// A route that names no user is not checked; without the partner's accounts in the store, stored
+        /// credentials sign in.</summary>
         private static string SignedOut(Args a, string partner)
         {
             var user = First(a, "emailAddress", "userName", "emailID", "EmailAddress");
+            if (user == "") return null;
             var clientId = a.I("ClientID");
             var stored = Store.Where("collabcredentials", c => c.Is("UserID", user) && c.Is("CollabAgentName", partner) && (clientId == 0 || c.Num("ClientID") == clientId)).FirstOrDefault();
             if (stored == null) return partner + ": no credentials are stored for " + user + ".";
-            var account = Store.Where("partneraccounts", p => p.Is("Partner", partner) && p.Is("UserName", stored.Data.Str("CollabUserName"))).FirstOrDefault();
-            return account != null && account.Data.Str("Password") == stored.Data.Str("CollabPassword") ? null : partner + ": invalid user name or password.";
+            var accounts = Store.Where("partneraccounts", p => p.Is("Partner", partner)).ToList();
+            return accounts.Count == 0 || accounts.Any(p => p.Data.Is("UserName", stored.Data.Str("CollabUserName")) && p.Data.Str("Password") == stored.Data.Str("CollabPassword"))
+                ? null : partner + ": invalid user name or password.";
         }
 
         private static string First(Args a, params string[] names)
@@ -60,10 +63,18 @@ namespace BackEnd
 
         // ---- the partners' lists ----
 
-        private static JObject ListRecord(string route)
+        /// <summary>The partner a list is filed under: the credentials' agent name without its suffix.</summary>
+        private static string ListPartner(string agent)
         {
-            var row = Store.Get("partnerlists", route.Replace('/', '_'));
-            return row == null ? new JObject() : row.Data;
+            foreach (var suffix in new[] { "CPLJacket", "TitleSearch" })
+                if (agent.EndsWith(suffix, StringComparison.Ordinal)) return agent.Substring(0, agent.Length - suffix.Length);
+            return agent;
+        }
+
+        /// <summary>A route's list put in the store: Partner (ListPartner), List (the route's last part), else null.</summary>
+        private static JToken RouteList(string agent, string route)
+        {
+            return PartnerList(ListPartner(agent), route.Substring(route.LastIndexOf('/') + 1), JValue.CreateNull());
         }
 
         /// <summary>The items of a list that match the route's arguments they name.</summary>
@@ -81,21 +92,23 @@ namespace BackEnd
         /// <summary>A list route: the answer ok (its success members) with the person's lists; a bare list when ok is null.</summary>
         private static JToken Listed(string route, Args a, string partner, JObject ok)
         {
-            var record = ListRecord(route);
-            var refused = partner == null ? null : SignedOut(a, partner);
-            if (ok == null) return refused != null ? new JArray() : Matching(record["Items"] ?? new JArray(), a);
+            var items = RouteList(partner, route);
+            var refused = SignedOut(a, partner);
+            if (ok == null) return refused != null ? new JArray() : Matching(items as JArray ?? new JArray(), a);
             if (refused != null) return Failed(ok, refused);
-            // An answer that depends on a picked value (an office ...): the first of "Items" that matches.
-            if (record["Items"] is JArray) record = ((JArray)Matching(record["Items"], a)).OfType<JObject>().FirstOrDefault() ?? new JObject();
+            // The items are the answer's members, or (for an answer that depends on a picked value, an
+            // office ...) a list of such objects, the first that matches answered.
+            var record = items as JObject ?? (items is JArray ? ((JArray)Matching(items, a)).OfType<JObject>().FirstOrDefault() : null) ?? new JObject();
             var answer = (JObject)ok.DeepClone();
             foreach (var p in record.Properties()) answer[p.Name] = Matching(p.Value, a);
             return answer;
         }
 
-        /// <summary>The name a partner's list gives a value (a type's or product's code), else the value itself.</summary>
-        private static string NameOf(string route, string member, string value, string valueMember = "Value", string nameMember = "Name")
+        /// <summary>The name a partner's list (or a list member of it) gives a value (a type's or product's code), else the value itself.</summary>
+        private static string NameOf(string agent, string route, string member, string value, string valueMember = "Value", string nameMember = "Name")
         {
-            var list = ListRecord(route)[member] as JArray ?? new JArray();
+            var items = RouteList(agent, route);
+            var list = (member == null ? items : items is JObject ? items[member] : null) as JArray ?? new JArray();
             var item = list.OfType<JObject>().FirstOrDefault(i => value != "" && i.Is(valueMember, value));
             return item == null || item.Str(nameMember) == "" ? value : item.Str(nameMember);
         }

@@ -87,6 +87,11 @@ Public Class CplJacketsPartnersTests
         File.WriteAllText(store & name, json)
     End Sub
 
+    ''' <summary>A partner's list put in the store by hand.</summary>
+    Private Sub Listed(partner As String, list As String, items As String)
+        Put($"partnerlists/{partner}-{list}.json", $"{{ ""Partner"": ""{partner}"", ""List"": ""{list}"", ""Items"": {items} }}")
+    End Sub
+
     ''' <summary>The partner's account (its record in the store) and the credentials the suite stored for the user.</summary>
     Private Sub Account(partner As String, Optional entered As String = "pw")
         Put("partneraccounts/" & partner & ".json", $"{{ ""Partner"": ""{partner}"", ""UserName"": ""ann-{partner}"", ""Password"": ""pw"" }}")
@@ -96,7 +101,7 @@ Public Class CplJacketsPartnersTests
     <Fact>
     Public Sub TrgcListsItsAgentsAndOrdersALetterAndAJacket()
         Account("TRGCCPLJacket")
-        Put("partnerlists/trgc_gettrgcinitialvalues.json",
+        Listed("TRGC", "GetTRGCInitialValues",
             "{ ""CPLAgent"": [ { ""AgentNo"": ""A1"", ""AgentName"": ""Lone Star Title"", ""CPLTemplates"": [ { ""CPLTemplateCode"": ""T1"", ""TemplateDescription"": ""CPL - Lender"" } ],
                 ""lTRGCCPLDefaultsClassDetails"": [ { ""CPLDefaultID"": ""D1"", ""DefaultName"": ""Austin"", ""AgentEmail"": ""cpl@example.com"" } ] } ],
                ""JacketAgent"": [ { ""AgentNo"": ""A1"", ""AgentName"": ""Lone Star Title"", ""PolicyTemplates"": [ { ""PolicyTemplateID"": ""P1"", ""TemplateDescription"": ""Owner Policy"", ""ShortForm"": ""No"" } ] } ] }")
@@ -111,9 +116,9 @@ Public Class CplJacketsPartnersTests
     <Fact>
     Public Sub WfgListsFollowThePickedAgencyAndStateAndACplIsOrdered()
         Account("WFGTitleSearch")
-        Put("partnerlists/client_cpljacket_wfg_wfggetagencies.json", "{ ""PairsList"": [ { ""Name"": ""Acme Title"", ""Value"": ""AG1"" } ] }")
-        Put("partnerlists/client_cpljacket_wfg_wfggetagentstates.json", "{ ""PairsList"": [ { ""Name"": ""Florida"", ""Value"": ""FL"", ""AgentID"": ""AG2"" }, { ""Name"": ""Texas"", ""Value"": ""TX"", ""AgentID"": ""AG1"" } ] }")
-        Put("partnerlists/client_cpljacket_wfg_wfggetagentlettertypes.json", "{ ""PairsList"": [ { ""Name"": ""Owner Policy"", ""Value"": ""OO"", ""instrumentType"": ""Jacket"" }, { ""Name"": ""Lender CPL"", ""Value"": ""LET"", ""instrumentType"": ""CPL"" } ] }")
+        Listed("WFG", "WFGGetAgencies", "{ ""PairsList"": [ { ""Name"": ""Acme Title"", ""Value"": ""AG1"" } ] }")
+        Listed("WFG", "WFGGetAgentStates", "{ ""PairsList"": [ { ""Name"": ""Florida"", ""Value"": ""FL"", ""AgentID"": ""AG2"" }, { ""Name"": ""Texas"", ""Value"": ""TX"", ""AgentID"": ""AG1"" } ] }")
+        Listed("WFG", "WFGGetAgentLetterTypes", "{ ""PairsList"": [ { ""Name"": ""Owner Policy"", ""Value"": ""OO"", ""instrumentType"": ""Jacket"" }, { ""Name"": ""Lender CPL"", ""Value"": ""LET"", ""instrumentType"": ""CPL"" } ] }")
         Dim seen = job.Run(args, "WFGTitleSearch", "wait uxCplLetterTypes", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
                            "read uxOrdersGridView.PolicyType", "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
         ' Only Texas is AG1's state, and only the CPL letter type is offered for a CPL.
@@ -123,8 +128,8 @@ Public Class CplJacketsPartnersTests
     <Fact>
     Public Sub SytatoMetadataOfThePickedAgencyFillsTheFormAndACplIsOrdered()
         Account("SytatoCPLJacket")
-        Put("partnerlists/sytato_cpljacket_getallsettlementagencies.json", "{ ""settlementAgencyList"": [ { ""agencyName"": ""Hill Country Title"", ""agencyID"": ""S1"" } ] }")
-        Put("partnerlists/sytato_cpljacket_getallmetadatabyagencyid.json",
+        Listed("Sytato", "GetAllSettlementAgencies", "{ ""settlementAgencyList"": [ { ""agencyName"": ""Hill Country Title"", ""agencyID"": ""S1"" } ] }")
+        Listed("Sytato", "GetAllMetadataByAgencyID",
             "{ ""lAgency"": [ { ""agencyID"": ""S1"", ""lBranches"": [ ""Austin"" ], ""lLocations"": [ ""Main office"" ], ""lPropertyTypes"": [ ""Residential"" ], ""lProductsJacketFormNames"": [ ""Owner Policy"" ],
                 ""lProductsCPLCoveredParties"": [ { ""CoveredPartyType"": ""Lender"", ""ApprovedAttorney"": ""NotAllowed"", ""SecondaryAgency"": ""NotAllowed"", ""SettlementCompany"": ""NotAllowed"", ""PrintAttorney"": ""NotAllowed"", ""CPLForms"": [ ""Standard CPL"" ] } ] } ] }")
         Dim seen = job.Run(args, "SytatoCPLJacket", "wait uxCplCoveredParty", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyId",
@@ -135,10 +140,10 @@ Public Class CplJacketsPartnersTests
     <Fact>
     Public Sub AmTrustListsFillItsDropDownsAndACplIsOrdered()
         Account("Amtrust")
-        Put("partnerlists/underwriter_amtrust_titlesearch_gettransactiontypes.json", "{ ""Items"": [ { ""Name"": ""Sale/Purchase"", ""Value"": ""1"" } ] }")
-        Put("partnerlists/underwriter_amtrust_titlesearch_getpropertytypes.json", "{ ""Items"": [ { ""Name"": ""Single Family"", ""Value"": ""10"" } ] }")
-        Put("partnerlists/underwriter_amtrust_cpl_getlettertypes.json", "{ ""Items"": [ { ""Name"": ""Closing Protection Letter"", ""Value"": ""CPL1"" } ] }")
-        Put("partnerlists/underwriter_amtrust_cpl_getlenders.json", "{ ""Items"": [ { ""Text"": ""First Bank"", ""Value"": ""LB1"" } ] }")
+        Listed("Amtrust", "TransactionTypes", "[ { ""Name"": ""Sale/Purchase"", ""Value"": ""1"" } ]")
+        Listed("Amtrust", "PropertyTypes", "[ { ""Name"": ""Single Family"", ""Value"": ""10"" } ]")
+        Listed("Amtrust", "GetLetterTypes", "[ { ""Name"": ""Closing Protection Letter"", ""Value"": ""CPL1"" } ]")
+        Listed("Amtrust", "GetLenders", "[ { ""Text"": ""First Bank"", ""Value"": ""LB1"" } ]")
         Dim seen = job.Run(args, "AmTrust", "wait uxLenderDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
                            "read uxOrdersGridView.PolicyType", "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
         ' The letter's name is the letter type's, from the partner's list.
@@ -148,8 +153,8 @@ Public Class CplJacketsPartnersTests
     <Fact>
     Public Sub FidelityCplIsOrderedWithTheFormFieldsTheDialogCollects()
         Account("Fidelity")
-        Put("partnerlists/fidelity_cpljacket_getfidelitycplagentlist.json", "{ ""Items"": [ { ""agentNumber"": ""F1"", ""customerBusinessName"": ""Lone Star Title"", ""underwriterCode"": ""FNT"" } ] }")
-        Put("partnerlists/fidelity_cpljacket_getcpltypes.json", "{ ""cplJacketTypes"": [ { ""Name"": ""Standard Lender CPL (Available 3)"", ""Value"": ""STD"", ""Type"": ""Lender"" } ] }")
+        Listed("Fidelity", "getFidelityCPLAgentList", "[ { ""agentNumber"": ""F1"", ""customerBusinessName"": ""Lone Star Title"", ""underwriterCode"": ""FNT"" } ]")
+        Listed("Fidelity", "GetCPLTypes", "{ ""cplJacketTypes"": [ { ""Name"": ""Standard Lender CPL (Available 3)"", ""Value"": ""STD"", ""Type"": ""Lender"" } ] }")
         Dim seen = job.Run(args, "Fidelity", "wait uxCPLTypes", "click btnGetCPL", "click JALROVIOSecondParty.btnFidelityFormFieldsSubmit", "wait uxOrdersGridView",
                            "read uxOrdersGridView.PolicyNumber", "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
         Assert.Equal({"1", "CPL_1.pdf", "result: True"}, seen)
@@ -158,7 +163,7 @@ Public Class CplJacketsPartnersTests
     <Fact>
     Public Sub OldRepublicIsPickedInTheFundSelectorAndACplIsOrderedFromItsBranch()
         Account("OldRepublicCPLJacket")
-        Put("partnerlists/client_cpljacket_oldrepublic_oldrepublicgetcplbranches.json",
+        Listed("OldRepublic", "OldRepublicGetCPLBranches",
             "{ ""cplBranchesList"": [ { ""ID"": 1, ""Name"": ""Austin Branch"" } ], ""closingAttorneysList"": [], ""letterTypes"": [ { ""Name"": ""Lender CPL"", ""Value"": ""L"" } ] }")
         Dim seen = job.Run(args, "OldRepublicCPLJacket", "click FundSelector.uxOldRepublic", "wait uxORCPLPolicyType", "click uxOPGetCPL", "wait uxOrdersGridView",
                            "read uxOrdersGridView.PolicyNumber", "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
@@ -168,7 +173,7 @@ Public Class CplJacketsPartnersTests
     <Fact>
     Public Sub FirstNationalWithAWrongPasswordAsksForItAgainAndThenOrdersACpl()
         Account("FirstNational", "wrong")
-        Put("partnerlists/client_cpljacket_firstnational_getfntiprerequisites.json",
+        Listed("FirstNational", "getFNTIPreRequisites",
             "{ ""BranchOfficeCodeList"": [ { ""BranchOfficeName"": ""BranchOfficeCode"", ""BranchOfficeValue"": ""01"" }, { ""BranchOfficeName"": ""BranchOfficeName"", ""BranchOfficeValue"": ""Austin"" } ],
                ""LetterTypeeCodeList"": [ { ""LetterTypeName"": ""LetterTypeCode"", ""LetterTypeValue"": ""C1"" }, { ""LetterTypeName"": ""LetterTypeName"", ""LetterTypeValue"": ""Lender CPL"" } ],
                ""PolicyTypeCodeList"": [] }")
