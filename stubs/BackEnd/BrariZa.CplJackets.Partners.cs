@@ -243,6 +243,23 @@ namespace BackEnd
                     ["RecipientType"] = (int)(Enum.TryParse(a.S("RecipientTypes"), true, out type) ? type : RecipientType.Lender)
                 });
             }, Store.NextId("cplorders").ToString()),
+            // FidelityJackets' Submit: the jacket of the form picked, one policy.
+            ["fidelity/cpljacket/createjacket"] = a =>
+            {
+                var data = a["requestData"] as JObject ?? new JObject();
+                var policy = (data["policies"] as JArray ?? new JArray()).OfType<JObject>().FirstOrDefault() ?? new JObject();
+                var form = policy["form"] as JObject ?? new JObject();
+                return Issue(a, "Fidelity", Success, "Jacket", form.Str("formName"), (r, o) =>
+                {
+                    r["content"] = o["Content"]; r["jacketId"] = o["Id"].ToString(); r["selectAgentName"] = data["selectAgentName"];
+                    // The policy type's name as the agent's underwriter options list it ("Lender Policy" for "L").
+                    r["policies"] = new JArray(new JObject
+                    {
+                        ["policyNumber"] = o["Number"], ["policyType"] = NameOf("Fidelity", "GetUnderwriterOptions", "policyTypes", policy.Str("policyType"), "policyTypeCode", "description"),
+                        ["effectiveDate"] = policy["effectiveDate"], ["calculatedPremium"] = policy["grossPremium"]
+                    });
+                });
+            },
             ["fidelity/cpljacket/voidcpl"] = a => Voided(a, "Fidelity", Success, a.S("documentID")),
             ["fidelity/cpljacket/voidjacket"] = a => Voided(a, "Fidelity", Success, a.S("policyNumber")),
             // An agent's underwriter options, or (with an endorsement code) the endorsement's liability fields (the
@@ -295,6 +312,26 @@ namespace BackEnd
                 return answer;
             },
             ["client/cpljacket/oldrepublic/oldrepublicjacketvoid"] = a => Voided(a, "OldRepublicCPLJacket", Success, a.S("policyID")),
+            // FidelityJackets' Old Republic Get Jacket: the owner's and/or loan jacket of the policy type, its id the policy's key.
+            ["client/cpljacket/oldrepublic/oldrepublicgetjacket"] = a =>
+            {
+                var refused = SignedOut(a, "OldRepublicCPLJacket");
+                if (refused != null) return Failed(Success, refused);
+                var answer = Success;
+                var type = a.S("policyType").ToLowerInvariant();
+                var sides = new[] { type.Contains("owner") || type == "simultaneous" ? "ownerPolicy" : null, type == "owner" || type == "owners" ? null : "loanPolicy" };
+                answer["jackets"] = new JArray(sides.Where(side => side != null && a[side] is JObject).Select(side =>
+                {
+                    var policy = (JObject)a[side];
+                    var o = Order(a, "OldRepublicCPLJacket", "Jacket", policy.Str("Description"));
+                    return new JObject
+                    {
+                        ["policynumber"] = o["Number"], ["policytype"] = policy.Str("PolicyType") != "" ? policy["PolicyType"] : side == "ownerPolicy" ? 0 : 1,
+                        ["documentname"] = o.Str("DocumentName") + ".pdf", ["docBase64"] = o["Content"], ["policyPK"] = o["Id"], ["productPrefix"] = policy.Str("Description"), ["productSuffix"] = ""
+                    };
+                }));
+                return answer;
+            },
         };
     }
 }

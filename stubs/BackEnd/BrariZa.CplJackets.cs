@@ -32,13 +32,21 @@ namespace BackEnd
         /// credentials sign in.</summary>
         private static string SignedOut(Args a, string partner)
         {
-            var user = First(a, "emailAddress", "userName", "emailID", "EmailAddress");
+            var user = First(a, "emailAddress", "emailID", "EmailAddress");
+            // A route that sends only the partner's user name and password (JALROVIO's second party states).
+            if (user == "" && a.Has("userName") && a.Has("password")) return CplAccount(partner, a.S("userName"), a.S("password"));
+            if (user == "") user = a.S("userName");
             if (user == "") return null;
             var clientId = a.I("ClientID");
             var stored = Store.Where("collabcredentials", c => c.Is("UserID", user) && c.Is("CollabAgentName", partner) && (clientId == 0 || c.Num("ClientID") == clientId)).FirstOrDefault();
             if (stored == null) return partner + ": no credentials are stored for " + user + ".";
+            return CplAccount(partner, stored.Data.Str("CollabUserName"), stored.Data.Str("CollabPassword"));
+        }
+
+        private static string CplAccount(string partner, string userName, string password)
+        {
             var accounts = Store.Where("partneraccounts", p => p.Is("Partner", partner)).ToList();
-            return accounts.Count == 0 || accounts.Any(p => p.Data.Is("UserName", stored.Data.Str("CollabUserName")) && p.Data.Str("Password") == stored.Data.Str("CollabPassword"))
+            return accounts.Count == 0 || accounts.Any(p => p.Data.Is("UserName", userName) && p.Data.Str("Password") == password)
                 ? null : partner + ": invalid user name or password.";
         }
 

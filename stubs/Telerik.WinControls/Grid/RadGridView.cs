@@ -78,7 +78,7 @@ namespace Telerik.WinControls.UI
         private List<GridViewColumn> shownColumns = new List<GridViewColumn>();
         private bool hasExpander;
         private int updateCount;
-        private bool refreshPending, columnsPending, syncing;
+        private bool refreshPending, columnsPending, syncing, formatting, refreshQueued;
         private GridViewRowInfo currentRow;
         private GridViewNewRowInfo newRow;
         private BaseInputEditor activeEditor;
@@ -528,6 +528,12 @@ namespace Telerik.WinControls.UI
         internal void RefreshView()
         {
             if (updateCount > 0 || IsDisposed) { refreshPending = true; return; }
+            // A column shown or hidden from CellFormatting (while a cell paints) is applied after the paint.
+            if (formatting)
+            {
+                if (!refreshQueued && IsHandleCreated) { refreshQueued = true; BeginInvoke((Action)(() => { refreshQueued = false; RefreshView(); })); }
+                return;
+            }
             if (refreshPending) refreshPending = false;
             if (dgv.IsCurrentCellInEditMode && !dgv.IsCurrentCellDirty && editRow != null) dgv.CancelEdit();
             bool expander = MasterTemplate.Templates.Count > 0 || MasterTemplate.IsGrouped;
@@ -1085,8 +1091,13 @@ namespace Telerik.WinControls.UI
             }
             element.SetContent();
             var args = new CellFormattingEventArgs(element);
-            if (d.Template == MasterTemplate || true) CellFormatting?.Invoke(this, args);
-            ViewCellFormatting?.Invoke(this, args);
+            formatting = true;
+            try
+            {
+                if (d.Template == MasterTemplate || true) CellFormatting?.Invoke(this, args);
+                ViewCellFormatting?.Invoke(this, args);
+            }
+            finally { formatting = false; }
             if (element.Text != text && !(e.Value is bool))
             {
                 e.Value = element.Text;

@@ -42,7 +42,7 @@ Public Class CplJacketsPartnersTests
         Assert.True(files.AddRecord(closing, "CC-1001"))
         Dim props As New welteTix.PropertyDAL(dataPath, engine)
         Dim prop = props.Initialize_Field_Values()
-        prop.PROPSTREET = "1 Main St" : prop.PROPCITY = "Austin" : prop.PROPSTATE = "TX" : prop.PROPZIP = "78701" : prop.PROPTYPE = "Residential"
+        prop.PROPSTREET = "1 Main St" : prop.PROPCITY = "Austin" : prop.PROPSTATE = "TX" : prop.PROPZIP = "78701" : prop.PROPCOUNTY = "Travis" : prop.PROPTYPE = "Residential"
         Assert.True(props.AddRecord(prop, "CC-1001"))
         engine.FinishCodebase()
         args = {"1001", "CC-1001", dataPath}
@@ -182,6 +182,40 @@ Public Class CplJacketsPartnersTests
                            "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
         ' The wrong password is refused by the partner (its sign-in check), the right one opens the form.
         Assert.Equal({"box: Incorrect FirstNational Credentials. Please provide valid Credentials.", "L-000001", "CPL_L-000001.pdf", "result: False"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub JalrovioOfficeOfTheFirmGivesItsLetterTypesAndALetterAndAJacketAreOrdered()
+        Account("JALROVIO")
+        Listed("JALROVIO", "Firms", "{ ""TX"": { ""4471"": ""Lone Star Title Co."" } }")
+        Listed("JALROVIO", "Offices", "{ ""TX"": { ""offices"": { ""88012"": ""Austin Office"" }, ""underWriters"": { ""FATIC"": ""First Title"" } } }")
+        Listed("JALROVIO", "JALROVIOGetCPLTypes", "{ ""CPlTypes"": [ { ""TypeId"": ""2"", ""Description"": ""Dallas CPL"", ""OfficeID"": ""99"" }, { ""TypeId"": ""1"", ""Description"": ""Standard CPL"", ""OfficeID"": ""88012"" } ] }")
+        Listed("JALROVIO", "JALROVIOGetJacketTypes", "{ ""types"": [ { ""TypeId"": ""11"", ""TypeCode"": ""OWN"", ""Description"": ""Owner's Policy"" } ] }")
+        Dim seen = job.Run(args, "JALROVIO", "wait uxLetterType", "click btnGetCPL", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber", "read uxOrdersGridView.PolicyType",
+                           "click uxJacketsRadioButton", "wait uxJacketTypes", "click btnGetJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        ' The firm's only office is picked; its letter type (the list's items of that office) is ordered. The
+        ' jackets list (whose rows hide the letters' Edit column as they are drawn) shows the jacket.
+        Assert.Equal({"L-000001", "Standard CPL", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub NewerGarbeTixFormOrdersTheFilesCplAndThenAddsAJacketToTheOrder()
+        Put("clientsettings/1.json", "{ ""ShowNewGarbeTixCPLJacket"": true }")
+        Account("GarbeTix")
+        Listed("GarbeTix", "GetAgents", "{ ""agentsList"": [ { ""agent_id"": 31, ""agent"": ""Lone Star Title Agency"", ""states"": [ 44 ] } ] }")
+        Listed("GarbeTix", "GetAgentBranches", "{ ""agentBranchesList"": [ { ""agent_id"": 31, ""branch_id"": 310, ""branch"": ""Austin Branch"" } ] }")
+        Listed("GarbeTix", "StateList", "{ ""stateList"": { ""data"": [ { ""state_id"": 44, ""state"": ""TX"", ""abbreviation"": ""TX"" } ] } }")
+        Listed("GarbeTix", "CountyListByState", "{ ""countyList"": { ""data"": [ { ""county_id"": 4453, ""county"": ""Travis"", ""state_id"": 44 } ] } }")
+        Listed("GarbeTix", "TransactionType", "{ ""transactionTypeData"": [ { ""transaction_type_id"": 1, ""transaction_type"": ""Residential"" } ] }")
+        Listed("GarbeTix", "GetFileTypes", "{ ""fileTypeData"": [ { ""file_type_id"": 5, ""file_type"": ""Residential Simultaneous"" } ] }")
+        Listed("GarbeTix", "GetProductCategoriesByFileType", "{ ""productCategoryData"": [ { ""product_category_id"": 7, ""product_category"": ""Closing Protection Letter"" }, { ""product_category_id"": 8, ""product_category"": ""Policy"" } ] }")
+        Listed("GarbeTix", "GetProductTypesByFileTypeAndProductCategory",
+            "[ { ""productCategoryID"": ""7"", ""productTypeData"": [ { ""product_type_id"": 70, ""product_type"": ""CPL - Lender"" } ] }, { ""productCategoryID"": ""8"", ""productTypeData"": [ { ""product_type_id"": 80, ""product_type"": ""T-1 Owner Policy"" } ] } ]")
+        Dim seen = job.Run(args, "GarbeTix", "wait uxProductTypeDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "pick uxProductCategoryDropDown Policy",
+                           "click uxGetCplJacket", "wait uxOrdersGridView 2", "read uxOrdersGridView.CPLorJacket", "read uxOrdersGridView.PolicyType", "close")
+        ' The file's state and county are the property's; the letter goes as the file's order, the jacket is added to it.
+        Assert.Equal({"CPL,PolicyJacket", "CPL - Lender,T-1 Owner Policy", "result: True"}, seen)
     End Sub
 
     <Fact>

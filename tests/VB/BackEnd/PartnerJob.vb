@@ -39,9 +39,9 @@ Public Class PartnerJob
     ''' <summary>
     ''' Steps, each done once the one before it is: "click name" presses a button (or checks a radio
     ''' button) of the partner's form, "click Dialog.name" one of an open dialog of that type; "type
-    ''' Dialog.name text" fills a box; "wait name [n]" waits for n rows (or items) in a grid or list;
-    ''' "read grid.Member" gives the rows' values; "close" closes the form. Returns what was read, each
-    ''' message box ("box: text") and StartCplJackets' result.
+    ''' Dialog.name text" fills a box; "pick list text" chooses a list's item; "wait name [n]" waits for
+    ''' n rows (or items) in a grid or list; "read grid.Member" gives the rows' values; "close" closes
+    ''' the form. Returns what was read, each message box ("box: text") and StartCplJackets' result.
     ''' </summary>
     Public Function Run(args As String(), partner As String, ParamArray steps As String()) As String()
         Dim seen As New List(Of String)
@@ -94,6 +94,9 @@ Public Class PartnerJob
                     Case "type"
                         index += 1
                         CType(target, Control).Text = parts(2)
+                    Case "pick"
+                        index += 1
+                        CType(target, RadDropDownList).SelectedIndex = CType(target, RadDropDownList).FindStringExact(parts(2))
                     Case "close"
                         index += 1
                         form.Close()
