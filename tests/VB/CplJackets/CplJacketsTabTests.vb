@@ -29,6 +29,9 @@ Public Class CplJacketsTabTests
         Public Function Run(store As String) As String()
             Dim seen As New List(Of String)
             Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+            ' As 008's start does (My Project), one WCFAtoms client first: the tab makes three at once.
+            Using warmUp As New welteTix.WCFAtoms.WCFAtomsClient("BasicHttpBinding_IWCFAtoms")
+            End Using
             Using main As New CplJacketsForm, timer As New Timer With {.Interval = 100}
                 Dim tab As WebBrowserControl = Nothing
                 Dim started = DateTime.Now

@@ -178,10 +178,10 @@ Public Class CplJacketsFormTests
             File.WriteAllText($"{store}collabcredentials/{partner}.json", $"{{ ""CollabCredentialsID"": ""{partner}"", ""ClientID"": 1, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""{partner}"", ""CollabUserName"": ""ann"", ""CollabPassword"": ""pw"" }}")
             File.WriteAllText($"{store}partneraccounts/{partner}.json", $"{{ ""Partner"": ""{partner}"", ""UserName"": ""ann"", ""Password"": ""pw"" }}")
         Next
-        File.WriteAllText(store & "partnerlists/client_cpljacket_investors_getlistofproducts.json", "{ ""lInvTitleGetproductsList"": [ { ""productId"": 3, ""productName"": ""CPL - Lender"" } ] }")
-        File.WriteAllText(store & "partnerlists/client_cpljacket_firstnational_getfntiprerequisites.json",
-            "{ ""BranchOfficeCodeList"": [ { ""BranchOfficeName"": ""BranchOfficeCode"", ""BranchOfficeValue"": ""01"" }, { ""BranchOfficeName"": ""BranchOfficeName"", ""BranchOfficeValue"": ""Austin"" } ]," &
-            " ""PolicyTypeCodeList"": [ { ""PolicyTypeName"": ""PolicyTypeCode"", ""PolicyTypeValue"": ""OW"" }, { ""PolicyTypeName"": ""PolicyTypeName"", ""PolicyTypeValue"": ""Owner Policy"" } ] }")
+        File.WriteAllText(store & "partnerlists/investors.json", "{ ""Partner"": ""Investors"", ""List"": ""GetListOfProducts"", ""Items"": { ""lInvTitleGetproductsList"": [ { ""productId"": 3, ""productName"": ""CPL - Lender"" } ] } }")
+        File.WriteAllText(store & "partnerlists/firstnational.json", "{ ""Partner"": ""FirstNational"", ""List"": ""getFNTIPreRequisites"", ""Items"":" &
+            " { ""BranchOfficeCodeList"": [ { ""BranchOfficeName"": ""BranchOfficeCode"", ""BranchOfficeValue"": ""01"" }, { ""BranchOfficeName"": ""BranchOfficeName"", ""BranchOfficeValue"": ""Austin"" } ]," &
+            " ""PolicyTypeCodeList"": [ { ""PolicyTypeName"": ""PolicyTypeCode"", ""PolicyTypeValue"": ""OW"" }, { ""PolicyTypeName"": ""PolicyTypeName"", ""PolicyTypeValue"": ""Owner Policy"" } ] } }")
         server = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(bin, "BackEnd.exe")}"" ""{store}"" {address}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         ' Its first line says it listens; each later line is a request it answered.
         Dim listening As New Threading.ManualResetEventSlim
