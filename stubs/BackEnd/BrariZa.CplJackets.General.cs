@@ -11,25 +11,25 @@ namespace BackEnd
     public static partial class BrariZa
     {
         private static readonly Dictionary<string, Func<Args, JToken>> GeneralLists = Lists(
-            "FirstNational", new JObject { ["errorCode"] = "", ["Errors"] = "" }, "Client/CPLJacket/FirstNational/getFNTIPreRequisites",
+            "FirstNational", With(new JObject { ["errorCode"] = "", ["Errors"] = "" }, "BranchOfficeCodeList", "LetterTypeeCodeList", "PolicyTypeCodeList"), "Client/CPLJacket/FirstNational/getFNTIPreRequisites",
             "CATIC", null, "Client/CPLJacket/CATIC/GetAvailableCPLTypes",
             "CATIC", null, "Client/CPLJacket/CATIC/GetCATICAvailableJacketTypes",
             "CATIC", null, "Client/CPLJacket/CATIC/GetAllPropertyTypes",
             "CATIC", null, "Client/CPLJacket/CATIC/GetCoverageTypes",
             "CATIC", null, "Client/CPLJacket/CATIC/GetAllVoidReasons",
             "WestcorTitleSearch", null, "Client/CPLJacket/Westcor/getJacketTypes",
-            null, null, "Client/CPLJacket/Westcor/getCPLTypes",
-            "PRIBETOR", NoErrors, "Client/CPLJacket/PRIBETOR/GetPRIBETORBranches",
-            "PRIBETOR", NoErrors, "Client/CPLJacket/PRIBETOR/GetPRIBETORPropertyTypes",
-            "PRIBETOR", new JObject { ["hasErrors"] = false, ["errorString"] = "" }, "Client/CPLJacket/PRIBETOR/GetPRIBETORPolicyJacketTypes",
-            "PRIBETOR", new JObject { ["hasErrors"] = false, ["errorString"] = "" }, "Client/CPLJacket/PRIBETOR/GetPRIBETOREndorsementCategories",
-            "Investors", new JObject { ["success"] = true, ["hasErrors"] = false, ["errorDescription"] = "" }, "Client/CPLJacket/Investors/GetListOfProducts",
-            "AlliantNational", Success, "Client/CPLJacket/AlliantNational/GetCPLInfo",
-            "AlliantNational", Success, "Client/CPLJacket/AlliantNational/InitializeJacket",
-            "AlliantNational", Success, "Client/CPLJacket/AlliantNational/ChangeCPLOffice",
-            "AlliantNational", Success, "Client/CPLJacket/AlliantNational/ChangeJacketOffice",
-            "TheFundCPLJacket", Success, "Client/CPLJacket/TheFund/GetCPLBranches",
-            "TheFundCPLJacket", Success, "Client/CPLJacket/TheFund/GetJacketBranches");
+            "WestcorTitleSearch", null, "Client/CPLJacket/Westcor/getCPLTypes",
+            "PRIBETOR", With(NoErrors, "branchAgencyList"), "Client/CPLJacket/PRIBETOR/GetPRIBETORBranches",
+            "PRIBETOR", With(NoErrors, "propertyTypeList"), "Client/CPLJacket/PRIBETOR/GetPRIBETORPropertyTypes",
+            "PRIBETOR", With(new JObject { ["hasErrors"] = false, ["errorString"] = "" }, "PRIBETORPolicyJacketTypes"), "Client/CPLJacket/PRIBETOR/GetPRIBETORPolicyJacketTypes",
+            "PRIBETOR", With(new JObject { ["hasErrors"] = false, ["errorString"] = "" }, "EndorsementCategories"), "Client/CPLJacket/PRIBETOR/GetPRIBETOREndorsementCategories",
+            "Investors", With(new JObject { ["success"] = true, ["hasErrors"] = false, ["errorDescription"] = "" }, "lInvTitleGetproductsList"), "Client/CPLJacket/Investors/GetListOfProducts",
+            "AlliantNational", new JObject { ["success"] = true, ["ErrorMessage"] = "", ["attorneys"] = new JArray(), ["offices"] = With(Success, "offices") }, "Client/CPLJacket/AlliantNational/GetCPLInfo",
+            "AlliantNational", With(Success, "Offices"), "Client/CPLJacket/AlliantNational/InitializeJacket",
+            "AlliantNational", With(Success, "cplTypes{}"), "Client/CPLJacket/AlliantNational/ChangeCPLOffice",
+            "AlliantNational", With(Success, "policyTypesList{}", "signatoryList{}"), "Client/CPLJacket/AlliantNational/ChangeJacketOffice",
+            "TheFundCPLJacket", With(Success, "theFundBranchList"), "Client/CPLJacket/TheFund/GetCPLBranches",
+            "TheFundCPLJacket", With(Success, "theFundJacketBranchAddressList", "theFundJacketPolicyTypesList"), "Client/CPLJacket/TheFund/GetJacketBranches");
 
         /// <summary>CATIC's envelope: Status 1 (Success) and no messages, else Status 3 (Failure) with the message.</summary>
         private static JObject Envelope(string refused)
@@ -44,7 +44,7 @@ namespace BackEnd
             if (refused == null && replaces != null && old == null) refused = "CATIC: there is no letter " + replaces + ".";
             var answer = Envelope(refused);
             if (refused != null) return answer;
-            var order = Order(a, "CATIC", "CPL", NameOf("Client/CPLJacket/CATIC/GetAvailableCPLTypes", "Items", a.S("cplType"), "ICLTypeId", "ICLTypeName"));
+            var order = Order(a, "CATIC", "CPL", NameOf("CATIC", "GetAvailableCPLTypes", null, a.S("cplType"), "ICLTypeId", "ICLTypeName"));
             answer["ICLDocuments"] = new JArray(new JObject { ["Document"] = order["Content"], ["DocumentName"] = order.Str("Number") + ".pdf", ["ICLId"] = order["Id"], ["ICLNumber"] = order["Number"], ["Id"] = order["Id"] });
             if (old != null) { old.Data["Status"] = status; Store.Save(old); }
             return answer;
@@ -77,7 +77,7 @@ namespace BackEnd
                 var refused = SignedOut(a, "CATIC");
                 var answer = Envelope(refused);
                 if (refused != null) return answer;
-                var order = Order(a, "CATIC", "Jacket", NameOf("Client/CPLJacket/CATIC/GetCATICAvailableJacketTypes", "Items", a.S("policyTypeId"), "jacketID", "jacketName"));
+                var order = Order(a, "CATIC", "Jacket", NameOf("CATIC", "GetCATICAvailableJacketTypes", null, a.S("policyTypeId"), "jacketID", "jacketName"));
                 answer["JacketDocuments"] = new JArray(new JObject { ["Document"] = order["Content"], ["DocumentName"] = order.Str("Number") + ".pdf", ["PolicyNumber"] = order["Number"], ["JacketID"] = order["Id"], ["ID"] = order["Id"] });
                 return answer;
             },
@@ -119,7 +119,7 @@ namespace BackEnd
 
             // Investors
             ["client/cpljacket/investors/createproduct"] = a => Issue(a, "Investors", NoErrors, "CPL",
-                NameOf("Client/CPLJacket/Investors/GetListOfProducts", "lInvTitleGetproductsList", a.S("productId"), "productId", "productName"), (r, o) =>
+                NameOf("Investors", "GetListOfProducts", "lInvTitleGetproductsList", a.S("productId"), "productId", "productName"), (r, o) =>
                 {
                     r["productNumber"] = o["Number"]; r["orderProductId"] = o["Id"].ToString(); r["documentBytes"] = o["Content"]; r["filename"] = o.Str("Number") + ".pdf";
                     r["underwriterFileNumber"] = o["FileNo"]; r["itcTrackingNumber"] = o["Id"].ToString(); r["ofacMatches"] = "";
