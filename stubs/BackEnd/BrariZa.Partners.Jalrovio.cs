@@ -68,6 +68,41 @@ namespace BackEnd
                 Store.Save(row);
                 return new JObject { ["success"] = true, ["ErrorMessage"] = "", ["orderId"] = order.Str("OrderID"), ["orderNumber"] = "JAL-" + order.Str("OrderID"), ["orderStatus"] = "Ordered" };
             },
+            // an order's updates (JalsaLorUpdate): JALROVIO's update types, a disclaimer for updates, the update filed under its parent order
+            ["teltenexapi/getjalrovioupdatetypes"] = a => new JObject { ["success"] = true, ["ErrorMessage"] = "", ["types"] = PartnerList("JALROVIO", "UpdateTypes"), ["emailNotification"] = a.S("emailID") },
+            ["teltenexapi/jalrovioupdaterequestdisclaimer"] = a =>
+            {
+                var disclaimer = Keyed("JALROVIO", "Disclaimers", "Update") as JObject ?? new JObject();
+                return new JObject
+                {
+                    ["success"] = true, ["ErrorMessage"] = "", ["disclaimer"] = disclaimer.Str("disclaimer"),
+                    ["disclaimerCheckbox"] = disclaimer.Is("disclaimerCheckbox", true), ["disclaimercheckboxText"] = disclaimer.Str("disclaimercheckboxText")
+                };
+            },
+            ["teltenexapi/jalrovioupdatetitlerequest"] = a =>
+            {
+                var parent = Store.Where("titlesearches", o => o.Is("Partner", "JALROVIO") && o.Is("OrderID", a.S("orderId")) && o.Num("ClientID") == ClientOf(a)).FirstOrDefault();
+                if (parent == null) return new JObject { ["success"] = false, ["ErrorMessage"] = "No JALROVIO order " + a.S("orderId") + " for this file." };
+                var update = PlaceOrder("titlesearches", a, "JALROVIO", "Ordered", new JObject
+                {
+                    ["RequestType"] = a.S("updateType"), ["DocumentType"] = a.S("updateType"), ["UserNote"] = a.S("Notes"), ["Userid"] = a.S("emailID"),
+                    ["ParentOrderID"] = parent.Data.Str("OrderID"), ["OrderNumber"] = parent.Data.Str("OrderNumber")
+                });
+                return update == null ? new JObject { ["success"] = false, ["ErrorMessage"] = "The file " + a.S("fileNo") + " is not in the back end." }
+                    : new JObject { ["success"] = true, ["ErrorMessage"] = "", ["orderId"] = update.Str("OrderID"), ["orderNumber"] = update.Str("OrderNumber"), ["orderStatus"] = "Ordered" };
+            },
+            // notes sent on a file's JALROVIO orders are kept with the file's newest order; JALROVIO's documents are its own, so none come back
+            ["teltenexapi/jalrovionotesdocuments"] = a =>
+            {
+                var order = Store.Where("titlesearches", o => o.Is("Partner", "JALROVIO") && o.Num("ClientID") == ClientOf(a) && o.Num("CCMasterID") == FileOf(a, ClientOf(a))).LastOrDefault();
+                if (order == null) return new JObject { ["success"] = false, ["ErrorMessage"] = "No JALROVIO order for the file " + a.S("fileNo") + "." };
+                var notes = order.Data["Notes"] as JArray ?? new JArray();
+                notes.Add(new JObject { ["Notes"] = a.S("Notes"), ["By"] = a.S("emailID"), ["Documents"] = a["optionalDocumentStorageID"] as JToken ?? new JArray(), ["Sent"] = DateTime.Now });
+                order.Data["Notes"] = notes;
+                Store.Save(order);
+                return new JObject { ["success"] = true, ["ErrorMessage"] = "" };
+            },
+            ["teltenexapi/gettitlesearchdocumentsbytitleorderid"] = a => new JObject { ["success"] = true, ["ErrorMessage"] = "", ["documents"] = new JArray() },
             ["file/titlesearch/gettitleordernumberbyorderid"] = a =>
                 (Store.Where("titlesearches", o => o.Is("OrderID", a.S("orderID")) && o.Num("ClientID") == a.I("clientId")).Select(o => o.Data.Str("OrderNumber")).FirstOrDefault() ?? ""),
             // A Clear2Go order's result is JALROVIO's XML, which a person may add to the order as ClearToGoData.
