@@ -1,9 +1,10 @@
 // Part of the plain stand-in for the product's back end: JALROVIO's title search routes (the
-// gateway's JalsaLorTitleSearch form). JALROVIO's firms, offices, transaction types, products,
-// disclaimers, counties and back titles are its lists a person puts in the store (partnerlists,
-// README); a user without JALROVIO credentials stored is refused. A search ordered is filed
-// (titlesearches) as its own parent order with an order number and the status "Ordered", listed by
-// GetTitleSearchDocumentsByPartner; a person may edit its OrderStatus to stand for JALROVIO's progress.
+// gateway's JalsaLorTitleSearch form; its firms and offices are those of BrariZa.CplJackets.Jalrovio.cs).
+// JALROVIO's transaction types, products, disclaimers, update types, counties and back titles are its
+// lists a person puts in the store (partnerlists, README); a user without JALROVIO credentials stored
+// is refused. A search ordered is filed (titlesearches) as its own parent order with an order number
+// and the status "Ordered", listed by GetTitleSearchDocumentsByPartner; a person may edit its
+// OrderStatus to stand for JALROVIO's progress.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -13,20 +14,6 @@ namespace BackEnd
 {
     public static partial class BrariZa
     {
-        /// <summary>JALROVIOBusTransResponse: the firms (with firmsToo), and the state's offices and underwriters.</summary>
-        private static JToken JalrovioFirmOffices(Args a, bool firmsToo)
-        {
-            if (TelteNex.CollabCredential(a.I("clientID"), a.S("emailID"), "JALROVIO") == null)
-                return new JObject { ["success"] = false, ["ErrorMessage"] = "No JALROVIO credentials are stored for " + a.S("emailID") + "." };
-            var lists = Keyed("JALROVIO", "Offices", a.S("propertyState")) as JObject ?? new JObject();
-            return new JObject
-            {
-                ["success"] = true, ["ErrorMessage"] = "", ["firmloaded"] = firmsToo, ["firms"] = Keyed("JALROVIO", "Firms", a.S("propertyState")) as JObject ?? new JObject(),
-                ["firmID"] = null, ["offices"] = lists["offices"] ?? new JObject(), ["underWriters"] = lists["underWriters"] ?? new JObject(),
-                ["officeID"] = null, ["UnderwriterCode"] = null, ["lockinOfficeandUnderwriterCode"] = false
-            };
-        }
-
         /// <summary>A list that is a whole answer, with the members the form reads as dictionaries or lists made empty where missing.</summary>
         private static JObject AnsweredWith(JToken stored, string[] objects, string[] arrays)
         {
@@ -38,8 +25,6 @@ namespace BackEnd
 
         private static readonly Dictionary<string, Func<Args, JToken>> JalrovioTitleRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
         {
-            ["jalrovio/title/getfirms"] = a => JalrovioFirmOffices(a, true),
-            ["jalrovio/title/getofficeuw"] = a => JalrovioFirmOffices(a, false),
             ["jalrovio/title/gettransactionbussegments"] = a =>
                 AnsweredWith(Keyed("JALROVIO", "TransactionBusSegments", a.S("propertyState")), new[] { "transactionType", "businessSegment" }, new string[0]),
             ["teltenexapi/getjalrovioproductproptypes"] = a =>
