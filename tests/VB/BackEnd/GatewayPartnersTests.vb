@@ -45,6 +45,38 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub EliteSurveyOrderIsListedUnderTheNameItsFormAsksWith()
+        Using run As New GatewayRun("GW-9", "FL", "Pinellas", 5301)
+            run.Put("gatewaypartners/elite.json", "{ ""Section"": ""Survey"", ""ShortName"": ""EliteSurvey1"", ""States"": [""FL""] }")
+            run.Credentials("Elite Property Research", "77")
+
+            Dim noted = run.Start(10, "GW-9", "MainForm|partner|EliteSurvey1", "EPRSurvey|note|uxOrderTypesDropDown", "EPRSurvey|press|uxGetLienSearchButton",
+                "EPRSurvey|rows|uxLienSearchDocumentsGridView|1|OrderID,DocumentType,OrderStatus", "EPRSurvey|close")
+            Assert.Equal({"uxOrderTypesDropDown: Survey", "row: 1 Survey Ordered", "result: **SUCCESS**"}, noted)
+            Assert.Equal("Elite Property Research", run.Records("liensearches").Single()("Partner").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JalrovioTitleSearchAsksForTheOfficeThenOrdersTheProductAndListsTheSearch()
+        Using run As New GatewayRun("GW-10", "FL", "Pinellas", 5302)
+            run.Put("gatewaypartners/jal.json", "{ ""Section"": ""Title"", ""ShortName"": ""JALROVIO"", ""States"": [""FL""] }")
+            run.Put("partnerlists/firms.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""Firms"", ""Items"": { ""FL"": { ""10"": ""Sample Title Firm"" } } }")
+            run.Put("partnerlists/offices.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": { ""FL"": { ""offices"": { ""101"": ""Tampa"", ""102"": ""Miami"" }, ""underWriters"": { ""FNT"": ""Fidelity National"" } } } }")
+            run.Put("partnerlists/types.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""TransactionBusSegments"", ""Items"": { ""FL"": { ""transactionType"": { ""1"": ""Sale w/Mortgage"" }, ""businessSegment"": { ""1"": ""Residential"", ""2"": ""Commercial"" } } } }")
+            run.Put("partnerlists/products.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""ProductPropTypes"", ""Items"": { ""FL"": { ""productTypes"": [ { ""productID"": ""501"", ""ProductDescr"": ""Full Search"", ""ProductIdCode"": ""FS"" } ], ""propTypes"": { ""SFR"": ""Single Family Residence"" } } } }")
+            run.Credentials("JALROVIO")
+
+            Dim noted = run.Start(3, "GW-10", "MainForm|partner|JALROVIO", "JalsaLorTitleSearch|pick|uxOffice|0", "JalsaLorTitleSearch|press|uxRequestTitleSearch",
+                "JalsaLorTitleSearch|pick|uxOffice|2", "JalsaLorTitleSearch|note|uxProducts", "JalsaLorTitleSearch|press|uxRequestTitleSearch",
+                "JalsaLorTitleSearch|rows|uxTitleSearchDocumentsGridView|1|OrderNumber,RequestType,OrderStatus", "JalsaLorTitleSearch|close")
+            Assert.Equal({"message: Please fill the below fields" & vbCrLf & " Office" & vbCrLf & " Transaction Type" & vbCrLf & " Business Segment" & vbCrLf & " Product" & vbCrLf & " Property Type",
+                "uxProducts: Full Search", "message: Full Search successfully ordered.", "row: JAL-1 Full Search Ordered", "result: **SUCCESS**"}, noted)
+            Assert.Contains("""officeID"":""102""", run.Records("titlesearches").Single()("Request").ToString())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TitlePartnersOrderThroughCaticAfterItsEulaAndThroughSytatosService()
         Using run As New GatewayRun("GW-3", "FL", "Pinellas")
             run.Put("gatewaypartners/catic.json", "{ ""Section"": ""Title"", ""ShortName"": ""CATIC"", ""States"": [""FL""] }")
@@ -125,6 +157,8 @@ Public Class GatewayPartnersTests
             Dim search = run.Records("patriotsearches").Single()
             Assert.Equal("JALROVIO", search("Partner").ToString())
             Assert.Contains("""includeParties"":[""Buyer 1"",""Seller 1""]", search("Request").ToString())
+            ' The office list shows its first office (the back end names none for a new file), and the search carries it.
+            Assert.Contains("""officeID"":""OF1""", search("Request").ToString())
         End Using
     End Sub
 

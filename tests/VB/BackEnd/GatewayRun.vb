@@ -5,14 +5,14 @@ Imports CALMENO.DAL.DBF
 ''' The services gateway as 009's file screen starts it: ccData.StartProgram(code, args) for a file of
 ''' a temporary company (under a path in capitals, as the forms upper-case it), with the branch's
 ''' Closers' Link user in a settings folder that bin/ccAzure.dat points at, against the back end
-''' stand-in (bin/BackEnd.exe on a temporary store and port 5210). The program runs in an
+''' stand-in (bin/BackEnd.exe on a temporary store and a port, 5210 unless given). The program runs in an
 ''' application domain whose config is 009's App.config pointed at that port. A timer plays the
 ''' user: each step waits for its form and acts on it; every message box is noted and closed.
 ''' </summary>
 Public NotInheritable Class GatewayRun
     Implements IDisposable
 
-    Public Const Address As String = "http://127.0.0.1:5210/"
+    Public ReadOnly Address As String
     Public ReadOnly Store As String = Path.Combine(Path.GetTempPath(), "gw-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Company As String = "/ENTERPRISETESTS/" & Guid.NewGuid().ToString("N").ToUpperInvariant() & "/"
     Private ReadOnly bin As String = Path.GetDirectoryName(GetType(GatewayRun).Assembly.Location)
@@ -28,7 +28,8 @@ Public NotInheritable Class GatewayRun
     End Property
 
     ''' <summary>A client 1001 with the user ann@example.com, and file fileNo of a property in the state and county.</summary>
-    Public Sub New(fileNo As String, state As String, county As String)
+    Public Sub New(fileNo As String, state As String, county As String, Optional port As Integer = 5210)
+        Address = $"http://127.0.0.1:{port}/"
         Dim sample = Path.Combine(bin, "..", "data", "Company")
         For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
             Dim target = Company & f.Substring(sample.Length + 1)
