@@ -5,7 +5,7 @@ Imports CALMENO.DAL.DBF
 ''' The services gateway as 009's file screen starts it: ccData.StartProgram(code, args) for a file of
 ''' a temporary company (under a path in capitals, as the forms upper-case it), with the branch's
 ''' Closers' Link user in a settings folder that bin/ccAzure.dat points at, against the back end
-''' stand-in (bin/BackEnd.exe on a temporary store and a port, 5210 unless given). The program runs in an
+''' stand-in (bin/BackEnd.exe on a temporary store and a port, 5303 unless given). The program runs in an
 ''' application domain whose config is 009's App.config pointed at that port. A timer plays the
 ''' user: each step waits for its form and acts on it; every message box is noted and closed.
 ''' </summary>
@@ -28,7 +28,7 @@ Public NotInheritable Class GatewayRun
     End Property
 
     ''' <summary>A client 1001 with the user ann@example.com, and file fileNo of a property in the state and county.</summary>
-    Public Sub New(fileNo As String, state As String, county As String, Optional port As Integer = 5210)
+    Public Sub New(fileNo As String, state As String, county As String, Optional port As Integer = 5303)
         Address = $"http://127.0.0.1:{port}/"
         Dim sample = Path.Combine(bin, "..", "data", "Company")
         For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
