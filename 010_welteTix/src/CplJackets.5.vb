@@ -212,9 +212,9 @@ Partial Public Class CplJackets
                 ' detected by finding the SUCCEED status text in it.
                 Dim EscrowArray As String = js.Deserialize(Of String)(response)
 
-                ' Records are changed only when the row has a document. Otherwise the raw reply is
-                ' shown and nothing is updated.
-                If EscrowArray.Contains("<Status>SUCCEED</Status>") AndAlso row.DocumentId > 0 Then
+                ' A voided order is marked Void and its document set inactive (a document kept
+                ' locally has id 0). A failed void shows the raw reply and nothing is updated.
+                If EscrowArray.Contains("<Status>SUCCEED</Status>") Then
                     Using cl As New TelteNexClient
                         cl.UpdateTblDocumentMakeDocumentActiveOrInactive(row.DocumentId, clientId, False)
 

@@ -252,7 +252,7 @@ Partial Public Class FidelityJackets
             Return
         End If
         Dim ordered As RequestPolicy = If(response.policies?.FirstOrDefault, New RequestPolicy)
-        Dim docId = HelperFunctions.UploadDocumentToCloud(args, clientId, ccMasterId, creds, ordered.policyNumber & ".pdf", "Jacket", Convert.ToBase64String(response.content), docsInCloud)
+        Dim docId = HelperFunctions.UploadDocumentToCloud(args, clientId, ccMasterId, creds, "Jacket_" & ValidFileName(ordered.policyNumber) & ".pdf", "PolicyJacket", Convert.ToBase64String(response.content), docsInCloud)
         Using client As New TelteNexClient
             client.InsertIntoTblCPLJacketWithCheckNumber("PolicyJacket", ccMasterId, clientId, docId, partner, creds.userName, ordered.policyNumber,
                                                         If(ordered.policyType, form.formName), response.jacketId, String.Empty, form.formName, txtCheckNumber.Text)

@@ -442,9 +442,10 @@ Partial Public Class JALROVIOCplJackets
 
     ''' <summary>
     ''' Sends the order and files what comes back: each document with the file's documents, and
-    ''' the order (with its second document) in the orders list, which is then loaded again.
+    ''' the order in the orders list, which is then loaded again: a letter with its covered parties
+    ''' (ProductName, the list's Covered Party), a jacket with its second document.
     ''' </summary>
-    Private Sub PlaceOrder(route As String, request As JALROVIOGetCplRequest, kind As String, typeName As String)
+    Private Sub PlaceOrder(route As String, request As JALROVIOGetCplRequest, kind As String, typeName As String, Optional coveredParties As String = Nothing)
         Dim response As JALROVIOGetCplResponse = Nothing
         Using New WaitCursor
             response = JsonConvert.DeserializeObject(Of JALROVIOGetCplResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, route, JsonConvert.SerializeObject(request)))
@@ -455,7 +456,11 @@ Partial Public Class JALROVIOCplJackets
         End If
         Dim docIds = If(response.documents, New List(Of AgentNetDocument)).Select(Function(d) HelperFunctions.UploadDocumentToCloud(args, clientId, ccMasterId, creds, d.documentName, kind, d.base64, docsInCloud)).ToList
         Using client As New TelteNexClient
-            client.InsertIntoTblCPLJackettwoDocuments(kind, ccMasterId, clientId, docIds.FirstOrDefault, partner, creds.userName, response.policyNumber, typeName, response.JacketID, docIds.Skip(1).FirstOrDefault)
+            If coveredParties Is Nothing Then
+                client.InsertIntoTblCPLJackettwoDocuments(kind, ccMasterId, clientId, docIds.FirstOrDefault, partner, creds.userName, response.policyNumber, typeName, response.JacketID, docIds.Skip(1).FirstOrDefault)
+            Else
+                client.InsertIntoTblCPLJacketWithSuffixAndName(kind, ccMasterId, clientId, docIds.FirstOrDefault, partner, creds.userName, response.policyNumber, typeName, response.JacketID, String.Empty, coveredParties)
+            End If
         End Using
         If Not _cplJacketsOrdersThread.IsBusy Then
             uxOrdersWaitingBar.Visible = True
@@ -496,7 +501,7 @@ Partial Public Class JALROVIOCplJackets
         If uxClosingAttorney.SelectedItem IsNot Nothing Then add(m_ClosingAttorney, CStr(uxClosingAttorney.SelectedValue))
         Dim request = OrderRequest(uxLetterType.SelectedItem.DataBoundItem, values)
         request.multiplecplforCovParty = values.Where(Function(v) v.name = "CoveredPartyType").Count > 1
-        PlaceOrder("JALROVIO/CPLJacket/JALROVIOGetCPL", request, "CPL", uxLetterType.Text)
+        PlaceOrder("JALROVIO/CPLJacket/JALROVIOGetCPL", request, "CPL", uxLetterType.Text, String.Join(", ", values.Where(Function(v) v.name = "CoveredPartyType").Select(Function(v) v.value)))
     End Sub
 
     ''' <summary>Orders the chosen jacket with the endorsements entered on its page and its signatory.</summary>

@@ -139,7 +139,7 @@ Partial Public Class SytatoCplJacket
                 .Location = uxCplLocations.Text,
                 .cplFormStr = uxCPLForm.Text,
                 .emailAddress = creds.userName,
-                .productActionStr = "Issue",
+                .productActionStr = If(revising Is Nothing, "Issue", "Revise"),
                 .propertyTypeStr = uxCplPropertyTypes.Text,
                 .useCPlAddress = uxUseCplName.Checked,
                 .Branch = uxCplBranch.Text,
@@ -147,6 +147,8 @@ Partial Public Class SytatoCplJacket
                 .sytatoSecAgency = selSecondAgency,
                 .sytatoSettCompany = selSettlementCompany
                 }
+            ' A revision names the CPL it revises (its order id, number and row).
+            If revising IsNot Nothing Then cplStr.cplOrderID = revising.PolicyNumber : cplStr.orderID = revising.PolicyNumber : cplStr.orderNumber = revising.PolicyId : cplStr.cpljacketID = revising.Id
             'print attorney
             If selectedCP.PrintAttorney = "IsAllowed" Then
                 ' The flag is True only when the covered party allows it and the box is checked. A
@@ -169,6 +171,7 @@ Partial Public Class SytatoCplJacket
 
                 Using lwProxy As New ccLink.TelteNexClient
                     lwProxy.insertIntoTblCPLJacketWithRequestResponse("CPL", ccMasterId, clientId, docId, partner, creds.userName, cplRes.orderID, uxCplCoveredParty.SelectedItem.Text, cplRes.orderNumber, cplRes.xml, "", "", "")
+                    If revising IsNot Nothing Then lwProxy.UpdateTblCPLJacketByCCMasterIDAndCPLJacketID(ccMasterId, clientId, revising.Id, "Revised")
 
                     ' The insert call returns no id, so the list is read back and the highest Id
                     ' of type "CPL" is taken as the new row. This assumes no other CPL for the
@@ -178,7 +181,7 @@ Partial Public Class SytatoCplJacket
                 End Using
                 If targetJacket IsNot Nothing Then
                     ' If no row was found, the request data is not stored.
-                    Dim paramGroup = New With {.cplJacktID = targetJacket.Id, .emailAddress = creds.userName, .requestData = Newtonsoft.Json.JsonConvert.SerializeObject(cplStr), .OrderType = "Issue"}
+                    Dim paramGroup = New With {.cplJacktID = targetJacket.Id, .emailAddress = creds.userName, .requestData = Newtonsoft.Json.JsonConvert.SerializeObject(cplStr), .OrderType = cplStr.productActionStr}
                     APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "CPLJacket/AddRequestData", Newtonsoft.Json.JsonConvert.SerializeObject(paramGroup))
                 End If
             Else

@@ -79,13 +79,19 @@ namespace BackEnd
             "GarbeTix", With(NoErrors, "productTypeData"), "Client/New/CPLJacket/GarbeTix/GetProductTypesByFileTypeAndProductCategory",
             "GarbeTix", GarbeTixData("stateList"), "Client/New/CPLJacket/GarbeTix/StateList",
             "GarbeTix", GarbeTixData("countyList"), "Client/New/CPLJacket/GarbeTix/CountyListByState",
-            "GarbeTix", With(NoErrors, "menuData"), "Client/New/CPLJacket/GarbeTix/GetEndorsements");
+            "GarbeTix", With(NoErrors, "menuData"), "Client/New/CPLJacket/GarbeTix/GetEndorsements",
+            "GarbeTix", With(NoErrors, "voidReasonData"), "Client/New/CPLJacket/GarbeTix/GetVoidReasons");
 
         /// <summary>The file's GarbeTix orders placed from the newer form.</summary>
         private static IEnumerable<JObject> GarbeTixFileOrders(Args a)
         {
             return Store.Where("cplorders", o => o.Is("Partner", "GarbeTix") && o.Num("CCMasterID") == a.L("CCMasterID") && o.Num("ClientID") == a.I("ClientID")
                 && (o["Request"] as JObject ?? new JObject()).Str("fileType") != "").Select(r => r.Data);
+        }
+
+        private static JObject GarbeTixOrder(Args a, string id)
+        {
+            return GarbeTixFileOrders(a).LastOrDefault(o => o.Is("Id", id));
         }
 
         /// <summary>A new order on the file (PostOrder) or a product added to its order (PostProduct): a CPL when
@@ -127,6 +133,53 @@ namespace BackEnd
             {
                 var first = GarbeTixFileOrders(a).FirstOrDefault();
                 return first == null ? "" : ((JObject)first["Request"]).Str("fileType");
+            },
+            // The order's values and endorsements as it was placed (or last updated), for the form's Update.
+            ["client/new/cpljacket/garbetix/getordervalues"] = a =>
+            {
+                var order = GarbeTixOrder(a, a.S("orderID"));
+                if (order == null) return JValue.CreateNull();
+                var values = (JObject)order["Request"].DeepClone();
+                values.Remove("endorsementList");
+                values["id"] = order["Id"]; values["OrderID"] = order.Str("Id"); values["CreatedBy"] = order.Str("User");
+                if (order["CreatedDateTime"] != null) values["CreatedDateTime"] = order["CreatedDateTime"];
+                return values;
+            },
+            ["client/new/cpljacket/garbetix/getorderendorsements"] = a => new JArray(((GarbeTixOrder(a, a.S("orderID")) ?? new JObject())["Request"]?["endorsementList"] as JArray ?? new JArray())
+                .OfType<JObject>().Select(e => new JObject { ["productTypeID"] = e["product_type_id"], ["tpsPriceNet"] = e["tps_prices"]?["net"], ["tpsPriceRemittance"] = e["tps_prices"]?["remittance"] })),
+            // Update: the order's endorsements and CPL address as the form sends them.
+            ["client/new/cpljacket/garbetix/updateproduct"] = a =>
+            {
+                var refused = SignedOut(a, "GarbeTix");
+                var row = refused != null ? null : Store.Where("cplorders", o => o.Is("Partner", "GarbeTix") && o.Is("Id", a.S("productID")) && !o.Is("Status", "Void")).LastOrDefault();
+                if (refused == null && row == null) refused = "GarbeTix: there is no open product " + a.S("productID") + ".";
+                if (refused != null) return Failed(NoErrors, refused);
+                var request = (JObject)row.Data["Request"];
+                request["endorsementList"] = a["endorsementList"] as JToken ?? new JArray();
+                request["useCPLAddress"] = a.B("useCPLAddress");
+                row.Data["ModifiedDateTime"] = DateTime.Now;
+                Store.Save(row);
+                var answer = NoErrors;
+                answer["orderResponse"] = new JObject { ["data"] = new JObject { ["product_id"] = row.Data["Id"], ["product"] = row.Data["Product"], ["file"] = row.Data["FileNo"] } };
+                return answer;
+            },
+            // A void: GarbeTix voids the product, and (as for its orders) the file's order row and its document follow.
+            ["client/new/cpljacket/garbetix/voidorder"] = a =>
+            {
+                var refused = SignedOut(a, "GarbeTix") ?? (SetOrderStatus("GarbeTix", a.S("productID"), "Void") ? null : "GarbeTix: there is no open product " + a.S("productID") + ".");
+                if (refused != null) return Failed(NoErrors, refused);
+                foreach (var j in TelteNex.CplJackets(a.L("CCMasterID"), a.I("ClientID")).Where(j => j.Data.Is("UnderWriter", "GarbeTix") && j.Data.Is("PolicyId", a.S("productID"))).ToList())
+                {
+                    j.Data["status"] = "Void";
+                    Store.Save(j);
+                    var doc = Store.Get("documents", j.Data.Str("DocumentId"));
+                    if (doc != null) { doc.Data["Active"] = false; Store.Save(doc); }
+                }
+                var answer = NoErrors;
+                answer["orderStatus"] = "Void";
+                answer["orderResponse"] = new JObject { ["data"] = new JObject { ["product_id"] = a.L("productID"), ["voided"] = true, ["product_status"] = "Void",
+                    ["void"] = new JObject { ["request"] = true, ["voided"] = true, ["reason"] = a.S("voidReason") } } };
+                return answer;
             },
             ["client/new/cpljacket/garbetix/postorder"] = a => GarbeTixPost(a, false),
             ["client/new/cpljacket/garbetix/postproduct"] = a => GarbeTixPost(a, true),

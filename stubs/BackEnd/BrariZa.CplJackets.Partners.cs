@@ -145,6 +145,25 @@ namespace BackEnd
                 SytatoDocument(r, o);
                 r["policyNumber"] = o["Number"];
             }),
+            // A void of the order of that number: Sytato's answer carries its comment.
+            ["sytato/cpljacket/cpljacketvoid"] = a =>
+            {
+                var refused = SignedOut(a, "SytatoCPLJacket") ?? (SetOrderStatus("SytatoCPLJacket", a.S("orderNumber"), "Void") ? null : "Sytato: there is no open order " + a.S("orderNumber") + ".");
+                return new JObject { ["success"] = refused == null, ["errorDescription"] = refused ?? "",
+                    ["commentFromSytatoAfterVoid"] = refused == null ? a.S("productType") + " " + a.S("orderNumber") + " voided (" + a.S("voidReason") + ")." : "" };
+            },
+            // A jacket's revision: the jacket of that order number marked Revised and issued again as a new order.
+            ["sytato/cpljacket/jacketendorsementrevise"] = a =>
+            {
+                var old = Store.Where("cplorders", o => o.Is("Partner", "SytatoCPLJacket") && o.Is("Number", a.S("OrderNumber")) && o.Is("Status", "Issued")).LastOrDefault();
+                if (old == null) return Failed(SytatoOk, "Sytato: there is no open jacket " + a.S("OrderNumber") + ".");
+                return Issue(a, "SytatoCPLJacket", SytatoOk, old.Data.Str("Kind"), old.Data.Str("Product"), (r, o) =>
+                {
+                    SytatoDocument(r, o);
+                    r["policyNumber"] = o["Number"];
+                    SetOrderStatus("SytatoCPLJacket", old.Data.Str("Number"), "Revised");
+                });
+            },
             // What the form sent for a CPL or jacket, kept with its tblCPLJacket row.
             ["cpljacket/addrequestdata"] = a => { Store.Add("cplrequestdata", "id", (JObject)((JObject)a["$body"] ?? new JObject()).DeepClone()); return Done(true); },
         };

@@ -205,10 +205,12 @@ namespace BackEnd
 
         private static bool IsCpl(JObject j) { return j.Is("CPLorJacket", "CPL"); }
 
+        // The file's orders of the partner as the forms list them: a voided one is gone from the list
+        // (the forms mark it Void and reload; a revised one stays, as Sytato's form hides it itself).
         private static object CplJacketsOf(Args a, bool cpl)
         {
             return Of<tblCPLJacket>(CplJackets(a.L("ccmasterid"), a.I("clientid"))
-                .Where(j => IsCpl(j.Data) == cpl && j.Data.Is("UnderWriter", a.S("underwriter"))));
+                .Where(j => IsCpl(j.Data) == cpl && j.Data.Is("UnderWriter", a.S("underwriter")) && !j.Data.Is("status", "Void")));
         }
 
         private static object CplJacketsBetween(Args a, bool cpl, bool byClient)

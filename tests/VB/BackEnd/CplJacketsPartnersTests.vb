@@ -185,18 +185,49 @@ Public Class CplJacketsPartnersTests
     End Sub
 
     <Fact>
+    Public Sub FirstNationalJacketKeptLocallyIsVoidedAndLeavesTheOrders()
+        Account("FirstNational")
+        Listed("FirstNational", "getFNTIPreRequisites",
+            "{ ""BranchOfficeCodeList"": [ { ""BranchOfficeName"": ""BranchOfficeCode"", ""BranchOfficeValue"": ""01"" }, { ""BranchOfficeName"": ""BranchOfficeName"", ""BranchOfficeValue"": ""Austin"" } ],
+               ""LetterTypeeCodeList"": [], ""PolicyTypeCodeList"": [ { ""PolicyTypeName"": ""PolicyTypeCode"", ""PolicyTypeValue"": ""O1"" }, { ""PolicyTypeName"": ""PolicyTypeName"", ""PolicyTypeValue"": ""Owner Policy"" } ] }")
+        Dim seen = job.Run(args, "FirstNational", "click uxJacketsRadioButton", "wait uxCplPolicyTypesFirstNationalDropDown", "click uxGetCplJacket",
+                           "see uxOrdersGridView.PolicyNumber P-000001", "cell uxOrdersGridView Void", "see uxOrdersGridView.PolicyNumber", "close")
+        ' The jacket's document is in the archive (its id 0): the void First National took marks it Void, and no reply is shown.
+        Assert.Equal({"result: True"}, seen)
+        Assert.Contains("""Status"": ""Void""", File.ReadAllText(store & "cplorders/1.json"))
+    End Sub
+
+    <Fact>
+    Public Sub SytatoCplIsRevisedAndTheRevisionVoidedWithTheAgencysReason()
+        Account("SytatoCPLJacket")
+        Listed("Sytato", "GetAllSettlementAgencies", "{ ""settlementAgencyList"": [ { ""agencyName"": ""Hill Country Title"", ""agencyID"": ""S1"" } ] }")
+        Listed("Sytato", "GetAllMetadataByAgencyID",
+            "{ ""lAgency"": [ { ""agencyID"": ""S1"", ""lBranches"": [ ""Austin"" ], ""lLocations"": [ ""Main office"" ], ""lPropertyTypes"": [ ""Residential"" ], ""lProductsCPLVoidReasons"": [ ""Issued in error"" ],
+                ""lProductsCPLCoveredParties"": [ { ""CoveredPartyType"": ""Lender"", ""ApprovedAttorney"": ""NotAllowed"", ""SecondaryAgency"": ""NotAllowed"", ""SettlementCompany"": ""NotAllowed"", ""PrintAttorney"": ""NotAllowed"", ""CPLForms"": [ ""Standard CPL"" ] } ] } ] }")
+        Dim seen = job.Run(args, "SytatoCPLJacket", "wait uxCplCoveredParty", "click uxGetCplJacket", "see uxOrdersGridView.PolicyId L-000001",
+                           "cell uxOrdersGridView Revise", "see uxOrdersGridView.PolicyId L-000002", "cell uxOrdersGridView Void", "click btnVoid",
+                           "see uxOrdersGridView.PolicyId", "wait uxDocumentsGridView 2", "close")
+        ' The revision replaces the letter in the orders (the first is Revised) and is filed with the documents; its
+        ' void takes the reason and leaves the list empty.
+        Assert.Equal({"box: CPL L-000002 voided (Issued in error).", "result: True"}, seen)
+        Assert.Contains("""Status"": ""Revised""", File.ReadAllText(store & "cplorders/1.json"))
+        Assert.Contains("""Status"": ""Void""", File.ReadAllText(store & "cplorders/2.json"))
+    End Sub
+
+    <Fact>
     Public Sub JalrovioOfficeOfTheFirmGivesItsLetterTypesAndALetterAndAJacketAreOrdered()
         Account("JALROVIO")
         Listed("JALROVIO", "Firms", "{ ""TX"": { ""4471"": ""Lone Star Title Co."" } }")
         Listed("JALROVIO", "Offices", "{ ""TX"": { ""offices"": { ""88012"": ""Austin Office"" }, ""underWriters"": { ""FATIC"": ""First Title"" } } }")
         Listed("JALROVIO", "JALROVIOGetCPLTypes", "{ ""CPlTypes"": [ { ""TypeId"": ""2"", ""Description"": ""Dallas CPL"", ""OfficeID"": ""99"" }, { ""TypeId"": ""1"", ""Description"": ""Standard CPL"", ""OfficeID"": ""88012"" } ] }")
         Listed("JALROVIO", "JALROVIOGetJacketTypes", "{ ""types"": [ { ""TypeId"": ""11"", ""TypeCode"": ""OWN"", ""Description"": ""Owner's Policy"" } ] }")
-        Dim seen = job.Run(args, "JALROVIO", "wait uxLetterType", "click btnGetCPL", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber", "read uxOrdersGridView.PolicyType",
+        Dim seen = job.Run(args, "JALROVIO", "wait uxLetterType", "click btnGetCPL", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber", "read uxOrdersGridView.PolicyType", "read uxOrdersGridView.ProductName",
                            "click uxJacketsRadioButton", "wait uxJacketTypes", "click btnGetJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
                            "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
-        ' The firm's only office is picked; its letter type (the list's items of that office) is ordered. The
-        ' jackets list (whose rows hide the letters' Edit column as they are drawn) shows the jacket.
-        Assert.Equal({"L-000001", "Standard CPL", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+        ' The firm's only office is picked; its letter type (the list's items of that office) is ordered, with
+        ' its covered party (the letters' Covered Party column). The jackets list (whose rows hide the
+        ' letters' Edit column as they are drawn) shows the jacket.
+        Assert.Equal({"L-000001", "Standard CPL", "LENDER", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
     End Sub
 
     <Fact>
@@ -216,6 +247,23 @@ Public Class CplJacketsPartnersTests
                            "click uxGetCplJacket", "wait uxOrdersGridView 2", "read uxOrdersGridView.CPLorJacket", "read uxOrdersGridView.PolicyType", "close")
         ' The file's state and county are the property's; the letter goes as the file's order, the jacket is added to it.
         Assert.Equal({"CPL,PolicyJacket", "CPL - Lender,T-1 Owner Policy", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub NewerGarbeTixFormUpdatesTheOrdersOptionsAndVoidsItWithAReason()
+        Put("clientsettings/1.json", "{ ""ShowNewGarbeTixCPLJacket"": true }")
+        Account("GarbeTix")
+        Listed("GarbeTix", "GetVoidReasons", "{ ""voidReasonData"": [ { ""void_reason_id"": 4, ""void_reason"": ""Issued in error"" } ] }")
+        Put("cplorders/1.json", "{ ""Id"": 1, ""Partner"": ""GarbeTix"", ""Kind"": ""CPL"", ""Product"": ""CPL - Lender"", ""ClientID"": 1, ""CCMasterID"": 0, ""Number"": ""L-000001"", ""Status"": ""Issued"",
+            ""Request"": { ""fileType"": ""Residential"", ""agentID"": ""31"", ""productCategoryID"": ""7"", ""useCPLAddress"": false, ""endorsementList"": [] } }")
+        Put("cpljackets/1.json", "{ ""Id"": 1, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 0, ""ClientID"": 1, ""UnderWriter"": ""GarbeTix"", ""PolicyNumber"": ""L-000001"", ""PolicyId"": ""1"", ""PolicyType"": ""CPL - Lender"" }")
+        Dim seen = job.Run(args, "GarbeTix", "see uxOrdersGridView.PolicyId 1", "cell uxOrdersGridView Update", "click GarbeTixUpdateOptions.uxInvestorUseCPL",
+                           "click GarbeTixUpdateOptions.uxOK", "cell uxOrdersGridView Void", "click btnVoid", "see uxOrdersGridView.PolicyId", "close")
+        ' The update sends the order's options as changed in the dialog; GarbeTix voids the order and it leaves the list.
+        Assert.Equal({"box: CPL - Lender L-000001: Void", "result: True"}, seen)
+        Dim order = File.ReadAllText(store & "cplorders/1.json")
+        Assert.Contains("""useCPLAddress"": true", order)
+        Assert.Contains("""Status"": ""Void""", order)
     End Sub
 
     <Fact>

@@ -12,7 +12,7 @@ Imports CALMENO.DAL.DBF
 Public NotInheritable Class GatewayRun
     Implements IDisposable
 
-    Public Const Address As String = "http://127.0.0.1:5210/"
+    Public Const Address As String = "http://127.0.0.1:5362/"
     Public ReadOnly Store As String = Path.Combine(Path.GetTempPath(), "gw-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Company As String = "/ENTERPRISETESTS/" & Guid.NewGuid().ToString("N").ToUpperInvariant() & "/"
     Private ReadOnly bin As String = Path.GetDirectoryName(GetType(GatewayRun).Assembly.Location)

@@ -37,11 +37,13 @@ Public Class PartnerJob
     End Function
 
     ''' <summary>
-    ''' Steps, each done once the one before it is: "click name" presses a button (or checks a radio
-    ''' button) of the partner's form, "click Dialog.name" one of an open dialog of that type; "type
+    ''' Steps, each done once the one before it is: "click name" presses a button (checks a radio
+    ''' button, turns a check box over) of the partner's form, "click Dialog.name" one of an open dialog
+    ''' of that type; "cell grid column" clicks that command cell of the grid's first row shown; "type
     ''' Dialog.name text" fills a box; "pick list text" chooses a list's item; "wait name [n]" waits for
-    ''' n rows (or items) in a grid or list; "read grid.Member" gives the rows' values; "close" closes
-    ''' the form. Returns what was read, each message box ("box: text") and StartCplJackets' result.
+    ''' n rows (or items) in a grid or list; "see grid.Member text" waits until the rows' values read
+    ''' text; "read grid.Member" gives the rows' values; "close" closes the form. Returns what was read,
+    ''' each message box ("box: text") and StartCplJackets' result.
     ''' </summary>
     Public Function Run(args As String(), partner As String, ParamArray steps As String()) As String()
         Dim seen As New List(Of String)
@@ -68,7 +70,7 @@ Public Class PartnerJob
                 Dim target As Object = form
                 If parts.Length > 1 Then
                     Dim names = parts(1).Split("."c)
-                    If names.Length > 1 AndAlso parts(0) <> "read" Then
+                    If names.Length > 1 AndAlso parts(0) <> "read" AndAlso parts(0) <> "see" Then
                         target = Application.OpenForms.Cast(Of System.Windows.Forms.Form)().FirstOrDefault(Function(f) f.GetType().Name = names(0) AndAlso f.Visible)
                         names = {names(1)}
                     End If
@@ -80,17 +82,38 @@ Public Class PartnerJob
                         Dim count = If(TypeOf target Is RadGridView, CType(target, RadGridView).Rows.Count, CType(target, RadDropDownList).Items.Count)
                         If count < If(parts.Length > 2, CInt(parts(2)), 1) Then Return
                         index += 1
+                    Case "see"
+                        If Values(target, parts(1)) <> If(parts.Length > 2, parts(2), "") Then Return
+                        index += 1
+                    Case "cell"
+                        If Busy(form) Then Return
+                        Dim view = CType(target, Control).Controls.OfType(Of DataGridView)().First()
+                        Dim column = view.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Name = parts(2)).Index
+                        ' A cell off the grid's width (the form is wider than the screen) is scrolled to and drawn first.
+                        If Not view.Columns(column).Displayed Then
+                            view.FirstDisplayedScrollingColumnIndex = column
+                            Return
+                        End If
+                        index += 1
+                        view.BeginInvoke(New Action(Sub() GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(view, {New DataGridViewCellEventArgs(column, 0)})))
                     Case "read"
                         index += 1
-                        Dim member = parts(1).Split("."c)(1)
-                        seen.Add(String.Join(",", CType(target, RadGridView).Rows.Select(Function(r) CStr(CallByName(r.DataBoundItem, member, CallType.Get)))))
+                        seen.Add(Values(target, parts(1)))
                     Case "click"
                         ' As a user waits for the form's lists: a click while a worker runs finds its later refresh skipped.
                         If form IsNot Nothing AndAlso Busy(form) Then Return
                         ' After this tick: the click may show a dialog, in which the timer goes on.
                         index += 1
                         Dim control = CType(target, Control)
-                        control.BeginInvoke(New Action(Sub() If TypeOf control Is RadRadioButton Then CType(control, RadRadioButton).IsChecked = True Else CType(control, RadButton).PerformClick()))
+                        control.BeginInvoke(New Action(Sub()
+                                                           If TypeOf control Is RadRadioButton Then
+                                                               CType(control, RadRadioButton).IsChecked = True
+                                                           ElseIf TypeOf control Is RadCheckBox Then
+                                                               CType(control, RadCheckBox).Checked = Not CType(control, RadCheckBox).Checked
+                                                           Else
+                                                               CType(control, RadButton).PerformClick()
+                                                           End If
+                                                       End Sub))
                     Case "type"
                         index += 1
                         CType(target, Control).Text = parts(2)
@@ -109,6 +132,12 @@ Public Class PartnerJob
             timer.Stop()
         End Try
         Return seen.ToArray()
+    End Function
+
+    ''' <summary>A grid's rows' values of the member ("grid.Member"), joined with commas.</summary>
+    Private Shared Function Values(grid As Object, name As String) As String
+        Dim member = name.Split("."c)(1)
+        Return String.Join(",", CType(grid, RadGridView).Rows.Select(Function(r) CStr(CallByName(r.DataBoundItem, member, CallType.Get))))
     End Function
 
     ''' <summary>A form's control (a field or a property, public or not), else Nothing.</summary>

@@ -99,7 +99,7 @@ Public Class CplJacketFormsTests
                 seen.AddRange(PartnerFormHost.Answering(form, AddressOf Member(Of RadButton)(form, "btnSubmit").PerformClick))
             End Using
             db.FinishCodebase()
-            Return {grids, String.Join("|", seen), closed.ToString(), Archived(data, "FJ-1", "LP-555.pdf")}
+            Return {grids, String.Join("|", seen), closed.ToString(), Archived(data, "FJ-1", "Jacket_LP-555.pdf")}
         End Function
 
         ''' <summary>
