@@ -88,21 +88,4 @@ Partial Public Class GarbeTix
         uxRefreshOrders_Click(uxRefreshOrders, EventArgs.Empty)
     End Sub
 
-    ''' <summary>View opens the document from the file's archive folder (a cloud one is downloaded first), as CplJacketsTRGC does.</summary>
-    Private Sub uxDocumentsGarbeTixGridView_CommandCellClick(sender As Object, e As GridViewCellEventArgs) Handles uxDocumentsGarbeTixGridView.CommandCellClick
-        If e.Column.Name <> "View" Then Exit Sub
-        Try
-            Dim row As tblDocument = CType(e.Row.DataBoundItem, tblDocument)
-            Dim folder As String = Args(2) & "ARCHIVE DOCUMENTS\" & ValidFileName(Args(1).Trim) & If(DocsInCloud, "\Downloads", String.Empty)
-            Dim doc As New Documents With {.createDate = row.CreatedDateTime, .displayText = row.DocumentName, .fileSize = row.FileSize, .id = row.DocumentID,
-                .name = row.DocumentName, .fullName = folder & "\" & row.DocumentName}
-            If DocsInCloud AndAlso (row.FileNo Is Nothing OrElse row.FileNo <> "ATOM") Then DownloadDocumentFromCloud(Args, ClientId, CcMasterId, Creds, row.DocumentID)
-            Using viewer As New DocumentViewer(Args(1).Trim, DocsInCloud, Args(0), Args(2), doc, MRUBranch)
-                viewer.ShowDialog()
-            End Using
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
-    End Sub
-
 End Class

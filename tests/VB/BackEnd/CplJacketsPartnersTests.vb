@@ -215,6 +215,22 @@ Public Class CplJacketsPartnersTests
     End Sub
 
     <Fact>
+    Public Sub SytatoJacketIsRevisedAsANewJacket()
+        Account("SytatoCPLJacket")
+        Listed("Sytato", "GetAllSettlementAgencies", "{ ""settlementAgencyList"": [ { ""agencyName"": ""Hill Country Title"", ""agencyID"": ""S1"" } ] }")
+        Listed("Sytato", "GetAllMetadataByAgencyID",
+            "{ ""lAgency"": [ { ""agencyID"": ""S1"", ""lBranches"": [ ""Austin"" ], ""lLocations"": [ ""Main office"" ], ""lPropertyTypes"": [ ""Residential"" ], ""lProductsJacketFormNames"": [ ""Owner Policy"" ],
+                ""lProductsCPLCoveredParties"": [ { ""CoveredPartyType"": ""Lender"", ""ApprovedAttorney"": ""NotAllowed"", ""SecondaryAgency"": ""NotAllowed"", ""SettlementCompany"": ""NotAllowed"", ""PrintAttorney"": ""NotAllowed"", ""CPLForms"": [ ""Standard CPL"" ] } ] } ] }")
+        Put("cplorders/1.json", "{ ""Id"": 1, ""Partner"": ""SytatoCPLJacket"", ""Kind"": ""Jacket"", ""Product"": ""Owner Policy"", ""ClientID"": 1, ""CCMasterID"": 0, ""Number"": ""P-000001"", ""Status"": ""Issued"" }")
+        Put("cpljackets/1.json", "{ ""Id"": 1, ""CPLorJacket"": ""PolicyJacket"", ""CCMasterID"": 0, ""ClientID"": 1, ""UnderWriter"": ""SytatoCPLJacket"", ""PolicyNumber"": ""P-000001"", ""PolicyId"": ""P-000001"", ""PolicyType"": ""Owner Policy"" }")
+        Dim seen = job.Run(args, "SytatoCPLJacket", "wait uxCplCoveredParty", "click uxJacketsRadioButton", "see uxOrdersGridView.PolicyNumber P-000001",
+                           "cell uxOrdersGridView Revise", "see uxOrdersGridView.PolicyNumber P-000002", "wait uxDocumentsGridView", "read uxDocumentsGridView.DocumentName", "close")
+        ' The revision is filed as a new jacket with its document; the jacket it revises is Revised and hidden.
+        Assert.Equal({"Jacket_P-000002.pdf", "result: True"}, seen)
+        Assert.Contains("""Status"": ""Revised""", File.ReadAllText(store & "cplorders/1.json"))
+    End Sub
+
+    <Fact>
     Public Sub JalrovioOfficeOfTheFirmGivesItsLetterTypesAndALetterAndAJacketAreOrdered()
         Account("JALROVIO")
         Listed("JALROVIO", "Firms", "{ ""TX"": { ""4471"": ""Lone Star Title Co."" } }")
