@@ -1,11 +1,10 @@
 // Part of the plain stand-in for the product's back end: the closing partners' routes (NotaryLoop's
-// signings, NextDeal's digital documents, Fidelity's ePay, Ernst's recording rates, SafeEscrow's
-// transactions). What only the
-// partner makes (NotaryLoop's notaries and ZIP codes, NextDeal's document types, Fidelity's agents,
-// banks and the premiums its agents owe per file, Ernst's jurisdictions, questions and its rate
-// answer, SafeEscrow's branches and document types) is lists a person puts in the store (partnerlists); what the suite sends
-// (a signing order, its notes, a digital documents order, a payment, an escrow transaction and the
-// actions on it) is filed (notaryloop, nextdealorders, epayments, safeescrowtransactions) and comes back in the partner's lists. The stand-in sends no e-mail.
+// signings, NextDeal's digital documents, Fidelity's ePay, Ernst's recording rates; SafeEscrow's are
+// in BrariZa.Partners.SafeEscrow.cs). What only the partner makes (NotaryLoop's notaries and ZIP codes,
+// NextDeal's document types, Fidelity's agents, banks and the premiums its agents owe per file, Ernst's
+// jurisdictions, questions and its rate answer) is lists a person puts in the store (partnerlists);
+// what the suite sends (a signing order, its notes, a digital documents order, a payment) is filed
+// (notaryloop, nextdealorders, epayments) and comes back in the partner's lists. The stand-in sends no e-mail.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -17,7 +16,7 @@ namespace BackEnd
     {
         private static JToken Replied(bool success, string error = "", JObject more = null)
         {
-            var answer = new JObject { ["success"] = success, ["ErrorMessage"] = success ? "" : error };
+            var answer = new JObject { ["success"] = success, ["ErrorMessage"] = error };
             if (more != null) foreach (var p in more.Properties()) answer[p.Name] = p.Value;
             return answer;
         }
@@ -26,17 +25,6 @@ namespace BackEnd
         private static Row NotaryOrder(Args a)
         {
             return Store.Where("notaryloop", o => o.Is("NLOrderID", a.S("OrderID")) || o.Is("ID", a.S("OrderID"))).FirstOrDefault();
-        }
-
-        /// <summary>An action on the file's escrow transaction, kept with it (a new status where given).</summary>
-        private static JToken SafeEscrowAction(Args a, string status)
-        {
-            var t = Store.Where("safeescrowtransactions", x => x.Num("CCMasterID") == a.L("ccMasterid") && x.Num("ClientID") == a.I("ClientID")).LastOrDefault();
-            if (t == null) return Replied(false, "The file has no SafeEscrow transaction.");
-            ((JArray)(t.Data.Get("Actions") ?? (t.Data["Actions"] = new JArray()))).Add(new JObject { ["Action"] = status ?? "Hold Released", ["When"] = DateTime.Now, ["Request"] = Body(a).ToString(Newtonsoft.Json.Formatting.None) });
-            if (status != null) t.Data["TransactionStatus"] = status;
-            Store.Save(t);
-            return Replied(true);
         }
 
         private static readonly Dictionary<string, Func<Args, JToken>> ClosingRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
@@ -126,33 +114,6 @@ namespace BackEnd
                 var rates = Keyed("Ernst", "Rates", state) as JValue;
                 return rates == null ? Replied(false, "Ernst has no rates for " + (state == "" ? "the file's state" : state) + ".") : Replied(true, "", new JObject { ["xmlResponse"] = rates });
             },
-
-            // SafeEscrow: a file's transaction and the actions taken on it
-            ["safeescrow/getlendersunderwriters"] = a => Replied(true, "", new JObject
-            {
-                ["Branches"] = PartnerList("SafeEscrow", "Branches"), ["DocumentTypes"] = PartnerList("SafeEscrow", "DocumentTypes"), ["fileBranch"] = "", ["fileUnderwriter"] = ""
-            }),
-            ["safeescrow/transaction"] = a =>
-            {
-                if (TelteNex.File(a.L("ccMasterid")) == null) return Replied(false, "The file is not in the back end.");
-                var row = Store.Add("safeescrowtransactions", "SafeEscrowID", new JObject
-                {
-                    ["ClientID"] = a.I("ClientID"), ["CCMasterID"] = a.L("ccMasterid"), ["TransactionID"] = Guid.NewGuid(), ["CreatedBy"] = a.S("emailID"), ["CreatedDate"] = DateTime.Now,
-                    ["TransactionStatus"] = "Submitted", ["Actions"] = new JArray(), ["Request"] = Body(a).ToString(Newtonsoft.Json.Formatting.None)
-                });
-                return Replied(true, "", new JObject { ["orderId"] = row.Key });
-            },
-            ["safeescrow/transaction/history"] = a => Replied(true, "", new JObject
-            {
-                ["history"] = Rows(Store.Where("safeescrowtransactions", t => t.Num("CCMasterID") == a.L("ccMasterid") && t.Num("ClientID") == a.I("ClientID"))),
-                ["AvailableActions"] = new JArray(), ["holds"] = new JObject { ["success"] = true, ["holds"] = new JArray() }, ["Docs"] = new JArray(),
-                ["exceptions"] = new JObject { ["success"] = true, ["gbu"] = new JArray() }, ["ReleaseFunds"] = ""
-            }),
-            ["safeescrow/transaction/update"] = a => SafeEscrowAction(a, "Updated"),
-            ["safeescrow/transaction/cancel"] = a => SafeEscrowAction(a, "Cancelled"),
-            ["safeescrow/requestreleasefunds"] = a => SafeEscrowAction(a, "Release Requested"),
-            ["safeescrow/releasefunds"] = a => SafeEscrowAction(a, "Funds Released"),
-            ["safeescrow/releasehold"] = a => SafeEscrowAction(a, null),
 
             // Fidelity ePay: the premiums the agent's files owe, paid from one of its banks
             ["fidelity/escrowtrax/getjacketagents"] = a => Replied(true, "", new JObject { ["agents"] = Keyed("Fidelity", "Agents", a.S("state")) }),
