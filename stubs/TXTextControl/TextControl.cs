@@ -83,12 +83,15 @@ namespace TXTextControl
             try
             {
                 Doc d = Ed.Doc;
-                _box.Text = d.Text;
+                string text = d.Text;
+                _box.Text = text;
+                // A run stops at a line end: Mono's RichTextBox selects wrongly across one, and then fails.
                 for (int i = 0; i < d.Length;)
                 {
+                    if (text[i] == '\n') { i++; continue; }
                     CharFmt f = d.Chars[i].F;
                     int e = i;
-                    while (e < d.Length && d.Chars[e].F == f) e++;
+                    while (e < d.Length && d.Chars[e].F == f && text[e] != '\n') e++;
                     _box.Select(i, e - i);
                     _box.SelectionFont = FontOf(f);
                     _box.SelectionColor = f.Fore.IsEmpty ? ForeColor : f.Fore;
