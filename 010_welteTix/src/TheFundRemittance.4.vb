@@ -349,13 +349,16 @@ Partial Public Class TheFundRemittance
                   .orderNumber = row.orderNumber,
                   .fileno = row.FileNo,
                   .creds = creds,
-                  .dbEngine = dbEngine
+                  .dbEngine = dbEngine,
+                  .fundRemitobject = New TheFundRemittanceFile With {.FileNo = row.FileNo}
                   }
 
             If docsFrm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
                 ' The order is expected to be in dataSource, because the clicked row came from it.
                 Dim data As ExportExcel = dataSource.Where(Function(f) f.orderNumber = row.orderNumber).FirstOrDefault()
+                data.ownerDocs = docsFrm.fundRemitobject.OwnerpolicyDocs
+                data.LoanDocs = docsFrm.fundRemitobject.LoanpolicyDocs
                 ' The count is rebuilt from the owner and loan document lists after the dialog
                 ' closes.
                 data.DocsCount = 0
