@@ -18,7 +18,7 @@ namespace BackEnd
         /// offices and underwriters (GetOfficeUW) are the same.</summary>
         private static JToken JalrovioFirms(Args a, bool withFirms)
         {
-            var ok = new JObject { ["success"] = true, ["ErrorMessage"] = "", ["officeID"] = "", ["UnderwriterCode"] = "", ["lockinOfficeandUnderwriterCode"] = false, ["enableUWR"] = false };
+            var ok = new JObject { ["success"] = true, ["ErrorMessage"] = "", ["officeID"] = null, ["UnderwriterCode"] = "", ["lockinOfficeandUnderwriterCode"] = false, ["enableUWR"] = false };
             var refused = SignedOut(a, "JALROVIO");
             if (refused != null) return Failed(ok, refused);
             var state = a.S("propertyState");
@@ -29,6 +29,7 @@ namespace BackEnd
             ok["firmID"] = withFirms ? firms.Properties().Select(p => p.Name).FirstOrDefault() : a.S("firmID");
             ok["offices"] = offices["offices"] ?? new JObject();
             ok["underWriters"] = offices["underWriters"] ?? new JObject();
+            ok["enableUWR"] = Keyed("JALROVIO", "UWBLists", state) is JObject; // underwriting review where the state has its lists
             return ok;
         }
 

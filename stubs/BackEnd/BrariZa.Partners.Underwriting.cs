@@ -1,7 +1,7 @@
 // Part of the plain stand-in for the product's back end: JALROVIO's underwriting review requests
 // (UWR, from JALROVIOCplJackets through the FATICUWR form). The form's lists (approvers,
 // endorsements, policy and document types) are JALROVIO's UWBLists a person puts in the store, by
-// state; a request sent is filed (uwrequests) with a request id and the status "Submitted", is the
+// state (the CPL form offers UWR where the state has them); a request sent is filed (uwrequests) with a request id and the status "Submitted", is the
 // file's request after, and a refresh answers the status stored (a person may edit RequestStatus).
 // The underwriter's documents are its own, so none come back.
 using System;
@@ -20,8 +20,14 @@ namespace BackEnd
 
         private static readonly Dictionary<string, Func<Args, JToken>> UnderwritingRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
         {
+            // the state's lists, and the requester's name and e-mail from the user's record
             ["remittance/getuwblistitemdata"] = a =>
-                AnsweredWith(Keyed("JALROVIO", "UWBLists", a.S("stateCode")), new string[0], new[] { "approvers", "endorsements", "policyTypes", "documentTypes" }),
+            {
+                var answer = AnsweredWith(Keyed("JALROVIO", "UWBLists", a.S("stateCode")), new string[0], new[] { "approvers", "endorsements", "policyTypes", "documentTypes" });
+                var user = User(a.S("userName"));
+                if (user != null) answer["userInfo"] = new JObject { ["FirsName"] = user.Str("FirstName"), ["LastName"] = user.Str("LastName"), ["Email"] = user.Str("Email"), ["UserName"] = user.Str("Email") };
+                return answer;
+            },
             ["remittance/submituwbrequest"] = a =>
             {
                 if (TelteNex.File(a.L("ccMasterID")) == null) return new JObject { ["success"] = false, ["ErrorMessage"] = "The file " + a.S("fileNo") + " is not in the back end." };
