@@ -61,6 +61,7 @@ namespace BackEnd
                 var file = TelteNex.File(clientId, a.S("fileNo").Trim());
                 return Replied(true, "", new JObject { ["orders"] = file == null ? new JArray() : Rows(Store.Where("notaryloop", o => o.Num("CCMasterID") == long.Parse(file.Key))) });
             },
+            ["notaryloop/getnlresponsedocuments"] = a => new JArray(), // the signed documents are NotaryLoop's own
             ["teltenexapi/nlgetorderdatabyorderid"] = a =>
             {
                 var order = NotaryOrder(a);

@@ -1,7 +1,8 @@
 // Part of the plain stand-in for the product's back end: JALROVIO's title search routes (the
 // gateway's JalsaLorTitleSearch form; its firms and offices are those of BrariZa.CplJackets.Jalrovio.cs).
 // JALROVIO's transaction types, products, disclaimers, update types, counties and back titles are its
-// lists a person puts in the store (partnerlists, README); a user without JALROVIO credentials stored
+// lists a person puts in the store (partnerlists, README), a back title's document the one put with it or
+// a PDF of its record; a user without JALROVIO credentials stored
 // is refused. A search ordered is filed (titlesearches) as its own parent order with an order number
 // and the status "Ordered", listed by GetTitleSearchDocumentsByPartner; a person may edit its
 // OrderStatus to stand for JALROVIO's progress.
@@ -21,6 +22,15 @@ namespace BackEnd
             foreach (var name in objects) if (!(answer[name] is JObject)) answer[name] = new JObject();
             foreach (var name in arrays) if (!(answer[name] is JArray)) answer[name] = new JArray();
             return answer;
+        }
+
+        /// <summary>JALROVIO's back titles (or TRDs) of the file's state; of every state while the back end has none for the file.</summary>
+        private static IEnumerable<JObject> BackTitles(string list, long ccMasterId)
+        {
+            var state = StoredFileProperty(ccMasterId).Str("PROPSTATE");
+            var all = PartnerList("JALROVIO", list, new JObject());
+            var lists = state != "" ? new[] { Keyed("JALROVIO", list, state) } : all is JObject ? ((JObject)all).Properties().Select(p => p.Value) : new[] { all };
+            return lists.OfType<JArray>().SelectMany(l => l.OfType<JObject>());
         }
 
         private static readonly Dictionary<string, Func<Args, JToken>> JalrovioTitleRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
@@ -99,11 +109,30 @@ namespace BackEnd
             ["title/jalrovio/getcountiesbystate"] = a => Keyed("JALROVIO", "Counties", a.S("StateCode")),
             ["title/jalrovio/getbacktitle"] = a =>
             {
-                var property = StoredFileProperty(a.L("ccMasterID"));
-                var found = Keyed("JALROVIO", "BackTitles", property.Str("PROPSTATE")) as JArray ?? new JArray();
+                // the state's back titles that hold every text searched for (owner, street, APN, policy number ...)
+                var searched = new[] { "lastName", "streetNum", "streetName", "city", "zipCode", "APN", "unitLot", "condoSubdiv", "policyNumber", "fileNum" }.Select(a.S).Where(t => t != "").ToList();
+                var found = new JArray(BackTitles("BackTitles", a.L("ccMasterID"))
+                    .Where(t => searched.All(text => t.Properties().Any(p => p.Value.ToString().IndexOf(text, StringComparison.OrdinalIgnoreCase) >= 0))));
                 return found.Count == 0
                     ? new JObject { ["success"] = false, ["ErrorMessage"] = "No back titles were found." }
-                    : new JObject { ["success"] = true, ["ErrorMessage"] = "", ["backTitles"] = found, ["backTitleTRDs"] = new JArray() };
+                    : new JObject { ["success"] = true, ["ErrorMessage"] = "", ["backTitles"] = found, ["backTitleTRDs"] = new JArray(BackTitles("BackTitleTRDs", a.L("ccMasterID"))) };
+            },
+            // A back title's document: the one a person put with it (fileName, base64File), else a PDF of its record;
+            // saved (saveBackTItle) as a document of the file where the client keeps its documents in the cloud.
+            ["title/jalrovio/retrievebacktitle"] = a =>
+            {
+                var title = BackTitles(a.B("isTRD") ? "BackTitleTRDs" : "BackTitles", a.L("ccmasterID")).FirstOrDefault(t => t.Is("ID", a.S("backTitleID")));
+                if (title == null) return new JObject { ["success"] = false, ["ErrorMessage"] = "No back title " + a.S("backTitleID") + "." };
+                var name = title.Str("fileName") != "" ? title.Str("fileName") : "Back Title " + title.Str("ID") + ".pdf";
+                var content = title.Str("base64File") != "" ? Convert.FromBase64String(title.Str("base64File"))
+                    : Pdf("JALROVIO back title " + title.Str("ID"), title.Properties().Select(p => p.Name + ": " + p.Value));
+                var client = TelteNex.ClientById(a.I("ClientID"));
+                if (a.B("saveBackTItle") && client != null && client.Is("AreDocsInCloud", true))
+                {
+                    try { PartnerDocument(a.I("ClientID"), a.L("ccmasterID"), name, "Back Title", a.S("emailID"), content); }
+                    catch (Exception e) { return new JObject { ["success"] = false, ["ErrorMessage"] = "The back title could not be stored: " + e.Message }; }
+                }
+                return new JObject { ["success"] = true, ["ErrorMessage"] = "", ["fileName"] = name, ["base64File"] = Convert.ToBase64String(content) };
             },
         };
     }
