@@ -260,9 +260,8 @@ Partial Public Class TitleSearchForm
             Me.uxHighPriority.CheckState = CheckState.Unchecked
             Me.uxInstructionsTextBox.Text = String.Empty
 
-            uxFilesWaitingBar.StartWaiting()
-            uxFilesWaitingBar.Visible = True
-            TitleSearchDocsThread.RunWorkerAsync()
+            ' Beacon's orders are the title plant's (the grid's rows are tblTitlePlantReq).
+            GetTitleSearchOrders()
 
         End Using
     End Sub

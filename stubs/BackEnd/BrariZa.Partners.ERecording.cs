@@ -102,6 +102,7 @@ namespace BackEnd
                     .FirstOrDefault(d => d.Is("sid", a.S("DocSidID")));
                 return Simplifile(doc == null ? "" : doc.Str("pages"));
             },
+            ["simplifile/geturl"] = a => PartnerList("Simplifile", "URL", ""), // Simplifile's address, where a person put it
             ["simplifile/getauthenticationtoken"] = a => SimplifileUser(a)
                 ? Simplifile("<xml><AuthenticationResponse><Token>" + Guid.NewGuid().ToString("N") + "</Token></AuthenticationResponse></xml>")
                 : SimplifileError("Simplifile credentials are not set up for " + a.S("EmailID") + "."),

@@ -1,5 +1,5 @@
 // Part of the plain stand-in for the product's back end: the lien search partners' routes (Integrity
-// and the other LienSearch-form partners, Elite Property Research, PropLogix with its HOA, tax
+// and the other LienSearch-form partners, Elite Property Research, Exacta, PropLogix with its HOA, tax
 // certificate, payoff and curative orders, Skyline, NTS). Order types and product options are the
 // partner's lists a person puts in the store (partnerlists); an order is filed (liensearches, hoaids,
 // taxcertificates, paymenttrackings, titlecuratives) with an id and the status "Ordered", listed by
@@ -68,6 +68,17 @@ namespace BackEnd
                 ["DocumentType"] = a.S("productName"), ["NeedByDate"] = a.S("needByDate"), ["UserNote"] = a.S("comment"), ["Userid"] = a.S("emailAddress")
             }),
             ["liensearch/epr/cancelorder"] = a => SetOrderStatus("liensearches", a, "OrderID", "Cancelled"),
+            // Exacta (from the e-mail order form): the product picked and the parties, as query arguments
+            ["liensearch/exacta/submitliensearch"] = a =>
+            {
+                var order = PlaceOrder("liensearches", a, "Exacta Lien Search", "Ordered", new JObject
+                {
+                    ["DocumentType"] = a.S("productName"), ["RequestType"] = a.S("productName"), ["NeedByDate"] = a.S("needByDate"), ["UserNote"] = a.S("notes"), ["Userid"] = a.S("userEmail"),
+                    ["Rush"] = a.S("is24HourRush") == "YES" ? "24 hours" : a.S("is48HourRush") == "YES" ? "48 hours" : ""
+                });
+                return order == null ? new JObject { ["errors"] = "The file is not in the back end.", ["ExactaLienOrderNumber"] = "", ["StarsOrderID"] = "" }
+                    : new JObject { ["errors"] = "", ["ExactaLienOrderNumber"] = "EX-" + order.Str("OrderID"), ["StarsOrderID"] = order.Str("OrderID") };
+            },
 
             // PropLogix: lien search, HOA identification, tax certificate, payoff tracking, title curative
             ["user/liensearch/proplogix/getproplogixordertypes"] = a => PartnerList("PropLogix", "OrderTypes", new JObject()),

@@ -1,6 +1,6 @@
 // Part of the plain stand-in for the product's back end: the survey partners' routes and the orders
 // the gateway's e-mail order form sends for partners without a form of their own (survey, lien,
-// title, title curative). Elite's survey goes through its lien route. PropLogix's survey choices are
+// title, title curative; an Xchange title partner's order types). Elite's survey goes through its lien route. PropLogix's survey choices are
 // its SurveyData list a person puts in the store; an order is filed (surveys, liensearches,
 // titlesearches, titlecuratives) with an id and the status "Ordered" and listed by the partner's
 // documents route. The stand-in sends no e-mail.
@@ -28,6 +28,8 @@ namespace BackEnd
             ["user/survey/emailorder"] = a => EmailOrder(a, "surveys", a.S("SurveyPartner"), "Survey"),
             ["user/liensearch/emailorder"] = a => EmailOrder(a, "liensearches", a.S("LienSearchPartner"), "Lien Search"),
             ["user/title/emailorder"] = a => EmailOrder(a, "titlesearches", a.S("TitlePartner"), "Title Search"),
+            // an Xchange title partner's order types (IndusAbstract, VisioNet ...): its OrderTypes list, {key: name}
+            ["titleplant/titleplantordertype"] = a => new JObject { ["success"] = true, ["ErrorMessage"] = "", ["orderTypes"] = PartnerList(a.S("partnerName"), "OrderTypes", new JObject()) },
             ["user/titlecurative/emailtitlecurativeorder"] = a => EmailOrder(a, "titlecuratives", a.S("LienSearchPartner"), "Title Curative"),
             ["user/survey/getsurveydocumentsbypartner"] = a => OrdersOf("surveys", a, a.S("SurveyPartner")),
             ["user/survey/email/cancelorder"] = a => SetOrderStatus("surveys", a, "orderID", "Cancelled"),

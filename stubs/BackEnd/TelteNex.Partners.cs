@@ -95,6 +95,8 @@ namespace BackEnd
             // orders
             ["GetLienSearchesByCCMasterID"] = a => Of<tblLienSearch>(Orders("liensearches", a.I("ClientID"), a.L("CCMasterID"))),
             ["GetTitleSearchesByCCMasterID"] = a => Of<tblTitleSearch>(Orders("titlesearches", a.I("ClientID"), a.L("CCMasterID"))),
+            // a title partner's responses to a file's orders: what the partner sent (titlepartnerresponses, README)
+            ["GetTitlePartnerResponseByCCMasterID"] = a => Of<tblTitlePartnerResponse>(Store.Where("titlepartnerresponses", r => r.Num("ClientID") == a.I("ClientID") && r.Num("CCMasterID") == a.L("ccMasterID"))),
             ["GetSurveySearchesByCCMasterID"] = a => Of<tblSurvey>(Orders("surveys", a.I("ClientID"), a.L("CCMasterID"))),
             ["SaveLienSearchOrderWithPropertyAddressForACCMasterID"] = a =>
             {

@@ -1094,7 +1094,7 @@ namespace Telerik.WinControls.UI
             formatting = true;
             try
             {
-                if (d.Template == MasterTemplate || true) CellFormatting?.Invoke(this, args);
+                if (d.Template == MasterTemplate || true) CellFormatting?.Invoke(element, args); // the cell element formats (sender), as for CommandCellClick
                 ViewCellFormatting?.Invoke(this, args);
             }
             finally { formatting = false; }

@@ -104,6 +104,30 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub TitleSearchFormOrdersWithOldRepublicsTradingPartnerAndBeaconsOrderIsInTheTitlePlantList()
+        Using run As New GatewayRun("GW-12", "FL", "Pinellas", 5304)
+            run.Put("gatewaypartners/or.json", "{ ""Section"": ""Title"", ""ShortName"": ""OldRepublicTitleSearch"", ""States"": [""FL""] }")
+            run.Put("gatewaypartners/beacon.json", "{ ""Section"": ""Title"", ""ShortName"": ""Beacon"", ""States"": [""FL""] }")
+            run.Put("partnerlists/or.json", "{ ""Partner"": ""OldRepublicTitleSearch"", ""List"": ""TradingPartners"", ""Items"": { ""TP1"": ""Acme Abstract"" } }")
+            run.Put("partnerlists/beacon.json", "{ ""Partner"": ""Beacon"", ""List"": ""OrderTypes"", ""Items"": { ""1"": ""Real Search"" } }")
+            run.Credentials("OldRepublicTitleSearch")
+            run.Credentials("Beacon")
+
+            ' Old Republic signs in with the stored credentials (its token), lists its trading partners and takes the one picked.
+            Dim noted = run.Start(3, "GW-12", "MainForm|partners", "MainForm|partner|OldRepublicTitleSearch", "TitleSearchForm|note|uxOrderTypesDropDown",
+                "TitleSearchForm|press|uxGetTitleSearchButton", "TitleSearchForm|rows|uxTitleSearchDocumentsGridView|1|OrderID,OrderStatus", "TitleSearchForm|close")
+            Assert.Equal({"partners: Beacon, OldRepublicTitleSearch", "uxOrderTypesDropDown: Acme Abstract", "row: 1 Ordered", "result: **SUCCESS**"}, noted)
+            Assert.Contains("""tradingpartner"":""TP1""", run.Records("titlesearches").Single()("Request").ToString())
+
+            ' Beacon's order comes back in the title plant's order list the form shows after it.
+            noted = run.Start(3, "GW-12", "MainForm|partner|Beacon", "TitleSearchForm|note|uxOrderTypesDropDown", "TitleSearchForm|press|uxGetTitleSearchButton",
+                "TitleSearchForm|rows|uxTitleSearchDocumentsGridView|1|OrderID,OrderStatus", "TitleSearchForm|close")
+            Assert.Equal({"uxOrderTypesDropDown: Real Search", "message: There is already a title search ordered with this or another underwriter. Do you want To order another?",
+                "row: 2 Ordered", "result: **SUCCESS**"}, noted)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ERecordingMakesASimplifilePackageForTheCountysFipsAndCscFindsTheCounty()
         Using run As New GatewayRun("GW-4", "FL", "Pinellas")
             run.Put("gatewaypartners/sf.json", "{ ""Section"": ""eRecording"", ""ShortName"": ""Simplifile"", ""States"": [""FL""] }")
