@@ -271,14 +271,18 @@ Partial Public Class InvestorTitleDifferences
         box.ToggleState = If(box.Enabled AndAlso Not held, Enumerations.ToggleState.On, Enumerations.ToggleState.Off)
     End Sub
 
-    ''' <summary>The text, in the company's text font, as the parcel of that type of the file's first property.</summary>
+    ''' <summary>
+    ''' The text, in the company's text font, as the parcel of that type of the file's first property.
+    ''' The parcel goes into the company's PARCEL table, so it takes the ident of the company's property
+    ''' record: the back end's copy of a file new to it holds a property without one until its next sync.
+    ''' </summary>
     Private Sub SaveText(text As String, typeCode As String)
         _textControl.Text = text
         _textControl.SelectAll()
         If fontName <> String.Empty Then _textControl.Selection.FontName = fontName
         If IsNumeric(fontSize) Then _textControl.Selection.FontSize = CInt(fontSize) * 20
         _textControl.ParagraphFormat.TabPositions = tabStops.ToArray
-        Dim parcel As New ccLink.PARCEL With {.TYPECODE = typeCode, .PROPID = ccFile.Property(0).PROPIDENT}
+        Dim parcel As New ccLink.PARCEL With {.TYPECODE = typeCode, .PROPID = New PropertyDAL(args(2), dbEngine).GetRecord(args(1).Trim, 1).PROPIDENT}
         _textControl.Save(parcel.TEXT, TXTextControl.StringStreamType.RichTextFormat)
         Call New ParcelDAL(args(2), dbEngine).SaveParcel(parcel, args(1).Trim, parcel.PROPID, parcel.TYPECODE)
     End Sub

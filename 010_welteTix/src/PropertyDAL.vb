@@ -456,7 +456,7 @@ Partial Public Class PropertyDAL
 #Region " Update Functions "
 
     ''' <summary>
-    ''' A PROPIDENT of 1 or less is treated as new and appended with the next identifier. Any other
+    ''' A PROPIDENT of 0 or less is treated as new and appended with the next identifier. Any other
     ''' value is located under the PROPIDENT tag, locked, overwritten and unlocked. The Boolean
     ''' status is returned converted to String, either "True" or "False".
     ''' </summary>
@@ -472,7 +472,7 @@ Partial Public Class PropertyDAL
 
             If (isOpen) Then
 
-                If entProperty.PROPIDENT <= 1 Then
+                If entProperty.PROPIDENT <= 0 Then
 
                     ' Example: a last indexed PROPIDENT of 41 gives 42. The new identifier is
                     ' written back into entProperty, so the caller can see it.

@@ -5,14 +5,14 @@ Imports CALMENO.DAL.DBF
 ''' The services gateway as 009's file screen starts it: ccData.StartProgram(code, args) for a file of
 ''' a temporary company (under a path in capitals, as the forms upper-case it), with the branch's
 ''' Closers' Link user in a settings folder that bin/ccAzure.dat points at, against the back end
-''' stand-in (bin/BackEnd.exe on a temporary store and port 5210). The program runs in an
+''' stand-in (bin/BackEnd.exe on a temporary store and a port, 5210 unless given). The program runs in an
 ''' application domain whose config is 009's App.config pointed at that port. A timer plays the
 ''' user: each step waits for its form and acts on it; every message box is noted and closed.
 ''' </summary>
 Public NotInheritable Class GatewayRun
     Implements IDisposable
 
-    Public Const Address As String = "http://127.0.0.1:5210/"
+    Public ReadOnly Address As String
     Public ReadOnly Store As String = Path.Combine(Path.GetTempPath(), "gw-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Company As String = "/ENTERPRISETESTS/" & Guid.NewGuid().ToString("N").ToUpperInvariant() & "/"
     Private ReadOnly bin As String = Path.GetDirectoryName(GetType(GatewayRun).Assembly.Location)
@@ -28,7 +28,8 @@ Public NotInheritable Class GatewayRun
     End Property
 
     ''' <summary>A client 1001 with the user ann@example.com, and file fileNo of a property in the state and county.</summary>
-    Public Sub New(fileNo As String, state As String, county As String)
+    Public Sub New(fileNo As String, state As String, county As String, Optional port As Integer = 5210)
+        Address = $"http://127.0.0.1:{port}/"
         Dim sample = Path.Combine(bin, "..", "data", "Company")
         For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
             Dim target = Company & f.Substring(sample.Length + 1)
@@ -142,9 +143,10 @@ End Class
 ''' Runs in the gateway's domain. A step is "Form|action|control|value": it waits until a visible form
 ''' of that type is open (and, for rows, until the grid holds that many rows), then acts:
 ''' partners (notes the partner buttons), partner (clicks one), set (a control's text), pick (a list's
-''' index, once the list has it), tick (checks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
-''' ',' between them), note (notes a control's text), await (waits until a control shows the text, then notes
-''' it), close.
+''' index, once the list has it), tick and untick (checks or unchecks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
+''' ',' between them), ticks (notes a grid's first column, 1 for a ticked row), cell (clicks a grid row's cell, a command
+''' cell's button among them, once the grid has the row), note (notes a control's text), await (waits until a control
+''' shows the text, then notes it), close.
 ''' </summary>
 Public Class GatewayJob
     Inherits MarshalByRefObject
@@ -191,10 +193,18 @@ Public Class GatewayJob
                         For Each row In grid.Rows
                             noted.Add("row: " & String.Join(" ", s(4).Split(","c).Select(Function(c) CStr(row.Cells(c).Value))))
                         Next
-                    Case "tick"
+                    Case "tick", "untick"
                         Dim grid = CType(control, Telerik.WinControls.UI.RadGridView)
                         If grid.Rows.Count <= CInt(s(3)) Then Return
-                        grid.Rows(CInt(s(3))).Cells(s(4)).Value = True
+                        grid.Rows(CInt(s(3))).Cells(s(4)).Value = s(1) = "tick"
+                    Case "ticks"
+                        noted.Add("ticks: " & String.Concat(CType(control, Telerik.WinControls.UI.RadGridView).Rows.Select(Function(r) If(CBool(r.Cells(0).Value), "1", "0"))))
+                    Case "cell"
+                        Dim view = control.Controls.OfType(Of DataGridView)().First()
+                        If view.Rows.Count <= CInt(s(3)) Then Return
+                        Dim column = view.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Name = s(4)).Index
+                        Dim click = GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+                        form.BeginInvoke(New Action(Sub() click.Invoke(view, {New DataGridViewCellEventArgs(column, CInt(s(3)))})))
                     Case "note"
                         noted.Add(s(2) & ": " & control.Text)
                     Case "await"
@@ -211,6 +221,12 @@ Public Class GatewayJob
         timer.Start()
         Try
             noted.Add("result: " & New welteTix.ccData().StartProgram(code, args))
+            ' A file sync the job started in the background ends before the domain is unloaded.
+            Dim limit = Date.Now.AddSeconds(60)
+            While welteTix.DataSync.SyncinProgress AndAlso Date.Now < limit
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            End While
         Finally
             timer.Stop()
         End Try

@@ -120,8 +120,7 @@ Public Class DifferencesFormsTests
 
     ''' <summary>
     ''' A closing file in the company's tables and the same in the back end's store: title vested in
-    ''' "Old Vesting", a loan of 100,000 and one property, 1 Main St (after another file's, so that its
-    ''' PROPIDENT is 2: PropertyDAL.UpdateRecord adds a record for an ident of 1 or less).
+    ''' "Old Vesting", a loan of 100,000 and one property, 1 Main St.
     ''' </summary>
     Private Shared Sub AddFile(host As PartnerFormHost, fileNo As String)
         Dim engine As New DbRoutines
@@ -132,7 +131,6 @@ Public Class DifferencesFormsTests
         master.LOANAMOUNT = 100000D
         Assert.True(files.AddRecord(master, fileNo))
         Dim props As New PropertyDAL(host.DataPath, engine)
-        Assert.True(props.AddRecord(props.Initialize_Field_Values(), "OTHER"))
         Dim prop = props.Initialize_Field_Values()
         prop.PROPSTREET = "1 Main St"
         Assert.True(props.AddRecord(prop, fileNo))
