@@ -8,6 +8,8 @@
 // GetTitlePartnerResponseByCCMasterID answers the file's responses not yet accepted; an accept
 // (SetTblTitlePartnerResponseStatus, ...ForThatResponse) sets the response's Active. Westcor's refresh request
 // (TitleSearch/WCGetSearchDetails) asks the partner for what it sent: here, the responses in the store.
+// The documents of a title order, which the search forms list after a refresh
+// (TelteNexApi/getTitleSearchDocumentsByTitleOrderID), are the partner's own: none come back.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -66,6 +68,7 @@ namespace BackEnd
         private static readonly Dictionary<string, Func<Args, JToken>> ResponseRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.Ordinal)
         {
             ["titlesearch/wcgetsearchdetails"] = a => new JObject { ["success"] = true, ["errormessage"] = "" },
+            ["teltenexapi/gettitlesearchdocumentsbytitleorderid"] = a => new JObject { ["success"] = true, ["ErrorMessage"] = "", ["documents"] = new JArray() },
         };
     }
 }

@@ -1094,7 +1094,8 @@ namespace Telerik.WinControls.UI
             formatting = true;
             try
             {
-                if (d.Template == MasterTemplate || true) CellFormatting?.Invoke(this, args);
+                // As Telerik's, the cell element raises it (a handler may cast its sender to the cell).
+                if (d.Template == MasterTemplate || true) CellFormatting?.Invoke(element, args);
                 ViewCellFormatting?.Invoke(this, args);
             }
             finally { formatting = false; }
@@ -1742,7 +1743,7 @@ namespace Telerik.WinControls.UI
             element.LoadValue(row.GetValue(column));
             element.Text = (column as GridViewDataColumn)?.FormatValue(element.Value) ?? Convert.ToString(element.Value);
             var args = new CellFormattingEventArgs(element);
-            CellFormatting?.Invoke(this, args);
+            CellFormatting?.Invoke(element, args);
             ViewCellFormatting?.Invoke(this, args);
             return element;
         }

@@ -120,10 +120,18 @@ Public NotInheritable Class GatewayRun
 
     ''' <summary>Runs StartProgram(code) for the file with 009's arguments and the steps; what the job noted.</summary>
     Public Function Start(code As Integer, fileNo As String, ParamArray steps As String()) As String()
+        Return InDomain(Function(job) job.Run(code, {"1001", fileNo, DataPath, "Ann Closer", "ann@example.com", "True"}, steps))
+    End Function
+
+    ''' <summary>Runs Order Express's orders as 009's file screen opens them (ccData.GetOrderExpressOrders) and the steps.</summary>
+    Public Function OrderExpress(fileNo As String, ParamArray steps As String()) As String()
+        Return InDomain(Function(job) job.Orders({"1001", fileNo, DataPath}, steps))
+    End Function
+
+    Private Function InDomain(run As Func(Of GatewayJob, String())) As String()
         Dim domain = AppDomain.CreateDomain("Gateway", Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = Store & "/job.config"})
         Try
-            Dim job = CType(domain.CreateInstanceAndUnwrap(GetType(GatewayJob).Assembly.FullName, GetType(GatewayJob).FullName), GatewayJob)
-            Return job.Run(code, {"1001", fileNo, DataPath, "Ann Closer", "ann@example.com", "True"}, steps)
+            Return run(CType(domain.CreateInstanceAndUnwrap(GetType(GatewayJob).Assembly.FullName, GetType(GatewayJob).FullName), GatewayJob))
         Finally
             AppDomain.Unload(domain)
         End Try
@@ -152,8 +160,17 @@ Public Class GatewayJob
     Inherits MarshalByRefObject
 
     Public Function Run(code As Integer, args As String(), steps As String()) As String()
+        Return Play(steps, Function() New welteTix.ccData().StartProgram(code, args))
+    End Function
+
+    Public Function Orders(args As String(), steps As String()) As String()
+        Return Play(steps, Function() New welteTix.ccData().GetOrderExpressOrders(args(0), args(2), args(1), False, ""))
+    End Function
+
+    Private Function Play(steps As String(), job As Func(Of String)) As String()
         Dim noted As New List(Of String)
         Dim i = 0
+        Dim closing As Form = Nothing
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick,
             Sub()
@@ -163,6 +180,8 @@ Public Class GatewayJob
                     box.Close()
                 Next
                 ' A step waits until the boxes closed have returned to their callers.
+                ' A form that refused to close (its list still loading) is closed again before the next step.
+                If closing IsNot Nothing AndAlso closing.Visible Then closing.Close() : Return
                 If boxes.Count > 0 OrElse i >= steps.Length Then Return
                 Dim s = steps(i).Split("|"c)
                 Dim form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.GetType().Name = s(0) AndAlso f.Visible AndAlso f.Opacity > 0)
@@ -212,6 +231,7 @@ Public Class GatewayJob
                         noted.Add(s(2) & ": " & control.Text)
                     Case "close"
                         form.Close()
+                        closing = form
                 End Select
                 Catch ex As Exception
                     noted.Add("error: " & ex.ToString())
@@ -220,7 +240,7 @@ Public Class GatewayJob
             End Sub
         timer.Start()
         Try
-            noted.Add("result: " & New welteTix.ccData().StartProgram(code, args))
+            noted.Add("result: " & job())
             ' A file sync the job started in the background ends before the domain is unloaded.
             Dim limit = Date.Now.AddSeconds(60)
             While welteTix.DataSync.SyncinProgress AndAlso Date.Now < limit

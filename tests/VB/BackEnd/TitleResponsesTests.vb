@@ -10,9 +10,9 @@ Imports CALMENO.DAL.DBF
 Public Class TitleResponsesTests
 
     ''' <summary>A title partner of the state, its credentials, and an order of the file filed as the partner's form files it.</summary>
-    Private Shared Sub Order(run As GatewayRun, partner As String, orderPartner As String, orderId As String, status As String)
+    Private Shared Sub Order(run As GatewayRun, partner As String, orderPartner As String, orderId As String, status As String, Optional apiKey As String = "")
         run.Put($"gatewaypartners/{partner}.json", $"{{ ""Section"": ""Title"", ""ShortName"": ""{partner}"", ""States"": [""FL""] }}")
-        run.Credentials(partner)
+        run.Credentials(partner, apiKey)
         run.Put("titlesearches/1.json", $"{{ ""id"": 1, ""ClientID"": 1, ""CCMasterID"": 1, ""Partner"": ""{orderPartner}"", ""OrderID"": ""{orderId}"", ""OrderStatus"": ""{status}"", ""RequestType"": ""Title Search"", ""CreateDatetime"": ""2024-05-01T09:00:00"" }}")
     End Sub
 
@@ -85,6 +85,91 @@ Public Class TitleResponsesTests
                 String.Join(",", New welteTix.ParcelDAL(run.DataPath, db).GetParcels("TR-2").Select(Function(p) $"{p.TYPECODE.Trim()}:{p.TEXT.Contains("Pay the 2023 taxes.")}"))})
             Assert.Equal({"Ann Seller", "0", "2 Oak Ave", "C-9", "CAR:True"}, written)
             Assert.Equal("False", run.Records("titlepartnerresponses").Single()("Active").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SytatosRefreshOffersTheResponseUntilItsDifferencesAreAcceptedNotWhenCancelled()
+        Using run As New GatewayRun("TR-3", "FL", "Pinellas", 5342)
+            Order(run, "Sytato", "Sytato", "6f1c2b9e-77", "Complete")
+            Response(run, "Sytato", "6f1c2b9e-77", ClosersReply)
+            run.Put("partnerlists/sytato.json", "{ ""Partner"": ""Sytato"", ""List"": ""Products"", ""Items"": { ""FL"": [ { ""Name"": ""Searches"", ""Items"": [ { ""Id"": 501, ""Name"": ""Full Title Search"" } ] } ] } }")
+            run.ZipCode("FL", "Pinellas", "103")
+            Synced(run, "TR-3")
+            Dim noted = run.Start(3, "TR-3", "MainForm|partner|Sytato", "SytatoTitleSearch|rows|uxTitleSearchDocumentsGridView|1|OrderID,Refresh",
+                "SytatoTitleSearch|cell|uxTitleSearchDocumentsGridView|0|Refresh", "CcDifferences|rows|uxLienSearchDocumentsGridView|1|Code", "CcDifferences|press|uxCancel",
+                "SytatoTitleSearch|cell|uxTitleSearchDocumentsGridView|0|Refresh", "CcDifferences|press|uxUnselectAll", "CcDifferences|ticks|uxLienSearchDocumentsGridView",
+                "CcDifferences|press|uxSelectAll", "CcDifferences|untick|uxLienSearchDocumentsGridView|0|Selected", "CcDifferences|ticks|uxLienSearchDocumentsGridView",
+                "CcDifferences|press|uxAcceptChanges", "SytatoTitleSearch|close")
+            Assert.Equal({"row: 6f1c2b9e-77 Refresh (1)", "row: TITLEVEST", "row: LOANAMOUNT", "row: PROPSTREET1", "row: COMMITNO", "ticks: 0000", "ticks: 0111", "result: **SUCCESS**"}, noted)
+            ' The unticked vesting stays; the loan amount and the commitment number are written.
+            Dim written = Tables(run, Function(db) {New welteTix.CcMasterDAL(run.DataPath, db).GetRecord("TR-3").TITLEVEST, CStr(New welteTix.CcMasterDAL(run.DataPath, db).GetRecord("TR-3").LOANAMOUNT),
+                New welteTix.TiCommitsDAL(run.DataPath, db).GetRecord("TR-3")?.COMMITNO})
+            Assert.Equal({"", "150000", "C-9"}, written)
+            Assert.Equal("False", run.Records("titlepartnerresponses").Single()("Active").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TitleWavesRefreshOfACompleteOrderOpensItsDifferencesWhoseAcceptWritesTheTickedRowsAndRequirements()
+        Using run As New GatewayRun("TR-4", "FL", "Pinellas", 5343)
+            Order(run, "TitleWave", "TitleWave", "1", "Complete")
+            Response(run, "TitleWave", "1", "<ns0:CloserChoiceUpdateOrderRequest xmlns:ns0=""http://fnf.messaging.net/ordermanagement/schemas/closerchoice/"">" &
+                "<OrderIdentity><OrderNumber>TW-9</OrderNumber></OrderIdentity><Buyers/><Sellers/><Products><Product/></Products><Properties/><LegalDescription/>" &
+                "<Requirements><StandardTextItem><Text>Pay the 2023 taxes.</Text></StandardTextItem></Requirements>" &
+                "<Exceptions><StandardTextItem><Text>Easement of record.</Text></StandardTextItem></Exceptions>" &
+                "<Vestings><StandardTextItem><Text>Ann Seller</Text></StandardTextItem></Vestings></ns0:CloserChoiceUpdateOrderRequest>")
+            Synced(run, "TR-4")
+            Dim noted = run.Start(3, "TR-4", "MainForm|partner|TitleWave", "TitleWaveTitleSearch|rows|uxTitleSearchDocumentsGridView|1|OrderID,OrderStatus",
+                "TitleWaveTitleSearch|cell|uxTitleSearchDocumentsGridView|0|Refresh",
+                "TitleWaveDifferences|rows|uxLienSearchDocumentsGridView|1|Code,New", "TitleWaveDifferences|press|uxUnselectAll", "TitleWaveDifferences|ticks|uxLienSearchDocumentsGridView",
+                "TitleWaveDifferences|press|uxSelectAll", "TitleWaveDifferences|untick|uxLienSearchDocumentsGridView|1|Selected", "TitleWaveDifferences|ticks|uxLienSearchDocumentsGridView",
+                "TitleWaveDifferences|press|uxAcceptChanges", "JalsaLorDocuments|close", "TitleWaveTitleSearch|close")
+            Assert.Equal({"row: 1 Complete", "row: COMMITNO TW-9", "row: VESTINGS Ann Seller", "ticks: 00", "ticks: 10", "result: **SUCCESS**"}, noted)
+            ' The unticked vesting stays; the commitment number, the requirements (CAR) and exceptions (CE) are written.
+            Dim written = Tables(run, Function(db) {New welteTix.CcMasterDAL(run.DataPath, db).GetRecord("TR-4").TITLEVEST, New welteTix.TiCommitsDAL(run.DataPath, db).GetRecord("TR-4")?.COMMITNO,
+                String.Join(",", New welteTix.ParcelDAL(run.DataPath, db).GetParcels("TR-4").Select(Function(p) $"{p.TYPECODE.Trim()}:{p.TEXT.Contains("Pay the 2023 taxes.") Or p.TEXT.Contains("Easement of record.")}"))})
+            Assert.Equal({"", "TW-9", "CAR:True,CE:True"}, written)
+            Assert.Equal("False", run.Records("titlepartnerresponses").Single()("Active").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WestcorsRefreshOpensItsDifferencesWhoseAcceptWritesTheTickedRowsAndRequirements()
+        Using run As New GatewayRun("TR-5", "FL", "Pinellas", 5344)
+            Order(run, "WestcorTitleSearch", "Westcor", "W-77", "Ordered", "ann@example.com,4471")
+            Response(run, "WestCor", "W-77", "{""tvDTO"": {""COMMITNO"": ""W-1"", ""TITLEVESTED"": ""Ann Seller""}, ""clauses"": {""REQUIREMENTS"": [{""LONGCLAUSE"": ""Pay the 2023 taxes.""}]}}")
+            Synced(run, "TR-5")
+            Dim noted = run.Start(3, "TR-5", "MainForm|partner|WestcorTitleSearch", "TitleSearchForm|rows|uxTitleSearchDocumentsGridView|1|OrderID,OrderStatus",
+                "TitleSearchForm|cell|uxTitleSearchDocumentsGridView|0|Refresh",
+                "WestcorDifferences|rows|uxLienSearchDocumentsGridView|1|Code,New", "WestcorDifferences|press|uxUnselectAll", "WestcorDifferences|ticks|uxLienSearchDocumentsGridView",
+                "WestcorDifferences|press|uxSelectAll", "WestcorDifferences|untick|uxLienSearchDocumentsGridView|1|Selected", "WestcorDifferences|ticks|uxLienSearchDocumentsGridView",
+                "WestcorDifferences|press|uxAcceptChanges", "JalsaLorDocuments|close", "TitleSearchForm|close")
+            Assert.Equal({"row: W-77 Ordered", "row: COMMITNO W-1", "row: TITLEVESTED Ann Seller", "ticks: 00", "ticks: 10", "result: **SUCCESS**"}, noted)
+            ' The unticked vesting stays; the commitment number and the requirements (CAR) are written.
+            Dim written = Tables(run, Function(db) {New welteTix.CcMasterDAL(run.DataPath, db).GetRecord("TR-5").TITLEVEST, New welteTix.TiCommitsDAL(run.DataPath, db).GetRecord("TR-5")?.COMMITNO,
+                String.Join(",", New welteTix.ParcelDAL(run.DataPath, db).GetParcels("TR-5").Select(Function(p) $"{p.TYPECODE.Trim()}:{p.TEXT.Contains("Pay the 2023 taxes.")}"))})
+            Assert.Equal({"", "W-1", "CAR:True"}, written)
+            Assert.Equal("False", run.Records("titlepartnerresponses").Single()("Active").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnOrderExpressOrderAcceptedIntoAnExistingFileOpensItsDifferencesWhoseAcceptWritesTheTickedRows()
+        Using run As New GatewayRun("TR-6", "FL", "Pinellas", 5345)
+            run.Put("orderexpressorders/1.json", "{ ""TitlePlantRequestID"": 1, ""OrderNumber"": ""OE-1"", ""UnderWriterClientID"": 1, ""ClientID"": 9, ""OrderStatus"": ""Created"", " &
+                """CreatedBy"": ""agent@example.com"", ""CreatedDateTime"": ""2024-05-01T09:00:00"", ""RequestContent"": { ""orderTypeDescription"": ""Search"", " &
+                """additionalInfo"": { ""UserFileNo"": ""AF-9"", ""salesPrice"": ""300000"" } } }")
+            Synced(run, "TR-6")
+            Dim noted = run.OrderExpress("TR-6", "OrderExpressOrders|rows|uxNewOrdersGrid|1|OrderNumber", "OrderExpressOrders|cell|uxNewOrdersGrid|0|Hold",
+                "OrderExpress|set|uxFileNumber|TR-6", "OrderExpress|press|uxAcceptOrder",
+                "OrderExpressDifferences|rows|uxLienSearchDocumentsGridView|1|Code,New", "OrderExpressDifferences|press|uxUnselectAll", "OrderExpressDifferences|ticks|uxLienSearchDocumentsGridView",
+                "OrderExpressDifferences|press|uxSelectAll", "OrderExpressDifferences|untick|uxLienSearchDocumentsGridView|0|Selected", "OrderExpressDifferences|ticks|uxLienSearchDocumentsGridView",
+                "OrderExpressDifferences|press|uxAcceptChanges", "OrderExpressOrders|close")
+            Assert.Equal({"row: OE-1", "message: Merge Data Into File?", "row: AGNTFILENO AF-9", "row: AGNTCODE Search", "row: SALESPRICE 300,000.00", "row: CLOSETYPE FHA", "ticks: 0000", "ticks: 0111", "result: "}, noted)
+            Dim written = Tables(run, Function(db) New welteTix.CcMasterDAL(run.DataPath, db).GetRecord("TR-6"))
+            Assert.Equal({"", "Search", "300000"}, {written.AGNTFILENO, written.AGNTCODE, CStr(written.SALESPRICE)})
+            Assert.Equal("Completed", run.Records("orderexpressorders").Single()("OrderStatus").ToString())
         End Using
     End Sub
 
