@@ -153,7 +153,7 @@ End Class
 ''' partners (notes the partner buttons), partner (clicks one), set (a control's text), pick (a list's
 ''' index, once the list has it), tick and untick (checks or unchecks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
 ''' ',' between them), ticks (notes a grid's first column, 1 for a ticked row), cell (clicks a grid row's cell, a command
-''' cell's button among them, once the grid has the row), note (notes a control's text), await (waits until a control
+''' cell's button among them, once the grid has the row), page (selects a page view's page by name), note (notes a control's text), await (waits until a control
 ''' shows the text, then notes it), close.
 ''' </summary>
 Public Class GatewayJob
@@ -216,6 +216,9 @@ Public Class GatewayJob
                         Dim grid = CType(control, Telerik.WinControls.UI.RadGridView)
                         If grid.Rows.Count <= CInt(s(3)) Then Return
                         grid.Rows(CInt(s(3))).Cells(s(4)).Value = s(1) = "tick"
+                    Case "page"
+                        Dim view = CType(control, Telerik.WinControls.UI.RadPageView)
+                        view.SelectedPage = view.Pages.First(Function(p) p.Name = s(3))
                     Case "ticks"
                         noted.Add("ticks: " & String.Concat(CType(control, Telerik.WinControls.UI.RadGridView).Rows.Select(Function(r) If(CBool(r.Cells(0).Value), "1", "0"))))
                     Case "cell"

@@ -173,4 +173,23 @@ Public Class TitleResponsesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AnInProgressOrderExpressOrdersUpdateOpensItsDifferencesWhoseAcceptWritesTheTickedRows()
+        Using run As New GatewayRun("TR-7", "FL", "Pinellas", 5346)
+            Dim update = New Newtonsoft.Json.Linq.JObject From {{"LendName", "First Bank"}, {"PurchasePrice", 300000}, {"prop", New Newtonsoft.Json.Linq.JObject From {{"PROPSTREET", "2 Oak Ave"}}}, {"BuyerSeller", New Newtonsoft.Json.Linq.JArray()}}
+            run.Put("orderexpressorders/1.json", "{ ""TitlePlantRequestID"": 1, ""OrderNumber"": ""OE-1"", ""UnderWriterClientID"": 1, ""ClientID"": 9, ""OrderStatus"": ""In Progress"", ""UpdateAvailable"": 1, " &
+                """AgentFileNum"": ""TR-7"", ""CreatedBy"": ""agent@example.com"", ""CreatedDateTime"": ""2024-05-01T09:00:00"", ""Contents"": [ { ""TitlePlantRequestContentID"": 4, " &
+                """TitlePlantRequestID"": 1, ""RequestType"": ""Update"", ""CreatedDateTime"": ""2024-05-02T09:00:00"", ""RequestContent"": " & Newtonsoft.Json.JsonConvert.ToString(update.ToString()) & " } ] }")
+            Synced(run, "TR-7")
+            Dim noted = run.OrderExpress("TR-7", "OrderExpressOrders|page|uxMainPageView|uxInProgressOrdersPageViewPage", "OrderExpressOrders|rows|uxInProgressOrdersGrid|1|FileNo", "OrderExpressOrders|cell|uxInProgressOrdersGrid|0|Updates",
+                "OrderExpressUpdates|rows|uxUpdatesGrid|1|RequestType", "OrderExpressUpdates|press|uxViewUpdate", "OrderExpressDifferences|rows|uxLienSearchDocumentsGridView|1|Code,New", "OrderExpressDifferences|press|uxSelectAll",
+                "OrderExpressDifferences|untick|uxLienSearchDocumentsGridView|0|Selected", "OrderExpressDifferences|press|uxAcceptChanges", "OrderExpressUpdates|close", "OrderExpressOrders|close")
+            Assert.Equal({"row: TR-7", "row: Update", "row: LENDNAME First Bank", "row: PROPSTREET 2 Oak Ave", "row: SALESPRICE 300,000.00", "result: "}, noted)
+            ' The unticked lender stays; the sales price and the street are written.
+            Dim written = Tables(run, Function(db) {New welteTix.CcMasterDAL(run.DataPath, db).GetRecord("TR-7").LENDNAME, CStr(New welteTix.CcMasterDAL(run.DataPath, db).GetRecord("TR-7").SALESPRICE),
+                String.Join(",", New welteTix.PropertyDAL(run.DataPath, db).GetRecord("TR-7").Select(Function(p) p.PROPSTREET.Trim()))})
+            Assert.Equal({"", "300000", "2 Oak Ave"}, written)
+        End Using
+    End Sub
+
 End Class
