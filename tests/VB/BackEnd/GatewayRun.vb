@@ -120,10 +120,18 @@ Public NotInheritable Class GatewayRun
 
     ''' <summary>Runs StartProgram(code) for the file with 009's arguments and the steps; what the job noted.</summary>
     Public Function Start(code As Integer, fileNo As String, ParamArray steps As String()) As String()
+        Return InDomain(Function(job) job.Run(code, {"1001", fileNo, DataPath, "Ann Closer", "ann@example.com", "True"}, steps))
+    End Function
+
+    ''' <summary>Runs Order Express's orders as 009's file screen opens them (ccData.GetOrderExpressOrders) and the steps.</summary>
+    Public Function OrderExpress(fileNo As String, ParamArray steps As String()) As String()
+        Return InDomain(Function(job) job.Orders({"1001", fileNo, DataPath}, steps))
+    End Function
+
+    Private Function InDomain(run As Func(Of GatewayJob, String())) As String()
         Dim domain = AppDomain.CreateDomain("Gateway", Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = Store & "/job.config"})
         Try
-            Dim job = CType(domain.CreateInstanceAndUnwrap(GetType(GatewayJob).Assembly.FullName, GetType(GatewayJob).FullName), GatewayJob)
-            Return job.Run(code, {"1001", fileNo, DataPath, "Ann Closer", "ann@example.com", "True"}, steps)
+            Return run(CType(domain.CreateInstanceAndUnwrap(GetType(GatewayJob).Assembly.FullName, GetType(GatewayJob).FullName), GatewayJob))
         Finally
             AppDomain.Unload(domain)
         End Try
@@ -143,16 +151,26 @@ End Class
 ''' Runs in the gateway's domain. A step is "Form|action|control|value": it waits until a visible form
 ''' of that type is open (and, for rows, until the grid holds that many rows), then acts:
 ''' partners (notes the partner buttons), partner (clicks one), set (a control's text), pick (a list's
-''' index, once the list has it), tick (checks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
-''' ',' between them), note (notes a control's text), await (waits until a control shows the text, then notes
-''' it), close.
+''' index, once the list has it), tick and untick (checks or unchecks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
+''' ',' between them), ticks (notes a grid's first column, 1 for a ticked row), cell (clicks a grid row's cell, a command
+''' cell's button among them, once the grid has the row), page (selects a page view's page by name), note (notes a control's text), await (waits until a control
+''' shows the text, then notes it), close.
 ''' </summary>
 Public Class GatewayJob
     Inherits MarshalByRefObject
 
     Public Function Run(code As Integer, args As String(), steps As String()) As String()
+        Return Play(steps, Function() New welteTix.ccData().StartProgram(code, args))
+    End Function
+
+    Public Function Orders(args As String(), steps As String()) As String()
+        Return Play(steps, Function() New welteTix.ccData().GetOrderExpressOrders(args(0), args(2), args(1), False, ""))
+    End Function
+
+    Private Function Play(steps As String(), job As Func(Of String)) As String()
         Dim noted As New List(Of String)
         Dim i = 0
+        Dim closing As Form = Nothing
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick,
             Sub()
@@ -162,6 +180,8 @@ Public Class GatewayJob
                     box.Close()
                 Next
                 ' A step waits until the boxes closed have returned to their callers.
+                ' A form that refused to close (its list still loading) is closed again before the next step.
+                If closing IsNot Nothing AndAlso closing.Visible Then closing.Close() : Return
                 If boxes.Count > 0 OrElse i >= steps.Length Then Return
                 Dim s = steps(i).Split("|"c)
                 Dim form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.GetType().Name = s(0) AndAlso f.Visible AndAlso f.Opacity > 0)
@@ -192,10 +212,21 @@ Public Class GatewayJob
                         For Each row In grid.Rows
                             noted.Add("row: " & String.Join(" ", s(4).Split(","c).Select(Function(c) CStr(row.Cells(c).Value))))
                         Next
-                    Case "tick"
+                    Case "tick", "untick"
                         Dim grid = CType(control, Telerik.WinControls.UI.RadGridView)
                         If grid.Rows.Count <= CInt(s(3)) Then Return
-                        grid.Rows(CInt(s(3))).Cells(s(4)).Value = True
+                        grid.Rows(CInt(s(3))).Cells(s(4)).Value = s(1) = "tick"
+                    Case "page"
+                        Dim view = CType(control, Telerik.WinControls.UI.RadPageView)
+                        view.SelectedPage = view.Pages.First(Function(p) p.Name = s(3))
+                    Case "ticks"
+                        noted.Add("ticks: " & String.Concat(CType(control, Telerik.WinControls.UI.RadGridView).Rows.Select(Function(r) If(CBool(r.Cells(0).Value), "1", "0"))))
+                    Case "cell"
+                        Dim view = control.Controls.OfType(Of DataGridView)().First()
+                        If view.Rows.Count <= CInt(s(3)) Then Return
+                        Dim column = view.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Name = s(4)).Index
+                        Dim click = GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+                        form.BeginInvoke(New Action(Sub() click.Invoke(view, {New DataGridViewCellEventArgs(column, CInt(s(3)))})))
                     Case "note"
                         noted.Add(s(2) & ": " & control.Text)
                     Case "await"
@@ -203,6 +234,7 @@ Public Class GatewayJob
                         noted.Add(s(2) & ": " & control.Text)
                     Case "close"
                         form.Close()
+                        closing = form
                 End Select
                 Catch ex As Exception
                     noted.Add("error: " & ex.ToString())
@@ -211,7 +243,13 @@ Public Class GatewayJob
             End Sub
         timer.Start()
         Try
-            noted.Add("result: " & New welteTix.ccData().StartProgram(code, args))
+            noted.Add("result: " & job())
+            ' A file sync the job started in the background ends before the domain is unloaded.
+            Dim limit = Date.Now.AddSeconds(60)
+            While welteTix.DataSync.SyncinProgress AndAlso Date.Now < limit
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            End While
         Finally
             timer.Stop()
         End Try
