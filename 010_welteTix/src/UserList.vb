@@ -51,7 +51,7 @@ Public Class UserList
         uxCompanies.SortDescriptors.Add(New SortDescriptor("CARDNAME", System.ComponentModel.ListSortDirection.Ascending))
         uxCompanies.EnableSorting = True
 
-        uxCompanies.DataSource = New CardsDAL(args(2), dbEngine).GetRecord(uxGroups.SelectedValue)
+        uxCompanies.DataSource = New CardsDAL(args(2), dbEngine).GetRecord(CInt(uxGroups.SelectedValue))
 
         HelperFunctions.ResizeGridColumns(uxCompanies)
     End Sub

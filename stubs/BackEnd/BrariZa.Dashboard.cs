@@ -11,6 +11,10 @@
 //   TitleSearch/WCSendBringdown, TitleSearch/OldRepublic/OrderBringDown, Title/TitleWave/JWT/SubmitBringdown,
 //   Title/Bringdown/GetOrderBringdownHistory       bring-downs ordered: bringdowns/<id>.json
 //   Title/Westcor/Bringdown/GetWestCorBringDownTypes   westcorbringdowntypes/<ID>.json (by hand: Westcor makes them)
+//   Title/TitleWave/Bringdown/JWT/GetBringdownValidValues   for a TitleWave search ordered: its product as sent, the
+//       bring-down types TitleWave offers (its BringdownTypes list, partnerlists, by hand)
+//   Client/TitleSearch/Sytato/GetBringDownProducts, .../BringDown   for a Sytato search ordered: the update products
+//       Sytato offers (its BringDownProducts list, by hand); an update ordered is a bring-down with a new order id
 //   Client/GetOpenFilesReportByClient              the client's files ordered between two dates, with their property
 //   BullsEye/GetBillingMonthDisplayByClient, GetBillingDataByClient, GetbillingReportByClientCurrentMonth
 //       the product's invoicing, not kept here: success with empty lists
@@ -146,6 +150,32 @@ namespace BackEnd
             return Done(true);
         }
 
+        /// <summary>TitleWave's bring-down choices for one of its searches: the search's product as ordered (its id a number, the search's).</summary>
+        private static JToken TitleWaveBringDownValues(Args a)
+        {
+            var search = Store.Where("titlesearches", t => t.Is("Partner", "TitleWave") && t.Is("OrderID", a.S("orderNumber")) && t.Num("ClientID") == a.I("ClientID")).FirstOrDefault();
+            JObject request = null;
+            try { request = search == null ? null : Store.Parse(search.Data.Str("Request")); } catch (Newtonsoft.Json.JsonException) { }
+            var open = BringDownsOf(a.S("orderNumber")).Any(b => b.Is("AcceptedByPartner", "No"));
+            var token = Token(a.I("ClientID"), a.S("emailID"), "TitleWave");
+            var values = new JObject
+            {
+                ["IsSuccess"] = search != null, ["ErrorInfo"] = search == null ? "TitleWave has no order " + a.S("orderNumber") + " for this client." : "",
+                ["CanRequestBringdown"] = search != null, ["CustomerReferenceNumber"] = request == null ? "" : request.Str("FileNo"), ["AlertEmail"] = search == null ? "" : search.Data.Str("Userid"),
+                ["BuyerNames"] = new JArray(), ["BringdownTypes"] = PartnerList("TitleWave", "BringdownTypes"), ["jwtToken"] = token,
+                ["BringdownProductInstances"] = request == null ? new JArray() : new JArray(new JObject
+                {
+                    ["ID"] = search.Key, ["Name"] = request.Str("ProductType"), ["CanRequestBringdown"] = true, ["ActiveBringdownExists"] = open
+                })
+            };
+            return new JObject { ["success"] = true, ["ErrorMessage"] = "", ["resp"] = new JArray(values), ["jwtToken"] = token };
+        }
+
+        private static Row SytatoSearch(Args a, string orderMember)
+        {
+            return Store.Where("titlesearches", t => t.Is("Partner", "Sytato") && t.Is("OrderID", a.S(orderMember)) && t.Num("ClientID") == a.I("ClientID")).FirstOrDefault();
+        }
+
         // ---- a token for the services page ----
 
         private static JToken ServicesToken(Args a)
@@ -204,6 +234,22 @@ namespace BackEnd
             ["titlesearch/wcsendbringdown"] = a => OrderBringDown(a, "WestCor", a.S("orderID")),
             ["titlesearch/oldrepublic/orderbringdown"] = a => OrderBringDown(a, "OldRepublicTitleSearch", a.S("OrderId")),
             ["title/titlewave/jwt/submitbringdown"] = a => OrderBringDown(a, "TitleWave", a.S("orderNumber")),
+            ["title/titlewave/bringdown/jwt/getbringdownvalidvalues"] = TitleWaveBringDownValues,
+            ["client/titlesearch/sytato/getbringdownproducts"] = a => SytatoSearch(a, "orderGuid") == null
+                ? new JObject { ["success"] = false, ["ErrorMessage"] = "Sytato has no order " + a.S("orderGuid") + " for this client.", ["Products"] = new JArray() }
+                : new JObject { ["success"] = true, ["ErrorMessage"] = "", ["Products"] = PartnerList("Sytato", "BringDownProducts") },
+            ["client/titlesearch/sytato/bringdown"] = a =>
+            {
+                var search = SytatoSearch(a, "orderID");
+                if (search == null) return new JObject { ["success"] = false, ["ErrorMessage"] = "Sytato has no order " + a.S("orderID") + " for this client.", ["orderID"] = "", ["orderStatus"] = "" };
+                var update = Guid.NewGuid().ToString();
+                Store.Add("bringdowns", "ID", new JObject
+                {
+                    ["OrderID"] = a.S("orderID"), ["Partner"] = "Sytato", ["SytatoOrderID"] = update, ["ClientID"] = a.I("ClientID"), ["CCMasterID"] = search.Data.Num("CCMasterID"),
+                    ["requestType"] = "BringDown", ["AcceptedByPartner"] = "No", ["CreatedDateTime"] = DateTime.Now, ["TitleSearchRequestcontent"] = ((JObject)a["$body"]).ToString(Newtonsoft.Json.Formatting.None)
+                });
+                return new JObject { ["success"] = true, ["ErrorMessage"] = "", ["orderID"] = update, ["orderStatus"] = "Received" };
+            },
             ["title/westcor/bringdown/getwestcorbringdowntypes"] = a => new JObject(Store.All("westcorbringdowntypes").Select(t => new JProperty(t.Data.Str("ID"), t.Data.Str("Name")))),
 
             ["client/getopenfilesreportbyclient"] = a =>

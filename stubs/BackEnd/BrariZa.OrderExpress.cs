@@ -10,7 +10,8 @@
 //   revertOrderFromCompletedToInProcessWithUser, TitlePlant/GetRequestContentByOrderNumber, TitlePlant/completeOrder,
 //   client/doesClientHaveOrderExpressVisibleForSponsorsOnly (the client's OrderExpressVisibleForSponsorsOnly),
 //   client/titleplant/get{checkdown,update,completed,canceled}ordersbydaterange (the report tab),
-//   TitlePlant/GetRequestContentByTitlePlantRequestID (the order's Contents: its updates, tblTitlePlantRequestContent)
+//   TitlePlant/GetRequestContentByTitlePlantRequestID (the order's Contents: its updates, tblTitlePlantRequestContent),
+//   TitlePlant/AddNotesDocs (notes and document ids sent back on the order: its NotesDocs)
 //   closingsoftware/<id>.json  tlkpClosingSoftware (by hand): client/orderexpress/getClosingSoftware,
 //       TitlePlant/getTelteNexSoftwareByID (the name for a ClosingSoftwareValue)
 //   buyersellersheets/<id>.json  tblBuyerSellerInformationSheet: Client/GetUnprocessedBuyerSellerInfoByClientID
@@ -101,6 +102,16 @@ namespace BackEnd
             ["client/titleplant/getcompletedordersbydaterange"] = a => new JArray(OeBetween(a, OeOrders(OeClient(a), "Completed"), "CompletedDateTime")),
             ["client/titleplant/getcanceledordersbydaterange"] = a => new JArray(OeBetween(a, OeOrders(OeClient(a), "Canceled"), "CreatedDateTime")),
             ["titleplant/getrequestcontentbytitleplantrequestid"] = a => { var row = Store.Get("orderexpressorders", a.S("titlePlantRequestID")); return row == null ? new JArray() : row.Data.Get("Contents") ?? new JArray(); },
+            ["titleplant/addnotesdocs"] = a =>
+            {
+                var row = Store.Get("orderexpressorders", a.S("TitlePlantRequestID"));
+                if (row == null) return new JObject { ["success"] = false, ["errormessage"] = "No such order" };
+                var sent = (JObject)((JObject)a["$body"]).DeepClone();
+                sent["CreatedDateTime"] = DateTime.Now;
+                row.Data["NotesDocs"] = new JArray((row.Data.Get("NotesDocs") as JArray ?? new JArray()).Concat(new[] { sent }));
+                Store.Save(row);
+                return new JObject { ["success"] = true, ["errormessage"] = "" };
+            },
             ["client/orderexpress/getclosingsoftware"] = a => Rows(Store.All("closingsoftware")),
             ["titleplant/getteltenexsoftwarebyid"] = a => { var s = Store.Where("closingsoftware", c => c.Num("ClosingSoftwareValue") == a.L("SoftwareID")).FirstOrDefault(); return s == null ? JValue.CreateNull() : (JToken)s.Data.Str("ClosingSoftwareName"); },
             ["client/doesclienthaveorderexpressvisibleforsponsorsonly"] = a =>

@@ -12,6 +12,10 @@
 //                                                  DocumentType): by hand, the product's list
 //   CCData/GetDocumentConfig, CCData/UpdateDocumentTypes   documentconfigs/: a client's type for each document name
 //   TextService/SendMessage                        textmessages/<id>.json: kept, not sent (no SMS here)
+//   User/sponsor{Customer,InvestorBroker,Lender,SellerRealEstateAgent,BuyerRealEstateAgent}ForOrderExpress,
+//   client/getDistinctUsersByClientIDAndAncillaryUserCompanyName, user/deleteuser
+//       Order Express's company users: users/<email>.json sponsored by a client (SponsoredBy, AncillaryUserCompanyName,
+//       Role the kind of player), without a password (no e-mail is sent) and not among the client's own users
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -43,6 +47,23 @@ namespace BackEnd
             row.Data["LastUpdated"] = DateTime.Now;
             Store.Save(row);
             return Done(true);
+        }
+
+        /// <summary>A player a client sponsors for Order Express (OrderExpressWithOrWithoutInformantRequest): a user of a company.</summary>
+        private static JToken SponsorForOrderExpress(Args a, string role)
+        {
+            if (a.S("agentEmailAddress") == "") return new JObject { ["result"] = "", ["errors"] = "No e-mail address" };
+            if (StoredUser(a.S("agentEmailAddress")) != null) return new JObject { ["result"] = "", ["errors"] = "The user " + a.S("agentEmailAddress") + " already exists." };
+            var name = a.S("agentName").Trim();
+            var space = name.IndexOf(' ');
+            Store.Put("users", a.S("agentEmailAddress"), new JObject
+            {
+                ["Email"] = a.S("agentEmailAddress"), ["UserName"] = name, ["FirstName"] = space < 0 ? name : name.Substring(0, space), ["LastName"] = space < 0 ? "" : name.Substring(space + 1),
+                ["Active"] = true, ["Role"] = role, ["SponsoredBy"] = a.I("FileClientID"), ["AncillaryUserCompanyName"] = a.S("companyName"),
+                ["StreetAddress"] = a.S("agentStreet"), ["City"] = a.S("agentCity"), ["State"] = a.S("agentState"), ["PostalCode"] = a.S("agentZip"), ["PhoneNumber"] = a.S("agentPhone"),
+                ["ExternalTitleAgent"] = a.B("ExternalTitleAgent"), ["ClosingSoftware"] = a.I("ClosingSoftware"), ["CreatedBy"] = a.S("currentUserID"), ["CreatedDateTime"] = DateTime.Now
+            });
+            return new JObject { ["result"] = "Success", ["errors"] = "None" };
         }
 
         private static readonly Dictionary<string, Func<Args, JToken>> UserRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.Ordinal)
@@ -87,6 +108,21 @@ namespace BackEnd
             ["ccdata/enabledisableuser"] = a => ChangeStoredUser(a, u => u["Active"] = a.I("requestType") == 0),
             ["ccdata/resetpassword"] = a => Done(false, "The back end stand-in sends no e-mail: a user's password is set in its store."),
             ["ccdata/associateuserwithclient"] = a => ChangeStoredUser(a, u => u["ClientID"] = a.I("ClientID")),
+
+            ["user/sponsorcustomerfororderexpress"] = a => SponsorForOrderExpress(a, "Customer"),
+            ["user/sponsorinvestorbrokerfororderexpress"] = a => SponsorForOrderExpress(a, "Investor"),
+            ["user/sponsorlenderfororderexpress"] = a => SponsorForOrderExpress(a, "Lender"),
+            ["user/sponsorsellerrealestateagentfororderexpress"] = a => SponsorForOrderExpress(a, "Listing Broker"),
+            ["user/sponsorbuyerrealestateagentfororderexpress"] = a => SponsorForOrderExpress(a, "Selling Broker"),
+            ["client/getdistinctusersbyclientidandancillaryusercompanyname"] = a => new JArray(Store.Where("users", u => u.Num("SponsoredBy") == a.I("clientID")
+                && u.Is("AncillaryUserCompanyName", a.S("ancillaryUserCompanyName"))).Select(r =>
+                {
+                    var u = (JObject)r.Data.DeepClone();
+                    u.Remove("Password");
+                    u["FirsName"] = u.Str("FirstName");
+                    return u;
+                })),
+            ["user/deleteuser"] = a => { var u = StoredUser(a.S("emailaddress")); return u != null && Store.Delete(u); },
 
             ["ccdata/getdocumenttypes"] = a => new JArray(Store.All("documenttypes").Select(t => new JObject { ["Key"] = t.Data.Num("lkpDocumentID"), ["Value"] = t.Data.Str("DocumentType") })),
             ["ccdata/getdocumentconfig"] = a => new JArray(Store.Where("documentconfigs", c => c.Num("ClientID") == a.I("ClientID"))

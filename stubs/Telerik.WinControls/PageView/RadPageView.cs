@@ -143,7 +143,8 @@ namespace Telerik.WinControls.UI
                 int width = 0;
                 foreach (TabPage p in TabPages) width = Math.Max(width, TextRenderer.MeasureText(p.Text, Font).Width);
                 SizeMode = TabSizeMode.Fixed;
-                ItemSize = new Size(width + 2 * Padding.X, ItemSize.Height);
+                // A fixed size of height 0 (a strip not yet shown) would hide the tabs under Mono.
+                ItemSize = new Size(width + 2 * Padding.X, ItemSize.Height > 0 ? ItemSize.Height : Font.Height + 2 * Padding.Y);
             }
             else
                 SizeMode = strip != null && (strip.ItemFitMode == StripViewItemFitMode.Fill || strip.ItemFitMode == StripViewItemFitMode.FillHeight) ? TabSizeMode.FillToRight : TabSizeMode.Normal;
