@@ -21,7 +21,8 @@ Public Class BackEndStandIn
         Dim config = Path.Combine(Store, "job.config")
         File.WriteAllText(config, $"<configuration><appSettings><add key=""BrariZaAPI"" value=""{address}api/"" /></appSettings>
             <system.serviceModel><bindings><basicHttpBinding><binding name=""big"" maxReceivedMessageSize=""2147483647"" /></basicHttpBinding></bindings>
-            <client><endpoint address=""{address}TelteNex.svc"" binding=""basicHttpBinding"" bindingConfiguration=""big"" contract=""ccLink.ITelteNex"" name=""BasicHttpBinding_ITelteNex"" /></client>
+            <client><endpoint address=""{address}TelteNex.svc"" binding=""basicHttpBinding"" bindingConfiguration=""big"" contract=""ccLink.ITelteNex"" name=""BasicHttpBinding_ITelteNex"" />
+            <endpoint address=""{address}Sytato.asmx"" binding=""basicHttpBinding"" contract=""Sytato.WebServicesSoap"" name=""WebServicesSoap"" /></client>
             </system.serviceModel></configuration>")
         domain = AppDomain.CreateDomain("BackEndJob" & port, Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = config})
         Dim sample = Path.Combine(bin, "..", "data", "Company")

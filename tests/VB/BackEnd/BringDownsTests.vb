@@ -4,7 +4,8 @@ Imports CALMENO.DAL.DBF
 ''' <summary>
 ''' Bring-downs through the back end's stand-in: 009's list of the client's TitleWave/WestCor/Old
 ''' Republic title searches (MainForm1's bring-down worker) and a WestCor bring-down ordered on one
-''' through 010's BringDown dialog, which then shows it in its history.
+''' through 010's BringDown dialog, which then shows it in its history; TitleWave's bring-down dialog and
+''' Sytato's update dialog order theirs on the partner's search.
 ''' </summary>
 <Collection("Forms")>
 Public Class BringDownsTests
@@ -44,6 +45,29 @@ Public Class BringDownsTests
                 Return String.Join(",", history.Select(Function(h) $"{h.ProductType} {h.closingDate:MM/dd/yyyy} {h.emailID}"))
             End Using
         End Function
+
+        ''' <summary>010's TitleWaveBringDown on an order: loads TitleWave's choices, submits the second type, shows its history.</summary>
+        Public Function OrderTitleWave(fileNo As String, ccMasterId As Long, orderId As String) As String
+            Using form As New welteTix.TitleWaveBringDown With {.args = {"1007", fileNo}, .partner = "TitleWave", .OrderID = orderId, .clientId = 7,
+                .ccMasterId = ccMasterId, .creds = New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}}
+                Answering(Sub() Invoke(form, "BringDown_Load", form, EventArgs.Empty))
+                CType(Member(form, "cboBringDownType"), Telerik.WinControls.UI.RadDropDownList).SelectedIndex = 2
+                Answering(Sub() Invoke(form, "uxSubmit_Click", form, EventArgs.Empty))
+                Dim history = CType(CType(Member(form, "rgBringdownHistory"), Telerik.WinControls.UI.RadGridView).DataSource, List(Of welteTix.TWBringDownRequest))
+                Return String.Join(",", history.Select(Function(h) $"{h.bringdownType} {h.ProductName} {h.CustomerRefno} {h.Status}"))
+            End Using
+        End Function
+
+        ''' <summary>010's BringDownSytato on an order: the products offered, then the first ordered as an update.</summary>
+        Public Function OrderSytato(ccMasterId As Long, orderGuid As String) As String
+            Using form As New welteTix.BringDownSytato With {.OrderGuid = orderGuid, .OrderID = "1", .clientId = 7, .ccMasterId = ccMasterId,
+                .creds = New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}}
+                Invoke(form, "BringDownSytato_Load", form, EventArgs.Empty)
+                Dim offered = String.Join(",", CType(Member(form, "RadListView1"), Telerik.WinControls.UI.RadListView).Items.Select(Function(i) i.Text))
+                Answering(Sub() Invoke(form, "uxSubmitDocuments_Click", form, EventArgs.Empty))
+                Return offered
+            End Using
+        End Function
     End Class
 
     <Fact>
@@ -59,6 +83,25 @@ Public Class BringDownsTests
 
             Assert.Equal("Bringdown Search 06/15/2024 ann@example.com", job.OrderWestCor(backEnd.DataPath, "BD-1", id, "WC-55"))
             Assert.Equal("BD-1 Sale BD-1 WestCor WC-55 True", job.Dashboard())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TitleWaveAndSytatoOrderTheirBringDownsOnTheirSearches()
+        Using backEnd As New BackEndStandIn(5330)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            backEnd.Put("partnerlists", "tw", "{ ""Partner"": ""TitleWave"", ""List"": ""BringdownTypes"", ""Items"": [ ""Standard"", ""Date Down"" ] }")
+            backEnd.Put("partnerlists", "sy", "{ ""Partner"": ""Sytato"", ""List"": ""BringDownProducts"", ""Items"": [ { ""Id"": ""601"", ""Name"": ""Bring-down to date"" } ] }")
+            Dim job = backEnd.Job(Of BringDownsJob)()
+            Dim id = job.SaveFile("BD-2")
+            backEnd.Put("titlesearches", "4", $"{{ ""ClientID"": 7, ""CCMasterID"": {id}, ""Partner"": ""TitleWave"", ""OrderID"": ""TW-9"", ""Request"": ""{{\""FileNo\"":\""BD-2\"",\""ProductType\"":\""Owner Search\""}}"" }}")
+            backEnd.Put("titlesearches", "5", $"{{ ""ClientID"": 7, ""CCMasterID"": {id}, ""Partner"": ""Sytato"", ""OrderID"": ""g-1"", ""ParentOrderID"": ""1"", ""OrderStatus"": ""Complete"" }}")
+
+            Assert.Equal("Date Down Owner Search BD-2 Submitted", job.OrderTitleWave("BD-2", id, "TW-9"))
+            Assert.Equal("Bring-down to date", job.OrderSytato(id, "g-1"))
+            Dim update = Directory.GetFiles(Path.Combine(backEnd.Store, "titlesearches")).Select(Function(f) Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(f))).
+                Single(Function(o) CStr(o("RequestType")) = "Update")
+            Assert.Equal({"1", "Received"}, {CStr(update("ParentOrderID")), CStr(update("OrderStatus"))})
         End Using
     End Sub
 

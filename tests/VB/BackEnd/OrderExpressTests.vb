@@ -3,7 +3,7 @@ Imports System.ComponentModel
 ''' <summary>
 ''' Order Express orders and buyer/seller sheets put in the back end's stand-in by hand, as 010 lists and
 ''' works them: OrderExpressOrders' new and rejected tabs and their Revert command, a sheet deleted from
-''' BuyerSeller's list.
+''' BuyerSeller's list, the company users its Manage Users adds and deletes.
 ''' </summary>
 <Collection("Forms")>
 Public Class OrderExpressTests
@@ -49,6 +49,36 @@ Public Class OrderExpressTests
                 Return String.Join(",", grid.Rows.Select(Function(r) CStr(Member(r.DataBoundItem, "BsName")) & " " & CStr(Member(r.DataBoundItem, "BsType"))))
             End Using
         End Function
+
+        ''' <summary>Order Express's Manage Users: UserList's companies (the address book's cards), then a lender added
+        ''' for one in the Users form and deleted again; the users listed after each.</summary>
+        Public Function CompanyUsers(dataPath As String) As String()
+            ' Under Mono, HttpUtility's first use in a second application domain swaps in the web configuration,
+            ' which holds none of this domain's appSettings; an encoder set beforehand keeps it from looking.
+            System.Web.Util.HttpEncoder.Current = New System.Web.Util.HttpEncoder()
+            Dim engine As New CALMENO.DAL.DBF.DbRoutines
+            engine.InitializeCodebase(dataPath)
+            Call New CALMENO.DAL.DBF.CardsDAL(dataPath, engine).UpdateRecord(New CALMENO.DAL.EDMX.Models.Card With {.MCARDCODE = "BAY", .CARDNAME = "Bay Lending", .CARDCITY = "Tampa"})
+            Dim companies As String
+            Using list As New welteTix.UserList With {.args = {"1007", "", dataPath}, .dbEngine = engine, .clientId = 7, .creds = ann}
+                Invoke(list, "UserList_Load", list, EventArgs.Empty)
+                companies = String.Join(",", CType(Member(list, "uxCompanies"), Telerik.WinControls.UI.RadGridView).Rows.Select(Function(r) CStr(r.Cells("CARDNAME").Value)))
+            End Using
+            engine.FinishCodebase()
+            Using users As New welteTix.Users With {.UserCompanyName = "Bay Lending", .ClientId = 7, .Creds = ann}
+                Dim listed = Function() String.Join(",", CType(Member(users, "uxUsers"), Telerik.WinControls.UI.RadListControl).Items.Select(Function(i) i.Text))
+                Invoke(users, "Users_Load", users, EventArgs.Empty)
+                Invoke(users, "uxAddUser_Click", users, EventArgs.Empty)
+                CType(Member(users, "uxEmail"), Telerik.WinControls.UI.RadTextBox).Text = "lou@bay.example"
+                CType(Member(users, "uxFirstName"), Telerik.WinControls.UI.RadTextBox).Text = "Lou"
+                CType(Member(users, "uxUserType"), Telerik.WinControls.UI.RadDropDownList).SelectedIndex = 2
+                Answering(Sub() Invoke(users, "cmdSave_Click", users, EventArgs.Empty))
+                Dim added = listed()
+                CType(Member(users, "uxEmail"), Telerik.WinControls.UI.RadTextBox).Text = "lou@bay.example"
+                Invoke(users, "uxDelete_Click", users, EventArgs.Empty)
+                Return {companies, added, listed()}
+            End Using
+        End Function
     End Class
 
     <Fact>
@@ -78,6 +108,15 @@ Public Class OrderExpressTests
             Dim job = backEnd.Job(Of OrderExpressJob)()
             Assert.Equal("Sam Buyer Buyer 1,Sue Seller Seller", job.Sheets(False))
             Assert.Equal("Sue Seller Seller", job.Sheets(True))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CompanyUsersAddedForOrderExpressAreListedUntilDeleted()
+        Using backEnd As New BackEndStandIn(5331)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            Dim job = backEnd.Job(Of OrderExpressJob)()
+            Assert.Equal({"Bay Lending", "lou@bay.example", ""}, job.CompanyUsers(backEnd.DataPath))
         End Using
     End Sub
 
