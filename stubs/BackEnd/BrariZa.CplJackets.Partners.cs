@@ -43,7 +43,7 @@ namespace BackEnd
             },
             ["client/cpljacket/investors/authentication"] = a =>
             {
-                var answer = Listed("Client/CPLJacket/Investors/Authentication", a, "Investors", NoErrors);
+                var answer = Listed("Client/CPLJacket/Investors/Authentication", a, "Investors", With(NoErrors, "invTitleAvailableIssuingOfficeList", "lInvTitleSettlementProviderList", "lTalveRiaAvailableunderwriterList"));
                 answer["authenticationToken"] = (bool)answer["hasErrors"] ? "" : Token();
                 return answer;
             },
@@ -54,8 +54,8 @@ namespace BackEnd
         // ---- TRGC (partner TRGCCPLJacket) ----
 
         private static readonly Dictionary<string, Func<Args, JToken>> TrgcLists = Lists(
-            "TRGCCPLJacket", NoErrors, "TRGC/GetTRGCInitialValues",
-            "TRGCCPLJacket", NoErrors, "TRGC/PolicyJacket/TRGCGetPolicyDetails");
+            "TRGCCPLJacket", With(NoErrors, "CPLAgent", "JacketAgent"), "TRGC/GetTRGCInitialValues",
+            "TRGCCPLJacket", With(NoErrors, "nameValues"), "TRGC/PolicyJacket/TRGCGetPolicyDetails");
 
         private static readonly Dictionary<string, Func<Args, JToken>> Trgc = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
         {
@@ -123,12 +123,12 @@ namespace BackEnd
         // ---- Sytato (partner SytatoCPLJacket) ----
 
         private static readonly Dictionary<string, Func<Args, JToken>> SytatoLists = Lists(
-            "SytatoCPLJacket", Success, "Sytato/CPLJacket/GetAllSettlementAgencies",
-            "SytatoCPLJacket", Success, "Sytato/CPLJacket/GetAllMetadataByAgencyID",
-            "SytatoCPLJacket", Success, "Sytato/CPLJacket/GetSuccessorLanguageList",
-            "SytatoCPLJacket", Success, "Sytato/CPLJacket/GetSearchdataForApprovedAttorney",
-            "SytatoCPLJacket", new JObject { ["hasErrors"] = false, ["errorMessage"] = "" }, "Sytato/CPLJacket/GetSearchdataForSecondaryAgency",
-            "SytatoCPLJacket", new JObject { ["hasErrors"] = false, ["errorMessage"] = "" }, "Sytato/CPLJacket/GetSearchdataForSettlementCompany");
+            "SytatoCPLJacket", With(Success, "settlementAgencyList"), "Sytato/CPLJacket/GetAllSettlementAgencies",
+            "SytatoCPLJacket", With(Success, "lAgency"), "Sytato/CPLJacket/GetAllMetadataByAgencyID",
+            "SytatoCPLJacket", With(Success, "lSuccessorLanguageList"), "Sytato/CPLJacket/GetSuccessorLanguageList",
+            "SytatoCPLJacket", With(Success, "sytatoApprovedAttorneyList"), "Sytato/CPLJacket/GetSearchdataForApprovedAttorney",
+            "SytatoCPLJacket", With(new JObject { ["hasErrors"] = false, ["errorMessage"] = "" }, "sytatoSecondaryAgencyList"), "Sytato/CPLJacket/GetSearchdataForSecondaryAgency",
+            "SytatoCPLJacket", With(new JObject { ["hasErrors"] = false, ["errorMessage"] = "" }, "sytatoSecondaryAgencyList"), "Sytato/CPLJacket/GetSearchdataForSettlementCompany");
 
         private static readonly JObject SytatoOk = new JObject { ["success"] = true, ["errorMessage"] = "" };
 
@@ -161,11 +161,10 @@ namespace BackEnd
             answer["xml"] = "";
         }
 
-        // ---- AmTrust (partner Amtrust): bare lists ----
+        // ---- AmTrust (partner Amtrust): bare lists (its transaction and property types are the title
+        // search's, BrariZa.Partners.Title.cs) ----
 
         private static readonly Dictionary<string, Func<Args, JToken>> AmTrustLists = Lists(
-            "Amtrust", null, "Underwriter/Amtrust/TitleSearch/GetTransactionTypes",
-            "Amtrust", null, "Underwriter/Amtrust/TitleSearch/GetPropertyTypes",
             "Amtrust", null, "Underwriter/Amtrust/CPL/GetLenders",
             "Amtrust", null, "Underwriter/Amtrust/CPL/GetLetterTypes",
             "Amtrust", null, "Underwriter/Amtrust/CPL/GetCPLAdditionalFields",
@@ -176,7 +175,7 @@ namespace BackEnd
 
         private static readonly Dictionary<string, Func<Args, JToken>> AmTrust = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
         {
-            ["underwriter/amtrust/cpl/getcpl"] = a => Issue(a, "Amtrust", AmTrustOk, "CPL", NameOf("Underwriter/Amtrust/CPL/GetLetterTypes", "Items", a.S("letterTypeID")), (r, o) =>
+            ["underwriter/amtrust/cpl/getcpl"] = a => Issue(a, "Amtrust", AmTrustOk, "CPL", NameOf("Amtrust", "GetLetterTypes", null, a.S("letterTypeID")), (r, o) =>
             {
                 r["Id"] = o["Id"].ToString(); r["FileId"] = o.Str("FileNo"); r["ReferenceNumber"] = o["Number"]; r["Name"] = o["Product"];
                 r["ExpirationDate"] = DateTime.Today.AddDays(90); r["ContentType"] = "application/pdf"; r["Content"] = o["Content"];
@@ -189,7 +188,7 @@ namespace BackEnd
                 if (refused != null) return Failed(AmTrustOk, refused);
                 var policies = new[] { a.S("ownersPolicyValue"), a.B("isSimultaneous") || a.S("ownersPolicyValue") == "" ? a.S("loanPolicyValue") : "" }.Where(p => p != "");
                 var answer = AmTrustOk;
-                answer["policyJackets"] = new JArray(policies.Select(p => Order(a, "Amtrust", "Jacket", NameOf("Underwriter/Amtrust/Jacket/GetPolicyTypes", "Items", p, "Value", "Text"))).Select(o => new JObject
+                answer["policyJackets"] = new JArray(policies.Select(p => Order(a, "Amtrust", "Jacket", NameOf("Amtrust", "GetPolicyTypes", null, p, "Value", "Text"))).Select(o => new JObject
                 {
                     ["Id"] = o["Id"].ToString(), ["FileId"] = o["Id"].ToString(), ["Name"] = o["Product"], ["PolicyNumber"] = o["Number"], ["FileName"] = o.Str("Number") + ".pdf",
                     ["ContentType"] = "application/pdf", ["ContentSize"] = Convert.FromBase64String(o.Str("Content")).Length, ["Content"] = o["Content"]
@@ -214,11 +213,11 @@ namespace BackEnd
             "Fidelity", null, "Fidelity/CPLJacket/getFidelityCPLAgentList",
             "Fidelity", null, "Fidelity/CPLJacket/getFidelityCPLApprovedAttorneyList",
             "Fidelity", null, "Fidelity/CPLJacket/getFidelityCPLSettlementAgentList",
-            "Fidelity", Success, "Fidelity/CPLJacket/GetJacketAgents",
-            "Fidelity", Success, "Fidelity/CPLJacket/GetCPLTypes",
-            "Fidelity", Success, "Fidelity/CPLJacket/GetJacketTypes",
-            "Fidelity", Success, "Fidelity/CPLJacket/GetCPLFormFields",
-            "Fidelity", Success, "Fidelity/CPLJacket/getJacketOptions");
+            "Fidelity", With(Success, "agents"), "Fidelity/CPLJacket/GetJacketAgents",
+            "Fidelity", With(Success, "cplJacketTypes"), "Fidelity/CPLJacket/GetCPLTypes",
+            "Fidelity", With(Success, "cplJacketTypes"), "Fidelity/CPLJacket/GetJacketTypes",
+            "Fidelity", With(Success, "formFields", "lenderClauses", "LastSubmittedFormFields"), "Fidelity/CPLJacket/GetCPLFormFields",
+            "Fidelity", With(Success, "endorsements", "formFields", "otherFees", "checks"), "Fidelity/CPLJacket/getJacketOptions");
 
         private static readonly Dictionary<string, Func<Args, JToken>> Fidelity = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
         {
@@ -244,10 +243,30 @@ namespace BackEnd
                     ["RecipientType"] = (int)(Enum.TryParse(a.S("RecipientTypes"), true, out type) ? type : RecipientType.Lender)
                 });
             }, Store.NextId("cplorders").ToString()),
+            // FidelityJackets' Submit: the jacket of the form picked, one policy.
+            ["fidelity/cpljacket/createjacket"] = a =>
+            {
+                var data = a["requestData"] as JObject ?? new JObject();
+                var policy = (data["policies"] as JArray ?? new JArray()).OfType<JObject>().FirstOrDefault() ?? new JObject();
+                var form = policy["form"] as JObject ?? new JObject();
+                return Issue(a, "Fidelity", Success, "Jacket", form.Str("formName"), (r, o) =>
+                {
+                    r["content"] = o["Content"]; r["jacketId"] = o["Id"].ToString(); r["selectAgentName"] = data["selectAgentName"];
+                    // The policy type's name as the agent's underwriter options list it ("Lender Policy" for "L").
+                    r["policies"] = new JArray(new JObject
+                    {
+                        ["policyNumber"] = o["Number"], ["policyType"] = NameOf("Fidelity", "GetUnderwriterOptions", "policyTypes", policy.Str("policyType"), "policyTypeCode", "description"),
+                        ["effectiveDate"] = policy["effectiveDate"], ["calculatedPremium"] = policy["grossPremium"]
+                    });
+                });
+            },
             ["fidelity/cpljacket/voidcpl"] = a => Voided(a, "Fidelity", Success, a.S("documentID")),
             ["fidelity/cpljacket/voidjacket"] = a => Voided(a, "Fidelity", Success, a.S("policyNumber")),
-            // An agent's underwriter options, or (with an endorsement code) the endorsement's liability fields, a bare list.
-            ["fidelity/cpljacket/getunderwriteroptions"] = a => Listed("Fidelity/CPLJacket/GetUnderwriterOptions", a, "Fidelity", a.Has("endorsementCode") ? null : Success),
+            // An agent's underwriter options, or (with an endorsement code) the endorsement's liability fields (the
+            // options' "liabilityFields" of that endorsement code), a bare list.
+            ["fidelity/cpljacket/getunderwriteroptions"] = a => a.Has("endorsementCode")
+                ? Matching((RouteList("Fidelity", "GetUnderwriterOptions") as JObject ?? new JObject())["liabilityFields"] ?? new JArray(), a)
+                : Listed("Fidelity/CPLJacket/GetUnderwriterOptions", a, "Fidelity", With(Success, "counties", "policyTypes", "propertyTypes")),
             // Documents sent for a policy (remittance) and the list of them.
             ["fidelity/cpljacket/uploadpolicydocument"] = a =>
             {
@@ -276,9 +295,9 @@ namespace BackEnd
         // ---- Old Republic (partner OldRepublicCPLJacket) ----
 
         private static readonly Dictionary<string, Func<Args, JToken>> OldRepublicLists = Lists(
-            "OldRepublicCPLJacket", Success, "Client/CPLJacket/OldRepublic/OldRepublicGetCPLBranches",
-            "OldRepublicCPLJacket", Success, "Client/CPLJacket/OldRepublic/OldRepublicJacketInitalize",
-            "OldRepublicCPLJacket", Success, "Client/CPLJacket/OldRepublic/OldRepublicGetEndorsementsandTaxes");
+            "OldRepublicCPLJacket", With(Success, "cplBranchesList", "closingAttorneysList", "letterTypes"), "Client/CPLJacket/OldRepublic/OldRepublicGetCPLBranches",
+            "OldRepublicCPLJacket", With(Success, "jacketTypesList", "policyTypes"), "Client/CPLJacket/OldRepublic/OldRepublicJacketInitalize",
+            "OldRepublicCPLJacket", With(Success, "feesandtaxes", "endorsements"), "Client/CPLJacket/OldRepublic/OldRepublicGetEndorsementsandTaxes");
 
         private static readonly Dictionary<string, Func<Args, JToken>> OldRepublic = new Dictionary<string, Func<Args, JToken>>(StringComparer.OrdinalIgnoreCase)
         {
@@ -293,6 +312,26 @@ namespace BackEnd
                 return answer;
             },
             ["client/cpljacket/oldrepublic/oldrepublicjacketvoid"] = a => Voided(a, "OldRepublicCPLJacket", Success, a.S("policyID")),
+            // FidelityJackets' Old Republic Get Jacket: the owner's and/or loan jacket of the policy type, its id the policy's key.
+            ["client/cpljacket/oldrepublic/oldrepublicgetjacket"] = a =>
+            {
+                var refused = SignedOut(a, "OldRepublicCPLJacket");
+                if (refused != null) return Failed(Success, refused);
+                var answer = Success;
+                var type = a.S("policyType").ToLowerInvariant();
+                var sides = new[] { type.Contains("owner") || type == "simultaneous" ? "ownerPolicy" : null, type == "owner" || type == "owners" ? null : "loanPolicy" };
+                answer["jackets"] = new JArray(sides.Where(side => side != null && a[side] is JObject).Select(side =>
+                {
+                    var policy = (JObject)a[side];
+                    var o = Order(a, "OldRepublicCPLJacket", "Jacket", policy.Str("Description"));
+                    return new JObject
+                    {
+                        ["policynumber"] = o["Number"], ["policytype"] = policy.Str("PolicyType") != "" ? policy["PolicyType"] : side == "ownerPolicy" ? 0 : 1,
+                        ["documentname"] = o.Str("DocumentName") + ".pdf", ["docBase64"] = o["Content"], ["policyPK"] = o["Id"], ["productPrefix"] = policy.Str("Description"), ["productSuffix"] = ""
+                    };
+                }));
+                return answer;
+            },
         };
     }
 }
