@@ -3,7 +3,7 @@ Imports System.ComponentModel
 ''' <summary>
 ''' Order Express orders and buyer/seller sheets put in the back end's stand-in by hand, as 010 lists and
 ''' works them: OrderExpressOrders' new and rejected tabs and their Revert command, a sheet deleted from
-''' BuyerSeller's list, the company users its Manage Users adds and deletes.
+''' BuyerSeller's list, the company users its Manage Users adds and deletes, notes sent back on an order.
 ''' </summary>
 <Collection("Forms")>
 Public Class OrderExpressTests
@@ -79,6 +79,15 @@ Public Class OrderExpressTests
                 Return {companies, added, listed()}
             End Using
         End Function
+
+        ''' <summary>OrderExpressUpdates (as the title search screen opens it, AddNotes) sends a note back on an order.</summary>
+        Public Sub SendNote(dataPath As String, orderId As Long, note As String)
+            Using form As New welteTix.OrderExpressUpdates With {.args = {"1007", "OE-1", dataPath}, .fileNo = "OE-1", .TitlePlantRequestID = orderId, .clientId = 7, .creds = ann, .AddNotes = True}
+                Invoke(form, "OrderExpressUpdates_Load", form, EventArgs.Empty)
+                CType(Member(form, "uxNotes"), Telerik.WinControls.UI.RadTextBox).Text = note
+                Answering(Sub() Invoke(form, "uxSend_Click", form, EventArgs.Empty))
+            End Using
+        End Sub
     End Class
 
     <Fact>
@@ -117,6 +126,16 @@ Public Class OrderExpressTests
             backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
             Dim job = backEnd.Job(Of OrderExpressJob)()
             Assert.Equal({"Bay Lending", "lou@bay.example", ""}, job.CompanyUsers(backEnd.DataPath))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NotesSentBackOnAnOrderAreKeptWithIt()
+        Using backEnd As New BackEndStandIn(5412)
+            backEnd.Put("orderexpressorders", "4", "{ ""TitlePlantRequestID"": 4, ""OrderNumber"": ""OE-4"", ""UnderWriterClientID"": 7, ""OrderStatus"": ""In Progress"" }")
+            backEnd.Job(Of OrderExpressJob)().SendNote(backEnd.DataPath, 4, "Survey attached")
+            Dim sent = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(Path.Combine(backEnd.Store, "orderexpressorders", "4.json")))("NotesDocs").Single()
+            Assert.Equal({"Survey attached", "ann@example.com"}, {CStr(sent("Notes")), CStr(sent("emailID"))})
         End Using
     End Sub
 
