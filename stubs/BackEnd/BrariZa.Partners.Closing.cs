@@ -131,8 +131,9 @@ namespace BackEnd
                 {
                     var row = Store.Add("epayments", "id", new JObject { ["ClientID"] = a.I("ClientID"), ["FileNumber"] = f.Str("FileNumber"), ["FileAmount"] = f.Get("FileAmount"), ["BankToken"] = a.S("BankToken"), ["emailAddress"] = a.S("emailAddress"), ["Paid"] = DateTime.Now });
                     row.Data["ConfirmationCode"] = "EPAY-" + row.Key;
+                    row.Data["Status"] = "Paid";
                     Store.Save(row);
-                    paid.Add(new JObject { ["FileNumber"] = f.Str("FileNumber"), ["FileAmount"] = f.Get("FileAmount"), ["ConfirmationCode"] = row.Data.Str("ConfirmationCode") });
+                    paid.Add(new JObject { ["FileNumber"] = f.Str("FileNumber"), ["FileAmount"] = f.Get("FileAmount"), ["ConfirmationCode"] = row.Data.Str("ConfirmationCode"), ["Status"] = "Paid" });
                 }
                 return Replied(true, "", new JObject { ["respFileList"] = paid });
             },

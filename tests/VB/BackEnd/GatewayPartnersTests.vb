@@ -213,4 +213,54 @@ Public Class GatewayPartnersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SafeEscrowSendsTheChecksWorkupOnceTheUnderwriterIsPickedAndShowsTheTransaction()
+        Using run As New GatewayRun("SE-1", "FL", "Pinellas", 5460)
+            run.Put("partnerlists/branches.json", "{ ""Partner"": ""SafeEscrow"", ""List"": ""Branches"", ""Items"": [ { ""Branch"": ""Tampa"", ""UnderwritersList"": [""Old Republic"", ""Fidelity""] } ] }")
+            run.Credentials("SafeEscrow", "59-1234567")
+            Directory.CreateDirectory(run.Company & "DATA/CHECK WORKUP")
+            File.WriteAllText(run.Company & "DATA/CHECK WORKUP/SE-1.DAT", "{ ""Checks"": [ { ""ChargeCode"": ""805"", ""ChargeSubCodes"": """", ""ChargeDescription"": ""Payoff"", ""ChxsPayee"": ""First Bank"", " &
+                """chksAddress1"": ""1 Bank St"", ""chksAddress2"": ""Tampa, FL 33601"", ""chxsAmounts"": ""1200.00"", ""chxsPrintOptions"": """" } ], ""proceeds"": [ { ""pcdsIncomeCodes"": 101, ""pcdsIncomeDescriptions"": ""Buyer funds"", ""pcdsPayors"": ""Ann Buyer"", ""pcdsAmounts"": 1500.00 } ] }")
+
+            Dim noted = run.Start(34, "SE-1", "SafeEscrow|rows|uxDisbursements|1|Payee,Amount", "SafeEscrow|press|btnSubmit", "SafeEscrow|pick|uxUnderwriter|2", "SafeEscrow|press|btnSubmit",
+                "SafeEscrow|rows|uxSafeEscrowOrders|1|TransactionStatus", "SafeEscrow|close")
+            Assert.Equal({"row: First Bank 1200.00", "message: Please Select Underwriter", "message: Order Submitted Successfully", "row: Submitted", "result: **SUCCESS**"}, noted)
+            Dim sent = run.Records("safeescrowtransactions").Single()
+            Assert.Equal({"Tampa", "Fidelity", "First Bank", "Ann Buyer"}, {sent("Branch").ToString(), sent("Underwriter").ToString(), sent("Items")(0)("Payee").ToString(), sent("Receipts")(0)("Payee").ToString()})
+            Assert.Contains("<AgencyEIN>59-1234567</AgencyEIN>", sent("Request").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JalrovioBackTitleSearchFindsThePriorPolicyOfTheOwnerAndSavesItWithTheFile()
+        Using run As New GatewayRun("BT-1", "FL", "Pinellas", 5461)
+            run.Put("gatewaypartners/jal.json", "{ ""Section"": ""Title"", ""ShortName"": ""JALROVIO"", ""States"": [""FL""] }")
+            run.Put("partnerlists/firms.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""Firms"", ""Items"": { ""FL"": { ""10"": ""Sample Title Firm"" } } }")
+            run.Put("partnerlists/offices.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": { ""FL"": { ""offices"": { ""101"": ""Tampa"" }, ""underWriters"": { ""FNT"": ""Fidelity National"" } } } }")
+            run.Put("partnerlists/bt.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""BackTitles"", ""Items"": { ""FL"": [ { ""ID"": ""BT-7"", ""Owners"": ""Sam Seller"", ""Address"": ""12 Main St Clearwater 33755"" }, { ""ID"": ""BT-8"", ""Owners"": ""Other Owner"", ""Address"": ""9 Bay Dr"" } ] } }")
+            run.Credentials("JALROVIO")
+
+            ' The search carries the file's address; the owner's last name narrows it to the one prior policy.
+            Dim noted = run.Start(3, "BT-1", "MainForm|partner|JALROVIO", "JalsaLorTitleSearch|await|uxFirm|Sample Title Firm", "JalsaLorTitleSearch|page|uxTabs|uxTabBackTitle", "JalsaLorTitleSearch|note|txtStreetName",
+                "JalsaLorTitleSearch|set|txtLastName|Nobody", "JalsaLorTitleSearch|press|uxSubmitBackTItle", "JalsaLorTitleSearch|set|txtLastName|Seller", "JalsaLorTitleSearch|press|uxSubmitBackTItle",
+                "JalsaLorBackTitle|rows|uxBackTitle|1|Owners,Address", "JalsaLorBackTitle|cell|uxBackTitle|0|SAVE", "JalsaLorBackTitle|close", "JalsaLorTitleSearch|close")
+            Assert.Equal({"uxFirm: Sample Title Firm", "txtStreetName: Main St", "message: No back titles were found.", "row: Sam Seller 12 Main St Clearwater 33755", "message: Back Title saved successfully", "result: **SUCCESS**"}, noted)
+            Assert.True(File.Exists(run.Company & "DATA/ARCHIVE DOCUMENTS/BT-1/Back Title BT-7.pdf"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NotaryLoopAsksForTheZipThenPlacesTheSigningWithTheNotaryAndListsIt()
+        Using run As New GatewayRun("NL-1", "FL", "Pinellas", 5462)
+            run.Put("partnerlists/notaries.json", "{ ""Partner"": ""NotaryLoop"", ""List"": ""Notaries"", ""Items"": [ { ""na_id"": 41, ""agency_name"": ""Bay Notaries"" } ] }")
+            run.Put("partnerlists/zips.json", "{ ""Partner"": ""NotaryLoop"", ""List"": ""ZipCodes"", ""Items"": { ""33755"": [ { ""ZIP"": ""33755"", ""CITY"": ""Clearwater"", ""STATE"": ""FL"", ""COUNTY"": ""Pinellas"" } ] } }")
+            run.Credentials("NotaryLoop")
+
+            Dim noted = run.Start(28, "NL-1", "NotaryLoop|note|uxNotaries", "NotaryLoop|press|uxRequestSigningOrder", "NotaryLoop|set|uxSigningZip|33755", "NotaryLoop|set|uxSigningAddress|12 Main St",
+                "NotaryLoop|note|uxSigningCityState", "NotaryLoop|press|uxRequestSigningOrder", "NotaryLoop|rows|uxOrderHistoryGridView|1|NLOrderID,OrderStatus", "NotaryLoop|close")
+            Assert.Equal({"uxNotaries: Bay Notaries", "message: Please enter valid ZipCode", "uxSigningCityState: Clearwater,FL", "message: Order Placed succesfully", "row: NL-1 Ordered", "result: **SUCCESS**"}, noted)
+            Assert.Contains("""agency_id"":""41"",""signing_address_data"":{""address"":""12 Main St"",""city"":""Clearwater"",""state"":""FL"",""zip"":""33755""}", run.Records("notaryloop").Single()("history")(0)("requestContent").ToString())
+        End Using
+    End Sub
+
 End Class
