@@ -1101,7 +1101,7 @@ namespace Telerik.WinControls.UI
             finally { formatting = false; }
             if (element.Text != text && !(e.Value is bool))
             {
-                e.Value = element.Text;
+                e.Value = TextPrimitiveUtils.TextPrimitiveHtmlImpl.PlainText(element.Text, e.CellStyle.Font ?? Font, " "); // a markup text shows its words
                 e.FormattingApplied = true;
             }
             else if (e.Value is string) e.FormattingApplied = true;

@@ -204,12 +204,7 @@ namespace Telerik.WinControls.UI
         }
 
         /// <summary>The words of a markup text (&lt;html&gt;...), one line each.</summary>
-        private string PlainText(string text)
-        {
-            if (!TextPrimitiveHtmlImpl.IsMarkup(text)) return text;
-            var block = new TextPrimitiveHtmlImpl().Layout(text, Font, ForeColor, 0);
-            return string.Join(" ", block.Lines.Select(l => string.Join(" ", l.List.Select(w => w.Text.Trim()).Where(w => w.Length > 0))));
-        }
+        private string PlainText(string text) => TextPrimitiveHtmlImpl.PlainText(text, Font, " ");
 
         private void SortItems()
         {

@@ -6,6 +6,7 @@ using System;
 using System.Collections.Generic;
 using System.Drawing;
 using System.Globalization;
+using System.Linq;
 using System.Text.RegularExpressions;
 using System.Windows.Forms;
 
@@ -50,6 +51,14 @@ namespace Telerik.WinControls.TextPrimitiveUtils
 
         public static bool IsMarkup(string text) =>
             text != null && text.TrimStart().StartsWith("<html>", StringComparison.OrdinalIgnoreCase);
+
+        /// <summary>The words of a markup text (&lt;html&gt;...), its lines joined by the separator; plain text as it is.</summary>
+        public static string PlainText(string text, Font font, string separator)
+        {
+            if (!IsMarkup(text)) return text;
+            var block = new TextPrimitiveHtmlImpl().Layout(text, font, Color.Black, 0);
+            return string.Join(separator, block.Lines.Select(l => string.Join(" ", l.List.Select(w => w.Text.Trim()).Where(w => w.Length > 0))));
+        }
 
         /// <summary>Lays out text (markup or plain) from the origin, wrapping at maxWidth when it is above 0.</summary>
         public FormattedTextBlock Layout(string text, Font font, Color foreColor, float maxWidth)
