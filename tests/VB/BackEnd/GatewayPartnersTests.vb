@@ -128,6 +128,36 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub RedVisionOrdersOnlyWithADocumentAndOldRepublicsNoteComesBackInTheOrdersNotes()
+        Using run As New GatewayRun("GW-20", "FL", "Pinellas", 5455)
+            run.Put("gatewaypartners/rv.json", "{ ""Section"": ""Title"", ""ShortName"": ""RedVisionTitleSearch"", ""States"": [""FL""] }")
+            run.Put("gatewaypartners/or.json", "{ ""Section"": ""Title"", ""ShortName"": ""OldRepublicTitleSearch"", ""States"": [""FL""] }")
+            run.Put("partnerlists/rv.json", "{ ""Partner"": ""RedVisionTitleSearch"", ""List"": ""OrderTypes"", ""Items"": { ""Full Search"": ""FS"" } }")
+            run.Put("partnerlists/or.json", "{ ""Partner"": ""OldRepublicTitleSearch"", ""List"": ""TradingPartners"", ""Items"": { ""TP1"": ""Acme Abstract"" } }")
+            run.Credentials("RedVisionTitleSearch")
+            run.Credentials("OldRepublicTitleSearch")
+            Directory.CreateDirectory(run.Company & "DATA/ARCHIVE DOCUMENTS/GW-20")
+            File.WriteAllText(run.Company & "DATA/ARCHIVE DOCUMENTS/GW-20/Contract.pdf", "%PDF-1.4")
+
+            ' RedVision refuses an order without a document; with the file's saved document ticked it is sent (through the upload dialog).
+            Dim noted = run.Start(3, "GW-20", "MainForm|partner|RedVisionTitleSearch", "TitleSearchForm|press|uxGetTitleSearchButton",
+                "TitleSearchForm|tick|uxAttachDocumentsGridView|0|Selected", "TitleSearchForm|press|uxGetTitleSearchButton",
+                "TitleSearchForm|rows|uxTitleSearchDocumentsGridView|1|OrderID,OrderStatus", "TitleSearchForm|close")
+            Assert.Equal("message: No documents have been selected.", noted.First())
+            Assert.Contains("row: 1 Ordered", noted)
+            Assert.Contains("""documentIDList"":[", run.Records("titlesearches").Single()("Request").ToString())
+
+            ' A note sent on Old Republic's order is in the order's notes history after.
+            noted = run.Start(3, "GW-20", "MainForm|partner|OldRepublicTitleSearch", "TitleSearchForm|press|uxGetTitleSearchButton",
+                "TitleSearchForm|rows|uxTitleSearchDocumentsGridView|1|OrderID", "TitleSearchForm|cell|uxTitleSearchDocumentsGridView|0|NotesDocs",
+                "OldRepublicAddNotesDocs|set|uxNotes|Survey to follow", "OldRepublicAddNotesDocs|press|uxSubmit",
+                "TitleSearchForm|cell|uxTitleSearchDocumentsGridView|0|NotesHistory", "NotesHistory|rows|uxNotesGridView|1|note,publishedBy", "NotesHistory|close", "TitleSearchForm|close")
+            Assert.Equal({"message: There is already a title search ordered with this or another underwriter. Do you want To order another?",
+                "row: 2", "row: Survey to follow ann@example.com", "result: **SUCCESS**"}, noted)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ERecordingMakesASimplifilePackageForTheCountysFipsAndCscFindsTheCounty()
         Using run As New GatewayRun("GW-4", "FL", "Pinellas")
             run.Put("gatewaypartners/sf.json", "{ ""Section"": ""eRecording"", ""ShortName"": ""Simplifile"", ""States"": [""FL""] }")
