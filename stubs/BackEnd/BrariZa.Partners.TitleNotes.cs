@@ -4,7 +4,8 @@
 // Westcor is filed (titlesearchnotes: Partner, ClientID, OrderID, note, noteDate, publishedBy) and
 // comes back in that order's notes; a document sent is added to the order's Documents (its
 // DocumentIDs); a Westcor cancellation sets the order's status; TitleWave's notes are the order's
-// request content (titlesearchcontents); The Fund's bring-down is filed as the others' are.
+// request content (titlesearchcontents); The Fund's bring-down is filed as the others' are. The
+// documents the partners publish on an order are theirs: that list is empty.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -77,6 +78,11 @@ namespace BackEnd
             ["titlesearch/oldrepublic/adddocumenttooldrepublictitlesearchorder"] = a => DocumentRoute("OldRepublicTitleSearch", a),
             ["titlesearch/independence/adddocumenttoindependencetitlesearchorder"] = a => DocumentRoute("IndependenceTitleSearch", a),
             ["titlesearch/firstnational/adddocumenttofirstnationaltitlesearchorder"] = a => DocumentRoute("FirstNationalTitleSearch", a),
+
+            // the documents Old Republic, Independence and First National publish on an order are theirs: none come back
+            ["titlesearch/oldrepublic/getorderdocumentsforoldrepublictitlesearchorder"] = a => new JArray(),
+            ["titlesearch/independence/getorderdocumentsforindependencetitlesearchorder"] = a => new JArray(),
+            ["titlesearch/firstnational/getorderdocumentsforfirstnationaltitlesearchorder"] = a => new JArray(),
 
             // Westcor: a plant action (a note to the plant, a cancellation) on an order; documents sent for an order
             ["titlesearch/wcsendplantaction"] = a =>
