@@ -13,7 +13,7 @@ Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 Public Class CplJacketsPartnersTests
     Implements IDisposable
 
-    Private Const Address As String = "http://127.0.0.1:5221/"
+    Private Const Address As String = "http://127.0.0.1:5490/"
     Private ReadOnly bin As String = Path.GetDirectoryName(GetType(CplJacketsPartnersTests).Assembly.Location)
     Private ReadOnly root As String = "/ENTERPRISETESTS/" & Guid.NewGuid().ToString("N").ToUpperInvariant() & "/"
     Private ReadOnly store As String
@@ -293,6 +293,32 @@ Public Class CplJacketsPartnersTests
         Dim completed = job.Run(args, "GarbeTix", "wait uxCompletedGridView", "read uxCompletedGridView.TransactionExternalRef", "read uxCompletedGridView.URL", "read uxPendingGridView.URL", "close")
         Assert.Equal({"L-000001", Address & "WCFAtoms.svc/atoms/1", "", "result: True"}, completed)
         Assert.Equal("%PDF", New WebClient().DownloadString(completed(1)).Substring(0, 4))
+    End Sub
+
+    <Fact>
+    Public Sub CaticListsItsLetterAndJacketTypesAndOrdersALetterAndAJacket()
+        Account("CATIC")
+        Listed("CATIC", "GetAvailableCPLTypes", "[ { ""ICLTypeId"": 3, ""ICLTypeName"": ""Lender CPL"" } ]")
+        Listed("CATIC", "GetCATICAvailableJacketTypes", "[ { ""jacketID"": 9, ""jacketName"": ""Owner Policy"" } ]")
+        Listed("CATIC", "GetAllPropertyTypes", "[ { ""ID"": 1, ""PropertyType"": ""Residential"" } ]")
+        Listed("CATIC", "GetCoverageTypes", "[ { ""ID"": 2, ""CoverageType"": ""Standard"" } ]")
+        Dim seen = job.Run(args, "CATIC", "wait uxCPLTypesCaticDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "click uxJacketsRadioButton", "wait uxPolicyTypesCaticDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub AlliantOfficePickedGivesItsTypesAndALetterAndAJacketAreOrdered()
+        Account("AlliantNational")
+        Listed("AlliantNational", "GetCPLInfo", "{ ""offices"": { ""success"": true, ""offices"": [ { ""OfficeId"": 5, ""OfficeName"": ""Austin Office"" } ] } }")
+        Listed("AlliantNational", "ChangeCPLOffice", "[ { ""officeId"": ""5"", ""cplTypes"": { ""C1"": ""Lender CPL"" }, ""lenderClause"": ""First Bank ISAOA"" } ]")
+        Listed("AlliantNational", "InitializeJacket", "{ ""Offices"": [ { ""OfficeId"": 5, ""OfficeName"": ""Austin Office"" } ] }")
+        Listed("AlliantNational", "ChangeJacketOffice", "[ { ""officeId"": ""5"", ""policyTypesList"": { ""OP"": ""Owner Policy"" }, ""signatoryList"": { ""S1"": ""Ann Agent"" } } ]")
+        Dim seen = job.Run(args, "AlliantNational", "wait uxCPLJacketTypesAlliant", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "click uxJacketsRadioButton", "wait uxSignatory", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
     End Sub
 
 End Class
