@@ -93,9 +93,9 @@ Public Class CplJacketsPartnersTests
     End Sub
 
     ''' <summary>The partner's account (its record in the store) and the credentials the suite stored for the user.</summary>
-    Private Sub Account(partner As String, Optional entered As String = "pw")
+    Private Sub Account(partner As String, Optional entered As String = "pw", Optional key As String = "")
         Put("partneraccounts/" & partner & ".json", $"{{ ""Partner"": ""{partner}"", ""UserName"": ""ann-{partner}"", ""Password"": ""pw"" }}")
-        job.SaveCredentials(partner, "ann-" & partner, entered)
+        job.SaveCredentials(partner, "ann-" & partner, entered, key)
     End Sub
 
     <Fact>
@@ -319,6 +319,19 @@ Public Class CplJacketsPartnersTests
                            "click uxJacketsRadioButton", "wait uxSignatory", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
                            "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
         Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub WestcorTypesOfThePropertysStateAreOfferedAndALetterAndAJacketAreOrdered()
+        ' Westcor's key is the email and agent number its credentials dialog asks for.
+        Account("WestcorTitleSearch", key:="ann@example.com,A17")
+        Listed("Westcor", "getCPLTypes", "[ { ""Name"": ""Florida CPL"", ""Value"": ""F1"", ""state"": ""FL"" }, { ""Name"": ""Texas CPL"", ""Value"": ""T1"", ""state"": ""TX"" } ]")
+        Listed("Westcor", "getJacketTypes", "[ { ""Name"": ""Owner Policy"", ""Value"": ""OP"" } ]")
+        Dim seen = job.Run(args, "WestcorTitleSearch", "wait uxCplTypesWestcorDropdown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyType",
+                           "click uxJacketsRadioButton", "see uxOrdersGridView.PolicyNumber", "wait uxCplTypesWestcorDropdown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        ' Only the Texas letter type is the property's state's.
+        Assert.Equal({"Texas CPL", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
     End Sub
 
 End Class

@@ -26,9 +26,9 @@ Public Class PartnerJob
         configSystem.SetValue(Nothing, own)
     End Sub
 
-    Public Sub SaveCredentials(partner As String, user As String, password As String)
+    Public Sub SaveCredentials(partner As String, user As String, password As String, Optional key As String = "")
         Dim entered As New StoredCredentialResponse With {
-            .Credential = New ccLink.tblCollaborationUserCredential With {.CollabUserName = user, .CollabPassword = password, .APIKey = ""}}
+            .Credential = New ccLink.tblCollaborationUserCredential With {.CollabUserName = user, .CollabPassword = password, .APIKey = key}}
         Assert.True(APIFunctions.SaveStoredCredentials(1, creds, entered, partner))
     End Sub
 
