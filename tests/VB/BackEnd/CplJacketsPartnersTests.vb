@@ -334,4 +334,17 @@ Public Class CplJacketsPartnersTests
         Assert.Equal({"Texas CPL", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
     End Sub
 
+    <Fact>
+    Public Sub PribetorNctiLetterAndTheFilesOwnerPolicyJacketAreOrdered()
+        Account("PRIBETOR")
+        Listed("PRIBETOR", "GetPRIBETORBranches", "{ ""branchAgencyList"": [ { ""Branch_Agency_Id"": ""B7"", ""Branch_Agency_Name"": ""Austin Agency"" } ] }")
+        Listed("PRIBETOR", "GetPRIBETORPropertyTypes", "{ ""propertyTypeList"": [ { ""Property_Type_Id"": ""2"", ""Property_Type_Desc"": ""Residential"" } ] }")
+        Listed("PRIBETOR", "GetPRIBETORPolicyJacketTypes", "{ ""PRIBETORPolicyJacketTypes"": [ { ""Policy_Jacket_Type_Id"": ""4"", ""Type_Short_Name"": ""ALTA 2006"" } ] }")
+        Dim seen = job.Run(args, "PRIBETOR", "wait uxPropertyTypesPRIBETOR", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "click uxJacketsRadioButton", "see uxOrdersGridView.PolicyNumber", "wait uxPolicyTypesPRIBETOR", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        ' The file has a sales price and no loan: the jacket is the owner's policy only.
+        Assert.Equal({"L-000001", "OP-2", "Jacket_OP-2.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
 End Class
