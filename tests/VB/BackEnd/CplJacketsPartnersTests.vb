@@ -347,4 +347,16 @@ Public Class CplJacketsPartnersTests
         Assert.Equal({"L-000001", "OP-2", "Jacket_OP-2.pdf,CPL_L-000001.pdf", "result: True"}, seen)
     End Sub
 
+    <Fact>
+    Public Sub TheFundIsPickedInTheFundSelectorAndALetterAndAJacketAreOrderedFromItsBranches()
+        Account("TheFundCPLJacket")
+        Listed("TheFund", "GetCPLBranches", "{ ""theFundBranchList"": [ { ""Number"": 12, ""Name"": ""Austin Branch"", ""Status"": ""Active"" } ] }")
+        Listed("TheFund", "GetJacketBranches", "{ ""theFundJacketBranchAddressList"": [ { ""BranchNumber"": 12, ""Address"": { ""Address1"": ""1 Main St"", ""City"": ""Austin"", ""State"": ""TX"" } } ],
+               ""theFundJacketPolicyTypesList"": [ { ""Type"": ""OP"", ""Description"": ""Owner Policy"" } ] }")
+        Dim seen = job.Run(args, "TheFundCPLJacket", "click FundSelector.uxFund", "wait uxOffices", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "click uxJacketsRadioButton", "see uxOrdersGridView.PolicyNumber", "wait uxAttorneys", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
 End Class
