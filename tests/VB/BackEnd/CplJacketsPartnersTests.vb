@@ -13,7 +13,7 @@ Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 Public Class CplJacketsPartnersTests
     Implements IDisposable
 
-    Private Const Address As String = "http://127.0.0.1:5221/"
+    Private Const Address As String = "http://127.0.0.1:5490/"
     Private ReadOnly bin As String = Path.GetDirectoryName(GetType(CplJacketsPartnersTests).Assembly.Location)
     Private ReadOnly root As String = "/ENTERPRISETESTS/" & Guid.NewGuid().ToString("N").ToUpperInvariant() & "/"
     Private ReadOnly store As String
@@ -93,9 +93,9 @@ Public Class CplJacketsPartnersTests
     End Sub
 
     ''' <summary>The partner's account (its record in the store) and the credentials the suite stored for the user.</summary>
-    Private Sub Account(partner As String, Optional entered As String = "pw")
+    Private Sub Account(partner As String, Optional entered As String = "pw", Optional key As String = "")
         Put("partneraccounts/" & partner & ".json", $"{{ ""Partner"": ""{partner}"", ""UserName"": ""ann-{partner}"", ""Password"": ""pw"" }}")
-        job.SaveCredentials(partner, "ann-" & partner, entered)
+        job.SaveCredentials(partner, "ann-" & partner, entered, key)
     End Sub
 
     <Fact>
@@ -293,6 +293,70 @@ Public Class CplJacketsPartnersTests
         Dim completed = job.Run(args, "GarbeTix", "wait uxCompletedGridView", "read uxCompletedGridView.TransactionExternalRef", "read uxCompletedGridView.URL", "read uxPendingGridView.URL", "close")
         Assert.Equal({"L-000001", Address & "WCFAtoms.svc/atoms/1", "", "result: True"}, completed)
         Assert.Equal("%PDF", New WebClient().DownloadString(completed(1)).Substring(0, 4))
+    End Sub
+
+    <Fact>
+    Public Sub CaticListsItsLetterAndJacketTypesAndOrdersALetterAndAJacket()
+        Account("CATIC")
+        Listed("CATIC", "GetAvailableCPLTypes", "[ { ""ICLTypeId"": 3, ""ICLTypeName"": ""Lender CPL"" } ]")
+        Listed("CATIC", "GetCATICAvailableJacketTypes", "[ { ""jacketID"": 9, ""jacketName"": ""Owner Policy"" } ]")
+        Listed("CATIC", "GetAllPropertyTypes", "[ { ""ID"": 1, ""PropertyType"": ""Residential"" } ]")
+        Listed("CATIC", "GetCoverageTypes", "[ { ""ID"": 2, ""CoverageType"": ""Standard"" } ]")
+        Dim seen = job.Run(args, "CATIC", "wait uxCPLTypesCaticDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "click uxJacketsRadioButton", "wait uxPolicyTypesCaticDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub AlliantOfficePickedGivesItsTypesAndALetterAndAJacketAreOrdered()
+        Account("AlliantNational")
+        Listed("AlliantNational", "GetCPLInfo", "{ ""offices"": { ""success"": true, ""offices"": [ { ""OfficeId"": 5, ""OfficeName"": ""Austin Office"" } ] } }")
+        Listed("AlliantNational", "ChangeCPLOffice", "[ { ""officeId"": ""5"", ""cplTypes"": { ""C1"": ""Lender CPL"" }, ""lenderClause"": ""First Bank ISAOA"" } ]")
+        Listed("AlliantNational", "InitializeJacket", "{ ""Offices"": [ { ""OfficeId"": 5, ""OfficeName"": ""Austin Office"" } ] }")
+        Listed("AlliantNational", "ChangeJacketOffice", "[ { ""officeId"": ""5"", ""policyTypesList"": { ""OP"": ""Owner Policy"" }, ""signatoryList"": { ""S1"": ""Ann Agent"" } } ]")
+        Dim seen = job.Run(args, "AlliantNational", "wait uxCPLJacketTypesAlliant", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "click uxJacketsRadioButton", "wait uxSignatory", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub WestcorTypesOfThePropertysStateAreOfferedAndALetterAndAJacketAreOrdered()
+        ' Westcor's key is the email and agent number its credentials dialog asks for.
+        Account("WestcorTitleSearch", key:="ann@example.com,A17")
+        Listed("Westcor", "getCPLTypes", "[ { ""Name"": ""Florida CPL"", ""Value"": ""F1"", ""state"": ""FL"" }, { ""Name"": ""Texas CPL"", ""Value"": ""T1"", ""state"": ""TX"" } ]")
+        Listed("Westcor", "getJacketTypes", "[ { ""Name"": ""Owner Policy"", ""Value"": ""OP"" } ]")
+        Dim seen = job.Run(args, "WestcorTitleSearch", "wait uxCplTypesWestcorDropdown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyType",
+                           "click uxJacketsRadioButton", "see uxOrdersGridView.PolicyNumber", "wait uxCplTypesWestcorDropdown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        ' Only the Texas letter type is the property's state's.
+        Assert.Equal({"Texas CPL", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub PribetorNctiLetterAndTheFilesOwnerPolicyJacketAreOrdered()
+        Account("PRIBETOR")
+        Listed("PRIBETOR", "GetPRIBETORBranches", "{ ""branchAgencyList"": [ { ""Branch_Agency_Id"": ""B7"", ""Branch_Agency_Name"": ""Austin Agency"" } ] }")
+        Listed("PRIBETOR", "GetPRIBETORPropertyTypes", "{ ""propertyTypeList"": [ { ""Property_Type_Id"": ""2"", ""Property_Type_Desc"": ""Residential"" } ] }")
+        Listed("PRIBETOR", "GetPRIBETORPolicyJacketTypes", "{ ""PRIBETORPolicyJacketTypes"": [ { ""Policy_Jacket_Type_Id"": ""4"", ""Type_Short_Name"": ""ALTA 2006"" } ] }")
+        Dim seen = job.Run(args, "PRIBETOR", "wait uxPropertyTypesPRIBETOR", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "click uxJacketsRadioButton", "see uxOrdersGridView.PolicyNumber", "wait uxPolicyTypesPRIBETOR", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        ' The file has a sales price and no loan: the jacket is the owner's policy only.
+        Assert.Equal({"L-000001", "OP-2", "Jacket_OP-2.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub TheFundIsPickedInTheFundSelectorAndALetterAndAJacketAreOrderedFromItsBranches()
+        Account("TheFundCPLJacket")
+        Listed("TheFund", "GetCPLBranches", "{ ""theFundBranchList"": [ { ""Number"": 12, ""Name"": ""Austin Branch"", ""Status"": ""Active"" } ] }")
+        Listed("TheFund", "GetJacketBranches", "{ ""theFundJacketBranchAddressList"": [ { ""BranchNumber"": 12, ""Address"": { ""Address1"": ""1 Main St"", ""City"": ""Austin"", ""State"": ""TX"" } } ],
+               ""theFundJacketPolicyTypesList"": [ { ""Type"": ""OP"", ""Description"": ""Owner Policy"" } ] }")
+        Dim seen = job.Run(args, "TheFundCPLJacket", "click FundSelector.uxFund", "wait uxOffices", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "click uxJacketsRadioButton", "see uxOrdersGridView.PolicyNumber", "wait uxAttorneys", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
     End Sub
 
 End Class
