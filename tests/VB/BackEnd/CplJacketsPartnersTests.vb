@@ -353,8 +353,8 @@ Public Class CplJacketsPartnersTests
         Listed("TheFund", "GetCPLBranches", "{ ""theFundBranchList"": [ { ""Number"": 12, ""Name"": ""Austin Branch"", ""Status"": ""Active"" } ] }")
         Listed("TheFund", "GetJacketBranches", "{ ""theFundJacketBranchAddressList"": [ { ""BranchNumber"": 12, ""Address"": { ""Address1"": ""1 Main St"", ""City"": ""Austin"", ""State"": ""TX"" } } ],
                ""theFundJacketPolicyTypesList"": [ { ""Type"": ""OP"", ""Description"": ""Owner Policy"" } ] }")
-        Dim seen = job.Run(args, "TheFundCPLJacket", "click FundSelector.uxFund", "wait uxOffices", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
-                           "click uxJacketsRadioButton", "see uxOrdersGridView.PolicyNumber", "wait uxAttorneys", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+        Dim seen = job.Run(args, "TheFundCPLJacket", "click FundSelector.uxFund", "wait uxOffices", "click uxGetCplJacket", "click uxRefreshOrders", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+                           "click uxJacketsRadioButton", "see uxOrdersGridView.PolicyNumber", "wait uxAttorneys", "click uxGetCplJacket", "click uxRefreshOrders", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
                            "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
         Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
     End Sub
