@@ -68,7 +68,6 @@ namespace BackEnd
         private static readonly Dictionary<string, Func<Args, JToken>> ResponseRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.Ordinal)
         {
             ["titlesearch/wcgetsearchdetails"] = a => new JObject { ["success"] = true, ["errormessage"] = "" },
-            ["teltenexapi/gettitlesearchdocumentsbytitleorderid"] = a => new JObject { ["success"] = true, ["ErrorMessage"] = "", ["documents"] = new JArray() },
         };
     }
 }
