@@ -108,9 +108,22 @@ Partial Public Class MergeDocumentVariables
         Return If(field.GetValue(record), String.Empty)
     End Function
 
+    ''' <summary>
+    ''' The named pictures first: UPPER and lower change the case, Month(Ordinal) and Day(Ordinal)
+    ''' give a date's month or day as "5th", WORDS spells a number as dollars (a percent as a
+    ''' percent). Any other picture is a date's or a number's format.
+    ''' </summary>
     Private Function FormatAnswer(ByVal value As Object, ByVal dataType As String) As String
         If value Is Nothing Then Return String.Empty
-        If TypeOf value Is Date OrElse (If(dataType, String.Empty).Trim.ToUpper = "D" AndAlso IsDate(value)) Then
+        Dim isDateValue As Boolean = TypeOf value Is Date OrElse (If(dataType, String.Empty).Trim.ToUpper = "D" AndAlso IsDate(value))
+        Select Case formatPictureUCase
+            Case "UPPER" : Return value.ToString.ToUpper
+            Case "LOWER" : Return value.ToString.ToLower
+            Case "MONTH(ORDINAL)" : If isDateValue Then Return GetOrdinal(CDate(value).Month.ToString)
+            Case "DAY(ORDINAL)" : If isDateValue Then Return GetOrdinal(CDate(value).Day.ToString)
+            Case "WORDS" : If IsNumeric(value) Then Return If(If(dataType, String.Empty).Trim.ToUpper = "P", NumberSpelling.SpellPercents(CDbl(value)), NumberSpelling.SpellDollars(CDec(value))).Trim
+        End Select
+        If isDateValue Then
             Return CDate(value).ToString(If(formatPicture = String.Empty, "MM/dd/yyyy", formatPicture))
         End If
         If TypeOf value Is Decimal OrElse TypeOf value Is Double OrElse TypeOf value Is Single OrElse (If(dataType, String.Empty).Trim.ToUpper = "N" AndAlso IsNumeric(value)) Then

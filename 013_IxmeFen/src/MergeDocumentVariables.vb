@@ -108,10 +108,10 @@ Partial Public Class MergeDocumentVariables
             ' Remove the & included in custom format define in DD
             If fullVariableUCASE.Contains(" AS ") Then
                 ' Expects "name AS format" with single spaces. "[B_Address as multiline]" gives
-                ' variable "B_ADDRESS" and formatPicture "multiline". Only the third word is used,
-                ' so a format that contains a space is cut at that space. The " AS " test runs on
+                ' variable "B_ADDRESS" and formatPicture "multiline". Everything after the second
+                ' space is the format, so "MMMM d, yyyy" keeps its spaces. The " AS " test runs on
                 ' upper-case text, so "as" matches in any case.
-                Dim words As String() = fullVariable.Split(New Char() {" "c})
+                Dim words As String() = fullVariable.Split(New Char() {" "c}, 3)
                 variable = words(0).ToUpper.Replace("[", "")
                 formatPicture = words(2).Replace("]", "")
                 ParseForOptionalVariableFormat(formatPicture, optionalFormatPicture)
@@ -580,7 +580,7 @@ Partial Public Class MergeDocumentVariables
             Case "BuyerPickedFromList-Address".ToUpper
                 Address = buyerPickedAddress
                 CSZ = buyerPickedCityStateZIP
-                sAnswer = SetMultiLineAddress(Address, CSZ, formatPicture.ToString)
+                sAnswer = SetMultiLineAddress(Address, CSZ, formatPictureUCase)
 
             Case "BuyerPickedFromList-SSNTaxID".ToUpper
                 sAnswer = buyerPickedSSNTaxID
@@ -601,7 +601,7 @@ Partial Public Class MergeDocumentVariables
             Case UCase("SellerPickedFromList-Address")
                 Address = sellerPickedAddress
                 CSZ = sellerPickedCityStateZIP
-                sAnswer = SetMultiLineAddress(Address, CSZ, formatPicture.ToString)
+                sAnswer = SetMultiLineAddress(Address, CSZ, formatPictureUCase)
 
             Case UCase("SellerPickedFromList-SSNTaxID")
                 sAnswer = sellerPickedSSNTaxID

@@ -120,7 +120,7 @@ Public Class NumberSpelling
                                 If FirstTwoNums <> "0" And FirstTwoNums <> "-" Then
                                     Pointer = ((Digits - i) \ 3 - 1) * 9 + 1
                                     FirstTwoNums = RTrim$(Mid$("Thousand Million  Billion  Trillion", Pointer, 9))
-                                    sTemp = FirstTwoNums & " " & sTemp
+                                    sSpell = FirstTwoNums & " " & sSpell
                                     Exit For
                                 End If
                             End If

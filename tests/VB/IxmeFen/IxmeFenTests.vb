@@ -73,29 +73,47 @@ Public Class IxmeFenTests
         Assert.Equal({"Sam Seller S"}, answer.Sellers.Select(Function(s) $"{s.sBSFIRST} {s.sBSLASTNAME} {s.sBSFLAG}"))
     End Sub
 
-    <Fact>
-    Public Sub MergingReplacesEachVariableWithTheFilesValue()
-        ' The company's VARIABLES\ folder holds the variable definitions (VariablesPath).
+    ''' <summary>The company's VARIABLES\ folder holds the variable definitions (VariablesPath): name, field, type, table.</summary>
+    Private Sub WriteVariables(ParamArray variables As String()())
         Dim folder = company & "\VARIABLES\"
         For Each ext In {".DBF", ".CDX"}
             File.Copy(company & "/DATA/VARIABLES" & ext, folder & "VARIABLES" & ext)
         Next
         Dim table = CodeBase.d4open(engine.Cb, folder & "VARIABLES.DBF")
         ' Each in its own group: the stand-in's GRPUNIQUE tag takes one variable per group.
-        For Each v In {({"CustomerName", "CUSTNAME", "C", "File Information"}), ({"ClosingDate", "CLOSEDATE", "D", "Dates"}), ({"SalesPrice", "SALESPRICE", "N", "Amounts"})}
+        For Each v In variables
             CodeBase.d4appendStart(table, 0)
             CodeBase.d4blank(table)
-            For Each field In {("LONGNAME", v(0)), ("SHORTNAME", v(1)), ("DATATYPE", v(2)), ("DATANAME", "CCMASTER"), ("GROUPNAME", v(3))}
+            For Each field In {("LONGNAME", v(0)), ("SHORTNAME", v(1)), ("DATATYPE", v(2)), ("DATANAME", v(3)), ("GROUPNAME", v(0) & " group")}
                 CodeBase.f4assign(CodeBase.d4field(table, field.Item1), field.Item2)
             Next
             CodeBase.d4append(table)
         Next
         CodeBase.d4close(table)
+    End Sub
 
+    <Fact>
+    Public Sub MergingReplacesEachVariableWithTheFilesValue()
+        WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"ClosingDate", "CLOSEDATE", "D", "CCMASTER"}, {"SalesPrice", "SALESPRICE", "N", "CCMASTER"})
         Using document As New TXTextControl.TextControl
             document.Text = "Ordered by [CustomerName] to close [closingdate AS MMMM] for [SalesPrice as $###,##0.00]; [NoSuchName] stays."
             Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
             Assert.Equal("Ordered by Acme Title to close May for $1,500.50; [NoSuchName] stays.", document.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EachPictureTheInsertVariableDialogOffersFormatsAsItsNameSays()
+        WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"ClosingDate", "CLOSEDATE", "D", "CCMASTER"}, {"SalesPrice", "SALESPRICE", "N", "CCMASTER"},
+                       {"B_ADDRESS", "BSSTREET", "C", "BSINFO"})
+        FileInfo.Instance.BSINFO = New List(Of CALMENO.DAL.EDMX.BSINFO) From {
+            New CALMENO.DAL.EDMX.BSINFO With {.BSFLAG = "B", .BSORDER = 1, .BSNAME = "Ann Buyer", .BSSTREET = "12 Main St", .BSCITY = "Newark", .BSSTATE = "NJ", .BSZIP = "07102"}}
+        Using document As New TXTextControl.TextControl
+            document.Text = "[CustomerName as UPPER]|[CustomerName as lower]|[ClosingDate as dddd, MMMM d, yyyy]|[ClosingDate as MMM dd, yyyy]|" &
+                "[ClosingDate as Month(Ordinal)]|[ClosingDate as Day(Ordinal)]|[SalesPrice as WORDS]|[SalesPrice as $###,###,##0.00]|[B_ADDRESS as Multiline]"
+            Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
+            Assert.Equal({"ACME TITLE", "acme title", "Wednesday, May 1, 2024", "May 01, 2024", "5th", "1st",
+                          "One Thousand Five Hundred dollars & Fifty cents", "$1,500.50", "12 Main St" & vbLf & "Newark, NJ  07102"}, document.Text.Replace(vbCr, "").Split("|"c))
         End Using
     End Sub
 
