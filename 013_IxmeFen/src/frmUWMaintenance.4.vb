@@ -127,8 +127,8 @@ Partial Friend Class frmUWMaintenance
             ' and area, and every field still Nothing gets 0 or an empty string.
             If record.ID = 0 Then
                 record.UWCODE = txtUWCode.Text.Trim
-                record.STATE = lstUWStates.Text.Trim
-                record.AREA = lstUWStateAreas.Text.Trim
+                record.STATE = Trim(lstUWStates.SelectedItem?.Text)
+                record.AREA = Trim(lstUWStateAreas.SelectedItem?.Text)
                 If record.PERCENT Is Nothing Then record.PERCENT = 0
                 If record.REMITON Is Nothing Then record.REMITON = 0
                 If record.AMOUNT Is Nothing Then record.AMOUNT = 0
@@ -465,10 +465,10 @@ Partial Friend Class frmUWMaintenance
                     ' The target goes only as deep as the selection: the underwriter folder, then
                     ' the state, then the area. An area is used only when a state is also
                     ' selected.
-                    If lstUWStates.Text <> String.Empty Then
-                        sTargetPath &= lstUWStates.Text & "\"
-                        If lstUWStateAreas.Text <> String.Empty Then
-                            sTargetPath &= lstUWStateAreas.Text & "\"
+                    If lstUWStates.SelectedItem?.Text <> String.Empty Then
+                        sTargetPath &= lstUWStates.SelectedItem?.Text & "\"
+                        If lstUWStateAreas.SelectedItem?.Text <> String.Empty Then
+                            sTargetPath &= lstUWStateAreas.SelectedItem?.Text & "\"
                         End If
                     End If
 

@@ -322,7 +322,7 @@ Partial Friend Class frmUWMaintenance
 
         If lstUWStateAreas.SelectedIndex < 0 Then Exit Sub
 
-        selectedUWArea = Me.lstUWStateAreas.Text
+        selectedUWArea = Me.lstUWStateAreas.SelectedItem.Text
 
         Call LoadAllInputControls()
 

@@ -141,6 +141,34 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub AnEndorsementAddedForAnUnderwritersStateReopensUnderThatState()
+        Dim open = Function()
+                       Dim form = CType(Activator.CreateInstance(GetType(StartProgram).Assembly.GetType("IxmeFen.frmUWMaintenance")), Form)
+                       form.Show()
+                       Return form
+                   End Function
+        Dim picked = Function(form As Form, list As String) CType(form.Controls.Find(list, True)(0), Telerik.WinControls.UI.RadListView).SelectedItem.Text
+        Dim endorsements = Function(form As Form) CType(form.Controls.Find("EndorseGrid", True)(0), Telerik.WinControls.UI.RadGridView)
+        Dim handler = Sub(form As Form, name As String) form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+        Using form = open()
+            For Each box In {("txtUWCode", "FNT"), ("txtUWName", "Fidelity National"), ("cboAddState", "FL")}
+                form.Controls.Find(box.Item1, True)(0).Text = box.Item2
+            Next
+            handler(form, "cmdOKAdd_Click")
+            ' FNT picked, its one state FL with it; a row typed into the endorsements grid, then Apply.
+            CType(form.Controls.Find("lstUWNames", True)(0), Telerik.WinControls.UI.RadListView).SelectedIndex = 0
+            Assert.Equal("FL", picked(form, "lstUWStates"))
+            endorsements(form).Rows.AddNew().Cells("NAME").Value = "ALTA 9"
+            handler(form, "cmdApply_Click")
+        End Using
+        Using form = open()
+            CType(form.Controls.Find("lstUWNames", True)(0), Telerik.WinControls.UI.RadListView).SelectedIndex = 0
+            Assert.Equal("FL", picked(form, "lstUWStates"))
+            Assert.Equal({"ALTA 9"}, endorsements(form).Rows.Select(Function(r) CStr(r.Cells("NAME").Value).Trim()))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ThePropertyScreenKeepsTheStatesAbbreviation()
         Dim properties As New CALMENO.BLL.PropertyBLL(company & "\DATA\", engine)
         Dim prop = New CALMENO.DAL.DBF.PropertyDAL(company & "\DATA\", engine).Initialize_Field_Values()
