@@ -1,10 +1,11 @@
 // Stands in for Telerik UI for WinForms: RadDateTimePicker is a real DateTimePicker that can also
 // hold no date. SetToNullValue (or a date at or below NullDate) empties it: it then shows NullText
-// and Value reads NullDate, NullableValue Nothing. Picking a date, a key or the up-down buttons fill
-// it again.
+// and Value reads NullDate, NullableValue Nothing. A day picked in the calendar, a key (a typed
+// digit goes into the first part) or the up-down buttons fill it again.
 using System;
 using System.ComponentModel;
 using System.Drawing;
+using System.Reflection;
 using System.Windows.Forms;
 
 namespace Telerik.WinControls.UI
@@ -17,10 +18,17 @@ namespace Telerik.WinControls.UI
         private string nullText = string.Empty;
         private bool isNull;
         private bool showing;
+        // Mono's picker (the WinForms underneath) keeps its calendar and its parts to itself.
+        private static readonly FieldInfo monoCalendar = typeof(DateTimePicker).GetField("month_calendar", BindingFlags.Instance | BindingFlags.NonPublic);
+        private static readonly MethodInfo monoSelectedPart = typeof(DateTimePicker).GetMethod("GetSelectedPartIndex", BindingFlags.Instance | BindingFlags.NonPublic);
+        private static readonly MethodInfo monoSelectNextPart = typeof(DateTimePicker).GetMethod("SelectNextPart", BindingFlags.Instance | BindingFlags.NonPublic);
 
         public RadDateTimePicker()
         {
             tree = new RadElementTree(this, new RadDateTimePickerElement());
+            // Mono's picker raises no CloseUp: a day picked in its calendar fills an empty picker here.
+            if (monoCalendar?.GetValue(this) is MonthCalendar calendar)
+                calendar.DateSelected += (s, e) => { if (isNull) Fill(); };
         }
 
         public RootRadElement RootElement => tree.RootElement;
@@ -115,8 +123,15 @@ namespace Telerik.WinControls.UI
 
         protected override void OnCloseUp(EventArgs e)
         {
-            if (isNull) { isNull = false; Show(); OnValueChanged(e); }
+            if (isNull) Fill();
             base.OnCloseUp(e);
+        }
+
+        private void Fill()
+        {
+            isNull = false;
+            Show();
+            OnValueChanged(EventArgs.Empty);
         }
 
         protected override void OnDropDown(EventArgs e)
@@ -129,20 +144,26 @@ namespace Telerik.WinControls.UI
         /// <summary>A click on the up-down buttons of an empty picker fills it, as a key does.</summary>
         protected override void OnMouseDown(MouseEventArgs e)
         {
-            if (isNull && ShowUpDown && !ReadOnly && e.X >= ClientSize.Width - SystemInformation.VerticalScrollBarWidth)
-            {
-                isNull = false;
-                Show();
-                OnValueChanged(e);
-            }
+            if (isNull && ShowUpDown && !ReadOnly && e.X >= ClientSize.Width - SystemInformation.VerticalScrollBarWidth) Fill();
             base.OnMouseDown(e);
         }
 
         protected override void OnKeyDown(KeyEventArgs e)
         {
             if (ReadOnly) { e.Handled = true; e.SuppressKeyPress = true; return; }
-            if (isNull && e.KeyCode != Keys.Tab) { isNull = false; Show(); }
+            if (isNull && e.KeyCode != Keys.Tab) Fill();
             base.OnKeyDown(e);
+        }
+
+        /// <summary>
+        /// A typed key goes into the selected part. Mono's picker has none selected until one is clicked
+        /// (a new format, as an empty picker filling, leaves none): then the first part takes it, as in
+        /// the real picker, which always has a part selected.
+        /// </summary>
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            if (monoSelectedPart != null && (int)monoSelectedPart.Invoke(this, null) < 0) monoSelectNextPart?.Invoke(this, null);
+            base.OnKeyPress(e);
         }
 
         public void BeginInit() { }

@@ -161,22 +161,40 @@ Public Class TimeKeeperTests
     End Sub
 
     <Fact>
-    Public Sub AfterAddTheEmptyPickersTakeAKeyOrTheUpDownButtons()
+    Public Sub AfterAddTheEmptyPickersTakeTypingAPickedDayOrTheUpDownButtons()
         SetUpMain()
         Using edit As New Maintenance()
             edit.Show()
             Run(edit, "uxAddRecordButton_Click")
             Dim startDate = CType(Member(edit, "uxStartDatePicker"), Telerik.WinControls.UI.RadDateTimePicker)
             Dim startTime = CType(Member(edit, "uxStartTimePicker"), Telerik.WinControls.UI.RadDateTimePicker)
-            Assert.Equal({"", ""}, {startDate.Text, startTime.Text})
+            Dim finishedDate = CType(Member(edit, "uxFinishedDatePicker"), Telerik.WinControls.UI.RadDateTimePicker)
+            Assert.Equal({"", "", ""}, {startDate.Text, startTime.Text, finishedDate.Text})
             Dim window = startDate.Handle
+            Dim raise = Sub(control As Control, name As String, args As EventArgs) GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {args})
 
-            ' A key in the date box; a click on the time box's up-down buttons.
-            GetType(Telerik.WinControls.UI.RadDateTimePicker).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(startDate, {New KeyEventArgs(Keys.Down)})
-            GetType(Telerik.WinControls.UI.RadDateTimePicker).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(startTime, {New MouseEventArgs(MouseButtons.Left, 1, startTime.Width - 4, 5, 0)})
-            Assert.Equal(Today, CDate(startDate.Text))
+            ' A month typed into the date box (its first part); a click on the time box's up-down buttons.
+            Dim month = If(Today.Month = 7, 8, 7)
+            For Each digit In month.ToString("00")
+                raise(startDate, "OnKeyDown", New KeyEventArgs(Keys.D0 + Val(digit)))
+                raise(startDate, "OnKeyPress", New KeyPressEventArgs(digit))
+            Next
+            raise(startTime, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, startTime.Width - 4, 5, 0))
+            Assert.Equal(Today.AddMonths(month - Today.Month), CDate(startDate.Text))
             Assert.Equal(startTime.NullableValue.Value.ToString("hh:mm tt"), startTime.Text)
             Assert.Equal(window, startDate.Handle)
+
+            ' A day picked from the finish date's drop-down calendar (Mono's own, under the picker).
+            raise(finishedDate, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, finishedDate.Width - 4, 5, 0))
+            Dim calendar = CType(GetType(DateTimePicker).GetField("month_calendar", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(finishedDate), MonthCalendar)
+            Assert.True(calendar.Visible)
+            Dim day = New Date(Today.Year, Today.Month, If(Today.Day = 10, 20, 10))
+            Dim spot = Enumerable.Range(0, calendar.Width * calendar.Height).Select(Function(i) New Point(i Mod calendar.Width, i \ calendar.Width)).
+                First(Function(p) calendar.HitTest(p).HitArea = MonthCalendar.HitArea.Date AndAlso calendar.HitTest(p).Time = day)
+            raise(calendar, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, spot.X, spot.Y, 0))
+            raise(calendar, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, spot.X, spot.Y, 0))
+            Assert.Equal(day, finishedDate.NullableValue.Value.Date)
+            Assert.Equal(day, CDate(finishedDate.Text))
         End Using
     End Sub
 
