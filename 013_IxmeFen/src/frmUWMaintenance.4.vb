@@ -338,19 +338,19 @@ Partial Friend Class frmUWMaintenance
                 'no underwriter record
                 If uwRecord Is Nothing Then
 
-                    MsgBox(lstUWNames.Text & " has been removed...", MsgBoxStyle.Information, Text)
+                    MsgBox(lstUWNames.SelectedItem?.Text & " has been removed...", MsgBoxStyle.Information, Text)
                     ResetForNextSelection()
                     Exit Sub
 
                 ElseIf uwRecord.MUWCODE <> selectedUWCode Then
 
-                    MsgBox(lstUWNames.Text & " has been removed...", MsgBoxStyle.Information, Text)
+                    MsgBox(lstUWNames.SelectedItem?.Text & " has been removed...", MsgBoxStyle.Information, Text)
                     ResetForNextSelection()
                     Exit Sub
 
                 End If
 
-                sAdditional = "Delete '" & lstUWNames.Text & "'"
+                sAdditional = "Delete '" & lstUWNames.SelectedItem?.Text & "'"
 
                 If Trim(selectedUWState) <> String.Empty Then sAdditional &= Environment.NewLine & Trim(selectedUWState)
                 If Trim(selectedUWArea) <> String.Empty Then sAdditional &= Environment.NewLine & Trim(selectedUWArea)
