@@ -248,7 +248,7 @@ namespace BackEnd
                 var answer = refused == null ? (JObject)Success.DeepClone() : Failed(Success, refused);
                 answer["user_token"] = refused == null ? Token() : "";
                 answer["token_type"] = "Bearer";
-                answer["username"] = refused == null ? Store.Where("collabcredentials", c => c.Is("UserID", a.S("emailAddress")) && c.Is("CollabAgentName", "Fidelity")).First().Data.Str("CollabUserName") : "";
+                answer["username"] = refused == null ? Store.Where("collabcredentials", c => c.Is("UserID", a.S("emailAddress")) && c.Is("CollabAgentName", "Fidelity")).Select(c => c.Data.Str("CollabUserName")).FirstOrDefault() ?? a.S("emailAddress") : "";
                 answer["approvedAttorneyAllowed"] = refused == null;
                 return answer;
             },

@@ -1,7 +1,7 @@
 // Part of the plain stand-in for the product's back end: the routes of the CPL and policy jacket partners
 // (010's ccData.StartCplJackets and the partner forms it opens). The partners can't be had, so:
 // - every route that names a user signs in with the credentials the suite stored for the user
-//   (collabcredentials); where a person put the partner's accounts in the store, partneraccounts/<any>.json
+//   (collabcredentials; Fidelity's, for which the suite keeps none, by the user's e-mail); where a person put the partner's accounts in the store, partneraccounts/<any>.json
 //   { "Partner": <the name the credentials are filed under, e.g. "TRGCCPLJacket">, "UserName", "Password" },
 //   they must match one, else the route answers the partner's message;
 // - the partner's lists (agents, offices, letter and jacket types, clauses, ...) are records a person puts
@@ -39,7 +39,8 @@ namespace BackEnd
             if (user == "") return null;
             var clientId = a.I("ClientID");
             var stored = Store.Where("collabcredentials", c => c.Is("UserID", user) && c.Is("CollabAgentName", partner) && (clientId == 0 || c.Num("ClientID") == clientId)).FirstOrDefault();
-            if (stored == null) return partner + ": no credentials are stored for " + user + ".";
+            // Fidelity signs the user in by the vendor's token and the user's e-mail: the suite keeps no Fidelity credentials.
+            if (stored == null) return partner == "Fidelity" ? null : partner + ": no credentials are stored for " + user + ".";
             return CplAccount(partner, stored.Data.Str("CollabUserName"), stored.Data.Str("CollabPassword"));
         }
 

@@ -132,8 +132,9 @@ namespace BackEnd
             ["user/getstoredcredentials"] = a =>
             {
                 var c = TelteNex.CollabCredential(a.I("ClientID"), a.S("emailaddress"), a.S("collabAgentName"));
+                // Nothing stored: an empty record of the user and partner (not connected), which the credentials dialog fills.
                 return c == null
-                    ? new JObject { ["Result"] = 1, ["Credential"] = null, ["Errors"] = 3, ["ErrorDescription"] = "No stored credentials" }
+                    ? new JObject { ["Result"] = 1, ["Credential"] = new JObject { ["ClientID"] = a.I("ClientID"), ["UserID"] = a.S("emailaddress"), ["CollabAgentName"] = a.S("collabAgentName"), ["CollabUserName"] = "", ["CollabPassword"] = "", ["APIKey"] = "" }, ["Errors"] = 3, ["ErrorDescription"] = "No stored credentials" }
                     : new JObject { ["Result"] = 0, ["Credential"] = c.Data, ["Errors"] = 4, ["ErrorDescription"] = "" };
             },
             ["ccdata/deletecollabcredentials"] = a => { var c = TelteNex.CollabCredential(a.I("ClientID"), a.S("emailID"), a.S("Partner")); return c != null && Store.Delete(c); },
@@ -153,9 +154,9 @@ namespace BackEnd
             ["client/setclientwanttouseownemailcredentials"] = a => TelteNex.SetSetting("clientsettings", a.I("ClientID"), "UseOwnEmailCredentials", a.B("val")),
             ["client/doesclientwanttouseownemailcredentials"] = a => Setting("clientsettings", a.I("ClientID"), "UseOwnEmailCredentials").Type == JTokenType.Boolean && (bool)Setting("clientsettings", a.I("ClientID"), "UseOwnEmailCredentials"),
             ["client/setclientownemailcredentials"] = a => TelteNex.SetSetting("clientsettings", a.I("ClientID"), "OwnEmailCredentials", new JObject { ["emailAddress"] = a.S("emailAddress"), ["emailPassword"] = a.S("emailPassword") }),
-            ["client/passwordrequirement"] = a => Setting("clientsettings", a.I("ClientID"), "PasswordRequirement"),
-            ["client/updatepasswordrequirement"] = a => { var body = (JObject)a["$body"]; TelteNex.SetSetting("clientsettings", (int)body.Num("ClientID"), "PasswordRequirement", body); return Done(true); },
-            ["client/mediamessage/getsplashmediamessages"] = a => new JArray(),
+            // No rule stored: a rule that asks nothing (no length, no prior passwords, no expiry).
+            ["client/passwordrequirement"] = a => TelteNex.Setting("clientsettings", a.I("ClientID"), "PasswordRequirement") ?? new JObject { ["PasswordMinLength"] = 0, ["PriorPasswords"] = 0 },
+            ["client/updatepasswordrequirement"] = a => { var body = (JObject)a["$body"]; TelteNex.SetSetting("clientsettings", (int)body.Num("ClientID"), "PasswordRequirement", body); return true; },
 
             // the user's theme
             ["ccdata/updatetheme"] = a => { TelteNex.SetSetting("usersettings", a.S("emailID"), "Theme", a.S("ThemeName")); return Done(true); },

@@ -39,7 +39,7 @@ Public Class StoredCredentialsTests
             domain = AppDomain.CreateDomain("BackEndJob", Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = config})
             Dim job = CType(domain.CreateInstanceAndUnwrap(GetType(CredentialsJob).Assembly.FullName, GetType(CredentialsJob).FullName), CredentialsJob)
 
-            Assert.Equal({"ErrorEncounter", Nothing, "True", "Connected", "annPL", "secret", "key-1"}, job.Run())
+            Assert.Equal({"ErrorEncounter", "", "True", "Connected", "annPL", "secret", "key-1"}, job.Run())
         Finally
             If domain IsNot Nothing Then AppDomain.Unload(domain)
             server.Kill()

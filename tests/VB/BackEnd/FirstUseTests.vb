@@ -1,0 +1,153 @@
+Imports IxmeFen
+
+''' <summary>
+''' What a new user meets first, each from its start against the back end's stand-in (GatewayRun: a
+''' client 1001 with ann@example.com, a file, the settings bin/ccAzure.dat points at): a partner's
+''' credentials with none stored, 013's password rules with none stored, the e-mail form with a secure
+''' trigger word, the splash's stored message. Each job runs in a domain whose config is 009's App.config
+''' pointed at the stand-in.
+''' </summary>
+<Collection("Forms")>
+Public Class FirstUseTests
+
+    Private Shared Function InDomain(Of T As MarshalByRefObject, R)(run As GatewayRun, job As Func(Of T, R)) As R
+        Dim domain = AppDomain.CreateDomain("FirstUse", Nothing, New AppDomainSetup With {.ApplicationBase = Path.GetDirectoryName(GetType(FirstUseTests).Assembly.Location), .ConfigurationFile = run.Store & "/job.config"})
+        Try
+            Return job(CType(domain.CreateInstanceAndUnwrap(GetType(T).Assembly.FullName, GetType(T).FullName), T))
+        Finally
+            AppDomain.Unload(domain)
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub WithNoCredentialsStoredTheCredentialsDialogsOpenAndThePartnersFormsLoad()
+        Using run As New GatewayRun("GW-1", "FL", "Pinellas", 5620)
+            run.Put("gatewaypartners/sf.json", "{ ""Section"": ""eRecording"", ""ShortName"": ""Simplifile"", ""States"": [""FL""] }")
+            Dim noted = run.Start(4, "GW-1", "MainForm|partner|Simplifile", "SimplifileForm|await|uxStatusLabel|No Packages Found", "SimplifileForm|press|btnCredentials",
+                "SimplifileConfigurationForm|set|uxUserNameTextBox|ann-sf", "SimplifileConfigurationForm|set|uxPasswordTextBox|pw",
+                "SimplifileConfigurationForm|set|uxOrganizationIdTextBox|ORG1", "SimplifileConfigurationForm|press|uxSaveButton",
+                "SimplifileForm|close")
+            Assert.Equal({"uxStatusLabel: No Packages Found", "result: **SUCCESS**"}, noted)
+            Assert.Equal("ann-sf", CStr(run.Records("collabcredentials").Single()("CollabUserName")))
+
+            ' Fidelity's form signs in with the vendor's token and the user's e-mail (it has no credentials button) and lists the agents.
+            run.Put("partnerlists/fidelity.json", "{ ""Partner"": ""Fidelity"", ""List"": ""getFidelityCPLAgentList"", ""Items"": [ { ""agentNumber"": ""F1"", ""customerBusinessName"": ""Lone Star Title"" } ] }")
+            Dim seen = InDomain(run, Function(job As PartnerJob) job.Run({"1001", "GW-1", run.DataPath}, "Fidelity", "wait uxAgent", "close"))
+            Assert.Equal({"result: True"}, seen)
+        End Using
+    End Sub
+
+    ''' <summary>013 as 010 starts it: the security users' password requirements, a rule saved and the dialog opened again.</summary>
+    Public Class PasswordRulesJob
+        Inherits MarshalByRefObject
+
+        Public Function Run() As String()
+            Dim seen As New List(Of String)
+            Dim opened = 0
+            Dim timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick,
+                Sub()
+                    Dim rules = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "frmSecurityPasswordRequirements" AndAlso f.Visible)
+                    Dim users = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "frmSecurityUsers" AndAlso f.Visible)
+                    If rules IsNot Nothing Then
+                        Dim box = Function(name As String) CType(Member(rules, name), Control)
+                        seen.Add($"{box("txtMinimumLength").Text} {box("txtPriorPasswords").Text} upper {CType(box("chkMustContainUpper"), CheckBox).Checked}")
+                        If opened = 1 Then
+                            box("txtMinimumLength").Text = "8"
+                            CType(box("chkMustContainUpper"), CheckBox).Checked = True
+                        End If
+                        rules.BeginInvoke(New Action(AddressOf CType(box(If(opened = 1, "cmdOk", "cmdCancel")), Button).PerformClick))
+                        timer.Stop()
+                        timer.Start()
+                    ElseIf users IsNot Nothing AndAlso opened < 2 Then
+                        opened += 1
+                        users.BeginInvoke(New Action(AddressOf CType(Member(users, "ssToolBar"), ToolStrip).Items("ID_PasswordOptions").PerformClick))
+                    ElseIf users IsNot Nothing Then
+                        users.Close()
+                    End If
+                    For Each other In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                        seen.Add("message: " & PartnerJob.BoxText(other))
+                        other.Close()
+                    Next
+                End Sub
+            timer.Start()
+            Dim program = CreateObject("IxmeFen.StartProgram")
+            program.Start("1001")
+            program.SecurityUsers()
+            timer.Stop()
+            Return seen.ToArray()
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub APasswordRuleSavedComesBackWhenTheRequirementsOpenAgain()
+        Using run As New GatewayRun("GW-2", "FL", "Pinellas", 5621)
+            Assert.Equal({"0 0 upper False", "8 0 upper True"}, InDomain(run, Function(job As PasswordRulesJob) job.Run()))
+        End Using
+    End Sub
+
+    ''' <summary>010's e-mail form as ccData.ShowEmailForms opens it: what it shows, then Send.</summary>
+    Public Class EmailJob
+        Inherits MarshalByRefObject
+
+        Public Function Run(dataPath As String) As String()
+            Dim seen As New List(Of String)
+            Dim timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                        seen.Add("message: " & PartnerJob.BoxText(box))
+                        box.Close()
+                    Next
+                    Dim form = Application.OpenForms.OfType(Of welteTix.EmailForm)().FirstOrDefault(Function(f) f.Visible)
+                    If form Is Nothing OrElse seen.Count > 0 Then Return
+                    seen.Add($"secure {CType(Member(form, "ckSecure"), CheckBox).Checked}: {CType(Member(form, "uxSubject"), Control).Text}")
+                    form.BeginInvoke(New Action(AddressOf CType(Member(form, "uxSendEmailButton"), Button).PerformClick))
+                End Sub
+            timer.Start()
+            seen.Add("sent: " & New welteTix.ccData().ShowEmailForms({}, "1001", "GW-3", dataPath, "Main", False, "", 0, subject:="Closing papers", toAddress:="bob@example.com"))
+            timer.Stop()
+            Return seen.ToArray()
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub TheEmailFormOpensWithTheSecureTriggerWordAndSends()
+        Using run As New GatewayRun("GW-3", "FL", "Pinellas", 5622)
+            run.Put("clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""FL"", ""SecureEmail"": true }")
+            Dim options = XDocument.Load(run.Company & "OptionsEmail.xml")
+            options.Root.Element("SMTPServer").Value = "127.0.0.1"
+            options.Root.Element("SMTPPort").Value = "5623"
+            options.Root.Element("SecureTriggerWord").Value = "Secure: "
+            options.Save(run.Company & "OptionsEmail.xml")
+            ' A plain SMTP server that takes one message.
+            Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 5623)
+            listener.Start()
+            Dim received = Task.Run(Function()
+                                        Using client = listener.AcceptTcpClient(), reader As New StreamReader(client.GetStream()), writer As New StreamWriter(client.GetStream()) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                            Dim message As New Text.StringBuilder, inData = False
+                                            writer.WriteLine("220 test")
+                                            Do
+                                                Dim line = reader.ReadLine()
+                                                If line Is Nothing OrElse line = "QUIT" Then Exit Do
+                                                If inData Then
+                                                    If line = "." Then inData = False : writer.WriteLine("250 queued") Else message.AppendLine(line)
+                                                Else
+                                                    inData = line = "DATA"
+                                                    writer.WriteLine(If(inData, "354 go on", "250 ok"))
+                                                End If
+                                            Loop
+                                            writer.WriteLine("221 bye")
+                                            Return message.ToString()
+                                        End Using
+                                    End Function)
+            Try
+                Assert.Equal({"secure True: Secure: Closing papers", "sent: True"}, InDomain(run, Function(job As EmailJob) job.Run(run.DataPath)))
+                Assert.Contains("Subject: Secure: Closing papers", received.Result)
+            Finally
+                listener.Stop()
+            End Try
+        End Using
+    End Sub
+
+End Class
