@@ -435,7 +435,11 @@ Partial Public Class ccData
 
             If Not messageList Is Nothing AndAlso messageList.Count > 0 Then
 
-                Dim storageAccount As CloudStorageAccount = CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;AccountName=YOUR_STORAGE_ACCOUNT_NAME;AccountKey=YOUR_STORAGE_ACCOUNT_KEY;EndpointSuffix=core.windows.net")
+                Dim accountInfo As ccLink.tblCloudAccountInfo
+                Using clink As New ccLink.TelteNexClient
+                    accountInfo = clink.GetAzureAccountInfo()
+                End Using
+                Dim storageAccount As CloudStorageAccount = CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;AccountName=" & accountInfo.cloudAccountName & ";AccountKey=" & accountInfo.cloudAccountKey)
 
                 If storageAccount Is Nothing Then
                     MessageBox.Show("Could not get storage account.")

@@ -150,4 +150,66 @@ Public Class FirstUseTests
         End Using
     End Sub
 
+    ''' <summary>The splash as ccData.ShowSplashScreen shows it, twice: each message's picture, acknowledged.</summary>
+    Public Class SplashJob
+        Inherits MarshalByRefObject
+
+        Public Function Run(dataPath As String) As String()
+            Dim seen As New List(Of String)
+            Dim timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                        seen.Add("message: " & PartnerJob.BoxText(box))
+                        box.Close()
+                    Next
+                    Dim form = Application.OpenForms.OfType(Of welteTix.MessagesForm)().FirstOrDefault(Function(f) f.Visible)
+                    Dim acknowledge = If(form Is Nothing, Nothing, CType(Member(form, "uxAcknowledgeButton"), Button))
+                    If acknowledge Is Nothing OrElse Not acknowledge.Enabled Then Return
+                    Dim picture = CType(Member(form, "PictureBox1"), PictureBox).Image
+                    seen.Add($"picture {picture.Width}x{picture.Height}")
+                    acknowledge.PerformClick()
+                End Sub
+            timer.Start()
+            For Each time In {"first", "again"}
+                seen.Add(time)
+                Call New welteTix.ccData().ShowSplashScreen("1001", dataPath)
+            Next
+            timer.Stop()
+            Return seen.ToArray()
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub TheSplashShowsAStoredMessagesPictureOnce()
+        ' Azurite (README "Azure storage for runs") on a port of its own, the back end's account pointed there.
+        Dim bin = Path.GetDirectoryName(GetType(FirstUseTests).Assembly.Location)
+        Dim config = Path.Combine(bin, "BackEnd.exe.config")
+        Dim savedConfig = File.ReadAllText(config)
+        Dim blobs = Path.Combine(Path.GetTempPath(), "azurite-" & Guid.NewGuid().ToString("N"))
+        Dim azurite = New ProcessStartInfo(Environment.GetEnvironmentVariable("HOME") & "/.azurite/node_modules/.bin/azurite-blob", $"--blobHost 127.0.0.1 --blobPort 5625 --location {blobs} --silent") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        azurite.EnvironmentVariables("AZURITE_ACCOUNTS") = "enterprise:ZW50ZXJwcmlzZS1sb2NhbC1rZXk="
+        File.WriteAllText(config, savedConfig.Replace("127.0.0.1:10000", "127.0.0.1:5625"))
+        Dim storage = Process.Start(azurite)
+        Try
+            Using run As New GatewayRun("GW-7", "FL", "Pinellas", 5624)
+                Assert.NotNull(storage.StandardOutput.ReadLine())
+                Dim account = Microsoft.WindowsAzure.Storage.CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;AccountName=enterprise;BlobEndpoint=http://127.0.0.1:5625/enterprise;AccountKey=ZW50ZXJwcmlzZS1sb2NhbC1rZXk=")
+                Dim prod = account.CreateCloudBlobClient().GetContainerReference("prod")
+                Using picture As New Bitmap(4, 3), png As New MemoryStream
+                    picture.Save(png, Imaging.ImageFormat.Png)
+                    prod.CreateIfNotExists()
+                    prod.GetBlockBlobReference("welcome.png").UploadFromByteArray(png.ToArray(), 0, CInt(png.Length))
+                End Using
+                run.Put("mediamessages/1.json", "{ ""ClientNo"": ""1001"", ""messageID"": 1, ""mediaDescription"": ""welcome.png"", ""mediaDelay"": 0 }")
+                Assert.Equal({"first", "picture 4x3", "again"}, InDomain(run, Function(job As SplashJob) job.Run(run.DataPath)))
+            End Using
+        Finally
+            File.WriteAllText(config, savedConfig)
+            storage.Kill()
+            storage.WaitForExit()
+            Directory.Delete(blobs, True)
+        End Try
+    End Sub
+
 End Class
