@@ -2,8 +2,8 @@
 // (010's ccData.StartCplJackets and the partner forms it opens). The partners can't be had, so:
 // - every route that names a user signs in with the credentials the suite stored for the user
 //   (collabcredentials; Fidelity, of which the suite keeps none, by the user's e-mail); where a person put the
-//   partner's accounts in the store, partneraccounts/<any>.json { "Partner": <the name the credentials are filed under, e.g. "TRGCCPLJacket">, "UserName", "Password" },
-//   they must match one, else the route answers the partner's message;
+//   partner's accounts in the store, partneraccounts/<any>.json { "Partner": <the name the credentials are
+//   filed under, e.g. "TRGCCPLJacket">, "UserName", "Password" }, they must match one, else the route answers the partner's message;
 // - the partner's lists (agents, offices, letter and jacket types, clauses, ...) are records a person puts
 //   in the store as the services gateway's are (BrariZa.Partners.cs), partnerlists/*.json { "Partner",
 //   "List": the route's last part, "Items" }: the route's answer members (an object), or a bare list, or
