@@ -135,7 +135,7 @@ Partial Public Class CplJackets
                 MsgBox(errors, MsgBoxStyle.Critical, Me.Text)
             Else
                 Dim doc = letter.ICLDocuments(0)
-                SaveOrder(True, doc.Document, doc.ICLNumber, uxCPLTypesCaticDropDown.SelectedValue, doc.ICLId.ToString)
+                SaveOrder(True, doc.Document, doc.ICLNumber, uxCPLTypesCaticDropDown.Text, doc.ICLId.ToString)
             End If
         Else
             Dim jacket = Deserialize(Of EJacketsRequestEnvelope)(CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetCATICJacket" & query &

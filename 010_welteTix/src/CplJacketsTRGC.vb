@@ -497,7 +497,7 @@ Public Class CplJacketsTRGC
                         Using buenoAmigo As New ccLink.TelteNexClient
                             ' An updated letter records the address choice returned in
                             ' ncp.useCPLAddress. A new letter records the checkbox state instead.
-                            buenoAmigo.InsertIntoTblCPLJacketWithUseCPLAddress("CPL", Me.ccMasterId, Me.clientId, docID, Me.partner, Me.creds.userName, ncp.LetterID, Me.uxJacketTemplates.SelectedValue, 0, ncp.useCPLAddress)
+                            buenoAmigo.InsertIntoTblCPLJacketWithUseCPLAddress("CPL", Me.ccMasterId, Me.clientId, docID, Me.partner, Me.creds.userName, ncp.LetterID, Me.uxCplTemplates.SelectedValue, 0, ncp.useCPLAddress)
                         End Using
                         'displaying the downloaded documents as cloud docs is a more complex task and would require
                         '   quite a bit of code - defer that to a future release
@@ -678,7 +678,7 @@ Public Class CplJacketsTRGC
 
                         Using buenoAmigo As New ccLink.TelteNexClient
 
-                            buenoAmigo.InsertIntoTblCPLJacketWithUseCPLAddress("CPL", Me.ccMasterId, Me.clientId, docID, Me.partner, Me.creds.userName, ncp.LetterID, Me.uxJacketTemplates.SelectedValue, 0, uxInvestorUseCPL.Checked)
+                            buenoAmigo.InsertIntoTblCPLJacketWithUseCPLAddress("CPL", Me.ccMasterId, Me.clientId, docID, Me.partner, Me.creds.userName, ncp.LetterID, Me.uxCplTemplates.SelectedValue, 0, uxInvestorUseCPL.Checked)
 
                         End Using
                         'displaying the downloaded documents as cloud docs is a more complex task and would require

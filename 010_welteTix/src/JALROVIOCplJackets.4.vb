@@ -470,6 +470,8 @@ Partial Public Class JALROVIOCplJackets
         If Not _cplJacketDocumentsThread.IsBusy Then
             uxDocsWaitingBar.Visible = True
             uxDocsWaitingBar.StartWaiting()
+            ' The cloud's CPL and jacket documents are asked for again only with the flag reset.
+            cpljacketDocsLoaded = False
             _cplJacketDocumentsThread.RunWorkerAsync()
         End If
     End Sub

@@ -343,9 +343,9 @@ Partial Public Class ccData
         Dim credsCollab As StoredCredentialResponse = HelperFunctions.AuthenticateCollaborationCredentials(clientId, creds, "CSC")
         If credsCollab Is Nothing OrElse credsCollab.Result <> 0 Then Return
         cscReturn = VerifyCSCLoginCredentials(clientId, args(2), args(1).Trim, creds)
-        ' A zero FIPS code from the first check triggers one credential change and
+        ' An empty FIPS code from the first check triggers one credential change and
         ' re-authentication, followed by a second verify. There is no further retry.
-        If cscReturn.fipsCode = 0 Then
+        If cscReturn.fipsCode = String.Empty Then
             credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, creds, credsCollab, "CSC")
             credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, creds, "CSC")
             If credsCollab Is Nothing OrElse credsCollab.Result <> 0 Then Return

@@ -106,10 +106,11 @@ Public Class CplJacketsPartnersTests
                 ""lTRGCCPLDefaultsClassDetails"": [ { ""CPLDefaultID"": ""D1"", ""DefaultName"": ""Austin"", ""AgentEmail"": ""cpl@example.com"" } ] } ],
                ""JacketAgent"": [ { ""AgentNo"": ""A1"", ""AgentName"": ""Lone Star Title"", ""PolicyTemplates"": [ { ""PolicyTemplateID"": ""P1"", ""TemplateDescription"": ""Owner Policy"", ""ShortForm"": ""No"" } ] } ] }")
         Dim seen = job.Run(args, "TRGCCPLJacket",
-            "wait uxCplTemplates", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+            "wait uxCplTemplates", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber", "read uxOrdersGridView.PolicyType",
             "click uxJacketsRadioButton", "wait uxJacketTemplates", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
             "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
-        Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+        ' The letter's row shows its CPL template.
+        Assert.Equal({"L-000001", "T1", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
         Assert.Equal("%PDF", File.ReadAllText(args(2).Replace("\", "/") & "ARCHIVE DOCUMENTS/CC-1001/CPL_L-000001.pdf").Substring(0, 4))
     End Sub
 
@@ -247,6 +248,21 @@ Public Class CplJacketsPartnersTests
     End Sub
 
     <Fact>
+    Public Sub JalrovioDocumentsInTheCloudStayListedAfterAnOrder()
+        Account("JALROVIO")
+        Listed("JALROVIO", "Firms", "{ ""TX"": { ""4471"": ""Lone Star Title Co."" } }")
+        Listed("JALROVIO", "Offices", "{ ""TX"": { ""offices"": { ""88012"": ""Austin Office"" }, ""underWriters"": { ""FATIC"": ""First Title"" } } }")
+        Listed("JALROVIO", "JALROVIOGetCPLTypes", "{ ""CPlTypes"": [ { ""TypeId"": ""1"", ""Description"": ""Standard CPL"", ""OfficeID"": ""88012"" } ] }")
+        ' An earlier letter of the file, its document kept in the cloud.
+        Put("documents/5.json", "{ ""DocumentID"": 5, ""ClientID"": 1, ""CCMasterId"": 0, ""DocumentName"": ""CPL_L-000009.pdf"", ""DocType"": ""CPL"", ""Active"": true }")
+        Put("cpljackets/9.json", "{ ""Id"": 9, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 0, ""ClientID"": 1, ""UnderWriter"": ""JALROVIO"", ""PolicyNumber"": ""L-000009"", ""DocumentId"": 5 }")
+        job.DocsInCloud = True
+        Dim seen = job.Run(args, "JALROVIO", "wait uxDocumentsGridView", "wait uxLetterType", "click btnGetCPL", "wait uxOrdersGridView 2", "read uxDocumentsGridView.DocumentName", "close")
+        ' The documents are asked for again after the order (the new letter isn't uploaded: the file has no CCMasterID in the store).
+        Assert.Equal({"CPL_L-000009.pdf", "result: True"}, seen)
+    End Sub
+
+    <Fact>
     Public Sub NewerGarbeTixFormOrdersTheFilesCplAndThenAddsAJacketToTheOrder()
         Put("clientsettings/1.json", "{ ""ShowNewGarbeTixCPLJacket"": true }")
         Account("GarbeTix")
@@ -302,10 +318,11 @@ Public Class CplJacketsPartnersTests
         Listed("CATIC", "GetCATICAvailableJacketTypes", "[ { ""jacketID"": 9, ""jacketName"": ""Owner Policy"" } ]")
         Listed("CATIC", "GetAllPropertyTypes", "[ { ""ID"": 1, ""PropertyType"": ""Residential"" } ]")
         Listed("CATIC", "GetCoverageTypes", "[ { ""ID"": 2, ""CoverageType"": ""Standard"" } ]")
-        Dim seen = job.Run(args, "CATIC", "wait uxCPLTypesCaticDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
+        Dim seen = job.Run(args, "CATIC", "wait uxCPLTypesCaticDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber", "read uxOrdersGridView.PolicyType",
                            "click uxJacketsRadioButton", "wait uxPolicyTypesCaticDropDown", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
                            "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
-        Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+        ' The letter's row shows its type's name, as the jacket's does.
+        Assert.Equal({"L-000001", "Lender CPL", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
     End Sub
 
     <Fact>

@@ -181,6 +181,16 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub CscButtonOfTheViewerAsksForTheCredentialsAgainWhenCscDoesNotRecordInTheCounty()
+        Using run As New GatewayRun("GW-31", "FL", "Pinellas", 5700)
+            run.Credentials("CSC")
+            ' The first check fails (CSC records in no county here): the credentials dialog opens once and the check runs again.
+            Dim noted = run.Csc("GW-31", "SetCollaborationCredentials|press|uxSaveCredentialsButton")
+            Assert.Equal({"message: Invalid County Found.", "message: Invalid County Found.", "result: "}, noted)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RequireTakesThePayoffFileOnceForACourtAndShowsItsOrderOnTheCurativeVisit()
         Using run As New GatewayRun("GW-5", "FL", "Pinellas")
             run.Put("gatewaypartners/pt.json", "{ ""Section"": ""PaymentTracking"", ""ShortName"": ""reQuire"", ""States"": [""FL""] }")

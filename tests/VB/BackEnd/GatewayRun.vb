@@ -128,6 +128,11 @@ Public NotInheritable Class GatewayRun
         Return InDomain(Function(job) job.Orders({"1001", fileNo, DataPath}, steps))
     End Function
 
+    ''' <summary>Runs 011's CSC button for the file (ccData.StartCSC with the viewer's values) and the steps.</summary>
+    Public Function Csc(fileNo As String, ParamArray steps As String()) As String()
+        Return InDomain(Function(job) job.Csc({"1001", fileNo, DataPath, Nothing}, steps))
+    End Function
+
     Private Function InDomain(run As Func(Of GatewayJob, String())) As String()
         Dim domain = AppDomain.CreateDomain("Gateway", Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = Store & "/job.config"})
         Try
@@ -165,6 +170,13 @@ Public Class GatewayJob
 
     Public Function Orders(args As String(), steps As String()) As String()
         Return Play(steps, Function() New welteTix.ccData().GetOrderExpressOrders(args(0), args(2), args(1), False, ""))
+    End Function
+
+    Public Function Csc(values As String(), steps As String()) As String()
+        Return Play(steps, Function()
+                               Call New welteTix.ccData().StartCSC(values, False)
+                               Return ""
+                           End Function)
     End Function
 
     Private Function Play(steps As String(), job As Func(Of String)) As String()

@@ -14,6 +14,9 @@ Public Class PartnerJob
 
     Private ReadOnly creds As New LinkCredentials With {.userName = "ann@example.com", .userPassword = "s3cret"}
 
+    ''' <summary>What 009 passes as the client's documents being in the cloud.</summary>
+    Public Property DocsInCloud As Boolean
+
     ''' <summary>
     ''' Mono's System.Web, first used in a domain other than the default one, puts its own (web)
     ''' configuration in place of the domain's config file, and the forms' settings are gone. It is
@@ -127,7 +130,7 @@ Public Class PartnerJob
             End Sub
         timer.Start()
         Try
-            seen.Add("result: " & New ccData().StartCplJackets(args, False, "Main", partner).ToString())
+            seen.Add("result: " & New ccData().StartCplJackets(args, DocsInCloud, "Main", partner).ToString())
         Finally
             timer.Stop()
         End Try
