@@ -469,8 +469,6 @@ Partial Public Class JALROVIOCplJackets
 
     Private Sub _cplJacketDocumentsThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _cplJacketDocumentsThread.DoWork
 
-        docs.Clear()
-
         If docsInCloud Then
             ' UWR documents are fetched on every load, and cpljacketDocsLoaded is reset. Switching
             ' back to CPL or Jackets then requests their documents from the service again.
@@ -490,6 +488,7 @@ Partial Public Class JALROVIOCplJackets
             End If
 
         Else
+            docs.Clear()
             ' args(2) is joined directly to the folder name, so it must end with a backslash. For
             ' example, "C:\Data\" and file "24-001" give "C:\Data\ARCHIVE DOCUMENTS\24-001".
             Dim dir = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(args(1).Trim)
