@@ -362,7 +362,7 @@ Public Class ImportFiles
                     .UseHeaderRow = True
                 }
             })
-
+            xlsx.Close()
 
             Return result1
         Catch ex As Exception

@@ -242,7 +242,9 @@ Partial Public Class MainForm1
     Private Sub uxFileTypes_SelectedIndexChanged(sender As Object, e As PositionChangedEventArgs) _
         Handles uxFileTypes.SelectedIndexChanged
         ' Clearing the text raises TextChanged, which reapplies the filter. Other types reload
-        ' through the refresh button.
+        ' through the refresh button. A cleared selection (the branch switch clears it before
+        ' picking "Opened") loads nothing.
+        If e.Position = -1 Then Exit Sub
         Me.uxFileNumberTextBox.Text = String.Empty
         If uxFileTypes.Text = "Opened" Then
             uxFileNumberTextBox.TextBoxElement.Border.ForeColor = _foreColor

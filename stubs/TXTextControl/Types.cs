@@ -94,9 +94,9 @@ namespace TXTextControl
         public bool LoadImages { get; set; } = true;
         public bool ValidateFormat { get; set; }
         public ApplicationFieldFormat ApplicationFieldFormat { get; set; }
-        /// <summary>The loaded document's margins and page size, filled by Load.</summary>
-        public PageMargins PageMargins { get; set; }
-        public PageSize PageSize { get; set; }
+        /// <summary>The loaded document's margins and page size, filled by Load; before a load, a new document's.</summary>
+        public PageMargins PageMargins { get; set; } = PageMargins.Of(new Doc());
+        public PageSize PageSize { get; set; } = new PageSize();
     }
 
     public class SaveSettings

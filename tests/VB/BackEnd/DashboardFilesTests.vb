@@ -29,6 +29,52 @@ Public Class DashboardFilesTests
             End Using
         End Function
 
+        ''' <summary>The dashboard opened on the settings' last branch: the files it lists then and after each branch named is picked.</summary>
+        Public Function PickBranches(ParamArray names As String()) As String()
+            Dim listed As New List(Of String)
+            Using form As New welviLix.MainForm1, answerer As New Timer With {.Interval = 100}
+                AddHandler answerer.Tick, Sub()
+                                              For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                                  box.Close() ' "License file not found" ...
+                                              Next
+                                          End Sub
+                answerer.Start()
+                SetMember(form, "_clientId", 7) ' an unlicensed copy keeps it
+                form.Show()
+                For Each name In {""}.Concat(names)
+                    Dim branches = CType(Member(form, "uxBranches"), Telerik.WinControls.UI.RadDropDownList)
+                    If name <> "" Then branches.SelectedIndex = branches.FindStringExact(name)
+                    Do
+                        Application.DoEvents()
+                    Loop Until CBool(Member(form, "_formLoaded")) AndAlso Not {"FilesOpenThread", "TrackingOpenThread", "CriticalItemsOpenThread"}.Any(Function(w) CType(Member(form, w), System.ComponentModel.BackgroundWorker).IsBusy)
+                    Application.DoEvents()
+                    Dim grid = CType(Member(form, "uxFileNumberGridView"), Telerik.WinControls.UI.RadGridView)
+                    listed.Add(branches.Text & ": " & String.Join(",", grid.Rows.Select(Function(r) CType(r.DataBoundItem, welviLix.DashboardFiles).fileNo)))
+                Next
+                form.Close()
+            End Using
+            Return listed.ToArray()
+        End Function
+
+        ''' <summary>Options > Find UW Documents for an underwriter's files ordered in the last 30 days: the documents found, then the errors shown.</summary>
+        Public Function FindUwDocuments(company As String, uwCode As String, docName As String) As String()
+            Using find As New welviLix.FindDocuments With {.clientiD = 7, .dataPaths = New welteTix.DataPaths(company)}
+                Member(find, "txtUWCode").Text = uwCode
+                Member(find, "uxDocName").Text = docName
+                CType(Member(find, "uxOrderDate"), Telerik.WinControls.UI.RadDateTimePicker).Value = Today.AddDays(-30)
+                Invoke(find, "_UpdateThread_DoWork", find, New System.ComponentModel.DoWorkEventArgs(Nothing))
+                Dim found = CType(Member(find, "finalresult"), List(Of welviLix.Result)).Select(Function(r) r.fileno & " " & Path.GetFileName(r.documentName))
+                Return found.Concat({Member(find, "errors").ToString()}).ToArray()
+            End Using
+        End Function
+
+        Public Sub SaveFile(fileNo As String, uwCode As String, uwName As String)
+            Using c As New welteTix.ccLink.TelteNexClient
+                c.SaveFullFile(fileNo, "1007", New welteTix.ccLink.FullFile With {
+                    .CCMaster = New welteTix.ccLink.CCMASTER With {.FILENO = fileNo, .FILESTATUS = "O", .UWCODE = uwCode, .UWNAME = uwName, .ORDMADEDAT = Today.AddDays(-3)}})
+            End Using
+        End Sub
+
         Public Function Sellers(fileNo As String) As String()
             Using c As New welteTix.ccLink.TelteNexClient
                 Return c.GetBSInfoByCCMasterID(7, c.GetCCMasterIdByClientIdAndFileNo(7, fileNo)).Select(Function(b) b.BSLASTNAME.Trim()).ToArray()
@@ -70,6 +116,54 @@ Public Class DashboardFilesTests
             Assert.Equal({"CC-1 Sale CC-1", "CC-2 Sale CC-2"}, job.Files("Opened", ""))
             Assert.Equal({"CC-3 Sale CC-3"}, job.Files("Closed", "3"))
             Assert.Empty(job.Files("Closed", "1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PickingAnotherBranchListsItsOpenFiles()
+        Dim azureFile = Path.Combine(Path.GetDirectoryName(GetType(DashboardFilesTests).Assembly.Location), "ccAzure.dat")
+        Dim savedAzureFile = If(File.Exists(azureFile), File.ReadAllText(azureFile), Nothing)
+        Using backEnd As New BackEndStandIn(5680)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            AddFile(backEnd, "CC-1", "O")
+            AddFile(backEnd, "CC-3", "P")
+            Dim job = backEnd.Job(Of DashboardJob)()
+            job.Sync(backEnd.DataPath, "CC-1", "CC-3")
+            ' Two branches on the company (its path written two ways), in a settings folder that bin/ccAzure.dat points at.
+            Dim settings = backEnd.Store & "/settings/" & Environment.UserName & "/"
+            Directory.CreateDirectory(settings)
+            File.WriteAllText(settings & "Branches.xml", $"<Branches><Branch name=""Main""><Path>{backEnd.Company.TrimEnd("/"c)}\</Path><Files /></Branch>
+                <Branch name=""North""><Path>{backEnd.Company}.\</Path><Files /></Branch></Branches>")
+            File.WriteAllText(settings & "TelteNex.xml", "<TelteNex><MRUCompany>Main</MRUCompany></TelteNex>")
+            File.WriteAllText(azureFile, backEnd.Store & "/settings/")
+            Try
+                ' Not the closed files that the file types list's cleared selection would load.
+                Assert.Equal({"Main: CC-1", "North: CC-1", "Main: CC-1"}, job.PickBranches("North", "Main"))
+            Finally
+                If savedAzureFile Is Nothing Then File.Delete(azureFile) Else File.WriteAllText(azureFile, savedAzureFile)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FindUwDocumentsListsTheDocumentsHoldingTheWords()
+        Using backEnd As New BackEndStandIn(5681)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            Dim job = backEnd.Job(Of DashboardJob)()
+            job.SaveFile("CC-1", "ORT", "Old Republic")
+            Dim archive = Path.Combine(backEnd.Company, "DATA", "ARCHIVE DOCUMENTS", "CC-1")
+            Directory.CreateDirectory(archive)
+            File.WriteAllText(Path.Combine(archive, "Commitment.rtf"), "{\rtf1\ansi Issued by Old Republic.\par}")
+            File.WriteAllText(Path.Combine(archive, "Commitment draft.rtf"), "{\rtf1\ansi Not yet issued.\par}")
+            ' A document of an extension the search doesn't load is passed over.
+            File.WriteAllText(Path.Combine(archive, "Commitment.txt"), "Issued by Old Republic.")
+            Using docx = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Create(Path.Combine(archive, "Commitment.docx"), DocumentFormat.OpenXml.WordprocessingDocumentType.Document)
+                docx.AddMainDocumentPart().Document = New DocumentFormat.OpenXml.Wordprocessing.Document(New DocumentFormat.OpenXml.Wordprocessing.Body(
+                    New DocumentFormat.OpenXml.Wordprocessing.Paragraph(New DocumentFormat.OpenXml.Wordprocessing.Run(New DocumentFormat.OpenXml.Wordprocessing.Text("Issued by Old Republic.")))))
+            End Using
+
+            Dim found = job.FindUwDocuments(backEnd.Company, "ORT", "commitment")
+            Assert.Equal({"", "CC-1 Commitment.docx", "CC-1 Commitment.rtf"}, found.OrderBy(Function(f) f)) ' no error
         End Using
     End Sub
 

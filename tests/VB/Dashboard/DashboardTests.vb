@@ -69,6 +69,11 @@ Public Class DashboardTests
         Dim header = Enumerable.Range(0, 18).Select(Function(i) "C" & i).ToArray()
         Dim row = {"IMP-1", "$250000.00", "", "4", "12", "Oak Glen", "Smith sale", "John", "A", "Smith", "1 Elm St", "Tampa", "FL", "33601", "", "8135551234", "js@example.com", "N"}
         Dim blank = {"", "", "", "", "", "", "no number"}
+        ' A second import of the same workbook reads it again.
+        Dim blankOnly = Workbook(header, blank)
+        For i = 1 To 2
+            Assert.Contains("File Number is blank.Row- 1", Import(welviLix.ImportFileType.Files, blankOnly))
+        Next
         Dim result = Import(welviLix.ImportFileType.Files, Workbook(header, row, blank))
         Assert.Contains("File IMP-1 imported successfully.", result)
         Assert.Contains("File Number is blank.Row- 2", result)
