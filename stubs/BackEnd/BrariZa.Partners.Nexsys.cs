@@ -1,6 +1,7 @@
 // Part of the plain stand-in for the product's back end: Nexsys's remote signing routes. An order the
 // suite creates for a file is filed (remotesignings) with its participants and documents as the
-// suite adds, changes and deletes them, and is listed, detailed and cancelled here. The signing
+// suite adds, changes and deletes them, and is listed (by partner: Nexsys's have none, DocuSign's
+// BrariZa.DocuSign.cs files), detailed and cancelled here. The signing
 // session and its signed documents are Nexsys's own: no session address or document comes back.
 using System;
 using System.Collections.Generic;
@@ -57,7 +58,8 @@ namespace BackEnd
         {
             ["remotesigning/getorders"] = a =>
             {
-                var orders = Store.Where("remotesignings", o => o.Num("CCMasterID") == a.L("ccMasterID") && o.Num("ClientID") == a.I("ClientID")).ToList();
+                var orders = Store.Where("remotesignings", o => o.Num("CCMasterID") == a.L("ccMasterID") && o.Num("ClientID") == a.I("ClientID")
+                    && string.Equals(o.Str("Partner") == "" ? "Nexsys" : o.Str("Partner"), a.S("partner"), StringComparison.OrdinalIgnoreCase)).ToList();
                 var answer = (JObject)Resp(true);
                 answer["orders"] = Rows(orders);
                 answer["orderID"] = orders.Count == 0 ? "" : orders.Last().Data.Str("OrderID");

@@ -17,7 +17,17 @@ namespace Spire.Pdf.Fields
         internal readonly PdfAcroField Field;
         internal PdfField(PdfAcroField field) { Field = field; }
 
-        public string Name => Field.Name;
+        /// <summary>The field's full name: its parents' names and its own, joined by '.' ("Notes.0").</summary>
+        public string Name
+        {
+            get
+            {
+                string name = Field.Name;
+                for (var parent = Field.Elements.GetDictionary("/Parent"); parent != null; parent = parent.Elements.GetDictionary("/Parent"))
+                    name = parent.Elements.GetString("/T") + "." + name;
+                return name;
+            }
+        }
     }
 }
 
@@ -30,7 +40,8 @@ namespace Spire.Pdf.Widget
         internal PdfFormWidget(Sharp.PdfDocument doc)
         {
             FieldsWidget = new PdfFormFieldWidgetCollection();
-            if (doc.AcroForm != null) FieldsWidget.AddAll(doc.AcroForm.Fields);
+            // A PDF without a form has an empty field list (PDFsharp's AcroForm throws where the catalog has none).
+            if (doc.Internals.Catalog.Elements.ContainsKey("/AcroForm")) FieldsWidget.AddAll(doc.AcroForm.Fields);
         }
 
         public PdfFormFieldWidgetCollection FieldsWidget { get; }

@@ -66,7 +66,7 @@ namespace Spire.Pdf
 
         private void PrepareForSave()
         {
-            if (_form != null && _form.IsFlatten) _doc.Flatten();
+            if (_form != null && _form.IsFlatten && _doc.Internals.Catalog.Elements.ContainsKey("/AcroForm")) _doc.Flatten();
         }
     }
 

@@ -27,8 +27,9 @@ Public NotInheritable Class GatewayRun
         End Get
     End Property
 
-    ''' <summary>A client 1001 with the user ann@example.com, and file fileNo of a property in the state and county.</summary>
-    Public Sub New(fileNo As String, state As String, county As String, Optional port As Integer = 5303)
+    ''' <summary>A client 1001 with the user ann@example.com, and file fileNo of a property in the state and county;
+    ''' with blobPort, the stand-in's GetAzureAccountInfo names the Azurite on that port (see Azurite).</summary>
+    Public Sub New(fileNo As String, state As String, county As String, Optional port As Integer = 5303, Optional blobPort As Integer = 0)
         Address = $"http://127.0.0.1:{port}/"
         Dim sample = Path.Combine(bin, "..", "data", "Company")
         For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
@@ -74,7 +75,16 @@ Public NotInheritable Class GatewayRun
         Put("clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""FL"" }")
         Put("users/ann.json", "{ ""Email"": ""ann@example.com"", ""Password"": ""s3cret"", ""Active"": true }")
         File.WriteAllText(Store & "/job.config", File.ReadAllText(Path.Combine(bin, "welviLix.exe.config")).Replace("http://127.0.0.1:5080/", Address))
-        server = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(bin, "BackEnd.exe")}"" ""{Store}"" {Address}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim exe = Path.Combine(bin, "BackEnd.exe")
+        If blobPort <> 0 Then
+            ' The stand-in answers from its own config: a copy in the store (its libraries found in bin) names that port.
+            exe = Path.Combine(Store, "BackEnd.exe")
+            File.Copy(Path.Combine(bin, "BackEnd.exe"), exe)
+            File.WriteAllText(exe & ".config", File.ReadAllText(Path.Combine(bin, "BackEnd.exe.config")).Replace("127.0.0.1:10000", "127.0.0.1:" & blobPort))
+        End If
+        Dim startInfo As New ProcessStartInfo("mono", $"""{exe}"" ""{Store}"" {Address}") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        startInfo.EnvironmentVariables("MONO_PATH") = bin
+        server = Process.Start(startInfo)
         ' Its first line says it listens; the log after it is read away, so that it never waits on a full pipe.
         Assert.NotNull(server.StandardOutput.ReadLine())
         Task.Run(Function() server.StandardOutput.ReadToEnd())
@@ -128,6 +138,11 @@ Public NotInheritable Class GatewayRun
         Return InDomain(Function(job) job.Orders({"1001", fileNo, DataPath}, steps))
     End Function
 
+    ''' <summary>Runs a ccData job that 009's file screen starts for the file (ShowDocuSign, GetBuyerSeller) and the steps.</summary>
+    Public Function Show(job As String, fileNo As String, ParamArray steps As String()) As String()
+        Return InDomain(Function(j) j.Show(job, {"1001", fileNo, DataPath, "Ann Closer", "ann@example.com", "True"}, steps))
+    End Function
+
     Private Function InDomain(run As Func(Of GatewayJob, String())) As String()
         Dim domain = AppDomain.CreateDomain("Gateway", Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = Store & "/job.config"})
         Try
@@ -165,6 +180,15 @@ Public Class GatewayJob
 
     Public Function Orders(args As String(), steps As String()) As String()
         Return Play(steps, Function() New welteTix.ccData().GetOrderExpressOrders(args(0), args(2), args(1), False, ""))
+    End Function
+
+    Public Function Show(job As String, args As String(), steps As String()) As String()
+        Return Play(steps, Function()
+                               Dim cc As New welteTix.ccData()
+                               If job = "GetBuyerSeller" Then Return cc.GetBuyerSeller(args(0), args(2), args(1), False, "")
+                               cc.ShowDocuSign(args, "Main")
+                               Return ""
+                           End Function)
     End Function
 
     Private Function Play(steps As String(), job As Func(Of String)) As String()
