@@ -195,6 +195,7 @@ Public Class GatewayJob
         Dim noted As New List(Of String)
         Dim i = 0
         Dim closing As Form = Nothing
+        Dim due = Date.Now.AddSeconds(90)
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick,
             Sub()
@@ -207,6 +208,14 @@ Public Class GatewayJob
                 ' A form that refused to close (its list still loading) is closed again before the next step.
                 If closing IsNot Nothing AndAlso closing.Visible Then closing.Close() : Return
                 If boxes.Count > 0 OrElse i >= steps.Length Then Return
+                ' A step still waiting after a minute and a half is given up (the run would hang): the forms close, so the job
+                ' returns and the step is noted as not reached.
+                If Date.Now > due Then
+                    For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+                        f.Close()
+                    Next
+                    Return
+                End If
                 Dim s = steps(i).Split("|"c)
                 Dim form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.GetType().Name = s(0) AndAlso f.Visible AndAlso f.Opacity > 0)
                 If form Is Nothing Then Return
@@ -264,6 +273,7 @@ Public Class GatewayJob
                     noted.Add("error: " & ex.ToString())
                 End Try
                 i += 1
+                due = Date.Now.AddSeconds(90)
             End Sub
         timer.Start()
         Try
