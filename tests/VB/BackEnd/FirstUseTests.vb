@@ -183,33 +183,14 @@ Public Class FirstUseTests
     <Fact>
     Public Sub TheSplashShowsAStoredMessagesPictureOnce()
         ' Azurite (README "Azure storage for runs") on a port of its own, the back end's account pointed there.
-        Dim bin = Path.GetDirectoryName(GetType(FirstUseTests).Assembly.Location)
-        Dim config = Path.Combine(bin, "BackEnd.exe.config")
-        Dim savedConfig = File.ReadAllText(config)
-        Dim blobs = Path.Combine(Path.GetTempPath(), "azurite-" & Guid.NewGuid().ToString("N"))
-        Dim azurite = New ProcessStartInfo(Environment.GetEnvironmentVariable("HOME") & "/.azurite/node_modules/.bin/azurite-blob", $"--blobHost 127.0.0.1 --blobPort 5625 --location {blobs} --silent") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        azurite.EnvironmentVariables("AZURITE_ACCOUNTS") = "enterprise:ZW50ZXJwcmlzZS1sb2NhbC1rZXk="
-        File.WriteAllText(config, savedConfig.Replace("127.0.0.1:10000", "127.0.0.1:5625"))
-        Dim storage = Process.Start(azurite)
-        Try
-            Using run As New GatewayRun("GW-7", "FL", "Pinellas", 5624)
-                Assert.NotNull(storage.StandardOutput.ReadLine())
-                Dim account = Microsoft.WindowsAzure.Storage.CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;AccountName=enterprise;BlobEndpoint=http://127.0.0.1:5625/enterprise;AccountKey=ZW50ZXJwcmlzZS1sb2NhbC1rZXk=")
-                Dim prod = account.CreateCloudBlobClient().GetContainerReference("prod")
-                Using picture As New Bitmap(4, 3), png As New MemoryStream
-                    picture.Save(png, Imaging.ImageFormat.Png)
-                    prod.CreateIfNotExists()
-                    prod.GetBlockBlobReference("welcome.png").UploadFromByteArray(png.ToArray(), 0, CInt(png.Length))
-                End Using
-                run.Put("mediamessages/1.json", "{ ""ClientNo"": ""1001"", ""messageID"": 1, ""mediaDescription"": ""welcome.png"", ""mediaDelay"": 0 }")
-                Assert.Equal({"first", "picture 4x3", "again"}, InDomain(run, Function(job As SplashJob) job.Run(run.DataPath)))
+        Using storage As New Azurite(5625), run As New GatewayRun("GW-7", "FL", "Pinellas", 5624, storage.Port)
+            Using picture As New Bitmap(4, 3)
+                picture.Save(run.Store & "/welcome.png", Imaging.ImageFormat.Png)
             End Using
-        Finally
-            File.WriteAllText(config, savedConfig)
-            storage.Kill()
-            storage.WaitForExit()
-            Directory.Delete(blobs, True)
-        End Try
+            storage.Upload("welcome.png", run.Store & "/welcome.png", "prod")
+            run.Put("mediamessages/1.json", "{ ""ClientNo"": ""1001"", ""messageID"": 1, ""mediaDescription"": ""welcome.png"", ""mediaDelay"": 0 }")
+            Assert.Equal({"first", "picture 4x3", "again"}, InDomain(run, Function(job As SplashJob) job.Run(run.DataPath)))
+        End Using
     End Sub
 
 End Class
