@@ -176,7 +176,7 @@ namespace BackEnd
                 return Done(true);
             },
             ["ccdata/getmessagetemplatesbyclientid"] = a => Rows(Store.Where("messagetemplates", t => t.Num("ClientID") == a.I("ClientID") && t.Is("TemplateType", a.S("TemplateType"))
-                && ((bool)t["ClientTemplate"] || t.Is("UserID", a.S("emailID"))))),
+                && ((bool)t["ClientTemplate"] || t.Is("UserID", a.S("emailID")))).OrderBy(t => t.Data.Num("SortOrder"))),
 
             // a file's additional contacts
             ["fileadditionalcontact/addupdate"] = a =>
