@@ -28,6 +28,7 @@ Namespace Sytato
         ''' </summary>
         Public Sub New()
             MyBase.New
+            Endpoint.Behaviors.Add(New ccLink.OffTheFormsContext)
         End Sub
         
         ''' <summary>

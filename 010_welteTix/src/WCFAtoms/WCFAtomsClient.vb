@@ -33,6 +33,7 @@ Namespace WCFAtoms
         ''' </summary>
         Public Sub New(ByVal endpointConfigurationName As String)
             MyBase.New(endpointConfigurationName)
+            Endpoint.Behaviors.Add(New ccLink.OffTheFormsContext)
         End Sub
         
         ''' <summary>

@@ -21,6 +21,7 @@ Namespace ccLink
         ''' </summary>
         Public Sub New()
             MyBase.New
+            Endpoint.Behaviors.Add(New OffTheFormsContext)
         End Sub
         
         ''' <summary>
