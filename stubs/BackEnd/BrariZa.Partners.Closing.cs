@@ -31,7 +31,7 @@ namespace BackEnd
         {
             // NotaryLoop
             ["user/notaryloop/sendemailtonotaryloop"] = a => true,
-            ["telteNexapi/nlgetnotaries"] = a => Replied(true, "", new JObject { ["notaries"] = PartnerList("NotaryLoop", "Notaries") }),
+            ["teltenexapi/nlgetnotaries"] = a => Replied(true, "", new JObject { ["notaries"] = PartnerList("NotaryLoop", "Notaries") }),
             ["teltenexapi/getcountyinfobyzipcode"] = a => Keyed("NotaryLoop", "ZipCodes", a.S("zipCode") != "" ? a.S("zipCode") : a.S("zip")),
             ["notaryloop/getsigningaddressesfornotaryloopclient"] = a => new JArray(Store.Where("notaryloop", o => o.Num("ClientID") == a.I("ClientId"))
                 .Select(o => o.Data.Str("signingAddress")).Where(s => s != "").Distinct()),
