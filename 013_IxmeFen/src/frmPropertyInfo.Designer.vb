@@ -291,6 +291,7 @@ Partial Class frmPropertyInfo
         Me.uxPropertyAddress.Name = "uxPropertyAddress"
         Me.uxPropertyAddress.Size = New System.Drawing.Size(340, 22)
         Me.fraProperty.Controls.Add(Me.uxPropertyAddress)
+        AddHandler Me.uxPropertyAddress.KeyDown, AddressOf OnPropertyAddressSelectedKeyDown
         Me._lblPropertyAddress_0.Location = New System.Drawing.Point(10, 84)
         Me._lblPropertyAddress_0.Name = "_lblPropertyAddress_0"
         Me._lblPropertyAddress_0.AutoSize = False

@@ -31,8 +31,9 @@ Public Class PropertyLookupTests
                                        If form Is Nothing Then Return
                                        If Not picked Then
                                            picked = True
-                                           CType(Member(form, "uxPropertyAddress"), Control).Text = address
-                                           Invoke(form, "GetRetslyData")
+                                           Dim box = CType(Member(form, "uxPropertyAddress"), Control)
+                                           box.Text = address
+                                           Invoke(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                        ElseIf Not CBool(Member(form, "workerrunning")) Then
                                            timer.Stop()
                                            seen.Add(String.Join("|", {"txtStreet", "cboCity", "cboStates", "txtZip", "cboCounty", "txtParcelID"}.Select(Function(n) form.Controls.Find(n, True)(0).Text)))
