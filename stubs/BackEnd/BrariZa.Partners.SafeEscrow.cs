@@ -26,16 +26,21 @@ namespace BackEnd
         /// storage GetAzureAccountInfo names (container/ClientID/CCMasterID/name) and a document record; its DocumentID.</summary>
         private static long PartnerDocument(int clientId, long ccMasterId, string name, string docType, string user, byte[] content)
         {
-            var s = ConfigurationManager.AppSettings;
-            var account = CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;AccountName=" + s["cloudAccountName"] + ";AccountKey=" + s["cloudAccountKey"]);
-            account.CreateCloudBlobClient().GetContainerReference(s["cloudBlobContainer"] + "/" + clientId + "/" + ccMasterId + "/")
-                .GetBlockBlobReference(name).UploadFromByteArray(content, 0, content.Length);
+            DocumentBlob(clientId, ccMasterId, name).UploadFromByteArray(content, 0, content.Length);
             var doc = Store.Where("documents", d => d.Num("ClientID") == clientId && d.Num("CCMasterId") == ccMasterId && d.Is("DocumentName", name)).FirstOrDefault()
                 ?? Store.Add("documents", "DocumentID", new JObject { ["ClientID"] = clientId, ["CCMasterId"] = ccMasterId, ["DocumentName"] = name });
             foreach (var m in new JObject { ["StorageID"] = 0, ["DocumentExtn"] = "pdf", ["DocType"] = docType, ["Active"] = true, ["FileSize"] = content.Length, ["CreatedBy"] = user, ["CreatedDateTime"] = DateTime.Now }.Properties())
                 doc.Data[m.Name] = m.Value;
             Store.Save(doc);
             return long.Parse(doc.Key);
+        }
+
+        /// <summary>A file's document in the cloud storage GetAzureAccountInfo names (container/ClientID/CCMasterID/name).</summary>
+        private static Microsoft.WindowsAzure.Storage.Blob.CloudBlockBlob DocumentBlob(long clientId, long ccMasterId, string name)
+        {
+            var s = ConfigurationManager.AppSettings;
+            return CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;AccountName=" + s["cloudAccountName"] + ";AccountKey=" + s["cloudAccountKey"])
+                .CreateCloudBlobClient().GetContainerReference(s["cloudBlobContainer"] + "/" + clientId + "/" + ccMasterId + "/").GetBlockBlobReference(name);
         }
 
         private static Row SafeEscrowTransaction(Args a)

@@ -17,10 +17,8 @@
 //       under the parent order (ParentOrderID); the loan info sent is kept on the file's newest JALROVIO order
 using System;
 using System.Collections.Generic;
-using System.Configuration;
 using System.Linq;
 using System.Text.RegularExpressions;
-using Microsoft.WindowsAzure.Storage;
 using Newtonsoft.Json.Linq;
 
 namespace BackEnd
@@ -99,10 +97,7 @@ namespace BackEnd
                 var client = TelteNex.ClientByNo(a.S("ClientNo"));
                 var doc = client == null ? null : TelteNex.Document(a.L("documentID"), (int)client.Num("ClientId"));
                 if (doc == null) return "";
-                var s = ConfigurationManager.AppSettings;
-                var blob = CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;AccountName=" + s["cloudAccountName"] + ";AccountKey=" + s["cloudAccountKey"])
-                    .CreateCloudBlobClient().GetContainerReference(s["cloudBlobContainer"] + "/" + doc.Data.Num("ClientID") + "/" + doc.Data.Num("CCMasterId") + "/")
-                    .GetBlockBlobReference(doc.Data.Str("DocumentName"));
+                var blob = DocumentBlob(doc.Data.Num("ClientID"), doc.Data.Num("CCMasterId"), doc.Data.Str("DocumentName"));
                 if (!blob.Exists()) return "";
                 blob.FetchAttributes();
                 var content = new byte[blob.Properties.Length];

@@ -41,6 +41,23 @@ Public NotInheritable Class Azurite
         target.GetBlockBlobReference(name).UploadFromFile(file)
     End Sub
 
+    ''' <summary>
+    ''' The back end's stand-in (bin/BackEnd.exe) on the store and address given; with blobPort, a copy in the store
+    ''' (its libraries found in bin) whose config, which its GetAzureAccountInfo answers from, names the Azurite on that port.
+    ''' </summary>
+    Public Shared Function BackEnd(bin As String, store As String, address As String, blobPort As Integer) As ProcessStartInfo
+        Dim exe = Path.Combine(bin, "BackEnd.exe")
+        If blobPort <> 0 Then
+            Directory.CreateDirectory(store)
+            exe = Path.Combine(store, "BackEnd.exe")
+            IO.File.Copy(Path.Combine(bin, "BackEnd.exe"), exe)
+            IO.File.WriteAllText(exe & ".config", IO.File.ReadAllText(Path.Combine(bin, "BackEnd.exe.config")).Replace("127.0.0.1:10000", "127.0.0.1:" & blobPort))
+        End If
+        Dim start As New ProcessStartInfo("mono", $"""{exe}"" ""{store}"" {address}") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        start.EnvironmentVariables("MONO_PATH") = bin
+        Return start
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         server.Kill()
         server.WaitForExit()

@@ -16,17 +16,7 @@ Public Class BackEndStandIn
     Public Sub New(port As Integer, Optional blobPort As Integer = 0)
         Dim bin = Path.GetDirectoryName(GetType(BackEndStandIn).Assembly.Location)
         Dim address = $"http://127.0.0.1:{port}/"
-        Dim exe = Path.Combine(bin, "BackEnd.exe")
-        If blobPort <> 0 Then
-            ' The stand-in answers from its own config: a copy in the store (its libraries found in bin) names that port.
-            Directory.CreateDirectory(Store)
-            exe = Path.Combine(Store, "BackEnd.exe")
-            File.Copy(Path.Combine(bin, "BackEnd.exe"), exe)
-            File.WriteAllText(exe & ".config", File.ReadAllText(Path.Combine(bin, "BackEnd.exe.config")).Replace("127.0.0.1:10000", "127.0.0.1:" & blobPort))
-        End If
-        Dim startInfo As New ProcessStartInfo("mono", $"""{exe}"" ""{Store}"" {address}") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        startInfo.EnvironmentVariables("MONO_PATH") = bin
-        server = Process.Start(startInfo)
+        server = Process.Start(Azurite.BackEnd(bin, Store, address, blobPort))
         ' Its first line says it listens.
         Assert.NotNull(server.StandardOutput.ReadLine())
         Dim config = Path.Combine(Store, "job.config")

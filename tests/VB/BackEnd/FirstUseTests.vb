@@ -115,38 +115,14 @@ Public Class FirstUseTests
     Public Sub TheEmailFormOpensWithTheSecureTriggerWordAndSends()
         Using run As New GatewayRun("GW-3", "FL", "Pinellas", 5622)
             run.Put("clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""FL"", ""SecureEmail"": true }")
+            Dim mail As New MailCatcher(5623)
             Dim options = XDocument.Load(run.Company & "OptionsEmail.xml")
             options.Root.Element("SMTPServer").Value = "127.0.0.1"
-            options.Root.Element("SMTPPort").Value = "5623"
+            options.Root.Element("SMTPPort").Value = mail.Port.ToString()
             options.Root.Element("SecureTriggerWord").Value = "Secure: "
             options.Save(run.Company & "OptionsEmail.xml")
-            ' A plain SMTP server that takes one message.
-            Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 5623)
-            listener.Start()
-            Dim received = Task.Run(Function()
-                                        Using client = listener.AcceptTcpClient(), reader As New StreamReader(client.GetStream()), writer As New StreamWriter(client.GetStream()) With {.AutoFlush = True, .NewLine = vbCrLf}
-                                            Dim message As New Text.StringBuilder, inData = False
-                                            writer.WriteLine("220 test")
-                                            Do
-                                                Dim line = reader.ReadLine()
-                                                If line Is Nothing OrElse line = "QUIT" Then Exit Do
-                                                If inData Then
-                                                    If line = "." Then inData = False : writer.WriteLine("250 queued") Else message.AppendLine(line)
-                                                Else
-                                                    inData = line = "DATA"
-                                                    writer.WriteLine(If(inData, "354 go on", "250 ok"))
-                                                End If
-                                            Loop
-                                            writer.WriteLine("221 bye")
-                                            Return message.ToString()
-                                        End Using
-                                    End Function)
-            Try
-                Assert.Equal({"secure True: Secure: Closing papers", "sent: True"}, InDomain(run, Function(job As EmailJob) job.Run(run.DataPath)))
-                Assert.Contains("Subject: Secure: Closing papers", received.Result)
-            Finally
-                listener.Stop()
-            End Try
+            Assert.Equal({"secure True: Secure: Closing papers", "sent: True"}, InDomain(run, Function(job As EmailJob) job.Run(run.DataPath)))
+            Assert.Contains("Subject: Secure: Closing papers", mail.Received.Result)
         End Using
     End Sub
 

@@ -75,16 +75,7 @@ Public NotInheritable Class GatewayRun
         Put("clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""FL"" }")
         Put("users/ann.json", "{ ""Email"": ""ann@example.com"", ""Password"": ""s3cret"", ""Active"": true }")
         File.WriteAllText(Store & "/job.config", File.ReadAllText(Path.Combine(bin, "welviLix.exe.config")).Replace("http://127.0.0.1:5080/", Address))
-        Dim exe = Path.Combine(bin, "BackEnd.exe")
-        If blobPort <> 0 Then
-            ' The stand-in answers from its own config: a copy in the store (its libraries found in bin) names that port.
-            exe = Path.Combine(Store, "BackEnd.exe")
-            File.Copy(Path.Combine(bin, "BackEnd.exe"), exe)
-            File.WriteAllText(exe & ".config", File.ReadAllText(Path.Combine(bin, "BackEnd.exe.config")).Replace("127.0.0.1:10000", "127.0.0.1:" & blobPort))
-        End If
-        Dim startInfo As New ProcessStartInfo("mono", $"""{exe}"" ""{Store}"" {Address}") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        startInfo.EnvironmentVariables("MONO_PATH") = bin
-        server = Process.Start(startInfo)
+        server = Process.Start(Azurite.BackEnd(bin, Store, Address, blobPort))
         ' Its first line says it listens; the log after it is read away, so that it never waits on a full pipe.
         Assert.NotNull(server.StandardOutput.ReadLine())
         Task.Run(Function() server.StandardOutput.ReadToEnd())
