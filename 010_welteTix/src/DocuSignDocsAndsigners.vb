@@ -204,7 +204,7 @@ Public Class DocuSignDocsAndsigners
                         selDoc.DocumentBase64 = Helper.ConvertToPDFBase64(args, row.Cells(2).Value, clientId, ccMasterId, docsInCloud, isErr, message)
                         ' Locally the returned message is a path, and only its last segment
                         ' becomes the name. For example, "C:\Docs\deed.pdf" gives "deed.pdf".
-                        Dim m() As String = message.Split("\"c)
+                        Dim m() As String = message.Split("\"c, "/"c)
                         selDoc.Name = m(m.Length - 1)
                         selDocs.Add(selDoc)
                         row.Cells(3).Value = docId

@@ -2,7 +2,8 @@
 // and pages 010 opens from it, over the files, notifications and orders the suite stored.
 //   ccData/GetDashBoardFiles, ccData/GetDashboardbyFileNumber   the client's saved files (files/, the TelteNex
 //       side's), by status (O open, P closed, C canceled), order date within Days, operator, number
-//   CCData/GetFilesByUnderwriter                   the client's files of an underwriter ordered since a date
+//   CCData/GetFilesByUnderwriter                   the client's files of an underwriter ordered since a date, with their
+//       search words (names, short legal, lot) as the sync stored them
 //   Notifications/SendMessage, GetAllNotifications, GetFileNotifications,
 //   GetNotificationsForDateRangeAndTypeAndStatus, CCData/GetDashboardNotificationTypes
 //       notifications/<NotificationID>.json; showNotification is the client's ShowNotification
@@ -201,9 +202,11 @@ namespace BackEnd
             ["ccdata/getfilesbyunderwriter"] = a =>
             {
                 var since = DayOf(a.S("orderMadeDate"));
-                return Listed("files", ClientMasters(a.I("ClientID")).Where(m => (a.S("UWCode") == "" || m.Is("UWCODE", a.S("UWCode")))
-                        && (!since.HasValue || TelteNex.StoredDate(m.Get("ORDMADEDAT")) >= since))
-                    .Select(m => new JObject { ["fileNo"] = m.Str("FILENO"), ["FindString"] = m.Str("UWNAME") }));
+                // The file's search words, "~" between them: its buyers' and sellers' names, then each property's short legal and lot.
+                return Listed("files", TelteNex.ClientFiles(a.I("ClientID")).Select(f => new { m = TelteNex.FileMaster(f.Data), f.Data })
+                    .Where(x => (a.S("UWCode") == "" || x.m.Is("UWCODE", a.S("UWCode"))) && (!since.HasValue || TelteNex.StoredDate(x.m.Get("ORDMADEDAT")) >= since))
+                    .Select(x => new JObject { ["fileNo"] = x.m.Str("FILENO"), ["FindString"] = string.Join("~", new[] { x.m.Str("BNAMES"), x.m.Str("SNAMES") }
+                        .Concat(TelteNex.FileParts(x.Data, "Property").SelectMany(p => new[] { p.Str("SHORTLEGAL"), p.Str("LOTNO").Trim() == "" ? "" : "Lot " + p.Str("LOTNO") })).Select(w => w.Trim())) }));
             },
 
             ["notifications/sendmessage"] = a =>

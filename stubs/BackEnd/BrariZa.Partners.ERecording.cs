@@ -4,8 +4,9 @@
 // "Draft", documents with their pages). It signs in the Simplifile user and password the suite
 // stored for the user; the counties Simplifile records in and their instrument types are its
 // Counties list a person puts in the store (partnerlists, keyed by the county's state+county FIPS
-// code). CSC: its credentials are those the suite stored; the counties it records in, with their
-// FIPS codes, are its Counties list (keyed by state).
+// code). CSC: its credentials are those the suite stored, checked against CSC's accounts where a person put
+// them (partneraccounts, as the CPL partners'); the counties it records in, with their FIPS codes, are its
+// Counties list (keyed by state).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -118,8 +119,9 @@ namespace BackEnd
             // CSC
             ["user/erecording/csc/verifycsclogincredentials"] = a =>
             {
-                var valid = TelteNex.CollabCredential(a.I("clientID"), a.S("emailAddress"), "CSC") != null;
-                return new JObject { ["Result"] = valid ? 0 : 1, ["ErrorDescription"] = valid ? "" : "No CSC credentials are stored.", ["CredentialsValid"] = valid };
+                var stored = TelteNex.CollabCredential(a.I("clientID"), a.S("emailAddress"), "CSC");
+                var error = stored == null ? "No CSC credentials are stored." : CplAccount("CSC", stored.Data.Str("CollabUserName"), stored.Data.Str("CollabPassword"));
+                return new JObject { ["Result"] = error == null ? 0 : 1, ["ErrorDescription"] = error ?? "", ["CredentialsValid"] = error == null };
             },
             ["user/erecording/csc/verifyifcscworksinthisstateandcounty"] = a =>
             {

@@ -68,13 +68,6 @@ Public Class DashboardFilesTests
             End Using
         End Function
 
-        Public Sub SaveFile(fileNo As String, uwCode As String, uwName As String)
-            Using c As New welteTix.ccLink.TelteNexClient
-                c.SaveFullFile(fileNo, "1007", New welteTix.ccLink.FullFile With {
-                    .CCMaster = New welteTix.ccLink.CCMASTER With {.FILENO = fileNo, .FILESTATUS = "O", .UWCODE = uwCode, .UWNAME = uwName, .ORDMADEDAT = Today.AddDays(-3)}})
-            End Using
-        End Sub
-
         Public Function Sellers(fileNo As String) As String()
             Using c As New welteTix.ccLink.TelteNexClient
                 Return c.GetBSInfoByCCMasterID(7, c.GetCCMasterIdByClientIdAndFileNo(7, fileNo)).Select(Function(b) b.BSLASTNAME.Trim()).ToArray()
@@ -147,19 +140,34 @@ Public Class DashboardFilesTests
 
     <Fact>
     Public Sub FindUwDocumentsListsTheDocumentsHoldingTheWords()
-        Using backEnd As New BackEndStandIn(5681)
+        Using backEnd As New BackEndStandIn(5800)
             backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            ' A file of the underwriter with its buyer and lot, synced the README's way.
+            Dim engine As New DbRoutines
+            engine.InitializeCodebase(backEnd.DataPath)
+            Dim files As New welteTix.CcMasterDAL(backEnd.DataPath, engine)
+            Dim m = files.Initialize_Field_Values()
+            m.UWCODE = "ORT"
+            m.BNAMES = "Ann Smith"
+            m.FILESTATUS = "O"
+            m.ORDMADEDAT = Today.AddDays(-3)
+            files.AddRecord(m, "CC-1")
+            Dim properties As New welteTix.PropertyDAL(backEnd.DataPath, engine)
+            Dim lot = properties.Initialize_Field_Values()
+            lot.LOTNO = "4"
+            properties.AddRecord(lot, "CC-1")
+            engine.FinishCodebase()
             Dim job = backEnd.Job(Of DashboardJob)()
-            job.SaveFile("CC-1", "ORT", "Old Republic")
+            job.Sync(backEnd.DataPath, "CC-1")
             Dim archive = Path.Combine(backEnd.Company, "DATA", "ARCHIVE DOCUMENTS", "CC-1")
             Directory.CreateDirectory(archive)
-            File.WriteAllText(Path.Combine(archive, "Commitment.rtf"), "{\rtf1\ansi Issued by Old Republic.\par}")
+            File.WriteAllText(Path.Combine(archive, "Commitment.rtf"), "{\rtf1\ansi Proposed insured: Ann Smith.\par}")
             File.WriteAllText(Path.Combine(archive, "Commitment draft.rtf"), "{\rtf1\ansi Not yet issued.\par}")
             ' A document of an extension the search doesn't load is passed over.
-            File.WriteAllText(Path.Combine(archive, "Commitment.txt"), "Issued by Old Republic.")
+            File.WriteAllText(Path.Combine(archive, "Commitment.txt"), "Proposed insured: Ann Smith.")
             Using docx = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Create(Path.Combine(archive, "Commitment.docx"), DocumentFormat.OpenXml.WordprocessingDocumentType.Document)
                 docx.AddMainDocumentPart().Document = New DocumentFormat.OpenXml.Wordprocessing.Document(New DocumentFormat.OpenXml.Wordprocessing.Body(
-                    New DocumentFormat.OpenXml.Wordprocessing.Paragraph(New DocumentFormat.OpenXml.Wordprocessing.Run(New DocumentFormat.OpenXml.Wordprocessing.Text("Issued by Old Republic.")))))
+                    New DocumentFormat.OpenXml.Wordprocessing.Paragraph(New DocumentFormat.OpenXml.Wordprocessing.Run(New DocumentFormat.OpenXml.Wordprocessing.Text("Lot 4 of Bay Park.")))))
             End Using
 
             Dim found = job.FindUwDocuments(backEnd.Company, "ORT", "commitment")

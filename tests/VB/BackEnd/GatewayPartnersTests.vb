@@ -181,12 +181,17 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
-    Public Sub CscButtonOfTheViewerAsksForTheCredentialsAgainWhenCscDoesNotRecordInTheCounty()
+    Public Sub CscButtonOfTheViewerAsksForTheCredentialsAgainWhenTheyAreWrongOrCscDoesNotRecordInTheCounty()
         Using run As New GatewayRun("GW-31", "FL", "Pinellas", 5700)
             run.Credentials("CSC")
             ' The first check fails (CSC records in no county here): the credentials dialog opens once and the check runs again.
             Dim noted = run.Csc("GW-31", "SetCollaborationCredentials|press|uxSaveCredentialsButton")
             Assert.Equal({"message: Invalid County Found.", "message: Invalid County Found.", "result: "}, noted)
+
+            ' Stored credentials that are not CSC's account are invalid: the dialog takes the right password.
+            run.Put("partneraccounts/csc.json", "{ ""Partner"": ""CSC"", ""UserName"": ""ann-CSC"", ""Password"": ""right"" }")
+            noted = run.Csc("GW-31", "SetCollaborationCredentials|set|uxPasswordTextBox|right", "SetCollaborationCredentials|press|uxSaveCredentialsButton")
+            Assert.Equal({"message: CSC Credentials are Invalid.", "message: Invalid County Found.", "result: "}, noted)
         End Using
     End Sub
 

@@ -10,7 +10,7 @@ Public Class SigningAddressTemplatesTests
     Private Shared ReadOnly Templates As String = Path.Combine(Path.GetDirectoryName(GetType(SigningAddressTemplatesTests).Assembly.Location), "..", "data", "Templates")
 
     <Fact>
-    Public Sub DocuSignEnvelopeOfADocumentAndASignerIsCreatedAndListed()
+    Public Sub DocuSignEnvelopeOfADocumentAndASignerIsCreatedListedAndItsCompletedPackageDownloaded()
         Using run As New GatewayRun("DS-1", "FL", "Pinellas", 5640)
             run.Put("files/7.json", "{ ""CCMaster"": { ""FILENO"": ""DS-1"", ""ClientID"": 1 } }")
             run.Put("docusignaccounts/1.json", "{ ""ClientID"": 1, ""AccountID"": ""A-100"", ""AccountName"": ""Sample Title"" }")
@@ -26,7 +26,15 @@ Public Class SigningAddressTemplatesTests
             Assert.Equal({"message: An envelope needs at least one document and one signer.", "row: 1", "row: 1 Ann Buyer", "row: DS-1 Sent", "result: "}, noted)
             Dim order = run.Records("remotesignings").Single()
             Assert.Equal({"DocuSign", "A-100", "Ann Buyer"}, {order("Partner").ToString(), order("AccountID").ToString(), order("Signers")(0)("Name").ToString()})
-            Assert.EndsWith("Deed.pdf", order("Documents")(0)("Name").ToString())
+            Assert.Equal("Deed.pdf", order("Documents")(0)("Name").ToString())
+
+            ' Once DocuSign has completed it, its package downloads under the order's id and the document's name.
+            Dim stored = Directory.GetFiles(run.Store & "/remotesignings").Single()
+            File.WriteAllText(stored, File.ReadAllText(stored).Replace("""Sent""", """Completed"""))
+            noted = run.Show("ShowDocuSign", "DS-1", "DocuSign|cell|uxOrdersGrid|0|CompletedDocs", "JalsaLorDocuments|tick|uxTitleSearchDocumentsGridView|0|Select",
+                "JalsaLorDocuments|press|uxDownload", "DocuSign|close")
+            Assert.Contains("message: 1 documents have been downloaded.", noted)
+            Assert.StartsWith("%PDF", File.ReadAllText(run.Company & "DATA/ARCHIVE DOCUMENTS/DS-1/DS-1_Deed.pdf"))
         End Using
     End Sub
 
