@@ -351,4 +351,13 @@ Public Class frmInsertVariables
         lstGroups.Focus()
     End Sub
 
+    Private Sub cmdPaste_Click(sender As Object, e As EventArgs) Handles cmdPaste.Click
+        l_txtTarget.Selection.Text = variableWithPicture
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+    End Sub
+
+    Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
+        Me.Close()
+    End Sub
+
 End Class

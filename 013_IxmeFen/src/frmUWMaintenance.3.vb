@@ -191,9 +191,9 @@ Partial Friend Class frmUWMaintenance
         ' and UWAREA, so those fields must be set before this runs.
         LoadEndorsements(True)
 
-        ' The list item's value overwrites the name loaded from the record.
+        ' The list item's text overwrites the name loaded from the record.
         If lstUWNames.SelectedIndex >= 0 Then
-            txtUWName.Text = CStr(lstUWNames.SelectedItem.Value)
+            txtUWName.Text = lstUWNames.SelectedItem.Text
         End If
 
         bLoading = False

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' 013's property screen as its callers open it (CreateObject("IxmeFen.StartProgram"), Start, PropertyInfo) for a
-''' file of a temporary company, against the back end's stand-in: an address picked ("..., USA") is looked up.
+''' file of a temporary company, against the back end's stand-in: an address typed gets no suggestions here (009's config
+''' names no map service); one picked ("..., USA") is looked up.
 ''' </summary>
 <Collection("Forms")>
 Public Class PropertyLookupTests
@@ -31,7 +32,14 @@ Public Class PropertyLookupTests
                                        If form Is Nothing Then Return
                                        If Not picked Then
                                            picked = True
-                                           Dim box = CType(Member(form, "uxPropertyAddress"), Control)
+                                           Dim box = CType(Member(form, "uxPropertyAddress"), Telerik.WinControls.UI.RadAutoCompleteBox)
+                                           ' Each key typed asks the map service the program's config names for suggestions.
+                                           Try
+                                               For Each key In address.Substring(0, 4) : box.Text &= key : Next
+                                               seen.Add("suggestions: " & box.AutoCompleteItems.Count)
+                                           Catch ex As Exception
+                                               seen.Add("typing threw " & ex.GetType().Name)
+                                           End Try
                                            box.Text = address
                                            Invoke(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                        ElseIf Not CBool(Member(form, "workerrunning")) Then
@@ -50,14 +58,14 @@ Public Class PropertyLookupTests
     End Class
 
     <Fact>
-    Public Sub APickedAddressFillsTheScreenWithWhatAFileHoldsForIt()
+    Public Sub AnAddressTypedThrowsNothingAndOnePickedFillsTheScreenWithWhatAFileHoldsForIt()
         Using run As New GatewayRun("CC-1", "FL", "Pinellas", 5760)
             Dim domain = AppDomain.CreateDomain("Lookup", Nothing, New AppDomainSetup With {.ApplicationBase = Path.GetDirectoryName(GetType(LookupJob).Assembly.Location), .ConfigurationFile = run.Store & "/job.config"})
             Try
                 Dim job = CType(domain.CreateInstanceAndUnwrap(GetType(LookupJob).Assembly.FullName, GetType(LookupJob).FullName), LookupJob)
                 job.SaveFile("CC-1", "12 Main St", "Pinellas", "15-29-16-00001")
-                Assert.Equal({"12 Main St|Clearwater|FL|33755|Pinellas|15-29-16-00001"}, job.Lookup("CC-1", "12 Main St, Clearwater, FL 33755, USA"))
-                Assert.Equal({"40 Elm Ave|Dunedin|FL|34698||"}, job.Lookup("CC-1", "40 Elm Ave, Dunedin, FL 34698, USA"))
+                Assert.Equal({"suggestions: 0", "12 Main St|Clearwater|FL|33755|Pinellas|15-29-16-00001"}, job.Lookup("CC-1", "12 Main St, Clearwater, FL 33755, USA"))
+                Assert.Equal({"suggestions: 0", "40 Elm Ave|Dunedin|FL|34698||"}, job.Lookup("CC-1", "40 Elm Ave, Dunedin, FL 34698, USA"))
             Finally
                 AppDomain.Unload(domain)
             End Try

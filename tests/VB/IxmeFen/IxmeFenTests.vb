@@ -118,6 +118,32 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub InsertVariablesOkHandsTheFieldTextToItsTargetAndCancelHandsNothing()
+        WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"})
+        For Each button In {"cmdPaste", "cmdClose"}
+            Dim dialog As frmInsertVariables = Nothing, openAfter As Boolean
+            Dim timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       If dialog IsNot Nothing Then
+                                           ' A press that left the dialog open: it is closed here, so the call returns.
+                                           timer.Stop() : openAfter = dialog.Visible : dialog.Close() : Return
+                                       End If
+                                       dialog = Application.OpenForms.OfType(Of frmInsertVariables).FirstOrDefault
+                                       If dialog Is Nothing Then Return
+                                       dialog.l_txtTarget.Text = "Ordered by ."
+                                       dialog.l_txtTarget.Selection.Start = 11
+                                       CType(dialog.Controls.Find("lstPictures", True)(0), Telerik.WinControls.UI.RadListView).SelectedIndex = 2
+                                       CType(dialog.Controls.Find(button, True)(0), Telerik.WinControls.UI.RadButton).PerformClick()
+                                   End Sub
+            timer.Start()
+            Assert.True(New StartProgram().InsertVariable("CC-1001"))
+            timer.Stop()
+            Assert.False(openAfter)
+            Assert.Equal(If(button = "cmdPaste", ({"OK", "Ordered by [CustomerName as UPPER]."}), ({"Cancel", "Ordered by ."})), {dialog.DialogResult.ToString(), dialog.l_txtTarget.Text})
+        Next
+    End Sub
+
+    <Fact>
     Public Sub AnEmailTemplateTakesTheFileNumberItIsMergedFor()
         Using speedText As New SpeedTextTemplate()
             speedText.GetType().GetMethod("MergeVariables", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(speedText, {"File [FileNumber] closes [ClosingDate].", "CC-1001", Nothing})
@@ -126,7 +152,7 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
-    Public Sub AnUnderwriterAddedInMaintenanceIsWrittenWithItsCodeAndName()
+    Public Sub AnUnderwriterAddedInMaintenanceIsWrittenWithItsCodeAndNameAndKeepsItsNameOnASave()
         Dim form = CType(Activator.CreateInstance(GetType(StartProgram).Assembly.GetType("IxmeFen.frmUWMaintenance")), Form)
         Using form
             form.Show()
@@ -134,6 +160,11 @@ Public Class IxmeFenTests
                 form.Controls.Find(box.Item1, True)(0).Text = box.Item2
             Next
             form.GetType().GetMethod("cmdOKAdd_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            ' Picked again and saved twice (a save reloads the boxes), it keeps its name.
+            CType(form.Controls.Find("lstUWNames", True)(0), Telerik.WinControls.UI.RadListView).SelectedIndex = 0
+            For i = 1 To 2
+                form.GetType().GetMethod("cmdApply_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            Next
         End Using
         Dim added = New CALMENO.DAL.DBF.UwCodesDAL(company & "\UNDERWRITERS\", engine).GetRecord("ABC", "FL", "")
         Assert.Equal({"Abc Title", "FL"}, {added.UWNAME.Trim(), added.UWSTUSE.Trim()})
