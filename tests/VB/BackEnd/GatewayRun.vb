@@ -210,15 +210,16 @@ Public Class GatewayJob
                 ' A step waits until the boxes closed have returned to their callers.
                 ' A form that refused to close (its list still loading) is closed again before the next step.
                 If closing IsNot Nothing AndAlso closing.Visible Then closing.Close() : Return
-                If boxes.Count > 0 OrElse i >= steps.Length Then Return
-                ' A step still waiting after a minute and a half is given up (the run would hang): the forms close, so the job
-                ' returns and the step is noted as not reached.
+                If boxes.Count > 0 Then Return
+                ' A step still waiting after a minute and a half (or a form still open that long after the last step) is given up
+                ' (the run would hang): the forms close, so the job returns and the step is noted as not reached.
                 If Date.Now > due Then
                     For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
                         f.Close()
                     Next
                     Return
                 End If
+                If i >= steps.Length Then Return
                 Dim s = steps(i).Split("|"c)
                 Dim form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.GetType().Name = s(0) AndAlso f.Visible AndAlso f.Opacity > 0)
                 If form Is Nothing Then Return
@@ -282,11 +283,7 @@ Public Class GatewayJob
         Try
             noted.Add("result: " & job())
             ' A file sync the job started in the background ends before the domain is unloaded.
-            Dim limit = Date.Now.AddSeconds(60)
-            While welteTix.DataSync.SyncinProgress AndAlso Date.Now < limit
-                Application.DoEvents()
-                Threading.Thread.Sleep(50)
-            End While
+            PartnerJob.SyncEnded()
         Finally
             timer.Stop()
         End Try

@@ -45,8 +45,9 @@ Public Class PartnerJob
     ''' of that type; "cell grid column" clicks that command cell of the grid's first row shown; "type
     ''' Dialog.name text" fills a box; "pick list text" chooses a list's item; "wait name [n]" waits for
     ''' n rows (or items) in a grid or list; "see grid.Member text" waits until the rows' values read
-    ''' text; "read grid.Member" gives the rows' values; "close" closes the form. Returns what was read,
-    ''' each message box ("box: text") and StartCplJackets' result.
+    ''' text; "read grid.Member" gives the rows' values; "close" closes the form, again each tick while it stays
+    ''' open (as a user closes again). Returns what was read, each message box ("box: text") and StartCplJackets'
+    ''' result, once the file sync it started has ended.
     ''' </summary>
     Public Function Run(args As String(), partner As String, ParamArray steps As String()) As String()
         Dim seen As New List(Of String)
@@ -124,18 +125,27 @@ Public Class PartnerJob
                         index += 1
                         CType(target, RadDropDownList).SelectedIndex = CType(target, RadDropDownList).FindStringExact(parts(2))
                     Case "close"
-                        index += 1
                         form.Close()
                 End Select
             End Sub
         timer.Start()
         Try
             seen.Add("result: " & New ccData().StartCplJackets(args, DocsInCloud, "Main", partner).ToString())
+            SyncEnded()
         Finally
             timer.Stop()
         End Try
         Return seen.ToArray()
     End Function
+
+    ''' <summary>Waits (a minute at most) for the file sync that a job's ccData started in the background: the domain is then unloaded with none running.</summary>
+    Friend Shared Sub SyncEnded()
+        Dim limit = Date.Now.AddSeconds(60)
+        While DataSync.SyncinProgress AndAlso Date.Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
 
     ''' <summary>A grid's rows' values of the member ("grid.Member"), joined with commas.</summary>
     Private Shared Function Values(grid As Object, name As String) As String
