@@ -528,12 +528,14 @@ namespace Telerik.WinControls.UI
         internal void RefreshView()
         {
             if (updateCount > 0 || IsDisposed) { refreshPending = true; return; }
-            // A column shown or hidden from CellFormatting (while a cell paints) is applied after the paint.
+            // A column shown or hidden from CellFormatting (while a cell paints) is applied after the paint, once:
+            // the paint that refresh brings asks for none again (else a handler's Update repaints without end).
             if (formatting)
             {
-                if (!refreshQueued && IsHandleCreated) { refreshQueued = true; BeginInvoke((Action)(() => { refreshQueued = false; RefreshView(); })); }
+                if (!refreshQueued && IsHandleCreated) { refreshQueued = true; BeginInvoke((Action)(() => { RefreshView(); refreshQueued = true; })); }
                 return;
             }
+            refreshQueued = false;
             if (refreshPending) refreshPending = false;
             if (dgv.IsCurrentCellInEditMode && !dgv.IsCurrentCellDirty && editRow != null) dgv.CancelEdit();
             bool expander = MasterTemplate.Templates.Count > 0 || MasterTemplate.IsGrouped;

@@ -164,7 +164,7 @@ End Class
 ''' partners (notes the partner buttons), partner (clicks one), set (a control's text), pick (a list's
 ''' index, once the list has it), tick and untick (checks or unchecks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
 ''' ',' between them), ticks (notes a grid's first column, 1 for a ticked row), cell (clicks a grid row's cell, a command
-''' cell's button among them, once the grid has the row), page (selects a page view's page by name), note (notes a control's text), await (waits until a control
+''' cell's button among them, once the grid has the row), paints (notes how often a grid painted over the next second), page (selects a page view's page by name), note (notes a control's text), await (waits until a control
 ''' shows the text, then notes it), close.
 ''' </summary>
 Public Class GatewayJob
@@ -198,6 +198,7 @@ Public Class GatewayJob
         Dim noted As New List(Of String)
         Dim i = 0
         Dim closing As Form = Nothing
+        Dim painted = 0, since As Date
         Dim due = Date.Now.AddSeconds(90)
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick,
@@ -263,6 +264,14 @@ Public Class GatewayJob
                         Dim column = view.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Name = s(4)).Index
                         Dim click = GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic)
                         form.BeginInvoke(New Action(Sub() click.Invoke(view, {New DataGridViewCellEventArgs(column, CInt(s(3)))})))
+                    Case "paints"
+                        Dim view = control.Controls.OfType(Of DataGridView)().First()
+                        If since = Nothing Then
+                            since = Date.Now
+                            AddHandler view.Paint, Sub(o, e) painted += 1
+                        End If
+                        If Date.Now < since.AddSeconds(1) Then Return
+                        noted.Add("paints: " & painted)
                     Case "note"
                         noted.Add(s(2) & ": " & control.Text)
                     Case "await"

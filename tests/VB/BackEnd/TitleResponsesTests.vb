@@ -141,11 +141,12 @@ Public Class TitleResponsesTests
             Response(run, "WestCor", "W-77", "{""tvDTO"": {""COMMITNO"": ""W-1"", ""TITLEVESTED"": ""Ann Seller""}, ""clauses"": {""REQUIREMENTS"": [{""LONGCLAUSE"": ""Pay the 2023 taxes.""}]}}")
             Synced(run, "TR-5")
             Dim noted = run.Start(3, "TR-5", "MainForm|partner|WestcorTitleSearch", "TitleSearchForm|rows|uxTitleSearchDocumentsGridView|1|OrderID,OrderStatus",
-                "TitleSearchForm|cell|uxTitleSearchDocumentsGridView|0|Refresh",
+                "TitleSearchForm|paints|uxTitleSearchDocumentsGridView", "TitleSearchForm|cell|uxTitleSearchDocumentsGridView|0|Refresh",
                 "WestcorDifferences|rows|uxLienSearchDocumentsGridView|1|Code,New", "WestcorDifferences|press|uxUnselectAll", "WestcorDifferences|ticks|uxLienSearchDocumentsGridView",
                 "WestcorDifferences|press|uxSelectAll", "WestcorDifferences|untick|uxLienSearchDocumentsGridView|1|Selected", "WestcorDifferences|ticks|uxLienSearchDocumentsGridView",
                 "WestcorDifferences|press|uxAcceptChanges", "JalsaLorDocuments|close", "TitleSearchForm|close")
-            Assert.Equal({"row: W-77 Ordered", "row: COMMITNO W-1", "row: TITLEVESTED Ann Seller", "ticks: 00", "ticks: 10", "result: **SUCCESS**"}, noted)
+            ' Its orders grid, idle for a second, paints no more (its CellFormatting's Update repainted it without end).
+            Assert.Equal({"row: W-77 Ordered", "paints: 0", "row: COMMITNO W-1", "row: TITLEVESTED Ann Seller", "ticks: 00", "ticks: 10", "result: **SUCCESS**"}, noted)
             ' The unticked vesting stays; the commitment number and the requirements (CAR) are written.
             Dim written = Tables(run, Function(db) {New welteTix.CcMasterDAL(run.DataPath, db).GetRecord("TR-5").TITLEVEST, New welteTix.TiCommitsDAL(run.DataPath, db).GetRecord("TR-5")?.COMMITNO,
                 String.Join(",", New welteTix.ParcelDAL(run.DataPath, db).GetParcels("TR-5").Select(Function(p) $"{p.TYPECODE.Trim()}:{p.TEXT.Contains("Pay the 2023 taxes.")}"))})
