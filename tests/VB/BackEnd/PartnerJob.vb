@@ -131,6 +131,7 @@ Public Class PartnerJob
         timer.Start()
         Try
             seen.Add("result: " & New ccData().StartCplJackets(args, DocsInCloud, "Main", partner).ToString())
+            If index < steps.Length AndAlso steps(index) = "close" Then index += 1 ' the form has closed: the guard is done
             SyncEnded()
         Finally
             timer.Stop()
