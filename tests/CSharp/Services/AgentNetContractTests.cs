@@ -97,15 +97,17 @@ namespace EnterpriseTests.Services
             "<a:FileServiceJacketId>77</a:FileServiceJacketId><a:PolicyAmount>250000.50</a:PolicyAmount>" +
             "<a:PolicyNumber>" + number + "</a:PolicyNumber><a:PolicyTypeCategory>Loan</a:PolicyTypeCategory></a:AGENTNET_JACKET_DETAIL>";
 
+        const string CoveredParties = "<a:AGENTNET_CPL_COVERRED_PARTIES><a:AGENTNET_CPL_COVERRED_PARTY><a:AGENTNET_CPL_COVERRED_PARTY>" +
+            "<a:CoveredPartyId>5</a:CoveredPartyId><a:CoveredPartyTypeName>Lender</a:CoveredPartyTypeName></a:AGENTNET_CPL_COVERRED_PARTY>" +
+            "</a:AGENTNET_CPL_COVERRED_PARTY></a:AGENTNET_CPL_COVERRED_PARTIES>";
+
         static readonly string Response =
             "<MESSAGE xmlns='http://www.mismo.org/residential/2009/schemas/v32' xmlns:a='http://services.rennomex.com/entity/agentnet/v2.0'>" +
             "<DEAL_SETS><DEAL_SET><DEAL_SET><DEALS><DEAL><DEAL><SERVICES><SERVICE>" +
             Service("Jacket", Jacket("P-1", "<a:AGENTNET_NAME_VALUES><a:AGENTNET_NAME_VALUE><a:AGENTNET_NAME_VALUE><a:Name>policycategory</a:Name>" +
                 "<a:Value>Standard</a:Value></a:AGENTNET_NAME_VALUE></a:AGENTNET_NAME_VALUE></a:AGENTNET_NAME_VALUES>"), "Open") +
             Service("JACKET", Jacket("P-2"), "Closed") +
-            Service("CPL", "<a:AGENTNET_CPL_DETAIL><a:AGENTNET_CPL_COVERRED_PARTIES><a:AGENTNET_CPL_COVERRED_PARTY><a:AGENTNET_CPL_COVERRED_PARTY>" +
-                "<a:CoveredPartyId>5</a:CoveredPartyId><a:CoveredPartyTypeName>Lender</a:CoveredPartyTypeName></a:AGENTNET_CPL_COVERRED_PARTY>" +
-                "</a:AGENTNET_CPL_COVERRED_PARTY></a:AGENTNET_CPL_COVERRED_PARTIES><a:ClosingDate>2024-03-01T00:00:00</a:ClosingDate></a:AGENTNET_CPL_DETAIL>", "OPEN", "202") +
+            Service("CPL", "<a:AGENTNET_CPL_DETAIL>" + CoveredParties + "<a:ClosingDate>2024-03-01T00:00:00</a:ClosingDate></a:AGENTNET_CPL_DETAIL>", "OPEN", "202") +
             Service("Jacket", Jacket("P-3"), "open") +
             "</SERVICE></SERVICES></DEAL></DEAL></DEALS></DEAL_SET></DEAL_SET></DEAL_SETS></MESSAGE>";
 
@@ -146,6 +148,10 @@ namespace EnterpriseTests.Services
             CPLCoveredParty party = Assert.Single(cpl.cplCoveredParty);
             Assert.Equal("5", party.CoveredPartyId);
             Assert.Equal("Lender", party.CoveredPartyName);
+
+            CPLDetail noParties = Assert.Single(RateAndFee.GetCPLs(Read<MESSAGE>(Response.Replace(CoveredParties, ""))));
+            Assert.Equal(202, noParties.AgentNetProductId);
+            Assert.Empty(noParties.cplCoveredParty);
         }
     }
 }

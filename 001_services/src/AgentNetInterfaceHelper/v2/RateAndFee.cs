@@ -136,8 +136,10 @@ namespace AgentNetInterfaceHelper.v2
                         cplDetail.ClosingDate = Convert.ToDateTime(serviceHelper.AGENTNET_PRODUCT_RESPONSE.AGENTNET_PRODUCT_DETAIL_RESPONSE.AGENTNET_CPL_DETAIL.ClosingDate).ToShortDateString();
 
                         List<CPLCoveredParty> coveredParties = new List<CPLCoveredParty>();
-                        // The covered-party list is not null-checked, so a CPL with no parties
-                        // section throws.
+                        // A CPL with no parties section gets an empty covered-party list.
+                        var cplDetailResponse = serviceHelper.AGENTNET_PRODUCT_RESPONSE.AGENTNET_PRODUCT_DETAIL_RESPONSE.AGENTNET_CPL_DETAIL;
+                        if (cplDetailResponse.AGENTNET_CPL_COVERRED_PARTIES != null &&
+                            cplDetailResponse.AGENTNET_CPL_COVERRED_PARTIES.AGENTNET_CPL_COVERRED_PARTY != null)
                         foreach (var cp in serviceHelper.AGENTNET_PRODUCT_RESPONSE.
                             AGENTNET_PRODUCT_DETAIL_RESPONSE.AGENTNET_CPL_DETAIL.AGENTNET_CPL_COVERRED_PARTIES.AGENTNET_CPL_COVERRED_PARTY)
                         {
