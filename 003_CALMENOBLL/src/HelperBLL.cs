@@ -43,9 +43,10 @@ namespace CALMENO.BLL
                 // "a/@b".
                 vFileName = vFileName.Replace("/", "!");
                 vFileName = vFileName.Replace("\\", "/@");
-                // Only the three-character sequence " | " is replaced. A bare "|" is left
-                // unchanged.
+                // The three-character sequence " | " is replaced first, then any remaining
+                // bare "|".
                 vFileName = vFileName.Replace(" | ", "#");
+                vFileName = vFileName.Replace("|", "#");
                 vFileName = vFileName.Replace("?", "$");
                 vFileName = vFileName.Replace("*", "%");
                 vFileName = vFileName.Replace(":", "^");
