@@ -8,9 +8,9 @@ namespace CALMENO.COM.Model
     public interface Iint
     {
         /// <summary>
-        /// VT_I2 is 16 bit, so each int must lie between -32768 and 32767 or marshalling fails.
+        /// The ints cross as 32-bit elements (VT_I4), the element type of the array.
         /// </summary>
-        [return: MarshalAs(UnmanagedType.SafeArray, SafeArraySubType = VarEnum.VT_I2)]
+        [return: MarshalAs(UnmanagedType.SafeArray, SafeArraySubType = VarEnum.VT_I4)]
         int[] GetArray();
     }
 }

@@ -74,10 +74,10 @@ namespace CALMENO.COM.Model
         }
 
         /// <summary>
-        /// The array copy is declared with the 16-bit element subtype while the indexer uses 32-bit
+        /// The array copy is declared with the 32-bit element subtype, matching the indexer's 32-bit
         /// integers.
         /// </summary>
-        [return: MarshalAs(UnmanagedType.SafeArray, SafeArraySubType = VarEnum.VT_I2)]
+        [return: MarshalAs(UnmanagedType.SafeArray, SafeArraySubType = VarEnum.VT_I4)]
         public int[] GetArray()
         {
             return myArray.ToArray();
