@@ -51,7 +51,7 @@ namespace CALMENO.DAL
                 var fs = f.Where(i => i.CORPFLAG == "S").ToList();
 
                 // When the counts match, every incoming CORPORDER is expected to exist already; a
-                // missing one makes dbbs null and the next line throws.
+                // missing one is inserted as a new row.
                 if (Buyers.Count() == fb.Count())
                 {
                     foreach (var bsinfo in Buyers)
@@ -61,6 +61,11 @@ namespace CALMENO.DAL
 
                         var dbbs = fb.Where(i => i.CORPORDER == bsinfo.CORPORDER).FirstOrDefault();
 
+                        if (dbbs == null)
+                        {
+                            ent.BSCORPs.Add(bsinfo);
+                            continue;
+                        }
 
                         bsinfo.CORPORDER = dbbs.CORPORDER;
                         ent.Entry(dbbs).State = EntityState.Detached;
@@ -112,16 +117,16 @@ namespace CALMENO.DAL
 
                         if (dbbs == null)
                         {
-                            ent.BSCORPs.Add(dbbs);
+                            // No incoming row for this order: the stored row is left as it is.
 
 
                         }
                         else
                         {
-                            bsinfo.CORPORDER = dbbs.CORPORDER;
+                            dbbs.CCMasterID = ccMasterID;
                             ent.Entry(dbbs).State = EntityState.Detached;
-                            ent.BSCORPs.Attach(bsinfo);
-                            ent.Entry(bsinfo).State = EntityState.Modified;
+                            ent.BSCORPs.Attach(dbbs);
+                            ent.Entry(dbbs).State = EntityState.Modified;
                         }
 
 
