@@ -35,7 +35,7 @@ namespace CALMENO.DAL
                     // concurrent operations, so the parallel reads must not share ent.
                     var t2 = new BSCorpDAL().GetBsCorpAsync(ccMasterID, clientid);
 
-                    var t3 = new NotesDAL().GetNotesAsync(ccMasterID, new List<string> { "BPHM", "SPHM" }, clientid);
+                    var t3 = new NotesDAL().GetNotesAsync(ccMasterID, new List<string> { "BPHN", "SPHN" }, clientid);
                     var t4 = new ccMasterDAL().GetTitleVestedAsync(ccMasterID, clientid);
 
                     await Task.WhenAll(t1, t2, t3, t4);
@@ -61,7 +61,7 @@ namespace CALMENO.DAL
                     bi.buyers = lstbs.Where(i => i.BSFLAG == "B").OrderBy(i => i.BSORDER).ToList();
                     bi.seller = lstbs.Where(i => i.BSFLAG == "S").OrderBy(i => i.BSORDER).ToList();
 
-                    // Notes are requested with types "BPHM" and "SPHM" but filtered here on "BPHN"
+                    // Notes are requested with types "BPHN" and "SPHN" and filtered here on "BPHN"
                     // and "SPHN"; only rows whose NOTETYPE equals the filtered value reach the
                     // screen.
                     bi.BPHN = notes.Where(i => i.NOTETYPE == "BPHN").ToList();
@@ -119,6 +119,12 @@ namespace CALMENO.DAL
                             var dbbs = fb.Where(i => i.BSORDER == bsinfo.BSORDER).FirstOrDefault();
 
 
+                            if (dbbs == null)
+                            {
+                                ent.BSINFOes.Add(bsinfo);
+                                continue;
+                            }
+
                             ent.Entry(dbbs).State = EntityState.Detached;
                             // Copying the stored key makes the incoming object update that row
                             // rather than being treated as a new one.
@@ -170,16 +176,17 @@ namespace CALMENO.DAL
 
                             if (dbbs == null)
                             {
-                                ent.BSINFOes.Add(dbbs);
+                                continue;
 
 
                             }
                             else
                             {
-                                bsinfo.BSInfoID = dbbs.BSInfoID;
-                                ent.Entry(dbbs).State = EntityState.Detached;
-                                ent.BSINFOes.Attach(bsinfo);
-                                ent.Entry(bsinfo).State = EntityState.Modified;
+                                dbbs.CCMasterID = ccMasterID;
+                                dbbs.BSInfoID = bsinfo.BSInfoID;
+                                ent.Entry(bsinfo).State = EntityState.Detached;
+                                ent.BSINFOes.Attach(dbbs);
+                                ent.Entry(dbbs).State = EntityState.Modified;
                             }
 
 
@@ -207,6 +214,12 @@ namespace CALMENO.DAL
 
                             var dbbs = fs.Where(i => i.BSORDER == bsinfo.BSORDER).FirstOrDefault();
 
+
+                            if (dbbs == null)
+                            {
+                                ent.BSINFOes.Add(bsinfo);
+                                continue;
+                            }
 
                             ent.Entry(dbbs).State = EntityState.Detached;
                             bsinfo.BSInfoID = dbbs.BSInfoID;
@@ -252,16 +265,17 @@ namespace CALMENO.DAL
 
                             if (dbbs == null)
                             {
-                                ent.BSINFOes.Add(dbbs);
+                                continue;
 
 
                             }
                             else
                             {
-                                bsinfo.BSInfoID = dbbs.BSInfoID;
-                                ent.Entry(dbbs).State = EntityState.Detached;
-                                ent.BSINFOes.Attach(bsinfo);
-                                ent.Entry(bsinfo).State = EntityState.Modified;
+                                dbbs.CCMasterID = ccMasterID;
+                                dbbs.BSInfoID = bsinfo.BSInfoID;
+                                ent.Entry(bsinfo).State = EntityState.Detached;
+                                ent.BSINFOes.Attach(dbbs);
+                                ent.Entry(dbbs).State = EntityState.Modified;
                             }
 
 
