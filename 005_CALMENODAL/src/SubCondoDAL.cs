@@ -32,6 +32,7 @@ namespace CALMENO.DAL
         {
             using (TelteNexEntities e = new TelteNexEntities())
             {
+                condo.ClientID = ClientID;
                 e.SUBCONDOes.Add(condo);
                 e.SaveChanges();
                 return condo.SubCondoID;
