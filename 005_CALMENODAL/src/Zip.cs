@@ -31,7 +31,7 @@ namespace CALMENO.DAL
                 }
                 // A row in this state and county whose CITY is empty is a blank slot. It is filled
                 // in place, so adding a city does not leave an empty row behind.
-                var data = context.ZIPCODES.Where(i => i.STATE == State && i.COUNTY == County && i.CITY == "").FirstOrDefault();
+                var data = context.ZIPCODES.Where(i => i.STATE == State && i.COUNTY == County && (i.CITY == null || i.CITY == "")).FirstOrDefault();
                 // ZipCodesID > 0 limits the reuse to rows that already have a key from the
                 // database.
                 if (data != null && data.ZipCodesID > 0)
@@ -136,7 +136,7 @@ namespace CALMENO.DAL
                 }
                 // A row for this city whose ZIP is empty is a blank slot. The new code is written
                 // into it rather than into a second row.
-                var data = context.ZIPCODES.Where(i => i.STATE == state && i.COUNTY == county && i.CITY == City &&  i.ZIP == "").FirstOrDefault();
+                var data = context.ZIPCODES.Where(i => i.STATE == state && i.COUNTY == county && i.CITY == City &&  (i.ZIP == null || i.ZIP == "")).FirstOrDefault();
                 if (data != null && data.ZipCodesID > 0)
                 {
                     data.ZIP = Zip;
@@ -163,6 +163,10 @@ namespace CALMENO.DAL
                 // value, so this moves the code to another state, county and city but never
                 // renames it.
                 ZIPCODE zip = context.ZIPCODES.Where(i => i.ZIP == Zip.Trim()).FirstOrDefault();
+                if (zip == null)
+                {
+                    return false;
+                }
                 zip.STATE = state;
                 zip.COUNTY = county;
                 zip.CITY = City;
