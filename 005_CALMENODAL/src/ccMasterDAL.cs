@@ -39,6 +39,10 @@ namespace CALMENO.DAL
                 throw new Exception("Entity is not initlized");
             }
             CCMASTER file = (from i in ent.CCMASTERs where i.CCMasterID == ccMasterID select i).FirstOrDefault();
+            if (file == null)
+            {
+                return false;
+            }
             file.TITLEVEST = TitleVested;
             return true;
         }
