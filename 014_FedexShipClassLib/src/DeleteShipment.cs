@@ -117,9 +117,8 @@ namespace FedexShipClassLib
                     lstValue.Add(error.InnerException.ToString());
                 }
                 
-                // The SOAP fault detail is logged as empty text when the fault carries none.
-                lstValue.Add(error.Detail == null ? "" : error.Detail.InnerText);
-                lstValue.Add(error.Message.ToString());
+                // The SOAP fault detail is appended to the message, as empty text when the fault carries none.
+                lstValue.Add(error.Message.ToString() + (error.Detail == null ? "" : " " + error.Detail.InnerText));
                 lstValue.Add(DateTime.Now.ToString());  
                 
 
