@@ -26,13 +26,13 @@ namespace CALMENO.BLL
         /// </summary>
         public PROPERTY GetRecord(string fileNo,int propNo, bool hideMessage = false)
         {
-            PROPERTY str = null;
+            PROPERTY property = null;
 
             if (HelperBLL.SaveToDBF)
             {
-                str = new PropertyDAL(this._dataPath, this._dbEngine).GetRecord(fileNo,propNo, hideMessage);
+                property = new PropertyDAL(this._dataPath, this._dbEngine).GetRecord(fileNo,propNo, hideMessage);
             }
-            return str;
+            return property;
         }
 
 
@@ -42,25 +42,25 @@ namespace CALMENO.BLL
         /// </summary>
         public List<PROPERTY> GetRecord(string fileNo)
         {
-            List<PROPERTY> str = null;
+            List<PROPERTY> properties = null;
 
             if (HelperBLL.SaveToDBF)
             {
-                str = new PropertyDAL(this._dataPath, this._dbEngine).GetRecord(fileNo);
+                properties = new PropertyDAL(this._dataPath, this._dbEngine).GetRecord(fileNo);
             }
-            return str;
+            return properties;
         }
 
 
         public PROPERTY GetRecord(int PropIdent)
         {
-            PROPERTY str = null;
+            PROPERTY property = null;
 
             if (HelperBLL.SaveToDBF)
             {
-                str = new PropertyDAL(this._dataPath, this._dbEngine).GetRecord(PropIdent);
+                property = new PropertyDAL(this._dataPath, this._dbEngine).GetRecord(PropIdent);
             }
-            return str;
+            return property;
         }
 
         public bool DeleteRecord(int PropertyIdentifier)

@@ -33,13 +33,13 @@ namespace CALMENO.BLL
 
         public SALESPERSN GetRecord(int salesNumber)
         {
-            SALESPERSN str = null;
+            SALESPERSN salesPerson = null;
 
             if (HelperBLL.SaveToDBF)
             {
-                str = new SalesPersnDAL(this._dataPath, this._dbEngine).GetRecord(salesNumber);
+                salesPerson = new SalesPersnDAL(this._dataPath, this._dbEngine).GetRecord(salesNumber);
             }
-            return str;
+            return salesPerson;
         }
 
         public List<SALESPERSN> GetRecord()
