@@ -32,8 +32,7 @@ namespace CALMENO.DAL
         {
             using (TelteNexEntities closerEntity = new TelteNexEntities())
             {
-                var auths = closerEntity.TAXNAMEs.Where(i => i.ClientID == ClientID && i.TaxNameID == TaxAuthorID).FirstOrDefault();
-                return auths;
+                return closerEntity.TAXNAMEs.Where(i => i.ClientID == ClientID && i.TaxNameID == TaxAuthorID).FirstOrDefault();
             }
         }
 
