@@ -30,9 +30,7 @@ namespace CALMENO.BLL
             if (HelperBLL.SaveToDBF)
             {
                 TILENDER tILENDER = new TiLendersDAL(_dataPath, _dbEngine).GetRecord(fileNo, UWCode, PolicyNo);
-                // The object cast forces a reference comparison, bypassing any overloaded !=
-                // operator on TILENDER.
-                if ((object)tILENDER != null)
+                if (tILENDER != null)
                     return true;
                 else
                     return false;
