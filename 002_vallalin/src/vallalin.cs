@@ -54,17 +54,17 @@ namespace vallalin {
         }
 
         private static void RegisterDllFile(string dllpath, bool standard, bool verbose, bool unreg) {
-            IntPtr pDLLHwnd = IntPtr.Zero;
-            string name1 = unreg ? "DllUnregisterServer" : "DllRegisterServer";
-            string name2 = unreg ? "DllUnregisterServerDesign" : "DllRegisterServerDesign";
-            string name = standard ? name1 : name2;
+            IntPtr hModule = IntPtr.Zero;
+            string standardEntryPoint = unreg ? "DllUnregisterServer" : "DllRegisterServer";
+            string designEntryPoint = unreg ? "DllUnregisterServerDesign" : "DllRegisterServerDesign";
+            string name = standard ? standardEntryPoint : designEntryPoint;
             try {
-                pDLLHwnd = LoadLibrary(dllpath);
-                if (pDLLHwnd != IntPtr.Zero) {
-                    IntPtr pAddress = GetProcAddress(pDLLHwnd, name);
+                hModule = LoadLibrary(dllpath);
+                if (hModule != IntPtr.Zero) {
+                    IntPtr pAddress = GetProcAddress(hModule, name);
                     // With no design-time export, falls back to the standard entry point; with /s
                     // there is no fallback, so a module lacking it is skipped silently.
-                    if (pAddress == IntPtr.Zero && !standard) pAddress = GetProcAddress(pDLLHwnd, name1);
+                    if (pAddress == IntPtr.Zero && !standard) pAddress = GetProcAddress(hModule, standardEntryPoint);
                     if (pAddress != IntPtr.Zero) {
                         funcpointer DllEntry = (funcpointer)Marshal.GetDelegateForFunctionPointer(pAddress, typeof(funcpointer));
                         uint result = DllEntry();
@@ -77,9 +77,9 @@ namespace vallalin {
             catch {
             }
             finally {
-                if (pDLLHwnd != IntPtr.Zero) {
+                if (hModule != IntPtr.Zero) {
                     try {
-                        FreeLibrary(pDLLHwnd);
+                        FreeLibrary(hModule);
                     }
                     catch {
                         if (verbose) AccumulateStringData("   unable to free module: " + dllpath);
@@ -100,17 +100,17 @@ namespace vallalin {
             if (paths != null && paths.Length > 0) {
                 try {
                     if (paths.Length > 1) {
-                        string s = Path.GetDirectoryName(paths[0]);
-                        if (Directory.Exists(s)) {
+                        string firstDirectory = Path.GetDirectoryName(paths[0]);
+                        if (Directory.Exists(firstDirectory)) {
                             // Entries after the first are resolved against the first entry's
                             // directory, so "C:\x\a.ocx;b.ocx" yields C:\x\b.ocx. An entry counts
                             // as absolute only if it starts with a backslash or has a drive colon
                             // second.
                             for (int i = 1; i < paths.Length; i++) {
-                                string d = paths[i];
-                                if (d != null && d.Length > 1)
-                                    if (!(d[0] == '\\' || d[1] == ':')) //We need to check for relative paths and act accordingly
-                                        paths[i] = Path.Combine(s, d);
+                                string entry = paths[i];
+                                if (entry != null && entry.Length > 1)
+                                    if (!(entry[0] == '\\' || entry[1] == ':')) //We need to check for relative paths and act accordingly
+                                        paths[i] = Path.Combine(firstDirectory, entry);
                             }
                         }
                     }
@@ -129,12 +129,12 @@ namespace vallalin {
                     if (path.IndexOfAny("*?".ToCharArray()) >= 0) {
                         bWildCardSearch = true;
                         try {
-                            string s = Path.GetDirectoryName(path);
+                            string directory = Path.GetDirectoryName(path);
                             // The filter is only the final segment, so wildcards are honoured
                             // there; one in a directory part makes GetDirectoryName or GetFiles
                             // fail and that entry is skipped.
                             string filter = path.Substring(path.LastIndexOf('\\') + 1);
-                            string[] files = Directory.GetFiles(s, filter);
+                            string[] files = Directory.GetFiles(directory, filter);
                             if (files != null && files.Length > 0) list.AddRange(files);
                         }
                         catch { }
