@@ -26,8 +26,8 @@ Public Class Themes
                 bisque.Load()
                 ThemeResolutionService.ApplicationThemeName = "Bisque"
             Case "Verde", "Salmon"
-                Dim bisque As New SalmonTheme()
-                bisque.Load()
+                Dim salmon As New SalmonTheme()
+                salmon.Load()
                 ThemeResolutionService.ApplicationThemeName = "Salmon"
             Case Else
                 Dim default_theme As New DefaultTheme()
