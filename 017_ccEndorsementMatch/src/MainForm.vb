@@ -81,8 +81,8 @@ Public Class MainForm
           dbEngine = New DbRoutines()
           dbEngine.InitializeCodebase(basePath)
         End If
-        Dim stdEndDAL As New EndorsementDAL(basePath, Me.dbEngine)
-        clientEnds = stdEndDAL.GetRecord
+        Dim clientEndDAL As New EndorsementDAL(basePath, Me.dbEngine)
+        clientEnds = clientEndDAL.GetRecord
         uxClientCodes.DisplayMember = "UWCODE"
         uxClientCodes.ValueMember = "UWCODE"
         uxClientCodes.DataSource = (From grp In clientEnds
@@ -121,14 +121,14 @@ Public Class MainForm
   Private Sub uxStart_Click(sender As Object, e As EventArgs) Handles uxStart.Click
     'For every standard endorsement, find the corresponding client record
     Dim jobEnds As New List(Of EndorsementDAL.Endorsement)
-    Dim iEnds As List(Of EndorsementDAL.Endorsement) =
+    Dim pickedStandardEnds As List(Of EndorsementDAL.Endorsement) =
       (From ends As EndorsementDAL.Endorsement In standardEnds
        Where ends.UWCODE = uxStandardCodes.SelectedValue AndAlso
        ends.STATE = uxStandardStates.SelectedValue AndAlso
        ends.AREA = uxStandardAreas.SelectedValue
        Select ends).ToList
 
-    For Each ends As EndorsementDAL.Endorsement In iEnds
+    For Each ends As EndorsementDAL.Endorsement In pickedStandardEnds
       ' SingleOrDefault throws if two client records share this code, state, area and name, and
       ' returns Nothing if none do.
       Dim client As EndorsementDAL.Endorsement =
