@@ -407,13 +407,13 @@ Public Class Main
             End If
 
             If defaultOperator <> String.Empty Then
-                Dim entOperator1 As [OPERATOR]
+                Dim entOperatorDefault As [OPERATOR]
                 ' Names are matched exactly. If two operators share a name, SingleOrDefault throws
                 ' and the rest of this setup is skipped.
-                entOperator1 = (From _t In _OperatorsList
+                entOperatorDefault = (From _t In _OperatorsList
                                 Where _t.operName = defaultOperator
                                 Select _t).SingleOrDefault()
-                comboOperators.SelectedValue = entOperator1
+                comboOperators.SelectedValue = entOperatorDefault
             End If
 
             'Apparently, set them up with the first entry
@@ -435,10 +435,10 @@ Public Class Main
 
         On Error Resume Next
         Dim sCurrentActivity As String = String.Empty
-        Dim dal1 As TsDataDAL
-        Dim ent1 As TsData
-        Dim dal2 As TsActivityDAL
-        Dim ent2 As TsActivity
+        Dim dalTsData As TsDataDAL
+        Dim entTsData As TsData
+        Dim dalActivity As TsActivityDAL
+        Dim entActivity As TsActivity
 
         ' Changing operator also restores that operator's open record, if one exists, into the
         ' file number, activity and timer.
@@ -450,22 +450,22 @@ Public Class Main
             uxStartTimerButton.Enabled = Not _needsRebuild
         End If
 
-        dal1 = New TsDataDAL(_DataPaths.DatabasesPath, _DbEngine)
-        ent1 = dal1.Get_Field_Values_Current(_entOperatorCurrent.operNumber)
+        dalTsData = New TsDataDAL(_DataPaths.DatabasesPath, _DbEngine)
+        entTsData = dalTsData.Get_Field_Values_Current(_entOperatorCurrent.operNumber)
 
-        If ent1 IsNot Nothing Then
-            dal2 = New TsActivityDAL(_DataPaths.DatabasesPath, _DbEngine)
-            ent2 = dal2.GetRecord(ent1.tsActId)
+        If entTsData IsNot Nothing Then
+            dalActivity = New TsActivityDAL(_DataPaths.DatabasesPath, _DbEngine)
+            entActivity = dalActivity.GetRecord(entTsData.tsActId)
 
-            If ent2 IsNot Nothing Then sCurrentActivity = sCurrentActivity & ent1.tsFileNo & " - " & ent2.tsActName
+            If entActivity IsNot Nothing Then sCurrentActivity = sCurrentActivity & entTsData.tsFileNo & " - " & entActivity.tsActName
             ' Setting the text raises TextChanged. This runs SelectFileNumber, which refills the
             ' reference box from the master record.
-            uxFileNumbersDropDown.Text = CType(ent1.tsFileNo, String)
+            uxFileNumbersDropDown.Text = CType(entTsData.tsFileNo, String)
 
             ' The activity is matched by display name within the current group's list only. If the
             ' group hides it, nothing is selected.
             For iCntr As Integer = 0 To uxActivityListBox.Items.Count - 1 Step 1
-                If uxActivityListBox.Items(iCntr).Text = ent2.tsActName Then
+                If uxActivityListBox.Items(iCntr).Text = entActivity.tsActName Then
                     uxActivityListBox.SelectedItem = uxActivityListBox.Items(iCntr)
                     Exit For
                 End If
@@ -473,12 +473,12 @@ Public Class Main
 
             Dim started As String
             started = String.Empty
-            started = ent1.tsStartTim.ToString("000000")
+            started = entTsData.tsStartTim.ToString("000000")
 
             If started.Length < 5 Then
-                _started = CType(ent1.tsStartDat, Date)
+                _started = CType(entTsData.tsStartDat, Date)
             Else
-                _started = CType(String.Format("{0} {1}:{2}:{3}", ent1.tsStartDat, started.Substring(0, 2), started.Substring(2, 2), started.Substring(4, 2)), Date)
+                _started = CType(String.Format("{0} {1}:{2}:{3}", entTsData.tsStartDat, started.Substring(0, 2), started.Substring(2, 2), started.Substring(4, 2)), Date)
             End If
 
         End If
@@ -611,8 +611,8 @@ Public Class Main
         ' databases meanwhile.
         Me.Enabled = False
 
-        Dim dalActivity As New TsDataDAL(_DataPaths.DatabasesPath, _DbEngine)
-        If dalActivity.RebuildTsData(_DataPaths.DatabasesPath, _DataPaths.LocalTempPath) = True Then
+        Dim dalTsData As New TsDataDAL(_DataPaths.DatabasesPath, _DbEngine)
+        If dalTsData.RebuildTsData(_DataPaths.DatabasesPath, _DataPaths.LocalTempPath) = True Then
             MessageBox.Show("Rebuild Successful")
         Else
             MessageBox.Show("Could not open or obtain exclusive use of the database.")

@@ -531,7 +531,7 @@ Public Class Maintenance
 
 
         Dim getAssignedActivities As List(Of TsData)
-        Dim myTsDt As ActivitiesClass
+        Dim activityRow As ActivitiesClass
         Dim tsDataAct As TsActivity
         Dim groupData As TsGroups
         Dim operData As [OPERATOR]
@@ -548,81 +548,81 @@ Public Class Maintenance
             _myCustomList = Nothing
             _myCustomList = New List(Of ActivitiesClass)
 
-            myTsDt = Nothing
+            activityRow = Nothing
             For Each tsData As TsData In getAssignedActivities
-                myTsDt = Nothing
-                myTsDt = New ActivitiesClass
+                activityRow = Nothing
+                activityRow = New ActivitiesClass
 
                 '<!--================================================================================-->
                 '<!--load the activity record so we can pass the required data to the RadgridView-->
                 '<!--================================================================================-->
-                myTsDt.DataId = tsData.tsDataId
-                myTsDt.ActivityId = tsData.tsActId
+                activityRow.DataId = tsData.tsDataId
+                activityRow.ActivityId = tsData.tsActId
 
 
                 ' Ids must be unique in each lookup list, or SingleOrDefault throws and the whole
                 ' load stops. An unknown activity gets "(Not Found)" names and GroupID -1.
                 tsDataAct = (From _t In _activityList Where _t.tsActIdent = tsData.tsActId).Select(Function(_t) _t).SingleOrDefault
                 If Not tsDataAct Is Nothing Then
-                    myTsDt.ActivityName = tsDataAct.tsActName
-                    myTsDt.GroupID = tsDataAct.tsActGrpId
+                    activityRow.ActivityName = tsDataAct.tsActName
+                    activityRow.GroupID = tsDataAct.tsActGrpId
 
                     'now put in the activities group Id and Name
-                    groupData = (From _t In _groupList Where _t.tsGrpIdent = myTsDt.GroupID).Select(Function(_t) _t).SingleOrDefault
+                    groupData = (From _t In _groupList Where _t.tsGrpIdent = activityRow.GroupID).Select(Function(_t) _t).SingleOrDefault
                     If Not groupData Is Nothing Then
-                        myTsDt.GroupName = groupData.tsGrpName
+                        activityRow.GroupName = groupData.tsGrpName
                     Else
-                        myTsDt.GroupName = "(Not Found)"
+                        activityRow.GroupName = "(Not Found)"
                     End If
 
                 Else
-                    myTsDt.ActivityName = "(Not Found)"
-                    myTsDt.GroupID = -1
-                    myTsDt.GroupName = "(Not Found)"
+                    activityRow.ActivityName = "(Not Found)"
+                    activityRow.GroupID = -1
+                    activityRow.GroupName = "(Not Found)"
                 End If
 
-                myTsDt.FileNumber = tsData.tsFileNo
+                activityRow.FileNumber = tsData.tsFileNo
 
 
                 'put start date and time together
                 If tsData.tsStartDat <> String.Empty Then
                     Dim startTime As String = ValidateTime(tsData.tsStartTim)
                     If Not startTime = String.Empty Then
-                        myTsDt.StartDate = CDate(String.Format("{0} {1}", tsData.tsStartDat, startTime))
+                        activityRow.StartDate = CDate(String.Format("{0} {1}", tsData.tsStartDat, startTime))
                     Else
-                        myTsDt.StartDate = CDate(tsData.tsStartDat)
+                        activityRow.StartDate = CDate(tsData.tsStartDat)
                     End If
                 Else
-                    myTsDt.StartDate = Nothing
+                    activityRow.StartDate = Nothing
                 End If
                 'put end date and time together
                 If tsData.tsEndDate <> String.Empty Then
                     Dim finishedTime As String = ValidateTime(tsData.tsEndTime)
                     If Not finishedTime = String.Empty Then
-                        myTsDt.FinishDate = CDate(String.Format("{0} {1}", tsData.tsEndDate, finishedTime))
+                        activityRow.FinishDate = CDate(String.Format("{0} {1}", tsData.tsEndDate, finishedTime))
                     Else
-                        myTsDt.FinishDate = CDate(tsData.tsEndDate)
+                        activityRow.FinishDate = CDate(tsData.tsEndDate)
                     End If
                 Else
-                    myTsDt.FinishDate = Nothing
+                    activityRow.FinishDate = Nothing
                 End If
-                myTsDt.ElapsedTime = tsData.tsElapsed
+                activityRow.ElapsedTime = tsData.tsElapsed
                 '<!--=========================================================================-->
                 '<!--load up the time in a nice formats to show the user in the GridView-->
                 '<!--=========================================================================-->
                 Dim tm As TimeSpan = New TimeSpan(0, tsData.tsElapsed, 0)
-                myTsDt.ElapsedTimePretty = CStr((tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2"))
+                activityRow.ElapsedTimePretty = CStr((tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2"))
 
                 'now put in the operators Id and Name
-                myTsDt.UserId = tsData.tsUserId
+                activityRow.UserId = tsData.tsUserId
                 operData = (From _t In _operatorsList Where _t.operNumber = tsData.tsUserId).Select(Function(_t) _t).SingleOrDefault
                 ' An unknown operator leaves UserName unset, so the form shows no operator for
                 ' that entry.
-                If Not operData Is Nothing Then myTsDt.UserName = operData.operName
-                myTsDt.Reference = tsData.tsReferenc
+                If Not operData Is Nothing Then activityRow.UserName = operData.operName
+                activityRow.Reference = tsData.tsReferenc
 
                 '<!--put this after loading into the collection-->
-                _myCustomList.Add(myTsDt)
+                _myCustomList.Add(activityRow)
             Next
 
             ' The edit controls are enabled only when the file has entries, so an empty file

@@ -112,18 +112,18 @@ Public Class Reporting1
         _myCustomList = Nothing
         _myCustomList = New List(Of Activity)
 
-        Dim title As Activity = Nothing
-        For Each j In theCollection
+        Dim activityRow As Activity = Nothing
+        For Each entTsData In theCollection
 
-            title = Nothing
-            title = New Activity
+            activityRow = Nothing
+            activityRow = New Activity
 
-            title.DataId = j.tsDataId
-            title.ActivityId = j.tsActId
+            activityRow.DataId = entTsData.tsDataId
+            activityRow.ActivityId = entTsData.tsActId
 
             ' get activity data
             Dim _activityQuery = From _t In _activityList
-                                 Where _t.tsActIdent = j.tsActId
+                                 Where _t.tsActIdent = entTsData.tsActId
                                  Select _t
             ' SingleOrDefault throws if two activities share an ident, so idents must be unique in
             ' the list.
@@ -132,12 +132,12 @@ Public Class Reporting1
             If _activityResult IsNot Nothing Then
 
                 ' load activity name
-                title.ActivityName = _activityResult.tsActName
-                title.GroupID = _activityResult.tsActGrpId
+                activityRow.ActivityName = _activityResult.tsActName
+                activityRow.GroupID = _activityResult.tsActGrpId
 
                 ' get group data
                 Dim _groupQuery = From _t In _groupList
-                                  Where _t.tsGrpIdent = title.GroupID
+                                  Where _t.tsGrpIdent = activityRow.GroupID
                                   Select _t
 
                 ' Group idents must also be unique. A missing group keeps the activity's GroupID
@@ -145,74 +145,74 @@ Public Class Reporting1
                 Dim _groupResult = _groupQuery.SingleOrDefault
 
                 If _groupResult IsNot Nothing Then
-                    title.GroupName = _groupResult.tsGrpName
+                    activityRow.GroupName = _groupResult.tsGrpName
                 Else
-                    title.GroupName = "(Not Found)"
+                    activityRow.GroupName = "(Not Found)"
                 End If
             Else
-                title.ActivityName = "(Not Found)"
+                activityRow.ActivityName = "(Not Found)"
                 ' -1 marks a row whose activity is not in the list.
-                title.GroupID = -1
-                title.GroupName = "(Not Found)"
+                activityRow.GroupID = -1
+                activityRow.GroupName = "(Not Found)"
             End If
 
             ' load ordinary variables
-            title.FileNumber = j.tsFileNo
+            activityRow.FileNumber = entTsData.tsFileNo
 
             ' time management
             Dim myStartTime As String
             Dim myEndTime As String
 
-            If j.tsStartDat <> String.Empty Then
-                myStartTime = ValidateTime(CType(j.tsStartTim, Integer))
+            If entTsData.tsStartDat <> String.Empty Then
+                myStartTime = ValidateTime(CType(entTsData.tsStartTim, Integer))
                 If myStartTime <> String.Empty Then
-                    title.StartDate = CType(String.Format("{0} {1}", j.tsStartDat, myStartTime), DateTime)
+                    activityRow.StartDate = CType(String.Format("{0} {1}", entTsData.tsStartDat, myStartTime), DateTime)
                 Else
                     ' With no usable time, only the date is parsed, so the entry starts at
                     ' midnight.
-                    title.StartDate = CType(j.tsStartDat, DateTime)
+                    activityRow.StartDate = CType(entTsData.tsStartDat, DateTime)
                 End If
             Else
-                title.StartDate = Nothing
+                activityRow.StartDate = Nothing
             End If
 
-            If j.tsEndDate <> String.Empty Then
-                myEndTime = ValidateTime(CType(j.tsEndTime, Integer))
+            If entTsData.tsEndDate <> String.Empty Then
+                myEndTime = ValidateTime(CType(entTsData.tsEndTime, Integer))
                 If myEndTime <> String.Empty Then
-                    title.FinishDate = CType(String.Format("{0} {1}", j.tsEndDate, myEndTime), DateTime)
+                    activityRow.FinishDate = CType(String.Format("{0} {1}", entTsData.tsEndDate, myEndTime), DateTime)
                 Else
-                    title.FinishDate = CType(j.tsEndDate, DateTime)
+                    activityRow.FinishDate = CType(entTsData.tsEndDate, DateTime)
                 End If
             Else
-                title.FinishDate = Nothing
+                activityRow.FinishDate = Nothing
             End If
 
             ' lastly add elapsed time
-            title.ElapsedTime = CType(j.tsElapsed, String)
+            activityRow.ElapsedTime = CType(entTsData.tsElapsed, String)
 
             ' get elapsed as hours and minutes
-            Dim duration As New TimeSpan(0, j.tsElapsed, 0)
+            Dim duration As New TimeSpan(0, entTsData.tsElapsed, 0)
             ' tsElapsed is in minutes, so 135 shows as "02:15".
-            title.ElapsedTimePretty = duration.ToString("hh\:mm")
+            activityRow.ElapsedTimePretty = duration.ToString("hh\:mm")
 
             ' add user name
-            title.UserId = j.tsUserId
+            activityRow.UserId = entTsData.tsUserId
             Dim _operatorQuery = From _t In _operatorsList
-                                 Where _t.operNumber = j.tsUserId
+                                 Where _t.operNumber = entTsData.tsUserId
                                  Select _t
 
             ' Operator numbers must be unique. With no match, UserName is left unset.
             Dim _operatorResult = _operatorQuery.SingleOrDefault
 
             If _operatorResult IsNot Nothing Then
-                title.UserName = _operatorResult.operName
+                activityRow.UserName = _operatorResult.operName
             End If
 
             ' add the rest of our stuff
-            title.Reference = j.tsReferenc
+            activityRow.Reference = entTsData.tsReferenc
 
             ' add this record to our collection
-            _myCustomList.Add(title)
+            _myCustomList.Add(activityRow)
         Next
 
         ' set report permissions
