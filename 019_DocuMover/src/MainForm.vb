@@ -34,27 +34,27 @@ Public Class MainForm
         ' Typed file numbers are uppercased, which matches the ToUpper lookup in the TextChanged
         ' handler.
         Me.uxBranchRecentFilesDropDown.DropDownListElement.EditableElement.TextBox.TextBoxItem.CharacterCasing = CharacterCasing.Upper
-        Dim itemOpen As New RadMenuItem()
-        itemOpen.Text = "Open"
-        itemOpen.Name = "uxOpenDocument"
-        AddHandler itemOpen.Click, AddressOf uxOpenDocument_Click
-        _contextDocs.Items.Add(itemOpen)
+        Dim menuItem As New RadMenuItem()
+        menuItem.Text = "Open"
+        menuItem.Name = "uxOpenDocument"
+        AddHandler menuItem.Click, AddressOf uxOpenDocument_Click
+        _contextDocs.Items.Add(menuItem)
         _contextDocs.Items.Add(New RadMenuSeparatorItem())
-        itemOpen = Nothing
+        menuItem = Nothing
 
-        itemOpen = New RadMenuItem()
-        itemOpen.Text = "Rename"
-        itemOpen.Name = "uxRenameDocument"
-        AddHandler itemOpen.Click, AddressOf uxRenameDocument_Click
-        _contextDocs.Items.Add(itemOpen)
+        menuItem = New RadMenuItem()
+        menuItem.Text = "Rename"
+        menuItem.Name = "uxRenameDocument"
+        AddHandler menuItem.Click, AddressOf uxRenameDocument_Click
+        _contextDocs.Items.Add(menuItem)
         _contextDocs.Items.Add(New RadMenuSeparatorItem())
-        itemOpen = Nothing
+        menuItem = Nothing
 
-        itemOpen = New RadMenuItem()
-        itemOpen.Text = "Delete"
-        itemOpen.Name = "uxDeleteDocument"
-        AddHandler itemOpen.Click, AddressOf uxDeleteDocument_Click
-        _contextDocs.Items.Add(itemOpen)
+        menuItem = New RadMenuItem()
+        menuItem.Text = "Delete"
+        menuItem.Name = "uxDeleteDocument"
+        AddHandler menuItem.Click, AddressOf uxDeleteDocument_Click
+        _contextDocs.Items.Add(menuItem)
         _contextDocs.Items.Add(New RadMenuSeparatorItem())
 
         personalOptions = TelteNex.GetSettings
@@ -76,10 +76,10 @@ Public Class MainForm
 
         ' With a single branch, no blank entry is added, so that branch stays selected.
         If branchesTarget.Count > 1 Then
-            Dim brancInsert As New Branches.Branch
-            brancInsert.name = String.Empty
-            brancInsert.Path = String.Empty
-            branchesTarget.Insert(0, brancInsert)
+            Dim blankBranch As New Branches.Branch
+            blankBranch.name = String.Empty
+            blankBranch.Path = String.Empty
+            branchesTarget.Insert(0, blankBranch)
         End If
 
         uxBranchTargetDropDown.DisplayMember = "name"
@@ -418,23 +418,23 @@ Public Class MainForm
 
                 For Each doc In docs       ' ** ccMasterDocuments **
                     ' ** Document Values **
-                    Dim docCR As New Documents
-                    docCR.name = doc.DocumentName
-                    docCR.displayText = doc.DocumentName
-                    docCR.id = doc.DocumentID
-                    docCR.createDate = doc.CreatedDateTime
-                    docCR.fileSize = doc.FileSize
+                    Dim document As New Documents
+                    document.name = doc.DocumentName
+                    document.displayText = doc.DocumentName
+                    document.id = doc.DocumentID
+                    document.createDate = doc.CreatedDateTime
+                    document.fileSize = doc.FileSize
                     ' A missing modified date falls back to the created date, so the Dated column
                     ' is never blank.
                     If doc.ModifiedDateTime Is Nothing Then
-                        docCR.modifiedDate = doc.CreatedDateTime
+                        document.modifiedDate = doc.CreatedDateTime
                     Else
-                        docCR.modifiedDate = doc.ModifiedDateTime
+                        document.modifiedDate = doc.ModifiedDateTime
                     End If
                     ' This is where a viewed cloud document is downloaded to. The file may not
                     ' exist until the row is viewed.
-                    docCR.fullName = _targetPath & "\Downloads\" & docCR.name
-                    docCR.Opened = String.Empty
+                    document.fullName = _targetPath & "\Downloads\" & document.name
+                    document.Opened = String.Empty
 
                     '  **Check file extension here, like we do with directory files **
                     Select Case Path.GetExtension(doc.DocumentName).ToUpper()
@@ -470,7 +470,7 @@ Public Class MainForm
                     End Select
 
                     ' ** Add to Collection **
-                    _targetDocs.Add(docCR)
+                    _targetDocs.Add(document)
                 Next
             End If
             ' The list is replaced by a new sorted instance. The grid must be rebound afterwards,
@@ -857,7 +857,7 @@ Public Class MainForm
     Private Sub MoveSelectedDocuments(ByVal isMove As Boolean)
         For Each row As GridViewRowInfo In uxDocumentsSourceGridView.Rows
             If row.IsSelected Then
-                Dim ClientNo As String = ""
+                Dim fileNo As String = ""
                 Dim Filename As String = ""
                 Dim Source As Documents = CType(row.DataBoundItem, Documents)
                 ' InStr is 1-based, so pos is the position of the first underscore counting from
@@ -874,47 +874,47 @@ Public Class MainForm
                     Else
                         newFile = Source.name.Trim
                     End If
-                    ' For "12345_Deed.pdf", nextpos is 6, so ClientNo is Substring(0, 5) = "12345"
+                    ' For "12345_Deed.pdf", nextpos is 6, so fileNo is Substring(0, 5) = "12345"
                     ' and Filename is Substring(6) = "Deed.pdf". A name like "Deed_Final.pdf"
                     ' takes "Deed" as the file number and ignores the Files dropdown.
                     Dim nextpos As Integer = InStr(newFile, "_", CompareMethod.Text)
                     If nextpos > 0 Then
-                        ClientNo = newFile.Substring(0, nextpos - 1).Trim
+                        fileNo = newFile.Substring(0, nextpos - 1).Trim
                         Filename = newFile.Substring(nextpos).Trim
                     End If
                 Else
                     ' Only names without any underscore use the file number typed or picked in the
                     ' Files dropdown, and they keep their whole name.
-                    ClientNo = uxBranchRecentFilesDropDown.Text.Trim
+                    fileNo = uxBranchRecentFilesDropDown.Text.Trim
                     Filename = Source.name.Trim
                 End If
                 ' A row with no file number or no remaining name is skipped without a message.
                 ' "<prefix>Deed.pdf" is one example: once the prefix is dropped there is no second
                 ' underscore.
-                If Not ClientNo = String.Empty AndAlso Not Filename = String.Empty Then
+                If Not fileNo = String.Empty AndAlso Not Filename = String.Empty Then
                     ' ** Have to get filepath from assigned branch **
                     Dim branch As Branches.Branch = CType(uxBranchTargetDropDown.SelectedItem.DataBoundItem, Branches.Branch)
                     ' The blank first branch entry has an empty name, so no files are moved while
                     ' it is selected.
                     If branch IsNot Nothing AndAlso Not branch.name = String.Empty Then
                         ' ** Ensure that directory exists **
-                        If Not Directory.Exists(branch.Path & "DATA\ARCHIVE DOCUMENTS\" & ClientNo) Then
-                            Directory.CreateDirectory(branch.Path & "DATA\ARCHIVE DOCUMENTS\" & ClientNo)
+                        If Not Directory.Exists(branch.Path & "DATA\ARCHIVE DOCUMENTS\" & fileNo) Then
+                            Directory.CreateDirectory(branch.Path & "DATA\ARCHIVE DOCUMENTS\" & fileNo)
                         End If
 
-                        If Directory.Exists(branch.Path & "DATA\ARCHIVE DOCUMENTS\" & ClientNo) Then
+                        If Directory.Exists(branch.Path & "DATA\ARCHIVE DOCUMENTS\" & fileNo) Then
                             ' File.Move and File.Copy without overwrite both throw when the
                             ' destination exists, so any archived file of the same name is deleted
                             ' first. A move or copy into a file number therefore replaces an
                             ' earlier document of that name.
-                            If File.Exists(branch.Path & "DATA\ARCHIVE DOCUMENTS\" & ClientNo & "\" & Filename) Then
-                                File.Delete(branch.Path & "DATA\ARCHIVE DOCUMENTS\" & ClientNo & "\" & Filename)
+                            If File.Exists(branch.Path & "DATA\ARCHIVE DOCUMENTS\" & fileNo & "\" & Filename) Then
+                                File.Delete(branch.Path & "DATA\ARCHIVE DOCUMENTS\" & fileNo & "\" & Filename)
                             End If
 
                             If isMove Then
-                                File.Move(Source.fullName, branch.Path & "DATA\ARCHIVE DOCUMENTS\" & ClientNo & "\" & Filename)
+                                File.Move(Source.fullName, branch.Path & "DATA\ARCHIVE DOCUMENTS\" & fileNo & "\" & Filename)
                             Else
-                                File.Copy(Source.fullName, branch.Path & "DATA\ARCHIVE DOCUMENTS\" & ClientNo & "\" & Filename)
+                                File.Copy(Source.fullName, branch.Path & "DATA\ARCHIVE DOCUMENTS\" & fileNo & "\" & Filename)
                             End If
 
                             ' Register document move in DocuMoverHistory table
@@ -936,7 +936,7 @@ Public Class MainForm
                                 ccPlugin.InsertIntoDocuMoverHistory(String.Empty,
                                                                         Me.uxSourceImportPath.Text,
                                                                         clientNum,
-                                                                        ClientNo,
+                                                                        fileNo,
                                                                         Filename,
                                                                         _creds.userName)
                                 Dim firm As welteTix.ccLink.tblClient = Nothing
@@ -949,7 +949,7 @@ Public Class MainForm
                                     ' happens.
                                     If firm.AreDocsInCloud = True Then
                                         '   ** Upload to cloud **
-                                        UploadDocumentToCloud(clientNum, ClientNo, branch.Path & "DATA\ARCHIVE DOCUMENTS\" & ClientNo & "\" & Filename, branch.Path & "DATA\")
+                                        UploadDocumentToCloud(clientNum, fileNo, branch.Path & "DATA\ARCHIVE DOCUMENTS\" & fileNo & "\" & Filename, branch.Path & "DATA\")
                                     End If
                                 End If
                             End If
@@ -979,12 +979,12 @@ Public Class MainForm
             End Using
 
             If Not clientId = 0 AndAlso Not CCMasterId = 0 Then
-                Using docDownload As New welteTix.RadForm1
-                    docDownload.creds = creds
-                    docDownload.uploadDocumentFullName = docName
-                    docDownload.ccMasterId = CCMasterId
-                    docDownload.clientId = clientId
-                    docDownload.ShowDialog()
+                Using docUpload As New welteTix.RadForm1
+                    docUpload.creds = creds
+                    docUpload.uploadDocumentFullName = docName
+                    docUpload.ccMasterId = CCMasterId
+                    docUpload.clientId = clientId
+                    docUpload.ShowDialog()
                 End Using
             End If
         Catch ex As Exception
