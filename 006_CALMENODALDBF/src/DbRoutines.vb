@@ -86,14 +86,14 @@ Public Class DbRoutines
         Return lockValue
     End Function
     Public Function BottomDatabase(databasePointer As Integer) As Short
-        Dim lockValue As Short = -1
+        Dim returnValue As Short = -1
         Try
-            lockValue = CodeBase.d4bottom(databasePointer)
+            returnValue = CodeBase.d4bottom(databasePointer)
         Catch ex As Exception
             Throw
         End Try
         ResetCodebase()
-        Return lockValue
+        Return returnValue
     End Function
     Public Property Cb As Integer
         Get
@@ -107,16 +107,16 @@ Public Class DbRoutines
     ''' A zero pointer returns 0 without calling CodeBase.
     ''' </summary>
     Public Function CloseDatabase(databasePointer As Integer) As Short
-        Dim lockValue As Short = 0
+        Dim returnValue As Short = 0
         Try
             If databasePointer <> 0 Then
-                lockValue = CodeBase.d4close(databasePointer)
+                returnValue = CodeBase.d4close(databasePointer)
             End If
         Catch ex As Exception
             Throw
         End Try
         ResetCodebase()
-        Return lockValue
+        Return returnValue
     End Function
     ''' <summary>
     ''' Closes every table on the handle but keeps _Cb, so tables can be reopened without
@@ -788,14 +788,14 @@ Public Class DbRoutines
         Return returnValue
     End Function
     Public Function TopDatabase(databasePointer As Integer) As Short
-        Dim lockValue As Short = -1
+        Dim returnValue As Short = -1
         Try
-            lockValue = CodeBase.d4top(databasePointer)
+            returnValue = CodeBase.d4top(databasePointer)
         Catch ex As Exception
             Throw
         End Try
         ResetCodebase()
-        Return lockValue
+        Return returnValue
     End Function
     ''' <summary>
     ''' Retries a locked unlock the same way as AddRecordFinish: 500 ms apart, giving up after 11

@@ -77,9 +77,9 @@ Public Class OutSalesDAL
     End Sub
 
     Private Function Get_Field_Values() As OUTSALE
-        Dim aTTR100 = Initialize_Field_Values()
+        Dim entItem = Initialize_Field_Values()
         Try
-            With aTTR100
+            With entItem
                 .TBOOKPAGE = _dbEngine.GetFieldValue_String(_bookPage)
                 .TGRANTEE = _dbEngine.GetFieldValue_String(_TGrantee)
                 .TGRANTOR = _dbEngine.GetFieldValue_String(_grantor)
@@ -94,7 +94,7 @@ Public Class OutSalesDAL
             Throw
         End Try
 
-        Return aTTR100
+        Return entItem
 
     End Function
 

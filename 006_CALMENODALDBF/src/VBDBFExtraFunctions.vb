@@ -37,14 +37,14 @@ Public Class TemplatesDAL
 #Region "Fields populate and Initialize"
 
     Private Function Initialize_Field_Values() As Templates
-        Dim TiPolmst As New Templates
-        With TiPolmst
+        Dim template As New Templates
+        With template
             .ID = 0
             .NAME = String.Empty
             .TEXT = String.Empty
             .TYPE = String.Empty
         End With
-        Return TiPolmst
+        Return template
     End Function
 
     Private Sub Set_Field_Pointers()
