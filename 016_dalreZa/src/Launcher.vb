@@ -144,12 +144,12 @@ Public Class Launcher
 
                 If (Not loadedLauncher Is Nothing) AndAlso (Not loadedLauncher.AppNames Is Nothing) AndAlso (loadedLauncher.AppNames.Count > 0) Then
                     'iterate over the array and find the record with the given name
-                    For Each imp In loadedLauncher.AppNames.ToList
+                    For Each entry In loadedLauncher.AppNames.ToList
                         ' The compare ignores case and uses the current culture. When names
                         ' repeat, the first match wins. A Nothing appName matches an entry whose
                         ' name is Nothing.
-                        If String.Compare(appName, imp.name, True) = 0 Then
-                            app = imp
+                        If String.Compare(appName, entry.name, True) = 0 Then
+                            app = entry
                             Exit For
                         End If
                     Next
