@@ -460,7 +460,7 @@ Public Class Main
             If entActivity IsNot Nothing Then sCurrentActivity = sCurrentActivity & entTsData.tsFileNo & " - " & entActivity.tsActName
             ' Setting the text raises TextChanged. This runs SelectFileNumber, which refills the
             ' reference box from the master record.
-            uxFileNumbersDropDown.Text = CType(entTsData.tsFileNo, String)
+            uxFileNumbersDropDown.Text = entTsData.tsFileNo
 
             ' The activity is matched by display name within the current group's list only. If the
             ' group hides it, nothing is selected.

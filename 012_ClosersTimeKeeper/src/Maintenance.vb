@@ -49,13 +49,13 @@ Public Class Maintenance
         '<!--This Turns off the little black arrow in the file number search combo...-->
         '<!--...Which got annoying-->
         '<!--========================================================================-->
-        CType(RadButton1, RadButton).ButtonElement.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
+        RadButton1.ButtonElement.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
 
         '<!--========================================================================-->
         '<!--This Turns off the little black arrow in the Elapsed calculator...-->
         '<!--...Which got annoying-->
         '<!--========================================================================-->
-        CType(uxCalculateElapsedButton, RadButton).ButtonElement.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
+        uxCalculateElapsedButton.ButtonElement.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
 
 
         With RadGridView1
@@ -301,7 +301,7 @@ Public Class Maintenance
                         Exit Sub
                     End If
                     Dim tm As TimeSpan = New TimeSpan(0, CInt(e.Value), 0)
-                    e.FormatString = String.Format("{0}", CStr((tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2")))
+                    e.FormatString = String.Format("{0}", (tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2"))
 
                 ' Matches the group header item added in Load. The two names differ only in case,
                 ' so a case-insensitive comparison would send both to the first branch.
@@ -310,7 +310,7 @@ Public Class Maintenance
                         Exit Sub
                     End If
                     Dim tm As TimeSpan = New TimeSpan(0, CInt(e.Value), 0)
-                    e.FormatString = String.Format("Total Elapsed Time: {0}", CStr((tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2")))
+                    e.FormatString = String.Format("Total Elapsed Time: {0}", (tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2"))
             End Select
 
         Catch ex As Exception
@@ -360,7 +360,7 @@ Public Class Maintenance
         ' Stored minutes are split into the two boxes, with days folded into hours: 125 becomes
         ' "02" hours and "05" minutes.
         Dim tm As TimeSpan = New TimeSpan(0, CInt(_entActivityCurrent.ElapsedTime), 0)
-        uxElapsedTimeHours.Value = CStr((tm.Days * 24 + tm.Hours).ToString("D2"))
+        uxElapsedTimeHours.Value = (tm.Days * 24 + tm.Hours).ToString("D2")
         uxElapsedTimeMinutes.Value = tm.Minutes.ToString("D2")
 
         Dim myTimes = CalculateElapsedTime()
@@ -611,7 +611,7 @@ Public Class Maintenance
                 '<!--load up the time in a nice formats to show the user in the GridView-->
                 '<!--=========================================================================-->
                 Dim tm As TimeSpan = New TimeSpan(0, tsData.tsElapsed, 0)
-                activityRow.ElapsedTimePretty = CStr((tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2"))
+                activityRow.ElapsedTimePretty = (tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2")
 
                 'now put in the operators Id and Name
                 activityRow.UserId = tsData.tsUserId
@@ -692,7 +692,7 @@ Public Class Maintenance
                 ' the index holds. The cell holds minutes, shown as hours:minutes.
                 If (e.ColumnIndex = 4) Then
                     Dim tm As TimeSpan = New TimeSpan(0, CInt(e.CellElement.Value), 0)
-                    e.CellElement.Text = CStr((tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2"))
+                    e.CellElement.Text = (tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2")
                 End If
             ElseIf (TypeOf e.CellElement Is GridSummaryCellElement) Then
                 e.CellElement.Font = New Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
@@ -740,11 +740,11 @@ Public Class Maintenance
 
             If totalMinutesEntered = 0 Then totalMinutesEntered = 1
             Dim tmE As TimeSpan = New TimeSpan(0, CInt(totalMinutesEntered), 0)
-            Dim ttlMinutesEntered As String = CStr((tmE.Days * 24 + tmE.Hours).ToString("D2") & ":" & tmE.Minutes.ToString("D2"))
+            Dim ttlMinutesEntered As String = (tmE.Days * 24 + tmE.Hours).ToString("D2") & ":" & tmE.Minutes.ToString("D2")
 
             If totalMinutesCalculated = 0 Then totalMinutesCalculated = 1
             Dim tmC As TimeSpan = New TimeSpan(0, CInt(totalMinutesCalculated), 0)
-            Dim ttlMinutesCalculated As String = CStr((tmC.Days * 24 + tmC.Hours).ToString("D2") & ":" & tmC.Minutes.ToString("D2"))
+            Dim ttlMinutesCalculated As String = (tmC.Days * 24 + tmC.Hours).ToString("D2") & ":" & tmC.Minutes.ToString("D2")
 
             If ttlMinutesEntered = ttlMinutesCalculated Then
                 uxElapsedTimeLabelLabel.Visible = False

@@ -242,7 +242,7 @@ Public Class Reporting1
             Dim dataset1 As ReportDataSource = New ReportDataSource("DataSet1", _myCustomList)
             .LocalReport.DataSources.Add(dataset1)
             .LocalReport.Refresh()
-            CType(.LocalReport, Report).DisplayName = "Data Call Report"
+            .LocalReport.DisplayName = "Data Call Report"
 
             ' Estimate mode lets the first page show without counting every page first.
             .PageCountMode = PageCountMode.Estimate
