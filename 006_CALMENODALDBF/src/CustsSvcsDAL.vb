@@ -29,7 +29,7 @@ Public Class CustsSvcsDAL
     'Initialise Record Values
     Private Function Initialize_Field_Values() As CUSTSSVC
 
-        Dim recUCSvcs As New CUSTSSVC With {.CSRVAMOUNT = 0,
+        Return New CUSTSSVC With {.CSRVAMOUNT = 0,
                                     .CSRVCHRGCD = String.Empty,
                                     .CSRVCODE = String.Empty,
                                     .CSRVGROUP = 0,
@@ -38,8 +38,6 @@ Public Class CustsSvcsDAL
                                     .CSRVSTATE = String.Empty,
                                     .CSRVUPGRAD = False,
                                     .CustSvcsID = 0}
-
-        Return recUCSvcs
     End Function
 
     Private Sub Set_Field_Pointers()

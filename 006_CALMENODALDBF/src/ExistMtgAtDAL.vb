@@ -28,10 +28,8 @@ Public Class ExistMtgAtDAL
     Private Function Initialize_Field_Values() As EDMX.EXISTMTGAT
         ' If a field read fails before the ID is set, the record keeps ID -1 and an empty
         ' description.
-        Dim emtgAt As New EXISTMTGAT With {.ExistMtgAtID = -1,
+        Return New EXISTMTGAT With {.ExistMtgAtID = -1,
                                             .EMTGADESC = String.Empty}
-
-        Return emtgAt
     End Function
     Private Sub Set_Field_Pointers()
         Try

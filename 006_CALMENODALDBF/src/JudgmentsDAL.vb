@@ -38,7 +38,7 @@ Public Class JudgmentsDAL
     ''' stored date comes back empty.
     ''' </summary>
     Private Function Initialize_Field_Values() As JUDGMENT
-        Dim objJudgment As New JUDGMENT With {
+        Return New JUDGMENT With {
             .JUDGIDENT = -1,
             .JUDGPLAIN = String.Empty,
             .JUDGDEFEND = String.Empty,
@@ -51,7 +51,6 @@ Public Class JudgmentsDAL
             .JUDGINFO = String.Empty,
             .JUDGPAGE = String.Empty
         }
-        Return objJudgment
     End Function
 
     ''' <summary>

@@ -22,10 +22,9 @@ Public Class MannerDAL
     End Sub
 
     Private Function Initialize_Field_Values() As EDMX.MANNER
-        Dim objManner As New EDMX.MANNER With {
+        Return New EDMX.MANNER With {
             .MANNER1 = String.Empty
         }
-        Return objManner
     End Function
 
     ''' <summary>

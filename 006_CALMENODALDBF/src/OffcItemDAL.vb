@@ -36,7 +36,7 @@ Public Class OffcItemDAL
     ''' date, and empty or 0 for the rest.
     ''' </summary>
     Private Function Initialize_Field_Values() As OffcItem
-        Dim entItem As New OffcItem With {
+        Return New OffcItem With {
             .ItemDate = Date.MinValue,
             .ItemTime = -1,
             .ItemSeqn = -1,
@@ -45,7 +45,6 @@ Public Class OffcItemDAL
             .ItemEvent = 0,
             .ItemFileNo = String.Empty
         }
-        Return entItem
     End Function
     Private Sub Set_Field_Pointers()
         Try

@@ -22,13 +22,12 @@ Public Class OperatorsDAL
     End Sub
 
     Private Function Initialize_Field_Values() As EDMX.OPERATOR
-        Dim objOperator As New EDMX.OPERATOR With {
+        Return New EDMX.OPERATOR With {
             .OPERNUMBER = -1,
             .OPERNAME = String.Empty,
             .OPEREMAIL = String.Empty,
             .OPERLIC = String.Empty
         }
-        Return objOperator
     End Function
 
     ''' <summary>

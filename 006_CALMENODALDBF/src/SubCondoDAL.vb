@@ -28,7 +28,7 @@ Public Class SubCondoDAL
     Public Function Initialize_Field_Values() As SUBCONDO
 
         ' Starts every field from a default so that fields left unset are not Nothing.
-        Dim entItem As New SUBCONDO With {.CODE = String.Empty,
+        Return New SUBCONDO With {.CODE = String.Empty,
             .NAME = String.Empty,
             .CITY = 0,
             .STATE = String.Empty,
@@ -38,8 +38,6 @@ Public Class SubCondoDAL
             .PAGENO = String.Empty,
             .PARCELID = String.Empty
         }
-
-        Return entItem
     End Function
 
     Private Sub Set_Field_Pointers()

@@ -41,12 +41,11 @@ Public Class TaxLocateDAL
     ''' stays DateTime.MinValue when the stored date is blank or does not parse.
     ''' </summary>
     Private Function Initialize_Field_Values() As TaxLocate
-        Dim rtnVal As New TaxLocate With {
+        Return New TaxLocate With {
             .TAXANAME = String.Empty, .TAXASRCHST = String.Empty, .TAXAPAYABL = String.Empty, .TAXASTRET1 = String.Empty, .TAXASTRET2 = String.Empty, .TAXACITY = String.Empty,
             .TAXASTATE = String.Empty, .TAXAZIP = String.Empty, .TAXACOUNTY = String.Empty, .TAXAPHONE = String.Empty, .TAXACONTCT = String.Empty, .TAXAMISC = String.Empty,
             .TAXAIDNO = 0, .TAXMILRATE = 0, .TAXMILDATE = DateTime.MinValue, .TAXMILEXMP = 0, .TAXSRCHCD = String.Empty
         }
-        Return rtnVal
     End Function
     ''' <summary>
     ''' The pointers belong to the handle just opened, so OpenDatabase must call this after

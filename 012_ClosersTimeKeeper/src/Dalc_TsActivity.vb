@@ -21,13 +21,11 @@ Public Class TsActivityDAL
 	End Sub
 
 	Public Function Initialize_Field_Values() As TsActivity
-		Dim result As New TsActivity() With {
+		Return New TsActivity() With {
 			.tsActIdent = 0,
 			.tsActName = String.Empty,
 			.tsActGrpId = 0
 		}
-
-		Return result
 	End Function
 
 	Private Sub Set_Field_Pointers()

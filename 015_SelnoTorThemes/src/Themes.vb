@@ -8,12 +8,11 @@ Public Class Themes
     ''' Friendly names for users; LoadTheme maps Cream to Bisque and Verde to Salmon.
     ''' </summary>
     Public Shared Function GetAvailableThemes() As List(Of String)
-        Dim themes As New List(Of String) From {
+        Return New List(Of String) From {
             "Default",
             "Cream",
             "Verde"
         }
-        Return themes
     End Function
 
     ''' <summary>
