@@ -526,7 +526,6 @@ Partial Public Class CcMasterDAL
     End Function
 
     'Note: Method use to fetch the character count of a field in a particular table
-    'Redmine ticket reference #2617
     Public Sub GetFieldProperties(ByVal propertyName As String, ByRef fieldType As String, ByRef fieldLength As Integer, ByRef fieldDecimals As Integer)
         If (OpenDatabase()) Then
             ' Only "prevfileno" is recognised, in any letter case. Other names leave the ByRef
