@@ -77,10 +77,10 @@ Public Class DocTypesDAL
     Private Function Get_Field_Values() As DOCTYPE
         'Assign the Record Values to the Structure
 
-        Dim docTypes As DOCTYPE = Initialize_Field_Values()
+        Dim docType As DOCTYPE = Initialize_Field_Values()
 
         Try
-            With docTypes
+            With docType
                 .DOCNAME = _dbEngine.GetFieldValue_String(_docName)
                 .DOCSUFFIX = _dbEngine.GetFieldValue_String(_docSuffix)
                 .DOCCLASS = _dbEngine.GetFieldValue_String(_docClass)
@@ -115,7 +115,7 @@ Public Class DocTypesDAL
 
         'Success...
 
-        Return docTypes
+        Return docType
 
     End Function
     ''' <summary>
