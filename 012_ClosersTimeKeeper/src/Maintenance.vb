@@ -49,13 +49,13 @@ Public Class Maintenance
         '<!--This Turns off the little black arrow in the file number search combo...-->
         '<!--...Which got annoying-->
         '<!--========================================================================-->
-        CType(RadButton1, RadButton).ButtonElement.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
+        RadButton1.ButtonElement.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
 
         '<!--========================================================================-->
         '<!--This Turns off the little black arrow in the Elapsed calculator...-->
         '<!--...Which got annoying-->
         '<!--========================================================================-->
-        CType(uxCalculateElapsedButton, RadButton).ButtonElement.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
+        uxCalculateElapsedButton.ButtonElement.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
 
 
         With RadGridView1
@@ -301,7 +301,7 @@ Public Class Maintenance
                         Exit Sub
                     End If
                     Dim tm As TimeSpan = New TimeSpan(0, CInt(e.Value), 0)
-                    e.FormatString = String.Format("{0}", CStr((tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2")))
+                    e.FormatString = String.Format("{0}", (tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2"))
 
                 ' Matches the group header item added in Load. The two names differ only in case,
                 ' so a case-insensitive comparison would send both to the first branch.
@@ -310,7 +310,7 @@ Public Class Maintenance
                         Exit Sub
                     End If
                     Dim tm As TimeSpan = New TimeSpan(0, CInt(e.Value), 0)
-                    e.FormatString = String.Format("Total Elapsed Time: {0}", CStr((tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2")))
+                    e.FormatString = String.Format("Total Elapsed Time: {0}", (tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2"))
             End Select
 
         Catch ex As Exception
@@ -360,7 +360,7 @@ Public Class Maintenance
         ' Stored minutes are split into the two boxes, with days folded into hours: 125 becomes
         ' "02" hours and "05" minutes.
         Dim tm As TimeSpan = New TimeSpan(0, CInt(_entActivityCurrent.ElapsedTime), 0)
-        uxElapsedTimeHours.Value = CStr((tm.Days * 24 + tm.Hours).ToString("D2"))
+        uxElapsedTimeHours.Value = (tm.Days * 24 + tm.Hours).ToString("D2")
         uxElapsedTimeMinutes.Value = tm.Minutes.ToString("D2")
 
         Dim myTimes = CalculateElapsedTime()
@@ -531,7 +531,7 @@ Public Class Maintenance
 
 
         Dim getAssignedActivities As List(Of TsData)
-        Dim myTsDt As ActivitiesClass
+        Dim activityRow As ActivitiesClass
         Dim tsDataAct As TsActivity
         Dim groupData As TsGroups
         Dim operData As [OPERATOR]
@@ -548,81 +548,81 @@ Public Class Maintenance
             _myCustomList = Nothing
             _myCustomList = New List(Of ActivitiesClass)
 
-            myTsDt = Nothing
+            activityRow = Nothing
             For Each tsData As TsData In getAssignedActivities
-                myTsDt = Nothing
-                myTsDt = New ActivitiesClass
+                activityRow = Nothing
+                activityRow = New ActivitiesClass
 
                 '<!--================================================================================-->
                 '<!--load the activity record so we can pass the required data to the RadgridView-->
                 '<!--================================================================================-->
-                myTsDt.DataId = tsData.tsDataId
-                myTsDt.ActivityId = tsData.tsActId
+                activityRow.DataId = tsData.tsDataId
+                activityRow.ActivityId = tsData.tsActId
 
 
                 ' Ids must be unique in each lookup list, or SingleOrDefault throws and the whole
                 ' load stops. An unknown activity gets "(Not Found)" names and GroupID -1.
                 tsDataAct = (From _t In _activityList Where _t.tsActIdent = tsData.tsActId).Select(Function(_t) _t).SingleOrDefault
                 If Not tsDataAct Is Nothing Then
-                    myTsDt.ActivityName = tsDataAct.tsActName
-                    myTsDt.GroupID = tsDataAct.tsActGrpId
+                    activityRow.ActivityName = tsDataAct.tsActName
+                    activityRow.GroupID = tsDataAct.tsActGrpId
 
                     'now put in the activities group Id and Name
-                    groupData = (From _t In _groupList Where _t.tsGrpIdent = myTsDt.GroupID).Select(Function(_t) _t).SingleOrDefault
+                    groupData = (From _t In _groupList Where _t.tsGrpIdent = activityRow.GroupID).Select(Function(_t) _t).SingleOrDefault
                     If Not groupData Is Nothing Then
-                        myTsDt.GroupName = groupData.tsGrpName
+                        activityRow.GroupName = groupData.tsGrpName
                     Else
-                        myTsDt.GroupName = "(Not Found)"
+                        activityRow.GroupName = "(Not Found)"
                     End If
 
                 Else
-                    myTsDt.ActivityName = "(Not Found)"
-                    myTsDt.GroupID = -1
-                    myTsDt.GroupName = "(Not Found)"
+                    activityRow.ActivityName = "(Not Found)"
+                    activityRow.GroupID = -1
+                    activityRow.GroupName = "(Not Found)"
                 End If
 
-                myTsDt.FileNumber = tsData.tsFileNo
+                activityRow.FileNumber = tsData.tsFileNo
 
 
                 'put start date and time together
                 If tsData.tsStartDat <> String.Empty Then
                     Dim startTime As String = ValidateTime(tsData.tsStartTim)
                     If Not startTime = String.Empty Then
-                        myTsDt.StartDate = CDate(String.Format("{0} {1}", tsData.tsStartDat, startTime))
+                        activityRow.StartDate = CDate(String.Format("{0} {1}", tsData.tsStartDat, startTime))
                     Else
-                        myTsDt.StartDate = CDate(tsData.tsStartDat)
+                        activityRow.StartDate = CDate(tsData.tsStartDat)
                     End If
                 Else
-                    myTsDt.StartDate = Nothing
+                    activityRow.StartDate = Nothing
                 End If
                 'put end date and time together
                 If tsData.tsEndDate <> String.Empty Then
                     Dim finishedTime As String = ValidateTime(tsData.tsEndTime)
                     If Not finishedTime = String.Empty Then
-                        myTsDt.FinishDate = CDate(String.Format("{0} {1}", tsData.tsEndDate, finishedTime))
+                        activityRow.FinishDate = CDate(String.Format("{0} {1}", tsData.tsEndDate, finishedTime))
                     Else
-                        myTsDt.FinishDate = CDate(tsData.tsEndDate)
+                        activityRow.FinishDate = CDate(tsData.tsEndDate)
                     End If
                 Else
-                    myTsDt.FinishDate = Nothing
+                    activityRow.FinishDate = Nothing
                 End If
-                myTsDt.ElapsedTime = tsData.tsElapsed
+                activityRow.ElapsedTime = tsData.tsElapsed
                 '<!--=========================================================================-->
                 '<!--load up the time in a nice formats to show the user in the GridView-->
                 '<!--=========================================================================-->
                 Dim tm As TimeSpan = New TimeSpan(0, tsData.tsElapsed, 0)
-                myTsDt.ElapsedTimePretty = CStr((tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2"))
+                activityRow.ElapsedTimePretty = (tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2")
 
                 'now put in the operators Id and Name
-                myTsDt.UserId = tsData.tsUserId
+                activityRow.UserId = tsData.tsUserId
                 operData = (From _t In _operatorsList Where _t.operNumber = tsData.tsUserId).Select(Function(_t) _t).SingleOrDefault
                 ' An unknown operator leaves UserName unset, so the form shows no operator for
                 ' that entry.
-                If Not operData Is Nothing Then myTsDt.UserName = operData.operName
-                myTsDt.Reference = tsData.tsReferenc
+                If Not operData Is Nothing Then activityRow.UserName = operData.operName
+                activityRow.Reference = tsData.tsReferenc
 
                 '<!--put this after loading into the collection-->
-                _myCustomList.Add(myTsDt)
+                _myCustomList.Add(activityRow)
             Next
 
             ' The edit controls are enabled only when the file has entries, so an empty file
@@ -692,7 +692,7 @@ Public Class Maintenance
                 ' the index holds. The cell holds minutes, shown as hours:minutes.
                 If (e.ColumnIndex = 4) Then
                     Dim tm As TimeSpan = New TimeSpan(0, CInt(e.CellElement.Value), 0)
-                    e.CellElement.Text = CStr((tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2"))
+                    e.CellElement.Text = (tm.Days * 24 + tm.Hours).ToString("D2") & ":" & tm.Minutes.ToString("D2")
                 End If
             ElseIf (TypeOf e.CellElement Is GridSummaryCellElement) Then
                 e.CellElement.Font = New Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
@@ -740,11 +740,11 @@ Public Class Maintenance
 
             If totalMinutesEntered = 0 Then totalMinutesEntered = 1
             Dim tmE As TimeSpan = New TimeSpan(0, CInt(totalMinutesEntered), 0)
-            Dim ttlMinutesEntered As String = CStr((tmE.Days * 24 + tmE.Hours).ToString("D2") & ":" & tmE.Minutes.ToString("D2"))
+            Dim ttlMinutesEntered As String = (tmE.Days * 24 + tmE.Hours).ToString("D2") & ":" & tmE.Minutes.ToString("D2")
 
             If totalMinutesCalculated = 0 Then totalMinutesCalculated = 1
             Dim tmC As TimeSpan = New TimeSpan(0, CInt(totalMinutesCalculated), 0)
-            Dim ttlMinutesCalculated As String = CStr((tmC.Days * 24 + tmC.Hours).ToString("D2") & ":" & tmC.Minutes.ToString("D2"))
+            Dim ttlMinutesCalculated As String = (tmC.Days * 24 + tmC.Hours).ToString("D2") & ":" & tmC.Minutes.ToString("D2")
 
             If ttlMinutesEntered = ttlMinutesCalculated Then
                 uxElapsedTimeLabelLabel.Visible = False

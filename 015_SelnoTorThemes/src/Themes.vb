@@ -8,12 +8,11 @@ Public Class Themes
     ''' Friendly names for users; LoadTheme maps Cream to Bisque and Verde to Salmon.
     ''' </summary>
     Public Shared Function GetAvailableThemes() As List(Of String)
-        Dim themes As New List(Of String) From {
+        Return New List(Of String) From {
             "Default",
             "Cream",
             "Verde"
         }
-        Return themes
     End Function
 
     ''' <summary>
@@ -26,8 +25,8 @@ Public Class Themes
                 bisque.Load()
                 ThemeResolutionService.ApplicationThemeName = "Bisque"
             Case "Verde", "Salmon"
-                Dim bisque As New SalmonTheme()
-                bisque.Load()
+                Dim salmon As New SalmonTheme()
+                salmon.Load()
                 ThemeResolutionService.ApplicationThemeName = "Salmon"
             Case Else
                 Dim default_theme As New DefaultTheme()
