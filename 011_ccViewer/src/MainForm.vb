@@ -41,10 +41,10 @@ Public Class MainForm
 
             ' msg records the current step so the catch block can show where loading failed.
             msg = "GetPersonalSettings"
-            personalOptions = CType(dalreZa.TelteNex.GetSettings(), dalreZa.TelteNex)
+            personalOptions = dalreZa.TelteNex.GetSettings()
 
             msg = "GetBranches"
-            branches = CType(dalreZa.Branches.GetSettings(), dalreZa.Branches)
+            branches = dalreZa.Branches.GetSettings()
             If branches Is Nothing OrElse branches.Branches Is Nothing OrElse branches.Branches.Count = 0 Then
                 MessageBox.Show("Could not find any branches setup. Quitting...")
                 Me.Close()
@@ -67,10 +67,10 @@ Public Class MainForm
             msg = "GetCompanySettings"
             ' Company settings and data paths come from the chosen branch, so this must follow the
             ' branch selection.
-            companyOptions = CType(dalreZa.CompanyOptions.GetSettings(branchCurrent.Path), dalreZa.CompanyOptions)
+            companyOptions = dalreZa.CompanyOptions.GetSettings(branchCurrent.Path)
 
             msg = "GetViewerSettings"
-            viewerOptions = CType(dalreZa.ViewerOptions.GetSettings(), dalreZa.ViewerOptions)
+            viewerOptions = dalreZa.ViewerOptions.GetSettings()
 
             msg = "SetDataPaths"
             dataPaths = New DataPaths(branchCurrent.Path)
@@ -528,7 +528,7 @@ Public Class MainForm
 
         ' Branches are reread, but branchCurrent changes only when a branch matches the MRU
         ' company name. LastFile_1 is then opened, or selected if it is already open.
-        branches = CType(dalreZa.Branches.GetSettings, dalreZa.Branches)
+        branches = dalreZa.Branches.GetSettings
         For Each branch As dalreZa.Branches.Branch In branches.Branches.ToList
             If String.Compare(personalOptions.MRUCompany, branch.name, True) = 0 Then
                 branchCurrent = branch
