@@ -97,7 +97,7 @@ Public Class EmailUserControl
             ' Files referenced by the HTML body are written to the temp folder so the loaded HTML
             ' can point at them.
             msg.Parser.WorkingFolder = System.IO.Path.GetTempPath
-            Dim htmlString As String = msg.GetHtmlAndSaveRelatedFiles(String.Empty, MailBee.Mime.VirtualMappingType.NonVirtual, CType(2, MailBee.Mime.MessageFolderBehavior))
+            Dim htmlString As String = msg.GetHtmlAndSaveRelatedFiles(String.Empty, MailBee.Mime.VirtualMappingType.NonVirtual, MailBee.Mime.MessageFolderBehavior.UniqueInBaseFolder)
             uxEmail.Load(htmlString, TXTextControl.StringStreamType.HTMLFormat)
         Else
             uxEmail.Load(msg.BodyPlainText, TXTextControl.StringStreamType.PlainText)
