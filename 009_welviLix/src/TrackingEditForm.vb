@@ -309,38 +309,38 @@ Public Class TrackingEditForm
             '------------------------------------------------------------------
             ' Update controls in memory
             '------------------------------------------------------------------
-            Dim val1 = From a In MainForm1.trackingAll Where a.TACTFILENO = Activity.TACTFILENO AndAlso a.TACTCODE = Activity.TACTCODE Select a
+            Dim trackedMatches = From a In MainForm1.trackingAll Where a.TACTFILENO = Activity.TACTFILENO AndAlso a.TACTCODE = Activity.TACTCODE Select a
             ' Activities are matched on file number plus code. SingleOrDefault throws when more
             ' than one matches, which lands in the catch.
-            Dim val11 = val1.SingleOrDefault
-            If val11 Is Nothing Then
+            Dim trackedActivity = trackedMatches.SingleOrDefault
+            If trackedActivity Is Nothing Then
                 ' Only unfinished activities are added to trackingAll.
                 If Activity.TACTEDDATE Is Nothing Then
                     MainForm1.trackingAll.Add(Activity)
                 Else
-                    MainForm1.trackingAll.Remove(val11)
+                    MainForm1.trackingAll.Remove(trackedActivity)
                 End If
                 MainForm1.uxTrackingGridView.TableElement.Update(Telerik.WinControls.UI.GridUINotifyAction.Reset)
             Else
                 ' The existing object is updated in place rather than replaced, so the grid keeps
                 ' the same row object. Reset then redraws it.
-                val11.ISCRITICAL = Activity.ISCRITICAL
-                val11.RECORDID = Activity.RECORDID
-                val11.TACTCODE = Activity.TACTCODE
-                val11.TACTEDDATE = Activity.TACTEDDATE
-                val11.TACTEDTIME = Activity.TACTEDTIME
-                val11.TACTNDDATE = Activity.TACTNDDATE
-                val11.TACTNDTIME = Activity.TACTNDTIME
-                val11.TACTSTDATE = Activity.TACTSTDATE
-                val11.TACTSTTIME = Activity.TACTSTTIME
-                val11.TACTELAPSD = Activity.TACTELAPSD
-                val11.TACTFILENO = Activity.TACTFILENO
-                val11.TACTMANGER = Activity.TACTMANGER
-                val11.TACTMANGNM = Activity.TACTMANGNM
-                val11.TACTNAME = Activity.TACTNAME
-                val11.TACTNOTES = Activity.TACTNOTES
-                val11.TACTOPER = Activity.TACTOPER
-                val11.TACTOPERNM = Activity.TACTOPERNM
+                trackedActivity.ISCRITICAL = Activity.ISCRITICAL
+                trackedActivity.RECORDID = Activity.RECORDID
+                trackedActivity.TACTCODE = Activity.TACTCODE
+                trackedActivity.TACTEDDATE = Activity.TACTEDDATE
+                trackedActivity.TACTEDTIME = Activity.TACTEDTIME
+                trackedActivity.TACTNDDATE = Activity.TACTNDDATE
+                trackedActivity.TACTNDTIME = Activity.TACTNDTIME
+                trackedActivity.TACTSTDATE = Activity.TACTSTDATE
+                trackedActivity.TACTSTTIME = Activity.TACTSTTIME
+                trackedActivity.TACTELAPSD = Activity.TACTELAPSD
+                trackedActivity.TACTFILENO = Activity.TACTFILENO
+                trackedActivity.TACTMANGER = Activity.TACTMANGER
+                trackedActivity.TACTMANGNM = Activity.TACTMANGNM
+                trackedActivity.TACTNAME = Activity.TACTNAME
+                trackedActivity.TACTNOTES = Activity.TACTNOTES
+                trackedActivity.TACTOPER = Activity.TACTOPER
+                trackedActivity.TACTOPERNM = Activity.TACTOPERNM
                 MainForm1.uxTrackingGridView.TableElement.Update(Telerik.WinControls.UI.GridUINotifyAction.Reset)
             End If
 
@@ -349,11 +349,11 @@ Public Class TrackingEditForm
             For Each x As Telerik.WinControls.UI.RadPageViewPage In MainForm1.uxMainPageView.Pages
                 If x.Text = Activity.TACTFILENO Then
                     Dim fileInfo = TryCast(x.Controls(0), FileNumberInfo)
-                    Dim val2 = From a In fileInfo.FileTracking Where a.TACTFILENO = Activity.TACTFILENO AndAlso a.TACTCODE = Activity.TACTCODE Select a
-                    Dim val21 = val2.SingleOrDefault
+                    Dim pageMatches = From a In fileInfo.FileTracking Where a.TACTFILENO = Activity.TACTFILENO AndAlso a.TACTCODE = Activity.TACTCODE Select a
+                    Dim pageActivity = pageMatches.SingleOrDefault
                     ' An existing entry on the page is not refreshed with the new values; only
                     ' missing ones are added.
-                    If val21 IsNot Nothing Then
+                    If pageActivity IsNot Nothing Then
                         'already in there
                         Exit For
                     Else
