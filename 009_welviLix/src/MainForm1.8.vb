@@ -16,17 +16,17 @@ Partial Public Class MainForm1
     ''' radio button.
     ''' </summary>
     Private Sub AssignedTasksThread_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles AssignedTasksThread.RunWorkerCompleted
-        Dim s As WF.GetTasksAssignedToUserresponse
-        Dim a As WF.AssignedFilesResponse
+        Dim tasksResponse As WF.GetTasksAssignedToUserresponse
+        Dim completedResponse As WF.AssignedFilesResponse
 
         If e.Result IsNot Nothing Then
 
             If uxMyCompletedFiles.IsChecked Then
-                a = e.Result
-                If a.success Then
+                completedResponse = e.Result
+                If completedResponse.success Then
                     ' This is an inner join, so any task whose ccmasterid has no entry in files is
                     ' dropped. Unlike the assigned view, admin tasks are not added back here.
-                    a.tasks = (From t In a.tasks Join f In a.files On t.ccmasterid Equals f.ccmasterid Select New WF.Task() With
+                    completedResponse.tasks = (From t In completedResponse.tasks Join f In completedResponse.files On t.ccmasterid Equals f.ccmasterid Select New WF.Task() With
                             {.AreaName = t.AreaName,
                              .AreaSortOrder = t.AreaSortOrder,
                              .AssignedUser = t.AssignedUser,
@@ -50,10 +50,10 @@ Partial Public Class MainForm1
                              .TaskID = t.TaskID,
                              .TaskName = t.TaskName}).ToList
 
-                    uxMyAssignedFiles.DataSource = a.tasks
+                    uxMyAssignedFiles.DataSource = completedResponse.tasks
                     uxMyAssignedFiles.TableElement.RowHeight = 40
 
-                    Dim bindingList As New System.ComponentModel.BindingList(Of WF.Task)(a.tasks)
+                    Dim bindingList As New System.ComponentModel.BindingList(Of WF.Task)(completedResponse.tasks)
 
                     ' The grid ends up bound to a BindingList that wraps the same task objects, so
                     ' the Grouping values set below show up in both grids.
@@ -74,11 +74,11 @@ Partial Public Class MainForm1
 
                     ' Grouping is filled in after the files grid is bound but before the tasks
                     ' grid groups on it. Both grids share the same task objects.
-                    a.tasks.ForEach(Sub(i)
+                    completedResponse.tasks.ForEach(Sub(i)
                                         i.Grouping = GetGroupingString(i.needByDate)
                                     End Sub)
 
-                    uxMyAssignedTasks.DataSource = a.tasks
+                    uxMyAssignedTasks.DataSource = completedResponse.tasks
 
                     uxMyAssignedTasks.GroupDescriptors.Clear()
                     Dim GroupD As New GroupDescriptor
@@ -90,7 +90,7 @@ Partial Public Class MainForm1
                     uxAssignedToOtherTask.Text = creds.userName
 
                 Else
-                    MsgBox(a.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
+                    MsgBox(completedResponse.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
                 End If
 
             ElseIf uxReassignFiles.IsChecked Then
@@ -112,11 +112,11 @@ Partial Public Class MainForm1
                 ' The response type is chosen by whichever radio button is checked when the worker
                 ' finishes, so the worker must have produced the matching response for that same
                 ' choice.
-                s = e.Result
-                If s.success Then
+                tasksResponse = e.Result
+                If tasksResponse.success Then
                     'tasks with ccmasterid = 0 are admin tasks
-                    Dim adminTasks = (From i In s.tasks Where i.ccmasterid = 0).ToList
-                    s.tasks = (From t In s.tasks Join f In s.tfiles On t.ccmasterid Equals f.ccmasterid Select New WF.Task() With
+                    Dim adminTasks = (From i In tasksResponse.tasks Where i.ccmasterid = 0).ToList
+                    tasksResponse.tasks = (From t In tasksResponse.tasks Join f In tasksResponse.tfiles On t.ccmasterid Equals f.ccmasterid Select New WF.Task() With
                             {.AreaName = t.AreaName,
                              .AreaSortOrder = t.AreaSortOrder,
                              .AssignedUser = t.AssignedUser,
@@ -141,9 +141,9 @@ Partial Public Class MainForm1
                              .TaskName = t.TaskName}).ToList
 
                     'combine admin tasks with file tasks
-                    s.tasks.AddRange(adminTasks)
+                    tasksResponse.tasks.AddRange(adminTasks)
 
-                    uxMyAssignedFiles.DataSource = s.tasks
+                    uxMyAssignedFiles.DataSource = tasksResponse.tasks
                     uxMyAssignedFiles.GroupDescriptors.Clear()
                     Dim GroupC As New GroupDescriptor
                     GroupC.GroupNames.Add("fileno", System.ComponentModel.ListSortDirection.Ascending)
@@ -155,11 +155,11 @@ Partial Public Class MainForm1
                         uxMyAssignedFiles.AutoExpandGroups = True
                     End If
 
-                    s.tasks.ForEach(Sub(i)
+                    tasksResponse.tasks.ForEach(Sub(i)
                                         i.Grouping = GetGroupingString(i.needByDate)
                                     End Sub)
 
-                    uxMyAssignedTasks.DataSource = s.tasks
+                    uxMyAssignedTasks.DataSource = tasksResponse.tasks
 
                     uxMyAssignedFiles.TableElement.RowHeight = 40 'Taller rows make the start and complete commands easier to select
                     uxMyAssignedTasks.GroupDescriptors.Clear()
@@ -188,7 +188,7 @@ Partial Public Class MainForm1
 
                     End If
                 Else
-                    MsgBox(s.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
+                    MsgBox(tasksResponse.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
                 End If
             End If
         End If
