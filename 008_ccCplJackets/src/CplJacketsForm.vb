@@ -179,7 +179,7 @@ Public Class CplJacketsForm
     ''' </summary>
     Private Sub SearchFiles()
         If RadDropDownList1.Text.Trim <> String.Empty Then
-            Dim jackets As List(Of CCMASTER) = New List(Of CCMASTER)
+            Dim fileRecords As List(Of CCMASTER) = New List(Of CCMASTER)
             Dim message As String = String.Empty
 
             Try
@@ -189,7 +189,7 @@ Public Class CplJacketsForm
                     message = "Codebase initialization failed..."
                     Return
                 End If
-                jackets = New CcMasterDAL(dataPath, dbEngine).GetRecordPartial(RadDropDownList1.Text.Trim)
+                fileRecords = New CcMasterDAL(dataPath, dbEngine).GetRecordPartial(RadDropDownList1.Text.Trim)
             Catch ex As Exception
                 ' Rethrown, but Finally first rebinds the grid with whatever the list held, which
                 ' is empty if the query failed.
@@ -201,11 +201,11 @@ Public Class CplJacketsForm
                 End If
                 ' Cleared first so the grid drops the old binding before the new list is attached.
                 uxFilesGridView.DataSource = Nothing
-                uxFilesGridView.DataSource = jackets
+                uxFilesGridView.DataSource = fileRecords
                 helperMethods.ResizeGridColumns(uxFilesGridView)
 
                 ' When the query returns Nothing, focus goes to the grid rather than the input.
-                If jackets IsNot Nothing AndAlso jackets.Count = 0 Then
+                If fileRecords IsNot Nothing AndAlso fileRecords.Count = 0 Then
                     RadDropDownList1.Focus()
                 Else
                     uxFilesGridView.Focus()
@@ -250,10 +250,10 @@ Public Class CplJacketsForm
 
             Else
                 Dim labelText As String = "<html><span style=""color:#040203;font-size:9pt;""><strong>"
-                Dim jacket = DirectCast(uxFilesGridView.CurrentRow.DataBoundItem, CCMASTER)
+                Dim fileRecord = DirectCast(uxFilesGridView.CurrentRow.DataBoundItem, CCMASTER)
 
                 Try
-                    With jacket
+                    With fileRecord
                         ' The property lookup below reads the file number from this text, so this
                         ' assignment must come first.
                         RadDropDownList1.Text = .FILENO
@@ -326,7 +326,7 @@ Public Class CplJacketsForm
                             labelText &= $"<span style=""color:#040203;font-size:8pt;""><strong>Property: </strong>{propertyAddress}</span><br>"
                         End If
                     End If
-                    With jacket
+                    With fileRecord
 
                         If .CLOSEDATE IsNot Nothing Then
                             labelText &= $"<span style=""color:#040203;font-size:8pt;""><strong>Closing Date: </strong>{.CLOSEDATE}</span><br>"
@@ -405,17 +405,17 @@ Public Class CplJacketsForm
         ' Column 0 shows the file number in bold with the track name below it. Rows with no
         ' CCMASTER show "(File Not Found)".
         If e.ColumnIndex = 0 Then
-            Dim jacket As String = "(File Not Found)"
+            Dim fileNo As String = "(File Not Found)"
             Dim trackName As String = String.Empty
-            Dim currentJacket As CCMASTER = TryCast(e.Row.DataBoundItem, CCMASTER)
+            Dim currentFile As CCMASTER = TryCast(e.Row.DataBoundItem, CCMASTER)
 
-            If currentJacket IsNot Nothing Then
-                With currentJacket
-                    jacket = .FILENO
+            If currentFile IsNot Nothing Then
+                With currentFile
+                    fileNo = .FILENO
                     trackName = .TRACKNAME
                 End With
             End If
-            e.CellElement.Text = "<html><span><strong>" & jacket & "</strong></span><br><span>" & trackName & "</span></html>"
+            e.CellElement.Text = "<html><span><strong>" & fileNo & "</strong></span><br><span>" & trackName & "</span></html>"
 
         Else
             ' Every other column is expected to hold a button element as its first child.
