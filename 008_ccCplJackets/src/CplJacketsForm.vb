@@ -302,25 +302,25 @@ Public Class CplJacketsForm
                         Return
                     End If
 
-                    Dim propertices As [PROPERTY] = New PropertyDAL(dataPath, dbEngine).GetRecord(RadDropDownList1.Text, 1)
+                    Dim fileProperty As [PROPERTY] = New PropertyDAL(dataPath, dbEngine).GetRecord(RadDropDownList1.Text, 1)
 
-                    If propertices IsNot Nothing Then
+                    If fileProperty IsNot Nothing Then
                         Dim propertyAddress As String = String.Empty
 
                         ' Joined with ", " between street, city and state and two spaces before
                         ' the zip, e.g. "1 Main St, Springfield, IL  62701".
-                        If propertices.PROPSTREET <> String.Empty Then propertyAddress &= propertices.PROPSTREET
-                        If propertices.PROPCITY <> String.Empty Then
+                        If fileProperty.PROPSTREET <> String.Empty Then propertyAddress &= fileProperty.PROPSTREET
+                        If fileProperty.PROPCITY <> String.Empty Then
                             If propertyAddress <> String.Empty Then propertyAddress &= ", "
-                            propertyAddress &= propertices.PROPCITY
+                            propertyAddress &= fileProperty.PROPCITY
                         End If
-                        If propertices.PROPSTATE <> String.Empty Then
+                        If fileProperty.PROPSTATE <> String.Empty Then
                             If propertyAddress <> String.Empty Then propertyAddress &= ", "
-                            propertyAddress &= propertices.PROPSTATE
+                            propertyAddress &= fileProperty.PROPSTATE
                         End If
-                        If propertices.PROPZIP <> String.Empty Then
+                        If fileProperty.PROPZIP <> String.Empty Then
                             If propertyAddress <> String.Empty Then propertyAddress &= "  "
-                            propertyAddress &= propertices.PROPZIP
+                            propertyAddress &= fileProperty.PROPZIP
                         End If
                         If propertyAddress <> String.Empty Then
                             labelText &= $"<span style=""color:#040203;font-size:8pt;""><strong>Property: </strong>{propertyAddress}</span><br>"
