@@ -167,65 +167,65 @@ Public Class WebBrowserControl
     Private Function CallServices() As msToken
         Dim returnToken As msToken = Nothing
         ' Defining variables here in order make the code easier to follow.
-        Dim ccMasterDal As ccLink.CCMASTER = Nothing
-        Dim retVal As WCFAtoms.CCMASTER = Nothing
-        Dim propDal As List(Of ccLink.PROPERTY) = Nothing
+        Dim ccMasterRecord As ccLink.CCMASTER = Nothing
+        Dim ccMasterData As WCFAtoms.CCMASTER = Nothing
+        Dim propRecords As List(Of ccLink.PROPERTY) = Nothing
         Dim properties As New List(Of WCFAtoms.PROPERTY)
         Dim propData As ccLink.PROPERTY
-        Dim tiCommitsDal As ccLink.TICOMMIT
+        Dim tiCommitRecord As ccLink.TICOMMIT
         Dim tiCommitsData As New List(Of WCFAtoms.TICOMMIT)
-        Dim tiLendersDal As ccLink.TILENDER
+        Dim tiLenderRecord As ccLink.TILENDER
         Dim tiLendersData As New List(Of WCFAtoms.TILENDER)
-        Dim tiOwnersDal As ccLink.TIOWNER
+        Dim tiOwnerRecord As ccLink.TIOWNER
         Dim tiOwnersData As New List(Of WCFAtoms.TIOWNER)
-        Dim bsInfoDal As List(Of ccLink.BSINFO) = Nothing
+        Dim bsInfoRecords As List(Of ccLink.BSINFO) = Nothing
         Dim bsInfo As New List(Of WCFAtoms.BSINFO)
-        Dim bsCorpDal As List(Of ccLink.BSCORP) = Nothing
+        Dim bsCorpRecords As List(Of ccLink.BSCORP) = Nothing
         Dim bsCorp As New List(Of WCFAtoms.BSCORP)
-        Dim parcelDal As List(Of ccLink.PARCEL) = Nothing
+        Dim parcelRecords As List(Of ccLink.PARCEL) = Nothing
         Dim parcelData As New List(Of WCFAtoms.PARCEL)
         ' Nothing is added to this list, so setlchrgs is always sent as an empty array.
         Dim setlChrgData As New List(Of WCFAtoms.SETLCHRG)
 
         If dbEngine.InitializeCodebase(_dataPath) Then
             Using CursorWait As New WaitCursor()
-                ccMasterDal = (New CcMasterDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
-                retVal = MapCcMaster(ccMasterDal)
-                propDal = (New PropertyDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
+                ccMasterRecord = (New CcMasterDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
+                ccMasterData = MapCcMaster(ccMasterRecord)
+                propRecords = (New PropertyDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
 
-                For Each propData In propDal
+                For Each propData In propRecords
                     properties.Add(MapProperty(propData))
                 Next
 
-                tiCommitsDal = (New TiCommitsDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
+                tiCommitRecord = (New TiCommitsDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
                 ' The single-record mappers always return a one-element list, even when the record
                 ' is Nothing.
-                tiCommitsData = MapTiCommits(tiCommitsDal)
+                tiCommitsData = MapTiCommits(tiCommitRecord)
 
-                tiLendersDal = (New TiLendersDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
-                tiLendersData = MapTiLenders(tiLendersDal)
+                tiLenderRecord = (New TiLendersDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
+                tiLendersData = MapTiLenders(tiLenderRecord)
 
-                tiOwnersDal = (New TiOwnersDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
-                tiOwnersData = MapTiOwners(tiOwnersDal)
+                tiOwnerRecord = (New TiOwnersDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
+                tiOwnersData = MapTiOwners(tiOwnerRecord)
 
-                bsInfoDal = (New BsInfoDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
-                For Each bsInf In bsInfoDal
+                bsInfoRecords = (New BsInfoDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
+                For Each bsInf In bsInfoRecords
                     bsInfo.Add(MapBsInfo(bsInf))
                 Next
 
-                bsCorpDal = (New BsCorpDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
-                For Each bsCp In bsCorpDal
+                bsCorpRecords = (New BsCorpDAL(_dataPath, dbEngine)).GetRecord(_fileNo)
+                For Each bsCp In bsCorpRecords
                     bsCorp.Add(MapBsCorp(bsCp))
                 Next
 
-                parcelDal = (New ParcelDAL(_dataPath, dbEngine)).GetParcels(_fileNo)
-                For Each ent As ccLink.PARCEL In parcelDal
+                parcelRecords = (New ParcelDAL(_dataPath, dbEngine)).GetParcels(_fileNo)
+                For Each ent As ccLink.PARCEL In parcelRecords
                     parcelData.Add(MapParcel(ent))
                 Next
 
                 ' Build Master Object
                 Dim newMaster As New msTokenMaster
-                newMaster.master = retVal
+                newMaster.master = ccMasterData
                 newMaster.properties = properties.ToArray()
                 newMaster.bsinfoes = bsInfo.ToArray()
                 newMaster.parcels = parcelData.ToArray()
@@ -239,7 +239,7 @@ Public Class WebBrowserControl
                 Dim aToken As msToken = GetNewToken()
                 ' The Token field carries the file number for this command, and the serialized
                 ' master goes in Args.
-                aToken.Token = retVal.FILENO
+                aToken.Token = ccMasterData.FILENO
                 aToken.Command = "CCMasterPut"
 
                 ' Serialize it
