@@ -1031,10 +1031,10 @@ Public Class WebBrowserControl
         ' Cells(3) is the hidden "Seed" column, the fourth in the designer's column order, and the
         ' column name must be "View" or "Save" to match the cases in WriteLetter. Reordering or
         ' renaming those columns breaks this lookup.
-        Dim line = CInt(CType(sender, GridCommandCellElement).RowInfo.Cells(3).Value)
+        Dim seed = CInt(CType(sender, GridCommandCellElement).RowInfo.Cells(3).Value)
         Dim Operation = CType(RadGridView1.CurrentColumn, GridViewDataColumn).Name
 
-        WriteLetter(Operation, line)
+        WriteLetter(Operation, seed)
     End Sub
 
     ''' <summary>
