@@ -1321,10 +1321,8 @@ Public Class WebBrowserControl
                 End If
         End Select
 
-        Dim aResult As msToken = Nothing
-        aResult = CallServices()
         ' The result is read back in RunWorkerCompleted on the UI thread.
-        e.Result = aResult
+        e.Result = CallServices()
     End Sub
 
     Private Sub CallServicesThread_RunWorkerCompleted(sender As Object, e As ComponentModel.RunWorkerCompletedEventArgs) Handles CallServicesThread.RunWorkerCompleted
