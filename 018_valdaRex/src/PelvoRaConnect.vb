@@ -14,11 +14,8 @@ Public Class PelvoRaConnect
         On Error Resume Next
 
         Dim pelvoraService As New pelvora_web_service
-        Dim result As CPLResponse
 
-        result = pelvoraService.RequestCPL(agentLogin, cplInfo, propertyInfo, lenderInfo)
-
-        Return result
+        Return pelvoraService.RequestCPL(agentLogin, cplInfo, propertyInfo, lenderInfo)
     End Function
 
 
@@ -26,23 +23,17 @@ Public Class PelvoRaConnect
         On Error Resume Next
 
         Dim pelvoraService As New com.pelvora.staging.pelvora_web_service
-        Dim result As com.pelvora.staging.CPLResponse
 
-        result = pelvoraService.RequestCPL(agentLogin, cplInfo, propertyInfo, lenderInfo)
-
-        Return result
+        Return pelvoraService.RequestCPL(agentLogin, cplInfo, propertyInfo, lenderInfo)
 
     End Function
 
     Public Function RequestCplForms(ByVal stateAbbr As String) As CPLForms()
         On Error Resume Next
 
-        Dim result() As CPLForms = Nothing
         Dim pelvoraService As New pelvora_web_service
 
-        result = pelvoraService.RequestCPLForms(stateAbbr)
-
-        Return result
+        Return pelvoraService.RequestCPLForms(stateAbbr)
 
     End Function
 
@@ -50,12 +41,9 @@ Public Class PelvoRaConnect
     Public Function RequestCplFormsTesting(ByVal stateAbbr As String) As com.pelvora.staging.CPLForms()
         On Error Resume Next
 
-        Dim result() As com.pelvora.staging.CPLForms = Nothing
         Dim pelvoraService As New com.pelvora.staging.pelvora_web_service
 
-        result = pelvoraService.RequestCPLForms(stateAbbr)
-
-        Return result
+        Return pelvoraService.RequestCPLForms(stateAbbr)
 
     End Function
 

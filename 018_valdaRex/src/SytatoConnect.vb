@@ -21,11 +21,8 @@ Public Class SytatoConnect
         On Error Resume Next
 
         Dim sytatoService As New WebServices
-        Dim result As String
 
-        result = sytatoService.AddNewOrder(userName, password, xmlText)
-
-        Return result
+        Return sytatoService.AddNewOrder(userName, password, xmlText)
 
     End Function
 
@@ -33,10 +30,8 @@ Public Class SytatoConnect
         On Error Resume Next
 
         Dim sytatoService As New com.brivatix.demo.WebServices
-        Dim result As String
 
-        result = sytatoService.AddNewOrder(userName, password, xmlText)
-        Return result
+        Return sytatoService.AddNewOrder(userName, password, xmlText)
 
     End Function
 
@@ -92,11 +87,8 @@ Public Class SytatoConnect
         On Error Resume Next
 
         Dim sytatoService As New WebServices
-        Dim result As String
 
-        result = sytatoService.GetOrderByFileNumber(userName, password, fileNumber)
-
-        Return result
+        Return sytatoService.GetOrderByFileNumber(userName, password, fileNumber)
 
     End Function
 
@@ -104,11 +96,8 @@ Public Class SytatoConnect
         On Error Resume Next
 
         Dim sytatoService As New com.brivatix.demo.WebServices
-        Dim result As String
 
-        result = sytatoService.GetOrderByFileNumber(userName, password, fileNumber)
-
-        Return result
+        Return sytatoService.GetOrderByFileNumber(userName, password, fileNumber)
 
     End Function
 
