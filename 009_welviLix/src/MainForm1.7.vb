@@ -16,10 +16,10 @@ Partial Public Class MainForm1
 
         ' Dates go out as MM/dd/yyyy. uxItemStatus needs a selected item, because its Value is
         ' read directly.
-        Dim result1 = JsonConvert.DeserializeObject(Of NotificationResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Notifications/GetNotificationsForDateRangeAndTypeAndStatus?ClientID=" & _clientId & "&FromDate=" & uxNotificationFromDate.Value.ToString("MM/dd/yyyy") & "&ToDate=" & uxNotificationThruDate.Value.ToString("MM/dd/yyyy") & "&notificationType=" & uxNotificationTypes.Text & "&status=" & uxItemStatus.SelectedItem.Value & "&fileNo=" & uxFileNum4.Text, ""))
-        Dim query As List(Of Notification) = result1.notifications.OrderByDescending(Function(i) i.CreatedDatetime).ToList()
+        Dim notificationResponse = JsonConvert.DeserializeObject(Of NotificationResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Notifications/GetNotificationsForDateRangeAndTypeAndStatus?ClientID=" & _clientId & "&FromDate=" & uxNotificationFromDate.Value.ToString("MM/dd/yyyy") & "&ToDate=" & uxNotificationThruDate.Value.ToString("MM/dd/yyyy") & "&notificationType=" & uxNotificationTypes.Text & "&status=" & uxItemStatus.SelectedItem.Value & "&fileNo=" & uxFileNum4.Text, ""))
+        Dim query As List(Of Notification) = notificationResponse.notifications.OrderByDescending(Function(i) i.CreatedDatetime).ToList()
         lblHIstoryCount.Text = "Total : " & query.Count()
-        If (result1.showNotification = True AndAlso result1 IsNot Nothing) Then
+        If (notificationResponse.showNotification = True AndAlso notificationResponse IsNot Nothing) Then
             ' Messages are added in one batch while updates are suspended, so the chat redraws
             ' once rather than once per notification.
             Me.uxNotificationRange.SuspendUpdate()
