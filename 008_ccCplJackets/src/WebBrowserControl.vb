@@ -93,7 +93,7 @@ Public Class WebBrowserControl
                 retVal = client._Tokenize("SERVICE_USER", "SERVICE_PASSWORD", aToken)
             End Using
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
+            MessageBox.Show(ex.Message)
         End Try
         Return retVal
     End Function
@@ -154,7 +154,7 @@ Public Class WebBrowserControl
                 Next
             End If
         Catch ex As Exception
-            MessageBox.Show("An error has occurred loading Documents." & vbNewLine & vbNewLine & ex.Message.ToString)
+            MessageBox.Show("An error has occurred loading Documents." & vbNewLine & vbNewLine & ex.Message)
         End Try
     End Sub
 
@@ -1140,7 +1140,7 @@ Public Class WebBrowserControl
             success = True
         Catch ex As Exception
             ' Every error is shown to the user and turned into a False result.
-            MessageBox.Show(String.Format("An Error occurred...{0}{1}", vbNewLine, ex.Message.ToString))
+            MessageBox.Show(String.Format("An Error occurred...{0}{1}", vbNewLine, ex.Message))
             success = False
         End Try
 

@@ -154,7 +154,7 @@ Public Class AddressBookSelector
                 .MasterTemplate.Columns.Add(cardFaxColumn)
             End With
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub InitializeCardGroupsListBox()

@@ -122,7 +122,7 @@ Partial Public Class MainForm1
         Catch ex As Exception
             ' On any failure the message is shown and 0 is returned, so the caller sees no
             ' notifications.
-            MessageBox.Show(ex.Message.ToString(), "LoadInitialNotifications")
+            MessageBox.Show(ex.Message, "LoadInitialNotifications")
             Return 0
         End Try
     End Function
@@ -145,7 +145,7 @@ Partial Public Class MainForm1
                 End If
             End Using
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "AreDocsInCloudForAClient")
+            MessageBox.Show(ex.Message, "AreDocsInCloudForAClient")
 
         End Try
         Return bRtn

@@ -245,7 +245,7 @@ Public Class RequiredItemsEditForm
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -368,7 +368,7 @@ Public Class TrackingEditForm
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -109,7 +109,7 @@ Public Class DataPaths
         Catch ex As Exception
             ' The message is followed by the folder path that was being created when the error
             ' happened.
-            MsgBox(ex.Message.ToString & vbCrLf & stage)
+            MsgBox(ex.Message & vbCrLf & stage)
         End Try
     End Sub
 

@@ -299,7 +299,7 @@ Public Class MainForm
                 If s = "true" Then areDocsInCloudForAClientVal = True
             End Using
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "AreDocsInCloudForAClient")
+            MessageBox.Show(ex.Message, "AreDocsInCloudForAClient")
         End Try
 
         Return areDocsInCloudForAClientVal
