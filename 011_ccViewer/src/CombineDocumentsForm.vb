@@ -55,11 +55,11 @@ Public Class CombineDocumentsForm
                 Dim documentsPath As String = DataPath.ArchivedDocumentsPath + validFilename
                 If Directory.Exists(documentsPath) Then
                     Dim di As IO.DirectoryInfo = New IO.DirectoryInfo(documentsPath)
-                    Dim diar1 As IO.FileInfo() = di.GetFiles("*.*")
-                    If diar1.Count = 0 Then
+                    Dim archiveFiles As IO.FileInfo() = di.GetFiles("*.*")
+                    If archiveFiles.Count = 0 Then
 
                     Else
-                        For Each dra As IO.FileInfo In diar1
+                        For Each dra As IO.FileInfo In archiveFiles
                             Console.WriteLine(IO.Path.GetExtension(dra.FullName).ToUpper)
 
                             Select Case IO.Path.GetExtension(dra.FullName).ToUpper

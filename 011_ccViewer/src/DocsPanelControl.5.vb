@@ -50,11 +50,11 @@ Partial Public Class DocsPanelControl
 
                 If Directory.Exists(archiveFolder) Then
                     Dim di As DirectoryInfo = New DirectoryInfo(archiveFolder)
-                    Dim diar1 As FileInfo() = di.GetFiles("*.*")
+                    Dim archiveFiles As FileInfo() = di.GetFiles("*.*")
 
-                    If diar1.Count <> 0 Then
+                    If archiveFiles.Count <> 0 Then
 
-                        For Each archiveFile As FileInfo In diar1
+                        For Each archiveFile As FileInfo In archiveFiles
                             ' ToUpper makes the match case-insensitive. A file with no extension
                             ' yields an empty string and is skipped.
                             Dim extension As String = Path.GetExtension(archiveFile.FullName).ToUpper()
@@ -164,12 +164,12 @@ Partial Public Class DocsPanelControl
 
                 If Directory.Exists(archiveFolder) Then
                     Dim di As DirectoryInfo = New DirectoryInfo(archiveFolder)
-                    Dim diar1 As FileInfo() = di.GetFiles("*.*")
+                    Dim archiveFiles As FileInfo() = di.GetFiles("*.*")
 
 
-                    If diar1.Count <> 0 Then
+                    If archiveFiles.Count <> 0 Then
 
-                        For Each archiveFile As FileInfo In diar1
+                        For Each archiveFile As FileInfo In archiveFiles
                             Dim extension As String = Path.GetExtension(archiveFile.FullName).ToUpper()
                             If extension = ".EML" OrElse extension = ".MSG" Then
                                 Dim doc As New Documents()
