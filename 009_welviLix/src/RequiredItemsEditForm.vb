@@ -331,7 +331,7 @@ Public Class RequiredItemsEditForm
         End If
     End Sub
 
-    Private Sub RadDropDownList1_PopupOpening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles uxToDropDown.PopupOpening
+    Private Sub uxToDropDown_PopupOpening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles uxToDropDown.PopupOpening
         ' The drop-down list never opens; the address book dialog replaces it. Cancelling there
         ' keeps the previous recipient.
         e.Cancel = True
