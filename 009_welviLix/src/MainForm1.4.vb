@@ -345,7 +345,7 @@ Partial Public Class MainForm1
         End If
     End Sub
 
-    Private Sub uxActivitiesOperatorsDropDown_SelectedValueChanged(sender As Object, e As Telerik.WinControls.UI.Data.ValueChangedEventArgs) Handles uxTrackingUserDropdown.SelectedValueChanged
+    Private Sub uxTrackingUserDropdown_SelectedValueChanged(sender As Object, e As Telerik.WinControls.UI.Data.ValueChangedEventArgs) Handles uxTrackingUserDropdown.SelectedValueChanged
         ' Changes are ignored before the form has loaded and while a tracking load is running,
         ' because the worker replaces trackingAll.
         If _isLoaded Then

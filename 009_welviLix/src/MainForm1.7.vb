@@ -32,7 +32,7 @@ Partial Public Class MainForm1
             Me.uxNotificationRange.ResumeUpdate()
         End If
     End Sub
-    Private Sub btnCloudDocs_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDownloaddocsfromCloud.Click
+    Private Sub mnuDownloaddocsfromCloud_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDownloaddocsfromCloud.Click
         ' The dialog is modal and is disposed when it closes.
         Using frm As New frmDownloadDocs
             frm._ClientID = _clientId
