@@ -691,7 +691,7 @@ Partial Public Class FileNumberInfo
             uxEmailsCheckBox.Checked = False
             ' The toggle handler is attached through the RadToggleButtonElement base type that
             ' RadCheckBoxElement derives from.
-            Dim elem As RadToggleButtonElement = CType(uxEmailsCheckBox, RadToggleButtonElement)
+            Dim elem As RadToggleButtonElement = uxEmailsCheckBox
             AddHandler elem.ToggleStateChanged, AddressOf uxEmailsCheckBox_ToggleStateChanged
             myHost.HostedItem = uxEmailsCheckBox
             myHost.VisibleInStrip = True
