@@ -122,7 +122,7 @@ Partial Public Class MainForm1
         Catch ex As Exception
             ' On any failure the message is shown and 0 is returned, so the caller sees no
             ' notifications.
-            MessageBox.Show(ex.Message.ToString(), "LoadInitialNotifications")
+            MessageBox.Show(ex.Message, "LoadInitialNotifications")
             Return 0
         End Try
     End Function
@@ -145,7 +145,7 @@ Partial Public Class MainForm1
                 End If
             End Using
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString(), "AreDocsInCloudForAClient")
+            MessageBox.Show(ex.Message, "AreDocsInCloudForAClient")
 
         End Try
         Return bRtn
@@ -345,7 +345,7 @@ Partial Public Class MainForm1
         End If
     End Sub
 
-    Private Sub uxActivitiesOperatorsDropDown_SelectedValueChanged(sender As Object, e As Telerik.WinControls.UI.Data.ValueChangedEventArgs) Handles uxTrackingUserDropdown.SelectedValueChanged
+    Private Sub uxTrackingUserDropdown_SelectedValueChanged(sender As Object, e As Telerik.WinControls.UI.Data.ValueChangedEventArgs) Handles uxTrackingUserDropdown.SelectedValueChanged
         ' Changes are ignored before the form has loaded and while a tracking load is running,
         ' because the worker replaces trackingAll.
         If _isLoaded Then
