@@ -83,11 +83,11 @@ Public Class Form1
         Next
 
         RadGridView1.DataSource = mylist
-        RadGridView1.AutoSizeColumnsMode = DirectCast(GridViewAutoSizeColumnsMode.Fill, GridViewAutoSizeColumnsMode)
+        RadGridView1.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.Fill
 
         Dim template As GridViewTemplate = New GridViewTemplate()
 
-        template.AutoSizeColumnsMode = DirectCast(GridViewAutoSizeColumnsMode.Fill, GridViewAutoSizeColumnsMode)
+        template.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.Fill
         template.DataSource = RemitList
         ' The child columns come from the remittance properties, so index 2 should be FileNo;
         ' reordering those properties changes which column is hidden. FileNo stays bound because

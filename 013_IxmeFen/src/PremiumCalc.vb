@@ -1998,11 +1998,11 @@ Module PremiumCalc
             Else
                 ' Any PremRoundUpDown other than 1 or 2 shows this message and leaves Amount
                 ' unchanged.
-                MsgBox(CStr(Err.Description) + " @ " + "ROUNDOL", MsgBoxStyle.Critical, CStr(Windows.Forms.Form.ActiveForm.Text))
+                MsgBox(Err.Description + " @ " + "ROUNDOL", MsgBoxStyle.Critical, Windows.Forms.Form.ActiveForm.Text)
             End If
 
         Catch ex As Exception
-            MsgBox("Invalid type of rounding (" & CStr(PremRoundUpDown) & ")" & " @ " & "ROUNDOL", MsgBoxStyle.Critical, CStr(Windows.Forms.Form.ActiveForm.Text))
+            MsgBox("Invalid type of rounding (" & CStr(PremRoundUpDown) & ")" & " @ " & "ROUNDOL", MsgBoxStyle.Critical, Windows.Forms.Form.ActiveForm.Text)
         End Try
     End Sub
     ''' <summary>

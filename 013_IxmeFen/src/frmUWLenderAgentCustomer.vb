@@ -908,7 +908,7 @@ Partial Friend Class frmUWLenderAgentCustomer
             With FileInfo.Instance.ccMaster
 
 
-                .AGENTCODE = CStr(frmPickcard.MCARDCODE)
+                .AGENTCODE = frmPickcard.MCARDCODE
                 .AGNTNUMBER = (frmPickcard.AGNTNUMBER)
 
                 txtSettlementName.Text = ((frmPickcard.CARDNAME))
@@ -1756,7 +1756,7 @@ Partial Friend Class frmUWLenderAgentCustomer
     Private Sub HandleUnderwriterArea()
         With cboUWStateAreas
 
-            FileInfo.Instance.ccMaster.UWAREA = CStr(.Text)
+            FileInfo.Instance.ccMaster.UWAREA = .Text
             If .SelectedIndex <> -1 Then
                 If bLoading = False Then
                     Call ActivateBatchIDs()
