@@ -39,7 +39,7 @@ Public Class BrariZaMenu
 
         ' Eighteen slots: indexes 6 through 15 are Nothing, so SETLAGENT lands at 16 and CBANKCODE
         ' at 17. Adding or removing a slot shifts both.
-        Dim args() As String = {TelteNex_Public_Variables.companySerial, FileInfo.Instance.CurrentFileNo, TelteNex_Public_Variables.dataPath.DatabasesPath, TelteNex_Public_Variables.ccBranch.EmailFriendlyName, TelteNex_Public_Variables.ccBranch.EmailAddress, "True", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, CType(FileInfo.Instance.ccMaster, CALMENO.DAL.EDMX.CCMASTER).SETLAGENT, CType(FileInfo.Instance.ccMaster, CALMENO.DAL.EDMX.CCMASTER).CBANKCODE}
+        Dim args() As String = {TelteNex_Public_Variables.companySerial, FileInfo.Instance.CurrentFileNo, TelteNex_Public_Variables.dataPath.DatabasesPath, TelteNex_Public_Variables.ccBranch.EmailFriendlyName, TelteNex_Public_Variables.ccBranch.EmailAddress, "True", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, FileInfo.Instance.ccMaster.SETLAGENT, FileInfo.Instance.ccMaster.CBANKCODE}
 
         Return args
 

@@ -51,7 +51,7 @@ Module HelpModule
 
         ' Reloads only when nothing is cached or the cached record is for another file number.
         ' Switching files refreshes it, and repeated calls reuse the copy.
-        If FileInfo.Instance.ccMaster Is Nothing OrElse CType(FileInfo.Instance.ccMaster, CCMASTER).FILENO <> FileInfo.Instance.CurrentFileNo Then
+        If FileInfo.Instance.ccMaster Is Nothing OrElse FileInfo.Instance.ccMaster.FILENO <> FileInfo.Instance.CurrentFileNo Then
             Dim ccMasterBll As New CCMasterBLL(dataPath.DatabasesPath, dbEngine)
 
             FileInfo.Instance.ccMaster = ccMasterBll.GetRecord(FileInfo.Instance.CurrentFileNo)

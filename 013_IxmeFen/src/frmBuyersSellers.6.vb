@@ -119,9 +119,9 @@ Partial Friend Class frmBuyersSellers
     Dim sNames As String = String.Empty
     Select Case iCurrentTab
       Case 0
-        sNames = CType(FileInfo.Instance.ccMaster, CCMASTER).BNAMESAKA
+        sNames = FileInfo.Instance.ccMaster.BNAMESAKA
       Case 1
-        sNames = CType(FileInfo.Instance.ccMaster, CCMASTER).SNAMESAKA
+        sNames = FileInfo.Instance.ccMaster.SNAMESAKA
     End Select
 
     If Not txtTitleVestedIn.Text.Trim = sNames Then
@@ -484,7 +484,7 @@ Partial Friend Class frmBuyersSellers
       sSNotes = notes(0).TEXT
     End If
 
-    txtTitleVestedIn.Text = CType(FileInfo.Instance.ccMaster, CCMASTER).TITLEVEST
+    txtTitleVestedIn.Text = FileInfo.Instance.ccMaster.TITLEVEST
 
     dtTime = DateTime.Now
 

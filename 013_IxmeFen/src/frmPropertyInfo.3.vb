@@ -96,27 +96,27 @@ Partial Public Class frmPropertyInfo
         Dim cc As RadDropDownList
         cc = cboTaxCategory
         'Tax Category
-        If CType(scTax, STATE_COUNTIES).DSLRCG1204 = "T" Then
+        If scTax.DSLRCG1204 = "T" Then
             lblTaxCategory.Visible = True
             cc.Enabled = True
             cc.Visible = True
 
             cc.Items.Clear()
 
-            If CType(scTax, STATE_COUNTIES).DESC1204_1 <> String.Empty Then
-                cc.Items.Add(CType(scTax, STATE_COUNTIES).DESC1204_1 & ";")
+            If scTax.DESC1204_1 <> String.Empty Then
+                cc.Items.Add(scTax.DESC1204_1 & ";")
             End If
 
-            If CType(scTax, STATE_COUNTIES).DESC1204_2 <> String.Empty Then
-                cc.Items.Add(CType(scTax, STATE_COUNTIES).DESC1204_2 & ";")
+            If scTax.DESC1204_2 <> String.Empty Then
+                cc.Items.Add(scTax.DESC1204_2 & ";")
             End If
 
-            If CType(scTax, STATE_COUNTIES).DESC1204_3 <> String.Empty Then
-                cc.Items.Add(CType(scTax, STATE_COUNTIES).DESC1204_3 & ";")
+            If scTax.DESC1204_3 <> String.Empty Then
+                cc.Items.Add(scTax.DESC1204_3 & ";")
             End If
 
-            If CType(scTax, STATE_COUNTIES).DESC1204_4 <> String.Empty Then
-                cc.Items.Add(CType(scTax, STATE_COUNTIES).DESC1204_4 & ";")
+            If scTax.DESC1204_4 <> String.Empty Then
+                cc.Items.Add(scTax.DESC1204_4 & ";")
             End If
 
             ' With no stored category the first item is selected. A stored Chr(0) means a
@@ -147,7 +147,7 @@ Partial Public Class frmPropertyInfo
         ' When recording is by instrument number, the book field is relabelled and the page field
         ' is cleared and hidden, so SaveScreenValues stores an empty PAGENO. Exit Sub skips the
         ' code below that brings the page field back.
-        If CType(scTax, STATE_COUNTIES).USEINSTRMT = True Then
+        If scTax.USEINSTRMT = True Then
             _lblPlatMap_2.Text = "Inst/Bk:"
             _lblPlatMap_1.Visible = False
             txtPage.Text = String.Empty
@@ -240,8 +240,8 @@ Partial Public Class frmPropertyInfo
         ' The "Please Select" placeholder is stored as an empty state.
         prop.PROPSTATE = IIf(cboStates.Text.Contains("Please Select"), "", cboStates.Text)
         ' The file's underwriter state is taken from the property only when it is still empty.
-        If CType(FileInfo.Instance.ccMaster, CCMASTER).UWSTUSE = String.Empty Then
-            CType(FileInfo.Instance.ccMaster, CCMASTER).UWSTUSE = prop.PROPSTATE
+        If FileInfo.Instance.ccMaster.UWSTUSE = String.Empty Then
+            FileInfo.Instance.ccMaster.UWSTUSE = prop.PROPSTATE
         End If
         ' Removes mask placeholders. For example "12345-____" becomes "12345-", and the trailing
         ' hyphen check then gives "12345".
@@ -338,9 +338,9 @@ Partial Public Class frmPropertyInfo
                 airegionCommitiment = New Models.Ticommits
                 airegionCommitiment.fileNo = FileInfo.Instance.CurrentFileNo
             End If
-            airegionCommitiment.UWCODE = CType(FileInfo.Instance.ccMaster, CCMASTER).UWCODE
-            airegionCommitiment.UWSTATE = CType(FileInfo.Instance.ccMaster, CCMASTER).UWSTUSE
-            airegionCommitiment.UWAREA = CType(FileInfo.Instance.ccMaster, CCMASTER).UWAREA
+            airegionCommitiment.UWCODE = FileInfo.Instance.ccMaster.UWCODE
+            airegionCommitiment.UWSTATE = FileInfo.Instance.ccMaster.UWSTUSE
+            airegionCommitiment.UWAREA = FileInfo.Instance.ccMaster.UWAREA
             Dim bs As TICommitsBLL = New TICommitsBLL(dataPath.DatabasesPath, dbEngine)
             bs.AddUpdateRecord(airegionCommitiment, FileInfo.Instance.CurrentFileNo)
 
@@ -349,11 +349,11 @@ Partial Public Class frmPropertyInfo
                 aiLenderObj = New Models.Tilender
                 aiLenderObj.fileNo = FileInfo.Instance.CurrentFileNo
             End If
-            aiLenderObj.UWCODE = CType(FileInfo.Instance.ccMaster, CCMASTER).UWCODE
-            aiLenderObj.UWSTATE = CType(FileInfo.Instance.ccMaster, CCMASTER).UWSTUSE
-            aiLenderObj.UWAREA = CType(FileInfo.Instance.ccMaster, CCMASTER).UWAREA
-            aiLenderObj.AGENTCODE = CType(FileInfo.Instance.ccMaster, CCMASTER).AGENTCODE
-            aiLenderObj.BATCHID = CType(FileInfo.Instance.ccMaster, CCMASTER).BATCHID
+            aiLenderObj.UWCODE = FileInfo.Instance.ccMaster.UWCODE
+            aiLenderObj.UWSTATE = FileInfo.Instance.ccMaster.UWSTUSE
+            aiLenderObj.UWAREA = FileInfo.Instance.ccMaster.UWAREA
+            aiLenderObj.AGENTCODE = FileInfo.Instance.ccMaster.AGENTCODE
+            aiLenderObj.BATCHID = FileInfo.Instance.ccMaster.BATCHID
             Dim bsLender As TILendersBLL = New TILendersBLL(dataPath.DatabasesPath, dbEngine)
             bsLender.AddUpdateRecord(aiLenderObj, FileInfo.Instance.CurrentFileNo)
 
@@ -362,11 +362,11 @@ Partial Public Class frmPropertyInfo
                 aiownerObj = New Models.TIOwner
                 aiownerObj.fileNo = FileInfo.Instance.CurrentFileNo
             End If
-            aiownerObj.UWCODE = CType(FileInfo.Instance.ccMaster, CCMASTER).UWCODE
-            aiownerObj.UWSTATE = CType(FileInfo.Instance.ccMaster, CCMASTER).UWSTUSE
-            aiownerObj.UWAREA = CType(FileInfo.Instance.ccMaster, CCMASTER).UWAREA
-            aiownerObj.AGENTCODE = CType(FileInfo.Instance.ccMaster, CCMASTER).AGENTCODE
-            aiownerObj.BATCHID = CType(FileInfo.Instance.ccMaster, CCMASTER).BATCHID
+            aiownerObj.UWCODE = FileInfo.Instance.ccMaster.UWCODE
+            aiownerObj.UWSTATE = FileInfo.Instance.ccMaster.UWSTUSE
+            aiownerObj.UWAREA = FileInfo.Instance.ccMaster.UWAREA
+            aiownerObj.AGENTCODE = FileInfo.Instance.ccMaster.AGENTCODE
+            aiownerObj.BATCHID = FileInfo.Instance.ccMaster.BATCHID
             Dim bsOwner As TIOwnersBLL = New TIOwnersBLL(dataPath.DatabasesPath, dbEngine)
             bsOwner.AddUpdateRecord(aiownerObj, FileInfo.Instance.CurrentFileNo)
         End If

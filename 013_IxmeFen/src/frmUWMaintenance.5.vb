@@ -187,15 +187,15 @@ Partial Friend Class frmUWMaintenance
         entityList = uwBLL.GetRecord(True)
 
         ' A blank name is replaced by the code so the entry still shows text in the list.
-        entityList.Where(Function(t) CType(t, UWCODE).UWNAME = String.Empty).
-            ToList().ForEach(Sub(t) CType(t, UWCODE).UWNAME = CType(t, UWCODE).MUWCODE)
+        entityList.Where(Function(t) t.UWNAME = String.Empty).
+            ToList().ForEach(Sub(t) t.UWNAME = t.MUWCODE)
 
         lstUWNames.DisplayMember = "Item2"
         lstUWNames.ValueMember = "Item1"
 
         ' Tuples compare by value, so Distinct keeps one entry per code and name pair; ABC/TX/N
         ' and ABC/TX/S list ABC once.
-        lstUWNames.DataSource = entityList.Select(Function(t) New Tuple(Of String, String)(CType(t, UWCODE).MUWCODE, CType(t, UWCODE).UWNAME)).Distinct.ToList
+        lstUWNames.DataSource = entityList.Select(Function(t) New Tuple(Of String, String)(t.MUWCODE, t.UWNAME)).Distinct.ToList
 
     End Sub
 
@@ -244,7 +244,7 @@ Partial Friend Class frmUWMaintenance
             Dim uwBll = New UWCodesBLL(dataPath.UnderwriterPath, dbEngine)
             selectedUnderwriter = uwBll.GetRecordByCode(lstUWNames.SelectedItem.Value)
 
-            lstUWStates.DataSource = selectedUnderwriter.Select(Function(t) CType(t, UWCODE).UWSTUSE).Distinct.ToList
+            lstUWStates.DataSource = selectedUnderwriter.Select(Function(t) t.UWSTUSE).Distinct.ToList
 
             ' Each state and area row is checked for its folder, and creation is offered one row
             ' at a time. The levels are created in order: code, then state, then area.
