@@ -571,10 +571,10 @@ Public Class frmPrefixJoining
                 Call LoadOperationstaff()
                 bLoading = False
                 ctr = 0
-                Dim lstsalesp2 As List(Of CALMENO.DAL.EDMX.[OPERATOR]) = Me.lstPrefixJoining.DataSource
+                Dim lstOperators As List(Of CALMENO.DAL.EDMX.[OPERATOR]) = Me.lstPrefixJoining.DataSource
                 Me.lstPrefixJoining.ClearSelection()
                 Me.lstPrefixJoining.CurrentRow = Nothing
-                For Each itm In lstsalesp2
+                For Each itm In lstOperators
                     If itm.OPERNAME.ToString.ToUpper = tMarkRep.ToUpper Then
                         Me.lstPrefixJoining.Rows(ctr).IsSelected = True
                         Exit For

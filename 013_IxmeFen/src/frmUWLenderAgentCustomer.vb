@@ -894,37 +894,37 @@ Partial Friend Class frmUWLenderAgentCustomer
         bSkipSub = True
 
 
-        Dim frmPickcard As CARD
+        Dim pickedCard As CARD
         Using frmAddressBookSelector = New frmAddressBookSelector With
         {
             .GroupToClick = AddressbookEnum.ABuwagent
         }
 
         End Using
-        frmPickcard = Nothing
+        pickedCard = Nothing
 
         ' The master and the settlement fields change only when a card is actually picked.
-        If FormsHelper.AddressBookSelector(AddressbookEnum.ABuwagent, frmPickcard, -1) Then
+        If FormsHelper.AddressBookSelector(AddressbookEnum.ABuwagent, pickedCard, -1) Then
             With FileInfo.Instance.ccMaster
 
 
-                .AGENTCODE = frmPickcard.MCARDCODE
-                .AGNTNUMBER = (frmPickcard.AGNTNUMBER)
+                .AGENTCODE = pickedCard.MCARDCODE
+                .AGNTNUMBER = (pickedCard.AGNTNUMBER)
 
-                txtSettlementName.Text = ((frmPickcard.CARDNAME))
+                txtSettlementName.Text = ((pickedCard.CARDNAME))
                 ' move to strings
-                Cards.GetCARDSAddrCityState((frmPickcard), sAddress, sAddress2)
+                Cards.GetCARDSAddrCityState((pickedCard), sAddress, sAddress2)
                 txtSettlementStreet.Text = (sAddress)
                 txtSettlementCityStateZip.Text = (sAddress2)
 
-                txtPhone.Text = Cards.GetPhoneNumber((frmPickcard.CARDPHONE1))
-                txtSettlementCounty.Text = (frmPickcard.CARDCOUNTY)
-                cboSigningAgent.Text = frmPickcard.AGNTSIGNER
+                txtPhone.Text = Cards.GetPhoneNumber((pickedCard.CARDPHONE1))
+                txtSettlementCounty.Text = (pickedCard.CARDCOUNTY)
+                cboSigningAgent.Text = pickedCard.AGNTSIGNER
 
 
                 If cboSettlementBranches.Visible Then
                     ' The branch is matched by the agency number of the picked card.
-                    cboSettlementBranches.SelectedValue = (frmPickcard.AGNTNUMBER)
+                    cboSettlementBranches.SelectedValue = (pickedCard.AGNTNUMBER)
                 End If
 
             End With
