@@ -20,8 +20,8 @@ Public Class Form1
             Dim ownersBll As CALMENO.BLL.TIOwnersBLL = New CALMENO.BLL.TIOwnersBLL(Closers_Choice_Public_Variables.dataPath.DatabasesPath, Closers_Choice_Public_Variables.dbEngine)
             Dim ti_Owners As CALMENO.DAL.EDMX.TIOWNER = ownersBll.GetRecord(item1)
 
-            Dim Xendorse As CALMENO.BLL.TIEndorsementsBLL = New CALMENO.BLL.TIEndorsementsBLL(Closers_Choice_Public_Variables.dataPath.DatabasesPath, Closers_Choice_Public_Variables.dbEngine)
-            Dim ti_Endorsements As List(Of CALMENO.DAL.EDMX.Models.TIEndorsements) = Xendorse.GetRecord(item1)
+            Dim endorsementsBll As CALMENO.BLL.TIEndorsementsBLL = New CALMENO.BLL.TIEndorsementsBLL(Closers_Choice_Public_Variables.dataPath.DatabasesPath, Closers_Choice_Public_Variables.dbEngine)
+            Dim ti_Endorsements As List(Of CALMENO.DAL.EDMX.Models.TIEndorsements) = endorsementsBll.GetRecord(item1)
 
             Dim TempExport As ExportExcel = New ExportExcel
             TempExport.FileNo = item1

@@ -34,7 +34,7 @@ Module PremiumCalc
     Public Function GetPremiumRateFile() As Short
         Dim premiumRateFileVersion As Short
         premiumRateFileVersion = 0
-        Dim ldist_C As Boolean
+        Dim rateFileExists As Boolean
 
         Static filename As String
         filename = premiumRateFileName
@@ -44,10 +44,10 @@ Module PremiumCalc
         ' no dates from the previous file.
         FileInfo.Instance.premCalc.EffectiveFromDate = Nothing
         FileInfo.Instance.premCalc.EffectiveThruDate = Nothing
-        ldist_C = System.IO.File.Exists(premiumRateFileName)
+        rateFileExists = System.IO.File.Exists(premiumRateFileName)
 
 
-        If Not ldist_C Then
+        If Not rateFileExists Then
             premiumRateFileHeader = premiumRateFileName & " Not Found..."
             GetPremiumRateFile = 53
             Exit Function

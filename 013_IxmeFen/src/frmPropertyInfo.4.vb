@@ -54,7 +54,7 @@ Partial Public Class frmPropertyInfo
 		Dim newProperty As [PROPERTY]
 		Dim ret As Boolean
 		Dim sText As String
-		Dim property_Renamed As [PROPERTY]
+		Dim fileProperty As [PROPERTY]
 
 		' With On Error Resume Next a failing step is skipped and the rest still runs. If
 		' UpdateRecord throws, ret stays False and the list is not rebuilt.
@@ -81,13 +81,13 @@ Partial Public Class frmPropertyInfo
 
 			cboProperty.Items.Clear()
 			Dim nCount As Integer = 0
-			For Each property_Renamed In props
+			For Each fileProperty In props
 				nCount += 1
 				Dim item = New Telerik.WinControls.UI.RadListDataItem()
 
 				sText = "Property " & nCount & " of " & props.Count
 				item.Text = sText
-				item.Value = property_Renamed.PROPIDENT
+				item.Value = fileProperty.PROPIDENT
 
 				cboProperty.Items.Add(item)
 			Next
@@ -674,13 +674,13 @@ Partial Public Class frmPropertyInfo
 
 		Dim nCount As Integer = 0
 
-		For Each property_Renamed As [PROPERTY] In props
+		For Each fileProperty As [PROPERTY] In props
 			nCount += 1
 			Dim item = New Telerik.WinControls.UI.RadListDataItem()
 
 			Dim sText = "Property " & nCount & " of " & props.Count
 			item.Text = sText
-			item.Value = property_Renamed.PROPIDENT
+			item.Value = fileProperty.PROPIDENT
 			cboProperty.Items.Add(item)
 		Next
 

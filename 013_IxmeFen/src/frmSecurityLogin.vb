@@ -143,7 +143,7 @@ Friend Class frmSecurityLogin
         Dim bNumberFound As Boolean
         Dim bSpecCharFound As Boolean
 
-        Dim iACSii As Short
+        Dim iAscii As Short
 
         ' Length and character checks use the trimmed text. The request sends the text as typed.
         sTemp = Trim(txtPasswordNew.Text)
@@ -163,12 +163,12 @@ Friend Class frmSecurityLogin
         ' else counts as special, including inner spaces and accented letters, so "Ab 1" has a
         ' special character.
         For iCounter = 1 To Len(sTemp)
-            iACSii = Asc(Mid(sTemp, iCounter, 1))
-            If iACSii > 64 And iACSii < 91 Then
+            iAscii = Asc(Mid(sTemp, iCounter, 1))
+            If iAscii > 64 And iAscii < 91 Then
                 bUpperFound = True
-            ElseIf iACSii > 96 And iACSii < 123 Then
+            ElseIf iAscii > 96 And iAscii < 123 Then
                 bLowerFound = True
-            ElseIf iACSii > 47 And iACSii < 58 Then
+            ElseIf iAscii > 47 And iAscii < 58 Then
                 bNumberFound = True
             Else
                 bSpecCharFound = True
