@@ -6,10 +6,8 @@ Public Class EscrowDatePeriods
     Public InactiveBankIDCodes As List(Of String)
 
     Public Shared Function InactiveBankCodesFileName() As String
-        Dim fName As String
         'File path for the Inactive Bank 
-        fName = TelteNex_Public_Variables.dataPath.EscrowPath & "Inactive Banks.dat"
-        Return fName
+        Return TelteNex_Public_Variables.dataPath.EscrowPath & "Inactive Banks.dat"
     End Function
     Public Shared Function GetBankCodesInactive() As List(Of String)
         Dim inactiveBankCodes As New List(Of String)

@@ -13,8 +13,7 @@ Public Class ShortFormLegalRoutines
     Const nMaxSFLglParts As Int16 = 11
 
     Public Shared Function ShortFormLegalSequenceFileName() As String
-        Dim sShortFormLegalSequenceFilePath As String = TelteNex_Public_Variables.dataPath.DatabasesPath + ShortFormLegalRoutines.sShortFormLegalSequenceFileName
-        Return sShortFormLegalSequenceFilePath
+        Return TelteNex_Public_Variables.dataPath.DatabasesPath + ShortFormLegalRoutines.sShortFormLegalSequenceFileName
     End Function
 
 

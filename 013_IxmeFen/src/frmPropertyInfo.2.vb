@@ -653,10 +653,8 @@ Partial Public Class frmPropertyInfo
 		Dim bsInfoBll As New DAL.BsInfoDAL(dataPath.DatabasesPath, dbEngine)
 		Dim bsInfo = bsInfoBll.GetRecord(FileInfo.Instance.CurrentFileNo, BuyerSellerFlag, 1)
 
-		Dim xrecord1 = bsInfo
-
-		If (xrecord1 IsNot Nothing) Then
-			With xrecord1
+		If (bsInfo IsNot Nothing) Then
+			With bsInfo
 				Me.txtZip.Text = .BSZIP
 				Me.txtStreet.Text = .BSSTREET
 				Me.cboCity.Text = .BSCITY
