@@ -93,9 +93,7 @@ Public Class HelperFunctions
         validFileNumber = Replace(validFileNumber, ">", ")")
         validFileNumber = Replace(validFileNumber, """", "_")
 
-        ValidFileName = validFileNumber
-
-        Return ValidFileName
+        Return validFileNumber
 
     End Function
 
