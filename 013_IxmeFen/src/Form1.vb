@@ -20,8 +20,8 @@ Public Class Form1
             Dim ownersBll As CALMENO.BLL.TIOwnersBLL = New CALMENO.BLL.TIOwnersBLL(Closers_Choice_Public_Variables.dataPath.DatabasesPath, Closers_Choice_Public_Variables.dbEngine)
             Dim ti_Owners As CALMENO.DAL.EDMX.TIOWNER = ownersBll.GetRecord(item1)
 
-            Dim Xendorse As CALMENO.BLL.TIEndorsementsBLL = New CALMENO.BLL.TIEndorsementsBLL(Closers_Choice_Public_Variables.dataPath.DatabasesPath, Closers_Choice_Public_Variables.dbEngine)
-            Dim ti_Endorsements As List(Of CALMENO.DAL.EDMX.Models.TIEndorsements) = Xendorse.GetRecord(item1)
+            Dim endorsementsBll As CALMENO.BLL.TIEndorsementsBLL = New CALMENO.BLL.TIEndorsementsBLL(Closers_Choice_Public_Variables.dataPath.DatabasesPath, Closers_Choice_Public_Variables.dbEngine)
+            Dim ti_Endorsements As List(Of CALMENO.DAL.EDMX.Models.TIEndorsements) = endorsementsBll.GetRecord(item1)
 
             Dim TempExport As ExportExcel = New ExportExcel
             TempExport.FileNo = item1
@@ -83,11 +83,11 @@ Public Class Form1
         Next
 
         RadGridView1.DataSource = mylist
-        RadGridView1.AutoSizeColumnsMode = DirectCast(GridViewAutoSizeColumnsMode.Fill, GridViewAutoSizeColumnsMode)
+        RadGridView1.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.Fill
 
         Dim template As GridViewTemplate = New GridViewTemplate()
 
-        template.AutoSizeColumnsMode = DirectCast(GridViewAutoSizeColumnsMode.Fill, GridViewAutoSizeColumnsMode)
+        template.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.Fill
         template.DataSource = RemitList
         ' The child columns come from the remittance properties, so index 2 should be FileNo;
         ' reordering those properties changes which column is hidden. FileNo stays bound because
