@@ -54,11 +54,11 @@ Partial Public Class MainForm
                     Dim UPS As New welteTix.ccLink.tblLienSearchPartner With {.Active = True, .LienSearchPartnerDescription = "UPS", .LienSearchPartnerShortName = "UPS"}
                     l.Add(UPS)
                     For Each ta In l
-                        Dim zzz As New PartnerInfo
-                        zzz.LongName = ta.LienSearchPartnerDescription
-                        zzz.ShortName = ta.LienSearchPartnerShortName
-                        zzz.Section = SelectedSection
-                        PartnerList.Add(zzz)
+                        Dim partner As New PartnerInfo
+                        partner.LongName = ta.LienSearchPartnerDescription
+                        partner.ShortName = ta.LienSearchPartnerShortName
+                        partner.Section = SelectedSection
+                        PartnerList.Add(partner)
                     Next
                     uxVideos.Visibility = ElementVisibility.Collapsed '2021.11.18
                     LoadPartnerButtons(PartnerList, False)
@@ -94,11 +94,11 @@ Partial Public Class MainForm
                     End If
 
                     For Each tli In PList
-                        Dim zzz As New PartnerInfo
-                        zzz.LongName = tli.LienSearchPartnerDescription
-                        zzz.ShortName = tli.LienSearchPartnerShortName
-                        zzz.Section = SelectedSection
-                        PartnerList.Add(zzz)
+                        Dim partner As New PartnerInfo
+                        partner.LongName = tli.LienSearchPartnerDescription
+                        partner.ShortName = tli.LienSearchPartnerShortName
+                        partner.Section = SelectedSection
+                        PartnerList.Add(partner)
                     Next
 
                     uxVideos.Visibility = ElementVisibility.Collapsed '2021.11.18
@@ -139,11 +139,11 @@ Partial Public Class MainForm
                            targetSurveyClients.Contains(ClientId) Then
                             '-- always pass --
                         Else
-                            Dim zzz As New PartnerInfo
-                            zzz.LongName = tsi.SurveySearchPartnerDescription
-                            zzz.ShortName = tsi.SurveySearchPartnerShortName
-                            zzz.Section = SelectedSection
-                            PartnerList.Add(zzz)
+                            Dim partner As New PartnerInfo
+                            partner.LongName = tsi.SurveySearchPartnerDescription
+                            partner.ShortName = tsi.SurveySearchPartnerShortName
+                            partner.Section = SelectedSection
+                            PartnerList.Add(partner)
                         End If
                     Next
                     uxVideos.Visibility = ElementVisibility.Collapsed '2021.11.18
@@ -182,11 +182,11 @@ Partial Public Class MainForm
                     ' preferred/regular split. The labels and RadCommandBar2 stay hidden from the
                     ' top of this method, and uxVideos is left as it was.
                     If IsOmegaClient(ClientId) Then
-                        Dim zzz As New PartnerInfo
-                        zzz.LongName = "Omega Title"
-                        zzz.ShortName = "Omega Title"
-                        zzz.Section = SelectedSection
-                        PartnerList.Add(zzz)
+                        Dim partner As New PartnerInfo
+                        partner.LongName = "Omega Title"
+                        partner.ShortName = "Omega Title"
+                        partner.Section = SelectedSection
+                        PartnerList.Add(partner)
                         LoadPartnerButtons(PartnerList, False)
                         Exit Sub
                     End If
@@ -205,11 +205,11 @@ Partial Public Class MainForm
                         RadCommandBar2.Visible = True
                         RadLabel2.Visible = True
                         For Each tsp In preferredPartners
-                            Dim zzz As New PartnerInfo
-                            zzz.LongName = tsp.TitleSearchPartnerDescription
-                            zzz.ShortName = tsp.TitleSearchPartnerShortName
-                            zzz.Section = SelectedSection
-                            PartnerList.Add(zzz)
+                            Dim partner As New PartnerInfo
+                            partner.LongName = tsp.TitleSearchPartnerDescription
+                            partner.ShortName = tsp.TitleSearchPartnerShortName
+                            partner.Section = SelectedSection
+                            PartnerList.Add(partner)
                         Next
                         LoadPartnerButtons(PartnerList, True)
                     End If
@@ -217,20 +217,20 @@ Partial Public Class MainForm
                     ' preferred entries from being loaded a second time.
                     PartnerList.Clear()
                     For Each tsp In regularPartners
-                        Dim zzz As New PartnerInfo
-                        zzz.LongName = tsp.TitleSearchPartnerDescription
-                        zzz.ShortName = tsp.TitleSearchPartnerShortName
-                        zzz.Section = SelectedSection
-                        PartnerList.Add(zzz)
+                        Dim partner As New PartnerInfo
+                        partner.LongName = tsp.TitleSearchPartnerDescription
+                        partner.ShortName = tsp.TitleSearchPartnerShortName
+                        partner.Section = SelectedSection
+                        PartnerList.Add(partner)
                     Next
                     ' This client gets one extra regular partner whose LongName and ShortName
                     ' differ.
                     If ClientId = 275 Then
-                        Dim zz As New PartnerInfo
-                        zz.LongName = "Harbor Lane Legal"
-                        zz.ShortName = "Harbor Lane Legal Group, P.A."
-                        zz.Section = SelectedSection
-                        PartnerList.Add(zz)
+                        Dim partner As New PartnerInfo
+                        partner.LongName = "Harbor Lane Legal"
+                        partner.ShortName = "Harbor Lane Legal Group, P.A."
+                        partner.Section = SelectedSection
+                        PartnerList.Add(partner)
                     End If
 
                     'Hide regular partners if client is ONLY wanting preferred - 2020.06.10
@@ -280,11 +280,11 @@ Partial Public Class MainForm
                         Exit Sub
                     End If
                     For Each lsp In PList
-                        Dim zzz As New PartnerInfo
-                        zzz.LongName = lsp.ERecordingPartnerDescription
-                        zzz.ShortName = lsp.ERecordingPartnerShortName
-                        zzz.Section = SelectedSection
-                        PartnerList.Add(zzz)
+                        Dim partner As New PartnerInfo
+                        partner.LongName = lsp.ERecordingPartnerDescription
+                        partner.ShortName = lsp.ERecordingPartnerShortName
+                        partner.Section = SelectedSection
+                        PartnerList.Add(partner)
                     Next
 
                     uxVideos.Visibility = ElementVisibility.Collapsed '2021.11.18
@@ -312,11 +312,11 @@ Partial Public Class MainForm
                         Exit Sub
                     End If
                     For Each ptp In PList
-                        Dim zzz As New PartnerInfo
-                        zzz.LongName = ptp.PaymentTrackingPartnerDescription
-                        zzz.ShortName = ptp.PaymentTrackingPartnerShortName
-                        zzz.Section = SelectedSection
-                        PartnerList.Add(zzz)
+                        Dim partner As New PartnerInfo
+                        partner.LongName = ptp.PaymentTrackingPartnerDescription
+                        partner.ShortName = ptp.PaymentTrackingPartnerShortName
+                        partner.Section = SelectedSection
+                        PartnerList.Add(partner)
                     Next
                     uxVideos.Visibility = ElementVisibility.Collapsed '2021.11.18
                     LoadPartnerButtons(PartnerList, False)
@@ -342,11 +342,11 @@ Partial Public Class MainForm
                         Exit Sub
                     End If
                     For Each tcp In PList
-                        Dim zzz As New PartnerInfo
-                        zzz.LongName = tcp.TitleCurativePartnerDescription
-                        zzz.ShortName = tcp.TitleCurativePartnerShortName
-                        zzz.Section = SelectedSection
-                        PartnerList.Add(zzz)
+                        Dim partner As New PartnerInfo
+                        partner.LongName = tcp.TitleCurativePartnerDescription
+                        partner.ShortName = tcp.TitleCurativePartnerShortName
+                        partner.Section = SelectedSection
+                        PartnerList.Add(partner)
                     Next
                     uxVideos.Visibility = ElementVisibility.Collapsed '2021.11.18
                     LoadPartnerButtons(PartnerList, False)
@@ -360,16 +360,16 @@ Partial Public Class MainForm
                 ' file key.
                 Case Is = "Remittance"
                     Me.Text = "Services Gateway - Remittance Partners"
-                    Dim zzz As New PartnerInfo
-                    zzz.LongName = "JalsaLor Remittance"
-                    zzz.ShortName = "JALROVIO"
-                    zzz.Section = SelectedSection
-                    PartnerList.Add(zzz)
-                    zzz = New PartnerInfo
-                    zzz.LongName = "WestCor Remittance"
-                    zzz.ShortName = "WestCor"
-                    zzz.Section = SelectedSection
-                    PartnerList.Add(zzz)
+                    Dim partner As New PartnerInfo
+                    partner.LongName = "JalsaLor Remittance"
+                    partner.ShortName = "JALROVIO"
+                    partner.Section = SelectedSection
+                    PartnerList.Add(partner)
+                    partner = New PartnerInfo
+                    partner.LongName = "WestCor Remittance"
+                    partner.ShortName = "WestCor"
+                    partner.Section = SelectedSection
+                    PartnerList.Add(partner)
                     uxVideos.Visibility = ElementVisibility.Collapsed '2021.11.18
                     LoadPartnerButtons(PartnerList, False)
                 ' No state check is made here, but the property lookup at the top must still have
@@ -383,16 +383,16 @@ Partial Public Class MainForm
                     RadLabel2.Visible = False
                     PartnerList.Clear()
                     uxVideos.Visibility = ElementVisibility.Visible '2021.11.18
-                    Dim zzz As New PartnerInfo
-                    zzz.LongName = "Fidelity"
-                    zzz.ShortName = "Fidelity"
-                    zzz.Section = SelectedSection
-                    PartnerList.Add(zzz)
-                    zzz = New PartnerInfo
-                    zzz.LongName = "JALROVIO"
-                    zzz.ShortName = "JALROVIO"
-                    zzz.Section = SelectedSection
-                    PartnerList.Add(zzz)
+                    Dim partner As New PartnerInfo
+                    partner.LongName = "Fidelity"
+                    partner.ShortName = "Fidelity"
+                    partner.Section = SelectedSection
+                    PartnerList.Add(partner)
+                    partner = New PartnerInfo
+                    partner.LongName = "JALROVIO"
+                    partner.ShortName = "JALROVIO"
+                    partner.Section = SelectedSection
+                    PartnerList.Add(partner)
                     LoadPartnerButtons(PartnerList, False)
             End Select
         Catch ex As Exception
