@@ -51,28 +51,28 @@ Partial Public Class FidelityJackets
         uxEndorsements.ValueMember = "endorsementCode"
         uxEndorsements.DataSource = afterFormSelected.endorsements
         GetTIendorsements()
-        Dim ghg As New GridViewTemplate
+        Dim liabilityTemplate As New GridViewTemplate
 
-        ghg.AllowAddNewRow = False
-        ghg.EnableGrouping = False
-        ghg.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.Fill
-        Dim lastName As New GridViewTextBoxColumn With {.FieldName = "Name", .HeaderText = "name"}
+        liabilityTemplate.AllowAddNewRow = False
+        liabilityTemplate.EnableGrouping = False
+        liabilityTemplate.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.Fill
+        Dim nameColumn As New GridViewTextBoxColumn With {.FieldName = "Name", .HeaderText = "name"}
 
-        ghg.Columns.Add(lastName)
-        Dim parentKey2 As New GridViewDecimalColumn With {.FieldName = "value", .HeaderText = "Value"}
-        ghg.Columns.Add(parentKey2)
+        liabilityTemplate.Columns.Add(nameColumn)
+        Dim valueColumn As New GridViewDecimalColumn With {.FieldName = "value", .HeaderText = "Value"}
+        liabilityTemplate.Columns.Add(valueColumn)
 
-        Dim parentKe3y2 As New GridViewDecimalColumn With {.FieldName = "parentEndo", .Name = "parentEndo", .IsVisible = False}
-        ghg.Columns.Add(parentKe3y2)
-        ghg.AutoGenerateColumns = False
-        ghg.DataSource = addtlLiablity
+        Dim parentEndoColumn As New GridViewDecimalColumn With {.FieldName = "parentEndo", .Name = "parentEndo", .IsVisible = False}
+        liabilityTemplate.Columns.Add(parentEndoColumn)
+        liabilityTemplate.AutoGenerateColumns = False
+        liabilityTemplate.DataSource = addtlLiablity
 
         ' Templates and relations are cleared first so repeated selections do not stack child
         ' templates. Templates(0) below assumes this one template.
         rgEndorsements.MasterTemplate.Templates.Clear()
-        rgEndorsements.MasterTemplate.Templates.Add(ghg)
+        rgEndorsements.MasterTemplate.Templates.Add(liabilityTemplate)
         Dim relation As New GridViewRelation(rgEndorsements.MasterTemplate)
-        relation.ChildTemplate = ghg
+        relation.ChildTemplate = liabilityTemplate
         relation.RelationName = "EndoCode"
         ' This links each endorsement row to its liability fields: endorsementCode on the parent
         ' matches parentEndo on the child.
@@ -82,11 +82,11 @@ Partial Public Class FidelityJackets
         rgEndorsements.Relations.Add(relation)
         ' Endorsements already on the closing file for this jacket type are pre-added, but only
         ' those whose code the selected form offers. Their recorded premium is passed as the fee.
-        Dim xlk = tiEndorsements.Where(Function(i) i.POLICYCD = jacketType).ToList()
-        For Each ccj In xlk
-            Dim xxx = afterFormSelected.endorsements.FirstOrDefault(Function(i) i.endorsementCode = ccj.ENDNUMBER)
-            If xxx IsNot Nothing Then
-                AddEndorsementFidelity(xxx, ccj.PREMIUMDLR.Value)
+        Dim fileEndorsements = tiEndorsements.Where(Function(i) i.POLICYCD = jacketType).ToList()
+        For Each ccj In fileEndorsements
+            Dim offeredEndorsement = afterFormSelected.endorsements.FirstOrDefault(Function(i) i.endorsementCode = ccj.ENDNUMBER)
+            If offeredEndorsement IsNot Nothing Then
+                AddEndorsementFidelity(offeredEndorsement, ccj.PREMIUMDLR.Value)
             End If
         Next
         ' Setting DataSource to Nothing first makes the grid rebind to the lists' current
@@ -173,8 +173,8 @@ Partial Public Class FidelityJackets
 
                     End If
                 ElseIf i.name.Equals("Mortgage Amount") Then
-                    Dim lw = ccM.LOANAMOUNT
-                    If lw.ToString <> String.Empty Then
+                    Dim loanAmount = ccM.LOANAMOUNT
+                    If loanAmount.ToString <> String.Empty Then
                         i.fieldValue = ccM.LOANAMOUNT.ToString
                         i.allowEditAfterReported = False
                     End If
@@ -261,8 +261,8 @@ Partial Public Class FidelityJackets
                         End If
                     End If
                 ElseIf i.name.Equals("Mortgage Amount") Then
-                    Dim lw = ccM.LOANAMOUNT
-                    If lw.ToString <> String.Empty Then
+                    Dim loanAmount = ccM.LOANAMOUNT
+                    If loanAmount.ToString <> String.Empty Then
                         i.fieldValue = ccM.LOANAMOUNT.ToString
                         i.allowEditAfterReported = False
                     End If
@@ -390,31 +390,31 @@ Partial Public Class FidelityJackets
         If clientId = 16 Then
             If fee = 0 Then
                 Const min As Decimal = 50
-                Dim tw = complete.description.ToLower
+                Dim description = complete.description.ToLower
                 Dim totalPremiumAmount As Decimal = 0
                 ' Descriptions are lowercased and matched with surrounding spaces, so " 9 " does
                 ' not match "19". The branches are tested in this order, and any description not
                 ' matched here gets the 50 minimum.
-                If tw.Contains(" nse ") OrElse tw.Contains("navigational servitude") Then
+                If description.Contains(" nse ") OrElse description.Contains("navigational servitude") Then
 
                     Dim til = tiLender.PREMIUM
                     Dim tiO = tiOwner.PREMIUM
                     Dim totPremium = til + tiO
                     totalPremiumAmount = totPremium * 0.1
                     If totalPremiumAmount < min Then totalPremiumAmount = min
-                ElseIf tw.Contains(" 9-06 ") OrElse (tw.Contains("2006") AndAlso tw.Contains(" 9 ")) Then
+                ElseIf description.Contains(" 9-06 ") OrElse (description.Contains("2006") AndAlso description.Contains(" 9 ")) Then
                     Dim ti = tiLender.PREMIUM + tiOwner.PREMIUM
                     Dim ti2 = tiLender.REISSUEPRM + tiOwner.REISSUEPRM
-                    Dim til = ti - ti2
-                    totalPremiumAmount = til * 0.1
+                    Dim netPremium = ti - ti2
+                    totalPremiumAmount = netPremium * 0.1
                     If totalPremiumAmount < min Then totalPremiumAmount = min
-                ElseIf tw.Contains(" 9.2 ") AndAlso tw.Contains("owners") Then
-                    Dim til = tiOwner.PREMIUM
-                    Dim tiO = tiOwner.REISSUEPRM
-                    Dim totPremium = til - tiO
+                ElseIf description.Contains(" 9.2 ") AndAlso description.Contains("owners") Then
+                    Dim ownerPremium = tiOwner.PREMIUM
+                    Dim reissuePremium = tiOwner.REISSUEPRM
+                    Dim totPremium = ownerPremium - reissuePremium
                     totalPremiumAmount = totPremium * 0.1
                     If totalPremiumAmount < min Then totalPremiumAmount = min
-                ElseIf tw.Contains(" 9.1 ") AndAlso tw.Contains("owners") Then
+                ElseIf description.Contains(" 9.1 ") AndAlso description.Contains("owners") Then
                     Dim tiO = tiOwner.PREMIUM
                     Dim tiR = tiOwner.REISSUEPRM
                     Dim totPremium = tiO - tiR
