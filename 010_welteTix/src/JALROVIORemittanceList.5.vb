@@ -150,11 +150,11 @@ Partial Public Class JALROVIORemittanceList
                         ' The property state is converted to initials to match the state codes
                         ' used in isCPLFeeByTransaction and cplStates. The first property record
                         ' must exist.
-                        Dim byu = StateRoutinesClass.StateNameToInitials(property1.PROPSTATE)
+                        Dim stateInitials = StateRoutinesClass.StateNameToInitials(property1.PROPSTATE)
                         ' States on the per-transaction list get one CPL fee per file with an
                         ' empty product name. Every other state gets one fee per CPL row, priced
                         ' by that row's ProductName.
-                        Dim feeByTransaction = isCPLFeeByTransaction(byu)
+                        Dim feeByTransaction = isCPLFeeByTransaction(stateInitials)
                         ' Only rows marked "CPL" are used, newest first, and this order sets the
                         ' order of the child rows.
                         Dim cplJackets = fileCpls.Where(Function(i) i.CPLorJacket = "CPL").OrderByDescending(Function(i) i.CreatedDateTIme).ToList
@@ -163,7 +163,7 @@ Partial Public Class JALROVIORemittanceList
                             Dim add As New remittance
                             add.FileNo = file.fileNo
                             add.RemitType = "CPL"
-                            add.RemitAmount = GetFeeAmount(byu, "", fileMaster.REFINANCE)
+                            add.RemitAmount = GetFeeAmount(stateInitials, "", fileMaster.REFINANCE)
                             ' Premium and RemitAmount are equal for CPL rows, so the Net Amount
                             ' and Gross Amount columns show the same value.
                             add.Premium = add.RemitAmount
@@ -172,7 +172,7 @@ Partial Public Class JALROVIORemittanceList
                             ' the file's premium and remittance totals only when the state is in
                             ' cplStates.states. For example, a 25.00 fee in a state not on that
                             ' list shows as 25.00 under CPL while the file totals stay unchanged.
-                            If cplStates.states.Where(Function(i) i = byu).Count > 0 Then
+                            If cplStates.states.Where(Function(i) i = stateInitials).Count > 0 Then
                                 remitAmount += add.RemitAmount
                                 totalPremium += add.Premium
                             End If
@@ -182,15 +182,15 @@ Partial Public Class JALROVIORemittanceList
                                 add.FileNo = file.fileNo
                                 add.RemitType = "CPL-" & Jacket.PolicyNumber
                                 add.RemitAmount = 0
-                                add.RemitAmount = GetFeeAmount(byu, Jacket.ProductName, fileMaster.REFINANCE)
+                                add.RemitAmount = GetFeeAmount(stateInitials, Jacket.ProductName, fileMaster.REFINANCE)
                                 add.Premium = add.RemitAmount
-                                If cplStates.states.Where(Function(i) i = byu).Count > 0 Then
+                                If cplStates.states.Where(Function(i) i = stateInitials).Count > 0 Then
                                     remitAmount += add.RemitAmount
                                     totalPremium += add.Premium
                                 End If
                                 ' Propertystate is set only on per-jacket rows; the
                                 ' per-transaction row leaves it unset.
-                                add.Propertystate = byu
+                                add.Propertystate = stateInitials
                                 cplremits.Add(add)
                                 count += 1
                             Next

@@ -48,25 +48,25 @@ Public Class JalsaLorUpdate
         Req.parentOrderId = orderId
 
 
-        Dim resis = APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "TelteNexApi/JALROVIOUpdateRequestDisclaimer", JsonConvert.SerializeObject((Req)))
-        Dim verres = JsonConvert.DeserializeObject(Of JALROVIODisclaimerResponse)(resis)
-        If verres.success Then
+        Dim responseJson = APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "TelteNexApi/JALROVIOUpdateRequestDisclaimer", JsonConvert.SerializeObject((Req)))
+        Dim disclaimerResponse = JsonConvert.DeserializeObject(Of JALROVIODisclaimerResponse)(responseJson)
+        If disclaimerResponse.success Then
             'Show Disclaimer
-            uxDisclosure.Text = "<html><span style=""color:#040203;font-size:10pt;"">" & verres.disclaimer & "</span></html>"
+            uxDisclosure.Text = "<html><span style=""color:#040203;font-size:10pt;"">" & disclaimerResponse.disclaimer & "</span></html>"
             uxDisclosure.MaximumSize = New Size(RadScrollablePanel1.Width - 20, 0)
 
-            If verres.disclaimerCheckbox = True Then
+            If disclaimerResponse.disclaimerCheckbox = True Then
                 uxAcceptDisclaimer.Visible = True
                 ' A single "&" in control text marks a mnemonic and is not shown, so it is doubled
                 ' to appear literally.
-                uxAcceptDisclaimer.Text = verres.disclaimercheckboxText.Replace("&", "&&")
+                uxAcceptDisclaimer.Text = disclaimerResponse.disclaimercheckboxText.Replace("&", "&&")
                 'Disable Submit Button
                 uxSubmitButton.Enabled = False
             Else
                 uxSubmitButton.Enabled = True
             End If
         Else
-            MsgBox(verres.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
+            MsgBox(disclaimerResponse.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
         End If
         Dim typereq As New JALROVIOBusTransRequest
         typereq.clientID = ClientID
