@@ -188,7 +188,6 @@ Public Class Nexsys
         If e.Result IsNot Nothing Then
             Dim items As New Dictionary(Of String, String)
             Dim data As OrdersResponse = CType(e.Result, OrdersResponse)
-            Dim dai = data
 
             If data.success Then
 
@@ -197,8 +196,8 @@ Public Class Nexsys
                 ' with the selected order ID.
                 NexsysURI = data.NexsysURI
 
-                If dai IsNot Nothing AndAlso dai.orders IsNot Nothing AndAlso dai.orders.Count > 0 Then
-                    For Each order In dai.orders
+                If data IsNot Nothing AndAlso data.orders IsNot Nothing AndAlso data.orders.Count > 0 Then
+                    For Each order In data.orders
                         ' Orders whose status starts with "Cancel" (case-sensitive) are left out
                         ' of the dropdown. Every other order must have a ScheduleDate, and
                         ' Dictionary.Add throws on a duplicate OrderID. Each entry reads like
@@ -215,7 +214,7 @@ Public Class Nexsys
                     uxOrders.ValueMember = "Key"
                     uxOrders.DataSource = items
 
-                    uxOrders.SelectedValue = dai.orderID
+                    uxOrders.SelectedValue = data.orderID
                     bLoading = False
 
                     ' When every order is cancelled, the second page is disabled and the screen
@@ -233,21 +232,21 @@ Public Class Nexsys
                     uxParticipants.DataSource = Nothing
                     uxDocuments.DataSource = Nothing
 
-                    If dai.participants IsNot Nothing AndAlso dai.participants.success Then
-                        uxParticipants.DataSource = dai.participants.particpants
-                    ElseIf dai.participants IsNot Nothing AndAlso Not dai.participants.success Then
-                        MsgBox($"Error loading participants: {dai.participants.ErrorMessage}", vbCritical, Me.Text)
+                    If data.participants IsNot Nothing AndAlso data.participants.success Then
+                        uxParticipants.DataSource = data.participants.particpants
+                    ElseIf data.participants IsNot Nothing AndAlso Not data.participants.success Then
+                        MsgBox($"Error loading participants: {data.participants.ErrorMessage}", vbCritical, Me.Text)
                     End If
 
-                    If dai.documents IsNot Nothing AndAlso dai.documents.success Then
-                        uxDocuments.DataSource = dai.documents.documents
-                    ElseIf dai.documents IsNot Nothing AndAlso Not dai.documents.success Then
-                        MsgBox($"Error loading documents: {dai.documents.ErrorMessage}", vbCritical, Me.Text)
+                    If data.documents IsNot Nothing AndAlso data.documents.success Then
+                        uxDocuments.DataSource = data.documents.documents
+                    ElseIf data.documents IsNot Nothing AndAlso Not data.documents.success Then
+                        MsgBox($"Error loading documents: {data.documents.ErrorMessage}", vbCritical, Me.Text)
                     End If
 
-                    ' dai.orderID decides which order the edit popup shows. Without a match the
+                    ' data.orderID decides which order the edit popup shows. Without a match the
                     ' Edit Order link is hidden.
-                    Dim tempOrder = dai.orders.Where(Function(i) i.OrderID = dai.orderID).FirstOrDefault
+                    Dim tempOrder = data.orders.Where(Function(i) i.OrderID = data.orderID).FirstOrDefault
 
                     If tempOrder IsNot Nothing Then
                         uxUpdateOrderType.SelectedValue = tempOrder.OrderType
