@@ -24,9 +24,9 @@ Partial Public Class FATICUWR
                 folderName = args(2).Trim + "ARCHIVE DOCUMENTS\" + fileName
                 If Directory.Exists(folderName) Then
                     Dim di As New IO.DirectoryInfo(folderName)
-                    Dim diar1 As System.IO.FileInfo() = di.GetFiles("*.*")
-                    If diar1.Count <> 0 Then
-                        For Each dra As FileInfo In diar1
+                    Dim fileInfos As System.IO.FileInfo() = di.GetFiles("*.*")
+                    If fileInfos.Count <> 0 Then
+                        For Each dra As FileInfo In fileInfos
                             Dim ext = Path.GetExtension(dra.FullName).ToUpper
                             Select Case ext
                                 ' Only TIFF and PDF files are listed. The extension was

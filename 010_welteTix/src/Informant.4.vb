@@ -501,12 +501,12 @@ Partial Public Class Informant
     Private Sub uxFileNotesGrid_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles uxFileNotesGrid.ValueChanged
         If _loading Then Exit Sub
         If TypeOf uxFileNotesGrid.ActiveEditor Is RadCheckBoxEditor Then
-            Dim z As Object = (TryCast(uxFileNotesGrid.ActiveEditor, IValueEditor)).Value
+            Dim editorValue As Object = (TryCast(uxFileNotesGrid.ActiveEditor, IValueEditor)).Value
             ' The checkbox editor gives 0 when unchecked and 1 when checked. Any other value is
             ' ignored.
-            If z = 0 Then
+            If editorValue = 0 Then
                 DeleteFileNoteToShare(uxFileNotesGrid.CurrentRow.Cells("Key").Value)
-            ElseIf z = 1 Then
+            ElseIf editorValue = 1 Then
                 AddFileNoteToShare(uxFileNotesGrid.CurrentRow.Cells("Key").Value, creds.userName)
             End If
         End If

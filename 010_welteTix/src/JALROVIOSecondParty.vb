@@ -548,12 +548,12 @@ Public Class JALROVIOSecondParty
                 MsgBox("Please make sure all required fields are populated", MsgBoxStyle.Critical, Me.Text)
                 Exit Sub
             End If
-            Dim F As New NameValue()
-            F.Name = Item.MergeFieldName
+            Dim fieldValue As New NameValue()
+            fieldValue.Name = Item.MergeFieldName
             ' Grid edits in the Value column write into DefaultValue, so this holds what the user
             ' entered.
-            F.Value = Item.DefaultValue
-            FidelityFormFieldValues.Add(F)
+            fieldValue.Value = Item.DefaultValue
+            FidelityFormFieldValues.Add(fieldValue)
         Next
         Me.Close()
     End Sub

@@ -139,14 +139,14 @@ Partial Public Class NextDealDiff
                     ' compare against.
                     If bsInfos Is Nothing OrElse bsInfos.Count = 0 Then
                         Dim selectedOption As Integer = 0
-                        Dim nbs As New NextDealReplace
-                        nbs.entityType = buyerSeller.flag
-                        nbs.buyersSellers = ccFile.BSInfo.ToList
-                        nbs.ShowDialog()
-                        Dim cancel As Boolean = nbs.cancel
+                        Dim replaceDialog As New NextDealReplace
+                        replaceDialog.entityType = buyerSeller.flag
+                        replaceDialog.buyersSellers = ccFile.BSInfo.ToList
+                        replaceDialog.ShowDialog()
+                        Dim cancel As Boolean = replaceDialog.cancel
 
-                        selectedOption = nbs.selectedOption
-                        nbs = Nothing
+                        selectedOption = replaceDialog.selectedOption
+                        replaceDialog = Nothing
                         If cancel Then
                             Close()
                         End If
