@@ -27,7 +27,7 @@ Public Class FileNumberFileNotesAddForm
         Dim noteTime = Date.Now
         ' Only empty text is rejected; whitespace-only notes pass.
         If String.IsNullOrEmpty(txtNotes.Text) Then
-            MsgBox("Please enter Note", 16, Me.Text)
+            MsgBox("Please enter Note", MsgBoxStyle.Critical, Me.Text)
             Exit Sub
         End If
 
@@ -115,7 +115,7 @@ Public Class FileNumberFileNotesAddForm
 
 
         End If
-        MsgBox("Notes added successfully", 64, Me.Text)
+        MsgBox("Notes added successfully", MsgBoxStyle.Information, Me.Text)
         Me.Close()
     End Sub
 

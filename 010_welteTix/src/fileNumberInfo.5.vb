@@ -28,14 +28,14 @@ Partial Public Class FileNumberInfo
                 Using dlg As New FileNumberRequiredItemsEditForm(_dbEngine, _fileNo, _dataPath, requiredItem)
                     dlg.ShowDialog()
                     e.Row.InvalidateRow()
-                    uxFileRequiredItemsGridView.TableElement.Update(CType(128, GridUINotifyAction))
+                    uxFileRequiredItemsGridView.TableElement.Update(GridUINotifyAction.SelectionChanged)
 
                     ' A received date always clears the critical flag, whatever the critical date
                     ' is.
                     If requiredItem.RECVDDATE.HasValue Then
                         requiredItem.ISCRITICAL = False
                         e.Row.InvalidateRow()
-                        uxFileRequiredItemsGridView.TableElement.Update(CType(128, GridUINotifyAction))
+                        uxFileRequiredItemsGridView.TableElement.Update(GridUINotifyAction.SelectionChanged)
                     Else
                         ' With neither a received date nor a critical date, ISCRITICAL keeps its
                         ' previous value.
@@ -50,7 +50,7 @@ Partial Public Class FileNumberInfo
                                 requiredItem.ISCRITICAL = False
                             End If
                             e.Row.InvalidateRow()
-                            uxFileRequiredItemsGridView.TableElement.Update(CType(128, GridUINotifyAction))
+                            uxFileRequiredItemsGridView.TableElement.Update(GridUINotifyAction.SelectionChanged)
                         End If
                     End If
                 End Using
@@ -61,7 +61,7 @@ Partial Public Class FileNumberInfo
                 Dim critItemsDal As New CritItemsDAL(_dataPath, _dbEngine)
                 Call New CritItemsDAL(_dataPath, _dbEngine).UpdateRecord(requiredItem, requiredItem.FILENO)
                 e.Row.InvalidateRow()
-                uxFileRequiredItemsGridView.TableElement.Update(CType(128, GridUINotifyAction))
+                uxFileRequiredItemsGridView.TableElement.Update(GridUINotifyAction.SelectionChanged)
         End Select
 
     End Sub
@@ -78,14 +78,14 @@ Partial Public Class FileNumberInfo
                 Using dlg As New FileNumberTrackingEditForm(_dbEngine, _fileNo, _dataPath, activity)
                     dlg.ShowDialog()
                     e.Row.InvalidateRow()
-                    uxFileTrackingGridView.TableElement.Update(CType(128, GridUINotifyAction))
+                    uxFileTrackingGridView.TableElement.Update(GridUINotifyAction.SelectionChanged)
 
                     ' An end date always clears the critical flag. Without one, the needed-by date
                     ' decides it the same way as for required items.
                     If activity.TACTEDDATE.HasValue Then
                         activity.ISCRITICAL = False
                         e.Row.InvalidateRow()
-                        uxFileTrackingGridView.TableElement.Update(CType(128, GridUINotifyAction))
+                        uxFileTrackingGridView.TableElement.Update(GridUINotifyAction.SelectionChanged)
                     Else
                         If activity.TACTNDDATE IsNot Nothing Then
                             Dim elapsed As TimeSpan = Now.Subtract(CType(activity.TACTNDDATE, Date))
@@ -95,7 +95,7 @@ Partial Public Class FileNumberInfo
                                 activity.ISCRITICAL = False
                             End If
                             e.Row.InvalidateRow()
-                            uxFileTrackingGridView.TableElement.Update(CType(128, GridUINotifyAction))
+                            uxFileTrackingGridView.TableElement.Update(GridUINotifyAction.SelectionChanged)
                         End If
                     End If
                 End Using
@@ -109,7 +109,7 @@ Partial Public Class FileNumberInfo
                 Dim trackActDal As New TrackActDAL(_dataPath, _dbEngine)
                 trackActDal.UpdateRecord(activity, activity.TACTFILENO)
                 e.Row.InvalidateRow()
-                uxFileTrackingGridView.TableElement.Update(CType(128, GridUINotifyAction))
+                uxFileTrackingGridView.TableElement.Update(GridUINotifyAction.SelectionChanged)
         End Select
 
     End Sub
@@ -232,7 +232,7 @@ Partial Public Class FileNumberInfo
         ' The first row is made current above, then cleared here, so no row is current once
         ' loading finishes.
         uxDocsGrid.CurrentRow = Nothing
-        uxDocsGrid.TableElement.Update(CType(2048, GridUINotifyAction))
+        uxDocsGrid.TableElement.Update(GridUINotifyAction.CurrentChanged)
         uxDocumentCount.Text = _docs.Count.ToString & " Total Documents"
         Console.WriteLine(Now)
     End Sub
