@@ -207,7 +207,7 @@ Partial Public Class JALROVIORemittanceList
             Grid.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.Fill
             ' Existing child templates and summary rows are cleared first so that a repeated call
             ' does not stack duplicates.
-            CType(Grid.MasterTemplate, GridViewTemplate).Templates.Clear()
+            Grid.MasterTemplate.Templates.Clear()
             Dim Jackets As New GridViewTemplate
             Jackets.Caption = "Jackets"
             Jackets.AllowAddNewRow = False
@@ -247,11 +247,11 @@ Partial Public Class JALROVIORemittanceList
             ' child rows.
             Jackets.AutoGenerateColumns = False
             Jackets.DataSource = remits
-            CType(Grid.MasterTemplate, GridViewTemplate).Templates.Add(Jackets)
+            Grid.MasterTemplate.Templates.Add(Jackets)
 
             ' Child rows are matched to a file by FileNo. If a file number appears twice in files,
             ' both parent rows show the same children.
-            Dim relation = New GridViewRelation(CType(Grid.MasterTemplate, GridViewTemplate))
+            Dim relation = New GridViewRelation(Grid.MasterTemplate)
             relation.ChildTemplate = Jackets
             relation.RelationName = "FileToRemits"
             relation.ParentColumnNames.Add("FileNo")
@@ -295,9 +295,9 @@ Partial Public Class JALROVIORemittanceList
 
                 cpls.AutoGenerateColumns = False
                 cpls.DataSource = cplremits
-                CType(Grid.MasterTemplate, GridViewTemplate).Templates.Add(cpls)
+                Grid.MasterTemplate.Templates.Add(cpls)
 
-                Dim cplrelation = New GridViewRelation(CType(Grid.MasterTemplate, GridViewTemplate))
+                Dim cplrelation = New GridViewRelation(Grid.MasterTemplate)
                 cplrelation.ChildTemplate = cpls
                 cplrelation.RelationName = "CplRemit"
                 cplrelation.ParentColumnNames.Add("FileNo")
@@ -320,8 +320,8 @@ Partial Public Class JALROVIORemittanceList
             Dim groupSummaryRowItem1 = New GridViewSummaryRowItem() From {nofiles, premium, remitamt}
             ' The bottom summary rows are cleared before adding so that only one summary row
             ' remains after repeated calls.
-            CType(Grid.MasterTemplate, GridViewTemplate).SummaryRowsBottom.Clear()
-            CType(Grid.MasterTemplate, GridViewTemplate).SummaryRowsBottom.Add(groupSummaryRowItem1)
+            Grid.MasterTemplate.SummaryRowsBottom.Clear()
+            Grid.MasterTemplate.SummaryRowsBottom.Add(groupSummaryRowItem1)
             ' The first row is made current only when there is one, because ChildRows(0) has no
             ' row to return on an empty list.
             If data.Count > 0 Then

@@ -285,7 +285,7 @@ Partial Public Class JALROVIORemittanceList
 
         ' This compares exact types, so only summary rows, and not subclasses of them, get the
         ' taller 40-pixel height.
-        If CType(e.RowElement.RowInfo, Object).[GetType]() Is GetType(GridViewSummaryRowInfo) Then
+        If e.RowElement.RowInfo.[GetType]() Is GetType(GridViewSummaryRowInfo) Then
             e.RowElement.RowInfo.Height = 40
         End If
     End Sub

@@ -254,7 +254,7 @@ Public Class JalsaLorBackTitle
                         End If
                         ' 1440 twips make one inch. For ".5" each step is 720 twips, giving 14
                         ' stops at 720, 1440 and so on up to 10080.
-                        tabWidths = CType(CStr(tabs), Double) * CType(1440, Int32)
+                        tabWidths = CType(tabs, Double) * 1440
                         ' tabStops is a class field and is never cleared, so every import adds
                         ' another 14 positions to the list.
                         For x = 1 To 14

@@ -980,7 +980,7 @@ Public Class JalsaLorDifference
                                     ' CInt rounds any fraction to a whole number, with halves
                                     ' going to even, so 1500.5 becomes 1500. An empty new value
                                     ' stores 0.
-                                    Me.ccFile.CCMaster.LOANAMOUNT = CInt(0)
+                                    Me.ccFile.CCMaster.LOANAMOUNT = 0
                                 Else
                                     Me.ccFile.CCMaster.LOANAMOUNT = CInt(row.Cells("New").Value)
                                 End If

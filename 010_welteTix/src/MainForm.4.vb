@@ -436,7 +436,7 @@ Partial Public Class MainForm
             request.ContentType = "application/json"
 
             Dim tempRequest As PaymentTrackingReQuireRequest = New PaymentTrackingReQuireRequest()
-            tempRequest.clientID = CInt(ClientId)
+            tempRequest.clientID = ClientId
             tempRequest.ccmasterid = CInt(CcMasterId)
             tempRequest.fileNumber = Args(1).Trim
             tempRequest.courtGuid = String.Empty

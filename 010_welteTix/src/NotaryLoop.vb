@@ -606,7 +606,7 @@ Public Class NotaryLoop
             End If
 
             If Not ImageList1.Images.ContainsKey(ext) Then
-                ImageList1.Images.Add(ext, CType(IconClass.GetSmallIconFromExtension(ext).ToBitmap, Image))
+                ImageList1.Images.Add(ext, IconClass.GetSmallIconFromExtension(ext).ToBitmap)
             End If
 
             e.CellElement.Image = ImageList1.Images(ext)
