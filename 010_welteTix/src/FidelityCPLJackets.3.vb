@@ -595,7 +595,7 @@ Partial Public Class FidelityCPLJackets
             ' Newest first. Any error is reported in a message box, and the list is left unsorted.
             docs = docs.OrderByDescending(Function(d) d.CreatedDateTime).ToList()
         Catch ex As Exception
-            MessageBox.Show("An error has occurred loading Documents." & vbCrLf & vbCrLf & ex.Message.ToString)
+            MessageBox.Show("An error has occurred loading Documents." & vbCrLf & vbCrLf & ex.Message)
         End Try
     End Sub
 

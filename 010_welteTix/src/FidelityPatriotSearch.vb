@@ -335,7 +335,7 @@ Public Class FidelityPatriotSearch
             ' Newest first. The grid also gets a matching sort descriptor on completion.
             docs = docs.OrderByDescending(Function(d) d.CreatedDateTime).ToList
         Catch ex As Exception
-            MessageBox.Show("An error has occurred loading Documents." & vbCrLf & vbCrLf & ex.Message.ToString)
+            MessageBox.Show("An error has occurred loading Documents." & vbCrLf & vbCrLf & ex.Message)
         End Try
     End Sub
 

@@ -164,7 +164,7 @@ Public Class FileNumberRequiredItemsEditForm
         Catch ex As Exception
             ' On failure the dialog stays open with no DialogResult set, so the user can retry or
             ' cancel.
-            MsgBox(ex.Message.ToString())
+            MsgBox(ex.Message)
         End Try
 
     End Sub

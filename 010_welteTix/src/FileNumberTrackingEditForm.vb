@@ -186,7 +186,7 @@ Public Class FileNumberTrackingEditForm
         Catch ex As Exception
             ' Any failure is shown in a message box, and the dialog stays open without a
             ' DialogResult.
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 

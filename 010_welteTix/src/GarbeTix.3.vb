@@ -216,7 +216,7 @@ Partial Public Class GarbeTix
             ' CreatedDateTime.
             docs = docs.OrderByDescending(Function(d) d.CreatedDateTime).ToList
         Catch ex As Exception
-            MessageBox.Show("An Error has occurred loading Documents." & vbNewLine & vbNewLine & ex.Message.ToString)
+            MessageBox.Show("An Error has occurred loading Documents." & vbNewLine & vbNewLine & ex.Message)
         End Try
     End Sub
 

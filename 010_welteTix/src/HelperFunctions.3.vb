@@ -48,7 +48,7 @@ Partial Public Class HelperFunctions
             End Select
         Catch ex As Exception
             ' The response as it stood when the exception came is returned.
-            MessageBox.Show(ex.Message.ToString, "AuthenticateCollaborationCredentials")
+            MessageBox.Show(ex.Message, "AuthenticateCollaborationCredentials")
         End Try
         Return credsCollab
     End Function

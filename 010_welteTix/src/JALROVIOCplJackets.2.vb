@@ -561,7 +561,7 @@ Partial Public Class JALROVIOCplJackets
                     Order By d.CreatedDateTime Descending
                     Select d).ToList
         Catch ex As Exception
-            MessageBox.Show("An error has occurred loading Documents." & vbCrLf & vbCrLf & ex.Message.ToString)
+            MessageBox.Show("An error has occurred loading Documents." & vbCrLf & vbCrLf & ex.Message)
         End Try
 
     End Sub

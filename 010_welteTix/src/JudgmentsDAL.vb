@@ -117,7 +117,7 @@ Public Class JudgmentsDAL
 
         Catch ex As Exception
             ' Errors are shown to the user, and the records read so far are still returned.
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
 
         Return _judgmentList

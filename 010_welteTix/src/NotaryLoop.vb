@@ -644,7 +644,7 @@ Public Class NotaryLoop
             ' Binding the list therefore leaves the address that GetNotaryOrders loaded in place.
             previousAddresses.Insert(0, "")
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "LoadPreviousAddresses")
+            MessageBox.Show(ex.Message, "LoadPreviousAddresses")
         End Try
 
         uxPreviousAddressesDropDown.DataSource = previousAddresses

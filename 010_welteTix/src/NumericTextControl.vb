@@ -312,7 +312,7 @@ Class NumericTextControl
                 End If
 
             Catch ex As FormatException
-                MessageBox.Show("invalid format 1: " + ex.Message.ToString())
+                MessageBox.Show("invalid format 1: " + ex.Message)
                 Return 0
             Catch e2 As OverflowException
                 MessageBox.Show("Exceeded min/max value!")
@@ -336,7 +336,7 @@ Class NumericTextControl
                 End If
 
             Catch ex As FormatException
-                MessageBox.Show("invalid format 2: " + ex.Message.ToString())
+                MessageBox.Show("invalid format 2: " + ex.Message)
             End Try
 
 

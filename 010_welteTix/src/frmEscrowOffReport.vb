@@ -398,7 +398,7 @@ Public Class frmEscrowOffReport
                 result = clnkClient.SaveFullFile(fileNo, clientNo, full)
             End Using
         Catch ex As Exception
-            Dim hr As String = ex.Message.ToString
+            Dim hr As String = ex.Message
 
             Dim syncM = New With {.ccMasterID = oldCCID, .FileNo = fileNo, .ClientID = clientId, .exception = ex.Message & " " & ex.StackTrace.ToString()}
 
