@@ -301,14 +301,12 @@ Class NumericTextControl
     ''' </summary>
     Public ReadOnly Property IntValue() As Integer
         Get
-            Dim outValue As Integer
             Try
 
                 If Text = "" Then
                     Return 0
                 Else
-                    outValue = Integer.Parse(Me.Text.Replace(",", "").Replace("(", "").Replace(")", ""), System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowThousands)
-                    Return outValue
+                    Return Integer.Parse(Me.Text.Replace(",", "").Replace("(", "").Replace(")", ""), System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowThousands)
                 End If
 
             Catch ex As FormatException
