@@ -183,15 +183,15 @@ Partial Public Class FidelityCPLJackets
                 Case "OldRepublicCPLJacket"
                     If uxJacketsRadioButton.IsChecked = True Then
                         ' get the policy string from the Endpoint.
-                        Dim cfprcLogin As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/OldRepublic/OldRepublicJacketInitalize?emailAddress=" & creds.userName & "&ClientID=" & clientId & "&state=" & prop.PROPSTATE, String.Empty)
-                        ORJacketsPolicies = JsonConvert.DeserializeObject(Of OldRepublicGetJacketTypesResponse)(cfprcLogin)
+                        Dim jacketTypesJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/OldRepublic/OldRepublicJacketInitalize?emailAddress=" & creds.userName & "&ClientID=" & clientId & "&state=" & prop.PROPSTATE, String.Empty)
+                        ORJacketsPolicies = JsonConvert.DeserializeObject(Of OldRepublicGetJacketTypesResponse)(jacketTypesJson)
                     Else
                         Dim cplQueryString As String = String.Format("Client/CPLJacket/OldRepublic/OldRepublicGetCPLBranches?emailAddress={0}&ClientID={1}&stateAbbr={2}", creds.userName, clientId, HelperFunctions.StateNameToInitials(prop.PROPSTATE))
                         Dim cplBranches As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, cplQueryString, String.Empty)
-                        Dim OldRRepublicCPLBranches As OldRepublicGetCPLBranchesResponse = JsonConvert.DeserializeObject(Of OldRepublicGetCPLBranchesResponse)(cplBranches)
+                        Dim cplBranchesResponse As OldRepublicGetCPLBranchesResponse = JsonConvert.DeserializeObject(Of OldRepublicGetCPLBranchesResponse)(cplBranches)
                         ' Branches reach RunWorkerCompleted through e.Result; the Fidelity results
                         ' are kept in fields instead.
-                        e.Result = OldRRepublicCPLBranches
+                        e.Result = cplBranchesResponse
                     End If
             End Select
         Catch ex As Exception
@@ -235,26 +235,26 @@ Partial Public Class FidelityCPLJackets
                 End If
             Case "OldRepublicCPLJacket"
                 If uxCplRadioButton.IsChecked = True Then ' CPL Branches
-                    Dim OldRRepublicCPLBranches As OldRepublicGetCPLBranchesResponse = e.Result
-                    If OldRRepublicCPLBranches Is Nothing Then
+                    Dim cplBranchesResponse As OldRepublicGetCPLBranchesResponse = e.Result
+                    If cplBranchesResponse Is Nothing Then
                         MsgBox("Error : Null response from Old Republic")
                         Exit Sub
                     End If
-                    If OldRRepublicCPLBranches.success Then
+                    If cplBranchesResponse.success Then
                         uxORBranch.DisplayMember = "Name"
                         uxORBranch.ValueMember = "ID"
-                        uxORBranch.DataSource = OldRRepublicCPLBranches.cplBranchesList
+                        uxORBranch.DataSource = cplBranchesResponse.cplBranchesList
                         ' An empty branch list leaves the drop-down disabled.
-                        If OldRRepublicCPLBranches.cplBranchesList Is Nothing OrElse OldRRepublicCPLBranches.cplBranchesList.Count = 0 Then
+                        If cplBranchesResponse.cplBranchesList Is Nothing OrElse cplBranchesResponse.cplBranchesList.Count = 0 Then
                             uxORBranch.Enabled = False
                         End If
                         uxORBranch.SelectedIndex = 0
-                        rgORApprovedAttorney.DataSource = OldRRepublicCPLBranches.closingAttorneysList
+                        rgORApprovedAttorney.DataSource = cplBranchesResponse.closingAttorneysList
                         uxORCPLPolicyType.DisplayMember = "Name"
                         uxORCPLPolicyType.ValueMember = "Value"
-                        uxORCPLPolicyType.DataSource = OldRRepublicCPLBranches.letterTypes
+                        uxORCPLPolicyType.DataSource = cplBranchesResponse.letterTypes
                     Else
-                        MsgBox(OldRRepublicCPLBranches.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
+                        MsgBox(cplBranchesResponse.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
                         Exit Sub
                     End If
                 Else

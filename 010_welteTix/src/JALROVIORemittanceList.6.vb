@@ -300,7 +300,7 @@ Partial Public Class JALROVIORemittanceList
         End If
     End Sub
 
-    Private Sub RATICRemittanceList_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
+    Private Sub JALROVIORemittanceList_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         ' All three workers must exist before the form can close, since IsBusy is read on each of
         ' them.
         If (_remittanceListThread.IsBusy OrElse _submitremittancePartialThread.IsBusy OrElse _submitremittanceThread.IsBusy) Then
