@@ -23,8 +23,8 @@ Partial Public Class JALROVIORemittanceList
     ''' </summary>
     Private Sub uxFilesList_CommandCellClick(sender As Object, e As GridViewCellEventArgs) Handles uxFilesList.CommandCellClick
         Dim selectedDocument As ExportExcel = e.Row.DataBoundItem
-        Dim hh As String = e.Column.Name
-        If hh = "Docs" Then
+        Dim columnName As String = e.Column.Name
+        If columnName = "Docs" Then
 
             Dim AddDocuments As New AddDocuments
             AddDocuments.clientId = ClientID

@@ -372,8 +372,8 @@ Partial Public Class LienSearch
                     End If
 
                 Else
-                    Dim lsx As New LienSearchOrderRequest
-                    With lsx
+                    Dim orderRequest As New LienSearchOrderRequest
+                    With orderRequest
                         .ClientNo = args(0)
                         .FileNo = args(1).Trim
                         .EmailID = creds.userName
@@ -404,29 +404,29 @@ Partial Public Class LienSearch
                     End With
 
                     Dim jSearializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
-                    Dim postData = jSearializer.Serialize(lsx)
+                    Dim postData = jSearializer.Serialize(orderRequest)
                     Dim encoding = System.Text.Encoding.UTF8
                     Dim dataBytes = encoding.GetBytes(postData)
                     request.ContentLength = dataBytes.Length
                     Using dataStream = request.GetRequestStream
                         dataStream.Write(dataBytes, 0, dataBytes.Length)
                     End Using
-                    Dim lsr As New LienSearchOrderResponse
+                    Dim orderResponse As New LienSearchOrderResponse
 
                     Using reader = New StreamReader(request.GetResponse.GetResponseStream)
                         Dim objResponse = reader.ReadToEnd()
-                        lsr = jSearializer.Deserialize(Of LienSearchOrderResponse)(objResponse)
+                        orderResponse = jSearializer.Deserialize(Of LienSearchOrderResponse)(objResponse)
                     End Using
 
                     ' For this partner, a credentials error offers new credentials. If that
                     ' returns Nothing, Exit Sub skips the form reset and refresh below, but the
                     ' WaitCursor is still disposed.
-                    If lsr.Result <> 0 Then
+                    If orderResponse.Result <> 0 Then
                         errorDesc = "**ERROR**"
-                        MessageBox.Show("Could not submit order." & vbCrLf & lsr.ErrorDescription)
+                        MessageBox.Show("Could not submit order." & vbCrLf & orderResponse.ErrorDescription)
                         Select Case partner
                             Case "Integrity Lien Search", "ILS"
-                                If lsr.ErrorDescription.Contains("Credentials") Then
+                                If orderResponse.ErrorDescription.Contains("Credentials") Then
                                     credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, creds, credsCollab, partner)
                                     If credsCollab Is Nothing Then
                                         Exit Sub
@@ -444,7 +444,7 @@ Partial Public Class LienSearch
                         entity.ORDERDATE = Format(Now, "MM/dd/yyyy")
                         entity.CRITDATE = uxNeedByDatePicker.Text
                         entity.NOTES = uxInstructionsTextBox.Text.Trim
-                        entity.OrderID = lsr.OrderIDFromLienSearchPartner
+                        entity.OrderID = orderResponse.OrderIDFromLienSearchPartner
                         Dim Result As Integer = CInt(CBool(dal.AddRecord(entity, args(1).Trim)))
                         If Result Then MessageBox.Show("Error: " & Result.ToString & " adding record to required items.")
                         SyncCriticalItem()
