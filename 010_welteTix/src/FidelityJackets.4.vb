@@ -179,8 +179,8 @@ Partial Public Class FidelityJackets
                         i.allowEditAfterReported = False
                     End If
                 ElseIf i.name.Equals("Mortgage Date") Then
-                    Dim tr = tiLender.INSTRDATE
-                    If tr.HasValue Then
+                    Dim instrumentDate = tiLender.INSTRDATE
+                    If instrumentDate.HasValue Then
                         If tiLender.INSTRDATE <> Nothing Then
                             i.fieldValue = tiLender.INSTRDATE.Value()
                             i.allowEditAfterReported = False
@@ -210,8 +210,8 @@ Partial Public Class FidelityJackets
                     ' becomes "093000", which displays as "9:30 AM". ParseExact throws
                     ' FormatException on more than six digits or an out-of-range time. This branch
                     ' skips -1 and 0.
-                    Dim tR = tiLender.EFFTIME
-                    If tR.ToString <> String.Empty Then
+                    Dim effectiveTime = tiLender.EFFTIME
+                    If effectiveTime.ToString <> String.Empty Then
                         If tiLender.EFFTIME.ToString <> "-1" Then
                             If tiLender.EFFTIME.ToString IsNot Nothing Then
                                 If tiLender.EFFTIME.ToString <> "0" Then
@@ -267,8 +267,8 @@ Partial Public Class FidelityJackets
                         i.allowEditAfterReported = False
                     End If
                 ElseIf i.name.Equals("Mortgage Date") Then
-                    Dim tr = tiOwner.INSTRDATE
-                    If tr.HasValue Then
+                    Dim instrumentDate = tiOwner.INSTRDATE
+                    If instrumentDate.HasValue Then
                         If tiOwner.INSTRDATE <> Nothing Then
                             i.fieldValue = tiOwner.INSTRDATE.Value()
                             i.allowEditAfterReported = False
@@ -281,8 +281,8 @@ Partial Public Class FidelityJackets
                     End If
                 ElseIf i.name.Equals("Policy Effective Time") Then
                     ' Only -1 is skipped here, so 0 pads to "000000" and displays as "12:00 AM".
-                    Dim tR = tiOwner.EFFTIME
-                    If tR.ToString <> String.Empty Then
+                    Dim effectiveTime = tiOwner.EFFTIME
+                    If effectiveTime.ToString <> String.Empty Then
                         If tiOwner.EFFTIME.ToString <> "-1" Then
                             Dim d = tiOwner.EFFTIME.ToString
                             d = d.PadLeft(6, "0")
