@@ -917,11 +917,9 @@ Public Class JalsaLorDifference
         If String.IsNullOrEmpty(value) Then
             Return Nothing
         Else
-            Dim cTime As Nullable(Of DateTime)
             Dim nTime As Date
             DateTime.TryParse(value, nTime)
-            cTime = nTime
-            Return cTime
+            Return nTime
         End If
     End Function
     Private Sub uxAcceptChanges_Click(sender As Object, e As EventArgs) Handles uxAcceptChanges.Click
