@@ -62,7 +62,7 @@ Partial Public Class JALROVIORemittanceList
                     Dim endorsements As List(Of TIENDORSEMENT) = New TiEndorsementsDAL(args(2), dbEngine).GetTiEndorsements(file.fileNo)
                     Dim fileMaster As CCMASTER = New CcMasterDAL(args(2), dbEngine).GetRecord(file.fileNo)
                     Dim property1 As [PROPERTY] = New PropertyDAL(args(2), dbEngine).GetRecord(file.fileNo, 1)
-                    Dim ownerEndorments As New List(Of TIENDORSEMENT)
+                    Dim policyEndorsements As New List(Of TIENDORSEMENT)
                     Dim exp As New ExportExcel
                     exp.FileNo = file.fileNo
                     exp.PropertyAddress = file.PropertyAddress
@@ -88,7 +88,7 @@ Partial Public Class JALROVIORemittanceList
                                 ' Lender endorsements ("L") are added only when the lender premium
                                 ' is nonzero, and owner endorsements ("O") only when the owner
                                 ' premium is nonzero. Both kinds end up in this one list.
-                                ownerEndorments.AddRange(endorsements.Where(Function(i) i.POLICYCD = "L").ToList)
+                                policyEndorsements.AddRange(endorsements.Where(Function(i) i.POLICYCD = "L").ToList)
                             End If
                         End If
                     End If
@@ -122,12 +122,12 @@ Partial Public Class JALROVIORemittanceList
                             remitAmount += ow.RemitAmount
                             totalPremium += ow.Premium
                             If Not endorsements Is Nothing Then
-                                ownerEndorments.AddRange(endorsements.Where(Function(i) i.POLICYCD = "O").ToList)
+                                policyEndorsements.AddRange(endorsements.Where(Function(i) i.POLICYCD = "O").ToList)
                             End If
                         End If
                     End If
-                    If Not ownerEndorments Is Nothing Then
-                        For Each oend In ownerEndorments
+                    If Not policyEndorsements Is Nothing Then
+                        For Each oend In policyEndorsements
                             Dim endorsementRemit As New remittance
                             endorsementRemit.FileNo = file.fileNo
                             endorsementRemit.RemitType = "Endorsement: " & oend.ENDNAME
