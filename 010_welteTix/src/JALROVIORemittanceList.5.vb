@@ -62,7 +62,7 @@ Partial Public Class JALROVIORemittanceList
                     Dim endorsements As List(Of TIENDORSEMENT) = New TiEndorsementsDAL(args(2), dbEngine).GetTiEndorsements(file.fileNo)
                     Dim fileMaster As CCMASTER = New CcMasterDAL(args(2), dbEngine).GetRecord(file.fileNo)
                     Dim property1 As [PROPERTY] = New PropertyDAL(args(2), dbEngine).GetRecord(file.fileNo, 1)
-                    Dim ownerEndorments As New List(Of TIENDORSEMENT)
+                    Dim policyEndorsements As New List(Of TIENDORSEMENT)
                     Dim exp As New ExportExcel
                     exp.FileNo = file.fileNo
                     exp.PropertyAddress = file.PropertyAddress
@@ -88,7 +88,7 @@ Partial Public Class JALROVIORemittanceList
                                 ' Lender endorsements ("L") are added only when the lender premium
                                 ' is nonzero, and owner endorsements ("O") only when the owner
                                 ' premium is nonzero. Both kinds end up in this one list.
-                                ownerEndorments.AddRange(endorsements.Where(Function(i) i.POLICYCD = "L").ToList)
+                                policyEndorsements.AddRange(endorsements.Where(Function(i) i.POLICYCD = "L").ToList)
                             End If
                         End If
                     End If
@@ -122,12 +122,12 @@ Partial Public Class JALROVIORemittanceList
                             remitAmount += ow.RemitAmount
                             totalPremium += ow.Premium
                             If Not endorsements Is Nothing Then
-                                ownerEndorments.AddRange(endorsements.Where(Function(i) i.POLICYCD = "O").ToList)
+                                policyEndorsements.AddRange(endorsements.Where(Function(i) i.POLICYCD = "O").ToList)
                             End If
                         End If
                     End If
-                    If Not ownerEndorments Is Nothing Then
-                        For Each oend In ownerEndorments
+                    If Not policyEndorsements Is Nothing Then
+                        For Each oend In policyEndorsements
                             Dim endorsementRemit As New remittance
                             endorsementRemit.FileNo = file.fileNo
                             endorsementRemit.RemitType = "Endorsement: " & oend.ENDNAME
@@ -150,11 +150,11 @@ Partial Public Class JALROVIORemittanceList
                         ' The property state is converted to initials to match the state codes
                         ' used in isCPLFeeByTransaction and cplStates. The first property record
                         ' must exist.
-                        Dim byu = StateRoutinesClass.StateNameToInitials(property1.PROPSTATE)
+                        Dim stateInitials = StateRoutinesClass.StateNameToInitials(property1.PROPSTATE)
                         ' States on the per-transaction list get one CPL fee per file with an
                         ' empty product name. Every other state gets one fee per CPL row, priced
                         ' by that row's ProductName.
-                        Dim feeByTransaction = isCPLFeeByTransaction(byu)
+                        Dim feeByTransaction = isCPLFeeByTransaction(stateInitials)
                         ' Only rows marked "CPL" are used, newest first, and this order sets the
                         ' order of the child rows.
                         Dim cplJackets = fileCpls.Where(Function(i) i.CPLorJacket = "CPL").OrderByDescending(Function(i) i.CreatedDateTIme).ToList
@@ -163,7 +163,7 @@ Partial Public Class JALROVIORemittanceList
                             Dim add As New remittance
                             add.FileNo = file.fileNo
                             add.RemitType = "CPL"
-                            add.RemitAmount = GetFeeAmount(byu, "", fileMaster.REFINANCE)
+                            add.RemitAmount = GetFeeAmount(stateInitials, "", fileMaster.REFINANCE)
                             ' Premium and RemitAmount are equal for CPL rows, so the Net Amount
                             ' and Gross Amount columns show the same value.
                             add.Premium = add.RemitAmount
@@ -172,7 +172,7 @@ Partial Public Class JALROVIORemittanceList
                             ' the file's premium and remittance totals only when the state is in
                             ' cplStates.states. For example, a 25.00 fee in a state not on that
                             ' list shows as 25.00 under CPL while the file totals stay unchanged.
-                            If cplStates.states.Where(Function(i) i = byu).Count > 0 Then
+                            If cplStates.states.Where(Function(i) i = stateInitials).Count > 0 Then
                                 remitAmount += add.RemitAmount
                                 totalPremium += add.Premium
                             End If
@@ -182,15 +182,15 @@ Partial Public Class JALROVIORemittanceList
                                 add.FileNo = file.fileNo
                                 add.RemitType = "CPL-" & Jacket.PolicyNumber
                                 add.RemitAmount = 0
-                                add.RemitAmount = GetFeeAmount(byu, Jacket.ProductName, fileMaster.REFINANCE)
+                                add.RemitAmount = GetFeeAmount(stateInitials, Jacket.ProductName, fileMaster.REFINANCE)
                                 add.Premium = add.RemitAmount
-                                If cplStates.states.Where(Function(i) i = byu).Count > 0 Then
+                                If cplStates.states.Where(Function(i) i = stateInitials).Count > 0 Then
                                     remitAmount += add.RemitAmount
                                     totalPremium += add.Premium
                                 End If
                                 ' Propertystate is set only on per-jacket rows; the
                                 ' per-transaction row leaves it unset.
-                                add.Propertystate = byu
+                                add.Propertystate = stateInitials
                                 cplremits.Add(add)
                                 count += 1
                             Next
@@ -207,7 +207,7 @@ Partial Public Class JALROVIORemittanceList
             Grid.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.Fill
             ' Existing child templates and summary rows are cleared first so that a repeated call
             ' does not stack duplicates.
-            CType(Grid.MasterTemplate, GridViewTemplate).Templates.Clear()
+            Grid.MasterTemplate.Templates.Clear()
             Dim Jackets As New GridViewTemplate
             Jackets.Caption = "Jackets"
             Jackets.AllowAddNewRow = False
@@ -247,11 +247,11 @@ Partial Public Class JALROVIORemittanceList
             ' child rows.
             Jackets.AutoGenerateColumns = False
             Jackets.DataSource = remits
-            CType(Grid.MasterTemplate, GridViewTemplate).Templates.Add(Jackets)
+            Grid.MasterTemplate.Templates.Add(Jackets)
 
             ' Child rows are matched to a file by FileNo. If a file number appears twice in files,
             ' both parent rows show the same children.
-            Dim relation = New GridViewRelation(CType(Grid.MasterTemplate, GridViewTemplate))
+            Dim relation = New GridViewRelation(Grid.MasterTemplate)
             relation.ChildTemplate = Jackets
             relation.RelationName = "FileToRemits"
             relation.ParentColumnNames.Add("FileNo")
@@ -295,9 +295,9 @@ Partial Public Class JALROVIORemittanceList
 
                 cpls.AutoGenerateColumns = False
                 cpls.DataSource = cplremits
-                CType(Grid.MasterTemplate, GridViewTemplate).Templates.Add(cpls)
+                Grid.MasterTemplate.Templates.Add(cpls)
 
-                Dim cplrelation = New GridViewRelation(CType(Grid.MasterTemplate, GridViewTemplate))
+                Dim cplrelation = New GridViewRelation(Grid.MasterTemplate)
                 cplrelation.ChildTemplate = cpls
                 cplrelation.RelationName = "CplRemit"
                 cplrelation.ParentColumnNames.Add("FileNo")
@@ -320,8 +320,8 @@ Partial Public Class JALROVIORemittanceList
             Dim groupSummaryRowItem1 = New GridViewSummaryRowItem() From {nofiles, premium, remitamt}
             ' The bottom summary rows are cleared before adding so that only one summary row
             ' remains after repeated calls.
-            CType(Grid.MasterTemplate, GridViewTemplate).SummaryRowsBottom.Clear()
-            CType(Grid.MasterTemplate, GridViewTemplate).SummaryRowsBottom.Add(groupSummaryRowItem1)
+            Grid.MasterTemplate.SummaryRowsBottom.Clear()
+            Grid.MasterTemplate.SummaryRowsBottom.Add(groupSummaryRowItem1)
             ' The first row is made current only when there is one, because ChildRows(0) has no
             ' row to return on an empty list.
             If data.Count > 0 Then

@@ -285,7 +285,7 @@ Partial Public Class JALROVIORemittanceList
 
         ' This compares exact types, so only summary rows, and not subclasses of them, get the
         ' taller 40-pixel height.
-        If CType(e.RowElement.RowInfo, Object).[GetType]() Is GetType(GridViewSummaryRowInfo) Then
+        If e.RowElement.RowInfo.[GetType]() Is GetType(GridViewSummaryRowInfo) Then
             e.RowElement.RowInfo.Height = 40
         End If
     End Sub
@@ -300,7 +300,7 @@ Partial Public Class JALROVIORemittanceList
         End If
     End Sub
 
-    Private Sub RATICRemittanceList_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
+    Private Sub JALROVIORemittanceList_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         ' All three workers must exist before the form can close, since IsBusy is read on each of
         ' them.
         If (_remittanceListThread.IsBusy OrElse _submitremittancePartialThread.IsBusy OrElse _submitremittanceThread.IsBusy) Then

@@ -917,11 +917,9 @@ Public Class JalsaLorDifference
         If String.IsNullOrEmpty(value) Then
             Return Nothing
         Else
-            Dim cTime As Nullable(Of DateTime)
             Dim nTime As Date
             DateTime.TryParse(value, nTime)
-            cTime = nTime
-            Return cTime
+            Return nTime
         End If
     End Function
     Private Sub uxAcceptChanges_Click(sender As Object, e As EventArgs) Handles uxAcceptChanges.Click
@@ -980,7 +978,7 @@ Public Class JalsaLorDifference
                                     ' CInt rounds any fraction to a whole number, with halves
                                     ' going to even, so 1500.5 becomes 1500. An empty new value
                                     ' stores 0.
-                                    Me.ccFile.CCMaster.LOANAMOUNT = CInt(0)
+                                    Me.ccFile.CCMaster.LOANAMOUNT = 0
                                 Else
                                     Me.ccFile.CCMaster.LOANAMOUNT = CInt(row.Cells("New").Value)
                                 End If

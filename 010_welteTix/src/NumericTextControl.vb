@@ -301,18 +301,16 @@ Class NumericTextControl
     ''' </summary>
     Public ReadOnly Property IntValue() As Integer
         Get
-            Dim outValue As Integer
             Try
 
                 If Text = "" Then
                     Return 0
                 Else
-                    outValue = Integer.Parse(Me.Text.Replace(",", "").Replace("(", "").Replace(")", ""), System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowThousands)
-                    Return outValue
+                    Return Integer.Parse(Me.Text.Replace(",", "").Replace("(", "").Replace(")", ""), System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowThousands)
                 End If
 
             Catch ex As FormatException
-                MessageBox.Show("invalid format 1: " + ex.Message.ToString())
+                MessageBox.Show("invalid format 1: " + ex.Message)
                 Return 0
             Catch e2 As OverflowException
                 MessageBox.Show("Exceeded min/max value!")
@@ -336,7 +334,7 @@ Class NumericTextControl
                 End If
 
             Catch ex As FormatException
-                MessageBox.Show("invalid format 2: " + ex.Message.ToString())
+                MessageBox.Show("invalid format 2: " + ex.Message)
             End Try
 
 
