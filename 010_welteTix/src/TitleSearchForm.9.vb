@@ -241,15 +241,15 @@ Partial Public Class TitleSearchForm
 
         ' If GetWestcorOrderTypes threw inside DoWork, reading e.Result here rethrows that
         ' exception wrapped in a TargetInvocationException.
-        Dim wnsr As WestCorResponse = DirectCast(e.Result, WestCorResponse)
-        If wnsr.success Then
+        Dim westcorResponse As WestCorResponse = DirectCast(e.Result, WestCorResponse)
+        If westcorResponse.success Then
             Dim serializer = New Script.Serialization.JavaScriptSerializer()
             ' The JavaScriptSerializer default limit is 2,097,152 characters. Longer responses
             ' would fail to deserialize without this.
             serializer.MaxJsonLength = Integer.MaxValue
             ' In VB "\n" is the two characters backslash and n, not a newline. Only those literal
             ' escape sequences are removed from the JSON text.
-            Dim eo = wnsr.jsonresponse.Replace("\n", "")
+            Dim eo = westcorResponse.jsonresponse.Replace("\n", "")
             Dim rsp As WescorSearchZipResponse = serializer.Deserialize(Of WescorSearchZipResponse)(eo)
             ' DisplayMember and ValueMember are set before DataSource, so the items bind with
             ' Value shown and Key as the selected value.
@@ -257,7 +257,7 @@ Partial Public Class TitleSearchForm
             uxOrderTypesDropDown.ValueMember = "Key"
             uxOrderTypesDropDown.DataSource = rsp.searchTypes
         Else
-            MsgBox("Could Not load Order Types" + vbNewLine + wnsr.ErrorMessage)
+            MsgBox("Could Not load Order Types" + vbNewLine + westcorResponse.ErrorMessage)
         End If
 
 
