@@ -1472,7 +1472,7 @@ Public Class JalsaLorTitleSearch
         Dim frm As New RennoMexClear2Gofrm()
         frm.args = args
         frm.frmType = 1
-        frm.cegor = c2go
+        frm.clear2GoResult = c2go
         frm.ShowDialog()
     End Sub
 

@@ -7,7 +7,7 @@ Public Class RennoMexClear2Gofrm
     Public dbEngine As DbRoutines = Nothing
     Public SSNs As List(Of BSINFOSSN)
     Public submitClick As Boolean = False
-    Public cegor As C2GoRes
+    Public clear2GoResult As C2GoRes
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
 
@@ -59,8 +59,8 @@ Public Class RennoMexClear2Gofrm
         Else
             pnlData.Visible = True
             pnlSSN.Visible = False
-            If cegor IsNot Nothing Then
-                txtNotes.Text = cegor.notes
+            If clear2GoResult IsNot Nothing Then
+                txtNotes.Text = clear2GoResult.notes
             End If
         End If
 
