@@ -90,8 +90,8 @@ Partial Public Class PartnerEmailForm
                 ' A required item is logged only after the service reports success. args(1),
                 ' trimmed, is the file number the record is added under. It is the same value sent
                 ' as ClientFileNumber.
-                Dim gothere As New CritItemsDAL(args(2), dbEngine)
-                Dim newCritItem = gothere.Initialize_Field_Values
+                Dim critDal As New CritItemsDAL(args(2), dbEngine)
+                Dim newCritItem = critDal.Initialize_Field_Values
                 newCritItem.TYPE = "Survey - " + partner
                 newCritItem.NAMEADDRX = partner
                 ' ORDERDATE is the local clock as month/day/year with leading zeros. CRITDATE is
@@ -103,7 +103,7 @@ Partial Public Class PartnerEmailForm
                 ' AddRecord returns a non-zero code on failure. That code is shown, but the
                 ' success message still follows, because the partner order has already been
                 ' placed.
-                Dim x As Integer = gothere.AddRecord(newCritItem, args(1).Trim)
+                Dim x As Integer = critDal.AddRecord(newCritItem, args(1).Trim)
                 If x Then MessageBox.Show("Error " & x.ToString & " adding record To required items.")
                 MsgBox("Order Submitted Successfully", vbInformation, "Order Submitted")
                 ' The check on IsBusy avoids the InvalidOperationException that RunWorkerAsync
@@ -185,15 +185,15 @@ Partial Public Class PartnerEmailForm
                 If orderResponse.errors <> String.Empty Then
                     MessageBox.Show("Error submitting Exacta Lien Search." & vbNewLine & vbNewLine & orderResponse.errors, "Error")
                 Else
-                    Dim gothere As New CritItemsDAL(args(2), dbEngine)
-                    Dim newCritItem = gothere.Initialize_Field_Values
+                    Dim critDal As New CritItemsDAL(args(2), dbEngine)
+                    Dim newCritItem = critDal.Initialize_Field_Values
                     newCritItem.TYPE = "Lien Search - Exacta"
                     newCritItem.NAMEADDRX = "Exacta Lien Search"
                     newCritItem.ORDERDATE = Format(Now(), "MM/dd/yyyy")
                     newCritItem.CRITDATE = uxNeedByDatePicker.Text
                     newCritItem.NOTES = uxNotesTextBox.Text.Trim()
                     newCritItem.OrderID = orderResponse.StarsOrderID
-                    Dim x As Integer = gothere.AddRecord(newCritItem, args(1).Trim)
+                    Dim x As Integer = critDal.AddRecord(newCritItem, args(1).Trim)
                     If x Then MessageBox.Show("Error  " & x.ToString & " adding record To required items.")
                 End If
             Catch ex As Exception
@@ -409,15 +409,15 @@ Partial Public Class PartnerEmailForm
                             MessageBox.Show("Could Not submit order." & vbNewLine & orderResponse.ErrorDescription)
                         Else
 
-                            Dim gothere As New CritItemsDAL(args(2), dbEngine)
-                            Dim newCritItem = gothere.Initialize_Field_Values
+                            Dim critDal As New CritItemsDAL(args(2), dbEngine)
+                            Dim newCritItem = critDal.Initialize_Field_Values
                             newCritItem.TYPE = "Title Search - " + partnerDisplayName
                             newCritItem.NAMEADDRX = partnerDisplayName
                             newCritItem.ORDERDATE = Format(Now(), "MM/dd/yyyy")
                             newCritItem.CRITDATE = uxNeedByDatePicker.Text
                             newCritItem.NOTES = uxNotesTextBox.Text.Trim()
                             newCritItem.OrderID = orderResponse.orderId
-                            Dim x As Integer = gothere.AddRecord(newCritItem, args(1).Trim)
+                            Dim x As Integer = critDal.AddRecord(newCritItem, args(1).Trim)
                             If x Then MessageBox.Show("Error " & x.ToString & " adding record To required items.")
                         End If
                     Case "Survey"
@@ -483,15 +483,15 @@ Partial Public Class PartnerEmailForm
                             MessageBox.Show("Could Not submit order." & vbNewLine & orderResponse.ErrorDescription)
                         Else
 
-                            Dim gothere As New CritItemsDAL(args(2), dbEngine)
-                            Dim newCritItem = gothere.Initialize_Field_Values
+                            Dim critDal As New CritItemsDAL(args(2), dbEngine)
+                            Dim newCritItem = critDal.Initialize_Field_Values
                             newCritItem.TYPE = "Survey - " + partnerDisplayName
                             newCritItem.NAMEADDRX = partnerDisplayName
                             newCritItem.ORDERDATE = Format(Now(), "MM/dd/yyyy")
                             newCritItem.CRITDATE = uxNeedByDatePicker.Text
                             newCritItem.NOTES = uxNotesTextBox.Text.Trim()
                             newCritItem.OrderID = orderResponse.orderId
-                            Dim x As Integer = gothere.AddRecord(newCritItem, args(1).Trim)
+                            Dim x As Integer = critDal.AddRecord(newCritItem, args(1).Trim)
                             If x Then MessageBox.Show("Error " & x.ToString & " adding record To required items.")
                         End If
                     Case "TitleCurative"
@@ -618,15 +618,15 @@ Partial Public Class PartnerEmailForm
                             errorDesc = "**Error**"
                             MessageBox.Show("Could Not submit order." & vbNewLine & orderResponse.ErrorDescription)
                         Else
-                            Dim gothere As New CritItemsDAL(args(2), dbEngine)
-                            Dim newCritItem = gothere.Initialize_Field_Values
+                            Dim critDal As New CritItemsDAL(args(2), dbEngine)
+                            Dim newCritItem = critDal.Initialize_Field_Values
                             newCritItem.TYPE = "Lien Search - " + partner
                             newCritItem.NAMEADDRX = partner
                             newCritItem.ORDERDATE = Format(Now(), "MM/dd/yyyy")
                             newCritItem.CRITDATE = uxNeedByDatePicker.Text
                             newCritItem.NOTES = uxNotesTextBox.Text.Trim()
                             newCritItem.OrderID = orderResponse.orderId
-                            Dim x As Integer = gothere.AddRecord(newCritItem, args(1).Trim)
+                            Dim x As Integer = critDal.AddRecord(newCritItem, args(1).Trim)
                             If x Then MessageBox.Show("Error " & x.ToString & " adding record To required items.")
                         End If
                 End Select
