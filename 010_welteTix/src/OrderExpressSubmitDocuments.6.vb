@@ -184,7 +184,7 @@ Partial Public Class OrderExpressSubmitDocuments
 
 
     Private Function ExportTSS() As List(Of Long)
-        Dim fhy As ccLink.FullFile
+        Dim fullFile As ccLink.FullFile
         Dim fileids As New List(Of Long)
 
         Dim info As ccLink.PARCEL
@@ -200,14 +200,14 @@ Partial Public Class OrderExpressSubmitDocuments
             Using c As New ccLink.TelteNexClient
 
                 ' args(0) is the client ID here, so it must be set before this runs.
-                fhy = c.GetFullFileInfoByClientIDAndFileNo(args(0), fileNo)
+                fullFile = c.GetFullFileInfoByClientIDAndFileNo(args(0), fileNo)
             End Using
 
 
-            If fhy.CCMaster.AGNTFILENO = String.Empty Then
+            If fullFile.CCMaster.AGNTFILENO = String.Empty Then
                 sAGENTFILENO = fileNo
             Else
-                sAGENTFILENO = fhy.CCMaster.AGNTFILENO
+                sAGENTFILENO = fullFile.CCMaster.AGNTFILENO
             End If
 
             ' The upload later rebuilds this same temp path from the agent file number, so the
@@ -222,9 +222,9 @@ Partial Public Class OrderExpressSubmitDocuments
                 sw.WriteLine(sAGENTFILENO)
 
 
-                If fhy.TiCommit.EFFDATE IsNot Nothing Then
+                If fullFile.TiCommit.EFFDATE IsNot Nothing Then
 
-                    Dim sDate As String = fhy.TiCommit.EFFDATE.Value.ToString("yyyy-MM-dd")
+                    Dim sDate As String = fullFile.TiCommit.EFFDATE.Value.ToString("yyyy-MM-dd")
 
                     If sDate <> String.Empty Then
                         sw.WriteLine(sDate)
@@ -237,7 +237,7 @@ Partial Public Class OrderExpressSubmitDocuments
                     sw.WriteLine("9902")
                 End If
 
-                Dim blist = (From b In fhy.BSInfo
+                Dim blist = (From b In fullFile.BSInfo
                              Where b.BSFLAG = "B" Order By b.BSORDER Select b).ToList
 
                 ' Only the first four buyers by BSORDER are written. Fewer are padded with 9902,
@@ -258,7 +258,7 @@ Partial Public Class OrderExpressSubmitDocuments
 
                 Next
 
-                Dim slist = (From b In fhy.BSInfo
+                Dim slist = (From b In fullFile.BSInfo
                              Where b.BSFLAG = "S" Order By b.BSORDER Select b).ToList
 
                 For z = 0 To 3
@@ -280,33 +280,33 @@ Partial Public Class OrderExpressSubmitDocuments
 
                 ' Only the first property is used. If there is none, the exception goes to the
                 ' Catch and the .ort is neither completed nor uploaded.
-                If fhy.Property(0).PROPSTREET <> String.Empty Then
-                    sw.WriteLine(fhy.Property(0).PROPSTREET)
+                If fullFile.Property(0).PROPSTREET <> String.Empty Then
+                    sw.WriteLine(fullFile.Property(0).PROPSTREET)
                 Else
                     sw.WriteLine("9902")
                 End If
 
-                If fhy.Property(0).PROPCOUNTY <> String.Empty Then
-                    sw.WriteLine(fhy.Property(0).PROPCOUNTY)
+                If fullFile.Property(0).PROPCOUNTY <> String.Empty Then
+                    sw.WriteLine(fullFile.Property(0).PROPCOUNTY)
                 Else
                     sw.WriteLine("9902")
                 End If
 
                 ' For example, "Harris" and "TX" give "Harris County, TX". With no county but a
                 ' state, the line is ", TX".
-                If fhy.Property(0).PROPCOUNTY <> String.Empty Then
-                    sw.WriteLine(fhy.Property(0).PROPCOUNTY & " County, " & fhy.Property(0).PROPSTATE)
+                If fullFile.Property(0).PROPCOUNTY <> String.Empty Then
+                    sw.WriteLine(fullFile.Property(0).PROPCOUNTY & " County, " & fullFile.Property(0).PROPSTATE)
                 Else
-                    If fhy.Property(0).PROPSTATE <> String.Empty Then
-                        sw.WriteLine(", " & fhy.Property(0).PROPSTATE)
+                    If fullFile.Property(0).PROPSTATE <> String.Empty Then
+                        sw.WriteLine(", " & fullFile.Property(0).PROPSTATE)
                     Else
                         sw.WriteLine("9902")
                     End If
 
                 End If
 
-                If fhy.Property(0).PROPZIP <> String.Empty Then
-                    sw.WriteLine(fhy.Property(0).PROPZIP)
+                If fullFile.Property(0).PROPZIP <> String.Empty Then
+                    sw.WriteLine(fullFile.Property(0).PROPZIP)
                 Else
                     sw.WriteLine("9902")
                 End If
@@ -321,7 +321,7 @@ Partial Public Class OrderExpressSubmitDocuments
 
             ' SingleOrDefault throws if two parcels share a type. The Catch then ends the export,
             ' and only the documents uploaded before that are returned.
-            info = (From p In fhy.Parcel Where p.TYPECODE = "LGL" Select p).SingleOrDefault
+            info = (From p In fullFile.Parcel Where p.TYPECODE = "LGL" Select p).SingleOrDefault
 
             If info IsNot Nothing Then
 
@@ -356,7 +356,7 @@ Partial Public Class OrderExpressSubmitDocuments
             End If
 
 
-            bsone = (From p In fhy.Parcel Where p.TYPECODE = "CE" Select p).SingleOrDefault
+            bsone = (From p In fullFile.Parcel Where p.TYPECODE = "CE" Select p).SingleOrDefault
 
             If bsone IsNot Nothing Then
 
@@ -413,8 +413,8 @@ Partial Public Class OrderExpressSubmitDocuments
             End If
 
 
-            bsone = (From p In fhy.Parcel Where p.TYPECODE = "CR" Select p).SingleOrDefault
-            bstwo = (From p In fhy.Parcel Where p.TYPECODE = "CAR" Select p).SingleOrDefault
+            bsone = (From p In fullFile.Parcel Where p.TYPECODE = "CR" Select p).SingleOrDefault
+            bstwo = (From p In fullFile.Parcel Where p.TYPECODE = "CAR" Select p).SingleOrDefault
 
             ' The CR and CAR texts go into one .sb1 file, each block starting with its own "##" line.
             ' The file is written if either one exists.
