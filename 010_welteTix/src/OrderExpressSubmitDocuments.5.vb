@@ -319,8 +319,8 @@ Partial Public Class OrderExpressSubmitDocuments
                         ' In Visual Basic a Nothing string compares equal to String.Empty, so both
                         ' a null and an empty name leave the field unset.
                         If fullFile.CCMaster.BNAMES <> String.Empty Then
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(fullFile.CCMaster.BNAMES)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(fullFile.CCMaster.BNAMES)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "OwnerOption"
@@ -333,8 +333,8 @@ Partial Public Class OrderExpressSubmitDocuments
 
                     Case "MortInsured"
                         If fullFile.CCMaster.LENDINSURE <> String.Empty Then
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(fullFile.CCMaster.LENDINSURE)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(fullFile.CCMaster.LENDINSURE)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "MortIoption"
@@ -348,8 +348,8 @@ Partial Public Class OrderExpressSubmitDocuments
                     Case "MortBorrower"
                         ' The borrower names reuse BNAMES, the same source as OwnerInsured.
                         If fullFile.CCMaster.BNAMES <> String.Empty Then
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(fullFile.CCMaster.BNAMES)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(fullFile.CCMaster.BNAMES)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "MortBoption"
@@ -374,8 +374,8 @@ Partial Public Class OrderExpressSubmitDocuments
                     Case "CurrentHolders"
                         ' TITLEVEST feeds both this field and TitleVested.
                         If fullFile.CCMaster.TITLEVEST <> String.Empty Then
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(fullFile.CCMaster.TITLEVEST)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(fullFile.CCMaster.TITLEVEST)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "BinderLien"
@@ -393,8 +393,8 @@ Partial Public Class OrderExpressSubmitDocuments
                             ' The same converted parcel text also fills SchedB, SchedBReq,
                             ' Exceptions, OwnerSchedB, MortgSchedB and MortgSchedBII.
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "CmtIssueDate"
@@ -444,8 +444,8 @@ Partial Public Class OrderExpressSubmitDocuments
                         Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "SchedBReq"
@@ -454,8 +454,8 @@ Partial Public Class OrderExpressSubmitDocuments
                         Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "Exceptions"
@@ -464,8 +464,8 @@ Partial Public Class OrderExpressSubmitDocuments
                         Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "PropType"
@@ -491,8 +491,8 @@ Partial Public Class OrderExpressSubmitDocuments
                         Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "MortgSchedB"
@@ -501,8 +501,8 @@ Partial Public Class OrderExpressSubmitDocuments
                         Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "PolicyDate"
@@ -513,8 +513,8 @@ Partial Public Class OrderExpressSubmitDocuments
 
                     Case "TitleVested"
                         If fullFile.CCMaster.TITLEVEST <> String.Empty Then
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(fullFile.CCMaster.TITLEVEST)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(fullFile.CCMaster.TITLEVEST)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "DonePolicy"
@@ -578,8 +578,8 @@ Partial Public Class OrderExpressSubmitDocuments
 
                         ' The RTF is stored as bytes using the same ANSI encoding as the other
                         ' long text fields.
-                        Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(_encodedRTF)
-                        AdoFld.Value = foo
+                        Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(_encodedRTF)
+                        AdoFld.Value = textBytes
 
 
                     Case "MoreInterestInLand"
@@ -593,8 +593,8 @@ Partial Public Class OrderExpressSubmitDocuments
                         Dim Parcel = fullFile.Parcel.Where(Function(p) p.PROPID = Prop.PROPIDENT).Select(Function(p) p).FirstOrDefault
                         If Parcel IsNot Nothing Then
                             Dim convertedText As String = ConvertToBullets(Parcel.TEXT)
-                            Dim foo As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
-                            AdoFld.Value = foo
+                            Dim textBytes As Byte() = System.Text.Encoding.Default.GetBytes(convertedText)
+                            AdoFld.Value = textBytes
                         End If
 
                     Case "OwnerInstrNum"
