@@ -694,7 +694,7 @@ Partial Public Class TitleSearchForm
 
                 ' orderTypeID takes the dropdown's SelectedValue, while the XML ORDERTYPE element
                 ' took its display text.
-                Dim mother As New XchangeCreateRequest With {
+                Dim createRequest As New XchangeCreateRequest With {
                     .clientNo = Args(0),
                     .fileNo = Args(1).Trim,
                     .emailID = Creds.userName,
@@ -704,14 +704,14 @@ Partial Public Class TitleSearchForm
                 }
                 ' Only a fully checked box sets highPriority. Any other state sends False.
                 If Me.uxHighPriority.CheckState = Windows.Forms.CheckState.Checked Then
-                    mother.highPriority = True
+                    createRequest.highPriority = True
                 End If
-                mother.Notes = Me.uxInstructionsTextBox.Text.Trim
-                mother.dateNeededBy = Me.uxNeedByDatePicker.Value.ToShortDateString
+                createRequest.Notes = Me.uxInstructionsTextBox.Text.Trim
+                createRequest.dateNeededBy = Me.uxNeedByDatePicker.Value.ToShortDateString
                 ' This is empty unless the TitleWrite export ran. When it ran, the value is the
                 ' same as CCORDERID in the XML.
-                mother.TitleWriteOrderId = TitleWriteOrderId
-                mother.additionalNotificationEmail = Me.uxAdditionalEmail.Text.Trim
+                createRequest.TitleWriteOrderId = TitleWriteOrderId
+                createRequest.additionalNotificationEmail = Me.uxAdditionalEmail.Text.Trim
 
 
                 ' Column 0 marks a row as checked (non-zero), column 2 is the value handed to
@@ -749,14 +749,14 @@ Partial Public Class TitleSearchForm
 
                 ' This is assigned after both the export and the grid loop, so it holds every id
                 ' gathered above.
-                mother.documentStorageIDs = docstorageList
+                createRequest.documentStorageIDs = docstorageList
 
                 ' The serializer's default length limit would throw on large requests. The same
                 ' instance also deserializes the response, so the raised limit covers both
                 ' directions.
                 Dim js As New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
 
-                Dim jStr As String = js.Serialize(mother)
+                Dim jStr As String = js.Serialize(createRequest)
                 Dim jsonBytes() As Byte = Encoding.UTF8.GetBytes(jStr)
                 ' ContentLength must be the UTF-8 byte count, not the string length, and it must
                 ' be set before the stream is opened. Example: "é" is 1 character but 2 bytes.
