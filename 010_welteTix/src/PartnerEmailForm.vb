@@ -166,7 +166,7 @@ Partial Public Class PartnerEmailForm
                 Dim serializer As New JavaScriptSerializer()
                 serializer.MaxJsonLength = Int32.MaxValue
 
-                Dim smallXtraNode As XmlNode
+                Dim optionNode As XmlNode
                 Dim result As String
                 Using sr As New StreamReader(request__1.GetResponse.GetResponseStream)
                     result = sr.ReadToEnd()
@@ -180,26 +180,26 @@ Partial Public Class PartnerEmailForm
                 PictureBox1.SizeMode = PictureBoxSizeMode.Normal
                 PictureBox1.Image = logo
 
-                Dim xWnd As New System.Xml.XmlDocument
+                Dim optionsDoc As New System.Xml.XmlDocument
                 ' Drops the last six characters of args(2) and loads Options.xml from what is
                 ' left, so args(2) must be at least six characters long. The path is upper-cased,
                 ' but the Length used is the original's.
-                xWnd.Load(args(2).ToUpper.Substring(0, args(2).Length - 6) & "\Options.xml")
-                smallXtraNode = xWnd.DocumentElement.SelectSingleNode("/CompanyOptions/CriticalDateDays")
-                If smallXtraNode Is Nothing = False Then
-                    If smallXtraNode.InnerText <> "0" AndAlso smallXtraNode.InnerText <> String.Empty Then
+                optionsDoc.Load(args(2).ToUpper.Substring(0, args(2).Length - 6) & "\Options.xml")
+                optionNode = optionsDoc.DocumentElement.SelectSingleNode("/CompanyOptions/CriticalDateDays")
+                If optionNode Is Nothing = False Then
+                    If optionNode.InnerText <> "0" AndAlso optionNode.InnerText <> String.Empty Then
                         ' InnerText is converted to Integer, so non-numeric text throws. "0" and
                         ' empty text keep the default of 3.
-                        daysBeforeClosing = smallXtraNode.InnerText
+                        daysBeforeClosing = optionNode.InnerText
                     End If
                 End If
-                smallXtraNode = Nothing
+                optionNode = Nothing
 
-                smallXtraNode = xWnd.DocumentElement.SelectSingleNode("/CompanyOptions/CriticalDateDaysAfterOrderDate")
-                If smallXtraNode Is Nothing = False Then
-                    If smallXtraNode.InnerText <> "0" AndAlso smallXtraNode.InnerText <> String.Empty Then
+                optionNode = optionsDoc.DocumentElement.SelectSingleNode("/CompanyOptions/CriticalDateDaysAfterOrderDate")
+                If optionNode Is Nothing = False Then
+                    If optionNode.InnerText <> "0" AndAlso optionNode.InnerText <> String.Empty Then
                         ' Same rule as above; "0" or empty text keeps the default of 5 days.
-                        daysAfterOrder = smallXtraNode.InnerText
+                        daysAfterOrder = optionNode.InnerText
                     End If
                 End If
 
