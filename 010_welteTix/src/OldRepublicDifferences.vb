@@ -1478,18 +1478,18 @@ Public Class OldRepublicDifferences
     ''' responses(0).OrderId, so it relies on at least one response being present.
     ''' </summary>
     Private Sub OldRepublicDifferences_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        Using ffd As New JalsaLorDocuments
-            ffd.args = args
-            ffd.partnerName = partner
-            ffd.creds = creds
-            ffd.credsCollab = credsCollab
-            ffd.orderId = responses(0).OrderId
-            ffd.clientId = clientId
-            ffd.ccMasterId = ccMasterId
-            ffd.dbEngine = dbEngine
-            ffd.titlepartnerResponseXML = titlepartnerResponseXML
-            ffd.docsInCloud = docsInCloud
-            ffd.ShowDialog()
+        Using documentsForm As New JalsaLorDocuments
+            documentsForm.args = args
+            documentsForm.partnerName = partner
+            documentsForm.creds = creds
+            documentsForm.credsCollab = credsCollab
+            documentsForm.orderId = responses(0).OrderId
+            documentsForm.clientId = clientId
+            documentsForm.ccMasterId = ccMasterId
+            documentsForm.dbEngine = dbEngine
+            documentsForm.titlepartnerResponseXML = titlepartnerResponseXML
+            documentsForm.docsInCloud = docsInCloud
+            documentsForm.ShowDialog()
         End Using
     End Sub
 End Class

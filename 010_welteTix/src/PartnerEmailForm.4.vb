@@ -50,16 +50,16 @@ Partial Public Class PartnerEmailForm
                 Select Case section
                     Case "Title"
                         'get the jalsalor documents from the landtitle database and download it from there
-                        Using fad = New JalsaLorDocuments
-                            fad.args = args
-                            fad.partnerName = partner
-                            fad.isXChangeClient = False
-                            fad.creds = Me.creds
-                            fad.orderId = e.Row.Cells("OrderId").Value
-                            fad.clientId = clientId
-                            fad.ccMasterId = ccMasterId
-                            fad.dbEngine = dbEngine
-                            fad.ShowDialog()
+                        Using documentsForm = New JalsaLorDocuments
+                            documentsForm.args = args
+                            documentsForm.partnerName = partner
+                            documentsForm.isXChangeClient = False
+                            documentsForm.creds = Me.creds
+                            documentsForm.orderId = e.Row.Cells("OrderId").Value
+                            documentsForm.clientId = clientId
+                            documentsForm.ccMasterId = ccMasterId
+                            documentsForm.dbEngine = dbEngine
+                            documentsForm.ShowDialog()
                         End Using
                     Case Else
                         Try
@@ -101,13 +101,13 @@ Partial Public Class PartnerEmailForm
                 End Select
 
             Case "Cancel"
-                Using llf = New RejectForm
-                    llf.isCancelOrder = True
-                    llf.ShowDialog()
+                Using cancelForm = New RejectForm
+                    cancelForm.isCancelOrder = True
+                    cancelForm.ShowDialog()
                     ' The cancel call is made only when the dialog was confirmed. An empty or
                     ' blank reason is sent as "N/A".
-                    If llf.cancel = False Then
-                        Dim rejectReason = llf.reason.Trim
+                    If cancelForm.cancel = False Then
+                        Dim rejectReason = cancelForm.reason.Trim
                         If rejectReason = String.Empty Then rejectReason = "N/A"
                         APIFunctions.CancelOrder(partner, section, creds.userName, args(1).Trim, ccMasterId, clientId, e.Row.Cells("OrderId").Value, rejectReason)
                     End If
