@@ -319,8 +319,8 @@ Partial Public Class OrderExpressClassicImport
                 ' Raising the serializer limit avoids an exception on large payloads. The same
                 ' limit also applies to the response read below.
                 js.MaxJsonLength = Int32.MaxValue
-                Dim convO As String = js.Serialize(clsCr)
-                Dim byteArray As Byte() = Encoding.UTF8.GetBytes(convO)
+                Dim requestJson As String = js.Serialize(clsCr)
+                Dim byteArray As Byte() = Encoding.UTF8.GetBytes(requestJson)
                 ' ContentLength must be the UTF-8 byte count, not the string length, and it must
                 ' be set before the request stream is opened.
                 newClientRequest.ContentLength = byteArray.Length
