@@ -438,10 +438,10 @@ Public Class RedVisionDifferences
                                             Next
                                     End Select
                                 Next
-                                Dim vestingZ As String = vesting.Trim()
+                                Dim trimmedVesting As String = vesting.Trim()
                                 ' The trimmed text only decides whether a grantee is set. GRANTEE
                                 ' and the comparison below use the untrimmed text.
-                                If vestingZ <> String.Empty Then
+                                If trimmedVesting <> String.Empty Then
                                     If deeds Is Nothing Then
                                         deeds = New DEED()
                                         deeds.PROPID = ccFile.Property(0).PROPIDENT
