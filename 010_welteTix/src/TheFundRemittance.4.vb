@@ -10,8 +10,6 @@ Partial Public Class TheFundRemittance
 
     Public Function GenerateXML(fileNo As String, ClientNo As String) As String
 
-        Dim xmlDoc As String = String.Empty
-
         'Create database object
         Dim cc As CCMASTER = New CcMasterDAL(args(2), dbEngine).GetRecord(args(1))
 
@@ -329,9 +327,7 @@ Partial Public Class TheFundRemittance
 
         End If
 
-        xmlDoc = HelperFunctions.SerializeObject(xorder, GetType(TheFundRemit.UploadPolicy), "", New List(Of String))
-
-        Return xmlDoc
+        Return HelperFunctions.SerializeObject(xorder, GetType(TheFundRemit.UploadPolicy), "", New List(Of String))
 
     End Function
 

@@ -71,10 +71,8 @@ Public Class Pando
             requestToken.UpdateFile = True
             requestToken.CreateFile = True
         End If
-        Dim responseString As String
         Dim postString As String = JsonConvert.SerializeObject(requestToken)
-        responseString = SendHttpRequest("POST", strAuthToken, GetPandoBaseURL() & "Data/GetToken", postString)
-        Return responseString
+        Return SendHttpRequest("POST", strAuthToken, GetPandoBaseURL() & "Data/GetToken", postString)
     End Function
 
     Public Function SendHttpRequest(requestMethod As String, strAuthToken As String, strURL As String, poststring As String) As String
@@ -161,8 +159,7 @@ Public Class Pando
         requestToken.OwnerCode = strOwnerCode
         Dim postString As String = JsonConvert.SerializeObject(requestToken)
         ' No bearer token is sent for database creation.
-        Dim responseString As String = SendHttpRequest("POST", "", GetPandoBaseURL() & "Data/CreatePandoClient", postString)
-        Return responseString
+        Return SendHttpRequest("POST", "", GetPandoBaseURL() & "Data/CreatePandoClient", postString)
     End Function
 
     Public Function GetPandoBaseURL() As String
