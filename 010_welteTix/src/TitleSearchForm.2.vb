@@ -560,7 +560,7 @@ Partial Public Class TitleSearchForm
     ''' </summary>
     Private Function GetWestcorOrderTypes() As WestCorResponse
         Dim request As WebRequest = Nothing
-        Dim ORDaths As WestCorResponse = New WestCorResponse()
+        Dim orderTypesResponse As WestCorResponse = New WestCorResponse()
 
         Dim zipcode As String = String.Empty
         Using client = New welteTix.ccLink.TelteNexClient()
@@ -623,19 +623,19 @@ Partial Public Class TitleSearchForm
                 responseString = reader.ReadToEnd
 
                 ' The server's success flag is not checked here; it is passed through as returned.
-                ORDaths = serializer.Deserialize(Of WestCorResponse)(responseString)
+                orderTypesResponse = serializer.Deserialize(Of WestCorResponse)(responseString)
 
             End Using
 
         Catch ex As Exception
             ' On failure the caller still gets an object, with success False and a readable
             ' message. No message box is shown here.
-            ORDaths.success = False
-            ORDaths.ErrorMessage = "Could Not load Order Types" + vbCrLf + ex.Message
+            orderTypesResponse.success = False
+            orderTypesResponse.ErrorMessage = "Could Not load Order Types" + vbCrLf + ex.Message
             ErrorDesc = "**Error**"
 
         End Try
-        Return ORDaths
+        Return orderTypesResponse
     End Function
 
 #End Region
