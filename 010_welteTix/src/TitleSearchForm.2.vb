@@ -616,7 +616,6 @@ Partial Public Class TitleSearchForm
             End Using
 
             'Get the response
-            Dim ORDathsResponse = New WescorSearchZipResponse
             Dim responseString As String
             Using reader As New StreamReader(request.GetResponse().GetResponseStream)
 
