@@ -383,8 +383,8 @@ Public Class PropLogixSurvey
                     ' The underwriters folder is found the same way as Options.xml, by dropping
                     ' the last six characters of args(2).
                     UwCodesDir = args(2).ToUpper.Substring(0, args(2).Length - 6) & "\UNDERWRITERS\"
-                    Dim UwDnl = New UwCodesDAL(UwCodesDir, dbEngine)
-                    e.Row.Cells(1).Value = UwDnl.GetUwName(ccm.UWCODE)
+                    Dim uwDal = New UwCodesDAL(UwCodesDir, dbEngine)
+                    e.Row.Cells(1).Value = uwDal.GetUwName(ccm.UWCODE)
 
                 Case "closingorescrowagent"
                     e.Row.Cells(1).Value = ccm.SETLAGENT
