@@ -744,11 +744,7 @@ Public Class BuyerSellerDifferences
     ''' userName is read.
     ''' </summary>
     Private Function NotificationText() As String
-        Dim strText As String = String.Empty
-
-        strText = "Update on file " & _fileNo & ":" & _buyersellerinfo.PlayerType & " " & _bsRec.BSORDER & " " & _buyersellerinfo.PlayerFirstName & " " & _buyersellerinfo.PlayerLastName & " updated through Buyer/Seller screen by " & _creds.userName
-
-        Return strText
+        Return "Update on file " & _fileNo & ":" & _buyersellerinfo.PlayerType & " " & _bsRec.BSORDER & " " & _buyersellerinfo.PlayerFirstName & " " & _buyersellerinfo.PlayerLastName & " updated through Buyer/Seller screen by " & _creds.userName
 
     End Function
 

@@ -364,9 +364,7 @@ Partial Public Class BuyerSellerImport
     ''' The same text is used for both add and update notifications.
     ''' </summary>
     Private Function NotificationText() As String
-        Dim returnValue As String = String.Empty
-        returnValue = "Update on file " + _fileNo + ":" + _buyersellerinfo.PlayerType + " " + _buyersellerinfo.PlayerFirstName + " " + _buyersellerinfo.PlayerLastName + " added through Buyer/Seller screen by " + _creds.userName
-        Return returnValue
+        Return "Update on file " + _fileNo + ":" + _buyersellerinfo.PlayerType + " " + _buyersellerinfo.PlayerFirstName + " " + _buyersellerinfo.PlayerLastName + " added through Buyer/Seller screen by " + _creds.userName
     End Function
     ''' <summary>
     ''' Strips everything but digits and formats them as a US number, e.g. "555.123.4567" becomes
