@@ -242,7 +242,7 @@ Public Class AddDocumentsAmTrust
         ' Upload, 4 DocumentId, 5 Path. Reordering the columns breaks every indexed access in this
         ' class.
         If e.ColumnIndex = 0 Then
-            If e.Row.Cells(0).Value = CBool(True) AndAlso Not docItem.Opened Then
+            If e.Row.Cells(0).Value = True AndAlso Not docItem.Opened Then
                 'opens the doc type dropdown for ease of entry
                 e.Row.Cells(2).BeginEdit()
                 ' BeginEdit on the DocType cell makes a dropdown editor active, so its popup can
@@ -257,14 +257,14 @@ Public Class AddDocumentsAmTrust
             For i = 0 To Me.uxDocsGridView.Rows.Count - 1
                 ' This validates all ticked rows before any download starts, so one untyped row
                 ' stops the whole batch.
-                If Me.uxDocsGridView.Rows(i).Cells(0).Value = CBool(True) AndAlso
+                If Me.uxDocsGridView.Rows(i).Cells(0).Value = True AndAlso
                     Me.uxDocsGridView.Rows(i).Cells(2).Value = String.Empty Then
                     MessageBox.Show($"All documents must have a type selected.", "Instrument Type Missing", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
             Next
             For i = 0 To Me.uxDocsGridView.Rows.Count - 1
-                If Me.uxDocsGridView.Rows(i).Cells(0).Value = CBool(True) AndAlso
+                If Me.uxDocsGridView.Rows(i).Cells(0).Value = True AndAlso
                     Not Me.uxDocsGridView.Rows(i).Cells(0).ReadOnly Then
                     Dim currFileName = CStr(Me.uxDocsGridView.Rows(i).Cells(1).Value)
                     Dim fileNoValid = HelperFunctions.ValidFileName(FileNo)

@@ -37,8 +37,8 @@ Partial Public Class AmTrustCplJackets
 
         ' GetTransactionTypes reads entProperty.PROPSTATE and the endorsement calls read
         ' SALESPRICE, so these records must be loaded before the lookups below.
-        entCcMaster = CType(New CcMasterDAL(Args(2), DbEngine).GetRecord(Args(1)), ccLink.CCMASTER)
-        entProperty = CType(New PropertyDAL(Args(2), DbEngine).GetRecord(Args(1), 1), ccLink.PROPERTY)
+        entCcMaster = New CcMasterDAL(Args(2), DbEngine).GetRecord(Args(1))
+        entProperty = New PropertyDAL(Args(2), DbEngine).GetRecord(Args(1), 1)
 
 
         ' CPL mode is the starting state; the void handler reads this toggle to choose the cancel
@@ -305,9 +305,9 @@ Partial Public Class AmTrustCplJackets
     Private Sub uxOrdersGridView_CommandCellClick(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles uxOrdersGridView.CommandCellClick
 
         ''### Setting the global variable "SelCPL" so I have all aspects of the selected CPL/Jacket.
-        SelCPL = DirectCast(DirectCast(e, Telerik.WinControls.UI.GridViewCellEventArgsBase).Row.DataBoundItem, ccLink.tblCPLJacket)
+        SelCPL = DirectCast(e.Row.DataBoundItem, ccLink.tblCPLJacket)
 
-        Dim commandcellname As String = DirectCast(e, Telerik.WinControls.UI.GridViewCellEventArgsBase).Column.Name
+        Dim commandcellname As String = e.Column.Name
         ''### If the Void button is pushed.
         If commandcellname = "Void" Then
             Dim closingResponse As ClosingStatusResponse = Nothing

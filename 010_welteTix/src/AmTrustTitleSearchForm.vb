@@ -698,7 +698,7 @@ Public Class AmTrustTitleSearchForm
     Private Sub uxTitleSearchDocumentsGridView_CommandCellClick(sender As Object, ByVal e As GridViewCellEventArgs) Handles uxTitleSearchDocumentsGridView.CommandCellClick
 
         ' The Add Docs column is resized on every command click in this grid.
-        CType(uxTitleSearchDocumentsGridView.Columns("NotesDocs"), GridViewColumn).BestFit()
+        uxTitleSearchDocumentsGridView.Columns("NotesDocs").BestFit()
 
         Select Case e.Column.Name
             Case "View"

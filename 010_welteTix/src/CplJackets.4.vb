@@ -198,7 +198,7 @@ Partial Public Class CplJackets
                 Dim button As RadButtonElement = DirectCast(e.CellElement.Children(0), RadButtonElement)
                 ' When the command button has an image, its fill and border are collapsed so that
                 ' only the image shows.
-                If CType(button, RadButtonItem).Image IsNot Nothing Then
+                If button.Image IsNot Nothing Then
                     deleteCell.CommandButton.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                     deleteCell.CommandButton.BorderElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                 End If

@@ -119,7 +119,7 @@ Public Class DeadlineDates
         Me.effDates = New EffDate()
         With Me.effDates
             .specialEffDate = Me.uxSpecialEffDate.Value
-            .escrowApplicable = CBool(Me.uxEscrowDeadlineApplicable.Checked)
+            .escrowApplicable = Me.uxEscrowDeadlineApplicable.Checked
             .secondescrowApplicable = Me.ckSecondEscrowDeadlin.Checked
             If uxEscrowDeadlineApplicable.Checked Then
                 .escrowDeadlineDate = uxEscrowDeadlineDate.Value

@@ -434,7 +434,7 @@ Partial Public Class EmailForm
         BoldToggleButton.ToggleState = HelperFunctions.BooleanToInteger(uxEmail.Selection.Bold)
         ItalicToggleButton.ToggleState = HelperFunctions.BooleanToInteger(uxEmail.Selection.Italic)
         UnderlineToggleButton.ToggleState = HelperFunctions.BooleanToInteger(uxEmail.Selection.Underline <> 20992)
-        StrikeThruToggleButton.ToggleState = HelperFunctions.BooleanToInteger(CBool(uxEmail.Selection.Strikeout))
+        StrikeThruToggleButton.ToggleState = HelperFunctions.BooleanToInteger(uxEmail.Selection.Strikeout)
 
         AlignLeftToggleButton.ToggleState = HelperFunctions.BooleanToInteger(uxEmail.Selection.ParagraphFormat.Alignment = TXTextControl.HorizontalAlignment.Left)
         AlignRightToggleButton.ToggleState = HelperFunctions.BooleanToInteger(uxEmail.Selection.ParagraphFormat.Alignment = TXTextControl.HorizontalAlignment.Right)

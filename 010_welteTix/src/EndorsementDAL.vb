@@ -263,7 +263,7 @@ Public Class EndorsementDAL
 
                             ' The new ID is the last value in the ID tag plus one, so a last ID of
                             ' 41 gives 42.
-                            Dim tmpID As Double = CDbl(Val(_dbEngine.GetLastTagValue(_endorsemnt, "ID"))) + 1
+                            Dim tmpID As Double = Val(_dbEngine.GetLastTagValue(_endorsemnt, "ID")) + 1
 
                             _retCode = _dbEngine.AddRecordStart(_endorsemnt)
                             If _retCode = 0 Then
@@ -321,7 +321,7 @@ Public Class EndorsementDAL
                     'Have a Name Endorsement Name, so write the record
                     If Not String.IsNullOrWhiteSpace(entItem.NAME) Then
 
-                        Dim tmpID As Double = CDbl(Val(_dbEngine.GetLastTagValue(_endorsemnt, "ID"))) + 1
+                        Dim tmpID As Double = Val(_dbEngine.GetLastTagValue(_endorsemnt, "ID")) + 1
 
                         _retCode = _dbEngine.AddRecordStart(_endorsemnt)
                         If _retCode = 0 Then

@@ -120,7 +120,7 @@ Public Class EscrowWiresDAL
                     _dbEngine.SetFieldValue(_WIREDATED, fieldDate.ToString("MM/dd/yyyy"), 1)
                 End If
                 _dbEngine.SetFieldValue(_WIREPAYEE, .sWIREPAYEE)
-                _dbEngine.SetFieldValue(_WIREAMOUNT, CDbl(.cWireAmount))
+                _dbEngine.SetFieldValue(_WIREAMOUNT, .cWireAmount)
                 _dbEngine.SetFieldValue(_WIREACCTMO, CInt(.nWIREACCTMO))
                 _dbEngine.SetFieldValue(_WIREACCTYR, CInt(.nWIREACCTYR))
                 _dbEngine.SetFieldValue(_WIREACCTDA, CInt(.nWIREACCTDA))
