@@ -180,12 +180,12 @@ Public Class BsCorpDAL
                 ' An empty file number leaves CORPFILENO unwritten, so an updated record keeps its
                 ' stored number.
                 If fileNo <> String.Empty Then
-                    _dbEngine.SetFieldValue(_corpFileNo, fileNo.ToUpper, 0)
+                    _dbEngine.SetFieldValue(_corpFileNo, fileNo.ToUpper, DbRoutines.GetStringMethodTypes.StringType)
                 End If
                 '
                 '   1001 C CORPFLAG"
                 '
-                _dbEngine.SetFieldValue(_corpFlag, .CORPFLAG, 0)
+                _dbEngine.SetFieldValue(_corpFlag, .CORPFLAG, DbRoutines.GetStringMethodTypes.StringType)
                 '
                 '   1002 N CORPORDER"
                 '
@@ -196,47 +196,47 @@ Public Class BsCorpDAL
                 '
                 '   1003 M CORPNAME"
                 '
-                _dbEngine.SetFieldValue(_corpName, .CORPNAME, 2)
+                _dbEngine.SetFieldValue(_corpName, .CORPNAME, DbRoutines.GetStringMethodTypes.MemoType)
                 '
                 '   1004 C CORPSTATE"
                 '
-                _dbEngine.SetFieldValue(_corpState, .CORPSTATE, 0)
+                _dbEngine.SetFieldValue(_corpState, .CORPSTATE, DbRoutines.GetStringMethodTypes.StringType)
                 '
                 '   1005 C CORPSIGN1"
                 '
-                _dbEngine.SetFieldValue(_corpSign1, .CORPSIGN1, 0)
+                _dbEngine.SetFieldValue(_corpSign1, .CORPSIGN1, DbRoutines.GetStringMethodTypes.StringType)
                 '
                 '   1006 C CORPTITLE1"
                 '
-                _dbEngine.SetFieldValue(_corpTitle1, .CORPTITLE1, 0)
+                _dbEngine.SetFieldValue(_corpTitle1, .CORPTITLE1, DbRoutines.GetStringMethodTypes.StringType)
                 '
                 '   1007 C CORPSUBNM1"
                 '
-                _dbEngine.SetFieldValue(_corpSubNm1, .CORPSUBNM1, 0)
+                _dbEngine.SetFieldValue(_corpSubNm1, .CORPSUBNM1, DbRoutines.GetStringMethodTypes.StringType)
                 '
                 '   1008 C CORPSIGN2"
                 '
-                _dbEngine.SetFieldValue(_corpSign2, .CORPSIGN2, 0)
+                _dbEngine.SetFieldValue(_corpSign2, .CORPSIGN2, DbRoutines.GetStringMethodTypes.StringType)
                 '
                 '   1009 C CORPTITLE2"
                 '
-                _dbEngine.SetFieldValue(_corpTitle2, .CORPTITLE2, 0)
+                _dbEngine.SetFieldValue(_corpTitle2, .CORPTITLE2, DbRoutines.GetStringMethodTypes.StringType)
                 '
                 '   1010 C CORPSUBNM2"
                 '
-                _dbEngine.SetFieldValue(_corpSubNm2, .CORPSUBNM2, 0)
+                _dbEngine.SetFieldValue(_corpSubNm2, .CORPSUBNM2, DbRoutines.GetStringMethodTypes.StringType)
                 '
                 '   1011 C CORPSIGN3"
                 '
-                _dbEngine.SetFieldValue(_corpSign3, .CORPSIGN3, 0)
+                _dbEngine.SetFieldValue(_corpSign3, .CORPSIGN3, DbRoutines.GetStringMethodTypes.StringType)
                 '
                 '   1012 C CORPTITLE3"
                 '
-                _dbEngine.SetFieldValue(_corpTitle3, .CORPTITLE3, 0)
+                _dbEngine.SetFieldValue(_corpTitle3, .CORPTITLE3, DbRoutines.GetStringMethodTypes.StringType)
                 '
                 '   1013 C CORPSUBNM3"
                 '
-                _dbEngine.SetFieldValue(_corpSubNm3, .CORPSUBNM3, 0)
+                _dbEngine.SetFieldValue(_corpSubNm3, .CORPSUBNM3, DbRoutines.GetStringMethodTypes.StringType)
                 '
             End With
         Catch ex As Exception

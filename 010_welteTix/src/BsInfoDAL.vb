@@ -207,7 +207,7 @@ Public Class BsInfoDAL
 				_dbEngine.SetFieldValue(_bsPhone3Ex, .BSPHONE3EX)
 				_dbEngine.SetFieldValue(_bsPhone3Ty, .BSPHONE3TY)
 				_dbEngine.SetFieldValue(_bsPrefix, .BSPREFIX)
-				_dbEngine.SetFieldValue(_bsSignHud, .BSSIGNHUD, 2)
+				_dbEngine.SetFieldValue(_bsSignHud, .BSSIGNHUD, DbRoutines.GetStringMethodTypes.MemoType)
 				_dbEngine.SetFieldValue(_bsSoundex, .BSSOUNDEX)
 				_dbEngine.SetFieldValue(_bsSsnTaxId, .BSSSNTAXID)
 				_dbEngine.SetFieldValue(_bsState, .BSSTATE)

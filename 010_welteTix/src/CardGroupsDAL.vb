@@ -65,7 +65,7 @@ Public Class CardGroupsDAL
         Try
             With entItem
                 _dbEngine.SetFieldValue(_crdGrpId, .crdGrpId)
-                _dbEngine.SetFieldValue(_crdGrpName, .crdGrpName, 0)
+                _dbEngine.SetFieldValue(_crdGrpName, .crdGrpName, DbRoutines.GetStringMethodTypes.StringType)
             End With
         Catch ex As Exception
 

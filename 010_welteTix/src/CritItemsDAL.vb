@@ -476,21 +476,21 @@ Public Class CritItemsDAL
             _dbEngine.SetFieldValue(_type, entCritItem.TYPE)
             _dbEngine.SetFieldValue(_nameAddrx, entCritItem.NAMEADDRX)
             If entCritItem.ID IsNot Nothing Then _dbEngine.SetFieldValue(_id, entCritItem.ID)
-            _dbEngine.SetFieldValue(_notes, entCritItem.NOTES, 2)
+            _dbEngine.SetFieldValue(_notes, entCritItem.NOTES, DbRoutines.GetStringMethodTypes.MemoType)
 
             ' A Nothing date is skipped rather than written blank, so an update never clears a
             ' stored date.
-            If entCritItem.ORDERDATE IsNot Nothing Then _dbEngine.SetFieldValue(_orderDate, entCritItem.ORDERDATE.Value.ToString("MM/dd/yyyy"), 1)
+            If entCritItem.ORDERDATE IsNot Nothing Then _dbEngine.SetFieldValue(_orderDate, entCritItem.ORDERDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
 
-            If entCritItem.CRITDATE IsNot Nothing Then _dbEngine.SetFieldValue(_critdate, entCritItem.CRITDATE.Value.ToString("MM/dd/yyyy"), 1)
+            If entCritItem.CRITDATE IsNot Nothing Then _dbEngine.SetFieldValue(_critdate, entCritItem.CRITDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
 
-            If entCritItem.RECVDDATE IsNot Nothing Then _dbEngine.SetFieldValue(_recvdDate, entCritItem.RECVDDATE.Value.ToString("MM/dd/yyyy"), 1)
+            If entCritItem.RECVDDATE IsNot Nothing Then _dbEngine.SetFieldValue(_recvdDate, entCritItem.RECVDDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
 
             _dbEngine.SetFieldValue(_toCode, entCritItem.TOCODE)
             _dbEngine.SetFieldValue(_contact, entCritItem.CONTACT)
             _dbEngine.SetFieldValue(_polLoanNo, entCritItem.POLLOANNO)
 
-            If entCritItem.EXPMTGDATE IsNot Nothing Then _dbEngine.SetFieldValue(_expMtgDate, entCritItem.EXPMTGDATE.Value.ToString("MM/dd/yyyy"), 1)
+            If entCritItem.EXPMTGDATE IsNot Nothing Then _dbEngine.SetFieldValue(_expMtgDate, entCritItem.EXPMTGDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
 
             _dbEngine.SetFieldValue(_bookNo, entCritItem.BOOKNO)
             _dbEngine.SetFieldValue(_pageNo, entCritItem.PAGENO)
@@ -525,19 +525,19 @@ Public Class CritItemsDAL
             _dbEngine.SetFieldValue(_nameAddrx, entCritItem.NAMEADDRX)
 
             If entCritItem.ID IsNot Nothing Then _dbEngine.SetFieldValue(_id, entCritItem.ID)
-            _dbEngine.SetFieldValue(_notes, entCritItem.NOTES, 2)
+            _dbEngine.SetFieldValue(_notes, entCritItem.NOTES, DbRoutines.GetStringMethodTypes.MemoType)
 
-            If entCritItem.ORDERDATE IsNot Nothing Then _dbEngine.SetFieldValue(_orderDate, entCritItem.ORDERDATE.Value.ToString("MM/dd/yyyy"), 1)
+            If entCritItem.ORDERDATE IsNot Nothing Then _dbEngine.SetFieldValue(_orderDate, entCritItem.ORDERDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
 
-            If entCritItem.CRITDATE IsNot Nothing Then _dbEngine.SetFieldValue(_critdate, entCritItem.CRITDATE.Value.ToString("MM/dd/yyyy"), 1)
+            If entCritItem.CRITDATE IsNot Nothing Then _dbEngine.SetFieldValue(_critdate, entCritItem.CRITDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
 
-            If entCritItem.RECVDDATE IsNot Nothing Then _dbEngine.SetFieldValue(_recvdDate, entCritItem.RECVDDATE.Value.ToString("MM/dd/yyyy"), 1)
+            If entCritItem.RECVDDATE IsNot Nothing Then _dbEngine.SetFieldValue(_recvdDate, entCritItem.RECVDDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
 
             _dbEngine.SetFieldValue(_toCode, entCritItem.TOCODE)
             _dbEngine.SetFieldValue(_contact, entCritItem.CONTACT)
             _dbEngine.SetFieldValue(_polLoanNo, entCritItem.POLLOANNO)
 
-            If entCritItem.EXPMTGDATE IsNot Nothing Then _dbEngine.SetFieldValue(_expMtgDate, entCritItem.EXPMTGDATE.Value.ToString("MM/dd/yyyy"), 1)
+            If entCritItem.EXPMTGDATE IsNot Nothing Then _dbEngine.SetFieldValue(_expMtgDate, entCritItem.EXPMTGDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
 
             _dbEngine.SetFieldValue(_bookNo, entCritItem.BOOKNO)
             _dbEngine.SetFieldValue(_pageNo, entCritItem.PAGENO)

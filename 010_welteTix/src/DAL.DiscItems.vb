@@ -267,10 +267,10 @@ Public Class DiscItemsDAL
                 If .FROMDATE.HasValue Then
                     ' Dates are written as month/day/year text with the extra flag 1. For example,
                     ' March 5 2024 is written as "03/05/2024".
-                    _dbEngine.SetFieldValue(_fromDate, .FROMDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_fromDate, .FROMDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
                 End If
                 If .THRUDATE.HasValue Then
-                    _dbEngine.SetFieldValue(_thruDate, .THRUDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_thruDate, .THRUDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
                 End If
                 _dbEngine.SetFieldValue(_proCode, .PROCODE)
                 If .PROINITIAL.HasValue Then

@@ -113,18 +113,18 @@ Public Class DeedsDAL
                 If .IDENTIFY.HasValue Then _dbEngine.SetFieldValue(_identify, .IDENTIFY.Value)
                 ' GRANTEE, GRANTOR and OTHERINFO are the fields read as memos, and they are the
                 ' ones written with the extra argument 2.
-                _dbEngine.SetFieldValue(_grantee, .GRANTEE, 2)
-                _dbEngine.SetFieldValue(_grantor, .GRANTOR, 2)
+                _dbEngine.SetFieldValue(_grantee, .GRANTEE, DbRoutines.GetStringMethodTypes.MemoType)
+                _dbEngine.SetFieldValue(_grantor, .GRANTOR, DbRoutines.GetStringMethodTypes.MemoType)
                 _dbEngine.SetFieldValue(_typeOfDeed, .TYPEOFDEED)
                 ' Dates are stored as MM/dd/yyyy text, so 3 July 2021 is written as 07/03/2021.
-                If .INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, .INSTRDATE.Value.ToString("MM/dd/yyyy"), 1)
-                If .RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, .RECDATE.Value.ToString("MM/dd/yyyy"), 1)
+                If .INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, .INSTRDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
+                If .RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, .RECDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
                 _dbEngine.SetFieldValue(_manOfTitle, .MANOFTITLE)
                 _dbEngine.SetFieldValue(_bookPage, .BOOKPAGE)
                 _dbEngine.SetFieldValue(_docNumber, .DOCNUMBER)
                 If .CONSIDER.HasValue Then _dbEngine.SetFieldValue(_consider, CDbl(.CONSIDER.Value))
                 _dbEngine.SetFieldValue(_address, .ADDRESS)
-                _dbEngine.SetFieldValue(_otherInfo, .OTHERINFO, 2)
+                _dbEngine.SetFieldValue(_otherInfo, .OTHERINFO, DbRoutines.GetStringMethodTypes.MemoType)
                 _dbEngine.SetFieldValue(_pageNo, .PAGENO)
             End With
         Catch ex As Exception

@@ -1097,7 +1097,7 @@ Public Class DisclosureDAL
                 ' one just found.
                 If _dbEngine.LockTheRecord(_disclosure) = True Then
                     With entDISCLOSURE
-                        _dbEngine.SetFieldValue(_setlEmail, .SETLEMAIL, 0)
+                        _dbEngine.SetFieldValue(_setlEmail, .SETLEMAIL, DbRoutines.GetStringMethodTypes.StringType)
                     End With
                     ' The unlock result replaces the seek code in _retCode.
                     _retCode = _dbEngine.UnlockTheRecord(_disclosure)

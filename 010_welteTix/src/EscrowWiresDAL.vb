@@ -117,7 +117,7 @@ Public Class EscrowWiresDAL
                 ' it is written as an MM/dd/yyyy string.
                 If Not .dWIREDATED Is Nothing Then
                     Dim fieldDate As Date = CDate(.dWIREDATED)
-                    _dbEngine.SetFieldValue(_WIREDATED, fieldDate.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_WIREDATED, fieldDate.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
                 End If
                 _dbEngine.SetFieldValue(_WIREPAYEE, .sWIREPAYEE)
                 _dbEngine.SetFieldValue(_WIREAMOUNT, .cWireAmount)
