@@ -131,16 +131,16 @@ Public Class APIFunctions
     End Function
 
     Public Shared Function AreDocsInCloudForAClient(clientNo As String) As Boolean
-        Dim docBytes As Boolean = False
+        Dim docsInCloud As Boolean = False
         Try
             Dim response = CallBrariZaAPI(WebMethods.GETMethod, "client/areDocsInCloudForAClient" & "?ClientNo=" & QueryValue(clientNo))
             If response = "true" Then
-                docBytes = True
+                docsInCloud = True
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString(), "AreDocsInCloudForAClient")
         End Try
-        Return docBytes
+        Return docsInCloud
     End Function
     Public Shared Function BrariZaTokenAquire(clientNo As String, fileNo As String, userId As String, userPassword As String, viewPage As String) As String
         Dim tokenResponse As TokenResponse = Nothing
@@ -183,13 +183,13 @@ Public Class APIFunctions
 
 
     Public Shared Function DoesClientHaveFlipCashDeals(clientId As Integer) As Boolean
-        Dim docBytes As Boolean = False
+        Dim hasFlipCashDeals As Boolean = False
         Try
-            docBytes = CallBrariZaAPI(WebMethods.GETMethod, "client/doesClientHaveFlipCashDeals" & "?ClientId=" & clientId.ToString())
+            hasFlipCashDeals = CallBrariZaAPI(WebMethods.GETMethod, "client/doesClientHaveFlipCashDeals" & "?ClientId=" & clientId.ToString())
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString(), "DoesClientHaveFlipCashDeals")
         End Try
-        Return docBytes
+        Return hasFlipCashDeals
     End Function
 
 
