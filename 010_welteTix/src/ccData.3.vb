@@ -542,7 +542,7 @@ Partial Public Class ccData
     Public Function CheckSimplifileRecordingInfo(doc As Xml.XmlDocument, fileNo As String, dataPath As String, partner As String) As Boolean
         Dim blnCompleted As Boolean = False
         Try
-            Dim recordedDate As New List(Of SimplifileRecordedInfo)
+            Dim recordedInfo As New List(Of SimplifileRecordedInfo)
             Select Case partner
                 Case "Simplifile"
                     Dim tmpNode As Xml.XmlNode = doc.SelectSingleNode("xml/packageStatus")
@@ -562,7 +562,7 @@ Partial Public Class ccData
                             ' The instrument number is read only when both book and page are
                             ' empty.
                             If info.bookNo = String.Empty AndAlso info.pageNo = String.Empty AndAlso pNode.SelectSingleNode("recordingInfo/instrumentNumber") IsNot Nothing Then info.instrumentNumber = pNode.SelectSingleNode("recordingInfo/instrumentNumber").InnerText
-                            recordedDate.Add(info)
+                            recordedInfo.Add(info)
                         End If
                     Next
                 Case "CSC"
@@ -579,14 +579,14 @@ Partial Public Class ccData
                             info.bookNo = pNode.Attributes("Book").Value
                             info.pageNo = pNode.Attributes("Page").Value
 
-                            recordedDate.Add(info)
+                            recordedInfo.Add(info)
                         End If
                     Next
             End Select
 
-            If recordedDate.Count > 0 Then
+            If recordedInfo.Count > 0 Then
                 Using frm As New SimplifileRecordedSelection
-                    frm.recordedInfo = recordedDate
+                    frm.recordedInfo = recordedInfo
                     frm.DataPath = dataPath
                     frm.FileNo = fileNo
                     frm.ShowDialog()
