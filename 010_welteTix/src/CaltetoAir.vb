@@ -43,7 +43,7 @@ Public Class CaltetoAir
     End Sub
 
     Private Sub OpenCaltetoAir()
-        Dim GetVendorCode As String = _partner.ToUpper
+        Dim vendorCode As String = _partner.ToUpper
         Dim apiModel = New With {.ClientID = _clientID, .fileNumber = _args(1), .UserName = _creds.userName, .UserPWD = _creds.userPassword, .createfile = True, .updateFile = True, .UseSampleFile = False}
         Dim response As PandoResponse = JsonConvert.DeserializeObject(Of PandoResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "QuataNor/SyncFileAndGetFileToken", JsonConvert.SerializeObject(apiModel)))
         If response.Success Then
@@ -51,7 +51,7 @@ Public Class CaltetoAir
             ' The token is URL-encoded because it goes into the query string. The [vendcode] and
             ' [dev] placeholders are filled in below.
             Dim strURL As String = "https://gateway.titledesktop.com?CMD=SHIP&SW=CC&Vendor=[vendcode][dev]&Token=" & HttpUtility.UrlEncode(response.Message)
-            strURL = strURL.Replace("[vendcode]", GetVendorCode)
+            strURL = strURL.Replace("[vendcode]", vendorCode)
             ' Only an API setting containing this host omits DEV. Any other address gets &DEV=1.
             If setting.Contains("connect.brariza.com") Then
                 strURL = strURL.Replace("[dev]", "")
