@@ -310,9 +310,9 @@ Namespace Classes
                 Dim settings As dalreZa.Branches
                 'strip data from path
                 Dim branchPath As String
-                Dim dataFolder As Integer = dataPath.ToUpper.LastIndexOf("\DATA\")
-                If dataFolder <> -1 Then
-                    branchPath = dataPath.Substring(0, dataFolder) & "\"
+                Dim dataFolderIndex As Integer = dataPath.ToUpper.LastIndexOf("\DATA\")
+                If dataFolderIndex <> -1 Then
+                    branchPath = dataPath.Substring(0, dataFolderIndex) & "\"
                     dataPath = branchPath
                 End If
                 settings = dalreZa.Branches.GetSettings()
