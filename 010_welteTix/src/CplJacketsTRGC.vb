@@ -775,15 +775,15 @@ Public Class CplJacketsTRGC
                             If Me.uxJacketTemplates.Text.Contains("Owner") Then
                                 'save the policy number and date issued to the entity
 
-                                Dim temp As New welteTix.TiOwnersDAL(args(2), dbEngine)
+                                Dim owners As New welteTix.TiOwnersDAL(args(2), dbEngine)
 
-                                temp.UpdatePolicyInformation(args(1).Trim, ncp.PolicyNumber, Now)
+                                owners.UpdatePolicyInformation(args(1).Trim, ncp.PolicyNumber, Now)
                             Else
 
 
-                                Dim temp As New welteTix.TiLendersDAL(args(2), dbEngine)
+                                Dim lenders As New welteTix.TiLendersDAL(args(2), dbEngine)
 
-                                temp.UpdatePolicyInformation(args(1).Trim, ncp.PolicyNumber, Now)
+                                lenders.UpdatePolicyInformation(args(1).Trim, ncp.PolicyNumber, Now)
 
                             End If
                         End If
