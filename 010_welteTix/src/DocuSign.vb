@@ -564,7 +564,7 @@ Public Class DocuSign
         credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, creds, partner)
 
         If credsCollab IsNot Nothing Then
-            If credsCollab.Result = 0 Then
+            If credsCollab.Result = Models.Credentials.AgentConnectionsResult.Connected Then
                 uxPartnerLogin.Text = credsCollab.Credential.CollabUserName
             End If
         End If

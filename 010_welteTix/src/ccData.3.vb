@@ -341,14 +341,14 @@ Partial Public Class ccData
             ccMasterId = ccWebService.GetCCMasterIdByClientIdAndFileNo(clientId, args(1).Trim)
         End Using
         Dim credsCollab As StoredCredentialResponse = HelperFunctions.AuthenticateCollaborationCredentials(clientId, creds, "CSC")
-        If credsCollab Is Nothing OrElse credsCollab.Result <> 0 Then Return
+        If credsCollab Is Nothing OrElse credsCollab.Result <> AgentConnectionsResult.Connected Then Return
         cscReturn = VerifyCSCLoginCredentials(clientId, args(2), args(1).Trim, creds)
         ' An empty FIPS code from the first check triggers one credential change and
         ' re-authentication, followed by a second verify. There is no further retry.
         If cscReturn.fipsCode = String.Empty Then
             credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, creds, credsCollab, "CSC")
             credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, creds, "CSC")
-            If credsCollab Is Nothing OrElse credsCollab.Result <> 0 Then Return
+            If credsCollab Is Nothing OrElse credsCollab.Result <> AgentConnectionsResult.Connected Then Return
             cscReturn = VerifyCSCLoginCredentials(clientId, args(2), args(1).Trim, creds)
             If cscReturn.fipsCode = String.Empty Then Return
         End If

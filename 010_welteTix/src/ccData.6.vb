@@ -63,7 +63,7 @@ Partial Public Class ccData
             Select Case partner
                 Case "Amtrust"
                     credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, credentials, partner)
-                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = 0 Then
+                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = AgentConnectionsResult.Connected Then
                         result = "Successful Login"
                     Else
                         result = "Unsuccessful Login"
@@ -88,7 +88,7 @@ Partial Public Class ccData
                     result = "Successful Login"
                 Case "WestcorTitleSearch"
                     credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, credentials, partner)
-                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = 0 Then
+                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = AgentConnectionsResult.Connected Then
                         result = "Successful Login"
                     Else
                         result = "Unsuccessful Login"
@@ -136,7 +136,7 @@ Partial Public Class ccData
                     If rtn = 1 Then
                         partner = "OldRepublicCPLJacket"
                         credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, credentials, partner)
-                        If credsCollab IsNot Nothing AndAlso credsCollab.Result = 0 Then
+                        If credsCollab IsNot Nothing AndAlso credsCollab.Result = AgentConnectionsResult.Connected Then
                             result = "Successful Login"
                         Else
                             result = "Unsuccessful Login"
@@ -144,7 +144,7 @@ Partial Public Class ccData
                     ElseIf rtn = 2 Then
                         partner = "TheFundCPLJacket"
                         credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, credentials, partner)
-                        If credsCollab IsNot Nothing AndAlso credsCollab.Result = 0 Then
+                        If credsCollab IsNot Nothing AndAlso credsCollab.Result = AgentConnectionsResult.Connected Then
                             result = "Successful Login"
                         Else
                             result = "Unsuccessful Login"
@@ -154,28 +154,28 @@ Partial Public Class ccData
                     End If
                 Case "WFGTitleSearch"
                     credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, credentials, partner)
-                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = 0 Then
+                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = AgentConnectionsResult.Connected Then
                         result = "Successful Login"
                     Else
                         result = "Unsuccessful Login"
                     End If
                 Case "JALROVIO"
                     credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, credentials, partner)
-                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = 0 Then
+                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = AgentConnectionsResult.Connected Then
                         result = "Successful Login"
                     Else
                         result = "Unsuccessful Login"
                     End If
                 Case "TRGCCPLJacket"
                     credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, credentials, partner)
-                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = 0 Then
+                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = AgentConnectionsResult.Connected Then
                         result = "Successful Login"
                     Else
                         result = "Unsuccessful Login"
                     End If
                 Case "SytatoCPLJacket"
                     credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, credentials, partner)
-                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = 0 Then
+                    If credsCollab IsNot Nothing AndAlso credsCollab.Result = AgentConnectionsResult.Connected Then
                         result = "Successful Login"
                     Else
                         result = "Unsuccessful Login"
@@ -423,16 +423,16 @@ Partial Public Class ccData
                     If credsCollab Is Nothing Then
                         credsCollab = New StoredCredentialResponse
                         credsCollab.Credential = New ccLink.tblCollaborationUserCredential
-                        credsCollab.Result = 1
+                        credsCollab.Result = AgentConnectionsResult.ErrorEncounter
                     End If
                     MessageBox.Show("Incorrect " & partner & " Credentials. Please provide valid Credentials.")
                     ' The user gets two tries to enter working credentials, where Result 0 means
                     ' accepted. If both fail, the flow stops with False. If either works, the
                     ' restart below checks the new values again from the start.
                     credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, credentials, credsCollab, partner)
-                    If credsCollab.Result <> 0 Then
+                    If credsCollab.Result <> AgentConnectionsResult.Connected Then
                         credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, credentials, credsCollab, partner)
-                        If credsCollab.Result <> 0 Then
+                        If credsCollab.Result <> AgentConnectionsResult.Connected Then
                             MessageBox.Show("Incorrect " & partner & " Credentials. Please provide valid Credentials.")
                             Return False
                         End If
