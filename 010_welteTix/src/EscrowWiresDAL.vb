@@ -117,10 +117,10 @@ Public Class EscrowWiresDAL
                 ' it is written as an MM/dd/yyyy string.
                 If Not .dWIREDATED Is Nothing Then
                     Dim fieldDate As Date = CDate(.dWIREDATED)
-                    _dbEngine.SetFieldValue(_WIREDATED, fieldDate.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_WIREDATED, fieldDate.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
                 End If
                 _dbEngine.SetFieldValue(_WIREPAYEE, .sWIREPAYEE)
-                _dbEngine.SetFieldValue(_WIREAMOUNT, CDbl(.cWireAmount))
+                _dbEngine.SetFieldValue(_WIREAMOUNT, .cWireAmount)
                 _dbEngine.SetFieldValue(_WIREACCTMO, CInt(.nWIREACCTMO))
                 _dbEngine.SetFieldValue(_WIREACCTYR, CInt(.nWIREACCTYR))
                 _dbEngine.SetFieldValue(_WIREACCTDA, CInt(.nWIREACCTDA))
