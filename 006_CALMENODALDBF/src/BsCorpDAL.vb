@@ -126,6 +126,7 @@ Public Class BsCorpDAL
                 _dbEngine.SetFieldValue(_corpSubNm3, .CORPSUBNM3)
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Public Function AddRecord(entItem As BSCORP, fileNo As String) As Boolean
@@ -216,11 +217,13 @@ Public Class BsCorpDAL
                 Dim searchString As String = _dbEngine.PadSearch(_corpFileNo, fileNo) +
                                              flag.ToUpper.Trim
                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
-                ' Each pass searches afresh after a delete, so the loop ends when nothing matches.
+                ' Each pass searches afresh after a delete, so the loop ends when nothing matches
+                ' or a delete fails.
                 ' retFlag holds only the last delete's result and stays False when nothing
                 ' matched.
                 While _retCode = 0
                     retFlag = _dbEngine.DeleteRecord(_bsCorp)
+                    If retFlag = False Then Exit While
                     _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
                 End While
             End If
@@ -245,6 +248,7 @@ Public Class BsCorpDAL
                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
                 While _retCode = 0
                     retFlag = _dbEngine.DeleteRecord(_bsCorp)
+                    If retFlag = False Then Exit While
                     _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
                 End While
             End If
@@ -436,6 +440,7 @@ Public Class BsCorpDAL
         Dim retFlag As Boolean = False
         Try
             fileNo = fileNo.ToUpper
+            corpFlag = corpFlag.ToUpper.Trim
             ' Must run before OpenDatabase. GetRecord opens and closes the table through the same
             ' _bsCorp handle, so calling it after opening would leave this method with a closed
             ' handle.
@@ -465,7 +470,7 @@ Public Class BsCorpDAL
                     ' position, not by order value. Example: 3 stored and 2 new means the first 2
                     ' stored records are overwritten and the 3rd is deleted.
                     Case Is < capCorps.Count ''Delete Excess 
-                        For ctr As Integer = 1 To capCorps.Count
+                        For ctr As Integer = capCorps.Count To 1 Step -1
                             Dim searchString As String = _dbEngine.PadSearch(_corpFileNo, fileNo) +
                                                          corpFlag +
                                                          _dbEngine.PadSearch(_corpOrder, capCorps(ctr - 1).CORPORDER.Value)

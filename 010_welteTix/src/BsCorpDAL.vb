@@ -240,6 +240,7 @@ Public Class BsCorpDAL
                 '
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     ' ==================================================================================================
