@@ -153,7 +153,7 @@ Public Class BsInfoDAL
                 .INFPASSWRD = _dbEngine.GetFieldValue_String(_infPasswrd)
             End With
         Catch ex As Exception
-            MsgBox(ex.InnerException.ToString)
+            MsgBox(If(ex.InnerException, ex).ToString)
         End Try
         Return item
     End Function
@@ -234,6 +234,7 @@ Public Class BsInfoDAL
                 _dbEngine.SetFieldValue(_infPasswrd, .INFPASSWRD)
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -370,12 +371,13 @@ Public Class BsInfoDAL
                 _dbEngine.SelectTag(_bsInfo, "BSFILFLGOR")
                 Dim searchKey As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & flag.ToUpper.Trim
                 _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
-                ' Each pass looks up the key again from the start. The loop ends only when no
-                ' remaining record matches, so it relies on a deleted record no longer being
-                ' found.
+                ' Each pass looks up the key again from the start. The loop ends when no
+                ' remaining record matches or a delete fails, so it relies on a deleted record
+                ' no longer being found.
                 Do While _retCode = 0
                     'Record Found then delete
                     returnValue = _dbEngine.DeleteRecord(_bsInfo)
+                    If returnValue = False Then Exit Do
                     _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
                 Loop
             End If
@@ -398,6 +400,7 @@ Public Class BsInfoDAL
                 Do While _retCode = 0
                     'Record Found then delete
                     returnValue = _dbEngine.DeleteRecord(_bsInfo)
+                    If returnValue = False Then Exit Do
                     _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
                 Loop
             End If
@@ -545,6 +548,7 @@ Public Class BsInfoDAL
         Dim returnValue As Boolean = False
         Try
             fileNo = fileNo.ToUpper
+            bsFlag = bsFlag.ToUpper.Trim
             ' GetRecord opens and closes the table through the same _bsInfo handle, so it must
             ' run before this method opens it. If it were called afterwards, its Finally block
             ' would close the handle this method is still using.

@@ -169,7 +169,7 @@ Public Class BsInfoDAL
 				.INFPASSWRD = _dbEngine.GetFieldValue_String(_infPasswrd)
 			End With
 		Catch ex As Exception
-			MsgBox(ex.InnerException.ToString)
+			MsgBox(If(ex.InnerException, ex).ToString)
 		End Try
 	End Function
 
@@ -241,6 +241,7 @@ Public Class BsInfoDAL
 				_dbEngine.SetFieldValue(_infPasswrd, .INFPASSWRD)
 			End With
 		Catch ex As Exception
+			Throw
 		End Try
 	End Sub
 #End Region
