@@ -396,7 +396,7 @@ Partial Public Class CcMasterDAL
                 _dbEngine.SetFieldValue(_useNewHud, .USENEWHUD)
                 If Not (.TECHFEE Is Nothing) Then _dbEngine.SetFieldValue(_techFee, .TECHFEE.Value)
                 If Not (.TECHAPPLY Is Nothing) Then _dbEngine.SetFieldValue(_techApply, CInt(.TECHAPPLY))
-                _dbEngine.SetFieldValue(_reverseMtg, .CPLNAME)
+                _dbEngine.SetFieldValue(_cplName, .CPLNAME)
                 _dbEngine.SetFieldValue(_cplStret1, .CPLSTRET1)
                 _dbEngine.SetFieldValue(_cplStret2, .CPLSTRET2)
                 _dbEngine.SetFieldValue(_cplCity, .CPLCITY)
