@@ -535,6 +535,7 @@ Partial Public Class CcMasterDAL
                     _dbEngine.GetFieldPropertiesByPointer(_prevFileNo, fieldType, fieldLength, fieldDecimals)
                 Case Else
             End Select
+            CloseDatabase()
         End If
     End Sub
 
