@@ -144,7 +144,7 @@ Public Class CritItemsDAL
                 .OrderID = _dbEngine.GetFieldValue_String(_OrderId)
             End With
         Catch ex As Exception
-            MsgBox(ex.InnerException.ToString)
+            Throw
         End Try
 
         Return _newCritItem
@@ -214,7 +214,7 @@ Public Class CritItemsDAL
             End If
             _dbEngine.SetFieldValue(_OrderId, entCritItem.OrderID, 0)
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -235,6 +235,8 @@ Public Class CritItemsDAL
                 _retCode = _dbEngine.AddRecordFinish(_critItems)
             End If
             CloseDatabase()
+        Else
+            _retCode = -1
         End If
         Return _retCode
     End Function
@@ -256,6 +258,8 @@ Public Class CritItemsDAL
                 End If
             Next
             CloseDatabase()
+        Else
+            _retCode = -1
         End If
         Return _retCode
     End Function
@@ -288,10 +292,12 @@ Public Class CritItemsDAL
                 Dim searchString As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_critItems, searchString)
                 ' FindDatabase is called again after each delete instead of FindDatabaseNext.
-                ' The loop ends only when no record with this key is found. The result is that
-                ' of the last delete. The key is not upper-cased here, so pass it as stored.
+                ' The loop ends when no record with this key is found or a delete fails. The
+                ' result is that of the last delete. The key is not upper-cased here, so pass
+                ' it as stored.
                 Do While _retCode = 0
                     bRetVal = _dbEngine.DeleteRecord(_critItems)
+                    If bRetVal = False Then Exit Do
                     _retCode = _dbEngine.FindDatabase(_critItems, searchString)
                 Loop
             End If
@@ -383,7 +389,7 @@ Public Class CritItemsDAL
     ''' FILENO is written only when fileNo is not empty.
     ''' </summary>
     Public Function UpdateRecord(fileNo As String, ID As Integer, MtgPayeeNameAddress As String) As Boolean
-        UpdateRecord = True
+        UpdateRecord = False
 
         Try
             If OpenDatabase() Then
