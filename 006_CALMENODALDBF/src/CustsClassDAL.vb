@@ -69,6 +69,7 @@ Public Class CustsClassDAL
         Try
             _dbEngine.SetFieldValue(_custClass, entItem.CUSTCLASS, 0)
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
