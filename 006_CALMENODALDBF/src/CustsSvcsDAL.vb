@@ -97,6 +97,7 @@ Public Class CustsSvcsDAL
                 _dbEngine.SetFieldValue(_csrvupgrad, CStr(.CSRVUPGRAD.Value), 0)
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 #End Region
@@ -234,8 +235,9 @@ Public Class CustsSvcsDAL
                     If _retCode = 0 Then
                         _success = _dbEngine.DeleteRecord(_custsSvcs)
                     End If
+                    If Not _success Then Exit While
                     ' The same key is searched again rather than stepping on, so the loop runs
-                    ' until FindDatabase finds no match.
+                    ' until FindDatabase finds no match or a delete fails.
                     _retCode = _dbEngine.FindDatabase(_custsSvcs, Key)
                 End While
             End If
