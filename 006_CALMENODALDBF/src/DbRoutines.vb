@@ -748,10 +748,13 @@ Public Class DbRoutines
                         CodeBase.f4assign(fieldPtr, sValue)
                     Case GetStringMethodTypes.DateType
                         ' The masked blank "  /  /    " is stored as empty, and so is the default
-                        ' Date (00010101), as the Date? overload stores it. Other text is parsed by
-                        ' CDate under the current culture, and text that is not a date throws.
+                        ' Date (00010101), as the Date? overload stores it. MM/dd/yyyy text, as the
+                        ' DALs write it under the current culture, is read back in that order; other
+                        ' text is parsed by CDate under the current culture, and text that is not a
+                        ' date throws.
                         If sValue = "  /  /    " Then sValue = String.Empty
-                        If sValue <> String.Empty Then sValue = Format(CDate(sValue), "yyyyMMdd")
+                        Dim dValue As Date
+                        If sValue <> String.Empty Then sValue = Format(If(Date.TryParseExact(sValue, "MM/dd/yyyy", Nothing, Globalization.DateTimeStyles.None, dValue), dValue, CDate(sValue)), "yyyyMMdd")
                         If sValue = "00010101" Then sValue = String.Empty
                         CodeBase.f4assign(fieldPtr, sValue)
                     Case GetStringMethodTypes.MemoType

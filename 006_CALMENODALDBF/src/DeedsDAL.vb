@@ -176,7 +176,7 @@ Public Class DeedsDAL
     ''' <summary>
     ''' Writes into the current record, so call it only between AddRecordStart and AddRecordFinish
     ''' or while the record is locked. Nullable members without a value are skipped, which keeps
-    ''' their stored values on update. Exceptions raised here are not passed on.
+    ''' their stored values on update. Exceptions raised here are passed on to the caller.
     ''' </summary>
     Private Sub Set_Field_Values(ByVal entItem As EDMX.DEED, ByVal fileNo As String)
 
@@ -206,10 +206,10 @@ Public Class DeedsDAL
             _dbEngine.SetFieldValue(_grantor, entItem.GRANTOR, 2)
             _dbEngine.SetFieldValue(_typeOfDeed, entItem.TYPEOFDEED, 0)
 
-            ' In the format string "/" is the current culture's date separator, so the text
-            ' written follows the machine's culture; only the month-day-year order is fixed.
-            If entItem.INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, entItem.INSTRDATE.Value.ToString("MM/dd/yyyy"), 1)
-            If entItem.RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, entItem.RECDATE.Value.ToString("MM/dd/yyyy"), 1)
+            ' Dates go in through the Date overload, which stores them as yyyyMMdd, so no text is
+            ' parsed back under the machine's culture.
+            If entItem.INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, entItem.INSTRDATE)
+            If entItem.RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, entItem.RECDATE)
 
             _dbEngine.SetFieldValue(_manOfTitle, entItem.MANOFTITLE, 0)
             _dbEngine.SetFieldValue(_bookPage, entItem.BOOKPAGE, 0)
@@ -225,6 +225,7 @@ Public Class DeedsDAL
             _dbEngine.SetFieldValue(_pageNo, entItem.PAGENO, 0)
 
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -428,10 +429,11 @@ Public Class DeedsDAL
                     '2. Delete the record found...
 
                     success = _dbEngine.DeleteRecord(_deeds)
+                    If Not success Then Exit Do
 
                     ' FindDatabase runs again from the start after each delete instead of stepping
                     ' to the next record. The loop ends when no record with this key prefix
-                    ' remains.
+                    ' remains or a delete fails.
                     _retCode = _dbEngine.FindDatabase(_deeds, partialKey)
 
                 Loop
@@ -485,6 +487,7 @@ Public Class DeedsDAL
                     '2. Delete the record found...
 
                     success = _dbEngine.DeleteRecord(_deeds)
+                    If Not success Then Exit Do
 
                     _retCode = _dbEngine.FindDatabase(_deeds, partialKey)
 
