@@ -357,7 +357,7 @@ Public Class DiscItemsDAL
 			End With
 
 		Catch ex As Exception
-			' no need to error - parent control will read the data to make sure all values have been populated.
+			Throw
 		End Try
 	End Sub
 
@@ -398,8 +398,8 @@ Public Class DiscItemsDAL
 					Set_Field_Values(entItems, fileNo)
 
 					_retCode = _dbEngine.AddRecordFinish(_discItems)
-					' This add counts as done only when AddRecordFinish returns -1.
-					If _retCode = -1 Then
+					' This add counts as done when AddRecordFinish returns 0.
+					If _retCode = 0 Then
 						retVal = True
 					End If
 				End If
@@ -436,7 +436,7 @@ Public Class DiscItemsDAL
 					Set_Field_Values(entItem, fileNo)
 
 					_retCode = _dbEngine.AddRecordFinish(_discItems)
-					If _retCode = -1 Then
+					If _retCode = 0 Then
 						retVal = True
 					End If
 				End If
@@ -466,10 +466,11 @@ Public Class DiscItemsDAL
 
 				_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
 				' Each search starts again from the first match, so after a delete it finds the
-				' next remaining record. The result is that of the last delete, and it is False
-				' when nothing matched.
+				' next remaining record. A failed delete ends the loop. The result is that of the
+				' last delete, and it is False when nothing matched.
 				While _retCode = 0
 					retVal = _dbEngine.DeleteRecord(_discItems)
+					If Not retVal Then Exit While
 					_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
 				End While
 			End If
@@ -500,6 +501,7 @@ Public Class DiscItemsDAL
 				_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
 				While _retCode = 0
 					retVal = _dbEngine.DeleteRecord(_discItems)
+					If Not retVal Then Exit While
 					_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
 				End While
 			End If
@@ -529,6 +531,7 @@ Public Class DiscItemsDAL
 				_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
 				While _retCode = 0
 					retVal = _dbEngine.DeleteRecord(_discItems)
+					If Not retVal Then Exit While
 					_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
 				End While
 			End If
@@ -764,10 +767,10 @@ Public Class DiscItemsDAL
 		_dbEngine.SelectTag(_discItems, "FILESECLIN")
 		Dim searchStr As String = _dbEngine.PadSearch(_fileNo, fileNo)
 
-		_retCode = _dbEngine.FindDatabase(_discItems, searchStr & section)
+		_retCode = _dbEngine.FindDatabase(_discItems, searchStr & _dbEngine.PadSearch(_section, section))
 		While _retCode = 0
 			GetNextLineNo = _dbEngine.GetFieldValue_Integer(_lineNo)
-			_retCode = _dbEngine.FindDatabaseNext(_discItems, searchStr & section)
+			_retCode = _dbEngine.FindDatabaseNext(_discItems, searchStr & _dbEngine.PadSearch(_section, section))
 		End While
 
 		If GetNextLineNo = -1 Then
