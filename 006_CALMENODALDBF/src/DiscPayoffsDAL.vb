@@ -130,8 +130,7 @@ Public Class DiscPayoffsDAL
 
     ''' <summary>
     ''' Reads whichever record the table is positioned on. If a read fails, a message box is
-    ''' shown and the record is returned with its remaining fields at their defaults, with no
-    ''' exception.
+    ''' shown and Nothing is returned instead of a partly filled record, with no exception.
     ''' </summary>
     Private Function Get_Field_Values() As DISCPAYOFF
         'Assign the Record Values to the Structure
@@ -143,6 +142,7 @@ Public Class DiscPayoffsDAL
         Try
             With discPayoffs
                 .ID = _dbEngine.GetFieldValue_Integer(_id)
+                .LINENO = _dbEngine.GetFieldValue_Integer(_lineNo)
                 .TYPE = _dbEngine.GetFieldValue_String(_type)
                 .TYPEKEY = _dbEngine.GetFieldValue_String(_typeKey)
                 .PAYEETYPE = _dbEngine.GetFieldValue_Integer(_payeeType)
@@ -183,6 +183,7 @@ Public Class DiscPayoffsDAL
             Else
                 MsgBox(ex.Message)
             End If
+            discPayoffs = Nothing
         End Try
 
         'Success...
@@ -293,14 +294,15 @@ Public Class DiscPayoffsDAL
     Public Function GetDiscPayoffs(ByVal fileNo As String) As List(Of DISCPAYOFF)
         'Assign the Record Values to the Structure for the FILENO Requested
 
-        Dim discPayoffs As List(Of DISCPAYOFF)
+        Dim discPayoffs As New List(Of DISCPAYOFF)
 
         fileNo = fileNo.ToUpper
-        OpenDatabase()
 
-        discPayoffs = Get_Field_Values(fileNo)
-
-        CloseDatabase()
+        Try
+            If OpenDatabase() Then discPayoffs = Get_Field_Values(fileNo)
+        Finally
+            CloseDatabase()
+        End Try
 
         Return discPayoffs
 
@@ -311,14 +313,15 @@ Public Class DiscPayoffsDAL
     Public Function GetDiscPayoff(ByVal fileNo As String, ByVal payoffNumber As Short) As DISCPAYOFF
         'Assign the Record Values to the Structure for the PAYOFF Number Requested
 
-        Dim discPayoff As DISCPAYOFF
+        Dim discPayoff As DISCPAYOFF = Nothing
 
         fileNo = fileNo.ToUpper
-        OpenDatabase()
 
-        discPayoff = Get_Field_Values(fileNo, payoffNumber)
-
-        CloseDatabase()
+        Try
+            If OpenDatabase() Then discPayoff = Get_Field_Values(fileNo, payoffNumber)
+        Finally
+            CloseDatabase()
+        End Try
 
         Return discPayoff
 
