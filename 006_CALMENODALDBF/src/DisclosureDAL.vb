@@ -584,18 +584,15 @@ Public Class DisclosureDAL
             fileNo = fileNo.Trim.ToUpper
 
             If OpenDatabase() Then
-                ' AddRecordStart reports success as -1. AddRecordFinish and UnlockTheRecord report
-                ' success as 0. Swapping the two conventions would reverse every result.
-                If _dbEngine.AddRecordStart(_disclosure) = -1 Then
+                ' AddRecordStart, AddRecordFinish and UnlockTheRecord all report success as 0.
+                If _dbEngine.AddRecordStart(_disclosure) = 0 Then
 
-                    ' An error while filling the fields is shown and swallowed inside
-                    ' Set_Field_Values. The record is then still finished below with whatever
-                    ' fields were written before the error.
+                    ' An error while filling the fields is shown inside Set_Field_Values and
+                    ' rethrown, so the record is not finished below.
                     Set_Field_Values(entItem, fileNo)
 
                     _retCode = _dbEngine.AddRecordFinish(_disclosure)
-                    ' Only AddRecordFinish decides the result. A swallowed error while setting
-                    ' fields does not turn it into False.
+                    ' Once the fields are set, only AddRecordFinish decides the result.
                     If _retCode = 0 Then blnRet = True
 
                 End If
@@ -636,9 +633,9 @@ Public Class DisclosureDAL
                 ' Any nonzero code from FindDatabase leads to the append branch, not only a plain
                 ' miss.
                 If _retCode <> 0 Then
-                    If _dbEngine.AddRecordStart(_disclosure) = -1 Then
-                        ' Same rule as in AddRecord: a swallowed error inside Set_Field_Values
-                        ' does not stop the finish call below.
+                    If _dbEngine.AddRecordStart(_disclosure) = 0 Then
+                        ' Same rule as in AddRecord: an error inside Set_Field_Values is
+                        ' rethrown and stops the finish call below.
                         Set_Field_Values(entItem, fileNo)
 
                         _retCode = _dbEngine.AddRecordFinish(_disclosure)
@@ -1171,11 +1168,11 @@ Public Class DisclosureDAL
 
             End With
         Catch ex As Exception
-            ' The error is shown in a message box and swallowed, so the method still returns the
-            ' entity. Properties after the one that failed keep the defaults from
-            ' Initialize_Field_Values. GetRecord passes that half-filled entity on as if the read
-            ' had worked. The message box waits for the user before the table is closed.
+            ' The error is shown in a message box and then rethrown, so GetRecord does not pass
+            ' on a half-filled entity. The message box waits for the user before the table is
+            ' closed.
             MsgBox(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString))
+            Throw
         End Try
 
         Return entItem
@@ -1395,14 +1392,14 @@ Public Class DisclosureDAL
             _dbEngine.SetFieldValue(_loanAmtChg, DbRoutines.ConvertToInteger(entItem.LOANAMTCHG))
             _dbEngine.SetFieldValue(_loanAmtRsn, entItem.LOANAMTRSN, 0)
             _dbEngine.SetFieldValue(_lndCrdBAC, DbRoutines.ConvertToDecimal(entItem.LNDCRDBAC))
-            _dbEngine.SetFieldValue(_lndCrdBPOC, 0R)
+            _dbEngine.SetFieldValue(_lndCrdBPOC, DbRoutines.ConvertToDecimal(entItem.LNDCRDBPOC))
             _dbEngine.SetFieldValue(_apOptPay, DbRoutines.ConvertToInteger(entItem.APOPTPAY))
             _dbEngine.SetFieldValue(_apStepPay, DbRoutines.ConvertToInteger(entItem.APSTEPPAY))
             _dbEngine.SetFieldValue(_apSeaPay, DbRoutines.ConvertToInteger(entItem.APSEAPAY))
             _dbEngine.SetFieldValue(_airIndex, entItem.AIRINDEX, 0)
             _dbEngine.SetFieldValue(_airIndexKy, entItem.AIRINDEXKY, 0)
             _dbEngine.SetFieldValue(_airMargin, DbRoutines.ConvertToDecimal(entItem.AIRMARGIN))
-            _dbEngine.SetFieldValue(_airIntMin, DbRoutines.ConvertToDecimal(entItem.AIRINTMIN))
+            _dbEngine.SetFieldValue(_airIntMin, DbRoutines.ConvertToDecimal(entItem.AIRMINIIR))
             _dbEngine.SetFieldValue(_airIntFrst, DbRoutines.ConvertToDecimal(entItem.AIRINTFRST))
             _dbEngine.SetFieldValue(_airIntSubs, DbRoutines.ConvertToDecimal(entItem.AIRINTSUBS))
             _dbEngine.SetFieldValue(_setlEmail, entItem.SETLEMAIL, 0)
@@ -1425,10 +1422,11 @@ Public Class DisclosureDAL
             _dbEngine.SetFieldValue(_titlSlrCrd, DbRoutines.ConvertToDecimal(entItem.TITLSLRCRD))
 
         Catch ex As Exception
-            ' Errors are shown and swallowed here, so AddRecord or UpdateRecord still goes on to
-            ' finish or unlock the record and can still return True. Fields after the one that
+            ' Errors are shown and then rethrown, so AddRecord or UpdateRecord does not finish or
+            ' unlock the record and does not return True. Fields after the one that
             ' failed are left as they were before this call.
             MsgBox(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString))
+            Throw
         End Try
 
     End Sub
