@@ -358,6 +358,7 @@ Public Class ESCROW_BANKSsDAL
 
             End With
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -484,6 +485,7 @@ Public Class ESCROW_BANKSsDAL
                 ' are all removed, not just the first one.
                 Do While _retCode = 0
                     rstat = _dbEngine.DeleteRecord(_escrowBanks)
+                    If Not rstat Then Exit Do
                     _retCode = _dbEngine.FindDatabase(_escrowBanks, fullName)
                 Loop
                 ' The dependent tables are cleared only after a bank record was deleted. An
@@ -491,10 +493,10 @@ Public Class ESCROW_BANKSsDAL
                 If rstat Then
                     ' Each dependent DAL is given the same engine and data path as this class.
                     rstat = New Escrow_ChecksDAL(_dataPath, _dbEngine).DeleteDatabase(BankCode)
-                    rstat = New Escrow_DepositsDAL(_dataPath, _dbEngine).DeleteDatabase(BankCode)
-                    rstat = New Escrow_DepoXfrsDAL(_dataPath, _dbEngine).DeleteDatabase(BankCode)
-                    rstat = New Escrow_VouchersDAL(_dataPath, _dbEngine).DeleteDatabase(BankCode)
-                    rstat = New Escrow_WiresDAL(_dataPath, _dbEngine).DeleteDatabase(BankCode)
+                    rstat = rstat And New Escrow_DepositsDAL(_dataPath, _dbEngine).DeleteDatabase(BankCode)
+                    rstat = rstat And New Escrow_DepoXfrsDAL(_dataPath, _dbEngine).DeleteDatabase(BankCode)
+                    rstat = rstat And New Escrow_VouchersDAL(_dataPath, _dbEngine).DeleteDatabase(BankCode)
+                    rstat = rstat And New Escrow_WiresDAL(_dataPath, _dbEngine).DeleteDatabase(BankCode)
                 End If
             End If
         Catch ex As Exception
