@@ -51,13 +51,14 @@ Public Class ExistMtgAtDAL
             emtgat.EMTGADESC = _dbEngine.GetFieldValue_String(_emtgADesc)
 
         Catch ex As Exception
-            ' Errors are shown, not thrown, so a partly read record is still returned and
-            ' added to the list.
+            ' Errors are shown, not thrown, and Nothing is returned so a partly read record
+            ' is not added to the list.
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString)
             Else
                 MsgBox(ex.Message)
             End If
+            emtgat = Nothing
         End Try
         Return emtgat
     End Function
@@ -89,19 +90,21 @@ Public Class ExistMtgAtDAL
 #End Region
 #Region "Public Methods"
     Public Function GetExistMtgAt(ByVal id As Integer) As List(Of EDMX.EXISTMTGAT)
-        OpenDatabase()
+        Dim existingMortgageList As List(Of EDMX.EXISTMTGAT)
+        Try
+            OpenDatabase()
 
-        Dim existingMortgageList = Get_Field_Values(id)
-
-        CloseDatabase()
+            existingMortgageList = Get_Field_Values(id)
+        Finally
+            CloseDatabase()
+        End Try
 
         Return (existingMortgageList)
     End Function
     Public Function DeleteRecord(ByVal EMTGAID As Integer) As Boolean
 
-        ' Never set to False. The method returns True, even when nothing matched or the table
-        ' did not open, or it throws.
-        Dim isSuccessful = True
+        ' Set to True only when a matching record was deleted; otherwise False, or it throws.
+        Dim isSuccessful = False
         Try
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_existMtgAt, "EMTGAID")
@@ -110,7 +113,7 @@ Public Class ExistMtgAtDAL
                 _retCode = _dbEngine.FindDatabase(_existMtgAt, searchVal)
                 If (_retCode = 0) Then
                     ' Only the first matching record is deleted.
-                    _dbEngine.DeleteRecord(_existMtgAt)
+                    isSuccessful = _dbEngine.DeleteRecord(_existMtgAt)
                 End If
             End If
 

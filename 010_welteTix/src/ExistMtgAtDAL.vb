@@ -51,8 +51,8 @@ Public Class ExistMtgAtDAL
     End Sub
 
     ''' <summary>
-    ''' Errors are shown in a message box, and the record is still returned with whatever fields
-    ''' were read.
+    ''' Errors are shown in a message box, and Nothing is returned so a partly read record is not
+    ''' added to the list.
     ''' </summary>
     Private Function Get_Field_Values() As EXISTMTGAT
         Dim existMtgAt As EXISTMTGAT = Initialize_Field_Values()
@@ -62,6 +62,7 @@ Public Class ExistMtgAtDAL
             existMtgAt.EMTGADESC = _dbEngine.GetFieldValue_String(_emtgADesc)
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString())
+            existMtgAt = Nothing
         End Try
 
         Return existMtgAt
@@ -100,9 +101,12 @@ Public Class ExistMtgAtDAL
 
     Public Function GetExistMtgAt(ByVal id As Integer) As List(Of EXISTMTGAT)
         Dim elistMtgAt As List(Of EXISTMTGAT)
-        OpenDatabase()
-        elistMtgAt = Get_Field_Values(id)
-        CloseDatabase()
+        Try
+            OpenDatabase()
+            elistMtgAt = Get_Field_Values(id)
+        Finally
+            CloseDatabase()
+        End Try
 
         Return elistMtgAt
     End Function
