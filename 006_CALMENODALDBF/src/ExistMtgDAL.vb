@@ -124,8 +124,7 @@ Public Class ExistMtgDAL
 
     ''' <summary>
     ''' Reads the record the engine is positioned on. On an error it shows a message box and
-    ''' still returns the item, holding the fields read before the failure and defaults for the
-    ''' rest.
+    ''' rethrows the error.
     ''' </summary>
     Private Function Get_Field_Values() As EXISTMTG
         Dim entItem As EXISTMTG = Me.Initialize_Field_Values()
@@ -164,6 +163,7 @@ Public Class ExistMtgDAL
             End With
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString)
+            Throw
         End Try
         Return entItem
     End Function
@@ -325,9 +325,9 @@ Public Class ExistMtgDAL
 
                 Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, searchKey)
                 While Me._retCode = 0
-                    Me._dbEngine.DeleteRecord(Me._existMtg)
+                    If Not Me._dbEngine.DeleteRecord(Me._existMtg) Then Exit While
                     ' Searches again from the start after each delete instead of moving to the
-                    ' next record. The loop ends only when no matching record is found.
+                    ' next record. The loop ends when no matching record is found or a delete fails.
                     Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, searchKey)
                 End While
             End If
@@ -359,7 +359,11 @@ Public Class ExistMtgDAL
                     entItem = Me.Get_Field_Values()
                     ' The identifier is added only when the engine reports the delete
                     ' succeeded.
-                    If Me._dbEngine.DeleteRecord(Me._existMtg) Then : recordsDeleted.Add(CType(entItem.EMTGIDENT, Integer)) : End If
+                    If Me._dbEngine.DeleteRecord(Me._existMtg) Then
+                        recordsDeleted.Add(CType(entItem.EMTGIDENT, Integer))
+                    Else
+                        Exit While
+                    End If
                     Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, searchKey)
                 End While
             End If

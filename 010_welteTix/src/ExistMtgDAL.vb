@@ -133,8 +133,8 @@ Public Class ExistMtgDAL
 
     ''' <summary>
     ''' Reads the record the table is currently positioned on, so a seek or find must come first. On
-    ''' an error a message box is shown and the partly filled entity is still returned, so this
-    ''' overload never returns Nothing.
+    ''' an error a message box is shown and Nothing is returned, so a partly filled entity is never
+    ''' passed on.
     ''' </summary>
     Private Function Get_Field_Values() As ccLink.EXISTMTG
         ' Gets the values of each field at the record pointer
@@ -180,6 +180,7 @@ Public Class ExistMtgDAL
             End With
         Catch ex As Exception
             MsgBox(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString))
+            entExistMtg = Nothing
         End Try
 
         Get_Field_Values = entExistMtg
@@ -265,9 +266,10 @@ Public Class ExistMtgDAL
         queryString = _dbEngine.PadSearch(_emtgFileNo, fileNo) + _dbEngine.PadSearch(_emtgPropId, propId)
         _retCode = _dbEngine.FindDatabase(_existMtg, queryString)
         Do While _retCode = 0
-            If _dbEngine.LockTheRecord(_existMtg) Then _dbEngine.DeleteRecord(_existMtg)
+            If Not (_dbEngine.LockTheRecord(_existMtg) AndAlso _dbEngine.DeleteRecord(_existMtg)) Then Exit Do
             ' After each delete this repeats the first-match search instead of moving to the next
-            ' match, so each pass takes whichever matching record remains.
+            ' match, so each pass takes whichever matching record remains. A record that cannot be
+            ' locked or deleted ends the loop.
             _retCode = _dbEngine.FindDatabase(_existMtg, queryString)
         Loop
         CloseDatabase()
