@@ -93,6 +93,7 @@ Public Class FileNotesDAL
                 _dbEngine.SetFieldValue(_text, .TEXT, 2)
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -288,8 +289,10 @@ Public Class FileNotesDAL
                 If _retCode <> 0 Then
                     If entItem.TEXT <> String.Empty Then
                         _retCode = _dbEngine.AddRecordStart(_fileNotes)
-                        Set_Field_Values(entItem, fileNo)
-                        _retCode = _dbEngine.AddRecordFinish(_fileNotes)
+                        If _retCode = 0 Then
+                            Set_Field_Values(entItem, fileNo)
+                            _retCode = _dbEngine.AddRecordFinish(_fileNotes)
+                        End If
                     End If
 
                     If _retCode = 0 Then Result = True

@@ -79,8 +79,8 @@ Public Class FileNotesDAL
     End Function
 
     ''' <summary>
-    ''' Errors are swallowed here, so the caller still finishes the add with whatever fields were
-    ''' written. An empty file number leaves FILENO unwritten.
+    ''' Errors are passed on to the caller, so the add is not finished with a partly written
+    ''' record. An empty file number leaves FILENO unwritten.
     ''' </summary>
     Private Sub Set_Field_Values(entItem As ccLink.FILENOTE, fileNo As String)
         Try
@@ -93,6 +93,7 @@ Public Class FileNotesDAL
                 _dbEngine.SetFieldValue(_text, .TEXT, DbRoutines.GetStringMethodTypes.MemoType)
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
