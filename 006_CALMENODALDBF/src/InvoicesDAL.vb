@@ -93,6 +93,7 @@ Public Class InvoicesDAL
                 _dbEngine.SetFieldValue(_remitDesc, .REMITDESC)
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
