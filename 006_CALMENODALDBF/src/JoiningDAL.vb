@@ -36,7 +36,7 @@ Public Class JoiningDAL
         Dim rec As EDMX.JOINING = Initialize_Field_Values()
         Try
             With rec
-                .JOINING1 = _dbEngine.GetFieldValue_Integer(_joining)
+                .JOINING1 = _dbEngine.GetFieldValue_String(_joining)
             End With
         Catch ex As Exception
             Throw
@@ -51,6 +51,7 @@ Public Class JoiningDAL
                 _dbEngine.SetFieldValue(_joining, .JOINING1)
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
