@@ -142,7 +142,7 @@ Public Class JudgmentsDAL
         Dim judgments As New List(Of JUDGMENT)
         Try
             fileNo = fileNo.ToUpper
-            OpenDatabase()
+            If Not OpenDatabase() Then Return judgments
             judgments = Get_Field_Values(fileNo)
             CloseDatabase()
         Catch ex As Exception
@@ -162,9 +162,10 @@ Public Class JudgmentsDAL
         padStr = _dbEngine.PadSearch(_judgFileNo, fileNo)
         _retCode = _dbEngine.FindDatabase(_judgments, padStr)
         While _retCode = 0
-            _dbEngine.DeleteRecord(_judgments)
+            If Not _dbEngine.DeleteRecord(_judgments) Then Exit While
             ' FindDatabase is called again instead of FindDatabaseNext, so each pass starts over
-            ' from the first remaining match. The loop ends once it returns non-zero.
+            ' from the first remaining match. The loop ends once it returns non-zero, or when a
+            ' delete fails.
             _retCode = _dbEngine.FindDatabase(_judgments, padStr)
         End While
 
@@ -172,9 +173,9 @@ Public Class JudgmentsDAL
     End Sub
 
     Public Function AddNewRecords(judgments As List(Of JUDGMENT), fileNo As String) As Short
-        ' Every failing statement is skipped and the loop carries on. The return value reflects
-        ' only the last add attempt.
-        On Error Resume Next
+        ' A failing statement ends the call with its error, after the table is closed. The
+        ' return value reflects only the last add attempt.
+        Try
 
         OpenDatabase()
 
@@ -208,7 +209,9 @@ Public Class JudgmentsDAL
             End If
         Next
 
+        Finally
         CloseDatabase()
+        End Try
 
         ' Returns the code of the last AddRecordStart or AddRecordFinish, where 0 means success.
         ' Earlier failures are not reported.

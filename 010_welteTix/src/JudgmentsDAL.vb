@@ -129,7 +129,7 @@ Public Class JudgmentsDAL
         Try
             ' File numbers are matched in upper case, and AddNewRecords stores them the same way.
             fileNo = fileNo.ToUpper
-            OpenDatabase()
+            If Not OpenDatabase() Then Return _judgments
             _judgments = Get_Field_Values(fileNo)
             CloseDatabase()
 
@@ -147,11 +147,9 @@ Public Class JudgmentsDAL
         Dim _searchData As String = _dbEngine.PadSearch(_judgFileNo, fileNo)
         _retCode = _dbEngine.FindDatabase(_judgments, _searchData)
         While (_retCode = 0)
-            If (_dbEngine.LockTheRecord(_judgments) = True) Then
-                _dbEngine.DeleteRecord(_judgments)
-            End If
+            If Not (_dbEngine.LockTheRecord(_judgments) AndAlso _dbEngine.DeleteRecord(_judgments)) Then Exit While
             ' The search starts again from the first match, because the current record has just
-            ' been deleted.
+            ' been deleted. A record that cannot be locked or deleted ends the loop.
             _retCode = _dbEngine.FindDatabase(_judgments, _searchData)
         End While
 
@@ -159,9 +157,9 @@ Public Class JudgmentsDAL
     End Sub
 
     Public Function AddNewRecords(ByVal judgments As List(Of JUDGMENT), ByVal fileNo As String) As Short
-        ' Errors are skipped. The return value is the code of the last record only, so earlier
-        ' failures go unreported.
-        On Error Resume Next
+        ' A failing statement ends the call with its error, after the table is closed. The return
+        ' value is the code of the last record only, so earlier failures go unreported.
+        Try
 
         OpenDatabase()
 
@@ -193,7 +191,9 @@ Public Class JudgmentsDAL
             End If
         Next
 
+        Finally
         CloseDatabase()
+        End Try
 
         Return _retCode
     End Function
