@@ -138,9 +138,12 @@ Public Class OffcItemDAL
                 Dim seekStr As String = _dbEngine.PadSearch(_itemFileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_offcItem, seekStr)
                 ' Starting at the first match, records are collected while SkipDatabase keeps
-                ' returning 0.
+                ' returning 0 and the record still belongs to this file.
                 While _retCode = 0
                     Dim entItem As OffcItem = Get_Field_Values()
+                    If _dbEngine.PadSearch(_itemFileNo, entItem.ItemFileNo) <> seekStr Then
+                        Exit While
+                    End If
                     If Not entItem Is Nothing Then
                         entItems.Add(entItem)
                     End If
@@ -279,16 +282,22 @@ Public Class OffcItemDAL
         End Try
     End Function
     Public Sub GetFieldProperties(propertyName As String, ByRef fieldType As String, ByRef fieldLength As Integer, ByRef fieldDecimals As Integer)
-        If OpenDatabase() Then
-            ' Matching is case-insensitive, and only itemdesc and itemfileno are recognised.
-            ' Any other name, or a failed open, leaves the ByRef arguments unchanged.
-            Select Case propertyName.ToLower
-                Case "itemdesc"
-                    _dbEngine.GetFieldPropertiesByPointer(_itemDesc, fieldType, fieldLength, fieldDecimals)
-                Case "itemfileno"
-                    _dbEngine.GetFieldPropertiesByPointer(_itemFileNo, fieldType, fieldLength, fieldDecimals)
-            End Select
-        End If
+        Try
+            If OpenDatabase() Then
+                ' Matching is case-insensitive, and only itemdesc and itemfileno are recognised.
+                ' Any other name, or a failed open, leaves the ByRef arguments unchanged.
+                Select Case propertyName.ToLower
+                    Case "itemdesc"
+                        _dbEngine.GetFieldPropertiesByPointer(_itemDesc, fieldType, fieldLength, fieldDecimals)
+                    Case "itemfileno"
+                        _dbEngine.GetFieldPropertiesByPointer(_itemFileNo, fieldType, fieldLength, fieldDecimals)
+                End Select
+            End If
+        Finally
+            If (Not _offcItem = 0) Then
+                CloseDatabase()
+            End If
+        End Try
     End Sub
     Private Function OpenDatabase() As Boolean
         'Open OffcItem database
