@@ -62,20 +62,20 @@ Public Class OperatorsDAL
     Private Sub Set_Field_Values(ByVal entItem As EDMX.OPERATOR)
         Try
             ' Reading .Value needs OPERNUMBER to hold a value. The add methods assign it just
-            ' before this call. Any exception in this method is swallowed, so fields after the
-            ' failing one are not written.
+            ' before this call. Any exception in this method is passed on to the caller, so
+            ' fields after the failing one are not written.
             _dbEngine.SetFieldValue(_operNumber, entItem.OPERNUMBER.Value)
             _dbEngine.SetFieldValue(_operName, entItem.OPERNAME, 0)
             _dbEngine.SetFieldValue(_operEmail, entItem.OPEREMAIL, 0)
             _dbEngine.SetFieldValue(_operLic, entItem.OPERLIC, 0)
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
     ''' <summary>
-    ''' Returns True if at least one item finished with code 0. Items that fail to add are skipped
-    ''' without stopping the loop.
+    ''' Returns True if at least one item finished with code 0. Items whose add returns a non-zero
+    ''' code are skipped without stopping the loop.
     ''' </summary>
     Public Function AddRecord(entItems As List(Of EDMX.OPERATOR)) As Boolean
         Dim bIsSuccess As Boolean = False
@@ -246,7 +246,7 @@ Public Class OperatorsDAL
     ''' Update an existing record.
     ''' </summary>
     Public Function UpdateRecord(entItem As EDMX.OPERATOR) As Boolean
-        ' Works as insert-or-update. A number of 0 or less is replaced by the next tag value. A
+        ' Works as insert-or-update. A missing number or one of 0 or less is replaced by the next tag value. A
         ' number that is not found is added as a new row. Otherwise the row is locked, rewritten
         ' and unlocked, and success depends on the unlock code. If the lock fails, nothing is
         ' written and the result is False.
@@ -254,7 +254,7 @@ Public Class OperatorsDAL
         Try
             If OpenDatabase() Then
 
-                If (entItem.OPERNUMBER <= 0) Then
+                If (Not entItem.OPERNUMBER.HasValue OrElse entItem.OPERNUMBER <= 0) Then
                     entItem.OPERNUMBER = CInt(Val(_dbEngine.GetLastTagValue(_operators, "OPERNUMBER")) + 1)
                 End If
 

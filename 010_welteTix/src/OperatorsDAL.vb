@@ -81,6 +81,7 @@ Public Class OperatorsDAL
 				_dbEngine.SetFieldValue(_operLic, .operLic, Nothing)
 			End With
 		Catch ex As Exception
+			Throw
 		End Try
 	End Sub
 
