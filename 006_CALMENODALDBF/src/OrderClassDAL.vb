@@ -68,6 +68,7 @@ Public Class OrderClassDAL
         Try
             _dbEngine.SetFieldValue(_orderClass, entItem.ORDERCLASS1, 0)
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
