@@ -61,6 +61,7 @@ Public Class OrderTypesDAL
         Try
             _dbEngine.SetFieldValue(_orderType, entItem.ORDERTYPE1, 0)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
