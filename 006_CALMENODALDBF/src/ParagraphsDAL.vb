@@ -82,7 +82,7 @@ Public Class ParagraphsDAL
 
             End With
         Catch ex As Exception
-            MsgBox(ex.InnerException.ToString)
+            MsgBox(If(ex.InnerException, ex).ToString)
         End Try
 
         ' If a read fails, the item is still returned with the fields that were filled before the
@@ -94,7 +94,9 @@ Public Class ParagraphsDAL
     Public Function GetRecord() As List(Of PARAGRAPH)
         Dim allParagraphs = New List(Of PARAGRAPH)
         Try
-            OpenDataBase()
+            If Not OpenDataBase() Then
+                Return allParagraphs
+            End If
             ' Records come back in the order of the TYPE tag.
             _dbEngine.SelectTag(_paragraphs, "TYPE")
             _retCode = _dbEngine.TopDatabase(_paragraphs)
@@ -107,9 +109,10 @@ Public Class ParagraphsDAL
                 End If
                 _retCode = _dbEngine.SkipDatabase(_paragraphs)
             End While
-            CloseDatabase()
         Catch ex As Exception
             Throw
+        Finally
+            CloseDatabase()
         End Try
         Return allParagraphs
     End Function
@@ -132,10 +135,11 @@ Public Class ParagraphsDAL
                     End If
                     _retCode = _dbEngine.FindDatabaseNext(_paragraphs, searchValue)
                 End While
-                CloseDatabase()
             End If
         Catch ex As Exception
             Throw
+        Finally
+            CloseDatabase()
         End Try
         Return paragraphList
     End Function
