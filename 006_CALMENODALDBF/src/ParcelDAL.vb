@@ -66,7 +66,7 @@ Public Class ParcelDAL
 
             End With
         Catch ex As Exception
-            MsgBox(ex.InnerException.ToString)
+            MsgBox(If(ex.InnerException, ex).ToString)
         End Try
 
         Return parcelItem
@@ -106,21 +106,30 @@ Public Class ParcelDAL
         ' A Nothing fileNo throws here, before the file is opened.
         fileNo = fileNo.ToUpper
 
-        OpenDatabase()
-        Dim prcls = Get_Field_Values(fileNo)
-        CloseDatabase()
-        Return prcls
+        Try
+            If Not OpenDatabase() Then Return New List(Of PARCEL)
+            Dim prcls = Get_Field_Values(fileNo)
+            Return prcls
+        Finally
+            CloseDatabase()
+        End Try
     End Function
 
     ''' <summary>
-    ''' Returns String.Empty in every case. The add or update code is kept only in _retCode.
+    ''' Returns String.Empty unless PARCEL.DBF cannot be opened. The add or update code is kept only in _retCode.
     ''' </summary>
     Public Function SaveParcel(entPARCEL As PARCEL, fileNo As String, propId As Long, code As String) As String
         Dim _retMessage As String = String.Empty
-        OpenDatabase()
+        Try
+            If Not OpenDatabase() Then
+                _retMessage = "PARCEL.DBF could not be opened."
+                Return _retMessage
+            End If
 
-        _retCode = Set_Field_Values(entPARCEL, fileNo, propId, code)
-        CloseDatabase()
+            _retCode = Set_Field_Values(entPARCEL, fileNo, propId, code)
+        Finally
+            CloseDatabase()
+        End Try
         Return _retMessage
     End Function
 
@@ -133,7 +142,7 @@ Public Class ParcelDAL
                 _retCode = _dbEngine.SeekDatabase(_parcels, _fileNo, fileNo)
                 While _retCode = 0
                     _retBool = _dbEngine.DeleteRecord(_parcels)
-                    _retCode = _dbEngine.FindDatabaseNext(_parcels, fileNo)
+                    _retCode = _dbEngine.FindDatabaseNext(_parcels, _dbEngine.PadSearch(_fileNo, fileNo))
                 End While
             End If
         Catch ex As Exception
@@ -154,8 +163,9 @@ Public Class ParcelDAL
                 _retCode = _dbEngine.FindDatabase(_parcels, searchText)
                 While _retCode = 0
                     _retBool = _dbEngine.DeleteRecord(_parcels)
+                    If Not _retBool Then Exit While
                     ' Each pass repeats the first search rather than moving on, so the loop ends
-                    ' only once the key is no longer found.
+                    ' once the key is no longer found or a delete fails.
                     _retCode = _dbEngine.FindDatabase(_parcels, searchText)
                 End While
             End If
@@ -203,7 +213,7 @@ Public Class ParcelDAL
 
 
         Catch ex As Exception
-            MsgBox(ex.InnerException.ToString)
+            MsgBox(If(ex.InnerException, ex).ToString)
         End Try
         ' Always returns 0, whatever the add or update produced.
         Return 0

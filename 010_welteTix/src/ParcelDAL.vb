@@ -138,13 +138,17 @@ Public Class ParcelDAL
 
         fileNo = fileNo.ToUpper
 
-        OpenDatabase()
+        Try
 
-        Dim parcels = Me.Get_Field_Values(fileNo)
+            If Not OpenDatabase() Then Return New List(Of ccLink.PARCEL)
 
-        CloseDatabase()
+            Return Me.Get_Field_Values(fileNo)
 
-        Return parcels
+        Finally
+
+            CloseDatabase()
+
+        End Try
 
     End Function
 
