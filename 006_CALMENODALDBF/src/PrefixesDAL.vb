@@ -63,6 +63,7 @@ Public Class PrefixesDAL
                 _dbEngine.SetFieldValue(_prefix, .PREFIX1, CType(0, Int16))
             End With
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
