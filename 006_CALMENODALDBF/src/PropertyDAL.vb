@@ -191,8 +191,8 @@ Public Class PropertyDAL
 
     End Function
     ''' <summary>
-    ''' Writes into the record that the caller has started or locked. An error only shows a message,
-    ''' so the caller still goes on to finish the add or unlock.
+    ''' Writes into the record that the caller has started or locked. An error is thrown back to the
+    ''' caller, so the add or unlock is not finished.
     ''' </summary>
     Private Sub Set_Field_Values(entProperty As EDMX.PROPERTY, fileNo As String)
 
@@ -237,7 +237,7 @@ Public Class PropertyDAL
             End With
 
         Catch ex As Exception
-            MsgBox(If(ex.InnerException, ex).ToString)
+            Throw
         End Try
 
     End Sub
@@ -335,7 +335,7 @@ Public Class PropertyDAL
                 ' hideMessage only suppresses this message. The result is still Nothing when no
                 ' record is found.
                 If Not _found AndAlso hideMessage = False Then
-                    MsgBox("No property record was found for file " & Trim(fileNo) & ".", MsgBoxStyle.Critical, Form.ActiveForm.Text)
+                    MsgBox("No property record was found for file " & Trim(fileNo) & ".", MsgBoxStyle.Critical, Form.ActiveForm?.Text)
                 End If
 
 

@@ -193,7 +193,8 @@ Partial Public Class PropertyDAL
 
     ''' <summary>
     ''' Writes into the current record buffer. Call it only between AddRecordStart and
-    ''' AddRecordFinish, or while the record is locked.
+    ''' AddRecordFinish, or while the record is locked. An error is thrown back to the caller, so
+    ''' the add or unlock is not finished.
     ''' </summary>
     Public Sub Set_Field_Values(entProperty As ccLink.PROPERTY, fileNo As String)
 
@@ -270,7 +271,7 @@ Partial Public Class PropertyDAL
 
         Catch ex As Exception
 
-            MsgBox(ex.Message)
+            Throw
 
         End Try
 
