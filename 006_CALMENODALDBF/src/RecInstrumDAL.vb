@@ -101,7 +101,7 @@ Public Class RecInstrumDAL
     End Function
     Public Function AddRecord(Instrument As String) As Boolean
 
-        AddRecord = True
+        AddRecord = False
 
         Try
 
