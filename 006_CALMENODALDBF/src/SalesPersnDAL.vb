@@ -81,6 +81,7 @@ Public Class SalesPersnDAL
             _dbEngine.SetFieldValue(_salesNumbr, entItem.SALESNMBR.Value)
             _dbEngine.SetFieldValue(_salesName, entItem.SALESNAME, 0)
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -310,12 +311,12 @@ Public Class SalesPersnDAL
             If OpenDatabase() Then
 
                 ' A number of 0 or less gets the last SALESNUMBR tag value plus 1, e.g. "17"
-                ' gives 18. Here an empty tag value throws, where AddRecord would use 1; a
+                ' gives 18. An empty tag value gives 1, the same as in AddRecord; a
                 ' non-numeric value makes Convert.ToInt32 throw. A SALESNMBR of Nothing does
                 ' not pass this test, and .Value below then throws.
                 If entItem.SALESNMBR <= 0 Then
                     Dim lastId As String = _dbEngine.GetLastTagValue(_salesPersns, "SALESNUMBR")
-                    If String.IsNullOrEmpty(lastId) Then Throw New Exception("Error getting the ID for SalesNumber")
+                    If String.IsNullOrEmpty(lastId) Then lastId = "0"
 
                     entItem.SALESNMBR = Convert.ToInt32(lastId) + 1
                 End If
