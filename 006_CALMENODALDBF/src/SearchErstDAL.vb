@@ -80,6 +80,7 @@ Public Class SearchErstDAL
             _dbEngine.SetFieldValue(_srchsConty, entItem.SRCHSCONTY, 0)
             _dbEngine.SetFieldValue(_srchsState, entItem.SRCHSSTATE, 0)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
