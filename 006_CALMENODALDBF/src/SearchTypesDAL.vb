@@ -56,6 +56,7 @@ Public Class SearchTypesDAL
         Try
             _dbEngine.SetFieldValue(_searchType, entItem.SEARCHTYPE1, 0)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
