@@ -110,7 +110,7 @@ Public Class ServicesDAL
 
             End With
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -231,6 +231,7 @@ Public Class ServicesDAL
 
                     'Check The Return Code
                     If _retCode = 0 Then DeleteRecord = _dbEngine.DeleteRecord(_services)
+                    If Not DeleteRecord Then Exit Do
 
                     'Find A Record.
                     _retCode = _dbEngine.FindDatabase(_services, searchstring)
