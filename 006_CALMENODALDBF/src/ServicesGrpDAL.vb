@@ -82,7 +82,7 @@ Public Class ServicesGrpDAL
 
             End With
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
