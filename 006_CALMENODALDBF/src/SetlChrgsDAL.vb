@@ -151,6 +151,7 @@ Public Class SetlChrgsDAL
             Me._sitmShowTs = _dbEngine.GetFieldPointer(Me._setlChrgs, "SITMSHOWTS")
             Me._sitmPocAmt = _dbEngine.GetFieldPointer(Me._setlChrgs, "SITMPOCAMT")
             Me._sitmPocPar = _dbEngine.GetFieldPointer(Me._setlChrgs, "SITMPOCPAR")
+            Me._sitmAction = _dbEngine.GetFieldPointer(Me._setlChrgs, "SITMACTION")
 
         Catch ex As Exception
             Throw
@@ -209,6 +210,7 @@ Public Class SetlChrgsDAL
                 .SITMSHOWTS = _dbEngine.GetFieldValue_Boolean(Me._sitmShowTs)
                 .SITMPOCAMT = _dbEngine.GetFieldValue_Double(Me._sitmPocAmt)
                 .SITMPOCPAR = _dbEngine.GetFieldValue_Boolean(Me._sitmPocPar)
+                .SITMACTION = _dbEngine.GetFieldValue_String(Me._sitmAction)
 
             End With
 
@@ -267,6 +269,7 @@ Public Class SetlChrgsDAL
                 _dbEngine.SetFieldValue(Me._sitmShowTs, CType(.SITMSHOWTS.Value, String))
                 If .SITMPOCAMT.HasValue Then _dbEngine.SetFieldValue(Me._sitmPocAmt, Convert.ToDouble(.SITMPOCAMT.Value))
                 _dbEngine.SetFieldValue(Me._sitmPocPar, CType(.SITMPOCPAR.Value, String))
+                _dbEngine.SetFieldValue(Me._sitmAction, .SITMACTION)
 
             End With
 

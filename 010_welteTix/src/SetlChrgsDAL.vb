@@ -127,6 +127,7 @@ Public Class SetlChrgsDAL
             _sitmShowTs = _dbEngine.GetFieldPointer(_setlChrgs, "SITMSHOWTS")
             _sitmPocAmt = _dbEngine.GetFieldPointer(_setlChrgs, "SITMPOCAMT")
             _sitmPocPar = _dbEngine.GetFieldPointer(_setlChrgs, "SITMPOCPAR")
+            _sitmAction = _dbEngine.GetFieldPointer(_setlChrgs, "SITMACTION")
         Catch ex As Exception
             Throw
         End Try
@@ -184,6 +185,7 @@ Public Class SetlChrgsDAL
                 .SITMSHOWTS = _dbEngine.GetFieldValue_Boolean(_sitmShowTs)
                 .SITMPOCAMT = _dbEngine.GetFieldValue_Double(_sitmPocAmt)
                 .SITMPOCPAR = _dbEngine.GetFieldValue_Boolean(_sitmPocPar)
+                .SITMACTION = _dbEngine.GetFieldValue_String(_sitmAction)
             End With
         Catch ex As Exception
             Throw
@@ -232,6 +234,7 @@ Public Class SetlChrgsDAL
                 _dbEngine.SetFieldValue(_sitmShowTs, .SITMSHOWTS)
                 If .SITMPOCAMT IsNot Nothing Then _dbEngine.SetFieldValue(_sitmPocAmt, .SITMPOCAMT)
                 _dbEngine.SetFieldValue(_sitmPocPar, .SITMPOCPAR)
+                _dbEngine.SetFieldValue(_sitmAction, .SITMACTION)
             End With
         Catch ex As Exception
             Throw ex
