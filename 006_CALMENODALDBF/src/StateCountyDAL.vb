@@ -997,10 +997,12 @@ Public Class StateCountyDAL
             record.DADDRS1205 = _dbEngine.GetFieldValue_String(_DAddrs1205)
             record.DSLRCG1205 = _dbEngine.GetFieldValue_String(_DSlrCg1205)
             record.DEXEMP1205 = _dbEngine.GetFieldValue_Double(_DExemp1205)
+            record.DUDS1205 = _dbEngine.GetFieldValue_String(_DUDs1205)
             record.DUDC1205 = _dbEngine.GetFieldValue_Double(_DUDc1205)
+            record.CLERKPAYEE = _dbEngine.GetFieldValue_Boolean(_ClerkPayee)
             record.USEINSTRMT = _dbEngine.GetFieldValue_Boolean(_USEINSTRMT)
         Catch ex As Exception
-            MsgBox(ex.InnerException.ToString())
+            MsgBox(ex.ToString())
         End Try
         Return record
     End Function
@@ -1246,6 +1248,7 @@ Public Class StateCountyDAL
 
             End With
         Catch
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -1407,7 +1410,7 @@ Public Class StateCountyDAL
                     ' DeleteRecord reports False.
                     _retCode = _dbEngine.FindDatabase(_stateCounties, key)
                 End While
-                _result = True
+                _result = (_retCode <> 0)
 
             End If
         Catch

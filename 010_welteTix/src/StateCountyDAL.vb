@@ -1013,7 +1013,9 @@ Public Class StateCountyDAL
             entItem.DAddrs1205 = _dbEngine.GetFieldValue_String(_DAddrs1205)
             entItem.DSlrCg1205 = _dbEngine.GetFieldValue_String(_DSlrCg1205)
             entItem.DExemp1205 = CDec(_dbEngine.GetFieldValue_Double(_DExemp1205))
+            entItem.DUDs1205 = _dbEngine.GetFieldValue_String(_DUDs1205)
             entItem.DUDc1205 = CDec(_dbEngine.GetFieldValue_Double(_DUDc1205))
+            entItem.ClerkPayee = If(_dbEngine.GetFieldValue_Boolean(_ClerkPayee), 1, 0)
             ' Converting a Visual Basic Boolean to Integer gives -1 for True and 0 for False.
             ' Set_Field_Values writes this Integer back as it stands.
             entItem.USEINSTRMT = CType(_dbEngine.GetFieldValue_Boolean(_USEINSTRMT), Integer)
@@ -1270,7 +1272,7 @@ Public Class StateCountyDAL
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -1433,8 +1435,9 @@ Public Class StateCountyDAL
     End Function
 
     ''' <summary>
-    ''' Removes every record matching all three names. It returns True whenever the table opened,
-    ''' even if nothing matched. False means only that the table could not be opened.
+    ''' Removes every record matching all three names. It returns True when the table opened and
+    ''' no matching record is left, even if nothing matched; False when the table could not be
+    ''' opened or a delete failed.
     ''' </summary>
     Public Function DeleteRecord(ByVal StateAbbr As String, ByVal CountyName As String, ByVal CityName As String) As Boolean
 
@@ -1454,15 +1457,15 @@ Public Class StateCountyDAL
 
                 ' The search starts again from the top after each delete instead of stepping
                 ' forward. Every record sharing the key is therefore removed, and the loop ends at
-                ' the first search that finds none.
+                ' the first search that finds none or at a delete that fails.
                 Do Until _retCode <> 0
 
-                    _dbEngine.DeleteRecord(_stateCounties)
+                    If Not _dbEngine.DeleteRecord(_stateCounties) Then Exit Do
 
                     _retCode = _dbEngine.FindDatabase(_stateCounties, searchString)
 
                 Loop
-                returnValue = True
+                returnValue = (_retCode <> 0)
 
             End If
 
