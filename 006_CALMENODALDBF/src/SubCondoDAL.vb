@@ -106,7 +106,7 @@ Public Class SubCondoDAL
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
