@@ -90,8 +90,8 @@ Public Class TiEndorsementsDAL
     End Sub
 
     ''' <summary>
-    ''' Always returns an item, never Nothing. On a read error it shows the message and returns the
-    ''' item with whatever fields were filled before the failure.
+    ''' Returns the filled item. On a read error it shows the message and returns Nothing, so a
+    ''' partly read row is never passed on.
     ''' </summary>
     Private Function Get_Field_Values() As TIEndorsements
         Dim tiEndorsementsItem = Initialize_Field_Values()
@@ -128,6 +128,7 @@ Public Class TiEndorsementsDAL
             End With
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString())
+            Return Nothing
         End Try
 
         Return tiEndorsementsItem
@@ -152,9 +153,13 @@ Public Class TiEndorsementsDAL
                 ' CStr formats with the current culture.
                 _dbEngine.SetFieldValue(_premiumDlr, CStr(.PREMIUMDLR.Value), 0)
                 _dbEngine.SetFieldValue(_remitDlr, CStr(.REMITDLR.Value), 0)
-                _dbEngine.SetFieldValue(_issueDate, CStr(.ISSUEDATE.Value), 1)
+                If .ISSUEDATE.HasValue Then
+                    _dbEngine.SetFieldValue(_issueDate, CStr(.ISSUEDATE.Value), 1)
+                End If
                 _dbEngine.SetFieldValue(_issueTime, CStr(.ISSUETIME.Value), 0)
-                _dbEngine.SetFieldValue(_effDate, CStr(.EFFDATE.Value), 1)
+                If .EFFDATE.HasValue Then
+                    _dbEngine.SetFieldValue(_effDate, CStr(.EFFDATE.Value), 1)
+                End If
                 _dbEngine.SetFieldValue(_effTime, CStr(.EFFTIME.Value), 0)
                 _dbEngine.SetFieldValue(_status, .STATUS, 0)
                 _dbEngine.SetFieldValue(_batchId, .BATCHID, 0)
@@ -428,10 +433,8 @@ Public Class TiEndorsementsDAL
 
     Public Function GetTiEndorsements(fileNo As String) As List(Of TIEndorsements)
         fileNo = fileNo.ToUpper
-        OpenDatabase()
         ' The private overload opens and closes the table itself.
         Dim tiEndorsementsItems As List(Of TIEndorsements) = Get_Field_Values(fileNo)
-        CloseDatabase()
         Return tiEndorsementsItems
     End Function
 
