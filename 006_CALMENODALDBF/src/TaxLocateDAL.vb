@@ -269,7 +269,7 @@ Public Class TaxLocateDAL
     ''' after the call.
     ''' </summary>
     Public Function AddRecord(ByVal entItem As TaxLocate) As Boolean
-        Dim success As Boolean = True
+        Dim success As Boolean = False
         Try
             If OpenDatabase() Then
                 ' The next number is one past the last TAXAIDNO in tag order. For example, a
@@ -280,6 +280,7 @@ Public Class TaxLocateDAL
                 If _retCode = 0 Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_taxLocate)
+                    success = (_retCode = 0)
                 End If
             End If
         Catch ex As Exception
@@ -308,8 +309,9 @@ Public Class TaxLocateDAL
                 _retCode = _dbEngine.FindDatabase(_taxLocate, key)
                 Do While _retCode = 0
                     success = _dbEngine.DeleteRecord(_taxLocate)
+                    If Not success Then Exit Do
                     ' The search restarts from the key after each delete, so the loop ends
-                    ' only when no matching record is left.
+                    ' when no matching record is left or a delete fails.
                     _retCode = _dbEngine.FindDatabase(_taxLocate, key)
                 Loop
             End If
