@@ -128,7 +128,7 @@ Public Class TaxNameDAL
     ''' No index tag is selected, since adding a record does not search.
     ''' </summary>
     Public Function AddRecord(ByVal entItem As TAXNAME) As Boolean
-        Dim success As Boolean = True
+        Dim success As Boolean = False
         Try
             If OpenDatabase() Then
 
@@ -136,6 +136,7 @@ Public Class TaxNameDAL
                 If _retCode = 0 Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_taxName)
+                    success = (_retCode = 0)
 
                 End If
             End If
@@ -196,9 +197,9 @@ Public Class TaxNameDAL
                     If _dbEngine.LockTheRecord(_taxName) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_taxName)
-                    End If
-                    If _retCode = 0 Then
-                        success = True
+                        If _retCode = 0 Then
+                            success = True
+                        End If
                     End If
                 End If
             End If
