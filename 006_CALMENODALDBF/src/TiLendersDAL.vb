@@ -325,13 +325,13 @@ Public Class TiLendersDAL
     ''' Writes into whatever record the engine currently has positioned, so the caller must already
     ''' have called AddRecordStart or locked the record. Strings and memos are always written, even
     ''' when empty. Nullable numbers and dates are written only when they have a value, so a null
-    ''' leaves the field as it was. Errors are shown in a message box and not rethrown, so the
-    ''' caller still finishes or unlocks and may report success.
+    ''' leaves the field as it was. Errors are shown in a message box and then rethrown, so the
+    ''' caller does not report success for a partly written record.
     ''' </summary>
     Private Sub Set_Field_Values(ByVal entItem As Tilender, ByVal fileNo As String)
         Try
-            ' fileNo must not be Nothing; ToUpper would throw here and the error would only be
-            ' shown in a message box.
+            ' fileNo must not be Nothing; ToUpper would throw here and the error would be
+            ' shown in a message box and rethrown.
             fileNo = fileNo.ToUpper
             With entItem
                 ' On an update, an empty fileNo leaves the key field as it is. On an add, the new
@@ -405,6 +405,7 @@ Public Class TiLendersDAL
             Else
                 MsgBox(ex.ToString)
             End If
+            Throw
         End Try
     End Sub ' Set_Field_Values
 

@@ -363,6 +363,7 @@ Public Class TiLendersDAL
             Else
                 MsgBox(ex.ToString)
             End If
+            Throw
         End Try
     End Sub
 
