@@ -355,7 +355,7 @@ Public Class TiOwnersDAL
         If .reissueRmt.HasValue Then _dbEngine.SetFieldValue(_reissueRmt, .reissueRmt.Value)
       End With
     Catch ex As Exception
-      MsgBox(If(ex.InnerException, ex).ToString)
+      Throw
     End Try
   End Sub
 

@@ -451,9 +451,10 @@ Public Class TiOwnersDAL
                 End If
             End With
         Catch ex As Exception
-            ' Errors here are shown and not rethrown. The caller still finishes the add or unlocks
-            ' the record, with only the fields written before the failure.
+            ' Errors here are shown and then rethrown, so the caller does not finish the add or
+            ' unlock a partly written record.
             MsgBox(If(ex.InnerException, ex).ToString())
+            Throw
         End Try
 
     End Sub
