@@ -89,9 +89,10 @@ Public Class TrackActDAL
                 .TACTNOTES = _dbEngine.GetFieldValue_Memo(_tactNotes) 'TACTNOTES memo
             End With
         Catch oException As Exception
-            ' A read error only shows a message box. The partly filled record is still
-            ' returned, and list callers add it like any other.
+            ' A read error shows a message box and is then passed on, so no partly filled
+            ' record is returned.
             MsgBox(If(oException.InnerException, oException).ToString)
+            Throw
         End Try
 
         Return actRec
@@ -147,28 +148,37 @@ Public Class TrackActDAL
     End Function
 
     Public Function GetTrackAct(fileNo As String) As List(Of TRACKACT)
-        ' There is no Try/Finally here, so if the read throws, CloseDatabase is not reached.
+        ' The Finally closes the file even when the read throws. A failed open gives an empty list.
         fileNo = fileNo.ToUpper
-        OpenDatabase()
-        Dim item = Get_Field_Values(fileNo)
-        CloseDatabase()
+        Dim item As New List(Of TRACKACT)
+        Try
+            If OpenDatabase() Then item = Get_Field_Values(fileNo)
+        Finally
+            If Not _trackAct = 0 Then CloseDatabase()
+        End Try
 
         Return item
     End Function
 
     Public Function GetTrackAct(fileNo As String, actCode As String) As TRACKACT
         fileNo = fileNo.ToUpper
-        OpenDatabase()
-        Dim item = Get_Field_Values(fileNo, actCode)
-        CloseDatabase()
+        Dim item As TRACKACT = Nothing
+        Try
+            If OpenDatabase() Then item = Get_Field_Values(fileNo, actCode)
+        Finally
+            If Not _trackAct = 0 Then CloseDatabase()
+        End Try
 
         Return item
     End Function
 
     Public Function GetTrackActOpen() As List(Of TRACKACT)
-        OpenDatabase()
-        Dim item = Get_Field_Values_Open()
-        CloseDatabase()
+        Dim item As New List(Of TRACKACT)
+        Try
+            If OpenDatabase() Then item = Get_Field_Values_Open()
+        Finally
+            If Not _trackAct = 0 Then CloseDatabase()
+        End Try
 
         Return item
     End Function
@@ -255,6 +265,7 @@ Public Class TrackActDAL
             _dbEngine.SetFieldValue(_tactNotes, entItem.TACTNOTES, 2)
 
         Catch oException As Exception
+            Throw
         End Try
     End Sub
 
@@ -263,19 +274,22 @@ Public Class TrackActDAL
     ''' </summary>
     Friend Function AddRecord(entItem As TRACKACT, fileNo As String) As Integer
         fileNo = fileNo.ToUpper
+        _retCode = -1
 
         If OpenDatabase() Then
-            ' AddRecordStart gives a blank record. Its fields are set before AddRecordFinish
-            ' posts it.
-            _retCode = _dbEngine.AddRecordStart(_trackAct)
+            Try
+                ' AddRecordStart gives a blank record. Its fields are set before AddRecordFinish
+                ' posts it.
+                _retCode = _dbEngine.AddRecordStart(_trackAct)
 
-            If _retCode = 0 Then
-                Set_Field_Values(entItem, fileNo)
+                If _retCode = 0 Then
+                    Set_Field_Values(entItem, fileNo)
 
-                _retCode = _dbEngine.AddRecordFinish(_trackAct)
-            End If
-
-            CloseDatabase()
+                    _retCode = _dbEngine.AddRecordFinish(_trackAct)
+                End If
+            Finally
+                CloseDatabase()
+            End Try
         End If
 
         Return _retCode
@@ -366,10 +380,11 @@ Public Class TrackActDAL
                 _retCode = _dbEngine.FindDatabase(_trackAct, searchPnt)
 
                 ' The search starts again after each delete instead of moving to the next
-                ' record, and it stops only when the find returns nonzero. status reflects the
-                ' last delete only.
+                ' record, and it stops when the find returns nonzero or a delete fails. status
+                ' reflects the last delete only.
                 While _retCode = 0
                     status = _dbEngine.DeleteRecord(_trackAct)
+                    If Not status Then Exit While
                     _retCode = _dbEngine.FindDatabase(_trackAct, searchPnt)
                 End While
             End If
