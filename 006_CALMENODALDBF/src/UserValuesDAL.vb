@@ -68,7 +68,7 @@ Public Class UserValuesDAL
             End With
 
         Catch ex As Exception
-            MsgBox(ex.InnerException.ToString)
+            Throw
         End Try
     End Function
 
