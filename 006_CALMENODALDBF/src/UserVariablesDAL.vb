@@ -48,28 +48,31 @@ Public Class UserVariablesDAL
             End With
 
         Catch ex As Exception
-            MsgBox(ex.InnerException.ToString)
+            MsgBox(ex.ToString)
+            Get_Field_Values = Nothing
         End Try
     End Function
 
     Public Function GetRecord() As List(Of USER_VARIABLES)
         GetRecord = New List(Of USER_VARIABLES)
         Try
-            OpenDatabase()
-            'use current field values
-            _dbEngine.SelectTag(_userVariables, "UserVar")
-            ' Walks the whole table in UserVar tag order. TopDatabase and SkipDatabase return
-            ' nonzero once no record is left.
-            _retCode = _dbEngine.TopDatabase(_userVariables)
-            Do While _retCode = 0
-                Dim cc As USER_VARIABLES = Get_Field_Values()
-                If cc Is Nothing = False Then GetRecord.Add(cc)
+            If OpenDatabase() Then
+                'use current field values
+                _dbEngine.SelectTag(_userVariables, "UserVar")
+                ' Walks the whole table in UserVar tag order. TopDatabase and SkipDatabase return
+                ' nonzero once no record is left.
+                _retCode = _dbEngine.TopDatabase(_userVariables)
+                Do While _retCode = 0
+                    Dim cc As USER_VARIABLES = Get_Field_Values()
+                    If cc Is Nothing = False Then GetRecord.Add(cc)
 
-                _retCode = _dbEngine.SkipDatabase(_userVariables)
-            Loop
-            CloseDatabase()
+                    _retCode = _dbEngine.SkipDatabase(_userVariables)
+                Loop
+            End If
         Catch ex As Exception
             Throw
+        Finally
+            If _userVariables Then CloseDatabase()
         End Try
     End Function
 
