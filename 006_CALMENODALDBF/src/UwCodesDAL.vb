@@ -613,14 +613,15 @@ Public Class UwCodesDAL
 
             If OpenDatabase() Then
 
-                _dbEngine.SelectTag(_uwCodes, "UWNAME")
+                _dbEngine.SelectTag(_uwCodes, "MUWCODE")
 
-                Dim wString As String = _dbEngine.PadSearch(_muwCode, uwCode) + _dbEngine.PadSearch(_uwName, uwName)
+                Dim wString As String = _dbEngine.PadSearch(_muwCode, uwCode)
+                Dim nameString As String = _dbEngine.PadSearch(_uwName, uwName)
                 _retCode = _dbEngine.FindDatabase(_uwCodes, wString)
                 While _retCode = 0
 
                     Dim uwCodeItem As UWCodes = Get_Field_Values()
-                    If uwCodeItem IsNot Nothing Then
+                    If uwCodeItem IsNot Nothing AndAlso _dbEngine.PadSearch(_uwName, uwCodeItem.UWNAME) = nameString Then
                         records.Add(uwCodeItem)
                     End If
 
@@ -813,11 +814,15 @@ Public Class UwCodesDAL
                 result = _dbEngine.GetFieldValue_String(_dbEngine.GetFieldPointer(_uwCodes, "UWNAME"))
             End If
 
-            CloseDatabase()
-
         Catch ex As Exception
 
             MsgBox(If(ex.InnerException, ex).ToString)
+
+        Finally
+
+            If _uwCodes <> 0 Then
+                CloseDatabase()
+            End If
 
         End Try
 

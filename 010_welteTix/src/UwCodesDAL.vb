@@ -236,9 +236,10 @@ Public Class UwCodesDAL
             If _retCode = 0 Then
                 rtnStr = Me._dbEngine.GetFieldValue_String(Me._dbEngine.GetFieldPointer(Me._uwCodes, "UWNAME"))
             End If
-            CloseDatabase()
         Catch ex As Exception
             MsgBox(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString))
+        Finally
+            CloseDatabase()
         End Try
 
         Return rtnStr
