@@ -306,9 +306,10 @@ Public Class TiCommitsDAL
             End With
 
         Catch ex As Exception
-            ' Errors are shown here and not rethrown, so the caller still goes on to
-            ' AddRecordFinish or UnlockTheRecord and may report success.
+            ' Errors are shown here and then rethrown, so the caller does not go on to
+            ' AddRecordFinish or UnlockTheRecord and report success.
             MsgBox(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.Message.ToString))
+            Throw
         End Try
     End Sub
 
@@ -368,9 +369,9 @@ Public Class TiCommitsDAL
                     Dim key As String = _dbEngine.PadSearch(_fileNo, fileNo)
                     _retCode = _dbEngine.FindDatabase(_tiCommit, key)
                     If _retCode = 0 Then
-                        Dim entTicommit As Ticommits = Get_Field_Values()
                         ' If the lock fails, nothing is written and the method returns False.
                         If _dbEngine.LockTheRecord(_tiCommit) Then
+                            Dim entTicommit As Ticommits = Get_Field_Values()
                             entTicommit.UWAREA = uwArea
                             entTicommit.UWCODE = uwCode
                             entTicommit.UWSTATE = uwState
@@ -443,8 +444,8 @@ Public Class TiCommitsDAL
                     If entTicommit IsNot Nothing Then
                         ' Records of the same file are skipped. The first record from another file
                         ' wins and its number is returned through fileNoUsed. fileno is trimmed
-                        ' here but not uppercased, unlike the other methods.
-                        If entTicommit.fileNo.Trim <> fileno.Trim Then
+                        ' and uppercased here, like the other methods.
+                        If entTicommit.fileNo.Trim <> fileno.Trim.ToUpper Then
                             UWCommitmentNumberUsed = True
                             fileNoUsed = entTicommit.fileNo
                             ' Exit Function still runs the Finally block, so the file is closed on

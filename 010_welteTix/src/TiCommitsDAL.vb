@@ -98,8 +98,8 @@ Public Class TiCommitsDAL
     End Function
 
     ''' <summary>
-    ''' Any exception here is shown in a message box and not rethrown. The caller's AddRecordFinish
-    ''' or UnlockTheRecord still runs.
+    ''' Any exception here is shown in a message box and then rethrown, so the caller's
+    ''' AddRecordFinish or UnlockTheRecord does not run.
     ''' </summary>
     Private Sub Set_Field_Values(entTICOMMIT As ccLink.TICOMMIT, fileNo As String)
         Try
@@ -131,6 +131,7 @@ Public Class TiCommitsDAL
             End With
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString())
+            Throw
         End Try
     End Sub
 
