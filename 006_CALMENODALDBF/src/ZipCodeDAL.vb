@@ -108,7 +108,7 @@ Public Class ZipCodeDAL
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -163,10 +163,11 @@ Public Class ZipCodeDAL
                 Do While _retCode = 0
                     If _retCode = 0 Then
                         DeleteRecord = _dbEngine.DeleteRecord(_zipCodes)
+                        If Not DeleteRecord Then Exit Do
                     End If
                     ' After each delete the search restarts with FindDatabase instead of
-                    ' FindDatabaseNext, so the loop stops only once no record with this key is
-                    ' found.
+                    ' FindDatabaseNext, so the loop stops once no record with this key is
+                    ' found, or at a delete that fails.
                     _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
                 Loop
             End If
@@ -197,6 +198,7 @@ Public Class ZipCodeDAL
                 Do While _retCode = 0
                     If _retCode = 0 Then
                         DeleteRecord = _dbEngine.DeleteRecord(_zipCodes)
+                        If Not DeleteRecord Then Exit Do
                     End If
                     _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
                 Loop
@@ -230,6 +232,7 @@ Public Class ZipCodeDAL
                 Do While _retCode = 0
                     If Get_Field_Values.ZIP = Zip Then
                         DeleteRecord = _dbEngine.DeleteRecord(_zipCodes)
+                        If Not DeleteRecord Then Exit Do
                         ' After a delete the search starts over from the key. A record with a
                         ' different ZIP is stepped past with FindDatabaseNext instead.
                         _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
@@ -263,6 +266,7 @@ Public Class ZipCodeDAL
                 Do While _retCode = 0
                     If _retCode = 0 Then
                         DeleteRecord = _dbEngine.DeleteRecord(_zipCodes)
+                        If Not DeleteRecord Then Exit Do
                     End If
                     _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
                 Loop
@@ -573,7 +577,7 @@ Public Class ZipCodeDAL
 
             If OpenDatabase() = True Then
 
-                _dbEngine.SelectTag(_zipCodes, "ZIP")
+                _dbEngine.SelectTag(_zipCodes, "STCNTYCITY")
                 Dim searchField As String = _dbEngine.PadSearch(_state, "") & _dbEngine.PadSearch(_county, "District of Columbia")
 
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)

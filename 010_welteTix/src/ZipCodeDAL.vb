@@ -103,7 +103,7 @@ Public Class ZipCodeDAL
                 _dbEngine.SetFieldValue(_stCntyFip, .STCNTYFIP, 0)
             End With
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -151,10 +151,10 @@ Public Class ZipCodeDAL
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                 Do While _retCode = 0
                     If _retCode = 0 Then
-                        _dbEngine.DeleteRecord(_zipCodes)
+                        If Not _dbEngine.DeleteRecord(_zipCodes) Then Exit Do
                     End If
                     ' The search starts again from the beginning after each delete. The loop
-                    ' ends only when no matching record is left.
+                    ' ends when no matching record is left or a delete fails.
                     _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                 Loop
             End If
@@ -181,7 +181,7 @@ Public Class ZipCodeDAL
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                 Do While _retCode = 0
                     If _retCode = 0 Then
-                        _dbEngine.DeleteRecord(_zipCodes)
+                        If Not _dbEngine.DeleteRecord(_zipCodes) Then Exit Do
                     End If
                     _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                 Loop
@@ -211,7 +211,7 @@ Public Class ZipCodeDAL
                 Do While _retCode = 0
                     ' Exact string comparison against the stored ZIP value.
                     If Get_Field_Values.ZIP = Zip Then
-                        _dbEngine.DeleteRecord(_zipCodes)
+                        If Not _dbEngine.DeleteRecord(_zipCodes) Then Exit Do
                         _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                     Else
                         _retCode = _dbEngine.FindDatabaseNext(_zipCodes, searchString)
@@ -240,7 +240,7 @@ Public Class ZipCodeDAL
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                 Do While _retCode = 0
                     If _retCode = 0 Then
-                        _dbEngine.DeleteRecord(_zipCodes)
+                        If Not _dbEngine.DeleteRecord(_zipCodes) Then Exit Do
                     End If
                     _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                 Loop
@@ -446,7 +446,7 @@ Public Class ZipCodeDAL
         UpdateZipsForDC = False
         Try
             If OpenDatabase() = True Then
-                _dbEngine.SelectTag(_zipCodes, "ZIP")
+                _dbEngine.SelectTag(_zipCodes, "STCNTYCITY")
                 Dim searchString As String = _dbEngine.PadSearch(_state, String.Empty) &
                                              _dbEngine.PadSearch(_county, "District of Columbia")
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
