@@ -214,12 +214,14 @@ Public Class CplJacketsForm
         End If
     End Sub
     Private Sub RadDropDownList1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles RadDropDownList1.KeyPress
-        On Error Resume Next
-
         ' Enter only searches once a row has filled the info label.
         If e.KeyChar = ChrW(Keys.Return) Then
             If uxFileInfoLabel.Text.Trim <> String.Empty Then
-                SearchFiles()
+                Try
+                    SearchFiles()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
             End If
 
         ElseIf Char.IsLower(e.KeyChar) Then
