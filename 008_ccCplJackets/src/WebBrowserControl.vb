@@ -1148,8 +1148,9 @@ Public Class WebBrowserControl
     End Function
 
     Private Sub uxRefreshDocuments_Click(sender As Object, e As EventArgs) Handles uxRefreshDocuments.Click
-        ' Each click starts a new worker without stopping one that is still running. Both refill
-        ' the same _docs list.
+        ' A click while a load is still running is ignored, so only one worker refills the
+        ' _docs list at a time.
+        If DocumentsLoading IsNot Nothing AndAlso DocumentsLoading.IsBusy Then Exit Sub
         DocumentsLoading = New BackgroundWorker()
         DocumentsLoading.RunWorkerAsync()
     End Sub
@@ -1290,6 +1291,7 @@ Public Class WebBrowserControl
         aToken.Args = "@CCLinks"
         aToken.Command = "GetAtomBy"
         aToken = TokenizeToken(aToken)
+        If aToken Is Nothing Then Exit Sub
         ' ResultsNumber is a string. Case Nothing also matches an empty string, and Case -1
         ' compares the value as a number. Exiting early leaves e.Result as Nothing, so the
         ' completed handler loads no page.
