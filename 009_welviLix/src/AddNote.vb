@@ -73,7 +73,7 @@ Public Class AddNote
             _textControl.Selection.Italic = True
             _textControl.Selection.Underline = TXTextControl.FontUnderlineStyle.SingleLine
             _textControl.Refresh()
-            note_.KEY = notedate.ToString("yyyyMMddhhmmss") & "(" & BrariZaUser & ")"
+            note_.KEY = notedate.ToString("yyyyMMddHHmmss") & "(" & BrariZaUser & ")"
             note_.NOTEDESC = txtNotes.Text
             note_.NOTETYPE = "NOTE"
             _textControl.Save(note_.TEXT, TXTextControl.StringStreamType.RichTextFormat)

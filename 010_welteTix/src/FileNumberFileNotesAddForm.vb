@@ -103,7 +103,7 @@ Public Class FileNumberFileNotesAddForm
 
             'save the content as a stream
             Dim filenote = New welteTix.Model.FILENOTE With
-                {.KEY = actDate.ToString("yyyyMMddhhmmss") & "(" & _linkUser & ")",
+                {.KEY = actDate.ToString("yyyyMMddHHmmss") & "(" & _linkUser & ")",
                 .NOTEDESC = txtNotes.Text,
                 .NOTETYPE = "NOTE"}
 
