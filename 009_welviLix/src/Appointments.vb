@@ -81,7 +81,7 @@ Public Class MyElementProvider : Inherits Telerik.WinControls.UI.SchedulerElemen
 		' Only the exact AppointmentElement type is built here, and context must be an IEvent or
 		' DirectCast throws. Every other type goes to the base provider.
 		If GetType(T) Is GetType(Telerik.WinControls.UI.AppointmentElement) Then
-			element = TryCast(New Telerik.WinControls.UI.AppointmentElement(Scheduler, view, DirectCast(context, Telerik.WinControls.UI.IEvent)), T)
+			element = TryCast(New Appointments(Scheduler, view, DirectCast(context, Telerik.WinControls.UI.IEvent)), T)
 		Else
 			element = MyBase.CreateElement(Of T)(view, context)
 		End If
