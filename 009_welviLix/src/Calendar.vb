@@ -153,8 +153,8 @@ Public Class Calendar
                         frmCriticalItemsEditForm.CritItem = FMItem
                         frmCriticalItemsEditForm.ShowDialog()
                         If frmCriticalItemsEditForm.DialogResult = DialogResult.OK Then
-                            ' Only the displayed appointment is changed here; its
-                            ' CalendarItemsClass entry keeps its old values.
+                            ' The displayed appointment and its CalendarItemsClass
+                            ' entry are both changed here.
                             With e.Appointment
                                 .Description = frmCriticalItemsEditForm.CritItem.TYPE
 
@@ -164,6 +164,9 @@ Public Class Calendar
                                 .Start = frmCriticalItemsEditForm.CritItem.CRITDATE.Value
                                 .Summary = frmCriticalItemsEditForm.CritItem.FILENO
                             End With
+                            calendarItems.ActivityName = frmCriticalItemsEditForm.CritItem.TYPE
+                            calendarItems.NeedByDate = frmCriticalItemsEditForm.CritItem.CRITDATE
+                            calendarItems.FileNumber = frmCriticalItemsEditForm.CritItem.FILENO
                             Me.RadScheduler1.Refresh()
                         End If
                     End Using
@@ -178,7 +181,7 @@ Public Class Calendar
                             With e.Appointment
                                 .Description = frmTrackingEditForm.Activity.TACTNAME
                                 .[End] = If(frmTrackingEditForm.Activity.TACTEDDATE, frmTrackingEditForm.Activity.TACTNDDATE).Value
-                                .Start = frmTrackingEditForm.Activity.TACTSTDATE.Value
+                                .Start = frmTrackingEditForm.Activity.TACTNDDATE.Value
                                 .Summary = frmTrackingEditForm.Activity.TACTFILENO
                                 .Location = frmTrackingEditForm.Activity.TACTOPERNM
                             End With
@@ -286,6 +289,7 @@ Public Class Calendar
             RadScheduler1.PrintStyle = SchedulerDailyPrintStyle2
             RadScheduler1.PrintPreview()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
