@@ -14,12 +14,12 @@ Public Class CalendarItemsClass : Implements System.ComponentModel.INotifyProper
     Private _activityName As String = String.Empty
     Private _assignedTo As String = String.Empty
     ''' <summary>
-    ''' The dates are stored as non-nullable values. An unset date reads as Date.MinValue and never
-    ''' as Nothing.
+    ''' The dates are stored as nullable values. A date never set reads as Date.MinValue; a cleared
+    ''' date reads as Nothing.
     ''' </summary>
-    Private _startDate As Date
-    Private _needByDate As Date
-    Private _finishDate As Date
+    Private _startDate As Date? = Date.MinValue
+    Private _needByDate As Date? = Date.MinValue
+    Private _finishDate As Date? = Date.MinValue
     Private _manager As String = String.Empty
     Private _isCritical As Boolean = False
     Private _notes As String = String.Empty
@@ -96,10 +96,9 @@ Public Class CalendarItemsClass : Implements System.ComponentModel.INotifyProper
             Return _startDate
         End Get
         Set(ByVal value As Date?)
-            ' Setting Nothing does nothing here. The lifted comparison yields Nothing, which If
-            ' treats as False, so the old date stays and no event fires. NeedByDate and FinishDate
-            ' behave the same way.
-            If _startDate <> value Then
+            ' Setting Nothing clears the date. Nullable.Equals treats Nothing as a value, so
+            ' clearing a set date raises an event. NeedByDate and FinishDate behave the same way.
+            If Not Nullable.Equals(_startDate, value) Then
                 _startDate = value
                 OnPropertyChanged("StartDate")
             End If
@@ -111,7 +110,7 @@ Public Class CalendarItemsClass : Implements System.ComponentModel.INotifyProper
             Return _needByDate
         End Get
         Set(ByVal value As Date?)
-            If _needByDate <> value Then
+            If Not Nullable.Equals(_needByDate, value) Then
                 _needByDate = value
                 OnPropertyChanged("NeedByDate")
             End If
@@ -123,7 +122,7 @@ Public Class CalendarItemsClass : Implements System.ComponentModel.INotifyProper
             Return _finishDate
         End Get
         Set(ByVal value As Date?)
-            If _finishDate <> value Then
+            If Not Nullable.Equals(_finishDate, value) Then
                 _finishDate = value
                 OnPropertyChanged("FinishDate")
             End If
