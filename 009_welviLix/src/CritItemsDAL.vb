@@ -2,6 +2,7 @@ Public Class CritItemsDAL
     Private _dbEngine As welteTix.DbRoutines = Nothing
     Private _critItems As Integer = 0
     Private _dataPath As String = String.Empty
+    Private _ownsEngine As Boolean = False
 
     Private _retCode As Short = 0
     Private _fileNo As Integer = 0
@@ -32,6 +33,7 @@ Public Class CritItemsDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New welteTix.DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -43,10 +45,9 @@ Public Class CritItemsDAL
         _critItems = _dbEngine.OpenDatabase(_dataPath & "CRITITEMS.DBF")
 
         ' A zero handle means the table did not open. CloseDatabasesAll closes every table on
-        ' this engine, including tables opened by other users of an engine passed to the
-        ' constructor.
+        ' this engine, so it is called only when this instance made the engine.
         If _critItems = 0 Then
-            Call _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then Call _dbEngine.CloseDatabasesAll()
             Return False
         Else
             Call Set_Field_Pointers()
@@ -256,8 +257,9 @@ Public Class CritItemsDAL
             End While
         Catch ex As Exception
             Throw
+        Finally
+            Me.CloseDatabase()
         End Try
-        Me.CloseDatabase()
         Return returnValue
     End Function
 
@@ -271,7 +273,9 @@ Public Class CritItemsDAL
         Try
             fileNo = fileNo.ToUpper
             If OpenDatabase() Then
+                Dim allSaved As Boolean = True
                 For Each entCritItems In entItems
+                    Dim itemSaved As Boolean = False
                     If entCritItems.ID Is Nothing OrElse Not entCritItems.ID > 0 Then
                         ' A new ID is the highest ID in the tag plus one. Val of an empty
                         ' table's value gives 0, so the first record gets ID 1.
@@ -289,18 +293,20 @@ Public Class CritItemsDAL
                         If _retCode = 0 Then
                             Set_Field_Values(entCritItems, fileNo)
                             _retCode = _dbEngine.AddRecordFinish(_critItems)
-                            ' The flag is never reset to False, so the call returns True if
-                            ' any one item was saved, not only when all were.
-                            If _retCode = 0 Then returnValue = True
+                            ' The call returns True only when every item in the list was
+                            ' saved.
+                            If _retCode = 0 Then itemSaved = True
                         End If
                     Else
                         If _dbEngine.LockTheRecord(_critItems) Then
                             Set_Field_Values(entCritItems, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_critItems)
-                            If _retCode = 0 Then returnValue = True
+                            If _retCode = 0 Then itemSaved = True
                         End If
                     End If
+                    allSaved = allSaved AndAlso itemSaved
                 Next
+                returnValue = allSaved AndAlso entItems.Count > 0
             End If
         Catch ex As Exception
             Throw
@@ -383,6 +389,7 @@ Public Class CritItemsDAL
             If entCritItem.PREMIUM IsNot Nothing Then _dbEngine.SetFieldValue(_premium, entCritItem.PREMIUM.Value)
             _dbEngine.SetFieldValue(_OrderId, entCritItem.OrderID)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
