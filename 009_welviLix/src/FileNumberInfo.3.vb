@@ -350,7 +350,7 @@ Partial Public Class FileNumberInfo
                             "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & .INVTCONTCT & "</span><br>"
                         End If
 
-                        Dim _lendPhones As String = "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Lender: </strong></span>" & _
+                        Dim _lendPhones As String = "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Investor: </strong></span>" & _
                             "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">"
 
                         If .INVTPHONE1 <> String.Empty AndAlso .INVTPHONE1 <> "(___) ___-____" Then _lendPhones = _lendPhones & "Phone: " & .INVTPHONE1 & "          "
@@ -600,11 +600,11 @@ Partial Public Class FileNumberInfo
                             If suer.BSPHONE1 <> String.Empty Then
                                 If suer.BSPHONE1TY <> String.Empty Then
                                     bPhoneString = bPhoneString & _
-                                "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & suer.BSORDER.ToString & ": </strong></span>" & "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & suer.BSPHONE1TY & _
+                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & suer.BSPHONE1TY & _
                                 ": " & suer.BSPHONE1 & "</span>   "
                                 Else
                                     bPhoneString = bPhoneString & _
-                                "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & suer.BSORDER.ToString & ": </strong></span>" & "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & suer.BSPHONE1 & "</span>   "
+                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & suer.BSPHONE1 & "</span>   "
                                 End If
                             End If
 
@@ -614,11 +614,11 @@ Partial Public Class FileNumberInfo
                                     suer.BSORDER.ToString & ": </strong></span>   "
                                 If suer.BSPHONE2TY <> String.Empty Then
                                     bPhoneString = bPhoneString & _
-                                "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & suer.BSORDER.ToString & ": </strong></span>" & "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & suer.BSPHONE2TY & _
+                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & suer.BSPHONE2TY & _
                                 ": " & suer.BSPHONE2 & "</span>   "
                                 Else
                                     bPhoneString = bPhoneString & _
-                                "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & suer.BSORDER.ToString & ": </strong></span>" & "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & suer.BSPHONE2 & "</span>   "
+                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & suer.BSPHONE2 & "</span>   "
                                 End If
                             End If
 
@@ -628,11 +628,9 @@ Partial Public Class FileNumberInfo
                                     suer.BSORDER.ToString & ": </strong></span>"
                                 If suer.BSPHONE3TY <> String.Empty Then
                                     bPhoneString = bPhoneString & _
-                                    "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & suer.BSORDER.ToString & ": </strong></span>" & _
                                     "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & suer.BSPHONE3TY & ": " & suer.BSPHONE3 & "</span>   "
                                 Else
                                     bPhoneString = bPhoneString & _
-                                    "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & suer.BSORDER.ToString & ": </strong></span>" & _
                                     "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & suer.BSPHONE3 & "</span>   "
                                 End If
                             End If
