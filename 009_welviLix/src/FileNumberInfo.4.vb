@@ -31,11 +31,10 @@ Partial Public Class FileNumberInfo
             If (e.CellElement.Value IsNot Nothing) Then
                 If e.CellElement.Text <> String.Empty Then
                     Dim dt As DateTime = e.CellElement.Value
-                    ' Midnight is detected by comparing the current culture's short time text with
-                    ' "12:00 AM", so the date-only form appears only where midnight is written
-                    ' that way. A value at 00:00 then shows as MM/dd/yyyy, and one at 14:30 as
+                    ' Midnight is detected from the time of day, whatever the current culture.
+                    ' A value at 00:00 then shows as MM/dd/yyyy, and one at 14:30 as
                     ' MM/dd/yyyy 02:30 PM.
-                    If dt.ToShortTimeString = "12:00 AM" Then
+                    If dt.TimeOfDay = TimeSpan.Zero Then
                         e.CellElement.Text = dt.ToString("MM/dd/yyyy")
                     Else
                         e.CellElement.Text = dt.ToString("MM/dd/yyyy hh:mm tt")
@@ -217,6 +216,7 @@ Partial Public Class FileNumberInfo
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then 'files from explorer
             Dim filePaths As String() = DirectCast(e.Data.GetData(DataFormats.FileDrop), String())
             For Each fp As String In filePaths
+                If Directory.Exists(fp) Then Continue For
                 ' Plain concatenation, so ArchivedDocumentsPath must end with a backslash. With
                 ' "D:\Archive\" and file number 2301 the target is "D:\Archive\2301\", or
                 ' "D:\Archive\2301\Downloads\" in cloud mode.
@@ -231,7 +231,7 @@ Partial Public Class FileNumberInfo
                 If (_docsInCloud = False) Then
                     ' Local mode uses the shell dialogs, which show progress and their own
                     ' overwrite prompt; the cloud branch asks through a message box instead.
-                    My.Computer.FileSystem.CopyFile(fp, docNew, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs)
+                    My.Computer.FileSystem.CopyFile(fp, docNew, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
                 Else
                     Dim copyDocument As DialogResult = Windows.Forms.DialogResult.Yes
                     ' In cloud mode a duplicate is found in the loaded list, not on disk, by exact
@@ -306,6 +306,7 @@ Partial Public Class FileNumberInfo
                     End If
                 End If
             Next
+            LoadEmails()
         End If
     End Sub
 
@@ -338,6 +339,7 @@ Partial Public Class FileNumberInfo
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then 'files from explorer
             Dim filePaths As String() = DirectCast(e.Data.GetData(DataFormats.FileDrop), String())
             For Each fp As String In filePaths
+                If Directory.Exists(fp) Then Continue For
                 Dim finalArchivePath As String = _dataPaths.ArchivedDocumentsPath & _fileNoValid & "\"
                 If (_docsInCloud) Then
                     finalArchivePath = _dataPaths.ArchivedDocumentsPath & _fileNoValid & "\Downloads\"
@@ -347,7 +349,7 @@ Partial Public Class FileNumberInfo
                 End If
                 Dim docNew As String = Path.Combine(finalArchivePath, Path.GetFileName(fp))
                 If (_docsInCloud = False) Then
-                    My.Computer.FileSystem.CopyFile(fp, docNew, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs)
+                    My.Computer.FileSystem.CopyFile(fp, docNew, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
                 Else
                     Dim copyDocument As DialogResult = Windows.Forms.DialogResult.Yes
                     If (_docs.Where(Function(d) d.fullName.Equals(docNew)).Select(Function(d) d).SingleOrDefault IsNot Nothing) Then
