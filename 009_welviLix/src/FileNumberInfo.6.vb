@@ -87,7 +87,7 @@ Partial Public Class FileNumberInfo
                 Dim dt = CDate(e.CellElement.Value)
                 ' A midnight time is treated as a date with no time. A value at 2:30 PM shows with
                 ' "02:30 PM" appended, while a value at midnight shows only the date.
-                If dt.ToShortTimeString = "12:00 AM" Then
+                If dt.TimeOfDay = TimeSpan.Zero Then
                     e.CellElement.Text = dt.ToString("MM/dd/yyyy")
                 Else
                     e.CellElement.Text = dt.ToString("MM/dd/yyyy hh:mm tt")
@@ -114,7 +114,7 @@ Partial Public Class FileNumberInfo
         If e.Column.Name = "NeedByDate" Then
             If e.CellElement.Value Is Nothing = False AndAlso Not e.CellElement.Text = String.Empty Then
                 Dim dt = CDate(e.CellElement.Value)
-                If dt.ToShortTimeString = "12:00 AM" Then
+                If dt.TimeOfDay = TimeSpan.Zero Then
                     e.CellElement.Text = dt.ToString("MM/dd/yyyy")
                 Else
                     e.CellElement.Text = dt.ToString("MM/dd/yyyy hh:mm tt")
@@ -155,7 +155,7 @@ Partial Public Class FileNumberInfo
         If e.Column.Name = "NeedByDate" Then
             If e.CellElement.Value Is Nothing = False AndAlso Not e.CellElement.Text = String.Empty Then
                 Dim dt = CDate(e.CellElement.Value)
-                If dt.ToShortTimeString = "12:00 AM" Then
+                If dt.TimeOfDay = TimeSpan.Zero Then
                     e.CellElement.Text = dt.ToString("MM/dd/yyyy")
                 Else
                     e.CellElement.Text = dt.ToString("MM/dd/yyyy hh:mm tt")
@@ -306,6 +306,7 @@ Partial Public Class FileNumberInfo
             Dim rec = TryCast(e.Row.DataBoundItem, CRITITEM)
             rec.RECVDDATE = Now
             rec.RECVDDATESTRING = rec.RECVDDATE.Value.ToString("MM/dd/yyyy")
+            rec.ISCRITICAL = False
 
             Dim dal = New CritItemsDAL(_dataPaths.DatabasesPath, MainForm1.dbEngine)
             ' The record is saved under its own FILENO.
