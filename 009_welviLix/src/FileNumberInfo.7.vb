@@ -395,7 +395,7 @@ Partial Public Class FileNumberInfo
             ccd.GetUploadDocumentsList(clientNo, fileNo, dataPath)
 
         Catch ex As Exception
-
+            MessageBox.Show("Could not upload archived documents: " & ex.Message)
         End Try
 
     End Sub
