@@ -60,7 +60,7 @@ Partial Public Class FileNumberInfo
                                 ' If the local file is missing, only the grid is refreshed and the
                                 ' document's fields keep the old name.
                                 If System.IO.File.Exists(doc.fullName) Then
-                                    Dim newPath As String = doc.fullName.Replace(doc.name, sNewName)
+                                    Dim newPath As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(doc.fullName), sNewName)
 
                                     ' File.Move throws when the target already exists, so this
                                     ' check shows a message and cancels the edit instead.
@@ -72,7 +72,13 @@ Partial Public Class FileNumberInfo
 
                                     ' The document's fields change only after Move returns, so
                                     ' they never point at a path that was not created.
-                                    System.IO.File.Move(doc.fullName, newPath)
+                                    Try
+                                        System.IO.File.Move(doc.fullName, newPath)
+                                    Catch ex As System.IO.IOException
+                                        MessageBox.Show(Me, ex.Message, "Rename")
+                                        e.Cancel = True
+                                        Exit Sub
+                                    End Try
 
                                     doc.name = sNewName
                                     doc.displayText = sNewName
@@ -94,7 +100,7 @@ Partial Public Class FileNumberInfo
                                         ' the edit and leaves the old name in the cell.
                                         If _ccData.UpdateTblDocumentChangeDocumentName(doc.id, doc.name, sNewName, _clientNo, _fileNo) Then
 
-                                            Dim sNewFullname As String = doc.fullName.Replace(doc.name, sNewName)
+                                            Dim sNewFullname As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(doc.fullName), sNewName)
                                             doc.name = sNewName
                                             doc.displayText = sNewName
                                             doc.fullName = sNewFullname
@@ -410,7 +416,7 @@ Partial Public Class FileNumberInfo
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         ' The gateway lists are reloaded even when the file was locked or the launch failed,
@@ -616,6 +622,7 @@ Partial Public Class FileNumberInfo
             _ccData.GetOrderExpressOrders(_clientNo, _dataPaths.DatabasesPath, _fileNo, MainForm1.companyOptions.AllowUserGroups, MainForm1.branchCurrent.MyUserGroup)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -686,7 +693,7 @@ Partial Public Class FileNumberInfo
             _ccData.StartTaxCertificate(args, _docsInCloud)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
 
         End Try
 
