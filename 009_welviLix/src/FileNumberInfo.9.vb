@@ -25,10 +25,11 @@ Partial Public Class FileNumberInfo
             param(16) = _setlAgent
             param(17) = _bankCode
             Dim cc As welteTix.ccData = New welteTix.ccData()
-            ' Any error from here is discarded, so a failed launch shows the user nothing.
+            ' Any error from here is shown to the user in a message box.
             cc.StartHoaId(param, _docsInCloud)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
@@ -46,6 +47,7 @@ Partial Public Class FileNumberInfo
             ' Passing Me.Handle gives the search this control's window handle.
             MainForm1.ccNet.SpeedText(_clientNo, _fileNo, Me.Handle)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
@@ -195,8 +197,7 @@ Partial Public Class FileNumberInfo
     End Sub
 
     ''' <summary>
-    ''' Any error while checking leaves the result False, so callers go on as if the record were not
-    ''' locked.
+    ''' Any error while checking makes the result True, so callers treat the record as locked.
     ''' </summary>
     Private Function IsFileLocked() As Boolean
         Dim isLock As Boolean = False
@@ -207,6 +208,7 @@ Partial Public Class FileNumberInfo
             Dim ma = New welteTix.CcMasterDAL(_dataPaths.DatabasesPath, dbr)
             isLock = ma.IsRecordLocked(_fileNo)
         Catch ex As Exception
+            isLock = True
         End Try
         Return isLock
     End Function
