@@ -14,8 +14,9 @@ Public Class FindDocuments
     Dim errors As StringBuilder
 
     Private Sub btnFind_Click(sender As Object, e As EventArgs) Handles btnFind.Click
+        If _UpdateThread.IsBusy Then Return
         ' An empty phrase would match every file name.
-        If String.IsNullOrEmpty(uxDocName.Text) Then
+        If String.IsNullOrWhiteSpace(uxDocName.Text) Then
             MsgBox("Please enter part of document name to find")
             Return
 
@@ -90,7 +91,9 @@ Public Class FindDocuments
     End Sub
 
     Private Sub _UpdateThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _UpdateThread.RunWorkerCompleted
-        If Not String.IsNullOrEmpty(errors.ToString()) Then
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+        ElseIf Not String.IsNullOrEmpty(errors.ToString()) Then
             MsgBox(errors.ToString())
         End If
         ' Clearing the source first makes the grid rebind to the new list.
