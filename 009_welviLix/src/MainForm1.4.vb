@@ -261,7 +261,7 @@ Partial Public Class MainForm1
         uxTrackingGridView.DataSource = act
         ResizeGridColumns(uxTrackingGridView)
 
-        If act.Count > 0 Then
+        If act IsNot Nothing AndAlso act.Count > 0 Then
             ' Making the first row current selects it after each rebind.
             uxTrackingGridView.ChildRows(0).IsCurrent = True
         End If
@@ -476,10 +476,15 @@ Partial Public Class MainForm1
         End If
     End Sub
 
+    Private _trackingGroupFont As Font
+
     Private Sub uxTrackingGridView_ViewCellFormatting(sender As Object, e As CellFormattingEventArgs) Handles uxTrackingGridView.ViewCellFormatting
         If TypeOf e.CellElement Is GridGroupContentCellElement Then
             ' Group header cells are bold. Other cells reset their font for the same reuse reason.
-            e.CellElement.Font = New Font(uxTrackingGridView.Font.Name, uxTrackingGridView.Font.Size, FontStyle.Bold)
+            If _trackingGroupFont Is Nothing Then
+                _trackingGroupFont = New Font(uxTrackingGridView.Font.Name, uxTrackingGridView.Font.Size, FontStyle.Bold)
+            End If
+            e.CellElement.Font = _trackingGroupFont
         Else
             e.CellElement.ResetValue(VisualElement.FontProperty, ValueResetFlags.Local)
         End If
@@ -505,9 +510,14 @@ Partial Public Class MainForm1
         End If
     End Sub
 
+    Private _criticalGroupFont As Font
+
     Private Sub uxCriticalItemsGridView_ViewCellFormatting(sender As Object, e As CellFormattingEventArgs) Handles uxCriticalItemsGridView.ViewCellFormatting
         If TypeOf e.CellElement Is GridGroupContentCellElement Then
-            e.CellElement.Font = New Font(uxCriticalItemsGridView.Font.Name, uxTrackingGridView.Font.Size, FontStyle.Bold)
+            If _criticalGroupFont Is Nothing Then
+                _criticalGroupFont = New Font(uxCriticalItemsGridView.Font.Name, uxCriticalItemsGridView.Font.Size, FontStyle.Bold)
+            End If
+            e.CellElement.Font = _criticalGroupFont
         Else
             e.CellElement.ResetValue(VisualElement.FontProperty, ValueResetFlags.Local)
         End If
