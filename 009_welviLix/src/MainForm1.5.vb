@@ -88,7 +88,7 @@ Partial Public Class MainForm1
         ResizeGridColumns(uxCriticalItemsGridView)
 
         ' Makes the first row current after each rebind.
-        If bdgFiltered.Count > 0 Then
+        If bdgFiltered IsNot Nothing AndAlso bdgFiltered.Count > 0 Then
             uxCriticalItemsGridView.ChildRows.Item(0).IsCurrent = True
         End If
     End Sub
@@ -169,7 +169,7 @@ Partial Public Class MainForm1
                     Dim cellDate As Date = CType(e.CellElement.Value, Date)
                     ' A value at exactly midnight is shown as a date only. Any other time also
                     ' shows hours and minutes.
-                    If cellDate.ToShortTimeString = "12:00 AM" Then
+                    If cellDate.TimeOfDay = TimeSpan.Zero Then
                         e.CellElement.Text = cellDate.ToString("MM/dd/yyyy")
                     Else
                         e.CellElement.Text = cellDate.ToString("MM/dd/yyyy hh:mm tt")
@@ -370,7 +370,7 @@ Partial Public Class MainForm1
             AndAlso e.CellElement.Value IsNot Nothing _
                 AndAlso e.CellElement.Text <> String.Empty Then
             Dim cellDate As Date = CType(e.CellElement.Value, Date)
-            If cellDate.ToShortTimeString = "12:00 AM" Then
+            If cellDate.TimeOfDay = TimeSpan.Zero Then
                 e.CellElement.Text = cellDate.ToString("MM/dd/yyyy")
             Else
                 e.CellElement.Text = cellDate.ToString("MM/dd/yyyy hh:mm tt")
