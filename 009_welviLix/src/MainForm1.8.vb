@@ -229,6 +229,7 @@ Partial Public Class MainForm1
         ' Example: with a Sunday-first culture and today a Wednesday, the difference is 0 - 3 =
         ' -3, so the week starts last Sunday and ends on Saturday, six days later.
         Dim prevFirstDayDiff As Integer = CInt(CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek) - CInt(Date.Today.DayOfWeek)
+        If prevFirstDayDiff > 0 Then prevFirstDayDiff -= 7
         Dim PrevFirstDay As Date = Date.Today.AddDays(prevFirstDayDiff)
 
         Return PrevFirstDay.AddDays(6)
@@ -242,6 +243,7 @@ Partial Public Class MainForm1
         ' Example: with a Sunday-first culture and today a Wednesday, next week starts 4 days
         ' ahead and runs for seven days through the following Saturday.
         Dim prevFirstDayDiff As Integer = CInt(CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek) - CInt(Date.Today.DayOfWeek)
+        If prevFirstDayDiff > 0 Then prevFirstDayDiff -= 7
         Dim PrevFirstDay As Date = Date.Today.AddDays(prevFirstDayDiff)
         Dim nextFirstDay As Date = PrevFirstDay.AddDays(7)
 
@@ -293,9 +295,9 @@ Partial Public Class MainForm1
 
         ElseIf e.Column.Name.ToLower = "reassign" Then
 
-            ' In this column the bound item is read as a file, and a change refreshes the
+            ' In this column the bound task supplies the file, and a change refreshes the
             ' supervisor view rather than my tasks.
-            Dim drv As WF.files = uxMyAssignedFiles.CurrentRow.DataBoundItem
+            Dim drv As WF.Task = DirectCast(uxMyAssignedFiles.CurrentRow.DataBoundItem, WF.Task)
 
             workflowAdminEdit.isreassign = True
             workflowAdminEdit.creds = Me.creds
@@ -340,6 +342,7 @@ Partial Public Class MainForm1
 
             End If
 
+            uxMyAssignedTasks.BeginUpdate()
             uxMyAssignedTasks.Refresh()
             uxMyAssignedTasks.EndUpdate()
 
@@ -393,7 +396,7 @@ Partial Public Class MainForm1
         End If
 
         If e.Column.Name = "FileStatus" Then
-            Dim drv As WF.files = e.Row.DataBoundItem
+            Dim drv As WF.Task = e.Row.DataBoundItem
             ' Any status other than Red or Green, including none, shows the yellow flag.
             If drv.FileStatus = "Red" Then
                 e.CellElement.Image = My.Resources.red_flag
