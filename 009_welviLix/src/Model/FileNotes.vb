@@ -78,7 +78,7 @@ Public Class FileNotes
 	End Function
 
 	''' <summary>
-	''' Errors here are swallowed, so AddRecordFinish still runs on a partly set record. An empty
+	''' Errors here are passed to the caller, so AddRecordFinish does not run on a partly set record. An empty
 	''' file number leaves FILENO unset.
 	''' </summary>
 	Private Sub Set_Field_Values(ByVal entItem As FILENOTE, ByVal fileNo As String)
@@ -94,7 +94,7 @@ Public Class FileNotes
 				_dbEngine.SetFieldValue(_text, .TEXT, 2)
 			End With
 		Catch ex As Exception
-
+			Throw
 		End Try
 	End Sub
 
@@ -274,11 +274,11 @@ Public Class FileNotes
 			n.CreatedBy = userid
 
 			Dim x As String = n.KEY.Substring(0, n.KEY.LastIndexOf("("))
-			' Rebuilt as MM/dd/yyyy HH:mm:ss and parsed with the current culture, so a day-first
-			' culture can misread or reject it.
+			' Rebuilt as MM/dd/yyyy HH:mm:ss and parsed with the invariant culture, so the
+			' machine's culture does not change how it is read.
 			Dim ds As String = x.Substring(4, 2) & "/" & x.Substring(6, 2) & "/" & x.Substring(0, 4)
 			Dim ts As String = x.Substring(8, 2) & ":" & x.Substring(10, 2) & ":" & x.Substring(12, 2)
-			n.CreateDate = Convert.ToDateTime(ds & " " & ts)
+			n.CreateDate = Convert.ToDateTime(ds & " " & ts, System.Globalization.CultureInfo.InvariantCulture)
 		End If
 		Return n
 	End Function

@@ -64,8 +64,8 @@ Namespace Model
       Return entItem
     End Function
     ''' <summary>
-    ''' Must run between AddRecordStart and AddRecordFinish. Errors are swallowed here, so the
-    ''' caller still finishes the record with whichever fields were set before the failure.
+    ''' Must run between AddRecordStart and AddRecordFinish. Errors are passed to the caller, so
+    ''' AddRecordFinish does not run on a partly set record.
     ''' </summary>
     Private Sub Set_Field_Values(entItem As FILENOTE, fileNo As String)
       Try
@@ -82,6 +82,7 @@ Namespace Model
 
         itm = Nothing
       Catch ex As Exception
+        Throw
       End Try
     End Sub
 
@@ -261,9 +262,9 @@ Namespace Model
         Dim strDate As String = ret_Note.KEY.Substring(0, ret_Note.KEY.LastIndexOf("("))
         Dim tempDate As String = strDate.Substring(4, 2) & "/" & strDate.Substring(6, 2) & "/" & strDate.Substring(0, 4)
         Dim tempTime As String = strDate.Substring(8, 2) & ":" & strDate.Substring(10, 2) & ":" & strDate.Substring(12, 2)
-        ' Convert.ToDateTime parses with the current culture, so this month/day/year text is read
-        ' as intended only where that culture puts the month first.
-        ret_Note.CreateDate = Convert.ToDateTime(tempDate & " " & tempTime)
+        ' Parsed with the invariant culture, so the machine's culture does not change how this
+        ' month/day/year text is read.
+        ret_Note.CreateDate = Convert.ToDateTime(tempDate & " " & tempTime, System.Globalization.CultureInfo.InvariantCulture)
       End If
 
       Return ret_Note
