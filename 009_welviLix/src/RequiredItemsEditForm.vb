@@ -76,7 +76,7 @@ Public Class RequiredItemsEditForm
             CritItem = New CRITITEM
             CritItem.ID = 0
             ' New items start with today as the Ordered date, without the time of day.
-            CritItem.ORDERDATE = dateNow.ToString("MM/dd/yyyy")
+            CritItem.ORDERDATE = dateNow.Date
             uxFileNumberDropDown.Enabled = True
         Else
             Me.Text = CritItem.TYPE & " - " & CritItem.FILENO
