@@ -131,12 +131,12 @@ Public Class TrackActDAL
 					.TACTNOTES = _dbEngine.GetFieldValue_Memo(_tactNotes)
 					.ISCRITICAL = False
 					' Critical means there is no completion date and the due date has arrived. The
-					' due date is midnight, and span.Days truncates toward zero. Due 3 days ago
-					' gives 3, and due later today gives 0, so both are critical. Due tomorrow at
-					' 14:00 is -10 hours, which also gives Days = 0.
+					' due date is midnight, so the whole span is compared with zero. Due 3 days ago
+					' or due today gives a span at or above zero, so both are critical. Due tomorrow at
+					' 14:00 is -10 hours, which is below zero and not critical.
 					If Not .TACTEDDATE.HasValue AndAlso .TACTNDDATE.HasValue Then
 						Dim span = Now.Subtract(.TACTNDDATE.Value)
-						If span.Days >= 0 Then
+						If span.Ticks >= 0 Then
 							.ISCRITICAL = True
 						End If
 					End If
@@ -175,9 +175,10 @@ NextTrack:
             End While
         Catch ex As Exception
 			Throw
+		Finally
+			CloseDatabase()
 		End Try
 
-		CloseDatabase()
 		Return traks
 	End Function
 	''' <summary>
@@ -224,7 +225,7 @@ NextTrack:
 					.ISCRITICAL = False
 					If Not .TACTEDDATE.HasValue AndAlso .TACTNDDATE.HasValue Then
 						Dim span = Now.Subtract(.TACTNDDATE.Value)
-						If span.Days >= 0 Then
+						If span.Ticks >= 0 Then
 							.ISCRITICAL = True
 						End If
 					End If
@@ -258,16 +259,17 @@ NextTrack:
 			End While
 		Catch ex As Exception
 			Throw
+		Finally
+			CloseDatabase()
 		End Try
 
-		CloseDatabase()
 		Return traks
 	End Function
 
 	''' <summary>
 	''' Writes into the current record. Nullable fields that are Nothing are skipped, so an update
-	''' keeps their stored values, but notes are always written. An exception here returns silently,
-	''' and UpdateRecord still finishes the add or unlock.
+	''' keeps their stored values, but notes are always written. An exception here is passed on,
+	''' so UpdateRecord does not finish the add or unlock and closes the table.
 	''' </summary>
 	Private Sub Set_Field_Values(ByVal entItem As TRACKACT, fileNo As String)
 		' The number is stored upper-cased, matching the upper-cased key UpdateRecord searches
@@ -308,7 +310,7 @@ NextTrack:
 			End If
 			_dbEngine.SetFieldValue(_tactNotes, entItem.TACTNOTES, 2)
 		Catch ex As Exception
-			Return
+			Throw
 		End Try
 	End Sub
 
