@@ -281,21 +281,21 @@ Public Class TrackingEditForm
             Else
                 ' Combines the date part of one picker with the time part of the other. The
                 ' integer time uses HHmmss, e.g. 09:30:00 gives 93000.
-                Activity.TACTSTDATE = CDate(StartDatePicker.Value.ToString("MM/dd/yyyy") & " " & StartTimePicker.Value.ToString("HH:mm:ss"))
+                Activity.TACTSTDATE = New Date(StartDatePicker.Value.Year, StartDatePicker.Value.Month, StartDatePicker.Value.Day, StartTimePicker.Value.Hour, StartTimePicker.Value.Minute, StartTimePicker.Value.Second)
                 Activity.TACTSTTIME = CInt(StartTimePicker.Value.ToString("HHmmss"))
             End If
             If NeedByDatePicker.Value = Date.MinValue Then
                 Activity.TACTNDDATE = Nothing
                 Activity.TACTNDTIME = -1
             Else
-                Activity.TACTNDDATE = CDate(NeedByDatePicker.Value.ToString("MM/dd/yyyy") & " " & NeedByTimePicker.Value.ToString("HH:mm:ss"))
+                Activity.TACTNDDATE = New Date(NeedByDatePicker.Value.Year, NeedByDatePicker.Value.Month, NeedByDatePicker.Value.Day, NeedByTimePicker.Value.Hour, NeedByTimePicker.Value.Minute, NeedByTimePicker.Value.Second)
                 Activity.TACTNDTIME = CInt(NeedByTimePicker.Value.ToString("HHmmss"))
             End If
             If FinishedDatePicker.Value = Date.MinValue Then
                 Activity.TACTEDDATE = Nothing
                 Activity.TACTEDTIME = -1
             Else
-                Activity.TACTEDDATE = CDate(FinishedDatePicker.Value.ToString("MM/dd/yyyy") & " " & FinishedTimePicker.Value.ToString("HH:mm:ss"))
+                Activity.TACTEDDATE = New Date(FinishedDatePicker.Value.Year, FinishedDatePicker.Value.Month, FinishedDatePicker.Value.Day, FinishedTimePicker.Value.Hour, FinishedTimePicker.Value.Minute, FinishedTimePicker.Value.Second)
                 Activity.TACTEDTIME = CInt(FinishedTimePicker.Value.ToString("HHmmss"))
             End If
 
