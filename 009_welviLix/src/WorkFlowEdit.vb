@@ -161,9 +161,9 @@ Public Class WorkFlowEdit
 
         Dim notifyChange As Boolean = False
 
-        If uxNeedBy.Value = Nothing AndAlso NeedByDate Is Nothing Then
+        If Not uxNeedBy.NullableValue.HasValue AndAlso NeedByDate Is Nothing Then
             notifyChange = False
-        ElseIf (uxNeedBy.Value <> NeedByDate) Then
+        ElseIf Not Nullable.Equals(uxNeedBy.NullableValue, NeedByDate) Then
             notifyChange = True
         End If
 
@@ -209,11 +209,11 @@ Public Class WorkFlowEdit
                 Updaterow.fileno = txtFileNumber.Text
             End If
             Updaterow.Notes = notes
+            updated = True
             Me.Hide()
         Else
             MsgBox(rval.ErrorMessage, vbCritical, Me.Text)
         End If
-        updated = True
     End Sub
 
     ''' <summary>
@@ -257,13 +257,15 @@ Public Class WorkFlowEdit
 
                 If preturn = "true" Then
                     '   ok
+                    updated = True
+                Else
+                    MsgBox("The start date could not be cleared.", vbCritical, Me.Text)
                 End If
             End Using
 
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, Me.Text)
         End Try
-
-        updated = True
 
         Me.Hide()
 
