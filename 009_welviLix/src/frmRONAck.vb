@@ -4,7 +4,7 @@ Imports System.Text
 Imports Telerik.WinControls.UI
 Imports TXTextControl
 Public Class frmRONAck
-    Private WithEvents _UpdateThread As New System.ComponentModel.BackgroundWorker
+    Private WithEvents _UpdateThread As New System.ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True}
     Dim results As StringBuilder
     Dim errors As StringBuilder
     Public args() As String
@@ -30,6 +30,7 @@ Public Class frmRONAck
         RadProgressBar1.Visible = True
 
         ' Process
+        If _UpdateThread.IsBusy Then Exit Sub
         _UpdateThread.RunWorkerAsync()
     End Sub
     Private Sub _UpdateThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _UpdateThread.DoWork
@@ -128,7 +129,7 @@ Public Class frmRONAck
 
 
                     i += 1
-                    RadProgressBar1.Value1 = CInt(i * pctComplete)
+                    _UpdateThread.ReportProgress(CInt(i * pctComplete))
                 Next
 
             End Using
@@ -137,6 +138,10 @@ Public Class frmRONAck
             MsgBox(ex.Message)
         End Try
 
+    End Sub
+
+    Private Sub _UpdateThread_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles _UpdateThread.ProgressChanged
+        RadProgressBar1.Value1 = e.ProgressPercentage
     End Sub
 
     Private Sub _UpdateThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _UpdateThread.RunWorkerCompleted
