@@ -484,6 +484,10 @@ Public Class APIFunctions
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbNewLine & "at GetStoredCredentials")
         End Try
+        If storedCredRes Is Nothing Then
+            storedCredRes = New StoredCredentialResponse()
+            storedCredRes.Result = AgentConnectionsResult.ErrorEncounter
+        End If
         If storedCredRes.Credential Is Nothing Then storedCredRes.Credential = New ccLink.tblCollaborationUserCredential()
         Return storedCredRes
     End Function
