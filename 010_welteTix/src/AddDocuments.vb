@@ -137,6 +137,7 @@ Public Class AddDocuments
 
             HelperFunctions.ResizeGridColumns(uxAttachDocumentsGridView)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -206,15 +207,16 @@ Public Class AddDocuments
     Private Sub btnCreate_Click(sender As System.Object, e As System.EventArgs) Handles btnMerge.Click
         MergeWaitingBar.StartWaiting()
         MergeWaitingBar.Visible = True
-        _MergeDocsThread.RunWorkerAsync()
+        _MergeDocsThread.RunWorkerAsync(New Object() {uxOwnerDocs.DataSource, uxLoanDocs.DataSource})
         btnSubmit.Enabled = False
         btnMerge.Enabled = False
     End Sub
 
     Private Sub _MergeDocsThread_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles _MergeDocsThread.DoWork
         Try
-            Dim ownerDocs As List(Of AttachDocuments) = uxOwnerDocs.DataSource
-            Dim loanDocs As List(Of AttachDocuments) = uxLoanDocs.DataSource
+            Dim mergeArgs As Object() = CType(e.Argument, Object())
+            Dim ownerDocs As List(Of AttachDocuments) = mergeArgs(0)
+            Dim loanDocs As List(Of AttachDocuments) = mergeArgs(1)
             Dim randInt As New Random
 
             If loanDocs IsNot Nothing AndAlso loanDocs.Count > 0 Then
@@ -225,38 +227,42 @@ Public Class AddDocuments
                 Dim mergeDocName As String = HelperFunctions.ValidFileName(fileno) & "_LoanPolicy" & DateTime.Now.ToString("MM-dd-yyyy") & randInt.Next(100) & ".pdf"
                 MergeDoc(loanDocs, mergeDocName)
 
-                Using rf As New RadForm1
-                    rf.StartPosition = FormStartPosition.CenterParent
-                    rf.creds = creds
-                    rf.uploadDocumentFullName = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(fileno) & "\" & mergeDocName
-                    rf.uploadDocumentName = mergeDocName
-                    rf.ccMasterId = ccMasterId
-                    rf.clientId = clientId
-                    ' Merged uploads are given type 111, which LoadGrid keeps in the policy
-                    ' documents list.
-                    rf.lkpDocumentType = 111
-                    rf.ShowDialog()
-                End Using
+                Me.Invoke(New MethodInvoker(Sub()
+                    Using rf As New RadForm1
+                        rf.StartPosition = FormStartPosition.CenterParent
+                        rf.creds = creds
+                        rf.uploadDocumentFullName = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(fileno) & "\" & mergeDocName
+                        rf.uploadDocumentName = mergeDocName
+                        rf.ccMasterId = ccMasterId
+                        rf.clientId = clientId
+                        ' Merged uploads are given type 111, which LoadGrid keeps in the policy
+                        ' documents list.
+                        rf.lkpDocumentType = 111
+                        rf.ShowDialog()
+                    End Using
+                End Sub))
             End If
             If ownerDocs IsNot Nothing AndAlso ownerDocs.Count > 0 Then
                 Dim mergeDocName As String = HelperFunctions.ValidFileName(fileno) & "_OwnerPolicy" & DateTime.Now.ToString("MM-dd-yyyy") & randInt.Next(100) & ".pdf"
                 Dim bytes As Byte() = MergeDoc(ownerDocs, mergeDocName)
 
-                Using rf As New RadForm1
-                    rf.StartPosition = FormStartPosition.CenterParent
-                    rf.creds = creds
-                    rf.uploadDocumentFullName = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(fileno) & "\" & mergeDocName
-                    rf.uploadDocumentName = mergeDocName
-                    rf.bytes = bytes
-                    rf.ccMasterId = ccMasterId
-                    rf.clientId = clientId
-                    rf.lkpDocumentType = 111
-                    rf.ShowDialog()
-                End Using
+                Me.Invoke(New MethodInvoker(Sub()
+                    Using rf As New RadForm1
+                        rf.StartPosition = FormStartPosition.CenterParent
+                        rf.creds = creds
+                        rf.uploadDocumentFullName = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(fileno) & "\" & mergeDocName
+                        rf.uploadDocumentName = mergeDocName
+                        rf.bytes = bytes
+                        rf.ccMasterId = ccMasterId
+                        rf.clientId = clientId
+                        rf.lkpDocumentType = 111
+                        rf.ShowDialog()
+                    End Using
+                End Sub))
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, Me.Text)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox(ex.Message, MsgBoxStyle.Critical, Me.Text)))
         End Try
     End Sub
 
@@ -358,20 +364,22 @@ Public Class AddDocuments
                     HelperFunctions.DownloadDocumentFromCloud(Me.fileno, Me.clientId, Me.ccMasterId, args(2), Me.creds, d.DocumentId)
                     Dim path As String = Me.args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(Me.fileno) & "\Downloads\" & d.DocName
                     If System.IO.File.Exists(path) Then
-                        Dim docv As New DocViewer With {
+                        Using docv As New DocViewer With {
                             .docPath = path,
                             .documentName = d.DocName
                         }
-                        docv.ShowDialog()
+                            docv.ShowDialog()
+                        End Using
                     End If
                 Else
                     Dim path As String = Me.args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(Me.fileno) & "\" & d.DocName
                     If System.IO.File.Exists(path) Then
-                        Dim docv As New DocViewer With {
+                        Using docv As New DocViewer With {
                             .docPath = path,
                             .documentName = d.DocName
                         }
-                        docv.ShowDialog()
+                            docv.ShowDialog()
+                        End Using
                     End If
                 End If
             End If
