@@ -140,6 +140,7 @@ Public Class AddDocumentsAmTrust
             uxDocsGridView.DataSource = allDocs
             HelperFunctions.ResizeGridColumns(uxDocsGridView)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         uxDocsGridView.TableElement.Update(GridUINotifyAction.StateChanged)
     End Sub
@@ -160,6 +161,7 @@ Public Class AddDocumentsAmTrust
             Dim dropDown As RadDropDownListEditor = DirectCast(uxDocsGridView.ActiveEditor, RadDropDownListEditor)
             'subscribing to the PopupOpening event of the RadDropDownListEditorElement
             Dim editorElement As RadDropDownListEditorElement = DirectCast(dropDown.EditorElement, RadDropDownListEditorElement)
+            RemoveHandler editorElement.PopupOpening, AddressOf AdjustWidth_PopupOpened
             AddHandler editorElement.PopupOpening, AddressOf AdjustWidth_PopupOpened
         End If
     End Sub
@@ -279,11 +281,12 @@ Public Class AddDocumentsAmTrust
                     End If
                 End If
             Next
-            ' After the cloud downloads, the grid is unbound and the list is emptied, so the grid
-            ' shows no rows until it is rebound.
+            ' After the cloud downloads, the grid is rebound to the same list, so the ticked rows
+            ' stay for the submit.
             uxDocsGridView.DataSource = Nothing
-            allDocs = New List(Of Simplifile.Documents)()
+            uxDocsGridView.DataSource = allDocs
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         uxDocsGridView.TableElement.Update(GridUINotifyAction.StateChanged)
     End Sub
@@ -350,14 +353,15 @@ Public Class AddDocumentsAmTrust
                     Dim result = stream.ReadToEnd()
                     Dim orderResult = serializer.Deserialize(Of FileDocumentResponse)(result)
                     ' An empty FileId is treated as a failed submission. The raw response is
-                    ' shown, and this row's success message is skipped.
+                    ' shown, and the success message is skipped.
                     If orderResult.FileId.Length < 1 Then
                         ' problem
                         MsgBox($"Response from Orders Gateway {Environment.NewLine}{result}")
-                        Continue For
+                        Exit For
                     End If
                     MsgBox("Document(s) submitted successfully")
                 End Using
+                Exit For
             End If
         Next
         ' The form closes after the loop whatever the outcome of each request.
@@ -373,7 +377,7 @@ Public Class AddDocumentsAmTrust
         If DocsInCloud Then
             doc = Convert.ToBase64String(APIFunctions.GetDocumentBytes(docName, clientId, ccMasterId))
         Else
-            doc = Convert.ToBase64String(IO.File.ReadAllBytes(DataPath & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(FileNo) & "\" & docName))
+            doc = Convert.ToBase64String(IO.File.ReadAllBytes(docName))
         End If
         Return doc
     End Function
@@ -388,8 +392,8 @@ Public Class AddDocumentsAmTrust
                 If row.Cells(4).Value <= 0 Then
                     UploadDocument(row.Cells(5).Value)
                 End If
-                selectedDoc.Content = GetDocBytes(row.Cells("DocName").Value)
-                selectedDoc.ContentType = "application/pdf"
+                selectedDoc.Content = GetDocBytes(If(DocsInCloud, row.Cells("DocName").Value, row.Cells(5).Value))
+                selectedDoc.ContentType = If(Path.GetExtension(CStr(row.Cells("DocName").Value)).ToUpper().StartsWith(".TIF"), "image/tiff", "application/pdf")
                 selectedDoc.DocumentTypeId = row.Cells("DocType").Value
                 selectedDoc.FileId = ""
                 selectedDoc.Name = row.Cells("DocName").Value
