@@ -114,7 +114,7 @@ Public Class AddDocumentsEPR
             uxDocsGridView.DataSource = allDocs
             HelperFunctions.ResizeGridColumns(uxDocsGridView)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         ' This runs even when loading threw, so the grid redraws with whatever was bound.
         uxDocsGridView.TableElement.Update(GridUINotifyAction.DataChanged)
@@ -138,6 +138,7 @@ Public Class AddDocumentsEPR
         If e.Column.Name = "DocType" Then
             Dim editor As RadDropDownListEditor = Me.uxDocsGridView.ActiveEditor
             Dim editorElement As RadDropDownListEditorElement = CType(editor.EditorElement, RadDropDownListEditorElement)
+            RemoveHandler editorElement.PopupOpening, AddressOf AdjustWidth_PopupOpened
             AddHandler editorElement.PopupOpening, AddressOf AdjustWidth_PopupOpened
         End If
     End Sub
@@ -260,7 +261,7 @@ Public Class AddDocumentsEPR
             Next
 
             uxDocsGridView.DataSource = Nothing
-            allDocs = New List(Of Models.Simplifile.Documents)
+            uxDocsGridView.DataSource = allDocs
         Catch ex As Exception
 
         End Try
@@ -310,21 +311,25 @@ Public Class AddDocumentsEPR
         ' take more than one byte.
         request.ContentLength = bytes.Length
 
-        Using requestStream = request.GetRequestStream()
-            requestStream.Write(bytes, 0, bytes.Length)
-        End Using
+        Try
+            Using requestStream = request.GetRequestStream()
+                requestStream.Write(bytes, 0, bytes.Length)
+            End Using
 
-        Dim response = request.GetResponse()
-        Using reader As New System.IO.StreamReader(response.GetResponseStream())
-            Dim res = reader.ReadToEnd()
-            ' The body must be exactly "true". Any other text, including "True" or an error page,
-            ' is reported as a failure.
-            If res <> "true" Then
-                MsgBox("Document(s) submit Failed")
-            Else
-                MsgBox("Document(s) submitted successfully")
-            End If
-        End Using
+            Dim response = request.GetResponse()
+            Using reader As New System.IO.StreamReader(response.GetResponseStream())
+                Dim res = reader.ReadToEnd()
+                ' The body must be exactly "true". Any other text, including "True" or an error page,
+                ' is reported as a failure.
+                If res <> "true" Then
+                    MsgBox("Document(s) submit Failed")
+                Else
+                    MsgBox("Document(s) submitted successfully")
+                End If
+            End Using
+        Catch ex As Exception
+            MsgBox("Document(s) submit Failed")
+        End Try
         ' The form closes after the message whether the submit succeeded or failed.
         Me.Close()
     End Sub
@@ -335,7 +340,7 @@ Public Class AddDocumentsEPR
             ' Base64 turns every 3 bytes into 4 characters.
             Return Convert.ToBase64String(filebytes)
         Else
-            Dim filebytes() As Byte = File.ReadAllBytes(DataPath & "ARCHIVE DOCUMENTS\" + HelperFunctions.ValidFileName(FileNo) & "\" & docName)
+            Dim filebytes() As Byte = File.ReadAllBytes(docName)
             Return Convert.ToBase64String(filebytes)
         End If
     End Function
@@ -347,13 +352,14 @@ Public Class AddDocumentsEPR
                 Dim newdocument As New document()
 
                 ' A DocumentId of 0 or less means the file is not yet on the server, so it is
-                ' uploaded first. The documentid sent below still comes from the grid cell.
+                ' uploaded first and its new id is put in the grid cell the documentid is read from.
                 If drCurrent.Cells(3).Value <= 0 Then
                     '***UPLOAD TO SERVER
                     Dim retVal As Long = UploadDocument(drCurrent.Cells(4).Value)
+                    drCurrent.Cells("DocumentId").Value = retVal
                 End If
 
-                newdocument.docBytes = GetDocBytes(drCurrent.Cells("DocName").Value())
+                newdocument.docBytes = GetDocBytes(If(DocsInCloud, drCurrent.Cells("DocName").Value(), drCurrent.Cells(4).Value))
                 newdocument.DocumentName = drCurrent.Cells("DocName").Value()
                 newdocument.clientid = clientId
                 newdocument.ccmasterid = ccMasterId
