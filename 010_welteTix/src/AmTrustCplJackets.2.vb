@@ -53,7 +53,7 @@ Partial Public Class AmTrustCplJackets
 
     Private Sub GetEndorsements()
         Try
-            Dim url As String = APIFunctions.MakeRequestPath("Underwriter/Amtrust/Jacket/GetEndorsements?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Creds.userName & "&ClientID=" & ClientId & "&salePrice=" & entCcMaster.SALESPRICE & "&transactionTypeId=" & uxJacketTransactionTypeRadDropDownList.SelectedValue & "&propertyTypeId=" & uxJacketPropertyTypeRadDropDownList.SelectedValue)
+            Dim url As String = APIFunctions.MakeRequestPath("Underwriter/Amtrust/Jacket/GetEndorsements?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId & "&salePrice=" & entCcMaster.SALESPRICE & "&transactionTypeId=" & uxJacketTransactionTypeRadDropDownList.SelectedValue & "&propertyTypeId=" & uxJacketPropertyTypeRadDropDownList.SelectedValue)
             Dim request As WebRequest = WebRequest.Create(url)
             request.Method = "Get"
             ' 60000 ms is a 60-second limit. A timeout or a non-success status throws a
@@ -85,7 +85,7 @@ Partial Public Class AmTrustCplJackets
             ' Both dropdowns need a selection; otherwise nothing is requested and the policy lists
             ' and endorsements stay as they were.
             If uxJacketTransactionTypeRadDropDownList.SelectedValue Is Nothing Or uxJacketPropertyTypeRadDropDownList.SelectedValue Is Nothing Then Exit Sub
-            Dim url As String = APIFunctions.MakeRequestPath("Underwriter/Amtrust/Jacket/GetPolicyTypes?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Creds.userName & "&ClientID=" & ClientId & "&salePrice=" & entCcMaster.SALESPRICE & "&transactionTypeId=" & uxJacketTransactionTypeRadDropDownList.SelectedValue & "&propertyTypeId=" & uxJacketPropertyTypeRadDropDownList.SelectedValue)
+            Dim url As String = APIFunctions.MakeRequestPath("Underwriter/Amtrust/Jacket/GetPolicyTypes?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId & "&salePrice=" & entCcMaster.SALESPRICE & "&transactionTypeId=" & uxJacketTransactionTypeRadDropDownList.SelectedValue & "&propertyTypeId=" & uxJacketPropertyTypeRadDropDownList.SelectedValue)
             Dim request As WebRequest = WebRequest.Create(url)
             request.Method = "Get"
             request.Timeout = 60000
@@ -146,7 +146,7 @@ Partial Public Class AmTrustCplJackets
             ' Without a selected letter type, no request is made and the form keeps its previous
             ' fields.
             If Not uxCplLetterTypes.SelectedValue Is Nothing Then
-                Dim url As String = APIFunctions.MakeRequestPath("Underwriter/Amtrust/CPL/GetCPLAdditionalFields?emailAddress=" & Creds.userName & "&ClientID=" & ClientId & "&cplType=" & uxCplLetterTypes.SelectedValue)
+                Dim url As String = APIFunctions.MakeRequestPath("Underwriter/Amtrust/CPL/GetCPLAdditionalFields?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId & "&cplType=" & uxCplLetterTypes.SelectedValue)
                 Dim request As WebRequest = WebRequest.Create(url)
                 request.Method = "Get"
                 request.Timeout = 60000
@@ -243,7 +243,7 @@ Partial Public Class AmTrustCplJackets
                 m_CPLAdditionalFieldsHtml.Append("<tr>")
                 Me.BuildCPLAdditionalFieldsControls(CPLAdditionalFieldsList(ListCount - 1), boolNameAlpha, m_CPLAdditionalFieldsHtml)
                 m_CPLAdditionalFieldsHtml.Append("<td colspan=""2""/>")
-                m_CPLAdditionalFieldsHtml.Append("<tr>")
+                m_CPLAdditionalFieldsHtml.Append("</tr>")
             End If
 
             m_CPLAdditionalFieldsHtml.Append("</TABLE>")
@@ -315,7 +315,7 @@ Partial Public Class AmTrustCplJackets
 
             ''### If this is a CPL.
             If uxCPLRadioButton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
-                closingResponse = JsonConvert.DeserializeObject(Of ClosingStatusResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Underwriter/Amtrust/CPL/CancelAmtrustCPL?OrderID=" + SelCPL.PolicyId + "&note=" & "Void" + "&emailAddress=" & Creds.userName & "&ClientID=" + ClientId.ToString, ""))
+                closingResponse = JsonConvert.DeserializeObject(Of ClosingStatusResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Underwriter/Amtrust/CPL/CancelAmtrustCPL?OrderID=" + SelCPL.PolicyId + "&note=" & "Void" + "&emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" + ClientId.ToString, ""))
                 ' A CPL counts as voided only when the service reports exactly "CplCanceled";
                 ' otherwise local records stay active and SelCPL keeps the clicked row.
                 If closingResponse IsNot Nothing AndAlso closingResponse.ClosingStatus = "CplCanceled" Then
@@ -340,7 +340,7 @@ Partial Public Class AmTrustCplJackets
                 End If
                 ''### If this is a Jacket.
             Else
-                policyResponse = JsonConvert.DeserializeObject(Of PolicyStatusResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Underwriter/Amtrust/PolicyJacket/CancelAmtrustJacket?OrderID=" + SelCPL.PolicyId + "&note=" & "Void" + "&emailAddress=" & Creds.userName & "&ClientID=" + ClientId.ToString, ""))
+                policyResponse = JsonConvert.DeserializeObject(Of PolicyStatusResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Underwriter/Amtrust/PolicyJacket/CancelAmtrustJacket?OrderID=" + SelCPL.PolicyId + "&note=" & "Void" + "&emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" + ClientId.ToString, ""))
                 ' A jacket counts as voided only when the service reports exactly "VoidRequested";
                 ' any other status, or a null response, leaves local rows and documents unchanged.
                 If policyResponse IsNot Nothing AndAlso policyResponse.PolicyStatus = "VoidRequested" Then
@@ -382,7 +382,7 @@ Partial Public Class AmTrustCplJackets
         Try
             ' Transaction types are filtered by state only. Name is displayed and Value is the
             ' selected value.
-            Dim url As String = APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetTransactionTypes?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Creds.userName & "&ClientID=" & ClientId)
+            Dim url As String = APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetTransactionTypes?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId)
             Dim request As WebRequest = WebRequest.Create(url)
             request.Method = "Get"
             request.Timeout = 60000
