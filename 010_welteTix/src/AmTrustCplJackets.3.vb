@@ -20,7 +20,7 @@ Partial Public Class AmTrustCplJackets
 
             Dim myWebRequest As WebRequest =
                     WebRequest.Create(APIFunctions.MakeRequestPath($"Underwriter/Amtrust/TitleSearch/GetTransactionTypes" +
-                                                            $"?stateCode={StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE)}&emailAddress={Creds.userName}" +
+                                                            $"?stateCode={StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE)}&emailAddress={Uri.EscapeDataString(Creds.userName)}" +
                                                             $"&ClientID={ClientId}"))
 
             myWebRequest.Method = "Get"
@@ -68,7 +68,7 @@ Partial Public Class AmTrustCplJackets
 
             Dim myWebRequest As WebRequest =
                     WebRequest.Create(APIFunctions.MakeRequestPath($"Underwriter/Amtrust/CPL/GetLenders" +
-                                                            $"?stateCode={StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE)}&emailAddress={Creds.userName}" +
+                                                            $"?stateCode={StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE)}&emailAddress={Uri.EscapeDataString(Creds.userName)}" +
                                                             $"&ClientID={ClientId}&salePrice={entCcMaster.SALESPRICE}&transactionTypeId={uxTransactionTypeDropDown.SelectedValue}&propertyTypeId={uxPropertyTypeDropDown.SelectedValue}"))
 
             myWebRequest.Method = "Get"
@@ -106,7 +106,7 @@ Partial Public Class AmTrustCplJackets
 
             Dim myWebRequest As WebRequest =
                     WebRequest.Create(APIFunctions.MakeRequestPath($"Underwriter/Amtrust/CPL/GetLetterTypes" +
-                                                            $"?stateCode={StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE)}&emailAddress={Creds.userName}" +
+                                                            $"?stateCode={StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE)}&emailAddress={Uri.EscapeDataString(Creds.userName)}" +
                                                             $"&ClientID={ClientId}&salePrice={entCcMaster.SALESPRICE}&transactionTypeId={uxTransactionTypeDropDown.SelectedValue}&propertyTypeId={uxPropertyTypeDropDown.SelectedValue}"))
 
             myWebRequest.Method = "Get"
@@ -137,7 +137,7 @@ Partial Public Class AmTrustCplJackets
 
             Dim myWebRequest As WebRequest =
                     WebRequest.Create(APIFunctions.MakeRequestPath($"Underwriter/Amtrust/TitleSearch/GetPropertyTypes" +
-                                                            $"?stateCode={StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE)}&emailAddress={Creds.userName}" +
+                                                            $"?stateCode={StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE)}&emailAddress={Uri.EscapeDataString(Creds.userName)}" +
                                                             $"&ClientID={ClientId}"))
 
             myWebRequest.Method = "Get"
@@ -170,7 +170,7 @@ Partial Public Class AmTrustCplJackets
             ' so the two lists can be selected separately.
             Dim myWebRequest As WebRequest =
                     WebRequest.Create(APIFunctions.MakeRequestPath($"Underwriter/Amtrust/TitleSearch/GetPropertyTypes" +
-                                                            $"?stateCode={StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE)}&emailAddress={Creds.userName}" +
+                                                            $"?stateCode={StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE)}&emailAddress={Uri.EscapeDataString(Creds.userName)}" +
                                                             $"&ClientID={ClientId}"))
 
             myWebRequest.Method = "Get"
@@ -407,7 +407,7 @@ Partial Public Class AmTrustCplJackets
 
     Private Sub CplJacketDocumentsThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles CplJacketDocumentsThread.DoWork
         ' Clearing first means a reload never mixes with the previous load's rows.
-        docs.Clear()
+        docs = New List(Of ccLink.tblDocument)
 
         If DocsInCloud Then
             Using c As New welteTix.ccLink.TelteNexClient
@@ -427,7 +427,7 @@ Partial Public Class AmTrustCplJackets
                         ' Local files are typed by the prefix in their name, and the first
                         ' matching test wins. Uploaded jackets are named "PolicyJacket_…", which
                         ' contains "Jacket_", so they fall into the third branch.
-                        If fi.FullName.Contains("CPL_") Then
+                        If fi.Name.Contains("CPL_") Then
                             Dim doc As New ccLink.tblDocument
                             doc.Active = True
                             doc.CreatedDateTime = fi.LastWriteTime
@@ -438,7 +438,7 @@ Partial Public Class AmTrustCplJackets
                             doc.DocumentName = fi.Name
                             doc.FileSize = fi.Length
                             docs.Add(doc)
-                        ElseIf fi.FullName.Contains("CSL_") Then
+                        ElseIf fi.Name.Contains("CSL_") Then
                             Dim doc As New ccLink.tblDocument
                             doc.Active = True
                             doc.CreatedDateTime = fi.LastWriteTime
@@ -447,7 +447,7 @@ Partial Public Class AmTrustCplJackets
                             doc.DocumentName = fi.Name
                             doc.FileSize = fi.Length
                             docs.Add(doc)
-                        ElseIf fi.FullName.Contains("Jacket_") Then
+                        ElseIf fi.Name.Contains("Jacket_") Then
                             Dim doc As New ccLink.tblDocument
                             doc.Active = True
                             doc.CreatedDateTime = fi.LastWriteTime
@@ -456,7 +456,7 @@ Partial Public Class AmTrustCplJackets
                             doc.DocumentName = fi.Name
                             doc.FileSize = fi.Length
                             docs.Add(doc)
-                        ElseIf fi.FullName.Contains("Commitment_") Then
+                        ElseIf fi.Name.Contains("Commitment_") Then
                             Dim doc As New ccLink.tblDocument
                             doc.Active = True
                             doc.CreatedDateTime = fi.LastWriteTime
@@ -479,6 +479,10 @@ Partial Public Class AmTrustCplJackets
     Private Sub CplJacketDocumentsThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CplJacketDocumentsThread.RunWorkerCompleted
         ' BeginUpdate and EndUpdate bracket the rebind so the grid lays out once. EndUpdate must
         ' still run on every path.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Could Not load Documents" & vbCrLf & e.Error.Message)
+            Return
+        End If
         uxDocumentsGridView.TableElement.BeginUpdate()
         uxDocumentsGridView.SortDescriptors.Clear()
         ' The grid sort repeats the newest-first order so that it still holds if the user sorts
@@ -508,6 +512,10 @@ Partial Public Class AmTrustCplJackets
     End Sub
 
     Private Sub CplJacketsOrdersThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CplJacketsOrdersThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Could Not load Orders" & vbCrLf & e.Error.Message)
+            Return
+        End If
         uxOrdersGridView.TableElement.BeginUpdate()
         uxOrdersGridView.SortDescriptors.Clear()
         uxOrdersGridView.SortDescriptors.Add(New Telerik.WinControls.Data.SortDescriptor("CreatedDateTime", System.ComponentModel.ListSortDirection.Descending))
