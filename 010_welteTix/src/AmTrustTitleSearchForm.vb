@@ -50,8 +50,8 @@ Public Class AmTrustTitleSearchForm
     Private entCcMaster As ccLink.CCMASTER
 
     ''' <summary>
-    ''' A BackgroundWorker throws if RunWorkerAsync is called while it is still busy. Every caller
-    ''' that starts these workers depends on the previous run having finished.
+    ''' A BackgroundWorker throws if RunWorkerAsync is called while it is still busy, so every caller
+    ''' that starts these workers checks IsBusy first.
     ''' </summary>
     Private WithEvents _savedDocumentsThread As New BackgroundWorker()
     Private WithEvents _titleSearchDocsThread As New BackgroundWorker()
@@ -92,7 +92,7 @@ Public Class AmTrustTitleSearchForm
                 CommandBarSeparator1.Visibility = ElementVisibility.Collapsed
                 uxDocsInCloud.Visibility = ElementVisibility.Collapsed
 
-                If btnCredentials.Visible = False Then
+                If credsCollab Is Nothing Then
                     uxPartnerLoginSep.Visibility = ElementVisibility.Collapsed
                     uxPartnerLoginLabel.Visibility = ElementVisibility.Collapsed
                     uxPartnerLogin.Visibility = ElementVisibility.Collapsed
@@ -147,9 +147,8 @@ Public Class AmTrustTitleSearchForm
                     End If
 
                     If Not entCcMaster.ORDBACKDAT Is Nothing Then
-                        ' Going through the formatted string keeps only the date and drops the
-                        ' time of day.
-                        uxDueDateDatePicker.Value = CDate(entCcMaster.ORDBACKDAT.Value.ToString("MM/dd/yyyy"))
+                        ' Only the date is kept and the time of day is dropped.
+                        uxDueDateDatePicker.Value = entCcMaster.ORDBACKDAT.Value.Date
                     ElseIf Not entCcMaster.CLOSEDATE Is Nothing Then
                         ' With no order-back date, the due date is counted back from closing. For
                         ' example, closing on the 10th with 3 critical days gives the 7th.
@@ -179,7 +178,9 @@ Public Class AmTrustTitleSearchForm
                 GetTransactionTypes()
                 GetLoanTypes()
             Catch ex As Exception
+                MessageBox.Show("Could not load the form." & vbNewLine & ex.Message)
 
+                Me.errorDesc = "**Error**"
             End Try
         End Using
     End Sub
@@ -446,7 +447,7 @@ Public Class AmTrustTitleSearchForm
                 ' The bytes are looked up by DocName, so that name must exist in the cloud or in
                 ' the archive folder.
                 doc.Content = GetDocBytes(row.Cells("DocName").Value)
-                doc.ContentType = "application/pdf"
+                doc.ContentType = If(Path.GetExtension(CStr(row.Cells("DocName").Value)).ToUpper().StartsWith(".TIF"), "image/tiff", "application/pdf")
                 doc.DocumentTypeId = row.Cells("DocType").Value
                 doc.FileId = String.Empty
                 doc.Name = row.Cells("DocName").Value
@@ -553,13 +554,15 @@ Public Class AmTrustTitleSearchForm
             End Try
 
             ' After a sent or failed order the comments are cleared and the order list is
-            ' reloaded. RunWorkerAsync is outside the Try, so a busy worker throws here.
+            ' reloaded. The reload starts only when the worker is not already running.
             uxCommentsTextBox.Text = String.Empty
 
-            uxFilesWaitingBar.StartWaiting()
-            uxFilesWaitingBar.Visible = True
+            If Not _titleSearchDocsThread.IsBusy Then
+                uxFilesWaitingBar.StartWaiting()
+                uxFilesWaitingBar.Visible = True
 
-            _titleSearchDocsThread.RunWorkerAsync()
+                _titleSearchDocsThread.RunWorkerAsync()
+            End If
         End Using
     End Sub
 
@@ -585,9 +588,12 @@ Public Class AmTrustTitleSearchForm
             Dim cmdCol As GridViewCommandColumn = TryCast(e.CellElement.ColumnInfo, GridViewCommandColumn)
 
             cmdCol.UseDefaultText = True
-            cmdCol.DefaultText = "Refresh (" & CStr(refreshResponses.Count()) & ")"
+            Dim refreshText As String = "Refresh (" & CStr(refreshResponses.Count()) & ")"
 
-            uxTitleSearchDocumentsGridView.TableElement.Update(Telerik.WinControls.UI.GridUINotifyAction.Reset)
+            If cmdCol.DefaultText <> refreshText Then
+                cmdCol.DefaultText = refreshText
+                uxTitleSearchDocumentsGridView.TableElement.Update(Telerik.WinControls.UI.GridUINotifyAction.Reset)
+            End If
 
             ' With partner set to "Amtrust", only Case Else applies.
             Select Case partner
@@ -789,7 +795,7 @@ Public Class AmTrustTitleSearchForm
 
     Private Sub btnCredentials_Click(sender As Object, e As EventArgs) Handles btnCredentials.Click
         ' The replacement credentials are shown, and the orders and saved documents are reloaded.
-        ' That throws if either worker is still busy.
+        ' A worker that is still busy is left to finish its current run.
         Me.credsCollab = HelperFunctions.ChangeCollaborationCredentials(Me.clientId, Me.creds, Me.credsCollab, Me.partner)
         uxPartnerLogin.Text = Me.credsCollab.Credential.CollabUserName
         SetupPartnerScreen()
@@ -803,8 +809,13 @@ Public Class AmTrustTitleSearchForm
         uxFilesWaitingBar.StartWaiting()
         uxFilesWaitingBar.Visible = True
         GetDocumentTypes()
-        _titleSearchDocsThread.RunWorkerAsync()
-        _savedDocumentsThread.RunWorkerAsync()
+        If Not _titleSearchDocsThread.IsBusy Then
+            _titleSearchDocsThread.RunWorkerAsync()
+        End If
+        If Not _savedDocumentsThread.IsBusy Then
+            uxUploadDocumentsButton.Enabled = False
+            _savedDocumentsThread.RunWorkerAsync()
+        End If
 
         uxTitleSearchDocumentsGridView.Columns("OrderNumber").IsVisible = False
         uxTitleSearchDocumentsGridView.Columns("Cancel").IsVisible = False
@@ -815,6 +826,10 @@ Public Class AmTrustTitleSearchForm
     End Sub
 
     Private Sub uxRefreshOrders_Click(sender As Object, e As EventArgs) Handles uxRefreshOrders.Click
+        If _titleSearchDocsThread.IsBusy Then
+            Exit Sub
+        End If
+
         uxFilesWaitingBar.StartWaiting()
         uxFilesWaitingBar.Visible = True
 
@@ -828,6 +843,7 @@ Public Class AmTrustTitleSearchForm
     End Sub
 
     Private Sub _savedDocumentsThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _savedDocumentsThread.RunWorkerCompleted
+        uxUploadDocumentsButton.Enabled = True
         uxAttachDocumentsGridView.TableElement.BeginUpdate()
         uxAttachDocumentsGridView.SortDescriptors.Clear()
         ' Saved documents are listed by name, A to Z.
@@ -927,7 +943,7 @@ Public Class AmTrustTitleSearchForm
 
     Private Sub TitleSearch_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If isThreadRunning() Then
-            e.Cancel = False
+            e.Cancel = True
             Exit Sub
         End If
     End Sub
