@@ -25,12 +25,14 @@ Public Class Banks
     Public Property bankName As String
 
     <DataMember()>
-    Public ReadOnly Property DisplayName As String
+    Public Property DisplayName As String
         Get
             ' Joins four fields with dashes, e.g. First, Checking, 12, 3456 gives
             ' First-Checking-12-3456; a Nothing field leaves an empty segment.
             Return $"{bankName}-{bankAccountType}-{bankAccountId}-{bankAccountLastFour}"
         End Get
+        Private Set(value As String)
+        End Set
     End Property
 
 End Class
