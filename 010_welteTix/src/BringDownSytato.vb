@@ -46,7 +46,7 @@ Public Class BringDownSytato
     Private Sub BringDownSytato_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' The product list is fetched per existing order, so OrderGuid selects which updates are
         ' offered.
-        Dim res = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/TitleSearch/Sytato/GetBringDownProducts?orderGuid=" & OrderGuid & "&emailAddress=" & creds.userName & "&ClientID=" & clientId, "")
+        Dim res = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/TitleSearch/Sytato/GetBringDownProducts?orderGuid=" & Uri.EscapeDataString(If(OrderGuid, "")) & "&emailAddress=" & Uri.EscapeDataString(If(creds.userName, "")) & "&ClientID=" & clientId, "")
         Dim productRes As SytatoBringDownProductsResponse = JsonConvert.DeserializeObject(Of SytatoBringDownProductsResponse)(res)
         ' On failure the list stays empty and the form remains open.
         If productRes.success Then
@@ -64,6 +64,10 @@ Public Class BringDownSytato
     End Sub
 
     Private Sub uxSubmitDocuments_Click(sender As Object, e As EventArgs) Handles uxSubmitDocuments.Click
+        If RadListView1.SelectedItem Is Nothing Then
+            MsgBox("Please select a product.", vbExclamation, "Sytato Update")
+            Exit Sub
+        End If
         Dim returnDetail = String.Empty
         Dim SimplifileService As New Sytato.WebServicesSoapClient
         If SimplifileService IsNot Nothing Then
