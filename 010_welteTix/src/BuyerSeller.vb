@@ -12,6 +12,8 @@ Public Class BuyerSeller
     Public fileToOpen As String = String.Empty
     Private reportName As String = String.Empty
     Private _clientFeatures As ClientFeaturesAndUpdatesOnLaunch = Nothing
+    Private Shared ReadOnly _headerFont As New Font("Segoe UI", 10, FontStyle.Bold)
+    Private Shared ReadOnly _cellFont As New Font("Segoe UI", 10, FontStyle.Regular)
 
     ''' <summary>
     ''' These property names must match the designer column FieldNames. Submit Date binds to the
@@ -143,9 +145,9 @@ Public Class BuyerSeller
 
     Private Sub uxBuyerSellerGrid_ViewCellFormatting(sender As Object, e As CellFormattingEventArgs) Handles uxBuyerSellerGrid.ViewCellFormatting
         If TypeOf e.CellElement Is GridHeaderCellElement Then
-            e.CellElement.Font = New Font("Segoe UI", 10, FontStyle.Bold)
+            e.CellElement.Font = _headerFont
         Else
-            e.CellElement.Font = New Font("Segoe UI", 10, FontStyle.Regular)
+            e.CellElement.Font = _cellFont
         End If
     End Sub
 
