@@ -24,6 +24,8 @@ Public Class BuyerSellerDifferences
     Private _bsCorpRec As ccLink.BSCORP = Nothing
 
     Private differences As New List(Of DataDifferences)
+    Private Shared ReadOnly _headerFont As New Font("Segoe UI", 10, FontStyle.Bold)
+    Private Shared ReadOnly _cellFont As New Font("Segoe UI", 10, FontStyle.Regular)
 
     ''' <summary>
     ''' The record held in _bsRec is edited by Accept and then saved. fileNo keys every record read
@@ -63,10 +65,13 @@ Public Class BuyerSellerDifferences
         Me.Refresh()
         uxLienSearchDocumentsGridView.GridViewElement.Font = New Font(New FontFamily("Segoe UI"), 10)
 
-        ' The corporate record is loaded only for BSTYPE "C". The signor comparisons and the
-        ' corporate save further down read _bsCorpRec whenever IsCorporatePlayer is True.
-        If _bsRec.BSTYPE = "C" Then
+        ' The corporate record is loaded for BSTYPE "C" and for corporate players; a blank one
+        ' stands in when none is stored, and Accept's UpdateRecord adds it. The signor
+        ' comparisons and the corporate save further down read _bsCorpRec whenever
+        ' IsCorporatePlayer is True.
+        If _bsRec.BSTYPE = "C" OrElse _buyersellerinfo.IsCorporatePlayer = True Then
             _bsCorpRec = New BsCorpDAL(_dataPath, _dbEngine).GetRecord(_fileNo, _bsRec.BSFLAG, _bsRec.BSORDER)
+            If _bsCorpRec Is Nothing Then _bsCorpRec = New BsCorpDAL(_dataPath, _dbEngine).Initialize_Field_Values()
         End If
 
         Using New WaitCursor
@@ -125,11 +130,11 @@ Public Class BuyerSellerDifferences
 
                         Dim _bsState As String = String.Empty
 
-                        ' A two-letter buyer state is upper-cased and turned into a state name
-                        ' before the compare, and that converted value is what the grid shows. Any
-                        ' other length is compared as entered, as are seller states below.
+                        ' A two-letter buyer state is upper-cased before the compare, and that is
+                        ' what the grid shows; BSSTATE holds the two-letter code. Any other length
+                        ' is compared as entered, as are seller states below.
                         If _buyersellerinfo.PlayerBuyerForwardState.Length = 2 Then
-                            _bsState = StateRoutinesClass.StateInitialsToName(_buyersellerinfo.PlayerBuyerForwardState.ToUpper)
+                            _bsState = _buyersellerinfo.PlayerBuyerForwardState.ToUpper
                         Else
                             _bsState = _buyersellerinfo.PlayerBuyerForwardState
                         End If
@@ -215,11 +220,11 @@ Public Class BuyerSellerDifferences
                 Dim work_assigned As Boolean = False
                 Dim cell_assigned As Boolean = False
 
-                ' SingleOrDefault throws when two slots share a type, for example two slots typed
-                ' "Home". The outer Catch then shows the message and the grid is never bound.
+                ' When two slots share a type, for example two slots typed "Home", the
+                ' lowest-numbered one is used.
                 phone = (From bs In numbers
                          Where bs.type.ToUpper = "HOME"
-                         Select bs).SingleOrDefault()
+                         Select bs).FirstOrDefault()
 
                 ' No slot is typed Home, so the first slot with an empty type is offered. Home
                 ' runs first, so no flags are checked here. The row is added even when no home
@@ -290,7 +295,7 @@ Public Class BuyerSellerDifferences
 
                 phone = (From bs In numbers
                          Where bs.type.ToUpper = "WORK"
-                         Select bs).SingleOrDefault()
+                         Select bs).FirstOrDefault()
 
                 ' This is the same slot search as for Home, but it skips any slot already claimed
                 ' above. When every slot is typed or claimed, the work phone is not offered.
@@ -357,7 +362,7 @@ Public Class BuyerSellerDifferences
 
                 phone = (From bs In numbers
                          Where bs.type.ToUpper = "CELL"
-                         Select bs).SingleOrDefault()
+                         Select bs).FirstOrDefault()
 
                 ' This is the same search again, skipping slots claimed by Home or Work.
                 If phone Is Nothing Then
@@ -558,37 +563,37 @@ Public Class BuyerSellerDifferences
                         ' matches no case and is skipped.
                         Select Case row.Cells("Description").Value
                             Case "Phone (Home)"
-                                _bsRec.BSPHONE1 = _buyersellerinfo.PlayerHomePhone
+                                _bsRec.BSPHONE1 = FormatPhoneNumber(_buyersellerinfo.PlayerHomePhone)
                                 _bsRec.BSPHONE1TY = "Home"
                             Case "Phone (Work)"
-                                _bsRec.BSPHONE1 = _buyersellerinfo.PlayerWorkPhone
+                                _bsRec.BSPHONE1 = FormatPhoneNumber(_buyersellerinfo.PlayerWorkPhone)
                                 _bsRec.BSPHONE1TY = "Work"
                             Case "Phone (Cell)"
-                                _bsRec.BSPHONE1 = _buyersellerinfo.PlayerCellPhone
+                                _bsRec.BSPHONE1 = FormatPhoneNumber(_buyersellerinfo.PlayerCellPhone)
                                 _bsRec.BSPHONE1TY = "Cell"
                         End Select
                     Case "BSPHONE2"
                         Select Case row.Cells("Description").Value
                             Case "Phone (Home)"
-                                _bsRec.BSPHONE2 = _buyersellerinfo.PlayerHomePhone
+                                _bsRec.BSPHONE2 = FormatPhoneNumber(_buyersellerinfo.PlayerHomePhone)
                                 _bsRec.BSPHONE2TY = "Home"
                             Case "Phone (Work)"
-                                _bsRec.BSPHONE2 = _buyersellerinfo.PlayerWorkPhone
+                                _bsRec.BSPHONE2 = FormatPhoneNumber(_buyersellerinfo.PlayerWorkPhone)
                                 _bsRec.BSPHONE2TY = "Work"
                             Case "Phone (Cell)"
-                                _bsRec.BSPHONE2 = _buyersellerinfo.PlayerCellPhone
+                                _bsRec.BSPHONE2 = FormatPhoneNumber(_buyersellerinfo.PlayerCellPhone)
                                 _bsRec.BSPHONE2TY = "Cell"
                         End Select
                     Case "BSPHONE3"
                         Select Case row.Cells("Description").Value
                             Case "Phone (Home)"
-                                _bsRec.BSPHONE3 = _buyersellerinfo.PlayerHomePhone
+                                _bsRec.BSPHONE3 = FormatPhoneNumber(_buyersellerinfo.PlayerHomePhone)
                                 _bsRec.BSPHONE3TY = "Home"
                             Case "Phone (Work)"
-                                _bsRec.BSPHONE3 = _buyersellerinfo.PlayerWorkPhone
+                                _bsRec.BSPHONE3 = FormatPhoneNumber(_buyersellerinfo.PlayerWorkPhone)
                                 _bsRec.BSPHONE3TY = "Work"
                             Case "Phone (Cell)"
-                                _bsRec.BSPHONE3 = _buyersellerinfo.PlayerCellPhone
+                                _bsRec.BSPHONE3 = FormatPhoneNumber(_buyersellerinfo.PlayerCellPhone)
                                 _bsRec.BSPHONE3TY = "Cell"
                         End Select
                     Case "BSEMAIL1"
@@ -698,10 +703,10 @@ Public Class BuyerSellerDifferences
             Directory.CreateDirectory(dir)
         End If
 
-        ' The stamp uses hh, the 12-hour clock with no AM/PM marker, so 02:05 and 14:05 give the
-        ' same digits. It has one-second resolution, so two sheets for the same party type written
+        ' The stamp uses HH, the 24-hour clock, so 02:05 and 14:05 give different digits. It has
+        ' one-second resolution, so two sheets for the same party type written
         ' in the same second get the same name.
-        Dim docName As String = dir & "\" & _buyersellerinfo.PlayerType & "Info_" & System.DateTime.Now.ToString("MMddyyyyhhmmss") + ".pdf"
+        Dim docName As String = dir & "\" & _buyersellerinfo.PlayerType & "Info_" & System.DateTime.Now.ToString("MMddyyyyHHmmss") + ".pdf"
 
         WriteToPDF(docName)
 
@@ -844,9 +849,9 @@ Public Class BuyerSellerDifferences
     ''' </summary>
     Private Sub uxLienSearchDocumentsGridView_ViewCellFormatting(sender As Object, e As CellFormattingEventArgs) Handles uxLienSearchDocumentsGridView.ViewCellFormatting
         If TypeOf e.CellElement Is GridHeaderCellElement Then
-            e.CellElement.Font = New Font("Segoe UI", 10, FontStyle.Bold)
+            e.CellElement.Font = _headerFont
         Else
-            e.CellElement.Font = New Font("Segoe UI", 10, FontStyle.Regular)
+            e.CellElement.Font = _cellFont
         End If
     End Sub
 End Class
