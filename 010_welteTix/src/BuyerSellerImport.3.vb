@@ -262,7 +262,7 @@ Partial Public Class BuyerSellerImport
 
             ' The PDF name holds the party type and the current time to the second, e.g.
             ' "SellerInfo_" followed by 14 digits and ".pdf".
-            docPath = docPath + "\" + _buyersellerinfo.PlayerType + "Info_" + DateTime.Now.ToString("MMddyyyyhhmmss") + ".pdf"
+            docPath = docPath + "\" + _buyersellerinfo.PlayerType + "Info_" + DateTime.Now.ToString("MMddyyyyHHmmss") + ".pdf"
             WriteToPDF(docPath)
 
             If _docsinCloud Then
@@ -444,6 +444,9 @@ Partial Public Class BuyerSellerImport
 
     Private Sub uxAddFileNoteButton_Click(sender As Object, e As EventArgs) Handles uxAddFileNoteButton.Click
         ' Nothing selects the add path in SaveFieldValues.
+        If String.IsNullOrEmpty(_fileNo) Then
+            Exit Sub
+        End If
         SaveFieldValues(Nothing)
     End Sub
 
