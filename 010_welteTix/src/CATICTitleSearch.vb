@@ -1,4 +1,5 @@
 Imports System.ComponentModel
+Imports System.Linq
 Imports System.Threading
 Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
@@ -46,7 +47,7 @@ Public Class CATICTitleSearch
 
 
     ''' <summary>
-    ''' Any exception in this handler is swallowed with no message, and the rest of setup is
+    ''' Any exception in this handler is shown in a message, and the rest of setup is
     ''' skipped, including SetupPartnerScreen.
     ''' </summary>
     Private Sub CATICTitleSearch_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -132,10 +133,11 @@ Public Class CATICTitleSearch
                         eulaMessage.Visible = True
                         eulaMessage.Size = New System.Drawing.Size(800, 500)
                         ' Navigating to about:blank first gives the browser a Document, so the
-                        ' terms HTML can be written into it.
+                        ' terms HTML can be written into it. Under Mono the browser has no
+                        ' Document, and nothing is written.
                         WebBrowser1.Navigate("about:blank")
-                        WebBrowser1.Document.OpenNew(False)
-                        WebBrowser1.Document.Write(acceptedEULA.EULAText)
+                        WebBrowser1.Document?.OpenNew(False)
+                        WebBrowser1.Document?.Write(acceptedEULA.EULAText)
                         WebBrowser1.Refresh()
                         Exit Sub
                     Else
@@ -152,6 +154,7 @@ Public Class CATICTitleSearch
                 SetupPartnerScreen()
 
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
 
         End Using
@@ -207,8 +210,8 @@ Public Class CATICTitleSearch
     End Sub
 
     ''' <summary>
-    ''' The clicked row is not used. The comparison always runs on the first partner response
-    ''' returned for the whole file, and only when at least one response exists.
+    ''' The comparison runs on the first partner response returned for the clicked row's order,
+    ''' and only when such a response exists.
     ''' </summary>
     Private Sub RefreshOrder(e As GridViewCellEventArgs)
         '' check if there is a newer version of the response
@@ -218,19 +221,21 @@ Public Class CATICTitleSearch
 
         End Using
         '' Response has changed, need to compare it with changes
-        If currentResponses.Count > 0 Then
+        Dim clickedOrderId As String = Convert.ToString(e.Row.Cells("OrderId").Value)
+        Dim current As ccLink.tblTitlePartnerResponse = currentResponses.FirstOrDefault(Function(r) Convert.ToString(r.OrderId) = clickedOrderId)
+        If current IsNot Nothing Then
             Dim cdal As New CritItemsDAL(args(2), dbEngine)
             ' The received date is recorded before the differences form opens, whether or not the
             ' user accepts any change.
-            cdal.UpdateRecordReceivedDate(currentResponses(0).OrderId, Now, args(1).Trim)
+            cdal.UpdateRecordReceivedDate(current.OrderId, Now, args(1).Trim)
 
             Using diffForm As New CcDifferences
                 diffForm.args = args
                 diffForm.DbEngine = dbEngine
-                diffForm.Response = currentResponses(0).TitleAgentXML
-                diffForm.OrderId = currentResponses(0).OrderId
+                diffForm.Response = current.TitleAgentXML
+                diffForm.OrderId = current.OrderId
                 diffForm.PartnerName = partner
-                diffForm.responseId = currentResponses(0).id
+                diffForm.responseId = current.id
                 diffForm.CcMasterId = ccMasterId
                 diffForm.ClientId = clientId
                 diffForm.Creds = creds
@@ -557,6 +562,7 @@ Public Class CATICTitleSearch
 
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox(ex.Message)))
         End Try
 
         e.Result = tts
@@ -639,11 +645,13 @@ Public Class CATICTitleSearch
                 If docsInCloud Then
                     If (row.Cells(3).Value = 0) Then
                         docId = UploadDocument(row.Cells(2).Value)
-                        submitDocIds.Add(docId)
-                        ' Storing the id and clearing the check stops a second submit from sending
-                        ' the same document again.
-                        row.Cells(3).Value = docId
-                        row.Cells(0).Value = 0
+                        If docId <> 0 Then
+                            submitDocIds.Add(docId)
+                            ' Storing the id and clearing the check stops a second submit from sending
+                            ' the same document again.
+                            row.Cells(3).Value = docId
+                            row.Cells(0).Value = 0
+                        End If
                     Else
                         docId = row.Cells(3).Value
                         submitDocIds.Add(docId)
@@ -652,9 +660,11 @@ Public Class CATICTitleSearch
                     End If
                 Else
                     docId = UploadDocument(row.Cells(2).Value)
-                    submitDocIds.Add(docId)
-                    row.Cells(3).Value = docId
-                    row.Cells(0).Value = 0
+                    If docId <> 0 Then
+                        submitDocIds.Add(docId)
+                        row.Cells(3).Value = docId
+                        row.Cells(0).Value = 0
+                    End If
                 End If
 
                 '' check if in cloud, submit docId
