@@ -177,7 +177,7 @@ Namespace Classes
 
             Try
 
-                Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("user/DoesActiveUserExist?userEmailAddress=" & userEmailAddress))
+                Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("user/DoesActiveUserExist?userEmailAddress=" & Uri.EscapeDataString(userEmailAddress)))
                 request.Method = "GET"
                 ' Timeout is in milliseconds: 60 * 1000 is 60 seconds.
                 request.Timeout = 60 * 1000
@@ -215,7 +215,7 @@ Namespace Classes
 
             Try
 
-                Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("user/ResetPasswordByEmail?userEmailAddress=" & userEmailAddress))
+                Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("user/ResetPasswordByEmail?userEmailAddress=" & Uri.EscapeDataString(userEmailAddress)))
                 request.Method = "GET"
                 request.Timeout = 60 * 1000
                 request.ContentType = "application/json"
