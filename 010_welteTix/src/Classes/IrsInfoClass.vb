@@ -28,6 +28,7 @@ Public Class IrsInfoClass
 		If File.Exists(fileName) Then
 
 			Dim irsStream As StreamReader = Nothing
+			On Error GoTo ReadFailed
 			irsStream = New StreamReader(fileName)
 
 			RecordVersion = irsStream.ReadLine().Trim
@@ -50,6 +51,7 @@ Public Class IrsInfoClass
 			' With Option Strict off, the count line converts implicitly, so a non-numeric line
 			' throws. Zero skips every payee section.
 			NumberofPayees = irsStream.ReadLine().Trim
+			Dim firstPayee As Integer = IndividualCollection.Count
 			For i As Integer = 1 To NumberofPayees
 				Dim irsIndividual = New IrsIndividualClass
 				irsIndividual.NameControl = irsStream.ReadLine().Trim
@@ -182,14 +184,14 @@ Public Class IrsInfoClass
 			Next
 			' The file stores these fields in separate sections after all payee blocks, one entry
 			' per payee in the same order. IndividualCollection is a VB Collection and is 1-based,
-			' so index i is the i-th payee read.
+			' so index firstPayee + i is the i-th payee read.
 			For i As Integer = 1 To NumberofPayees
-				Dim irsIndividual = CType(IndividualCollection(i), IrsIndividualClass)
+				Dim irsIndividual = CType(IndividualCollection(firstPayee + i), IrsIndividualClass)
 				irsIndividual.BuyerPaidPropTaxes = irsStream.ReadLine().Trim
 				irsIndividual = Nothing
 			Next
 			For i As Integer = 1 To NumberofPayees
-				Dim irsIndividual = CType(IndividualCollection(i), IrsIndividualClass)
+				Dim irsIndividual = CType(IndividualCollection(firstPayee + i), IrsIndividualClass)
 				irsIndividual.ContactPerson = irsStream.ReadLine().Trim
 				irsIndividual.ContactPhone = irsStream.ReadLine().Trim
 				irsIndividual = Nothing
@@ -202,13 +204,13 @@ Public Class IrsInfoClass
 			' after the filer address gets "F" for every payee.
 			If irsStream.EndOfStream = False Then
 				For i As Integer = 1 To NumberofPayees
-					Dim irsIndividual = CType(IndividualCollection(i), IrsIndividualClass)
+					Dim irsIndividual = CType(IndividualCollection(firstPayee + i), IrsIndividualClass)
 					irsIndividual.ForeignTransferor = irsStream.ReadLine().Trim
 					irsIndividual = Nothing
 				Next
 			Else ' Assume no foreign transferors
 				For i As Integer = 1 To NumberofPayees
-					Dim irsIndividual = CType(IndividualCollection(i), IrsIndividualClass)
+					Dim irsIndividual = CType(IndividualCollection(firstPayee + i), IrsIndividualClass)
 					irsIndividual.ForeignTransferor = "F"
 					irsIndividual = Nothing
 				Next
@@ -219,7 +221,7 @@ Public Class IrsInfoClass
 			If _ClosingDate <> String.Empty Then
 				For i As Integer = 1 To NumberofPayees
 
-					Dim irsIndividual = CType(IndividualCollection(i), IrsIndividualClass)
+					Dim irsIndividual = CType(IndividualCollection(firstPayee + i), IrsIndividualClass)
 					If Not IsDate(irsIndividual.ClosingDate) Then
 						irsIndividual.ClosingDate = _ClosingDate
 					Else
@@ -230,6 +232,11 @@ Public Class IrsInfoClass
 				Next
 			End If
 			irsStream.Close()
+			Exit Sub
+ReadFailed:
+			Dim readError As Exception = Err.GetException()
+			If irsStream IsNot Nothing Then irsStream.Close()
+			Throw readError
 		End If
 
 	End Sub
@@ -254,6 +261,7 @@ Public Class IrsInfoClass
 						ClosingFileName = Path.GetFileNameWithoutExtension(PayerEin)
 					End If
 					NumberofPayees = .ReadLine().Trim
+					Dim firstPayee As Integer = _IndividualCollection.Count
 					Dim irsIndividual As IrsIndividualClass = Nothing
 					For i As Integer = 1 To NumberofPayees
 						irsIndividual = Nothing
@@ -388,12 +396,12 @@ Public Class IrsInfoClass
 					Next
 					For i As Integer = 1 To NumberofPayees
 						irsIndividual = Nothing
-						irsIndividual = CType(_IndividualCollection(i), IrsIndividualClass)
+						irsIndividual = CType(_IndividualCollection(firstPayee + i), IrsIndividualClass)
 						irsIndividual.BuyerPaidPropTaxes = .ReadLine().Trim
 					Next
 					For i As Integer = 1 To NumberofPayees
 						irsIndividual = Nothing
-						irsIndividual = CType(_IndividualCollection(i), IrsIndividualClass)
+						irsIndividual = CType(_IndividualCollection(firstPayee + i), IrsIndividualClass)
 						irsIndividual.ContactPerson = .ReadLine().Trim
 						irsIndividual.ContactPhone = .ReadLine().Trim
 					Next
@@ -403,13 +411,13 @@ Public Class IrsInfoClass
 					If .EndOfStream = False Then
 						For i As Integer = 1 To NumberofPayees
 							irsIndividual = Nothing
-							irsIndividual = CType(_IndividualCollection(i), IrsIndividualClass)
+							irsIndividual = CType(_IndividualCollection(firstPayee + i), IrsIndividualClass)
 							irsIndividual.ForeignTransferor = .ReadLine().Trim
 						Next
 					Else ' Assume non-foreign transferors
 						For i As Integer = 1 To NumberofPayees
 							irsIndividual = Nothing
-							irsIndividual = CType(_IndividualCollection(i), IrsIndividualClass)
+							irsIndividual = CType(_IndividualCollection(firstPayee + i), IrsIndividualClass)
 							irsIndividual.ForeignTransferor = "F"
 						Next
 					End If
@@ -418,7 +426,7 @@ Public Class IrsInfoClass
 						For i As Integer = 1 To NumberofPayees
 
 							irsIndividual = Nothing
-							irsIndividual = CType(_IndividualCollection(i), IrsIndividualClass)
+							irsIndividual = CType(_IndividualCollection(firstPayee + i), IrsIndividualClass)
 
 							If Not IsDate(irsIndividual.ClosingDate) Then
 								irsIndividual.ClosingDate = _ClosingDate
