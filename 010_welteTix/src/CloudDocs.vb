@@ -76,14 +76,14 @@ Public Class CloudDocs
                         frm.ccMasterId = ccMasterID
                         frm.clientId = ClientID
                         ' The code below expects the document to be in the archive folder once
-                        ' this dialog closes. File.Copy throws if it is not there.
+                        ' this dialog closes. A document that is not there is skipped.
                         frm.ShowDialog()
                         'move doc to queue
                         Dim Filepath As String = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(args(1).Trim) & "\" & d.DocumentName
                         ' DocumentName comes from the server, so a name that resolves outside the
                         ' archive folder is skipped here and is neither copied to the queue nor
                         ' attached.
-                        If Not IsInsideFolder(archivePath, Filepath) Then
+                        If Not IsInsideFolder(archivePath, Filepath) OrElse Not File.Exists(Filepath) Then
                             Continue For
                         End If
                         Dim newFilepath As String = String.Empty
