@@ -21,8 +21,8 @@ Partial Public Class CplJackets
     ''' </summary>
     Private Sub _cplJacketOrdersGarbeTix_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _cplJacketOrdersGarbeTix.DoWork
         Try
-            ' Clear both lists first so that a failed call, swallowed by the empty Catch, leaves
-            ' the grids bound to Nothing rather than to the previous order type's lists.
+            ' Clear both lists first so that a failed call leaves the grids bound to Nothing
+            ' rather than to the previous order type's lists.
             Me.pendingOrders = Nothing
             Me.completedOrders = Nothing
             Dim jsonReturn As String = String.Empty
@@ -62,6 +62,7 @@ Partial Public Class CplJackets
             completedOrders = javaScriptSerializer.Deserialize(Of List(Of ccLink.tblGarbeTixOrderLog))(jsonReturn)
 
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -110,6 +111,10 @@ Partial Public Class CplJackets
 
         Me.uxCompletedWaitingBar.Visible = False
         Me.uxCompletedWaitingBar.StopWaiting()
+
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+        End If
     End Sub
 
     Private Sub _optionsCaticThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _optionsCaticThread.DoWork
@@ -125,18 +130,18 @@ Partial Public Class CplJackets
             ' lifetime.
             If Me.policyTypesCatic Is Nothing OrElse Me.policyTypesCatic.Count = 0 Then
 
-                Dim jsonReturn As String = CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetCATICAvailableJacketTypes?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString, String.Empty)
+                Dim jsonReturn As String = CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetCATICAvailableJacketTypes?emailAddress=" & HttpUtility.UrlEncode(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString, String.Empty)
                 Me.policyTypesCatic = javaScriptSerializer.Deserialize(Of List(Of CATICJacketTypesWithDetails))(jsonReturn)
             End If
             If Me.propertyTypesCatic Is Nothing OrElse Me.propertyTypesCatic.Count = 0 Then
                 'get Property Types
-                Dim propertyJson As String = CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetAllPropertyTypes?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString, "")
+                Dim propertyJson As String = CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetAllPropertyTypes?emailAddress=" & HttpUtility.UrlEncode(creds.userName) & "&ClientID=" & clientId.ToString, "")
                 Me.propertyTypesCatic = javaScriptSerializer.Deserialize(Of List(Of XRefPropertyTypesDto))(propertyJson)
             End If
         Else
             If Me.cplTypesCatic Is Nothing OrElse Me.cplTypesCatic.Count = 0 Then
 
-                Dim jsonReturn As String = CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetAvailableCPLTypes?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString, String.Empty)
+                Dim jsonReturn As String = CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetAvailableCPLTypes?emailAddress=" & HttpUtility.UrlEncode(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString, String.Empty)
                 'latest CATIC CPL Types
                 Me.cplTypesCatic = javaScriptSerializer.Deserialize(Of List(Of latestCATICAvailableCPLTypes))(jsonReturn)
 
@@ -185,7 +190,13 @@ Partial Public Class CplJackets
 
     End Sub
     Private Sub _optionsFirstNationalThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _optionsFirstNationalThread.RunWorkerCompleted
-        ' The waiting bar is stopped only on this success path.
+        If e.Error IsNot Nothing OrElse optionsFirstNational Is Nothing Then
+            Me.waitingBar.StopWaiting()
+            Me.waitingBar.Visible = False
+            If e.Error IsNot Nothing Then MessageBox.Show(e.Error.Message)
+            Return
+        End If
+        ' The waiting bar is stopped on both the success and the error path.
         If optionsFirstNational.Errors = String.Empty Then
             Dim value As String = String.Empty
             Dim key As String = String.Empty
@@ -271,6 +282,8 @@ Partial Public Class CplJackets
                 Me.uxCplPolicyTypesFirstNationalDropDown.DataSource = Me.policyTypesFirstNational
             End If
         Else
+            Me.waitingBar.StopWaiting()
+            Me.waitingBar.Visible = False
             MessageBox.Show(optionsFirstNational.Errors)
         End If
 
