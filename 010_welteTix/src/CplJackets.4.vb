@@ -91,9 +91,9 @@ Partial Public Class CplJackets
                     If _atomResults IsNot Nothing Then
                         ' An empty blob writes no file, but the viewer below still opens.
                         If _atomResults.atom.VBlob.Length <> 0 Then
-                            ' FileMode.CreateNew throws if the file already exists. The outer
-                            ' Catch then shows that message and the viewer is not opened.
-                            Using stream As New FileStream(documents1.fullName, FileMode.CreateNew)
+                            ' FileMode.Create replaces a copy left by an earlier view, so the
+                            ' viewer opens each time.
+                            Using stream As New FileStream(documents1.fullName, FileMode.Create)
                                 stream.Write(_atomResults.atom.VBlob, 0, _atomResults.atom.VBlob.Length)
                                 stream.Flush()
                             End Using
@@ -393,15 +393,19 @@ Partial Public Class CplJackets
             End If
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
     Private Sub _optionsAlliantNationalThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _optionsAlliantNationalThread.RunWorkerCompleted
 
-        If uxCplRadioButton.ToggleState = ToggleState.On Then
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, Me.Text)
+        ElseIf uxCplRadioButton.ToggleState = ToggleState.On Then
             uxAttorneys.DataSource = Nothing
-            If cplAlliant.success Then
+            If cplAlliant Is Nothing Then
+                MsgBox("Unable to load Alliant National CPL options.", MsgBoxStyle.Critical, Me.Text)
+            ElseIf cplAlliant.success Then
                 'Bind the offices
                 If cplAlliant.offices.success Then
                     Me.uxOffices.DisplayMember = "OfficeName"
@@ -443,7 +447,9 @@ Partial Public Class CplJackets
             End If
             'End CPL
         ElseIf uxJacketsRadioButton.ToggleState = ToggleState.On Then
-            If jacketResponseAlliant.success Then
+            If jacketResponseAlliant Is Nothing Then
+                MsgBox("Unable to load Alliant National jacket options.", MsgBoxStyle.Critical, Me.Text)
+            ElseIf jacketResponseAlliant.success Then
                 ' In jacket mode uxAttorneys is reused as the jacket type picker and relabelled
                 ' below. ValidateAlliant checks it under the "Jacket Type" message.
                 uxAttorneys.DataSource = Nothing
