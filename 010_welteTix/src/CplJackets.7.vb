@@ -224,15 +224,21 @@ Partial Public Class CplJackets
     End Class
     <Runtime.Serialization.DataContractAttribute()> _
     Public Class PRIBETOREndorsementCategoriesResponse
+        <Runtime.Serialization.DataMemberAttribute()> _
         Public hasErrors As Boolean
+        <Runtime.Serialization.DataMemberAttribute()> _
         Public errorString As String
+        <Runtime.Serialization.DataMemberAttribute()> _
         Public EndorsementCategories As List(Of EndorsementCategories)
     End Class
 
     <Runtime.Serialization.DataContractAttribute()> _
     Public Class EndorsementCategories
+        <Runtime.Serialization.DataMemberAttribute()> _
         Public Property EndorsementCategoryId As String
+        <Runtime.Serialization.DataMemberAttribute()> _
         Public Property EndorsementCategoryName As String
+        <Runtime.Serialization.DataMemberAttribute()> _
         Public Property EndorsementCategoryAmount As Decimal
     End Class
     <Runtime.Serialization.DataContractAttribute()> _
