@@ -83,7 +83,8 @@ Public Class CplJacketsTRGC
                     uxPartnerLogin.Text = credsCollab.Credential.CollabUserName
                 End If
 
-                ' Any failure in this block is swallowed, so the form still opens.
+                ' Any failure in this block is swallowed, so the form still opens. The address
+                ' handler then leaves the address blank when no master record was loaded.
                 entccMaster = New CcMasterDAL(args(2), dbEngine).GetRecord(args(1))
             Catch ex As Exception
             End Try
@@ -130,7 +131,7 @@ Public Class CplJacketsTRGC
     End Sub
 
     Private Sub _cplJacketDocumentsThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _cplJacketDocumentsThread.DoWork
-        docs.Clear()
+        docs = New List(Of ccLink.tblDocument)
 
         Dim folder As String
 
@@ -389,9 +390,11 @@ Public Class CplJacketsTRGC
 
     End Sub
     Private Sub _cplJacketsOrdersThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _cplJacketsOrdersThread.DoWork
+        Dim isCpl As Boolean = uxCplRadioButton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+        e.Result = isCpl
         Using client As New ccLink.TelteNexClient
             'Normal letters are being used
-            If uxCplRadioButton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
+            If isCpl Then
                 orders = client.GetCPLsByUnderwriterAndCCMasterID(Me.ccMasterId, Me.clientId, Me.partner).ToList
             Else
                 orders = client.GetJacketsByUnderwriterAndCCMasterID(Me.ccMasterId, Me.clientId, Me.partner).ToList
@@ -402,6 +405,16 @@ Public Class CplJacketsTRGC
     End Sub
 
     Private Sub _cplJacketsOrdersThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _cplJacketsOrdersThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+            Exit Sub
+        End If
+
+        If CBool(e.Result) <> (uxCplRadioButton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On) Then
+            _cplJacketsOrdersThread.RunWorkerAsync()
+            Exit Sub
+        End If
+
         Me.uxOrdersGridView.TableElement.BeginUpdate()
 
         Me.uxOrdersGridView.SortDescriptors.Clear()
@@ -808,6 +821,10 @@ Public Class CplJacketsTRGC
     ''' </summary>
     Private Sub uxInvestorUseCPL_CheckStateChanged(sender As Object, e As EventArgs) Handles uxInvestorUseCPL.CheckStateChanged
         Dim strAddress As String = String.Empty
+        If entccMaster Is Nothing Then
+            uxInvestorCPLAddress.Text = strAddress
+            Exit Sub
+        End If
         If uxInvestorUseCPL.Checked Then
             If String.IsNullOrEmpty(entccMaster.CPLSTRET2) = False Then
                 ' The second street line is included only when it is non-empty, for example "NAME
