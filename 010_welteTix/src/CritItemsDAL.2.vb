@@ -104,8 +104,8 @@ Public Class CritItemsDAL
    End Sub
 
    ''' <summary>
-   ''' On a read failure the message is shown and the item is still returned, holding defaults for
-   ''' any field not yet read, so this never returns Nothing.
+   ''' On a read failure the message is shown and the error is passed on, so no partly read item
+   ''' is returned.
    ''' </summary>
    Private Function Get_Field_Values() As CRITITEM
       Dim entItem As CRITITEM = Initialize_Field_Values()
@@ -145,6 +145,7 @@ Public Class CritItemsDAL
          End With
       Catch ex As Exception
          MsgBox(If(ex.InnerException, ex).ToString)
+         Throw
       End Try
       Return entItem
    End Function
@@ -220,6 +221,7 @@ Public Class CritItemsDAL
 
          _dbEngine.SetFieldValue(_OrderId, entCritItem.OrderID)
       Catch ex As Exception
+         Throw
       End Try
    End Sub
 

@@ -12,6 +12,7 @@ Public Class CritItemsDAL
     ''' </summary>
     Private _critItems As Integer = 0
     Private _dataPath As String = String.Empty
+    Private _ownsEngine As Boolean = False
     ''' <summary>
     ''' Last engine return code. 0 means success for every engine call made here.
     ''' </summary>
@@ -37,13 +38,14 @@ Public Class CritItemsDAL
     Private _OrderId As Integer = 0
 
     ''' <summary>
-    ''' A Nothing engine gets a private DbRoutines. A shared engine is affected by CloseDatabasesAll
-    ''' in OpenDatabase.
+    ''' A Nothing engine gets a private DbRoutines. Only that one is closed whole by
+    ''' CloseDatabasesAll in OpenDatabase; a shared engine is left as it is.
     ''' </summary>
     Public Sub New(dataPath As String, dbEngine As DbRoutines)
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -113,7 +115,7 @@ Public Class CritItemsDAL
 
     ''' <summary>
     ''' Reads whatever record the engine is positioned on. A read error shows a message box and
-    ''' still returns the item; fields not yet read keep the defaults from Initialize_Field_Values.
+    ''' is then passed on to the caller, so no partly read item is returned.
     ''' FILENO, RECORDID, ISCRITICAL and the date strings are never filled here.
     ''' </summary>
     Private Function Get_Field_Values() As ccLink.CRITITEM
@@ -157,6 +159,7 @@ Public Class CritItemsDAL
 
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString)
+            Throw
         End Try
 
         Return returnValue
@@ -349,10 +352,9 @@ Public Class CritItemsDAL
 
         Catch ex As Exception
             Throw
-
+        Finally
+            CloseDatabase()
         End Try
-
-        CloseDatabase()
 
         Return critItemList
     End Function
@@ -509,7 +511,7 @@ Public Class CritItemsDAL
             _dbEngine.SetFieldValue(_OrderId, entCritItem.OrderID)
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -553,7 +555,7 @@ Public Class CritItemsDAL
             _dbEngine.SetFieldValue(_OrderId, entCritItem.OrderID)
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -575,6 +577,8 @@ Public Class CritItemsDAL
                 _retCode = _dbEngine.AddRecordFinish(_critItems)
             End If
             CloseDatabase()
+        Else
+            _retCode = -1
         End If
 
         Return _retCode
@@ -601,6 +605,8 @@ Public Class CritItemsDAL
                 End If
             Next
             CloseDatabase()
+        Else
+            _retCode = -1
         End If
 
         Return _retCode
@@ -638,6 +644,7 @@ Public Class CritItemsDAL
     Public Function DeleteRecord(fileNo As String) As Boolean
         Dim success As Boolean = False
         Try
+            fileNo = fileNo.ToUpper
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_critItems, "FILETYPE")
                 Dim tag As String = _dbEngine.PadSearch(_fileNo, fileNo)
@@ -645,6 +652,7 @@ Public Class CritItemsDAL
                 Do While _retCode = 0
                     If _dbEngine.LockTheRecord(_critItems) Then
                         _dbEngine.DeleteRecord(_critItems)
+                        success = True
                     End If
 
                     _retCode = _dbEngine.FindDatabaseNext(_critItems, tag)
@@ -918,9 +926,9 @@ Public Class CritItemsDAL
         ' directory separator. A returned handle of 0 means the open failed.
         _critItems = _dbEngine.OpenDatabase(_dataPath + "CRITITEMS.DBF")
         If _critItems = 0 Then
-            ' This closes every table open on the engine, including ones opened by other classes
-            ' sharing the same DbRoutines instance.
-            _dbEngine.CloseDatabasesAll()
+            ' This closes every table open on the engine, so it is called only when this instance
+            ' made the engine.
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         Else
             ' Field pointers belong to the handle just opened, so they are looked up again after
