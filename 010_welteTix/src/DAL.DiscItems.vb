@@ -302,6 +302,7 @@ Public Class DiscItemsDAL
                 End If
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 #End Region
@@ -322,9 +323,9 @@ Public Class DiscItemsDAL
 
         Try
             fileNo = fileNo.ToUpper
+            Dim lineNo As Integer = GetNextLineNo(fileNo, section)
 
             If OpenDatabase() Then
-                Dim lineNo As Integer = GetNextLineNo(fileNo, section)
                 ' The new ID is one past the last value in the ID tag. Val of an empty result is
                 ' 0, so the first item gets ID 1, and a last ID of 41 gives 42.
                 maxDisc = Val(_dbEngine.GetLastTagValue(_discItems, "ID")) + 1
@@ -348,7 +349,7 @@ Public Class DiscItemsDAL
                     End If
                     Set_Field_Values(items, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_discItems)
-                    If _retCode = -1 Then
+                    If _retCode = 0 Then
                         retValue = True
                     End If
                 End If
@@ -630,7 +631,7 @@ Public Class DiscItemsDAL
                         ' loop are counted before the next ID is assigned.
                         discItm.ID = CLng(Val(_dbEngine.GetLastTagValue(_discItems, "ID")) + 1)
                     End If
-                    _dbEngine.SelectTag(_discItems, "IDENTIFY")
+                    _dbEngine.SelectTag(_discItems, "ID")
                     _retCode = _dbEngine.SeekDatabase(_discItems, CInt(discItm.ID.Value))
                     If _retCode <> 0 Then
                         _retCode = _dbEngine.AddRecordStart(_discItems)
@@ -682,10 +683,10 @@ Public Class DiscItemsDAL
                 fileNo = fileNo.ToUpper
                 _dbEngine.SelectTag(_discItems, "FILESECLIN")
                 searchVar = _dbEngine.PadSearch(_fileNo, fileNo)
-                _retCode = _dbEngine.FindDatabase(_discItems, searchVar & section)
+                _retCode = _dbEngine.FindDatabase(_discItems, searchVar & _dbEngine.PadSearch(_section, section))
                 While _retCode = 0
                     retValue = _dbEngine.GetFieldValue_Integer(_lineNo)
-                    _retCode = _dbEngine.FindDatabaseNext(_discItems, searchVar & section)
+                    _retCode = _dbEngine.FindDatabaseNext(_discItems, searchVar & _dbEngine.PadSearch(_section, section))
                 End While
                 If retValue = -1 Then
                     retValue = 1
