@@ -99,9 +99,10 @@ Public Class DataPaths
             Current = MailboxPath
             If Not IO.Directory.Exists(MailboxPath) Then IO.Directory.CreateDirectory(MailboxPath)
         Catch ex As Exception
-            ' The first failure stops the sequence and only shows a message. The constructor still
-            ' returns, and every path after the failed one keeps String.Empty.
+            ' The first failure stops the sequence and shows a message. The exception is then
+            ' passed on to the caller, so no object with partly empty paths is returned.
             MsgBox(ex.Message.ToString & vbNewLine & Current)
+            Throw
         End Try
     End Sub
 #End Region

@@ -110,6 +110,7 @@ Public Class DataPaths
             ' The message is followed by the folder path that was being created when the error
             ' happened.
             MsgBox(ex.Message & vbCrLf & stage)
+            Throw
         End Try
     End Sub
 
