@@ -116,9 +116,10 @@ Public Class DeedsDAL
                 _dbEngine.SetFieldValue(_grantee, .GRANTEE, DbRoutines.GetStringMethodTypes.MemoType)
                 _dbEngine.SetFieldValue(_grantor, .GRANTOR, DbRoutines.GetStringMethodTypes.MemoType)
                 _dbEngine.SetFieldValue(_typeOfDeed, .TYPEOFDEED)
-                ' Dates are stored as MM/dd/yyyy text, so 3 July 2021 is written as 07/03/2021.
-                If .INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, .INSTRDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
-                If .RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, .RECDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
+                ' Dates go in through the Date overload, which stores them as yyyyMMdd, so no text is
+                ' parsed back under the machine's culture.
+                If .INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, .INSTRDATE)
+                If .RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, .RECDATE)
                 _dbEngine.SetFieldValue(_manOfTitle, .MANOFTITLE)
                 _dbEngine.SetFieldValue(_bookPage, .BOOKPAGE)
                 _dbEngine.SetFieldValue(_docNumber, .DOCNUMBER)
@@ -128,7 +129,7 @@ Public Class DeedsDAL
                 _dbEngine.SetFieldValue(_pageNo, .PAGENO)
             End With
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Public Overloads Function AddRecord(entItems As List(Of ccLink.DEED), fileNo As String) As Boolean
@@ -216,11 +217,13 @@ Public Class DeedsDAL
                 _retCode = _dbEngine.FindDatabase(_deeds, searchKey)
                 ' After each delete, FindDatabase runs again with the same key instead of
                 ' FindDatabaseNext, so every pass restarts at the first remaining match. The loop
-                ' ends once the key finds nothing.
+                ' ends once the key finds nothing or a record cannot be locked.
                 While _retCode = 0
                     If _dbEngine.LockTheRecord(_deeds) Then
                         _dbEngine.DeleteRecord(_deeds)
                         successful = True
+                    Else
+                        Exit While
                     End If
                     _retCode = _dbEngine.FindDatabase(_deeds, searchKey)
                 End While
@@ -246,6 +249,8 @@ Public Class DeedsDAL
                     If _dbEngine.LockTheRecord(_deeds) Then
                         _dbEngine.DeleteRecord(_deeds)
                         successful = True
+                    Else
+                        Exit While
                     End If
                     _retCode = _dbEngine.FindDatabase(_deeds, searchKey)
                 End While
