@@ -142,8 +142,8 @@ Public Class DiscPayoffsDAL
     End Sub
 
     ''' <summary>
-    ''' Maps the record the engine is positioned on. This never returns Nothing. After an error
-    ''' it returns a partly filled record instead.
+    ''' Maps the record the engine is positioned on. After an error it returns Nothing instead
+    ''' of a partly filled record.
     ''' </summary>
     Private Function Get_Field_Values() As DISCPAYOFF
         Dim discPayoff As DISCPAYOFF = Initialize_Field_Values()
@@ -151,6 +151,7 @@ Public Class DiscPayoffsDAL
         Try
             With discPayoff
                 .ID = New Nullable(Of Long)(_dbEngine.GetFieldValue_Integer(_id))
+                .LINENO = New Nullable(Of Integer)(_dbEngine.GetFieldValue_Integer(_lineNo))
                 .TYPE = _dbEngine.GetFieldValue_String(_type)
                 .TYPEKEY = _dbEngine.GetFieldValue_String(_typeKey)
                 .PAYEETYPE = New Nullable(Of Integer)(_dbEngine.GetFieldValue_Integer(_payeeType))
@@ -167,8 +168,8 @@ Public Class DiscPayoffsDAL
                 ' rather than parsed.
                 Dim dateValue As String = _dbEngine.GetFieldValue_Date(_asOfDate)
                 If (dateValue <> String.Empty) Then
-                    ' If CDate cannot parse the text, the Catch below takes over, and the
-                    ' paid-on date, the mortgage flag and all fees keep their defaults.
+                    ' If CDate cannot parse the text, the Catch below takes over, and no
+                    ' record is returned.
                     .ASOFDATE = New Nullable(Of DateTime)(CDate("#" & dateValue & "#"))
                 End If
 
@@ -191,9 +192,10 @@ Public Class DiscPayoffsDAL
                 .ADDFEE5AMT = New Nullable(Of Decimal)(_dbEngine.GetFieldValue_Double(_addFee5Amt))
             End With
         Catch ex As Exception
-            ' Reports the error in a message box and carries on, so the caller still receives
-            ' the record.
+            ' Reports the error in a message box and carries on, so the caller receives
+            ' Nothing.
             MsgBox(If(ex.InnerException, ex).ToString())
+            discPayoff = Nothing
         End Try
 
         Return discPayoff
@@ -281,19 +283,29 @@ Public Class DiscPayoffsDAL
     Public Function GetDiscPayoffs(ByVal fileNo As String) As List(Of DISCPAYOFF)
         Dim discPayoffs As List(Of DISCPAYOFF)
         fileNo = fileNo.ToUpper()
-        OpenDatabase()
-        discPayoffs = Get_Field_Values(fileNo)
-        CloseDatabase()
+        Try
+            If OpenDatabase() Then
+                discPayoffs = Get_Field_Values(fileNo)
+            Else
+                discPayoffs = New List(Of DISCPAYOFF)()
+            End If
+        Finally
+            CloseDatabase()
+        End Try
 
         Return discPayoffs
     End Function
 
     Public Function GetDiscPayoff(fileNo As String, ByVal payoffNumber As Short) As DISCPAYOFF
-        Dim discPayoff As DISCPAYOFF
+        Dim discPayoff As DISCPAYOFF = Nothing
         fileNo = fileNo.ToUpper()
-        OpenDatabase()
-        discPayoff = Get_Field_Values(fileNo, payoffNumber)
-        CloseDatabase()
+        Try
+            If OpenDatabase() Then
+                discPayoff = Get_Field_Values(fileNo, payoffNumber)
+            End If
+        Finally
+            CloseDatabase()
+        End Try
 
         Return discPayoff
     End Function
