@@ -786,7 +786,7 @@ Public Class DisclosureDAL
                 .LOANINC = ConvertToBoolean(_dbEngine.GetFieldValue_Integer(_loanInc))
                 .LOANINCMON = _dbEngine.GetFieldValue_Integer(_loanIncMon)
                 ' CDec throws OverflowException for NaN or for a Double outside Decimal's range.
-                ' The Catch below then returns the record filled only up to that column.
+                ' The Catch below then passes the error on.
                 .LOANINCMAX = CDec(_dbEngine.GetFieldValue_Double(_loanIncMax))
                 .INTINC = ConvertToBoolean(_dbEngine.GetFieldValue_Integer(_intInc))
                 .INTINCMON = _dbEngine.GetFieldValue_Integer(_intIncMon)
@@ -1008,10 +1008,10 @@ Public Class DisclosureDAL
                 .TITLSLRCRD = CDec(_dbEngine.GetFieldValue_Double(_titlSlrCrd))
             End With
         Catch ex As Exception
-            ' The error is shown to the user and not passed on. The caller still gets a record,
-            ' with every field after the failing one left at its value from
-            ' Initialize_Field_Values.
+            ' The error is shown to the user and then passed on, so the caller never gets a
+            ' partly filled record.
             MsgBox(If(ex.InnerException, ex).ToString)
+            Throw
         End Try
 
         Return tmpInfo
@@ -1020,8 +1020,8 @@ Public Class DisclosureDAL
 
     ''' <summary>
     ''' Finds a record by file number in a table that is already open. Returns Nothing when no
-    ''' record matches. Engine exceptions are passed on here, unlike read errors inside the
-    ''' parameterless overload, which end in a message box.
+    ''' record matches. Engine exceptions are passed on here; read errors inside the
+    ''' parameterless overload are shown in a message box and then passed on.
     ''' </summary>
     Public Function Get_Field_Values(ByVal fileNo As String) As ccLink.DISCLOSURE
         Dim tmpInfo As ccLink.DISCLOSURE = Nothing
@@ -1055,15 +1055,20 @@ Public Class DisclosureDAL
         'Then closes the database.
         Dim tmpInfo As ccLink.DISCLOSURE = Nothing
         fileNo = fileNo.ToUpper
-        OpenDatabase()
-        tmpInfo = Get_Field_Values(fileNo)
-        CloseDatabase()
+        Try
+            If Not OpenDatabase() Then
+                Throw New InvalidOperationException("DISCLOSURE.DBF could not be opened.")
+            End If
+            tmpInfo = Get_Field_Values(fileNo)
+        Finally
+            CloseDatabase()
+        End Try
         Return tmpInfo
     End Function
 
     ''' <summary>
     ''' Only SETLEMAIL from entDISCLOSURE is written; every other property is ignored. The returned
-    ''' string is always empty, whatever happened during the save.
+    ''' string is always empty; an error raised during the save is passed on to the caller.
     ''' </summary>
     Public Function SaveDisclosure(ByVal entDISCLOSURE As ccLink.DISCLOSURE, ByVal fileNo As String) As String
         'Wrapper Function that saves disclosure information.
@@ -1071,10 +1076,13 @@ Public Class DisclosureDAL
 
         'Close a Dbase was for closing on exit so I changed it to record save 
         fileNo = fileNo.ToUpper()
-        OpenDatabase()
-        ' Set_Field_Values always returns 0, so _retCode is 0 after this line.
-        _retCode = Set_Field_Values(entDISCLOSURE, fileNo)
-        CloseDatabase()
+        Try
+            ' Set_Field_Values always returns 0, so _retCode is 0 after this line. Nothing is
+            ' written when the table does not open.
+            If OpenDatabase() Then _retCode = Set_Field_Values(entDISCLOSURE, fileNo)
+        Finally
+            CloseDatabase()
+        End Try
 
 
         Return String.Empty
@@ -1082,8 +1090,8 @@ Public Class DisclosureDAL
 
     ''' <summary>
     ''' Seeks the record for fileNo and writes SETLEMAIL while the record is locked. Nothing is
-    ''' written if the seek fails or the lock is not granted, and errors end in a message box.
-    ''' Always returns 0.
+    ''' written if the seek fails or the lock is not granted, and errors are shown in a message box
+    ''' and then passed on. Returns 0 when it completes.
     ''' </summary>
     Private Function Set_Field_Values(ByVal entDISCLOSURE As ccLink.DISCLOSURE, ByVal fileNo As String) As Integer
         Try
@@ -1105,6 +1113,7 @@ Public Class DisclosureDAL
             End If
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString)
+            Throw
         End Try
 
         Return 0
