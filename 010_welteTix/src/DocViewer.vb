@@ -40,18 +40,18 @@ Public Class DocViewer
     Private Sub SaveFileAsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveAs.Click
         Dim filename As String = documentName
         If (Not String.IsNullOrEmpty(saveAs)) Then
-            Dim nameParts As String() = documentName.Split(".")
             ' Swaps the last extension for saveAs, so report.pdf with saveAs "docx" proposes
             ' report.docx.
-            filename = documentName.Replace("." & nameParts(nameParts.Length - 1), "." & saveAs)
+            Dim lastDot As Integer = documentName.LastIndexOf(".")
+            If lastDot >= 0 Then filename = documentName.Substring(0, lastDot) & "." & saveAs
         End If
 
         SaveFileDialog1.FileName = filename
         SaveFileDialog1.InitialDirectory = savePath
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            ' The format follows the proposed name, not the name picked in the dialog, so typing
-            ' another extension there still saves in the proposed format.
-            TextControl1.Save(SaveFileDialog1.FileName, getFormat(filename))
+            ' The format follows the name picked in the dialog, so typing another extension there
+            ' saves in that format.
+            TextControl1.Save(SaveFileDialog1.FileName, getFormat(SaveFileDialog1.FileName))
 
         End If
 
