@@ -229,6 +229,10 @@ Public Class DocuSign
         Dim selectedSigner As Signer
         Dim selectedId As String
 
+        If uxSigners.SelectedRows Is Nothing OrElse uxSigners.SelectedRows.Count = 0 Then
+            Exit Sub
+        End If
+
         selectedSigner = DirectCast(uxSigners.SelectedRows(0).DataBoundItem, Signer)
 
         If selectedSigner.RecipientId = 1 Then
@@ -252,6 +256,10 @@ Public Class DocuSign
     Private Sub cmdSignDown_Click(sender As Object, e As EventArgs) Handles cmdSignDown.Click
         Dim selectedSigner As Signer
         Dim selectedId As String
+
+        If uxSigners.SelectedRows Is Nothing OrElse uxSigners.SelectedRows.Count = 0 Then
+            Exit Sub
+        End If
 
         selectedSigner = DirectCast(uxSigners.SelectedRows(0).DataBoundItem, Signer)
 
@@ -301,8 +309,10 @@ Public Class DocuSign
             uxordersWaitingBar.Visible = True
             uxordersWaitingBar.StartWaiting()
             ' This reloads the history so the new order appears. RunWorkerAsync throws if the
-            ' worker is still busy with an earlier load.
-            _ordersThread.RunWorkerAsync()
+            ' worker is still busy with an earlier load, so it is only started when idle.
+            If Not _ordersThread.IsBusy Then
+                _ordersThread.RunWorkerAsync()
+            End If
         Else
             MsgBox(atResp.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
         End If
@@ -321,7 +331,7 @@ Public Class DocuSign
 
         popUpSessionURL.Hide()
 
-        accResult = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"DocuSign/GetAccounts?emailAddress={creds.userName}&ClientID={clientId}", "")
+        accResult = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"DocuSign/GetAccounts?emailAddress={Uri.EscapeDataString(creds.userName)}&ClientID={clientId}", "")
 
         accountsResp = JsonConvert.DeserializeObject(Of Accounts)(accResult)
         Me.Text = "Services Gateway - DocuSign - " & fileNo.Trim
@@ -380,7 +390,7 @@ Public Class DocuSign
     Private Sub _ordersThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _ordersThread.DoWork
         Try
 
-            e.Result = JsonConvert.DeserializeObject(Of Models.Nexsys.OrdersResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"RemoteSigning/GetOrders?ccMasterID={ccMasterId}&ClientID={clientId}&emailAddress={creds.userName}&partner={"DocuSign"}", ""))
+            e.Result = JsonConvert.DeserializeObject(Of Models.Nexsys.OrdersResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"RemoteSigning/GetOrders?ccMasterID={ccMasterId}&ClientID={clientId}&emailAddress={Uri.EscapeDataString(creds.userName)}&partner={"DocuSign"}", ""))
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -445,7 +455,11 @@ Public Class DocuSign
 
             ' The order's own account, not the one selected in the drop-down, supplies the base
             ' URL. This lookup relies on the account list bound in Load.
-            Dim account = DirectCast(uxDocuSignAccount.DataSource, List(Of Account)).Where(Function(i) i.AccountID = nxtOrder.AccountID).FirstOrDefault
+            Dim account = TryCast(uxDocuSignAccount.DataSource, List(Of Account))?.Where(Function(i) i.AccountID = nxtOrder.AccountID).FirstOrDefault
+            If account Is Nothing Then
+                MsgBox("DocuSign account not found for this order", MsgBoxStyle.Critical, Me.Text)
+                Exit Sub
+            End If
             Dim OrderRequest As New DocusignRequest
 
             OrderRequest.ccMasterID = ccMasterId
