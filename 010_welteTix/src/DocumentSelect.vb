@@ -99,6 +99,7 @@ Public Class DocumentSelect
                         If IO.Directory.Exists(path) Then
                             Dim fullname As String = ArchiveFileName(path, docObj.documentName)
                             Dim base64String As String = docObj.docBytes
+                            base64String = base64String.Replace("""", String.Empty)
 
                             IO.File.WriteAllBytes(fullname, System.Convert.FromBase64String(base64String))
 
@@ -147,9 +148,6 @@ Public Class DocumentSelect
                 Try
                     Dim docObj As Documentbyte = TryCast(dataRow.DataBoundItem, Documentbyte)
                     If Not docObj Is Nothing Then
-                        ' Counted before the write, so a document whose write throws is still
-                        ' included in the total.
-                        count += 1
                         If Not docsInCloud Then
                             path = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(args(1).Trim)
 
@@ -163,6 +161,7 @@ Public Class DocumentSelect
                                 base64String = base64String.Replace("""", String.Empty)
 
                                 IO.File.WriteAllBytes(fullname, System.Convert.FromBase64String(base64String))
+                                count += 1
                             End If
                         Else
                             path = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(args(1).Trim) & "\Downloads"
@@ -177,6 +176,7 @@ Public Class DocumentSelect
                                 base64String = base64String.Replace("""", String.Empty)
 
                                 IO.File.WriteAllBytes(fullname, System.Convert.FromBase64String(base64String))
+                                count += 1
 
                                 Using frm As New RadForm1
                                     frm.creds = creds
