@@ -54,25 +54,29 @@ Partial Public Class EPRSurvey
                 Dim dueDateOffset As Integer = 5
 
                 Dim doc As New XmlDocument
-                ' Drops the last six characters of args(2) and appends "\Options.xml". If args(2)
-                ' is shorter than six characters, Substring throws and the outer handler ends Load
-                ' silently, so SetupPartnerScreen never runs.
-                doc.Load(args(2).ToUpper.Substring(0, args(2).Length - 6) + "\Options.xml")
+                Try
+                    ' Drops the last six characters of args(2) and appends "\Options.xml". If args(2)
+                    ' is shorter than six characters, Substring throws, the message is shown and the
+                    ' default offsets are kept.
+                    doc.Load(args(2).ToUpper.Substring(0, args(2).Length - 6) + "\Options.xml")
 
-                Dim node As XmlNode
+                    Dim node As XmlNode
 
-                node = doc.DocumentElement.SelectSingleNode("/CompanyOptions/CriticalDateDays")
-                ' A missing node, "0" or empty text keeps the default. Non-numeric text makes CInt
-                ' throw, which also ends Load silently.
-                If node IsNot Nothing AndAlso node.InnerText <> "0" AndAlso node.InnerText <> String.Empty Then
-                    closeDateOffset = CInt(node.InnerText)
-                End If
-                node = Nothing
+                    node = doc.DocumentElement.SelectSingleNode("/CompanyOptions/CriticalDateDays")
+                    ' A missing node, "0" or empty text keeps the default. Non-numeric text makes CInt
+                    ' throw, which shows the message and keeps the remaining defaults.
+                    If node IsNot Nothing AndAlso node.InnerText <> "0" AndAlso node.InnerText <> String.Empty Then
+                        closeDateOffset = CInt(node.InnerText)
+                    End If
+                    node = Nothing
 
-                node = doc.DocumentElement.SelectSingleNode("/CompanyOptions/CriticalDateDaysAfterOrderDate")
-                If node IsNot Nothing AndAlso node.InnerText <> "0" AndAlso node.InnerText <> String.Empty Then
-                    dueDateOffset = CInt(node.InnerText)
-                End If
+                    node = doc.DocumentElement.SelectSingleNode("/CompanyOptions/CriticalDateDaysAfterOrderDate")
+                    If node IsNot Nothing AndAlso node.InnerText <> "0" AndAlso node.InnerText <> String.Empty Then
+                        dueDateOffset = CInt(node.InnerText)
+                    End If
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
 
                 Dim dal As New CcMasterDAL(args(2), dbEngine)
                 entCcMaster = dal.GetRecord(args(1).Trim)
@@ -167,7 +171,7 @@ Partial Public Class EPRSurvey
 
                 SetupPartnerScreen()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Using
     End Sub
