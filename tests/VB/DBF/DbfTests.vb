@@ -32,6 +32,7 @@ Public Class DbfTests
         Dim dal As New CcMasterDAL(dataPath, engine)
         Dim closing = dal.Initialize_Field_Values()
         closing.BNAMES = "Ann Buyer" : closing.LOANAMOUNT = 250000 : closing.CLOSEDATE = #5/1/2024#
+        closing.REVERSEMTG = True : closing.CPLNAME = "First Bank"
         Assert.True(dal.AddRecord(closing, "cc-1001"))
         Assert.True(dal.AddRecord(dal.Initialize_Field_Values(), "CC-1002"))
         ' A new record's unset dates (the default Date) are stored blank: 010's DAL, which the title
@@ -43,6 +44,7 @@ Public Class DbfTests
         Assert.Equal("Ann Buyer", back.BNAMES)
         Assert.Equal(250000, back.LOANAMOUNT)
         Assert.Equal(#5/1/2024#, back.CLOSEDATE.Value)
+        Assert.Equal({"True", "First Bank"}, {CStr(back.REVERSEMTG), back.CPLNAME})
         Assert.Equal({"CC-1001", "CC-1002"}, dal.GetRecordPartial("CC-10").Select(Function(c) c.FILENO))
 
         back.BNAMES = "Ann B. Buyer"
@@ -69,6 +71,19 @@ Public Class DbfTests
         secondBuyer.BSNAME = "Bob B. Buyer"
         Assert.True(dal.UpdateRecord(New List(Of BSINFO) From {secondBuyer}, "CC-9"))
         Assert.Equal("Bob B. Buyer", dal.GetRecord("CC-9", "B", 2).BSNAME)
+
+        ' A buyer locked by another user can't be deleted: the delete stops instead of finding it again.
+        Dim other As New DbRoutines
+        other.InitializeCodebase(dataPath)
+        Dim table = other.OpenDatabase(dataPath & "BSINFO.DBF")
+        other.SelectTag(table, "BSFILFLGOR")
+        Assert.Equal(0S, other.TopDatabase(table))
+        Assert.True(other.LockTheRecord(table))
+        Dim deleting = Task.Run(Function() dal.DeleteRecord("CC-9", "B"))
+        Assert.True(deleting.Wait(30000))
+        Assert.False(deleting.Result)
+        Assert.Equal(0S, other.UnlockTheRecord(table))
+        other.FinishCodebase()
         Assert.True(dal.DeleteRecord("CC-9", "B"))
         Assert.Equal({"Sam Seller"}, dal.GetRecord("CC-9").Select(Function(p) p.BSNAME))
     End Sub
