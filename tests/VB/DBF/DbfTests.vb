@@ -191,4 +191,61 @@ Public Class DbfTests
         engine.CloseDatabase(table)
         Assert.Equal({"Q-15"}, found)
     End Sub
+
+    <Fact>
+    Public Sub ADisclosureSavedForANewFileKeepsItsCreditAndMinimumRate()
+        Dim dal As New DisclosureDAL(dataPath, engine)
+        Assert.True(dal.UpdateRecord(New DISCLOSURE With {.LNDCRDBPOC = 125.5D, .AIRMINIIR = 3.25D}, "cc-3"))
+        Dim back = dal.GetRecord("CC-3")
+        Assert.Equal({125.5D, 3.25D}, {back.LNDCRDBPOC.Value, back.AIRMINIIR.Value})
+        ' The agent screen saves back the record it read, with only its own fields changed.
+        back.SETLEMAIL = "agent@example.com"
+        Assert.True(dal.UpdateRecord(back, "CC-3"))
+        back = dal.GetRecord("CC-3")
+        Assert.Equal({125.5D, 3.25D}, {back.LNDCRDBPOC.Value, back.AIRMINIIR.Value})
+        Assert.Equal("agent@example.com", back.SETLEMAIL.Trim())
+    End Sub
+
+    <Fact>
+    Public Sub DeedsKeepTheirDatesOnADayFirstMachineAndALockedDeedEndsTheDelete()
+        Dim dal As New DeedsDAL(dataPath, engine)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.True(dal.AddRecord(New DEED With {.PROPID = 1, .INSTRDATE = #3/4/2024#, .RECDATE = #3/15/2024#}, "cc-4"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Dim deed = dal.GetRecord("CC-4").Single()
+        Assert.Equal({#3/4/2024#, #3/15/2024#}, {deed.INSTRDATE.Value, deed.RECDATE.Value})
+
+        ' Another user holds the deed: the delete gives up instead of looping on it.
+        Dim other As New DbRoutines
+        other.InitializeCodebase(dataPath)
+        Dim table = other.OpenDatabase(dataPath & "DEEDS.DBF")
+        Assert.Equal(0S, other.TopDatabase(table))
+        Assert.True(other.LockTheRecord(table))
+        Dim deeds As New welteTix.DeedsDAL(dataPath, engine)
+        Dim delete = Task.Run(Function() deeds.DeleteRecord("CC-4"))
+        Assert.True(delete.Wait(TimeSpan.FromSeconds(30)))
+        Assert.False(delete.Result)
+        Assert.Equal(0S, other.UnlockTheRecord(table))
+        other.FinishCodebase()
+        Assert.True(deeds.DeleteRecord("CC-4"))
+        Assert.Empty(dal.GetRecord("CC-4"))
+    End Sub
+
+    <Fact>
+    Public Sub DisclosureItemsAreAddedNumberedByTheirOwnSectionAndUpdatedInPlace()
+        Dim dal As New welteTix.DiscItemsDAL(dataPath, engine)
+        For Each section In {"B", "BX", "BX", "BX"}
+            Assert.True(dal.AddRecord("cc-6", section, "Lien Search", "PropLogix", 75D, "Buyer"))
+        Next
+        Assert.Equal(2, dal.GetNextLineNo("CC-6", "B"))
+        Dim items = dal.GetRecord("CC-6")
+        Assert.Equal({"B1", "BX1", "BX2", "BX3"}, items.Select(Function(i) i.SECTION.Trim() & i.LINENO.ToString()).OrderBy(Function(k) k))
+        items(0).PAIDATBUY = 80D
+        Assert.True(dal.UpdateRecord(items, "CC-6"))
+        Assert.Equal(4, dal.GetRecord("CC-6").Count)
+    End Sub
 End Class
