@@ -248,4 +248,40 @@ Public Class DbfTests
         Assert.True(dal.UpdateRecord(items, "CC-6"))
         Assert.Equal(4, dal.GetRecord("CC-6").Count)
     End Sub
+
+    <Fact>
+    Public Sub DeletesStopAtARecordAnotherHandleHoldsAndKeepOtherFiles()
+        Dim mortgages As New ExistMtgDAL(dataPath, engine)
+        Assert.True(mortgages.UpdateRecord(New EXISTMTG With {.EMTGIDENT = 0, .EMTGPROPID = 1, .MTGENAME = "First Bank"}, "cc-1"))
+        Dim other As New DbRoutines
+        other.InitializeCodebase(dataPath)
+        Dim table = other.OpenDatabase(dataPath & "EXISTMTG.DBF")
+        Assert.Equal(0S, other.TopDatabase(table))
+        Assert.True(other.LockTheRecord(table))
+        ' A record that cannot be deleted ends the delete instead of being found again forever.
+        Dim deleting = Threading.Tasks.Task.Run(Function() mortgages.DeleteRecord("CC-1", 1))
+        Assert.True(deleting.Wait(30000))
+        Assert.Empty(deleting.Result)
+        Assert.Equal(0S, other.UnlockTheRecord(table))
+        other.FinishCodebase()
+        Assert.Equal(1, Assert.Single(mortgages.DeleteRecord("CC-1", 1)))
+
+        ' Deleting by a lower-case file number removes all of that file's parcels and none of a file
+        ' whose number merely starts with it.
+        Dim parcels As New ParcelDAL(dataPath, engine)
+        For Each p In {("CC-2", "A"), ("CC-20", "A"), ("CC-3", "A"), ("CC-3", "B")}
+            parcels.SaveParcel(New PARCEL With {.TEXT = "Parcel " & p.Item2}, p.Item1, 1, p.Item2)
+        Next
+        Assert.True(parcels.DeleteRecord("cc-3"))
+        Assert.Empty(parcels.GetParcels("CC-3"))
+        Assert.True(parcels.DeleteRecord("CC-2"))
+        Assert.Single(parcels.GetParcels("CC-20"))
+    End Sub
+
+    <Fact>
+    Public Sub JoiningPhrasesAreReadBackAsText()
+        Dim dal As New JoiningDAL(dataPath, engine)
+        Assert.True(dal.AddRecord(New List(Of JOINING) From {New JOINING With {.JOINING1 = "and"}, New JOINING With {.JOINING1 = "or"}}))
+        Assert.Equal({"and", "or"}, dal.GetRecord().Select(Function(j) j.JOINING1.Trim()))
+    End Sub
 End Class
