@@ -167,6 +167,41 @@ Public Class DbfTests
         other.FinishCodebase()
     End Sub
     <Fact>
+    Public Sub ACountysRecordingPayeeAndClerkFlagAreReadBack()
+        Dim dal As New StateCountyDAL(dataPath, engine)
+        Dim county = dal.Initialize_Field_Values()
+        county.STATEABBR = "FL" : county.COUNTYNAME = "Pinellas" : county.CITYNAME = "Clearwater"
+        county.DUDS1205 = "Clerk of Court" : county.CLERKPAYEE = True
+        Assert.True(dal.AddUpdateRecord(county, False))
+        Dim back = dal.GetRecord("FL", "Pinellas", "Clearwater")
+        Assert.Equal("Clerk of Court", back.DUDS1205.Trim())
+        Assert.True(back.CLERKPAYEE.Value)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAServiceAnotherUserHasLockedFailsInsteadOfHanging()
+        Dim services As New ServicesDAL(dataPath, engine)
+        Assert.True(services.AddRecord(New SERVICE With {.STATE = "FL", .NAME = "Courier", .TYPE = "F", .AMOUNT = 25, .GROUP = 1, .ID = 7, .UPGRADE = False}, False))
+        Dim other As New DbRoutines
+        other.InitializeCodebase(dataPath)
+        Dim table = other.OpenDatabase(dataPath & "SERVICES.DBF")
+        other.SelectTag(table, "ID")
+        Assert.Equal(0S, other.FindDatabase(table, 7))
+        Assert.True(other.LockTheRecord(table))
+        Dim deleting = Task.Run(Function() services.DeleteRecord(7))
+        Try
+            Assert.True(deleting.Wait(10000))
+            Assert.False(deleting.Result)
+        Finally
+            other.UnlockTheRecord(table)
+            deleting.Wait()
+            other.FinishCodebase()
+        End Try
+        Assert.True(services.DeleteRecord(7))
+        Assert.Empty(services.GetRecord())
+    End Sub
+
+    <Fact>
     Public Sub RelationWalksTheRecordsItsForExpressionSelects()
         Dim dal As New CcMasterDAL(dataPath, engine)
         For Each d In {1, 15, 28}

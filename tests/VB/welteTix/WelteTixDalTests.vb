@@ -56,6 +56,16 @@ Public Class WelteTixDalTests
     End Sub
 
     <Fact>
+    Public Sub AnOpenActivityIsCriticalOnceItsNeedByDayHasCome()
+        Dim activities As New TrackActDAL(dataPath, engine)
+        For Each a In {("LATE", -1), ("TODAY", 0), ("SOON", 1)}
+            Assert.True(activities.UpdateRecord(New TRACKACT With {.TACTCODE = a.Item1, .TACTNDDATE = Today.AddDays(a.Item2)}, "TA-1"))
+        Next
+        ' Due tomorrow is not critical yet, at any time of day.
+        Assert.Equal({True, False, True}, activities.Get_Field_Values(dataPath, "TA-1").OrderBy(Function(t) t.TACTCODE).Select(Function(t) t.ISCRITICAL))
+    End Sub
+
+    <Fact>
     Public Sub ChangesToAClosingFileAndItsPartiesFollowTheirRules()
         ' A new file starts from the office's base record (file 00000000000000), keeping the
         ' columns AddRecord does not copy from the caller.
