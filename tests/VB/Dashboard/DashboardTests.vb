@@ -202,6 +202,18 @@ Public Class DashboardTests
         Assert.Equal(2, notes.GetRecord("N-1").Count)
         Dim general = notes.GetRecord("N-1", "G")
         Assert.Equal("Ordered survey", Assert.Single(general).TEXT.Trim())
+
+        ' A key stamped 4 March 2026 14:30 reads back as that time also where the day comes first,
+        ' in both copies of the notes table class.
+        Assert.True(notes.AddRecord(New welviLix.Model.FILENOTE With {.NOTETYPE = "G", .KEY = "20260304143000(ann)", .TEXT = "Keyed"}, "N-3"))
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Assert.Equal(#3/4/2026 2:30:00 PM#, notes.GetRecord("N-3").Single().CreateDate.Value)
+            Assert.Equal(#3/4/2026 2:30:00 PM#, New welteTix.Model.FileNotes(dataPath, engine).GetRecord("N-3").Single().CreateDate.Value)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     <Fact>
