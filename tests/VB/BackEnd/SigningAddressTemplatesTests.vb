@@ -69,7 +69,7 @@ Public Class SigningAddressTemplatesTests
             blobs.Upload("Templates/BuyerInformationSheet.docx", Path.Combine(Templates, "BuyerInformationSheet.docx"))
             run.Put("files/7.json", "{ ""CCMaster"": { ""FILENO"": ""BS-1"", ""ClientID"": 1 } }")
             run.Put("buyersellersheets/3.json", "{ ""id"": 3, ""ClientID"": 1, ""CCMasterID"": 7, ""PlayerType"": ""Buyer"", ""sortOrder"": 1, ""CreatedDateTime"": ""2024-05-01T10:00:00"", " &
-                """PlayerFirstName"": ""Ann"", ""PlayerLastName"": ""Buyer"", ""PlayerCellPhone"": ""727-555-0101"", ""PropertyStreet"": ""12 Main St"" }")
+                """PlayerFirstName"": ""Ann"", ""PlayerLastName"": ""Buyer"", ""PlayerCellPhone"": ""727-555-0101"", ""PlayerBuyerForwardState"": ""FL"", ""PropertyStreet"": ""12 Main St"" }")
 
             Dim noted = run.Show("GetBuyerSeller", "BS-1", "BuyerSeller|cell|uxBuyerSellerGrid|0|View",
                 "BuyerSellerDifferences|press|uxSelectAll", "BuyerSellerDifferences|press|uxAcceptChanges", "BuyerSeller|close")
@@ -78,6 +78,12 @@ Public Class SigningAddressTemplatesTests
             Assert.True(CBool(run.Records("buyersellersheets").Single()("Processed")))
             Dim pdf = Directory.GetFiles(run.Company & "DATA/ARCHIVE DOCUMENTS/BS-1", "BuyerInfo_*.pdf").Single()
             Assert.StartsWith("%PDF", File.ReadAllText(pdf))
+            ' The ticked phone is stored as the grid shows it, and the state as the two-letter code the field holds.
+            Dim engine As New CALMENO.DAL.DBF.DbRoutines
+            engine.InitializeCodebase(run.DataPath)
+            Dim buyer = New welteTix.BsInfoDAL(run.DataPath, engine).GetRecord("BS-1", "B", 1)
+            engine.FinishCodebase()
+            Assert.Equal({"(727) 555-0101", "Cell", "FL"}, {buyer.BSPHONE3.Trim(), buyer.BSPHONE3TY.Trim(), buyer.BSSTATE.Trim()})
         End Using
     End Sub
 
