@@ -89,6 +89,22 @@ Public Class TitleResponsesTests
     End Sub
 
     <Fact>
+    Public Sub CaticsRefreshOnTheSecondOfTwoOrdersComparesThatOrdersResponse()
+        Using run As New GatewayRun("TR-9", "FL", "Pinellas", 5920)
+            Order(run, "CATIC", "CATIC", "1", "Ordered")
+            Response(run, "CATIC", "1", ClosersReply)
+            run.Put("titlesearches/2.json", "{ ""id"": 2, ""ClientID"": 1, ""CCMasterID"": 1, ""Partner"": ""CATIC"", ""OrderID"": ""2"", ""OrderStatus"": ""Ordered"", ""RequestType"": ""Title Search"", ""CreateDatetime"": ""2024-04-30T09:00:00"" }")
+            run.Put("titlepartnerresponses/2.json", New Newtonsoft.Json.Linq.JObject From {{"Partner", "CATIC"}, {"OrderId", "2"}, {"TitleAgentXML", ClosersReply.Replace("C-9", "C-2")}}.ToString())
+            Synced(run, "TR-9")
+            Dim noted = run.Start(3, "TR-9", "MainForm|partner|CATIC", "CATICTitleSearch|press|btnAcceptEULA", "CATICTitleSearch|rows|uxTitleSearchDocumentsGridView|2|OrderID",
+                "CATICTitleSearch|cell|uxTitleSearchDocumentsGridView|1|Refresh", "CcDifferences|rows|uxLienSearchDocumentsGridView|1|Code,New", "CcDifferences|press|uxCancel", "CATICTitleSearch|close")
+            ' The older order is listed second; its Refresh compares its own response, not the file's first.
+            Assert.Equal({"row: 1", "row: 2"}, noted.Take(2))
+            Assert.Contains("row: COMMITNO C-2", noted)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SytatosRefreshOffersTheResponseUntilItsDifferencesAreAcceptedNotWhenCancelled()
         Using run As New GatewayRun("TR-3", "FL", "Pinellas", 5342)
             Order(run, "Sytato", "Sytato", "6f1c2b9e-77", "Complete")
