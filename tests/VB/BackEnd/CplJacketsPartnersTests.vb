@@ -336,6 +336,15 @@ Public Class CplJacketsPartnersTests
                            "click uxJacketsRadioButton", "wait uxSignatory", "click uxGetCplJacket", "wait uxOrdersGridView", "read uxOrdersGridView.PolicyNumber",
                            "wait uxDocumentsGridView 2", "read uxDocumentsGridView.DocumentName", "close")
         Assert.Equal({"L-000001", "P-000002", "Jacket_P-000002.pdf,CPL_L-000001.pdf", "result: True"}, seen)
+        ' A file whose property has no state yet: no options are asked for, and the user is told so.
+        Dim engine As New DbRoutines
+        Assert.True(engine.InitializeCodebase(args(2)))
+        Dim props As New welteTix.PropertyDAL(args(2), engine)
+        Dim prop = props.GetRecord("CC-1001", 1)
+        prop.PROPSTATE = ""
+        Assert.Equal("True", props.UpdateRecord(prop, "CC-1001"))
+        engine.FinishCodebase()
+        Assert.Equal({"box: Unable to load Alliant National CPL options.", "result: True"}, job.Run(args, "AlliantNational", "close"))
     End Sub
 
     <Fact>
