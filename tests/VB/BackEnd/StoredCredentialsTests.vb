@@ -22,6 +22,11 @@ Public Class StoredCredentialsTests
             Return {CType(before.Result, AgentConnectionsResult).ToString(), before.Credential.CollabUserName, saved.ToString(),
                     CType(back.Result, AgentConnectionsResult).ToString(), back.Credential.CollabUserName, back.Credential.CollabPassword, back.Credential.APIKey}
         End Function
+
+        ''' <summary>Whether the back end knows the Closers' Link user, as the login screen asks it.</summary>
+        Public Function UserExists(email As String) As Boolean
+            Return Classes.Credentials.DoesActiveUserExist(email)
+        End Function
     End Class
 
     <Fact>
@@ -40,6 +45,10 @@ Public Class StoredCredentialsTests
             Dim job = CType(domain.CreateInstanceAndUnwrap(GetType(CredentialsJob).Assembly.FullName, GetType(CredentialsJob).FullName), CredentialsJob)
 
             Assert.Equal({"ErrorEncounter", "", "True", "Connected", "annPL", "secret", "key-1"}, job.Run())
+            ' A user whose e-mail holds a plus sign is found, as any other.
+            Directory.CreateDirectory(Path.Combine(store, "users"))
+            File.WriteAllText(Path.Combine(store, "users", "1.json"), "{ ""Email"": ""ann+title@example.com"", ""Active"": true }")
+            Assert.True(job.UserExists("ann+title@example.com"))
         Finally
             If domain IsNot Nothing Then AppDomain.Unload(domain)
             server.Kill()
