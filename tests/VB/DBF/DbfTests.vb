@@ -86,6 +86,13 @@ Public Class DbfTests
         other.FinishCodebase()
         Assert.True(dal.DeleteRecord("CC-9", "B"))
         Assert.Equal({"Sam Seller"}, dal.GetRecord("CC-9").Select(Function(p) p.BSNAME))
+
+        ' A buyer company saved again under its flag, in any case, is rewritten in place.
+        Dim corps As New BsCorpDAL(dataPath, engine)
+        Dim corp = Function(name As String) New BSCORP With {.CORPFLAG = "B", .CORPORDER = 1, .CORPNAME = name}
+        Assert.True(corps.UpdateRecord(New List(Of BSCORP) From {corp("Acme LLC")}, "CC-9", "B"))
+        Assert.True(corps.UpdateRecord(New List(Of BSCORP) From {corp("Acme Holdings LLC")}, "CC-9", "b "))
+        Assert.Equal({"Acme Holdings LLC"}, corps.GetRecord("CC-9").Select(Function(c) c.CORPNAME.Trim()))
     End Sub
 
     <Fact>
@@ -244,14 +251,19 @@ Public Class DbfTests
     <Fact>
     Public Sub DeedsKeepTheirDatesOnADayFirstMachineAndALockedDeedEndsTheDelete()
         Dim dal As New DeedsDAL(dataPath, engine)
+        Dim closings As New CcMasterDAL(dataPath, engine)
         Dim culture = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         Try
             Assert.True(dal.AddRecord(New DEED With {.PROPID = 1, .INSTRDATE = #3/4/2024#, .RECDATE = #3/15/2024#}, "cc-4"))
+            Dim closing = closings.Initialize_Field_Values()
+            closing.CLOSEDATE = #3/4/2024#
+            Assert.True(closings.AddRecord(closing, "CC-4"))
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = culture
         End Try
         Dim deed = dal.GetRecord("CC-4").Single()
+        Assert.Equal(#3/4/2024#, closings.GetRecord("CC-4").CLOSEDATE.Value)
         Assert.Equal({#3/4/2024#, #3/15/2024#}, {deed.INSTRDATE.Value, deed.RECDATE.Value})
 
         ' Another user holds the deed: the delete gives up instead of looping on it.
