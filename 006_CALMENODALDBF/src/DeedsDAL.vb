@@ -206,10 +206,10 @@ Public Class DeedsDAL
             _dbEngine.SetFieldValue(_grantor, entItem.GRANTOR, 2)
             _dbEngine.SetFieldValue(_typeOfDeed, entItem.TYPEOFDEED, 0)
 
-            ' Dates go in through the Date overload, which stores them as yyyyMMdd, so no text is
-            ' parsed back under the machine's culture.
-            If entItem.INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, entItem.INSTRDATE)
-            If entItem.RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, entItem.RECDATE)
+            ' In the format string "/" is the current culture's date separator, so the text
+            ' written follows the machine's culture; only the month-day-year order is fixed.
+            If entItem.INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, entItem.INSTRDATE.Value.ToString("MM/dd/yyyy"), 1)
+            If entItem.RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, entItem.RECDATE.Value.ToString("MM/dd/yyyy"), 1)
 
             _dbEngine.SetFieldValue(_manOfTitle, entItem.MANOFTITLE, 0)
             _dbEngine.SetFieldValue(_bookPage, entItem.BOOKPAGE, 0)

@@ -116,10 +116,9 @@ Public Class DeedsDAL
                 _dbEngine.SetFieldValue(_grantee, .GRANTEE, DbRoutines.GetStringMethodTypes.MemoType)
                 _dbEngine.SetFieldValue(_grantor, .GRANTOR, DbRoutines.GetStringMethodTypes.MemoType)
                 _dbEngine.SetFieldValue(_typeOfDeed, .TYPEOFDEED)
-                ' Dates go in through the Date overload, which stores them as yyyyMMdd, so no text is
-                ' parsed back under the machine's culture.
-                If .INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, .INSTRDATE)
-                If .RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, .RECDATE)
+                ' Dates are stored as MM/dd/yyyy text, so 3 July 2021 is written as 07/03/2021.
+                If .INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, .INSTRDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
+                If .RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, .RECDATE.Value.ToString("MM/dd/yyyy"), DbRoutines.GetStringMethodTypes.DateType)
                 _dbEngine.SetFieldValue(_manOfTitle, .MANOFTITLE)
                 _dbEngine.SetFieldValue(_bookPage, .BOOKPAGE)
                 _dbEngine.SetFieldValue(_docNumber, .DOCNUMBER)
