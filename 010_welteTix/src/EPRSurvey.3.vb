@@ -237,6 +237,16 @@ Partial Public Class EPRSurvey
                     If submitOrderResponse.Result <> Result.SUCCESS Then
                         errorDesc = "**ERROR**"
                         MessageBox.Show("Could not submit order." + vbNewLine + submitOrderResponse.ErrorDescription)
+                        If submitOrderResponse.ErrorDescription.Contains("Credentials") Then
+                            credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, creds, credsCollab, partner)
+                            If credsCollab Is Nothing Then
+                                ' This Return leaves the Using block early, so the rush and
+                                ' instructions reset and the grid refresh below are skipped.
+                                ' The wait cursor is still disposed.
+                                Return ' we need to return because orderTypesResponse would be nothing and will cause a crash.
+                            End If
+
+                        End If
                     Else
                         ' add a critical item for the order type.
                         Dim citemDal As New CritItemsDAL(args(2), dbEngine)
@@ -254,16 +264,6 @@ Partial Public Class EPRSurvey
                         Dim result As Integer = -citemDal.AddRecord(ent, args(1).Trim())
                         If result <> 0 Then
                             MessageBox.Show("Error: " + result.ToString() + " adding record to required items.")
-                            If submitOrderResponse.ErrorDescription.Contains("Credentials") Then
-                                credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, creds, credsCollab, partner)
-                                If credsCollab Is Nothing Then
-                                    ' This Return leaves the Using block early, so the rush and
-                                    ' instructions reset and the grid refresh below are skipped.
-                                    ' The wait cursor is still disposed.
-                                    Return ' we need to return because orderTypesResponse would be nothing and will cause a crash.
-                                End If
-
-                            End If
 
 
                         End If
