@@ -94,9 +94,11 @@ Partial Public Class EPRSurvey
                     Exit Sub
             End Select
         Catch ex As Exception
+            errorDesc = "**ERROR**"
+            MessageBox.Show("Could not load Order Types" & vbNewLine & ex.Message)
         End Try
 
-        ' If an exception was swallowed, this still hands back the empty response created at the
+        ' If an exception was raised, this still hands back the empty response created at the
         ' start.
         e.Result = results
     End Sub
@@ -124,6 +126,7 @@ Partial Public Class EPRSurvey
 
         'Boundary Survey
         surveyobj = New SurveyType
+        surveyobj.SurveyTypeID = "Boundary Survey"
         surveyobj.SurveyTypeDescription = "Boundary Survey"
         surveylist.Add(surveyobj)
 
@@ -186,6 +189,7 @@ Partial Public Class EPRSurvey
 
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            MessageBox.Show("Could not load documents" & vbNewLine & ex.Message)
         End Try
 
         e.Result = results
@@ -242,9 +246,7 @@ Partial Public Class EPRSurvey
     Private Sub _propertyThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _propertyThread.RunWorkerCompleted
         Try
             If e.Result Is Nothing Then
-                ' A missing record restarts the same worker, so the lookup repeats until a record
-                ' is returned.
-                _propertyThread.RunWorkerAsync()
+                ' A missing record leaves the address fields empty.
             Else
                 uxStreetTextBox.Text = e.Result.PROPSTREET
                 uxCityTextBox.Text = e.Result.PROPCITY
@@ -257,6 +259,7 @@ Partial Public Class EPRSurvey
                 uxLegalTextBox.Text = e.Result.SHORTLEGAL
             End If
         Catch ex As Exception
+            MessageBox.Show("Could not load property information" & vbNewLine & ex.Message)
         End Try
 
     End Sub
@@ -282,12 +285,12 @@ Partial Public Class EPRSurvey
                     ' sEmail
                     If Not bs.BSEMAIL1 = String.Empty Then
                         sEmail &= bs.BSEMAIL1 & ", "
-                        If Not bs.BSEMAIL2 = String.Empty Then
-                            sEmail &= bs.BSEMAIL2 & ", "
-                            If Not bs.BSEMAIL3 = String.Empty Then
-                                sEmail &= bs.BSEMAIL3 & ", "
-                            End If
-                        End If
+                    End If
+                    If Not bs.BSEMAIL2 = String.Empty Then
+                        sEmail &= bs.BSEMAIL2 & ", "
+                    End If
+                    If Not bs.BSEMAIL3 = String.Empty Then
+                        sEmail &= bs.BSEMAIL3 & ", "
                     End If
             End Select
         Next
