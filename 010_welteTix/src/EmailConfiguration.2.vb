@@ -7,6 +7,9 @@ Imports Telerik.WinControls.UI
 Partial Public Class EmailConfiguration
     Inherits Telerik.WinControls.UI.RadForm
 
+    ' One 10 pt font per family name, shared by the font name drop-down entries.
+    Private ReadOnly fontNameItemFonts As New Dictionary(Of String, Font)()
+
     Private Sub EmailConfiguration_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Set for the whole load and cleared only on the last line, so anything that checks this
         ' flag can tell load-time changes apart from user edits.
@@ -236,7 +239,7 @@ Partial Public Class EmailConfiguration
                 Me.uxModAuthPort.Text = Me.currentBranch.OAuthPort
             End If
             Me.uxAuthenticationUserPersonalTextBox.Text = Me.currentBranch.EmailAuthenticationLogin
-            Me.uxAuthenticationPasswordPersonalTextBox.Text = Me.currentBranch.EmailAuthenticationPassword
+            Me.uxAuthenticationPasswordPersonalTextBox.Text = Me.ccData.Decrypt(Me.currentBranch.EmailAuthenticationPassword, Me.currentBranch.BrariZaUser)
 
             Me.uxEmailCompanyTextBox.Text = Me.companyEmailOptions.EmailAddress
             If Me.companyEmailOptions.AuthenticationMode <> dalreZa.Branches.AuthenticationMode.Disabled Then
@@ -429,7 +432,19 @@ Partial Public Class EmailConfiguration
     '   Handles font name dropdown
     Private Sub FontNameDropDown_VisualItemFormatting(sender As Object, args As VisualItemFormattingEventArgs) Handles FontNameDropDown.VisualItemFormatting
         ' Each entry is drawn at 10 pt in the font it names.
-        args.VisualItem.Font = New Font(args.VisualItem.Text, 10.0F)
+        Dim itemFont As Font = Nothing
+        If Not Me.fontNameItemFonts.TryGetValue(args.VisualItem.Text, itemFont) Then
+            itemFont = New Font(args.VisualItem.Text, 10.0F)
+            Me.fontNameItemFonts.Add(args.VisualItem.Text, itemFont)
+        End If
+        args.VisualItem.Font = itemFont
+    End Sub
+
+    Private Sub EmailConfiguration_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        For Each itemFont As Font In Me.fontNameItemFonts.Values
+            itemFont.Dispose()
+        Next
+        Me.fontNameItemFonts.Clear()
     End Sub
 
     ' Handles event of click (control or caret position) in text control
