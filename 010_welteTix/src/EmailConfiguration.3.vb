@@ -199,12 +199,15 @@ Partial Public Class EmailConfiguration
                         sent = smtp.Send
                     End If
                 Catch eNeg As MailBee.SmtpMail.MailBeeSmtpNegativeResponseException
+                    MessageBox.Show("Personal email test failed: " & eNeg.Message)
                 Catch eOther As MailBee.MailBeeException
+                    MessageBox.Show("Personal email test failed: " & eOther.Message)
                 Catch ex As Exception
+                    MessageBox.Show("Personal email test failed: " & ex.Message)
                 End Try
 
-                ' Every exception above is swallowed, so a failure leaves sent False. The log form
-                ' then opens only if a log file exists; otherwise no message is shown.
+                ' Every exception above is reported and leaves sent False. The log form then
+                ' opens only if a log file exists.
                 If sent Then
                     MessageBox.Show("Personal email was successfully sent.")
                 ElseIf IO.File.Exists(dalreZa.Helper.GetSettingsFolder() & "EmailLog.txt") Then
@@ -299,8 +302,11 @@ Partial Public Class EmailConfiguration
                         sent = smtp.Send
                     End If
                 Catch eNeg As MailBee.SmtpMail.MailBeeSmtpNegativeResponseException
+                    MessageBox.Show("Company email test failed: " & eNeg.Message)
                 Catch eOther As MailBee.MailBeeException
+                    MessageBox.Show("Company email test failed: " & eOther.Message)
                 Catch ex As Exception
+                    MessageBox.Show("Company email test failed: " & ex.Message)
                 End Try
                 If sent Then
                     MessageBox.Show("Company email was successfully sent.")
@@ -332,7 +338,8 @@ Partial Public Class EmailConfiguration
 
     Private Sub EmailConfiguration_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' The prompt appears only when the form is closing with DialogResult Cancel. Answering
-        ' Cancel keeps the form open. Answering Yes saves and closes with DialogResult Yes.
+        ' Cancel keeps the form open. Answering Yes saves and closes with DialogResult Yes, or
+        ' keeps the form open if saving fails.
         ' Answering No closes without saving.
         If Me.DialogResult = DialogResult.Cancel Then
             Dim result = MessageBox.Show(Me, "Do you want to save these settings?", "Save Settings", MessageBoxButtons.YesNoCancel)
@@ -340,7 +347,10 @@ Partial Public Class EmailConfiguration
                 e.Cancel = True
                 Return
             ElseIf result = DialogResult.Yes Then
-                SaveSettings()
+                If Not SaveSettings() Then
+                    e.Cancel = True
+                    Return
+                End If
                 Me.DialogResult = DialogResult.Yes
             End If
         End If
