@@ -117,7 +117,12 @@ Partial Public Class EmailConfiguration
     End Sub
 
     Private Sub uxFontNames_VisualListItemFormatting(sender As Object, args As Telerik.WinControls.UI.VisualItemFormattingEventArgs) Handles uxFontNames.VisualListItemFormatting
-        args.VisualItem.Font = New System.Drawing.Font(args.VisualItem.Text, 10)
+        Dim previewFont As System.Drawing.Font = Nothing
+        If Not fontNameItemFonts.TryGetValue(args.VisualItem.Text, previewFont) Then
+            previewFont = New System.Drawing.Font(args.VisualItem.Text, 10)
+            fontNameItemFonts(args.VisualItem.Text) = previewFont
+        End If
+        args.VisualItem.Font = previewFont
     End Sub
 
     Private Sub uxEncryptionDropDown_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxEncryptionDropDown.SelectedIndexChanged
@@ -191,13 +196,14 @@ Partial Public Class EmailConfiguration
                 End If
             End If
 
+            Dim tokenReady As Boolean = False
             If (Not String.IsNullOrEmpty(_oauthWrapper.Provider.AccessToken)) AndAlso (Not _oauthWrapper.IsAccessTokenExpired) Then
-                Exit Sub
+                tokenReady = True
             Else
                 Try
                     If Not String.IsNullOrEmpty(_oauthWrapper.Provider.AccessToken) Then
                         _oauthWrapper.RefreshAccessToken()
-                        Exit Sub
+                        tokenReady = True
                     End If
                 Catch
                 End Try
@@ -211,6 +217,7 @@ Partial Public Class EmailConfiguration
             'Use HTTP Loop-Back interface to receive the authentication flags.
             'This allows applications to avoid sharing 3P apps with the user
             'Thus the client doesn’t need access to the authorization credentials
+            If Not tokenReady Then
             Using oauthForm As New oAuthForm
                 _oauthWrapper.Provider.UseHttpListener = True
                 _oauthWrapper.Provider.UseDefaultBrowser = True
@@ -227,6 +234,7 @@ Partial Public Class EmailConfiguration
             End Using
 
             _oauthWrapper.RequestAccessTokenAndUserEmail()
+            End If
             currentBranch.EmailAuthenticationMode = 2
             currentBranch.EmailAddress = uxEmailPersonalTextBox.Text
             currentBranch.OAuthToken = _oauthWrapper.Provider.AccessToken
