@@ -14,9 +14,10 @@ Partial Public Class EmailForm
                     ' of whichever box opened the grid.
                     CType(activeCaller, RadTextBoxControl).SelectedText = RadGridView1.CurrentRow.Cells(1).Value & ";"
                 Case Telerik.WinControls.Enumerations.ToggleState.Off
-                    ' When a row is unticked, every occurrence of that value followed by ";" is
+                    ' When a row is unticked, every ";" separated entry equal to that value is
                     ' removed, wherever it appears in the text.
-                    CType(activeCaller, RadTextBoxControl).Text = CType(activeCaller, RadTextBoxControl).Text.Replace(RadGridView1.CurrentRow.Cells(1).Value & ";", String.Empty)
+                    Dim unticked As String = Convert.ToString(RadGridView1.CurrentRow.Cells(1).Value).Trim()
+                    CType(activeCaller, RadTextBoxControl).Text = String.Join(";", CType(activeCaller, RadTextBoxControl).Text.Split(";"c).Where(Function(s) s.Trim() <> unticked))
             End Select
         End If
     End Sub
@@ -76,7 +77,10 @@ Partial Public Class EmailForm
         ' TX Text Control measures image sizes in twips (1440 per inch), so this gives twips per
         ' screen pixel. At 96 DPI that is 15, at 120 DPI it is 12, and the Integer assignment
         ' rounds any fraction.
-        Dim ImagePP As Integer = 1440 / Me.uxEmail.CreateGraphics().DpiX
+        Dim ImagePP As Integer
+        Using g = Me.uxEmail.CreateGraphics()
+            ImagePP = 1440 / g.DpiX
+        End Using
 
         ' This is the image width in pixels. For example, 9000 twips at 15 twips per pixel gives
         ' 600 pixels.
@@ -99,9 +103,12 @@ Partial Public Class EmailForm
         If uxEmail.Images Is Nothing = False Then
             ' The same fit-to-width rule is applied again to every image once the user finishes
             ' resizing.
+            Dim ImagePP As Integer
+            Using g = Me.uxEmail.CreateGraphics()
+                ImagePP = 1440 / g.DpiX
+            End Using
             For Each img As TXTextControl.Image In uxEmail.Images
 
-                Dim ImagePP As Integer = 1440 / Me.uxEmail.CreateGraphics().DpiX
 
                 Dim oversizekoeff As Single = (img.Size.Width / ImagePP)
 
@@ -121,10 +128,9 @@ Partial Public Class EmailForm
         Dim allowedEffects As DragDropEffects = DragDropEffects.Copy
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
-            ' Only the first dropped path is checked. If it is a folder, the whole drop is
-            ' refused.
-            Dim dropt As String = CType(e.Data.GetData(DataFormats.FileDrop), String())(0)
-            If System.IO.Directory.Exists(dropt) Then
+            ' If any dropped path is a folder, the whole drop is refused.
+            Dim dropt As String() = CType(e.Data.GetData(DataFormats.FileDrop), String())
+            If dropt.Any(Function(p) System.IO.Directory.Exists(p)) Then
                 allowedEffects = DragDropEffects.None
             End If
         Else
