@@ -120,13 +120,13 @@ Partial Public Class EmailForm
 
                 Dim recepientsCC As New EASendMail.AddressCollection
 
-                ' CC addresses are looked up in Players rather than PlayersSaved. An address
-                ' missing from Players is appended to PlayersSaved even if it is already there.
+                ' CC addresses are looked up in PlayersSaved, and an address missing there is
+                ' appended to it.
                 For Each playerEmail As String In uxCcAddress.Text.Split(";"c)
                     playerEmail = playerEmail.Trim
                     If Not playerEmail = String.Empty Then
                         recepientsCC.Add(playerEmail)
-                        If Players.Where(Function(p) p.Email = playerEmail).Select(Function(p) p).Count = 0 Then
+                        If PlayersSaved.Where(Function(p) p.Email = playerEmail).Select(Function(p) p).Count = 0 Then
                             Dim playerSave As New Player
                             playerSave.Email = playerEmail
                             PlayersSaved.Add(playerSave)
@@ -143,7 +143,7 @@ Partial Public Class EmailForm
                     playerEmail = playerEmail.Trim
                     If Not playerEmail = String.Empty Then
                         recepientsBCC.Add(playerEmail)
-                        If Players.Where(Function(p) p.Email = playerEmail).Select(Function(p) p).Count = 0 Then
+                        If PlayersSaved.Where(Function(p) p.Email = playerEmail).Select(Function(p) p).Count = 0 Then
                             Dim playerSave As New Player
                             playerSave.Email = playerEmail
                             PlayersSaved.Add(playerSave)
@@ -206,7 +206,7 @@ Partial Public Class EmailForm
                         Directory.CreateDirectory(docSaveLocation)
                     End If
                     ' The file name is the send time to the second, with an .eml extension.
-                    Dim docName As String = docSaveLocation & "\" & Now.ToString("yyyyMMddhhmmss") & ".eml"
+                    Dim docName As String = docSaveLocation & "\" & Now.ToString("yyyyMMddHHmmss") & ".eml"
 
                     msg.SaveAs(docName, True)
 
@@ -352,7 +352,7 @@ Partial Public Class EmailForm
                     If Not playerEmail = String.Empty Then
                         Dim fromAddress As New EmailAddress(playerEmail)
                         recepientsCC.Add(fromAddress)
-                        If Players.Where(Function(p) p.Email = playerEmail).Select(Function(p) p).Count = 0 Then
+                        If PlayersSaved.Where(Function(p) p.Email = playerEmail).Select(Function(p) p).Count = 0 Then
                             Dim playerSave As New Player
                             playerSave.Email = playerEmail
                             PlayersSaved.Add(playerSave)
@@ -370,7 +370,7 @@ Partial Public Class EmailForm
                     If Not playerEmail = String.Empty Then
                         Dim fromAddress As New EmailAddress(playerEmail)
                         recepientsBCC.Add(fromAddress)
-                        If Players.Where(Function(p) p.Email = playerEmail).Select(Function(p) p).Count = 0 Then
+                        If PlayersSaved.Where(Function(p) p.Email = playerEmail).Select(Function(p) p).Count = 0 Then
                             Dim playerSave As New Player
                             playerSave.Email = playerEmail
                             PlayersSaved.Add(playerSave)
@@ -425,7 +425,7 @@ Partial Public Class EmailForm
                     If Not Directory.Exists(docSaveLocation) Then
                         Directory.CreateDirectory(docSaveLocation)
                     End If
-                    Dim docName As String = docSaveLocation & "\" & Now.ToString("yyyyMMddhhmmss") & ".eml"
+                    Dim docName As String = docSaveLocation & "\" & Now.ToString("yyyyMMddHHmmss") & ".eml"
                     mail.Message.DateSent = mail.Message.Date
                     mail.Message.SaveMessage(docName)
 
@@ -459,9 +459,12 @@ Partial Public Class EmailForm
 
         Catch SmtpEx As MailBee.SmtpMail.MailBeeSmtpNegativeResponseException
         Catch Ex As MailBeeException
+            If Not File.Exists(dalreZa.Helper.GetSettingsFolder & "EmailLog.txt") Then
+                MessageBox.Show("Exception: " & Ex.Message)
+            End If
         Catch Ex As Exception
-            ' MailBee exceptions are caught above without a message. They leave mailSent False, so
-            ' the log form below reports them instead.
+            ' MailBee exceptions are caught above and shown only when no log was written. They
+            ' leave mailSent False, so otherwise the log form below reports them instead.
             MessageBox.Show("Exception: " & Ex.Message)
         End Try
 
