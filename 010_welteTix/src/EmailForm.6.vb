@@ -43,11 +43,25 @@ Partial Public Class EmailForm
         End If
     End Sub
 
+    Private ReadOnly fontPreviewCache As New System.Collections.Generic.Dictionary(Of String, Font)
+
+    Private Sub FontPreviewCache_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        For Each previewFont As Font In fontPreviewCache.Values
+            previewFont.Dispose()
+        Next
+        fontPreviewCache.Clear()
+    End Sub
+
     Private Sub FontNameDropDown_VisualItemFormatting(ByVal sender As Object, ByVal args As VisualItemFormattingEventArgs) Handles FontNameDropDown.VisualItemFormatting
         Try
             ' Draw each font name in its own typeface at 10 pt. A name that cannot build a Font
             ' keeps the default look.
-            CType(args.VisualItem, VisualElement).[Font] = New Font(args.VisualItem.Text, 10)
+            Dim previewFont As Font = Nothing
+            If Not fontPreviewCache.TryGetValue(args.VisualItem.Text, previewFont) Then
+                previewFont = New Font(args.VisualItem.Text, 10)
+                fontPreviewCache(args.VisualItem.Text) = previewFont
+            End If
+            CType(args.VisualItem, VisualElement).[Font] = previewFont
         Catch ex As Exception
 
         End Try
