@@ -211,7 +211,7 @@ Public Class EmailUserControl
                 End If
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Open Attachment", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -253,6 +253,7 @@ Public Class EmailUserControl
                 End If
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Save to TelteNex", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -266,7 +267,7 @@ Public Class EmailUserControl
                 Dim att As MailBee.Mime.Attachment = TryCast(uxAttachments.SelectedItem.DataBoundItem, MailBee.Mime.Attachment)
                 Using saveDlg As New SaveFileDialog
                     Dim ext As String = Path.GetExtension(att.Filename)
-                    Dim newFilter As String = ext.Replace(".", String.Empty) & " file (*" & ext & ")|" & ext
+                    Dim newFilter As String = ext.Replace(".", String.Empty) & " file (*" & ext & ")|*" & ext
                     saveDlg.Filter = newFilter
                     saveDlg.FilterIndex = 1
                     saveDlg.RestoreDirectory = True
@@ -319,7 +320,7 @@ Public Class EmailUserControl
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Save As", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -428,6 +429,7 @@ Public Class EmailUserControl
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Open Attachment", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -452,7 +454,10 @@ Public Class EmailUserControl
     Private Sub uxEmail_ImageCreated(sender As Object, e As TXTextControl.ImageEventArgs) Handles uxEmail.ImageCreated
         ' Twips per screen pixel. At 96 DPI this is 1440 / 96 = 15. Image widths are divided by it
         ' to get pixels.
-        Dim dpi As Integer = 1440 / Me.uxEmail.CreateGraphics().DpiX
+        Dim dpi As Integer
+        Using g As Graphics = Me.uxEmail.CreateGraphics()
+            dpi = 1440 / g.DpiX
+        End Using
 
         ' Only images at least as wide as the control are scaled down, and both axes get the same
         ' percentage. Example: a 15000-twip image is 1000 px at 96 DPI. In an 800 px control it
@@ -471,8 +476,11 @@ Public Class EmailUserControl
 
         ' Re-applies the ImageCreated scaling to every image in the body so wide images keep
         ' fitting after the control changes width.
+        Dim dpi As Integer
+        Using g As Graphics = Me.uxEmail.CreateGraphics()
+            dpi = 1440 / g.DpiX
+        End Using
         For Each image As TXTextControl.Image In uxEmail.Images
-            Dim dpi As Integer = 1440 / Me.uxEmail.CreateGraphics().DpiX
 
             If image.Size.Width / dpi >= uxEmail.Width Then
                 Dim zoomPercent = uxEmail.Width / (image.Size.Width / dpi) * 100
