@@ -1,4 +1,5 @@
 Imports Newtonsoft.Json
+Imports System.Globalization
 
 Public Class Endorsement
     Inherits ccLink.TIENDORSEMENT
@@ -17,7 +18,11 @@ Public Class Endorsement
                 ' Nothing for a DateTime yields DateTime.MinValue, the earliest possible date.
                 Return Nothing
             Else
-                Return Me.GetDateTime(CType(EFFDATE, String), CType(EFFTIME, Integer))
+                Dim dtString As String = Me.GetDateTime(CType(EFFDATE, String), CType(EFFTIME, Integer))
+                If dtString = String.Empty Then
+                    Return Nothing
+                End If
+                Return DateTime.ParseExact(dtString, "MM/dd/yyyy hh:mm:ss tt", CultureInfo.InvariantCulture)
             End If
 
         End Get
@@ -29,27 +34,26 @@ Public Class Endorsement
 
         If effDate IsNot Nothing AndAlso effDate <> String.Empty Then
 
-            dtString = CType(effDate, Date).ToString("MM/dd/yyyy")
+            dtString = CType(effDate, Date).ToString("MM/dd/yyyy", CultureInfo.InvariantCulture)
             EffDateTime = DateTime.MinValue
 
             Dim sTime As String = "-1"
             sTime = effTime.ToString
-            ' Times with fewer than five digits, such as 4530, are not parsed; only the date is
-            ' kept, at midnight.
-            If sTime = "-1" OrElse sTime.Length < 5 Then
-                EffDateTime = CType("#" & dtString & "#", Date)
+            ' A time of -1 is not parsed; only the date is kept, at midnight.
+            If sTime = "-1" Then
+                EffDateTime = DateTime.ParseExact(dtString, "MM/dd/yyyy", CultureInfo.InvariantCulture)
             Else
                 If sTime.Length < 6 Then
-                    ' A five-digit time lacks its leading hour zero: 93015 becomes 093015, then
-                    ' 09:30:15.
-                    sTime = "0" & sTime
+                    ' A shorter time lacks its leading zeros: 93015 becomes 093015, then
+                    ' 09:30:15; 4530 becomes 004530, then 00:45:30.
+                    sTime = sTime.PadLeft(6, "0"c)
                 End If
                 sTime = Mid(sTime, 1, 2) & ":" & Mid(sTime, 3, 2) & ":" & Mid(sTime, 5)
-                EffDateTime = CType("#" & dtString & " " & sTime & "#", Date)
+                EffDateTime = DateTime.ParseExact(dtString & " " & sTime, "MM/dd/yyyy HH:mm:ss", CultureInfo.InvariantCulture)
             End If
 
             ' The result uses a 12-hour clock with AM/PM.
-            dtString = EffDateTime.ToString("MM/dd/yyyy hh:mm:ss tt")
+            dtString = EffDateTime.ToString("MM/dd/yyyy hh:mm:ss tt", CultureInfo.InvariantCulture)
 
         End If
 
