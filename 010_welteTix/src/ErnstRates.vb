@@ -69,7 +69,7 @@ Public Class ErnstRates
         Dim l As New List(Of Tuple(Of String, Integer)) From
         {
             New Tuple(Of String, Integer)("Mortgage Tax:Is the refinanced debt a Modification of the original debt instrument?", 0),
-            New Tuple(Of String, Integer)("Is the Mortgagee a Credit Union?", 1),
+            New Tuple(Of String, Integer)("Is the Mortgagee a Credit Union?", 0),
             New Tuple(Of String, Integer)("Intangible Tax: Is the debt to be refinanced with the same lender or assignee of that debt?", 0),
             New Tuple(Of String, Integer)("Is the property a single family home?", 0),
             New Tuple(Of String, Integer)("How many land descriptions are on this document?", 1)
