@@ -12,6 +12,7 @@ Public Class EscrowBanksDAL
     Dim _escrowBanks As Integer = 0
     Dim _dataPath As String = String.Empty
     Dim _retCode As Short = 0
+    Dim _ownsEngine As Boolean = False
 
     Dim _BankCode As Integer = 0
     Dim _BankName As Integer = 0
@@ -81,6 +82,7 @@ Public Class EscrowBanksDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines()
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -240,9 +242,11 @@ Public Class EscrowBanksDAL
 
         _escrowBanks = _dbEngine.OpenDatabase(path & "ESCROW_BANKS.DBF")
         If _escrowBanks = 0 Then
-            ' On failure, every table open in this engine is closed, including any opened by other
-            ' code that passed in the same DbRoutines.
-            _dbEngine.CloseDatabasesAll()
+            ' On failure, every table open in this engine is closed, but only when this class
+            ' created the engine itself.
+            If _ownsEngine Then
+                _dbEngine.CloseDatabasesAll()
+            End If
             result = False
         Else
             Set_Field_Pointers()
