@@ -3,6 +3,7 @@ Public Class EscrowWiresDAL
     Private _escrowWires As Integer = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
     Private _WIRENUMBER As Integer = 0
     Private _WIREFILENO As Integer = 0
@@ -28,6 +29,7 @@ Public Class EscrowWiresDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -106,7 +108,7 @@ Public Class EscrowWiresDAL
     End Function
 
     ''' <summary>
-    ''' Always returns 0, even if a write fails, so the result cannot signal success.
+    ''' Always returns 0. A failed write is rethrown, so the result cannot signal success.
     ''' </summary>
     Private Function Set_Field_Values(ByVal entWires As EscrowWires) As Integer
         Try
@@ -133,7 +135,7 @@ Public Class EscrowWiresDAL
 
             End With
         Catch ex As Exception
-
+            Throw
         End Try
         Return 0
     End Function
@@ -146,9 +148,10 @@ Public Class EscrowWiresDAL
                           bankCode As String) As List(Of EscrowWires)
         Dim lstEscrowWires As New List(Of EscrowWires)
         If (OpenDatabase(bankCode)) Then
+            Try
             With _dbEngine
                 _retCode = .SelectTag(_escrowWires, "WIREFILENO")
-                Dim strFind As String = .PadSearch(_WIRENUMBER, fileNo)
+                Dim strFind As String = .PadSearch(_WIREFILENO, fileNo)
                 _retCode = .FindDatabase(_escrowWires, strFind)
                 ' FindDatabase and FindDatabaseNext return 0 while a matching row is
                 ' positioned. Any other code ends the loop.
@@ -160,9 +163,11 @@ Public Class EscrowWiresDAL
                     _retCode = .FindDatabaseNext(_escrowWires, strFind)
                 Loop
             End With
+            Finally
             ' The table is closed after every call, so each lookup reopens the file and resets
             ' its field pointers.
             CloseDatabase()
+            End Try
         End If
         Return lstEscrowWires
     End Function
@@ -176,7 +181,7 @@ Public Class EscrowWiresDAL
         Dim wiresExist As Boolean = False
         If (OpenDatabase(bankCode)) Then
             With _dbEngine
-                _retCode = .SelectTag(_escrowWires, "CHXFILENO")
+                _retCode = .SelectTag(_escrowWires, "WIREFILENO")
                 Dim strFind As String = .PadSearch(_WIREFILENO, fileNo)
                 _retCode = .FindDatabase(_escrowWires, strFind)
                 If _retCode = 0 Then
@@ -200,10 +205,10 @@ Public Class EscrowWiresDAL
         Dim dbPath As String = Left(_dataPath, _dataPath.Length - 6) & "\ESCROW ACCOUNTING\"
 
         _escrowWires = _dbEngine.OpenDatabase(dbPath & "ESCROW_WIRES_" & bankCode & ".DBF")
-        ' A zero handle means the open failed. CloseDatabasesAll then closes every table on
-        ' the shared engine, including ones a caller passed in and still uses.
+        ' A zero handle means the open failed. CloseDatabasesAll is then called only on a
+        ' private engine, so a caller's shared engine keeps its open tables.
         If _escrowWires = 0 Then
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             OpenDB = False
         Else
             ' Field pointers are looked up again on each open because they depend on the
