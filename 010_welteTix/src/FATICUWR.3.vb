@@ -84,6 +84,8 @@ Partial Public Class FATICUWR
                                 allDocs.Add(doc)
                             Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                                 MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
+                            Catch ex As InvalidCastException
+                                MsgBox("A line is not valid and will be skipped.")
                             End Try
                         End While
                     End Using
@@ -101,7 +103,7 @@ Partial Public Class FATICUWR
             uxDocsGridView.DataSource = allDocs
             HelperFunctions.ResizeGridColumns(uxDocsGridView)
         Catch ex As Exception
-
+            MessageBox.Show("Documents could not be loaded: " & ex.Message, "Load Documents", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
         ' This sits outside the Try so the grid refreshes even when loading fails.
         uxDocsGridView.TableElement.Update(GridUINotifyAction.DataChanged)
@@ -121,6 +123,7 @@ Partial Public Class FATICUWR
     Private Sub uxDocsGridView_CellEditorInitialized(sender As Object, e As GridViewCellEventArgs) Handles uxDocsGridView.CellEditorInitialized
         If e.Column.Name = "DocType" Then
             Dim editor As RadDropDownListEditor = DirectCast(uxDocsGridView.ActiveEditor, RadDropDownListEditor)
+            RemoveHandler DirectCast(editor.EditorElement, RadDropDownListEditorElement).PopupOpening, AddressOf AdjustWidth_PopupOpened
             AddHandler DirectCast(editor.EditorElement, RadDropDownListEditorElement).PopupOpening, AddressOf AdjustWidth_PopupOpened
         End If
     End Sub
@@ -206,7 +209,11 @@ Partial Public Class FATICUWR
                             If doc IsNot Nothing Then
                                 ' The destination folder must stay in step with the FullName built
                                 ' in LoadDocuments for cloud documents.
-                                cc.DownloadDocumentFromCloud(args(0).Trim, args(1).Trim, doc.Id, args(2).Trim + "ARCHIVE DOCUMENTS\" + fileName + "\Downloads\", args(2).Trim)
+                                Try
+                                    cc.DownloadDocumentFromCloud(args(0).Trim, args(1).Trim, doc.Id, args(2).Trim + "ARCHIVE DOCUMENTS\" + fileName + "\Downloads\", args(2).Trim)
+                                Catch ex As Exception
+                                    MessageBox.Show("Document " & docName & " could not be downloaded: " & ex.Message, "Download Failed", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                End Try
                             End If
                         End If
                     End If
@@ -316,7 +323,7 @@ Partial Public Class FATICUWR
         ' A selected item with no value is rejected the same as no selection.
         If uxPolicyType.SelectedItem Is Nothing OrElse uxPolicyType.SelectedValue = String.Empty Then
             MsgBox("Please select Policy Type", MsgBoxStyle.Critical, Me.Text)
-            uxPolicyType.Focusable = True
+            uxPolicyType.Focus()
             Exit Sub
         End If
         If uxPolicyType.Text.StartsWith("Other") And String.IsNullOrEmpty(txtOtherPolicyType.Text) Then
