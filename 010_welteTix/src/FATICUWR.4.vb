@@ -52,8 +52,8 @@ Partial Public Class FATICUWR
                     .policies = policyTypes
                     .documents = New List(Of UWRDocument)
                     ' Column 0 marks a row to send and column 3 holds the id of a document already
-                    ' uploaded. Each sent row has column 0 reset to 0, so a later click does not
-                    ' pick it up again.
+                    ' uploaded. Column 0 is reset to 0 once the request is accepted, so a later click
+                    ' does not pick it up again.
                     For Each r As GridViewRowInfo In uxDocsGridView.Rows
                         Dim d As New Models.Simplifile.Documents
                         If r.Cells(0).Value <> 0 Then
@@ -70,17 +70,14 @@ Partial Public Class FATICUWR
                                     ' The new id is written back to the grid so a later pass sees
                                     ' this row as uploaded.
                                     r.Cells(3).Value = imdocId
-                                    r.Cells(0).Value = 0
                                 Else
                                     .documents.Add(GetUWRDocFromSimpDoc(d))
-                                    r.Cells(0).Value = 0
                                 End If
                             Else
                                 imdocId = UploadDocument(d.FullName)
                                 d.Id = imdocId
                                 .documents.Add(GetUWRDocFromSimpDoc(d))
                                 r.Cells(3).Value = imdocId
-                                r.Cells(0).Value = 0
                             End If
                         End If
                     Next
@@ -101,6 +98,9 @@ Partial Public Class FATICUWR
                 ' refreshOrders is set only on success, so the caller reloads orders only after a
                 ' request was accepted.
                 If res.success Then
+                    For Each r As GridViewRowInfo In uxDocsGridView.Rows
+                        r.Cells(0).Value = 0
+                    Next
                     refreshOrders = True
                     Me.Close()
                 Else
@@ -131,7 +131,7 @@ Partial Public Class FATICUWR
 
     Private Sub UxFirm_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles UxFirm.SelectedIndexChanged
         If Me.UxFirm.SelectedItem IsNot Nothing Then
-            If bLoading = False Then
+            If bLoading = False AndAlso Not Me._loadFirmOfficeThread.IsBusy Then
                 Me.uxInitializeWaitingBar.StartWaiting()
                 Me.uxInitializeWaitingBar.Visible = True
                 ' A BackgroundWorker throws if RunWorkerAsync is called while it is busy. That is
@@ -148,7 +148,9 @@ Partial Public Class FATICUWR
         Me.uxInitializeWaitingBar.StopWaiting()
         Me.uxInitializeWaitingBar.Visible = False
 
-        If e.Result IsNot Nothing Then
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, Text)
+        ElseIf e.Result IsNot Nothing Then
             Dim tResult As JALROVIOBusTransResponse = CType(e.Result, JALROVIOBusTransResponse)
             If Not tResult.success Then
                 MsgBox(tResult.ErrorMessage, MsgBoxStyle.Critical, Text)
@@ -175,7 +177,7 @@ Partial Public Class FATICUWR
 
                 ' DictionaryToNameValue needs a non-null dictionary. The placeholder is added only
                 ' when there is more than one office, so a single office is shown alone.
-                Dim _offices As List(Of NameValue) = DictionaryToNameValue(tResult.offices)
+                Dim _offices As List(Of NameValue) = If(tResult.offices IsNot Nothing, DictionaryToNameValue(tResult.offices), New List(Of NameValue))
                 If tResult.offices IsNot Nothing Then
                     If tResult.offices.Count > 1 Then
                         _offices.Insert(0, New NameValue("-1", "-- Please Select --"))
