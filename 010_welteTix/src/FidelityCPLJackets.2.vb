@@ -209,8 +209,8 @@ Partial Public Class FidelityCPLJackets
             Case "Fidelity"
                 ' If sign-in fails, all ordering buttons are disabled, so no CPL or jacket can be
                 ' requested on this form.
-                If userInfo.success = False Then
-                    MsgBox("Error Getting User Token :" & userInfo.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
+                If userInfo Is Nothing OrElse userInfo.success = False Then
+                    MsgBox("Error Getting User Token :" & If(userInfo Is Nothing, String.Empty, userInfo.ErrorMessage), MsgBoxStyle.Critical, Me.Text)
                     btnGetCPL.Enabled = False
                     btnLenderJacket.Enabled = False
                     btnOwnerJacket.Enabled = False
@@ -247,8 +247,9 @@ Partial Public Class FidelityCPLJackets
                         ' An empty branch list leaves the drop-down disabled.
                         If cplBranchesResponse.cplBranchesList Is Nothing OrElse cplBranchesResponse.cplBranchesList.Count = 0 Then
                             uxORBranch.Enabled = False
+                        Else
+                            uxORBranch.SelectedIndex = 0
                         End If
-                        uxORBranch.SelectedIndex = 0
                         rgORApprovedAttorney.DataSource = cplBranchesResponse.closingAttorneysList
                         uxORCPLPolicyType.DisplayMember = "Name"
                         uxORCPLPolicyType.ValueMember = "Value"
@@ -364,6 +365,7 @@ Partial Public Class FidelityCPLJackets
         Dim formFields As CPLFormFieldsResponse = JsonConvert.DeserializeObject(Of CPLFormFieldsResponse)(formFieldsResponse)
         If formFields.success = False Then
             MsgBox(formFields.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
+            Exit Sub
         End If
 
         Dim recipientTypes As New List(Of RecipientType)
