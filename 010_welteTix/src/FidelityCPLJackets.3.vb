@@ -267,7 +267,6 @@ Partial Public Class FidelityCPLJackets
                             Else
                                 nv.Value = "true"
                             End If
-                            nv.Value = selectedSettlmentAgent.isDbaName
                         ElseIf field.MergeFieldName.ToLower.Contains("legal name indicator") Then
                             nv.Name = field.MergeFieldName
                             ' Index 0 gives true, index 1 gives false, and any other index gives
@@ -286,6 +285,7 @@ Partial Public Class FidelityCPLJackets
                     End If
                 Case field.MergeFieldName.ToLower.Contains("secondary insured clup")
                     If (selectedSettlmentAgent IsNot Nothing) Then
+                        nv.Name = field.MergeFieldName
                         nv.Value = selectedSettlmentAgent.agentNumber
                     End If
                 Case field.MergeFieldName.ToLower.Contains("date")
