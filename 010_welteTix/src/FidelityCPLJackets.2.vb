@@ -183,10 +183,10 @@ Partial Public Class FidelityCPLJackets
                 Case "OldRepublicCPLJacket"
                     If uxJacketsRadioButton.IsChecked = True Then
                         ' get the policy string from the Endpoint.
-                        Dim jacketTypesJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/OldRepublic/OldRepublicJacketInitalize?emailAddress=" & creds.userName & "&ClientID=" & clientId & "&state=" & prop.PROPSTATE, String.Empty)
+                        Dim jacketTypesJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/OldRepublic/OldRepublicJacketInitalize?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&state=" & prop.PROPSTATE, String.Empty)
                         ORJacketsPolicies = JsonConvert.DeserializeObject(Of OldRepublicGetJacketTypesResponse)(jacketTypesJson)
                     Else
-                        Dim cplQueryString As String = String.Format("Client/CPLJacket/OldRepublic/OldRepublicGetCPLBranches?emailAddress={0}&ClientID={1}&stateAbbr={2}", creds.userName, clientId, HelperFunctions.StateNameToInitials(prop.PROPSTATE))
+                        Dim cplQueryString As String = String.Format("Client/CPLJacket/OldRepublic/OldRepublicGetCPLBranches?emailAddress={0}&ClientID={1}&stateAbbr={2}", Uri.EscapeDataString(creds.userName), clientId, HelperFunctions.StateNameToInitials(prop.PROPSTATE))
                         Dim cplBranches As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, cplQueryString, String.Empty)
                         Dim cplBranchesResponse As OldRepublicGetCPLBranchesResponse = JsonConvert.DeserializeObject(Of OldRepublicGetCPLBranchesResponse)(cplBranches)
                         ' Branches reach RunWorkerCompleted through e.Result; the Fidelity results

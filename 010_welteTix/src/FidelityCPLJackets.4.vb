@@ -101,7 +101,7 @@ Partial Public Class FidelityCPLJackets
                         If jacket.CPLorJacket = "CPL" Then
                             Dim res As Response
                             Dim APIString As String = String.Format("Client/CPLJacket/OldRepublic/OldRepublicCPLVoid?emailAddress={0}&orderID={1}&ClientID={2}",
-                                    creds.userName, jacket.PolicyNumber, clientId)
+                                    HttpUtility.UrlEncode(creds.userName), jacket.PolicyNumber, clientId)
                             res = JsonConvert.DeserializeObject(Of Response)(CallBrariZaAPI(WebMethods.GETMethod, APIString, String.Empty))
                             If res.success Then
                                 Using clint As New TelteNexClient
@@ -181,10 +181,10 @@ Partial Public Class FidelityCPLJackets
                     res = JsonConvert.DeserializeObject(Of CPLJacketTypes)(CallBrariZaAPI(WebMethods.POSTMethod, "Fidelity/CPLJacket/VoidCPL", JsonConvert.SerializeObject(ea)))
                 End If
             Case "OldRepublicCPLJacket"
-                ' Only the free-text reason is URL-encoded. The other values go into the query as
-                ' they are.
+                ' The email address, the free-text reason and the policy type are URL-encoded. The
+                ' other values go into the query as they are.
                 Dim APIString As String = String.Format("emailAddress={0}&CCMasterID={1}&ClientID={2}&policyID={3}&why={4}&policyTypeFromDesc={5}",
-                         creds.userName, ccMasterId, clientId, row.PolicyNumber, HttpUtility.UrlEncode(reason), row.PolicyType)
+                         HttpUtility.UrlEncode(creds.userName), ccMasterId, clientId, row.PolicyNumber, HttpUtility.UrlEncode(reason), HttpUtility.UrlEncode(row.PolicyType))
 
                 res = JsonConvert.DeserializeObject(Of Response)(CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/OldRepublic/OldRepublicJacketVoid?" & APIString, String.Empty))
         End Select
@@ -417,7 +417,7 @@ Partial Public Class FidelityCPLJackets
             MsgBox("Please enter Effective Date before ordering Jacket", vbOKOnly Or vbCritical, Me.Text)
             Exit Sub
         End If
-        If Not uxJacketAgent.SelectedText.Contains("Please Select") AndAlso Not uxPropertyType.Text.Contains("Please Select") Then
+        If Not uxJacketAgent.Text.Contains("Please Select") AndAlso Not uxPropertyType.Text.Contains("Please Select") Then
             Dim agent As JacketAgent = CType(uxJacketAgent.SelectedItem.DataBoundItem, JacketAgent)
             ' This runs before types.lender or types.owner is read below.
             GetCPLTypes(False)
