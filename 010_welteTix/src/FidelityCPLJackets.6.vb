@@ -40,8 +40,8 @@ Partial Public Class FidelityCPLJackets
                 End If
                 ' Effective date order: PA or a set close date uses CLOSEDATE, then the lender
                 ' EFFDATE, then today. For example, with no close date and EFFDATE 3/1, the loan
-                ' policy gets 3/1. In PA, CLOSEDATE is read even when it has no value.
-                If stateInitials = "PA" OrElse (ccm.CLOSEDATE.HasValue AndAlso ccm.CLOSEDATE.Value <> Nothing) Then
+                ' policy gets 3/1. In PA, CLOSEDATE is used whenever it has a value.
+                If ccm.CLOSEDATE.HasValue AndAlso (stateInitials = "PA" OrElse ccm.CLOSEDATE.Value <> Nothing) Then
                     ORloanPolicyEffectiveDate = ccm.CLOSEDATE.Value
                 ElseIf entTILENDER.EFFDATE.HasValue AndAlso entTILENDER.EFFDATE.Value <> Nothing Then
                     ORloanPolicyEffectiveDate = entTILENDER.EFFDATE.Value
@@ -82,7 +82,7 @@ Partial Public Class FidelityCPLJackets
                         Exit Sub
                     End If
                 End If
-                If stateInitials = "PA" OrElse (ccm.CLOSEDATE.HasValue AndAlso ccm.CLOSEDATE.Value <> Nothing) Then
+                If ccm.CLOSEDATE.HasValue AndAlso (stateInitials = "PA" OrElse ccm.CLOSEDATE.Value <> Nothing) Then
                     ORownerPolicyEffectiveDate = ccm.CLOSEDATE.Value
                 ElseIf entTIOWNER.EFFDATE.HasValue AndAlso entTIOWNER.EFFDATE.Value <> Nothing Then
                     ORownerPolicyEffectiveDate = entTIOWNER.EFFDATE.Value
@@ -131,7 +131,7 @@ Partial Public Class FidelityCPLJackets
                         Exit Sub
                     End If
                 End If
-                If stateInitials = "PA" OrElse (ccm.CLOSEDATE.HasValue AndAlso ccm.CLOSEDATE.Value <> Nothing) Then
+                If ccm.CLOSEDATE.HasValue AndAlso (stateInitials = "PA" OrElse ccm.CLOSEDATE.Value <> Nothing) Then
                     ORownerPolicyEffectiveDate = ccm.CLOSEDATE.Value
                 ElseIf entTIOWNER.EFFDATE.HasValue AndAlso entTIOWNER.EFFDATE.Value <> Nothing Then
                     ORownerPolicyEffectiveDate = entTIOWNER.EFFDATE.Value
@@ -139,7 +139,7 @@ Partial Public Class FidelityCPLJackets
                     ORownerPolicyEffectiveDate = Date.Now
                 End If
 
-                If stateInitials = "PA" OrElse (ccm.CLOSEDATE.HasValue AndAlso ccm.CLOSEDATE.Value <> Nothing) Then
+                If ccm.CLOSEDATE.HasValue AndAlso (stateInitials = "PA" OrElse ccm.CLOSEDATE.Value <> Nothing) Then
                     ORloanPolicyEffectiveDate = ccm.CLOSEDATE.Value
                 ElseIf entTILENDER.EFFDATE.HasValue AndAlso entTILENDER.EFFDATE.Value <> Nothing Then
                     ORloanPolicyEffectiveDate = entTILENDER.EFFDATE.Value
