@@ -203,8 +203,8 @@ Partial Public Class FidelityJackets
             rgORLenderGroupBox.Enabled = True
             rgOROwnergroupBox.Enabled = True
             'get owner ENDORSEMENTS
-            ' This owner lookup runs first. Its GetTIendorsements call is the only reload of
-            ' tiEndorsements in this branch.
+            ' This owner lookup runs first. The loan lookup below reloads tiEndorsements on its
+            ' own.
             Dim EndorsementResponse = EndorsementsAndTaxes(prop.PROPSTATE, OROwnerEffectiveDate)
             If EndorsementResponse.success = True Then
                 uxOwnerEndorsements.DataSource = EndorsementResponse.endorsements
@@ -283,8 +283,9 @@ Partial Public Class FidelityJackets
                 uxLoanTaxesandfees.DataSource = LoanEndorsementResponse.feesandtaxes
                 ' This list is rebuilt independently of the owner list built above.
                 ORloanEndorsemetns = New List(Of OldRepublic.Endorsements)
-                ' tiEndorsements is not reloaded here. The loan rows come from the list that the
-                ' owner step loaded.
+                ' tiEndorsements is reloaded here, so the loan rows come from this file even when
+                ' the owner step failed.
+                GetTIendorsements()
                 Dim tiEndorsementList As List(Of ccLink.TIENDORSEMENT) = tiEndorsements.Where(getLExChange).ToList()
                 For Each tiEndorsementItem In tiEndorsementList
                     Dim or_endorsemnt As OldRepublic.WSEndorsementType = LoanEndorsementResponse.endorsements.Where(Function(i) i.agentDescription = tiEndorsementItem.ENDNAME).FirstOrDefault
