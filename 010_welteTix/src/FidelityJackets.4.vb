@@ -181,7 +181,7 @@ Partial Public Class FidelityJackets
                 ElseIf i.name.Equals("Mortgage Date") Then
                     Dim instrumentDate = tiLender.INSTRDATE
                     If instrumentDate.HasValue Then
-                        If tiLender.INSTRDATE <> Nothing Then
+                        If tiLender.INSTRDATE IsNot Nothing Then
                             i.fieldValue = tiLender.INSTRDATE.Value()
                             i.allowEditAfterReported = False
                         End If
@@ -269,7 +269,7 @@ Partial Public Class FidelityJackets
                 ElseIf i.name.Equals("Mortgage Date") Then
                     Dim instrumentDate = tiOwner.INSTRDATE
                     If instrumentDate.HasValue Then
-                        If tiOwner.INSTRDATE <> Nothing Then
+                        If tiOwner.INSTRDATE IsNot Nothing Then
                             i.fieldValue = tiOwner.INSTRDATE.Value()
                             i.allowEditAfterReported = False
                         End If
