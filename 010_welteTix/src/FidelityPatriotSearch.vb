@@ -167,11 +167,15 @@ Public Class FidelityPatriotSearch
         End If
     End Sub
     ''' <summary>
-    ''' Runs on the UI thread. A user token failure is reported first and stops before the agents
-    ''' are checked.
+    ''' Runs on the UI thread. A worker error or a user token failure is reported and stops before
+    ''' the agents are checked.
     ''' </summary>
     Private Sub _cplJacketInitialize_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _issuingAgentsThread.RunWorkerCompleted
         If partner = "Fidelity" Then
+            If e.Error IsNot Nothing Then
+                MsgBox(e.Error.Message, MsgBoxStyle.Critical, Text)
+                Exit Sub
+            End If
             If userInfo.success = False Then
                 MsgBox("Error Getting User Token :" & userInfo.ErrorMessage, MsgBoxStyle.Critical, Text)
                 Exit Sub
@@ -208,7 +212,7 @@ Public Class FidelityPatriotSearch
         Try
             ' This call runs on the UI thread, so the form does not respond until the reply
             ' arrives or the 60000 ms (60 second) timeout ends.
-            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("Fidelity/CPLJacket/GetPatriotSearch?emailAddress=" & creds.userName & "&CCMasterID=" & ccMasterId & "&clientID=" & clientId.ToString & "&agentNumber=" & uxJacketAgent.SelectedValue))
+            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("Fidelity/CPLJacket/GetPatriotSearch?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&CCMasterID=" & ccMasterId & "&clientID=" & clientId.ToString & "&agentNumber=" & uxJacketAgent.SelectedValue))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -280,7 +284,7 @@ Public Class FidelityPatriotSearch
     ''' listed but "Deed.pdf" is not. Local rows get DocumentID 0 and always have FileSize set.
     ''' </summary>
     Private Sub _DocumentsThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _DocumentsThread.DoWork
-        docs.Clear()
+        docs = New List(Of CCLink.tblDocument)
         If docsInCloud = True Then
             docs = JsonConvert.DeserializeObject(Of List(Of CCLink.tblDocument))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "PatriotSearch/GetPatriotDocuments?CCMasterID=" & ccMasterId & "&clientID=" & clientId.ToString & "&Partner=" & partner, String.Empty))
         Else
@@ -344,6 +348,12 @@ Public Class FidelityPatriotSearch
     ''' the designer's "column1" one, and the first row becomes current only when a row exists.
     ''' </summary>
     Private Sub _DocumentsThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _DocumentsThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            uxDocumentsWaitingBar.Visible = False
+            uxDocumentsWaitingBar.StopWaiting()
+            MessageBox.Show("An error has occurred loading Documents." & vbCrLf & vbCrLf & e.Error.Message)
+            Exit Sub
+        End If
         uxDocumentsGridView.TableElement.BeginUpdate()
         uxDocumentsGridView.SortDescriptors.Clear()
         uxDocumentsGridView.SortDescriptors.Add(New Telerik.WinControls.Data.SortDescriptor("CreatedDateTime", ListSortDirection.Descending))
