@@ -42,7 +42,7 @@ Partial Public Class FileNumberInfo
         ' find the link block under the mouse
         Dim fText As Telerik.WinControls.TextPrimitiveUtils.FormattedText
         ' Nothing means the press was not on a linked word, so no email form opens.
-        fText = IsMouseOverBlock(tb, e)
+        fText = IsMouseOverBlock(tb, e, uxPropertyLabel)
         If fText IsNot Nothing Then
                 ' The word's visible text is used, not its Link value. Parentheses are stripped,
                 ' so "(abc)" is passed on as "abc".
@@ -62,11 +62,11 @@ Partial Public Class FileNumberInfo
     End Sub
 
 
-    Private Function IsMouseOverBlock(textBlock As Telerik.WinControls.TextPrimitiveUtils.FormattedTextBlock, e As MouseEventArgs) As Telerik.WinControls.TextPrimitiveUtils.FormattedText
+    Private Function IsMouseOverBlock(textBlock As Telerik.WinControls.TextPrimitiveUtils.FormattedTextBlock, e As MouseEventArgs, label As RadLabel) As Telerik.WinControls.TextPrimitiveUtils.FormattedText
 
         ' Converts the mouse location into element coordinates so it can be compared with each
         ' word's DrawingRectangle.
-        Dim ptClick As Point = RadLabel1.LabelElement.PointFromControl(e.Location)
+        Dim ptClick As Point = label.LabelElement.PointFromControl(e.Location)
         ' iterate each line, FormattedText object
         For l As Integer = 0 To textBlock.Lines.Count - 1
             Dim line As Telerik.WinControls.TextPrimitiveUtils.TextLine = textBlock.Lines(l)
@@ -114,13 +114,13 @@ Partial Public Class FileNumberInfo
             myParamsPatriotList(17) = myFile.CBANKCODE
 
 
-            ' Any exception, including a null myFile or _currentBranch, is swallowed, so a failed
-            ' launch shows nothing to the user.
+            ' Any exception, including a null myFile or _currentBranch, is caught and its message
+            ' is shown to the user.
             Dim ccData As New ccData
             ccData.StartProgram(40, myParamsPatriotList)
 
         Catch ex As Exception
-
+            RadMessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -141,7 +141,7 @@ Partial Public Class FileNumberInfo
             ccData.StartProgram(42, myParamsFedExList)
 
         Catch ex As Exception
-
+            RadMessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -162,7 +162,7 @@ Partial Public Class FileNumberInfo
             ccData.StartProgram(35, myParamsDigitalDocsList)
 
         Catch ex As Exception
-
+            RadMessageBox.Show(ex.Message)
         End Try
     End Sub
 

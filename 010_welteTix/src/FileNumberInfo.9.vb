@@ -523,7 +523,7 @@ Partial Public Class FileNumberInfo
         Dim prim As FormattedTextBlock = CType(uxFileInfoLabel.LabelElement.Children(2).Children(1).GetType().GetField("textPrimitiveImpl", (BindingFlags.SetProperty Or BindingFlags.NonPublic Or BindingFlags.Instance)).GetValue(uxFileInfoLabel.LabelElement.Children(2).Children(1)), TextPrimitiveHtmlImpl).TextBlock
         ' IsMouseOverBlock returns Nothing when the click is not over a text block. In that case
         ' the label is only refreshed.
-        Dim block As FormattedText = IsMouseOverBlock(prim, e)
+        Dim block As FormattedText = IsMouseOverBlock(prim, e, uxFileInfoLabel)
 
         If block IsNot Nothing Then
 
@@ -563,7 +563,7 @@ Partial Public Class FileNumberInfo
         Handles uxPlayersLabel.MouseDown
 
         Dim prim As FormattedTextBlock = CType(uxPlayersLabel.LabelElement.Children(2).Children(1).GetType().GetField("textPrimitiveImpl", (BindingFlags.SetProperty Or BindingFlags.NonPublic Or BindingFlags.Instance)).GetValue(uxPlayersLabel.LabelElement.Children(2).Children(1)), TextPrimitiveHtmlImpl).TextBlock
-        Dim block As FormattedText = IsMouseOverBlock(prim, e)
+        Dim block As FormattedText = IsMouseOverBlock(prim, e, uxPlayersLabel)
 
         If block IsNot Nothing Then
 
@@ -597,7 +597,7 @@ Partial Public Class FileNumberInfo
         Handles uxBuyersLabel.MouseDown
 
         Dim prim As FormattedTextBlock = CType(uxBuyersLabel.LabelElement.Children(2).Children(1).GetType().GetField("textPrimitiveImpl", (BindingFlags.SetProperty Or BindingFlags.NonPublic Or BindingFlags.Instance)).GetValue(uxBuyersLabel.LabelElement.Children(2).Children(1)), TextPrimitiveHtmlImpl).TextBlock
-        Dim block As FormattedText = IsMouseOverBlock(prim, e)
+        Dim block As FormattedText = IsMouseOverBlock(prim, e, uxBuyersLabel)
 
         If block IsNot Nothing Then
 
@@ -630,7 +630,7 @@ Partial Public Class FileNumberInfo
         Handles uxSellersLabel.MouseDown
 
         Dim prim As FormattedTextBlock = CType(uxSellersLabel.LabelElement.Children(2).Children(1).GetType().GetField("textPrimitiveImpl", (BindingFlags.SetProperty Or BindingFlags.NonPublic Or BindingFlags.Instance)).GetValue(uxSellersLabel.LabelElement.Children(2).Children(1)), TextPrimitiveHtmlImpl).TextBlock
-        Dim block As FormattedText = IsMouseOverBlock(prim, e)
+        Dim block As FormattedText = IsMouseOverBlock(prim, e, uxSellersLabel)
 
         If block IsNot Nothing Then
 

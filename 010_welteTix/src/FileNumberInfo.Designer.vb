@@ -340,7 +340,7 @@ Partial Class FileNumberInfo
         Me.uxPlayersHeadingLabel.Dock = System.Windows.Forms.DockStyle.Top
         Me.uxPlayersHeadingLabel.Font = New System.Drawing.Font("Segoe UI", 10.0!, System.Drawing.FontStyle.Bold)
         Me.uxRightPanel.PanelContainer.Controls.Add(Me.uxPlayersHeadingLabel)
-        ' RadLabel1 stands under the property label; its element converts the property label's mouse points
+        ' RadLabel1 is a hidden, empty label; no code reads it
         Me.RadLabel1.SetBounds(0, 0, 0, 0)
         Me.RadLabel1.Visible = False
         Me.SplitPanel1.Controls.Add(Me.RadLabel1)
