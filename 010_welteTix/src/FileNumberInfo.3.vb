@@ -491,8 +491,6 @@ Partial Public Class FileNumberInfo
                         totals.totalSeller += setlrec.SITMTOTAL
                 End Select
             Next
-            'Line 802
-            totals.totalSeller += totals.sellercharges
             ' Line 303
             totals.cashFromToBorrower303 = totals.grossBuyer - totals.totalBuyer
             ' Line 603
