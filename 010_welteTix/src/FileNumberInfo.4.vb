@@ -268,10 +268,10 @@ Partial Public Class FileNumberInfo
 
                 Dim destFile As String = IO.Path.Combine(_fullPath, IO.Path.GetFileName(_path))
                 If Not _docsInCloud Then
-                    ' AllDialogs shows the Windows copy and overwrite dialogs. No UICancelOption
-                    ' is passed, so cancelling a dialog raises an exception out of this handler.
+                    ' AllDialogs shows the Windows copy and overwrite dialogs. Cancelling a
+                    ' dialog skips that file and the loop carries on with the rest.
                     My.Computer.FileSystem.CopyFile(_path, destFile,
-                      Microsoft.VisualBasic.FileIO.UIOption.AllDialogs)
+                      Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
                 Else
                     Dim result As DialogResult = DialogResult.Yes
                     ' The overwrite prompt appears only when the destination path matches a
@@ -322,7 +322,7 @@ Partial Public Class FileNumberInfo
                     Dim result As DialogResult = Windows.Forms.DialogResult.Yes
                     If Not _docsInCloud Then
                         ' When the documents are not in the cloud, the overwrite check looks at
-                        ' the disk. In the cloud branch below, the check looks at the loaded email
+                        ' the disk. In the cloud branch below, the check looks at the loaded document
                         ' list instead.
                         If IO.File.Exists(_fullPath + fileName) Then
                             result = MessageBox.Show(Me, fileName & " already exists. Overwrite?",
@@ -337,7 +337,7 @@ Partial Public Class FileNumberInfo
                             End Using
                         End If
                     Else
-                        If _emails.Where(Function(d) d.fullName = fileName).Select(Function(d) d).SingleOrDefault IsNot Nothing Then
+                        If _docs.Where(Function(d) d.fullName = _fullPath + fileName).Select(Function(d) d).SingleOrDefault IsNot Nothing Then
                             result = MessageBox.Show(Me, fileName & " already exists. Overwrite?",
                                             "Already Exists",
                                             MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -353,6 +353,8 @@ Partial Public Class FileNumberInfo
                     End If
                 End If
             Next
+
+            LoadDocuments()
         End If
     End Sub
 
@@ -391,10 +393,10 @@ Partial Public Class FileNumberInfo
                 Dim destFile As String = IO.Path.Combine(_fullPath, IO.Path.GetFileName(_path))
                 If Not _docsInCloud Then
                     My.Computer.FileSystem.CopyFile(_path, destFile,
-                      Microsoft.VisualBasic.FileIO.UIOption.AllDialogs)
+                      Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
                 Else
                     Dim result As DialogResult = DialogResult.Yes
-                    If _docs.Where(Function(d) d.fullName = destFile).Select(Function(d) d).SingleOrDefault IsNot Nothing Then
+                    If _emails.Where(Function(d) d.fullName = destFile).Select(Function(d) d).SingleOrDefault IsNot Nothing Then
                         result = MessageBox.Show(Me, IO.Path.GetFileName(destFile) & " already exists. Overwrite?",
                                         "Already Exists",
                                         MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -411,7 +413,7 @@ Partial Public Class FileNumberInfo
                 End If
             Next
 
-            LoadDocuments()
+            LoadEmails()
         Else
             Dim dataObject = New OutlookDataObject(e.Data)
             Dim filenames As String()
@@ -448,7 +450,7 @@ Partial Public Class FileNumberInfo
                             End Using
                         End If
                     Else
-                        If _emails.Where(Function(d) d.fullName = fileName).Select(Function(d) d).SingleOrDefault IsNot Nothing Then
+                        If _emails.Where(Function(d) d.fullName = _fullPath + fileName).Select(Function(d) d).SingleOrDefault IsNot Nothing Then
                             result = MessageBox.Show(Me, fileName & " already exists. Overwrite?",
                                             "Already Exists",
                                             MessageBoxButtons.YesNo, MessageBoxIcon.Question)
