@@ -300,12 +300,15 @@ Partial Public Class FileNumberInfo
         If originalTime > 0 Then
             Dim myVal As String = originalTime.ToString
             If myVal.Length < 6 Then
-                myVal = "0" + myVal
+                myVal = myVal.PadLeft(6, "0"c)
             End If
             Dim midVal As String = "AM"
-            ' The suffix is PM only above 120000; 120000 itself keeps AM.
-            If originalTime > 120000 Then
+            ' The suffix is PM from 120000 on, and hours from 13 on are shown on the 12-hour clock.
+            If originalTime >= 120000 Then
                 midVal = "PM"
+                If originalTime >= 130000 Then
+                    myVal = (originalTime - 120000).ToString("000000")
+                End If
             End If
             'return the value constructed
             convertedTime = Mid(myVal, 1, 2) & ":" & Mid(myVal, 3, 2) & ":" & Mid(myVal, 5) & " " & midVal
