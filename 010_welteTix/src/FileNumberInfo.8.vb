@@ -29,8 +29,12 @@ Partial Public Class FileNumberInfo
             Dim doc As Documents = CType(row.DataBoundItem, Documents)
             If _docsInCloud = False Then
                 If System.IO.File.Exists(doc.fullName) Then
-                    System.IO.File.Delete(doc.fullName)
-                    selectedDocs.Add(doc)
+                    Try
+                        System.IO.File.Delete(doc.fullName)
+                        selectedDocs.Add(doc)
+                    Catch ex As Exception
+                        MessageBox.Show(Me, ex.Message, "Delete")
+                    End Try
                 End If
             Else
                 Dim ccLinkClient As New ccData()
@@ -67,8 +71,8 @@ Partial Public Class FileNumberInfo
     End Sub
 
     Private Sub UploadArchivedDocuments()
-        ' Every exception is swallowed. A failure partway through leaves earlier uploads in place
-        ' and skips the list refresh.
+        ' Every exception is shown to the user. A failure partway through leaves earlier uploads in
+        ' place and skips the list refresh.
         Try
             Dim credentials = Classes.Credentials.GetLinkCredentials(_dataPath)
             If credentials Is Nothing Then
@@ -137,7 +141,7 @@ Partial Public Class FileNumberInfo
 
             archivedocBase.GetUploadDocumentsList(_clientNo, _fileNo, _dataPath)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -401,7 +405,7 @@ Partial Public Class FileNumberInfo
             cBase.StartProgram(1, cArray)
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "Lien Search")
         End Try
         ' This runs outside the Try, so the lists are reloaded even when StartProgram fails.
         LoadGatewayItems()
@@ -458,7 +462,7 @@ Partial Public Class FileNumberInfo
             cBase.StartProgram(10, cArray)
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "Survey")
         End Try
         LoadGatewayItems()
     End Sub
@@ -480,7 +484,7 @@ Partial Public Class FileNumberInfo
             cBase.StartProgram(4, cArray)
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "eRecording")
         End Try
         LoadGatewayItems()
     End Sub
@@ -503,7 +507,7 @@ Partial Public Class FileNumberInfo
             cBase.StartProgram(3, cArray)
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "Title Search")
         End Try
         LoadGatewayItems()
     End Sub
@@ -528,7 +532,7 @@ Partial Public Class FileNumberInfo
 
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "DoxPassport")
         End Try
     End Sub
 
@@ -553,7 +557,7 @@ Partial Public Class FileNumberInfo
 
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "Gateway")
         End Try
     End Sub
 
@@ -577,7 +581,7 @@ Partial Public Class FileNumberInfo
 
 
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, "NotaryLoop")
         End Try
     End Sub
 
