@@ -40,9 +40,9 @@ Public Class FileNumberRequiredItemsEditForm
 
             _critItem = New CRITITEM
             _critItem.ID = 0
-            ' The round trip through a date-only string drops the time of day, so a new item's
+            ' Only the date part is kept, which drops the time of day, so a new item's
             ' order date is today at midnight.
-            _critItem.ORDERDATE = CDate(today.ToString("MM/dd/yyyy"))
+            _critItem.ORDERDATE = today.Date
         Else
             Me.Text = _critItem.TYPE & " - " & _critItem.FILENO
         End If
