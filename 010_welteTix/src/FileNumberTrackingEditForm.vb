@@ -151,7 +151,7 @@ Public Class FileNumberTrackingEditForm
                 ' example, 13:05:09 gives a time of "130509" and a display ending "@ 01:05 PM".
                 ' The time picker must hold a value, or .Value throws and the Catch below handles
                 ' it.
-                _activity.TACTSTDATE = CDate(Me.uxStartDatePicker.Value.ToString("MM/dd/yyyy") & " " & Me.uxStartTimePicker.Value.Value.ToString("HH:mm:ss"))
+                _activity.TACTSTDATE = New Date(Me.uxStartDatePicker.Value.Year, Me.uxStartDatePicker.Value.Month, Me.uxStartDatePicker.Value.Day, Me.uxStartTimePicker.Value.Value.Hour, Me.uxStartTimePicker.Value.Value.Minute, Me.uxStartTimePicker.Value.Value.Second)
                 _activity.TACTSTTIME = Me.uxStartTimePicker.Value.Value.ToString("HHmmss")
                 _activity.TACTSTDATEDisplay = _activity.TACTSTDATE.Value.ToString("MM/dd/yyyy @ hh:mm tt")
             End If
@@ -161,7 +161,7 @@ Public Class FileNumberTrackingEditForm
                 _activity.TACTNDTIME = -1
                 _activity.TACTNDDATEDisplay = String.Empty
             Else
-                _activity.TACTNDDATE = CDate(Me.uxNeedByDatePicker.Value.ToString("MM/dd/yyyy") & " " & Me.uxNeedByTimePicker.Value.Value.ToString("HH:mm:ss"))
+                _activity.TACTNDDATE = New Date(Me.uxNeedByDatePicker.Value.Year, Me.uxNeedByDatePicker.Value.Month, Me.uxNeedByDatePicker.Value.Day, Me.uxNeedByTimePicker.Value.Value.Hour, Me.uxNeedByTimePicker.Value.Value.Minute, Me.uxNeedByTimePicker.Value.Value.Second)
                 _activity.TACTNDTIME = Me.uxNeedByTimePicker.Value.Value.ToString("HHmmss")
                 _activity.TACTNDDATEDisplay = _activity.TACTNDDATE.Value.ToString("MM/dd/yyyy @ hh:mm tt")
             End If
@@ -171,7 +171,7 @@ Public Class FileNumberTrackingEditForm
                 _activity.TACTEDTIME = -1
                 _activity.TACTEDDATEDisplay = String.Empty
             Else
-                _activity.TACTEDDATE = CDate(Me.uxFinishedDatePicker.Value.ToString("MM/dd/yyyy") & " " & Me.uxFinishedTimePicker.Value.Value.ToString("HH:mm:ss"))
+                _activity.TACTEDDATE = New Date(Me.uxFinishedDatePicker.Value.Year, Me.uxFinishedDatePicker.Value.Month, Me.uxFinishedDatePicker.Value.Day, Me.uxFinishedTimePicker.Value.Value.Hour, Me.uxFinishedTimePicker.Value.Value.Minute, Me.uxFinishedTimePicker.Value.Value.Second)
                 _activity.TACTEDTIME = Me.uxFinishedTimePicker.Value.Value.ToString("HHmmss")
                 _activity.TACTEDDATEDisplay = _activity.TACTEDDATE.Value.ToString("MM/dd/yyyy @ hh:mm tt")
             End If
