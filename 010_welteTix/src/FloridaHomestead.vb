@@ -37,7 +37,7 @@ Public Class FloridaHomestead
             uxSubmitOrder.Enabled = False
             Exit Sub
         Else
-            uxSubmitOrder.Enabled = True
+            uxSubmitOrder.Enabled = uxRepresentative.Items.Count > 0
         End If
 
 
@@ -534,7 +534,7 @@ Public Class FloridaHomestead
                         ' Grid rows are bound to the orders list, so each row's item is a
                         ' tblFloridaHomesteadCheck.
                         Dim item As tblFloridaHomesteadCheck = CType(e.Row.DataBoundItem, tblFloridaHomesteadCheck)
-                        Dim request As Net.WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/FloridaHomesteadCheck/cancelFloridaHomesteadCheckOrder?repEmailAddress=" & creds.userName & "&telteNexID=" & item.OrderID & "&reason=" & rejReason & "&CCMasterID=" & item.CCMasterID & "&ClientID=" & clientId))
+                        Dim request As Net.WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/FloridaHomesteadCheck/cancelFloridaHomesteadCheckOrder?repEmailAddress=" & creds.userName & "&telteNexID=" & item.OrderID & "&reason=" & Uri.EscapeDataString(rejReason) & "&CCMasterID=" & item.CCMasterID & "&ClientID=" & clientId))
                         request.Method = "GET"
                         ' The timeout is 60000 ms, which is 60 seconds.
                         request.Timeout = 60000
