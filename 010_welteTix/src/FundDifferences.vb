@@ -416,7 +416,7 @@ Public Class FundDifferences
                                 ' EFFTIME is an HHmmss number, so a morning time loses its leading
                                 ' zero. For example 93000 becomes "093000".
                                 If stringTime.Length < 6 Then
-                                    stringTime = "0" & stringTime
+                                    stringTime = stringTime.PadLeft(6, "0"c)
                                 End If
                                 ' Mid is 1-based. "093000" becomes "09:30:00".
                                 stringTime = Mid(stringTime, 1, 2) & ":" & Mid(stringTime, 3, 2) & ":" & Mid(stringTime, 5)
@@ -1195,7 +1195,7 @@ Public Class FundDifferences
                 ' The text control sits outside the visible client area and is used only to turn
                 ' plain text into RTF. Setting Text replaces its whole contents, so each import
                 ' starts from empty.
-                If uxInsuredInstrumentsCheckBox.Checked Then
+                If uxInsuredInstrumentsCheckBox.Checked AndAlso commitment IsNot Nothing Then
                     _textControl.Text = commitment.requirements
                     _textControl.Refresh()
 
@@ -1221,7 +1221,7 @@ Public Class FundDifferences
                     Dim existingParcelValues As String = pDal.SaveParcel(parcel, args(1).Trim, parcel.PROPID, parcel.TYPECODE)
                 End If
 
-                If uxRequirementsCheckBox.Checked Then
+                If uxRequirementsCheckBox.Checked AndAlso commitment IsNot Nothing Then
                     ' Other requirements are saved as the CAR parcel, with the same formatting
                     ' steps.
                     _textControl.Text = commitment.otherRequirements
@@ -1240,7 +1240,7 @@ Public Class FundDifferences
                     Dim existingParcelValues As String = pDal.SaveParcel(parcel, args(1).Trim, parcel.PROPID, parcel.TYPECODE)
                 End If
 
-                If uxExceptionsCheckBox.Checked Then
+                If uxExceptionsCheckBox.Checked AndAlso commitment IsNot Nothing Then
                     ' Exceptions are saved as the CE parcel, with the same formatting steps.
                     _textControl.Text = commitment.exceptions
                     _textControl.Refresh()
