@@ -18,7 +18,7 @@ Partial Public Class GarbeTix
                 PictureBox1.SizeMode = PictureBoxSizeMode.Normal
                 PictureBox1.Image = Logo
                 ' Args needs at least three entries, because indexes 1 and 2 are read throughout
-                ' this form. A shorter array ends the load in the empty Catch.
+                ' this form. A shorter array ends the load in the Catch below.
                 Text = "Services Gateway - CPLs & Jackets - " + Args(1).Trim
 
                 btnCredentials.Visible = CredsCollab IsNot Nothing
@@ -90,17 +90,17 @@ Partial Public Class GarbeTix
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show("Could Not load" + vbNewLine + ex.Message)
             End Try
             ' The loading flag is cleared whether or not the Try block threw, since exceptions are
-            ' swallowed above.
+            ' caught above.
             loading = False
         End Using
     End Sub
 
     Private Function GetGarbeTixLogin() As Boolean
         Dim jsonString As String
-        jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/ValidateLogin?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Creds.userName, "")
+        jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/ValidateLogin?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Uri.EscapeDataString(Creds.userName), "")
         Dim validateLoginResponse As newGarbeTixValidateLoginResponse = jsonSerializer.Deserialize(Of newGarbeTixValidateLoginResponse)(jsonString)
 
         ' Any error the portal reports is shown to the user, and the caller then opens the
@@ -115,7 +115,7 @@ Partial Public Class GarbeTix
 
     Private Function GetGarbeTixOrderEndorsements(orderID As String) As List(Of tblGarbeTixOrderEndorsement)
         Dim jsonStringA As String
-        jsonStringA = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetOrderEndorsements?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Creds.userName + "&orderID=" + orderID, "")
+        jsonStringA = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetOrderEndorsements?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Uri.EscapeDataString(Creds.userName) + "&orderID=" + orderID, "")
         Dim jacketOrderEndorsementsResponse As List(Of tblGarbeTixOrderEndorsement) = jsonSerializer.Deserialize(Of List(Of tblGarbeTixOrderEndorsement))(jsonStringA)
 
         ' A null deserialization result is returned as Nothing, so callers must check for it.
@@ -131,7 +131,7 @@ Partial Public Class GarbeTix
             Dim parameters As String = String.Empty
             parameters += "CCMasterID=" + CcMasterId.ToString
             parameters += "&ClientID=" + ClientId.ToString
-            parameters += "&emailAddress=" + Creds.userName
+            parameters += "&emailAddress=" + Uri.EscapeDataString(Creds.userName)
             ' Concatenating with & turns a dropdown with no selection into an empty parameter
             ' value rather than an error.
             parameters &= "&agentID=" & uxAgentDropDown.SelectedValue
@@ -161,16 +161,29 @@ Partial Public Class GarbeTix
 
             Dim tiendorsers As List(Of TIENDORSEMENT) = (New TiEndorsementsDAL(Args(2), DbEngine)).GetTiEndorsements(Args(1))
 
-            ' Names match by case-insensitive substring, so an endorsement "ALTA 9" also fills a
-            ' row named "ALTA 9-06". When several endorsements match one row, the last one in
-            ' tiendorsers wins.
+            ' A row takes an endorsement's prices when its Name equals ENDNAME, ignoring case, or
+            ' when it is the only row whose Name contains ENDNAME, so an endorsement "ALTA 9" also
+            ' fills a lone row named "ALTA 9-06". An empty ENDNAME matches nothing. When several
+            ' endorsements match one row, the last one in tiendorsers wins.
             For Each endorser As TIENDORSEMENT In tiendorsers
+                If String.IsNullOrEmpty(endorser.ENDNAME) Then Continue For
+                Dim endName As String = endorser.ENDNAME.ToLower
+                Dim matchedRow As Telerik.WinControls.UI.GridViewRowInfo = Nothing
+                Dim matchCount As Integer = 0
                 For Each row As Telerik.WinControls.UI.GridViewRowInfo In uxJacketEndorsementsRadGridView.Rows
-                    If row.Cells("Name").Value.ToString.ToLower.Contains(endorser.ENDNAME.ToLower) Then
-                        row.Cells("colNet").Value = endorser.PREMIUMDLR
-                        row.Cells("colRemittance").Value = endorser.REMITDLR
+                    If row.Cells("Name").Value.ToString.ToLower.Contains(endName) Then
+                        matchedRow = row
+                        matchCount += 1
+                        If row.Cells("Name").Value.ToString.ToLower = endName Then
+                            matchCount = 1
+                            Exit For
+                        End If
                     End If
                 Next
+                If matchCount = 1 Then
+                    matchedRow.Cells("colNet").Value = endorser.PREMIUMDLR
+                    matchedRow.Cells("colRemittance").Value = endorser.REMITDLR
+                End If
             Next
         Catch ex As Exception
             MessageBox.Show("Could Not load Endorsements" + vbNewLine + ex.Message)
@@ -179,7 +192,7 @@ Partial Public Class GarbeTix
 
     Private Sub GetGarbeTixAgentsList()
         Dim jsonString As String
-        jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetAgents?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Creds.userName, "")
+        jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetAgents?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Uri.EscapeDataString(Creds.userName), "")
         Dim getAgentsResponse As newGarbeTixGetAgentsResponse = jsonSerializer.Deserialize(Of newGarbeTixGetAgentsResponse)(jsonString)
 
         If getAgentsResponse IsNot Nothing Then
@@ -198,7 +211,7 @@ Partial Public Class GarbeTix
         ' name.
         If uxAgentDropDown.SelectedValue <> Nothing Then
             Dim jsonString As String
-            jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetAgentBranches?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Creds.userName + "&agentID=" + uxAgentDropDown.SelectedValue.ToString, "")
+            jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetAgentBranches?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Uri.EscapeDataString(Creds.userName) + "&agentID=" + uxAgentDropDown.SelectedValue.ToString, "")
             Dim getAgentBranchesResponse As newGarbeTixGetAgentBranchesResponse = jsonSerializer.Deserialize(Of newGarbeTixGetAgentBranchesResponse)(jsonString)
 
             If getAgentBranchesResponse IsNot Nothing Then
@@ -213,7 +226,7 @@ Partial Public Class GarbeTix
 
     Private Sub GetGarbeTixTransactionTypes()
         Dim jsonString As String
-        jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/TransactionType?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Creds.userName, "")
+        jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/TransactionType?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Uri.EscapeDataString(Creds.userName), "")
 
         Dim transactionTypeResponse As newGarbeTixTransactionTypeResponse = jsonSerializer.Deserialize(Of newGarbeTixTransactionTypeResponse)(jsonString)
 
@@ -255,7 +268,7 @@ Partial Public Class GarbeTix
         If uxAgentDropDown.SelectedValue = Nothing Or uxStateDropDown.SelectedValue = Nothing Or uxTransactionTypeDropDown.SelectedValue = Nothing Then Exit Sub
 
         Dim jsonString As String
-        jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetFileTypes?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Creds.userName + "&agentID=" + uxAgentDropDown.SelectedValue.ToString + "&stateID=" + uxStateDropDown.SelectedValue.ToString + "&transactionTypeID=" + uxTransactionTypeDropDown.SelectedValue.ToString, "")
+        jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetFileTypes?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Uri.EscapeDataString(Creds.userName) + "&agentID=" + uxAgentDropDown.SelectedValue.ToString + "&stateID=" + uxStateDropDown.SelectedValue.ToString + "&transactionTypeID=" + uxTransactionTypeDropDown.SelectedValue.ToString, "")
         Dim fileTypeResponse As newGarbeTixFileTypeResponse = jsonSerializer.Deserialize(Of newGarbeTixFileTypeResponse)(jsonString)
 
         If fileTypeResponse IsNot Nothing Then
@@ -326,7 +339,7 @@ Partial Public Class GarbeTix
         If uxAgentDropDown.SelectedValue = Nothing Or uxStateDropDown.SelectedValue = Nothing Or uxTransactionTypeDropDown.SelectedValue = Nothing Or uxFileTypeDropDown.SelectedValue = Nothing Then Exit Sub
 
         Dim jsonString As String
-        jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetProductCategoriesByFileType?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Creds.userName + "&agentID=" + uxAgentDropDown.SelectedValue.ToString + "&stateID=" + uxStateDropDown.SelectedValue.ToString + "&transactionTypeID=" + uxTransactionTypeDropDown.SelectedValue.ToString + "&fileTypeID=" + uxFileTypeDropDown.SelectedValue.ToString, "")
+        jsonString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetProductCategoriesByFileType?CCMasterID=" + CcMasterId.ToString + "&ClientID=" + CStr(ClientId) + "&emailAddress=" + Uri.EscapeDataString(Creds.userName) + "&agentID=" + uxAgentDropDown.SelectedValue.ToString + "&stateID=" + uxStateDropDown.SelectedValue.ToString + "&transactionTypeID=" + uxTransactionTypeDropDown.SelectedValue.ToString + "&fileTypeID=" + uxFileTypeDropDown.SelectedValue.ToString, "")
         Dim productCategoryResponse As newGarbeTixProductCategoryResponse = jsonSerializer.Deserialize(Of newGarbeTixProductCategoryResponse)(jsonString)
 
         If productCategoryResponse IsNot Nothing Then

@@ -25,7 +25,7 @@ Partial Public Class GarbeTix
             Exit Sub
         End If
 
-        Dim string_response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetProductTypesByFileTypeAndProductCategory?CCMasterID=" & CcMasterId.ToString() & "&ClientID=" & ClientId & "&emailAddress=" & Creds.userName & "&agentID=" & uxAgentDropDown.SelectedValue.ToString() & "&stateID=" & uxStateDropDown.SelectedValue.ToString() & "&transactionTypeID=" & uxTransactionTypeDropDown.SelectedValue.ToString() & "&fileTypeID=" & uxFileTypeDropDown.SelectedValue.ToString() & "&productCategoryID=" & uxProductCategoryDropDown.SelectedValue.ToString(), "")
+        Dim string_response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/GetProductTypesByFileTypeAndProductCategory?CCMasterID=" & CcMasterId.ToString() & "&ClientID=" & ClientId & "&emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&agentID=" & uxAgentDropDown.SelectedValue.ToString() & "&stateID=" & uxStateDropDown.SelectedValue.ToString() & "&transactionTypeID=" & uxTransactionTypeDropDown.SelectedValue.ToString() & "&fileTypeID=" & uxFileTypeDropDown.SelectedValue.ToString() & "&productCategoryID=" & uxProductCategoryDropDown.SelectedValue.ToString(), "")
         Dim productTypes = jsonSerializer.Deserialize(Of newGarbeTixProductTypeResponse)(string_response)
         If productTypes Is Nothing Then Exit Sub
         garbeTixProductTypeList = productTypes.productTypeData.OrderBy(Function(x) x.product_type).ToList()
@@ -37,7 +37,7 @@ Partial Public Class GarbeTix
     End Sub
 
     Private Sub GetGarbeTixStateList()
-        Dim string_response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/StateList?CCMasterID=" & CcMasterId.ToString() & "&ClientID=" & ClientId & "&emailAddress=" & Creds.userName, "")
+        Dim string_response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/StateList?CCMasterID=" & CcMasterId.ToString() & "&ClientID=" & ClientId & "&emailAddress=" & Uri.EscapeDataString(Creds.userName), "")
         Dim stateList = jsonSerializer.Deserialize(Of newGarbeTixStateListResponse)(string_response)
         If stateList IsNot Nothing Then
             ' States are kept only if the selected agent lists them. The agent is looked up by
@@ -80,7 +80,7 @@ Partial Public Class GarbeTix
 
     Private Sub GetGarbeTixCountyList()
         If Not uxStateDropDown.SelectedValue = Nothing Then
-            Dim string_response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/CountyListByState?CCMasterID=" & CcMasterId.ToString() & "&ClientID=" & ClientId & "&emailAddress=" & Creds.userName & "&stateID=" & uxStateDropDown.SelectedValue.ToString(), "")
+            Dim string_response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/New/CPLJacket/GarbeTix/CountyListByState?CCMasterID=" & CcMasterId.ToString() & "&ClientID=" & ClientId & "&emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&stateID=" & uxStateDropDown.SelectedValue.ToString(), "")
             Dim countyList = jsonSerializer.Deserialize(Of newGarbeTixCountyListResponse)(string_response)
             If countyList IsNot Nothing Then
                 ' Counties are filtered again by the selected state after the request, so only
