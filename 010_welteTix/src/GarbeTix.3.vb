@@ -140,7 +140,7 @@ Partial Public Class GarbeTix
     End Sub
 
     Private Sub CplJacketDocumentsThread_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles CplJacketDocumentsThread.DoWork
-        docs.Clear()
+        docs = New List(Of tblDocument)
         ' Otherwise documents come from the archive folder. Args(2) has "ARCHIVE DOCUMENTS\"
         ' appended directly, so it must already end with a path separator.
         If DocsInCloud = True Then
