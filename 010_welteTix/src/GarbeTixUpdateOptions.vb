@@ -126,15 +126,29 @@ Public Class GarbeTixUpdateOptions
 
         For Each tiEnd As TIENDORSEMENT In TiEndorsements
 
+            If String.IsNullOrEmpty(tiEnd.ENDNAME) Then Continue For
+            Dim endName As String = tiEnd.ENDNAME.ToLower
+            Dim matchedRow As Telerik.WinControls.UI.GridViewRowInfo = Nothing
+            Dim matchCount As Integer = 0
+
             For Each gv As Telerik.WinControls.UI.GridViewRowInfo In uxJacketEndorsementsRadGridView.Rows
-                ' Rows already ticked from the saved order keep their saved prices. Any other row
-                ' whose Name contains ENDNAME, ignoring case, takes the order's prices. An empty
-                ' ENDNAME matches every such row.
-                If gv.Cells("colSelected").Value <> True AndAlso gv.Cells("Name").Value.ToString.ToLower.Contains(tiEnd.ENDNAME.ToLower) Then
-                    gv.Cells("colNet").Value = tiEnd.PREMIUMDLR
-                    gv.Cells("colRemittance").Value = tiEnd.REMITDLR
+                ' Rows already ticked from the saved order keep their saved prices. Another row
+                ' takes the order's prices when its Name equals ENDNAME, ignoring case, or when it
+                ' is the only such row whose Name contains ENDNAME. An empty ENDNAME matches nothing.
+                If gv.Cells("colSelected").Value <> True AndAlso gv.Cells("Name").Value.ToString.ToLower.Contains(endName) Then
+                    matchedRow = gv
+                    matchCount += 1
+                    If gv.Cells("Name").Value.ToString.ToLower = endName Then
+                        matchCount = 1
+                        Exit For
+                    End If
                 End If
             Next
+
+            If matchCount = 1 Then
+                matchedRow.Cells("colNet").Value = tiEnd.PREMIUMDLR
+                matchedRow.Cells("colRemittance").Value = tiEnd.REMITDLR
+            End If
 
         Next
 
