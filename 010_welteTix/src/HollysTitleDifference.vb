@@ -170,7 +170,7 @@ Public Class HollysTitleDifference
                                     diff.Code = generalNode.Name.ToUpper
                                     diff.Name = generalNode.Name.ToUpper
                                     diff.NewValue = generalNode.InnerText
-                                    diff.CurrentValue = ccFile.CCMaster.LOANAMOUNT.Value
+                                    diff.CurrentValue = ccFile.CCMaster.LOANAMOUNT.ToString
                                     diff.Description = "Loan Amount"
                                     differences.Add(diff)
                                 End If
@@ -289,10 +289,10 @@ Public Class HollysTitleDifference
                     'BUYER
                     appNode = xmlDoc.DocumentElement.SelectSingleNode("/APPLICATION/BUYERS")
                     If Not appNode Is Nothing Then
+                        Dim bsCity As String = String.Empty
+                        Dim bsState As String = String.Empty
                         For Each buyer As XmlNode In appNode.ChildNodes
                             Dim bsOrder As Integer = 0
-                            Dim bsCity As String = String.Empty
-                            Dim bsState As String = String.Empty
 
                             If buyer.Name.ToUpper = "CITY_STATE" Then
                                 Dim s As String = appNode.SelectSingleNode("CITY_STATE").InnerText
@@ -300,7 +300,7 @@ Public Class HollysTitleDifference
                                     Dim st() As String = s.Split(",")
                                     If st.Length > 0 Then
                                         bsCity = st(0)
-                                        bsState = st(1)
+                                        bsState = If(st.Length > 1, st(1), String.Empty)
                                     End If
                                 End If
                             Else
@@ -394,10 +394,10 @@ Public Class HollysTitleDifference
                     'SELLER
                     appNode = xmlDoc.DocumentElement.SelectSingleNode("/APPLICATION/SELLERS")
                     If Not appNode Is Nothing Then
+                        Dim bsCity As String = String.Empty
+                        Dim bsState As String = String.Empty
                         For Each buyer As XmlNode In appNode.ChildNodes
                             Dim bsOrder As Integer = 0
-                            Dim bsCity As String = String.Empty
-                            Dim bsState As String = String.Empty
 
                             If buyer.Name.ToUpper = "CITY_STATE" Then
                                 Dim s As String = appNode.SelectSingleNode("CITY_STATE").InnerText
@@ -405,7 +405,7 @@ Public Class HollysTitleDifference
                                     Dim st() As String = s.Split(",")
                                     If st.Length > 0 Then
                                         bsCity = st(0)
-                                        bsState = st(1)
+                                        bsState = If(st.Length > 1, st(1), String.Empty)
                                     End If
                                 End If
                             Else
@@ -572,11 +572,10 @@ Public Class HollysTitleDifference
                             End If
 
                             locationIndex += 1
-                            ' The label used in Name and Description runs 1, 3, 4, 5 and so on,
-                            ' because after the first property locationIndex is 1 and the label
-                            ' becomes 1 + 2. The label is display text only; the accept step finds
+                            ' The label used in Name and Description runs 1, 2, 3 and so on. The
+                            ' label is display text only; the accept step finds
                             ' a property by its current value, not by this number.
-                            Dim n As Integer = locationIndex + 2
+                            Dim n As Integer = locationIndex + 1
                             sOrder = n.ToString
                         Next
                     End If
@@ -707,8 +706,9 @@ Public Class HollysTitleDifference
                     HelperFunctions.ResizeGridColumns(uxChangesGrid)
                 End If
             Catch ex As Exception
-                ' Load errors are swallowed. The dialog opens with whatever rows were bound,
+                ' Load errors are reported in a message. The dialog opens with whatever rows were bound,
                 ' possibly none, and any parcel texts saved before the failure stay saved.
+                MessageBox.Show("There was an error loading the changes - " + vbCrLf + ex.Message)
                 Exit Sub
             End Try
         End Using
