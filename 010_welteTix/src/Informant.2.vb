@@ -17,7 +17,7 @@ Partial Public Class Informant
     ''' <summary>
     ''' Fills the screen for one closing file. Steps run in order: read sponsor state, disable every
     ''' switch, sync the buyer and seller switches, re-enable per role, then restore saved file
-    ''' access. An exception at any step skips everything after it without a message.
+    ''' access. An exception at any step skips everything after it and its message is shown.
     ''' </summary>
     Private Sub StartInformant()
         Dim firstName As String = String.Empty
@@ -284,8 +284,8 @@ Partial Public Class Informant
             uxSellingBroker.Text = _entCcMaster.RLT2NAME
             uxSellingAgent.Text = _entCcMaster.RLT2CONTCT
             uxSellingAgentPhone.Text = _entCcMaster.RLT2PHONE1
-            If _entCcMaster.RLT1PHEXT1 <> String.Empty Then
-                uxSellingAgentPhone.Text = uxSellingAgentPhone.Text & " (ext. " & _entCcMaster.RLT1PHEXT2 & ")"
+            If _entCcMaster.RLT2PHEXT1 <> String.Empty Then
+                uxSellingAgentPhone.Text = uxSellingAgentPhone.Text & " (ext. " & _entCcMaster.RLT2PHEXT1 & ")"
             End If
 
             uxSellingAgentEmail.Text = _entCcMaster.RLT2AGTEML
@@ -354,6 +354,7 @@ Partial Public Class Informant
             HelperFunctions.ResizeGridColumns(uxFileNotesGrid)
 
         Catch ex As Exception
+            RadMessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -380,6 +381,7 @@ Partial Public Class Informant
                     "<html><span style=""color:#040203;font-size:10pt;""><strong>" & e.VisualItem.Data.Item("name").ToString & "</strong></span>"
 
                 cb.Enabled = True
+                cb.Visibility = Telerik.WinControls.ElementVisibility.Visible
             End If
 
             ' Only the exact lowercase string "true" counts as sponsored. Any other value shows
@@ -415,6 +417,7 @@ Partial Public Class Informant
                     "<html><span style=""color:#040203;font-size:10pt;""><strong>" & e.VisualItem.Data.Item("name").ToString & "</strong></span>"
 
                 cb.Enabled = True
+                cb.Visibility = Telerik.WinControls.ElementVisibility.Visible
             End If
 
             If e.VisualItem.Data.Item("sponsored").ToString = "true" Then
@@ -487,6 +490,7 @@ Partial Public Class Informant
                 If uxSponsorLender.Enabled Then uxSponsorLender.ToggleState = Enumerations.ToggleState.On
 
             Catch ex As Exception
+                RadMessageBox.Show(ex.Message)
             End Try
         End Using
     End Sub
