@@ -101,9 +101,9 @@ Partial Public Class Informant
         Dim toReturn As Boolean = False
         If email.Length Then
             Try
-                ' The query values are concatenated as they are, so they reach the URL exactly as
-                ' given.
-                Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(MakeRequestPath("user/isPlayerAlreadySponsoredForInformant" & "?emailAddress=" & email & "&ancillaryUserType=" & section & "&clientId=" & clientId))
+                ' The email is escaped before it is concatenated; the other query values reach the
+                ' URL exactly as given.
+                Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(MakeRequestPath("user/isPlayerAlreadySponsoredForInformant" & "?emailAddress=" & Uri.EscapeDataString(email) & "&ancillaryUserType=" & section & "&clientId=" & clientId))
                 request.Method = "GET"
                 ' The timeout is in milliseconds, so 60000 is 60 seconds.
                 request.Timeout = 60000 '60 sec
@@ -282,6 +282,7 @@ Partial Public Class Informant
                 ' The response body is only written to the console and never parsed.
                 Console.WriteLine(reader.ReadToEnd)
             End Using
+            toReturn = True
 
         Catch ex As Exception
             'Exception, just return false
@@ -487,13 +488,14 @@ Partial Public Class Informant
 
                 Case Enumerations.ToggleState.On
                     Using New WaitCursor
-                        ' The toggle is disabled and the access toggle enabled whatever
-                        ' SponsorPlayer returns, so turning the toggle On cannot be undone from
-                        ' here.
-                        SponsorPlayer("SellingBroker")
-                        uxSponsorSellingBroker.Enabled = False
-                        uxAllowFileAccessSellingBroker.Enabled = True
-                        uxSellingAgentStatus.Image = My.Resources.GreenCheckmark
+                        ' The toggle is disabled and the access toggle enabled only when
+                        ' SponsorPlayer succeeds, so turning the toggle On cannot be undone from
+                        ' here after success.
+                        If SponsorPlayer("SellingBroker") Then
+                            uxSponsorSellingBroker.Enabled = False
+                            uxAllowFileAccessSellingBroker.Enabled = True
+                            uxSellingAgentStatus.Image = My.Resources.GreenCheckmark
+                        End If
                     End Using
             End Select
         End If
@@ -508,10 +510,11 @@ Partial Public Class Informant
 
                 Case Enumerations.ToggleState.On
                     Using New WaitCursor
-                        SponsorPlayer("ListingBroker")
-                        uxSponsorListingBroker.Enabled = False
-                        uxAllowFileAccessListingBroker.Enabled = True
-                        uxListingAgentStatus.Image = My.Resources.GreenCheckmark
+                        If SponsorPlayer("ListingBroker") Then
+                            uxSponsorListingBroker.Enabled = False
+                            uxAllowFileAccessListingBroker.Enabled = True
+                            uxListingAgentStatus.Image = My.Resources.GreenCheckmark
+                        End If
                     End Using
             End Select
         End If
@@ -527,10 +530,11 @@ Partial Public Class Informant
 
                 Case Enumerations.ToggleState.On
                     Using New WaitCursor
-                        SponsorPlayer("Lender")
-                        uxSponsorLender.Enabled = False
-                        uxAllowFileAccessLender.Enabled = True
-                        uxLenderStatus.Image = My.Resources.GreenCheckmark
+                        If SponsorPlayer("Lender") Then
+                            uxSponsorLender.Enabled = False
+                            uxAllowFileAccessLender.Enabled = True
+                            uxLenderStatus.Image = My.Resources.GreenCheckmark
+                        End If
                     End Using
             End Select
         End If
@@ -546,10 +550,11 @@ Partial Public Class Informant
 
                 Case Enumerations.ToggleState.On
                     Using New WaitCursor
-                        SponsorPlayer("Investor")
-                        uxSponsorInvestor.Enabled = False
-                        uxAllowFileAccessInvestor.Enabled = True
-                        uxInvestorStatus.Image = My.Resources.GreenCheckmark
+                        If SponsorPlayer("Investor") Then
+                            uxSponsorInvestor.Enabled = False
+                            uxAllowFileAccessInvestor.Enabled = True
+                            uxInvestorStatus.Image = My.Resources.GreenCheckmark
+                        End If
                     End Using
             End Select
         End If
@@ -565,10 +570,11 @@ Partial Public Class Informant
 
                 Case Enumerations.ToggleState.On
                     Using New WaitCursor
-                        SponsorPlayer("Customer")
-                        uxSponsorCustomer.Enabled = False
-                        uxAllowFileAccessCustomer.Enabled = True
-                        uxCustomerStatus.Image = My.Resources.GreenCheckmark
+                        If SponsorPlayer("Customer") Then
+                            uxSponsorCustomer.Enabled = False
+                            uxAllowFileAccessCustomer.Enabled = True
+                            uxCustomerStatus.Image = My.Resources.GreenCheckmark
+                        End If
                     End Using
             End Select
         End If
@@ -611,7 +617,7 @@ Partial Public Class Informant
     ''' <summary>
     ''' Replaces the stored set rather than merging into it: every role is deleted first, then only
     ''' the roles whose toggles are On are added back. An exception between the two calls is
-    ''' swallowed, and the file is left with whatever the delete left.
+    ''' reported to the user, and the file is left with whatever the delete left.
     ''' </summary>
     Private Sub SetFileAccess()
         Using New WaitCursor
@@ -636,7 +642,7 @@ Partial Public Class Informant
 
                 End Using
             Catch ex As Exception
-
+                MsgBox("Unable to update file access. Please try again.")
             End Try
         End Using
     End Sub
