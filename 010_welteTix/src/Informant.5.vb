@@ -16,7 +16,7 @@ Partial Public Class Informant
     ''' </summary>
     Private Sub uxSetPermission_Click(sender As System.Object, e As System.EventArgs) Handles uxSetPermission.Click
 
-        If uxAttachDocumentsGridView.SelectedRows Is Nothing Then Return
+        If uxAttachDocumentsGridView.SelectedRows Is Nothing OrElse uxAttachDocumentsGridView.SelectedRows.Count = 0 Then Return
         If _UserChanged Then
             Dim playerEmails As New List(Of String)
             For Each li As Telerik.WinControls.UI.RadListDataItem In uxPlayersSelected.Items
