@@ -86,6 +86,7 @@ Partial Public Class Informant
             End If
 
             ' Builds one TrackingInfo per TRACKACT row, in row order.
+            If _entTrackAct IsNot Nothing Then
             For Each nu In _entTrackAct
 
                 Dim ti As New TrackingInfo
@@ -108,6 +109,7 @@ Partial Public Class Informant
                 _tracking.Add(ti)
 
             Next
+            End If
 
             ' Any exception from here on is caught and discarded, so every step after the failing
             ' one is skipped without notice.
@@ -245,14 +247,14 @@ Partial Public Class Informant
 
     ''' <summary>
     ''' Shown runs after Load has finished, so StartInformant sees whatever Load managed to fill.
-    ''' Its exceptions are discarded.
+    ''' Its exceptions are shown to the user.
     ''' </summary>
     Private Sub Informant_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Using New WaitCursor
             Try
                 StartInformant()
             Catch ex As Exception
-
+                MessageBox.Show(Me, ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End Using
 
