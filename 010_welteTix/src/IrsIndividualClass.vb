@@ -47,7 +47,7 @@ Public Class IrsIndividualClass
 		Else
 			Select Case _ForeignCountry
 				Case "T", "Y"
-					If _MailAddress.Trim = String.Empty Then Return True
+					If _CityName.Trim = String.Empty Then Return True
 				Case "F", "N", String.Empty
 					If _MailAddress.Trim = String.Empty Then
 						Return True
