@@ -208,15 +208,15 @@ Partial Public Class JALROVIOCplJackets
 
 		If e.Column.Name = "Edit" Then
 			If row.CPLorJacket = "CPL" Then
-				e.Column.IsVisible = True
+				e.CellElement.Visibility = Telerik.WinControls.ElementVisibility.Visible
 			Else
-				e.Column.IsVisible = False
+				e.CellElement.Visibility = Telerik.WinControls.ElementVisibility.Hidden
 			End If
 		ElseIf e.Column.Name = "Void" Then
 			If row.CPLorJacket = "UWR" Then
-				e.Column.IsVisible = False
+				e.CellElement.Visibility = Telerik.WinControls.ElementVisibility.Hidden
 			Else
-				e.Column.IsVisible = True
+				e.CellElement.Visibility = Telerik.WinControls.ElementVisibility.Visible
 			End If
 		End If
 	End Sub
