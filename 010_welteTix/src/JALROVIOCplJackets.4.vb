@@ -212,15 +212,23 @@ Partial Public Class JALROVIOCplJackets
         Else
             uxLenderParty.SelectedIndex = 0
         End If
+        dlg.Dispose()
         dlg = Nothing
     End Sub
 
+
+    Private _firmPickedWhileLoading As Boolean
 
     ' when selecting new item from Firm dropdown list then offices will build again against selected firm's InternalOrgId
     Private Sub UxFirm_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles UxFirm.SelectedIndexChanged
 
         ' Skipped while bLoading, so filling the firm list does not trigger an office load.
         If Not UxFirm.SelectedItem Is Nothing AndAlso Not bLoading Then
+            ' A firm picked while the last one's offices load gets its own load when that ends.
+            If _loadFirmOfficeThread.IsBusy Then
+                _firmPickedWhileLoading = True
+                Return
+            End If
             uxInitializeWaitingBar.StartWaiting()
             uxInitializeWaitingBar.Visible = True
             _loadFirmOfficeThread.RunWorkerAsync("1")
@@ -353,9 +361,10 @@ Partial Public Class JALROVIOCplJackets
                     End Using
                 End Using
             End Using
-            Dim frm As New frmViewReqResponse
-            frm.htmltoShow = output
-            frm.ShowDialog()
+            Using frm As New frmViewReqResponse
+                frm.htmltoShow = output
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -383,6 +392,11 @@ Partial Public Class JALROVIOCplJackets
     ''' then loads the letter or jacket types.
     ''' </summary>
     Private Sub _loadFirmOfficeThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _loadFirmOfficeThread.RunWorkerCompleted
+        If _firmPickedWhileLoading Then
+            _firmPickedWhileLoading = False
+            _loadFirmOfficeThread.RunWorkerAsync("1")
+            Return
+        End If
         uxInitializeWaitingBar.StopWaiting()
         uxInitializeWaitingBar.Visible = False
         Dim response = TryCast(e.Result, JALROVIOBusTransResponse)
