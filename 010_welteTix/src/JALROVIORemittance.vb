@@ -189,7 +189,7 @@ Public Class JALROVIORemittance
                 ' date is used.
                 dtConvert = CDate("#" & dtStr & "#")
             Else
-                If t.Length < 6 Then t = "0" & t
+                If t.Length < 6 Then t = t.PadLeft(6, "0"c)
                 t = Mid(t, 1, 2) & ":" & Mid(t, 3, 2) & ":" & Mid(t, 5)
                 dtConvert = CDate("#" & dtStr & " " & t & "#")
             End If
