@@ -94,7 +94,7 @@ Partial Public Class JALROVIORemittanceList
         If partner = "JALROVIO" Then
             ' This needs ClientID and creds, so it must run after they are loaded above. The rate
             ' states are fetched only for JALROVIO.
-            cplStates = JsonConvert.DeserializeObject(Of CPLStates)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Remittance/JALROVIOGetCPLRateStates?email=" & creds.userName & "&ClientID=" & ClientID, ""))
+            cplStates = JsonConvert.DeserializeObject(Of CPLStates)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Remittance/JALROVIOGetCPLRateStates?email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & ClientID, ""))
         End If
 
     End Sub
