@@ -240,7 +240,7 @@ Partial Public Class JALROVIORemittanceList
 
             e.Result = JsonConvert.DeserializeObject(Of RemitFilesResponse)(result)
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 #End Region
@@ -259,10 +259,13 @@ Partial Public Class JALROVIORemittanceList
 
     Private Sub _remittanceListThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _remittanceListThread.RunWorkerCompleted
         SetButtons(True)
-        ' There are four outcomes: no result (call failed), success with files (show the list and
+        ' There are five outcomes: an error raised in the worker (shown with its message), no
+        ' result (call failed), success with files (show the list and
         ' hide the review grid), success without files (clear the grid), and failure with the
         ' server's ErrorMessage.
-        If e.Result Is Nothing Then
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Error loading Remittance files list" & vbNewLine & e.Error.Message)
+        ElseIf e.Result Is Nothing Then
             MessageBox.Show("Error loading Remittance files list")
         ElseIf e.Result.success = True AndAlso e.Result.files IsNot Nothing Then
             SetDataSource(e.Result.files, uxFilesList, True)
