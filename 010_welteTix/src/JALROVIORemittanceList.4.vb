@@ -42,7 +42,7 @@ Partial Public Class JALROVIORemittanceList
 
             e.Result = resp
         Catch ex As Exception
-
+            e.Result = New RemitResponse With {.success = False, .ErrorMessage = ex.Message}
         End Try
     End Sub
 
@@ -106,7 +106,7 @@ Partial Public Class JALROVIORemittanceList
 
             e.Result = resp
         Catch ex As Exception
-
+            e.Result = New RemitResponse With {.success = False, .ErrorMessage = ex.Message}
         End Try
 
     End Sub
@@ -242,8 +242,9 @@ Partial Public Class JALROVIORemittanceList
         End If
         rgMessage.AutoSizeColumnsMode = Telerik.WinControls.UI.GridViewAutoSizeColumnsMode.Fill
 
-        ' Templates and summary rows are cleared first so that calling this again does not stack a
+        ' Relations, templates and summary rows are cleared first so that calling this again does not stack a
         ' second child level or totals row.
+        rgMessage.Relations.Clear()
         rgMessage.MasterTemplate.Templates.Clear()
         Dim allR As New List(Of remittance)
 
@@ -333,9 +334,9 @@ Partial Public Class JALROVIORemittanceList
 
     End Sub
     ''' <summary>
-    ''' effTime is read as digits HHMMSS: 93015 is padded to 093015 and becomes 09:30:15 AM. Values
-    ''' shorter than 5 digits, including -1 and 0, give midnight. A null or empty effDate returns an
-    ''' empty string.
+    ''' effTime is read as digits HHMMSS: 93015 is padded to 093015 and becomes 09:30:15 AM, and
+    ''' 3015 becomes 00:30:15. -1 and 0 give midnight. A null or empty effDate returns an empty
+    ''' string.
     ''' </summary>
     Private Function GetDateTime(effDate As String, effTime As Integer) As String
         Dim result As DateTime = DateTime.MinValue
@@ -347,12 +348,10 @@ Partial Public Class JALROVIORemittanceList
             timeVal = effTime.ToString()
             If timeVal = "-1" Then
                 result = CDate("#" & dateVal & "#")
-            ElseIf timeVal.Length < 5 Then
-                result = CDate("#" & dateVal & "#")
             Else
-                ' Five digits means a one-digit hour, so a leading zero keeps the hour in the
-                ' first two characters.
-                If timeVal.Length < 6 Then timeVal = "0" & timeVal
+                ' Fewer than six digits means the leading zeros were lost, so they are put back
+                ' to keep the hour in the first two characters.
+                If timeVal.Length < 6 Then timeVal = timeVal.PadLeft(6, "0"c)
                 timeVal = Mid(timeVal, 1, 2) & ":" & Mid(timeVal, 3, 2) & ":" & Mid(timeVal, 5)
                 result = CDate("#" & dateVal & " " & timeVal & "#")
             End If
