@@ -156,8 +156,8 @@ Partial Public Class JALROVIORemittanceList
     End Function
     ''' <summary>
     ''' Fees are collected in a fixed order: protection letter, service letter, "cpl", then "csl".
-    ''' GetFeeAmount uses them in that order. The filters are separate, so a charge named "Closing
-    ''' Protection Letter (CPL)" is added twice.
+    ''' GetFeeAmount uses them in that order. A charge matched by an earlier filter is not added
+    ''' again by a later one.
     ''' </summary>
     Private Function GetCPLFee(ByVal ccm As CCMASTER) As List(Of CPLFee)
         Dim result As New List(Of CPLFee)
@@ -187,7 +187,9 @@ Partial Public Class JALROVIORemittanceList
                 End If
             End If
             tmp = disclist.Where(Function(i)
-                                     Return i.DESCNAME.IndexOf("cpl", 0, StringComparison.OrdinalIgnoreCase) > -1
+                                     Return i.DESCNAME.IndexOf("cpl", 0, StringComparison.OrdinalIgnoreCase) > -1 AndAlso
+                                         i.DESCNAME.IndexOf("closing protection letter", 0, StringComparison.OrdinalIgnoreCase) = -1 AndAlso
+                                         i.DESCNAME.IndexOf("closing service letter", 0, StringComparison.OrdinalIgnoreCase) = -1
                                  End Function).ToList()
             If (Not tmp Is Nothing) Then
                 Dim tmp2 As List(Of CPLFee) = GetNamevalue(tmp)
@@ -196,7 +198,10 @@ Partial Public Class JALROVIORemittanceList
                 End If
             End If
             tmp = disclist.Where(Function(i)
-                                     Return i.DESCNAME.IndexOf("csl", 0, StringComparison.OrdinalIgnoreCase) > -1
+                                     Return i.DESCNAME.IndexOf("csl", 0, StringComparison.OrdinalIgnoreCase) > -1 AndAlso
+                                         i.DESCNAME.IndexOf("closing protection letter", 0, StringComparison.OrdinalIgnoreCase) = -1 AndAlso
+                                         i.DESCNAME.IndexOf("closing service letter", 0, StringComparison.OrdinalIgnoreCase) = -1 AndAlso
+                                         i.DESCNAME.IndexOf("cpl", 0, StringComparison.OrdinalIgnoreCase) = -1
                                  End Function).ToList()
             If (Not tmp Is Nothing) Then
                 Dim tmp2 As List(Of CPLFee) = GetNamevalue(tmp)
@@ -228,7 +233,9 @@ Partial Public Class JALROVIORemittanceList
                 End If
             End If
             templist = setlChrgs.Where(Function(i)
-                                           Return i.SITMDESC.IndexOf("cpl", 0, StringComparison.OrdinalIgnoreCase) > -1
+                                           Return i.SITMDESC.IndexOf("cpl", 0, StringComparison.OrdinalIgnoreCase) > -1 AndAlso
+                                               i.SITMDESC.IndexOf("closing protection letter", 0, StringComparison.OrdinalIgnoreCase) = -1 AndAlso
+                                               i.SITMDESC.IndexOf("closing service letter", 0, StringComparison.OrdinalIgnoreCase) = -1
                                        End Function).ToList()
             If (Not templist Is Nothing) Then
                 Dim tmp2 As List(Of CPLFee) = GetNamevaluesetl(templist)
@@ -237,7 +244,10 @@ Partial Public Class JALROVIORemittanceList
                 End If
             End If
             templist = setlChrgs.Where(Function(i)
-                                           Return i.SITMDESC.IndexOf("csl", 0, StringComparison.OrdinalIgnoreCase) > -1
+                                           Return i.SITMDESC.IndexOf("csl", 0, StringComparison.OrdinalIgnoreCase) > -1 AndAlso
+                                               i.SITMDESC.IndexOf("closing protection letter", 0, StringComparison.OrdinalIgnoreCase) = -1 AndAlso
+                                               i.SITMDESC.IndexOf("closing service letter", 0, StringComparison.OrdinalIgnoreCase) = -1 AndAlso
+                                               i.SITMDESC.IndexOf("cpl", 0, StringComparison.OrdinalIgnoreCase) = -1
                                        End Function).ToList()
             If (Not templist Is Nothing) Then
                 Dim tmp2 As List(Of CPLFee) = GetNamevaluesetl(templist)
