@@ -61,6 +61,7 @@ Partial Public Class JALROVIORemittanceList
             ' data source makes the grid show the new count and selection.
             uxFilesList.DataSource = Nothing
             uxFilesList.DataSource = dataSource
+            AddDocuments.Dispose()
         End If
     End Sub
     Private Sub btnFaticpayment_Click(sender As Object, e As EventArgs) Handles btnFaticpayment.Click
