@@ -370,6 +370,7 @@ Public Class JALROVIOSecondParty
     End Sub
 
     Private Sub btnAddContact_Click(sender As Object, e As EventArgs) Handles btnAddContact.Click
+        Dim lOriginalParty As www.mismo.org.residential._2009.schemas.v32.PARTY = party
         ' Is MyClosingAttorney has to create
         If m_ClosingAttorney = "MyClosingAttorney" Then
             ' A new party is built on every save, even when editing, so the passed-in party is
@@ -396,6 +397,7 @@ Public Class JALROVIOSecondParty
         ElseIf String.IsNullOrEmpty(txtAdd1.Text) AndAlso String.IsNullOrEmpty(txtZip.Text) AndAlso String.IsNullOrEmpty(txtCity.Text) AndAlso rdState.Text = String.Empty Then
         Else
             MsgBox("Please select state")
+            party = lOriginalParty
             Return
         End If
 
@@ -416,6 +418,7 @@ Public Class JALROVIOSecondParty
         If rbIndividual.IsChecked Then
             If String.IsNullOrEmpty(txtFirstName.Text) OrElse String.IsNullOrEmpty(txtLastName.Text) Then
                 MsgBox("Please enter First Name and Last Name")
+                party = lOriginalParty
                 Return
             End If
             party.INDIVIDUAL = New www.mismo.org.residential._2009.schemas.v32.INDIVIDUAL()
@@ -424,14 +427,26 @@ Public Class JALROVIOSecondParty
             party.INDIVIDUAL.NAME.LastName = txtLastName.Text
             party.INDIVIDUAL.NAME.MiddleName = txtMiddleName.Text
             party.INDIVIDUAL.NAME.FullName = txtPartyName.Text
+            If lContactPoints.Count > 0 Then
+                party.INDIVIDUAL.CONTACT_POINTS = New www.mismo.org.residential._2009.schemas.v32.CONTACT_POINTS()
+                party.INDIVIDUAL.CONTACT_POINTS.CONTACT_POINT = lContactPoints.ToArray
+            End If
         Else
             If String.IsNullOrEmpty(txtPartyName.Text) Then
                 MsgBox("Please enter Party Name")
+                party = lOriginalParty
                 Return
             End If
             party.LEGAL_ENTITY = New www.mismo.org.residential._2009.schemas.v32.LEGAL_ENTITY()
             party.LEGAL_ENTITY.LEGAL_ENTITY_DETAIL = New www.mismo.org.residential._2009.schemas.v32.LEGAL_ENTITY_DETAIL()
             party.LEGAL_ENTITY.LEGAL_ENTITY_DETAIL.FullName = txtPartyName.Text
+            If lContactPoints.Count > 0 Then
+                Dim lContact As New www.mismo.org.residential._2009.schemas.v32.CONTACT()
+                lContact.CONTACT_POINTS = New www.mismo.org.residential._2009.schemas.v32.CONTACT_POINTS()
+                lContact.CONTACT_POINTS.CONTACT_POINT = lContactPoints.ToArray
+                party.LEGAL_ENTITY.CONTACTS = New www.mismo.org.residential._2009.schemas.v32.CONTACTS()
+                party.LEGAL_ENTITY.CONTACTS.CONTACT = {lContact}
+            End If
         End If
         Me.Close()
     End Sub
