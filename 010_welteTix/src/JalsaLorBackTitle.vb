@@ -235,7 +235,7 @@ Public Class JalsaLorBackTitle
                                 Case "TextFontSize"
                                     fontSize = n.InnerText
                                 Case "TextTabStops"
-                                    tabs = .5
+                                    tabs = n.InnerText
                                 Case "TextMarginLeft"
                                     Dim variance As String = n.InnerText
                                 Case "TextMarginRight"
@@ -255,8 +255,9 @@ Public Class JalsaLorBackTitle
                         ' 1440 twips make one inch. For ".5" each step is 720 twips, giving 14
                         ' stops at 720, 1440 and so on up to 10080.
                         tabWidths = CType(tabs, Double) * 1440
-                        ' tabStops is a class field and is never cleared, so every import adds
-                        ' another 14 positions to the list.
+                        ' tabStops is a class field, so it is cleared before each import adds
+                        ' its 14 positions to the list.
+                        tabStops.Clear()
                         For x = 1 To 14
                             tabPosition = tabPosition + tabWidths
                             tabStops.Add(CInt(tabPosition))
