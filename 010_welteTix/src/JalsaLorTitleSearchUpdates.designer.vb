@@ -382,7 +382,7 @@ Partial Class JalsaLorTitleSearchUpdates
         '
         Me.btnCredentials.AutoSize = True
         Me.btnCredentials.BackColor = System.Drawing.Color.FromArgb(CType(CType(191, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.btnCredentials.DisplayStyle = Telerik.WinControls.DisplayStyle.Text
+        Me.btnCredentials.DisplayStyle = Telerik.WinControls.DisplayStyle.Image
         Me.btnCredentials.Image = My.Resources.Resources.credentials32
         Me.btnCredentials.ImageAlignment = System.Drawing.ContentAlignment.MiddleCenter
         Me.btnCredentials.Location = New System.Drawing.Point(753, 93)
