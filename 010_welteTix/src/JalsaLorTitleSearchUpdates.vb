@@ -118,8 +118,11 @@ Public Class JalsaLorTitleSearchUpdates
             uxTitleSearchDocumentsGridView.Columns("View").ConditionalFormattingObjectList.Add(myCondition)
 
         Catch ex As Exception
-            ' On failure the grid keeps its previous data source, and no message box is shown.
-            Console.WriteLine(ex.Message)
+            ' On failure the grid is cleared, the parent order id goes back to 0, and the error is
+            ' shown.
+            uxTitleSearchDocumentsGridView.DataSource = Nothing
+            _parentOrderId = 0
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -135,7 +138,7 @@ Public Class JalsaLorTitleSearchUpdates
         Using New WaitCursor
 
             ' Errors here leave the form open with whatever loaded so far. GetTitleSearchDocuments
-            ' reports its own failures only to the console.
+            ' reports its own failures in a message box.
             Try
                 Me.PictureBox1.Image = Me.logo
                 ' The credentials button shows only when collaboration credentials were supplied.
@@ -543,7 +546,12 @@ Public Class JalsaLorTitleSearchUpdates
                 ' External DTDs and entities referenced by the chosen file are not fetched while
                 ' loading.
                 theXml.XmlResolver = Nothing
-                theXml.Load(openFile.FileName)
+                Try
+                    theXml.Load(openFile.FileName)
+                Catch ex As Exception
+                    MessageBox.Show("Could not read import file" & vbCrLf & ex.Message)
+                    Return
+                End Try
                 Using showDiff As New JalsaLorDifference
                     showDiff.args = args
                     ' Passing the XML text with no responses makes the difference dialog work from
