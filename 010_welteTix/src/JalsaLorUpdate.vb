@@ -117,6 +117,7 @@ Public Class JalsaLorUpdate
                             ' instead of uploading again.
                             If (row.Cells(3).Value = 0) Then
                                 docID = UploadDocument(CType(row.Cells(2).Value, String))
+                                If docID = 0L Then Exit Sub
                                 optDocumentIDs.Add(docID)
                                 row.Cells(3).Value = docID
                                 ' Unchecking marks the row as sent, so a later submit skips it.
@@ -128,6 +129,7 @@ Public Class JalsaLorUpdate
                             End If
                         Else
                             docID = UploadDocument(CType(row.Cells(2).Value, String))
+                            If docID = 0L Then Exit Sub
                             optDocumentIDs.Add(docID)
                             row.Cells(3).Value = docID
                             row.Cells(0).Value = 0
@@ -172,7 +174,7 @@ Public Class JalsaLorUpdate
                     Dim crit As ccLink.CRITITEM = critDal.Initialize_Field_Values()
                     crit.TYPE = "BringDown - JalsaLor"
                     crit.NAMEADDRX = "JALROVIO"
-                    crit.ORDERDATE = CDate(Format(Now, "MM/dd/yyyy"))
+                    crit.ORDERDATE = Now.Date
                     ' Keeps the time of day. For example, Monday 10:30 Eastern becomes Wednesday
                     ' 10:30.
                     crit.CRITDATE = GlobalVariables.EastCoastLocalTime().AddDays(2)
