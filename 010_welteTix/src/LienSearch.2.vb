@@ -73,8 +73,8 @@ Partial Public Class LienSearch
                 Dim xDoc As New XmlDocument
                 ' The path is built by dropping the last six characters of args(2), so args(2)
                 ' needs at least six characters. A 20-character value keeps its first 14. Anything
-                ' shorter throws, and the empty outer Catch then silently skips the rest of the
-                ' load.
+                ' shorter throws, and the outer Catch then shows the error and skips the rest of
+                ' the load.
                 xDoc.Load(args(2).ToUpper.Substring(0, args(2).Length - 6) + "\Options.xml")
 
                 Dim node = xDoc.DocumentElement.SelectSingleNode("/CompanyOptions/CriticalDateDays")
@@ -173,7 +173,7 @@ Partial Public Class LienSearch
                 SetupPartnerScreen()
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Using
 
