@@ -126,11 +126,12 @@ Partial Public Class LienSearch
                 Exit Sub
             End If
         Catch ex As Exception
-
+            errorDesc = "**ERROR**"
+            MessageBox.Show("Could not load Order Types" & vbCrLf & ex.Message)
+            Exit Sub
         End Try
 
-        ' An exception also falls through to here, so e.Result holds either the empty response
-        ' created above or whatever was deserialized.
+        ' Only a completed request reaches here, so e.Result holds whatever was deserialized.
         e.Result = Resources
     End Sub
 
@@ -230,11 +231,9 @@ Partial Public Class LienSearch
     Private Sub _propertyThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _propertyThread.RunWorkerCompleted
         Try
 
-            'I must keep retrying until we get something back from _propertyThread_DoWork
+            'Nothing comes back from _propertyThread_DoWork when the file has no property record
             If e.Result Is Nothing Then
-                ' Each empty result starts the worker again, so this repeats until a record comes
-                ' back. Closing is cancelled while the worker is busy.
-                _propertyThread.RunWorkerAsync()
+                ' An empty result leaves the property fields blank.
                 Exit Sub
             End If
 
