@@ -94,7 +94,7 @@ Public Class LienSearchNTS
             Exit Sub
         End If
 
-        Dim pdf As New PdfDocument
+        Using pdf As New PdfDocument
         pdf.LoadFromFile(templateFilePath)
         Dim form As PdfFormWidget = TryCast(pdf.Form, PdfFormWidget)
 
@@ -220,10 +220,11 @@ Public Class LienSearchNTS
         pdf.Form.IsFlatten = True
         ' The output is named after the trimmed file number and replaces any earlier copy in
         ' Downloads. That copy is the one attached to the email.
-        If IO.File.Exists(path & "\" & args(1).Trim & ".pdf") Then
-            IO.File.Delete(path & "\" & args(1).Trim & ".pdf")
+        If IO.File.Exists(path & "\" & ValidFileName(args(1).Trim) & ".pdf") Then
+            IO.File.Delete(path & "\" & ValidFileName(args(1).Trim) & ".pdf")
         End If
-        pdf.SaveToFile(path & "\" & args(1).Trim & ".pdf")
+        pdf.SaveToFile(path & "\" & ValidFileName(args(1).Trim) & ".pdf")
+        End Using
 
         Dim ccSet As dalreZa.TelteNex = dalreZa.TelteNex.GetSettings
         Dim branchSetting As dalreZa.Branches = dalreZa.Branches.GetSettings
@@ -255,6 +256,12 @@ Public Class LienSearchNTS
             End If
         Next
 
+        If defaultBranch Is Nothing Then
+            MessageBox.Show("Could not find the default branch. Quitting...")
+            Me.Close()
+            Exit Sub
+        End If
+
         Dim rnd As New Random
         Dim orderId As String = "NTSOL " & args(1).Trim & " " & CStr(rnd.Next)
 
@@ -280,7 +287,7 @@ Public Class LienSearchNTS
         End Using
 
         Dim attachments(0) As String
-        attachments(0) = path & "\" & args(1).Trim & ".pdf"
+        attachments(0) = path & "\" & ValidFileName(args(1).Trim) & ".pdf"
 
         Dim subject As String = "New Lien Search order received from " & uxNameTextBox.Text.Trim & " " & orderId
         Dim body As String = "A new Lien Search order was received from <a href=mailto:" & _
