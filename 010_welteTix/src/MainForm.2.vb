@@ -215,6 +215,8 @@ Partial Public Class MainForm
             End Select
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            If Me.Opacity = 0 Then Me.Close()
 
         End Try
 
@@ -362,6 +364,8 @@ Partial Public Class MainForm
             Me.Close()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            If Me.Opacity = 0 Then Me.Close()
 
         End Try
     End Sub
@@ -378,9 +382,9 @@ Partial Public Class MainForm
             CType(cmd, RadItem).Select()
             CType(cmd, RadElement).Focus()
 
-            ' The cursor position is converted to RadCommandBar2 client coordinates, but the menu
+            ' The cursor position is converted to the form's client coordinates, and the menu
             ' is shown relative to the form.
-            c.Show(Me, RadCommandBar2.PointToClient(Cursor.Position))
+            c.Show(Me, Me.PointToClient(Cursor.Position))
         End If
 
     End Sub
