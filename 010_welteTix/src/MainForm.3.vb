@@ -422,6 +422,7 @@ Partial Public Class MainForm
 					Exit Sub
 			End Select
 		Catch ex As Exception
+			MsgBox(ex.Message)
 		End Try
 
 	End Sub
@@ -500,9 +501,9 @@ Partial Public Class MainForm
 					End Using
 			End Select
 		Catch ex As Exception
-
+			MsgBox(ex.Message)
 		End Try
-		' This sits after the Try, so it also runs after a swallowed exception, but not after an
+		' This sits after the Try, so it also runs after a caught exception, but not after an
 		' Exit Sub.
 		Me.Close()
 	End Sub
@@ -549,14 +550,14 @@ Partial Public Class MainForm
 				_credsCollab = AuthenticateCollaborationCredentials(ClientId, Creds, "reQuire")
 				' Only Result 1 is handled as a failure. Any other value goes straight to
 				' HandleRequire.
-				If _credsCollab.Result = 1 Then
+				If _credsCollab Is Nothing OrElse _credsCollab.Result = 1 Then
 					' Check if the error is a credentials error
-					If Not _credsCollab.ErrorDescription Is Nothing AndAlso _credsCollab.ErrorDescription.Contains("invalid") Then
+					If _credsCollab IsNot Nothing AndAlso Not _credsCollab.ErrorDescription Is Nothing AndAlso _credsCollab.ErrorDescription.Contains("invalid") Then
 						_credsCollab = ChangeCollaborationCredentials(ClientId, Creds, _credsCollab, "reQuire")
 						_credsCollab = AuthenticateCollaborationCredentials(ClientId, Creds, "reQuire")
-						If _credsCollab.Result = 1 Then
+						If _credsCollab Is Nothing OrElse _credsCollab.Result = 1 Then
 							' Check if the error is a credentials error
-							If Not _credsCollab.ErrorDescription Is Nothing AndAlso _credsCollab.ErrorDescription.Contains("invalid") Then
+							If _credsCollab IsNot Nothing AndAlso Not _credsCollab.ErrorDescription Is Nothing AndAlso _credsCollab.ErrorDescription.Contains("invalid") Then
 								MessageBox.Show(_credsCollab.ErrorDescription)
 							Else
 								MessageBox.Show("There is an error with credentials for reQuire.")
@@ -591,7 +592,8 @@ Partial Public Class MainForm
 			' This is inside the Try, so an exception leaves the dashboard open.
 			Me.Close()
 		Catch ex As Exception
-
+			Me.Opacity = 1
+			MsgBox(ex.Message)
 		End Try
 
 	End Sub
@@ -607,14 +609,14 @@ Partial Public Class MainForm
 
 			If toolTipText = "reQuire" Then
 				_credsCollab = AuthenticateCollaborationCredentials(ClientId, Creds, "reQuire")
-				If _credsCollab.Result = 1 Then
+				If _credsCollab Is Nothing OrElse _credsCollab.Result = 1 Then
 					' Check if the error is a credentials error
-					If Not _credsCollab.ErrorDescription Is Nothing AndAlso _credsCollab.ErrorDescription.Contains("invalid") Then
+					If _credsCollab IsNot Nothing AndAlso Not _credsCollab.ErrorDescription Is Nothing AndAlso _credsCollab.ErrorDescription.Contains("invalid") Then
 						_credsCollab = ChangeCollaborationCredentials(ClientId, Creds, _credsCollab, "reQuire")
 						_credsCollab = AuthenticateCollaborationCredentials(ClientId, Creds, "reQuire")
-						If _credsCollab.Result = 1 Then
+						If _credsCollab Is Nothing OrElse _credsCollab.Result = 1 Then
 							' Check if the error is a credentials error
-							If Not _credsCollab.ErrorDescription Is Nothing AndAlso _credsCollab.ErrorDescription.Contains("invalid") Then
+							If _credsCollab IsNot Nothing AndAlso Not _credsCollab.ErrorDescription Is Nothing AndAlso _credsCollab.ErrorDescription.Contains("invalid") Then
 								MessageBox.Show(_credsCollab.ErrorDescription)
 							Else
 								MessageBox.Show("There is an error with credentials for reQuire.")
