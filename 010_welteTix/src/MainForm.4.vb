@@ -51,7 +51,8 @@ Partial Public Class MainForm
             End Select
 
         Catch ex As Exception
-
+            Me.Opacity = 1
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -115,14 +116,15 @@ Partial Public Class MainForm
             End Select
 
         Catch ex As Exception
-
+            Me.Opacity = 1
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Function HandleRequire() As Boolean
         Dim retVal As Boolean = True
 
         Try
-            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("file/require/ValidateFileNumberUniqueness?reQuireUserId=" + _credsCollab.Credential.CollabUserName + "&reQuirePassword=" + System.Web.HttpUtility.UrlEncode(_credsCollab.Credential.CollabPassword)) + "&fileNumber=" + Args(1).Trim + "&ccmasterid=" + CcMasterId.ToString + "&clientID=" + ClientId.ToString)
+            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("file/require/ValidateFileNumberUniqueness?reQuireUserId=" + Uri.EscapeDataString(_credsCollab.Credential.CollabUserName) + "&reQuirePassword=" + System.Web.HttpUtility.UrlEncode(_credsCollab.Credential.CollabPassword)) + "&fileNumber=" + Uri.EscapeDataString(Args(1).Trim) + "&ccmasterid=" + CcMasterId.ToString + "&clientID=" + ClientId.ToString)
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -225,7 +227,7 @@ Partial Public Class MainForm
             Dim settingsFile As String = String.Format("{0}ccImportExport\SurveyStars.xml", dalreZa.Helper.GetSettingsFolder())
 
             If (File.Exists(settingsFile)) Then
-                Dim reader As XmlReader = XmlReader.Create(settingsFile)
+                Using reader As XmlReader = XmlReader.Create(settingsFile)
 
                 reader.ReadToFollowing("UserName")
                 userName = reader.ReadString()
@@ -233,6 +235,7 @@ Partial Public Class MainForm
                 password = System.Text.Encoding.Default.GetString(Convert.FromBase64String(reader.ReadString()))
 
                 reader.Close()
+                End Using
             End If
 
             If userName = String.Empty OrElse _
@@ -254,7 +257,7 @@ Partial Public Class MainForm
 
             url = "http://www.surveystars.com/API/telteNex/placeOrder.php?"
 
-            parms = "starsUserName=" & userName & "&starsPassword=" & password & "&orderType=survey"
+            parms = "starsUserName=" & HttpUtility.UrlEncode(userName) & "&starsPassword=" & HttpUtility.UrlEncode(password) & "&orderType=survey"
             parms += "&orderNumber=" & HttpUtility.UrlEncode(masterRecord.FILENO)
             parms += "&propertyAddress=" & HttpUtility.UrlEncode(property1.PROPSTREET)
             parms += "&propertyCity=" & HttpUtility.UrlEncode(property1.PROPCITY)
@@ -398,16 +401,19 @@ Partial Public Class MainForm
             Next
 
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
 
         Return False
 
     End Function
+    Private _closePending As Boolean = False
+
     Private Sub MainForm_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         If _docsInCloudThread.IsBusy Then
             e.Cancel = True
+            _closePending = True
         End If
     End Sub
 
@@ -423,6 +429,11 @@ Partial Public Class MainForm
         Me.uxDocsInCloudLabel.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
         Me.uxDocsInCloud.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
         Me.uxDocsInCloud.Text = _docsInCloud.ToString
+
+        If _closePending Then
+            _closePending = False
+            Me.Close()
+        End If
 
     End Sub
     Private Function ValidateRequireData() As Boolean
@@ -484,7 +495,7 @@ Partial Public Class MainForm
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return retVal
@@ -523,7 +534,7 @@ Partial Public Class MainForm
                 MessageBox.Show("No property record was found.")
                 Return False
             End If
-            request = WebRequest.Create(APIFunctions.MakeRequestPath("User/ERecording/CSC/VerifyIfCSCWorksInThisStateAndCounty?state=" + property1.PROPSTATE + "&countyName=" + property1.PROPCOUNTY + "&emailAddress=" + Creds.userName + "&clientID=" + cscClientId.ToString))
+            request = WebRequest.Create(APIFunctions.MakeRequestPath("User/ERecording/CSC/VerifyIfCSCWorksInThisStateAndCounty?state=" + Uri.EscapeDataString(property1.PROPSTATE) + "&countyName=" + Uri.EscapeDataString(property1.PROPCOUNTY) + "&emailAddress=" + Uri.EscapeDataString(Creds.userName) + "&clientID=" + cscClientId.ToString))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
