@@ -396,6 +396,9 @@ Partial Public Class MainForm
                     LoadPartnerButtons(PartnerList, False)
             End Select
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Services Gateway")
+            ErrorDesc = "**ERROR**"
+            Me.Close()
         End Try
     End Sub
 
@@ -459,6 +462,11 @@ Partial Public Class MainForm
                     Me.Close()
             End Select
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Services Gateway")
+            If Me.Opacity = 0 Then
+                ErrorDesc = "**ERROR**"
+                Me.Close()
+            End If
         End Try
     End Sub
 
