@@ -71,7 +71,7 @@ Partial Public Class MainForm
 
             ' Any ErrorDesc other than the exact initial success text hides the form.
             If Not Me.ErrorDesc = "**SUCCESS**" Then
-                Me.Hide()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide))
             End If
         End Using
 
