@@ -150,7 +150,7 @@ Public Class Nexsys
     Private Sub _ReloadParticipantThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _ReloadParticipantThread.DoWork
         Try
             Dim response As ParticipantsResponse
-            Dim tempOrderid As String = uxOrders.SelectedItem.Value
+            Dim tempOrderid As String = CStr(uxOrders.Invoke(New Func(Of Object)(Function() uxOrders.SelectedItem.Value)))
             response = JsonConvert.DeserializeObject(Of ParticipantsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/GetParticipants?OrderID={tempOrderid}&ClientID={clientId}&emailAddress={creds.userName}", ""))
             e.Result = response
         Catch ex As Exception
@@ -276,15 +276,13 @@ Public Class Nexsys
     Private Sub uxCreateOrder_Click(sender As Object, e As EventArgs) Handles uxCreateOrder.Click
 
         Dim tempDate As Date = uxScheduledDate.Value
-        ' Date and time are converted to UTC separately and then joined. scheduledDateTime takes
-        ' its day from the date picker and its clock from the time picker, each in UTC, while
-        ' scheduledDateTimeTZClient keeps the local wall-clock values. At UTC-5, with 12/11/2019
-        ' 00:00 and 11:15:17 picked, this sends 12/11/2019 16:15:17 and 12/11/2019 11:15:17.
-        ' Milliseconds are dropped.
-        tempDate = tempDate.ToUniversalTime()
+        ' The picked date and time are joined and then converted to UTC for scheduledDateTime,
+        ' while scheduledDateTimeTZClient keeps the local wall-clock values. At UTC-5, with
+        ' 12/11/2019 00:00 and 11:15:17 picked, this sends 12/11/2019 16:15:17 and 12/11/2019
+        ' 11:15:17. Milliseconds are dropped.
+        tempDate = tempDate.Date.Add(uxScheduledTime.Value.Value.TimeOfDay).ToUniversalTime()
         Dim orderDate As Date = tempDate.Date
-        tempDate = uxScheduledTime.Value.Value
-        Dim orderTime As Date = tempDate.ToUniversalTime()
+        Dim orderTime As Date = tempDate
 
         Dim SelectedRow As Date = New Date(orderDate.Year, orderDate.Month, orderDate.Day, orderTime.Hour, orderTime.Minute, orderTime.Second)
         Dim lenderRequest = New With {.fileNo = fileNo, .ccMasterID = ccMasterId, .ClientID = clientId, .orderType = uxOrderType.SelectedItem.Value, .signingStateCode = uxSigningState.SelectedItem.Value, .scheduledDateTime = SelectedRow, .scheduledDateTimeTZClient = New Date(uxScheduledDate.Value.Year, uxScheduledDate.Value.Month, uxScheduledDate.Value.Day, uxScheduledTime.Value.Value.Hour, uxScheduledTime.Value.Value.Minute, uxScheduledTime.Value.Value.Second), .emailAddress = creds.userName}
@@ -435,13 +433,13 @@ Public Class Nexsys
 
             If data.participants IsNot Nothing AndAlso data.participants.success Then
                 uxParticipants.DataSource = data.participants.particpants
-            Else
+            ElseIf data.participants IsNot Nothing Then
                 MsgBox($"Error loading participants: {data.participants.ErrorMessage}", vbCritical, Me.Text)
             End If
 
             If data.documents IsNot Nothing AndAlso data.documents.success Then
                 uxDocuments.DataSource = data.documents.documents
-            Else
+            ElseIf data.documents IsNot Nothing Then
                 MsgBox($"Error loading documents: {data.documents.ErrorMessage}", vbCritical, Me.Text)
             End If
 
@@ -622,13 +620,12 @@ Public Class Nexsys
         'update order
 
         Dim tempDate As Date = uxUpdateScheduledDate.Value
-        ' This uses the same split UTC conversion as order creation. The request goes to the
+        ' This uses the same UTC conversion as order creation. The request goes to the
         ' CreateOrder endpoint with updateOrder set and the OrderID that the orders load stored in
         ' btnUpdateOrder.Tag.
-        tempDate = tempDate.ToUniversalTime()
+        tempDate = tempDate.Date.Add(uxUpdatescheduledTime.Value.Value.TimeOfDay).ToUniversalTime()
         Dim orderDate As Date = tempDate.Date
-        tempDate = uxUpdatescheduledTime.Value.Value
-        Dim orderTime As Date = tempDate.ToUniversalTime()
+        Dim orderTime As Date = tempDate
 
         Dim SelectedRow As Date = New Date(orderDate.Year, orderDate.Month, orderDate.Day, orderTime.Hour, orderTime.Minute, orderTime.Second)
         Dim lenderRequest = New With {.fileNo = fileNo, .ccMasterID = ccMasterId, .ClientID = clientId, .orderType = uxUpdateOrderType.SelectedItem.Value, .signingStateCode = uxUpdateSignState.SelectedItem.Value, .scheduledDateTimeTZClient = New Date(uxUpdateScheduledDate.Value.Year, uxUpdateScheduledDate.Value.Month, uxUpdateScheduledDate.Value.Day, uxUpdatescheduledTime.Value.Value.Hour, uxUpdatescheduledTime.Value.Value.Minute, uxUpdatescheduledTime.Value.Value.Second), .scheduledDateTime = SelectedRow, .emailAddress = creds.userName, .updateOrder = True, .OrderID = btnUpdateOrder.Tag}
