@@ -103,7 +103,8 @@ Public Class NexsysDocument
                     End If
                 Else
                     'BACK COMPATIBILITY
-                    resDocumentId = UploadDocument(rowInfo.Cells(2).Value)
+                    resDocumentId = rowInfo.Cells(3).Value
+                    If resDocumentId = 0 Then resDocumentId = UploadDocument(rowInfo.Cells(2).Value)
                     Dim item As New Models.Nexsys.document With {.name = rowInfo.Cells(2).Value,
                                                                   .documentID = resDocumentId,
                                                                   .pageType = "Legal",
@@ -194,12 +195,19 @@ Public Class NexsysDocument
     End Sub
 
     Private Sub _savedDocumentsThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _savedDocumentsThread.DoWork
-        ' This runs off the UI thread, so it only fills _docs. Binding waits for
-        ' RunWorkerCompleted.
-        _docs = HelperFunctions.GetSavedDocuments(clientId, ccMasterId, args(2), fileNo.Trim, Me.docsInCloud, Nothing)
+        ' This runs off the UI thread, so it only returns the saved documents. Merging into _docs
+        ' and binding wait for RunWorkerCompleted.
+        e.Result = HelperFunctions.GetSavedDocuments(clientId, ccMasterId, args(2), fileNo.Trim, Me.docsInCloud, Nothing)
     End Sub
 
     Private Sub _savedDocumentsThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _savedDocumentsThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+        Else
+            Dim saved = DirectCast(e.Result, List(Of AttachDocuments))
+            saved.AddRange(_docs)
+            _docs = saved
+        End If
         uxAttachDocumentsGridView.TableElement.BeginUpdate()
         uxAttachDocumentsGridView.SortDescriptors.Clear()
         uxAttachDocumentsGridView.SortDescriptors.Add(New Telerik.WinControls.Data.SortDescriptor("DocName", System.ComponentModel.ListSortDirection.Ascending))
