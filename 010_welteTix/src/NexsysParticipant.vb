@@ -124,6 +124,7 @@ Public Class NexsysParticipant
                     txtZip.Text = .participantAddress.zipCode
                 End If
                 txtPin.Text = .pin
+                txtSSN.Text = .ssn
             End With
         End If
     End Sub
