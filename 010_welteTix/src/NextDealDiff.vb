@@ -132,7 +132,7 @@ Partial Public Class NextDealDiff
                     ' Entries are matched on trimmed, lower-cased first name plus the B/S flag
                     ' only. Last name plays no part, so two entries with the same first name and
                     ' flag reach the throw below.
-                    bsInfos = ccFile.BSInfo.Where(Function(i) i.BSFIRST.Trim().ToLower() = buyerSeller.firstName.Trim().ToLower() AndAlso i.BSFLAG = buyerSeller.flag).ToList()
+                    bsInfos = ccFile.BSInfo.Where(Function(i) i.BSFIRST.Trim().ToLower() = If(buyerSeller.firstName, String.Empty).Trim().ToLower() AndAlso i.BSFLAG = buyerSeller.flag).ToList()
 
                     ' When no entry matches, the user picks what to do. A selectedOption of 0
                     ' means add a new entry, and any other value is the BSORDER of the entry to
@@ -149,6 +149,7 @@ Partial Public Class NextDealDiff
                         replaceDialog = Nothing
                         If cancel Then
                             Close()
+                            Exit Sub
                         End If
 
                         If selectedOption = 0 Then
@@ -161,7 +162,7 @@ Partial Public Class NextDealDiff
                             ' incoming field is listed as a difference.
                             bsInfos(0).BSORDER = ccFile.BSInfo.Where(Function(i) i.BSFLAG = buyerSeller.flag).Count + 1
                         Else
-                            bsInfos = ccFile.BSInfo.Where(Function(i) i.BSORDER.ToString() = (selectedOption.ToString)).ToList
+                            bsInfos = ccFile.BSInfo.Where(Function(i) i.BSORDER.ToString() = (selectedOption.ToString) AndAlso i.BSFLAG = buyerSeller.flag).ToList
                         End If
                     Else
                         If bsInfos.Count > 1 Then
@@ -445,7 +446,7 @@ Partial Public Class NextDealDiff
     Private Sub uxCancel_Click(sender As Object, e As EventArgs) Handles uxCancel.Click
         ' Skipping records the response with a False status using the ids from the loaded file.
         ' The form closes whether or not the user confirms.
-        If MessageBox.Show("Do you want to skip this response?", "Skip Response", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
+        If ccFile IsNot Nothing AndAlso MessageBox.Show("Do you want to skip this response?", "Skip Response", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
             Using cc As New TelteNexClient
                 cc.SetTblTitlePartnerResponseStatusForThatResponse(OrderId, ccFile.CCMaster.CCMasterID, ccFile.CCMaster.ClientID, PartnerName, False, responseId)
             End Using
