@@ -2,7 +2,7 @@ Imports welteTix.ccLink
 
 Public Class NextDealReplace
     Public entityType As String = String.Empty
-    Public cancel As Boolean = False
+    Public cancel As Boolean = True
     Public buyersSellers As List(Of BSINFO)
     ''' <summary>
     ''' Zero means "add as new", other values are the BSORDER of the party to replace; it also stays
@@ -25,6 +25,7 @@ Public Class NextDealReplace
         End If
 
         selectedOption = uxOptions.SelectedValue
+        cancel = False
         Me.Close()
     End Sub
 
