@@ -66,7 +66,7 @@ Public Class NotaryLoop
                 GetNotaryOrders()
                 LoadPreviousAddresses()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Using
     End Sub
@@ -103,7 +103,7 @@ Public Class NotaryLoop
                             ' The delivery mode goes both into Notes as text and into
                             ' DocumentDeliveredthrough as its numeric value (1 Integration, 2
                             ' Email, 3 Carrier Service).
-                            .Notes = uxRemarks.Text & Environment.NewLine & "Document Delivery Mode:  " & uxDeliverDocsBy.SelectedText
+                            .Notes = uxRemarks.Text & Environment.NewLine & "Document Delivery Mode:  " & uxDeliverDocsBy.SelectedItem.Text
                             .signingAddress = uxSigningAddress.Text
                             .signingCity = cityState(0)
                             .signingState = cityState(1)
@@ -507,7 +507,7 @@ Public Class NotaryLoop
 
     ''' <summary>
     ''' Shows the upload dialog modally, then looks the id up by file name alone within this client
-    ''' and file. Returns 0 if the dialog or the lookup throws.
+    ''' and file. An error from the dialog or the lookup is shown and then thrown again.
     ''' </summary>
     Private Function UploadDocument(ByVal docName As String) As Long
         Dim dsDocumentID As Long = 0
@@ -526,6 +526,7 @@ Public Class NotaryLoop
             dsDocumentID = APIFunctions.GetDocumentIdByName(args(0), args(1).Trim, IO.Path.GetFileName(docName), creds.userName, creds.userPassword)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Throw
         End Try
         Return dsDocumentID
     End Function
