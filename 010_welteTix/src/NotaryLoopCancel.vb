@@ -92,7 +92,7 @@ Public Class NotaryLoopCancel
                 ' Binding makes the first row current, and the CurrentRowChanged handler would
                 ' copy its note into the text box. Clearing the current row keeps the text box
                 ' empty until the user picks a row.
-                Me.uxOrderHistoryGridView.CurrentRow.IsCurrent = False
+                If Me.uxOrderHistoryGridView.CurrentRow IsNot Nothing Then Me.uxOrderHistoryGridView.CurrentRow.IsCurrent = False
 
                 HelperFunctions.ResizeGridColumns(Me.uxOrderHistoryGridView)
 
@@ -101,8 +101,9 @@ Public Class NotaryLoopCancel
             End If
 
         Catch ex As Exception
-            ' Failures are only written to the console, so the grid stays empty.
+            ' Failures are written to the console and shown to the user, and the grid stays empty.
             Console.WriteLine(ex.Message)
+            MessageBox.Show("Error getting the prior order info" & vbCrLf & ex.Message)
         End Try
 
     End Sub
@@ -171,6 +172,7 @@ Public Class NotaryLoopCancel
 
                 Catch ex As Exception
                     Console.WriteLine(ex.Message)
+                    MessageBox.Show(ex.Message)
                 End Try
             End Using
         End If
