@@ -122,7 +122,8 @@ Public Class NotaryLoopUpdate
                 MessageBox.Show("Error getting the prior order info" + vbCrLf + responseData.ErrorMessage)
             End If
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MessageBox.Show("Error getting the prior order info" + vbCrLf + ex.Message)
+            errorDesc = "**ERROR**"
         End Try
     End Sub
     Private Sub uxUploadDocuments_Click(sender As Object, e As EventArgs) Handles uxUploadDocuments.Click
@@ -201,7 +202,7 @@ Public Class NotaryLoopUpdate
                         data.fileNo = args(1)
                         ' The delivery mode is appended to the notes on its own line, e.g. "Call
                         ' first" becomes "Call first" + newline + "Document Delivery Mode: Email".
-                        data.Notes = Me.UxNotes.Text + vbNewLine + "Document Delivery Mode: " + UxDocsDeliveredBy.SelectedText
+                        data.Notes = Me.UxNotes.Text + vbNewLine + "Document Delivery Mode: " + UxDocsDeliveredBy.SelectedItem.Text
                         data.signingAddress = Me.uxsigningAddress.Text
                         data.signingCity = cityStateParts(0)
                         data.signingState = cityStateParts(1)
@@ -223,12 +224,15 @@ Public Class NotaryLoopUpdate
                                     ' A nonzero id is reused without uploading again.
                                     If row.Cells(3).Value = 0 Then 'DocumentId cell
                                         documentId = UploadDocument(row.Cells(2).Value)
-                                        documentIds.Add(documentId)
                                         ' Each handled row gets its id stored and its check
                                         ' cleared, so a later click neither uploads it again nor
-                                        ' sends it again.
-                                        row.Cells(3).Value = documentId
-                                        row.Cells(0).Value = 0
+                                        ' sends it again. A row whose upload returned 0 stays
+                                        ' checked and is not sent.
+                                        If documentId <> 0 Then
+                                            documentIds.Add(documentId)
+                                            row.Cells(3).Value = documentId
+                                            row.Cells(0).Value = 0
+                                        End If
                                     Else
                                         documentId = row.Cells(3).Value
                                         documentIds.Add(documentId)
@@ -238,9 +242,11 @@ Public Class NotaryLoopUpdate
                                 Else
                                     'Lets try to upload the document into the cloud
                                     documentId = UploadDocument(row.Cells(2).Value)
-                                    documentIds.Add(documentId)
-                                    row.Cells(3).Value = documentId
-                                    row.Cells(0).Value = 0
+                                    If documentId <> 0 Then
+                                        documentIds.Add(documentId)
+                                        row.Cells(3).Value = documentId
+                                        row.Cells(0).Value = 0
+                                    End If
                                 End If
                             End If
                         Next
