@@ -134,6 +134,7 @@ Public Class NotesHistory
                 myTitleSearchResults = JsonConvert.DeserializeObject(Of List(Of ccLink.TitleSearchContent))(
                     CallBrariZaAPI(WebMethods.POSTMethod, "Client/TitleSearch/Investors/GetHistory", JsonConvert.SerializeObject(psc)))
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
 
             uxTitleSearchDocumentsGridView.Columns.Item("Status").IsVisible = False
@@ -174,8 +175,8 @@ Public Class NotesHistory
             ResizeGridColumns(uxNotesGridView)
 
         Catch ex As Exception
-            ' Errors here reach only the console, and the user sees an empty grid.
-            Console.WriteLine(ex.Message)
+            ' Errors here are shown to the user in a message box.
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -203,7 +204,7 @@ Public Class NotesHistory
             ResizeGridColumns(uxNotesGridView)
 
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -231,7 +232,7 @@ Public Class NotesHistory
             ResizeGridColumns(uxNotesGridView)
 
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -259,7 +260,7 @@ Public Class NotesHistory
             ResizeGridColumns(uxNotesGridView)
 
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
