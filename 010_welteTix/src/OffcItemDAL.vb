@@ -31,8 +31,7 @@ Public Class OffcItemDAL
     Private Function OpenDatabase() As Boolean
         _offcItem = _dbEngine.OpenDatabase(_dataPath & "OFFCITEM.DBF")
         If _offcItem = 0 Then
-            ' A failed open closes every database on the shared engine, not just this one.
-            _dbEngine.CloseDatabasesAll()
+            ' The engine is always the caller's, so a failed open leaves its other tables open.
             Return False
         End If
         Set_Field_Pointers()
@@ -131,7 +130,7 @@ Public Class OffcItemDAL
     ''' </summary>
     Public Function GetRecord(ByVal fileNo As String) As List(Of OFFCITEM)
         fileNo = fileNo.ToUpper()
-        OpenDatabase()
+        If Not OpenDatabase() Then Return New List(Of OFFCITEM)
         Dim items As List(Of OFFCITEM) = Get_Field_Values(fileNo)
         CloseDatabase()
 
@@ -141,7 +140,7 @@ Public Class OffcItemDAL
     Public Function GetRecord() As List(Of OFFCITEM)
         Dim entity As List(Of OFFCITEM) = New List(Of OFFCITEM)
 
-        OpenDatabase()
+        If Not OpenDatabase() Then Return entity
         ' The ITEMDATE tag makes the full list come back in date order.
         _dbEngine.SelectTag(_offcItem, "ITEMDATE")
         _retCode = _dbEngine.TopDatabase(_offcItem)
@@ -156,7 +155,7 @@ Public Class OffcItemDAL
     End Function
     Public Function GetRecord(ByVal id As Integer) As OFFCITEM
         Dim fieldValues As OFFCITEM
-        OpenDatabase()
+        If Not OpenDatabase() Then Return Nothing
         fieldValues = Get_Field_Values(id)
         CloseDatabase()
 
@@ -168,7 +167,7 @@ Public Class OffcItemDAL
         Try
             _dbEngine.SetFieldValue(_itemFileNo, entItem.ITEMFILENO, 0)
             ' CInt narrows the Long. A value above Integer.MaxValue throws OverflowException,
-            ' which is swallowed here, so the later fields stay unset.
+            ' which is passed on to the caller, so the record is not finished.
             _dbEngine.SetFieldValue(_itemEvent, CInt(entItem.ITEMEVENT))
             _dbEngine.SetFieldValue(_itemStaff, CInt(entItem.ITEMSTAFF))
             _dbEngine.SetFieldValue(_itemDesc, entItem.ITEMDESC, 0)
@@ -176,20 +175,26 @@ Public Class OffcItemDAL
             _dbEngine.SetFieldValue(_itemTime, entItem.ITEMTIME, 0)
             _dbEngine.SetFieldValue(_itemDate, entItem.ITEMDATE, 1)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>
-    ''' Returns the engine code, zero on success. If the file does not open, the code left from an
-    ''' earlier call is returned.
+    ''' Returns the engine code, zero on success. If the file does not open, -1 is returned.
     ''' </summary>
     Friend Function AddRecord(ByVal entItem As OFFCITEM) As Integer
+        _retCode = -1
         If OpenDatabase() Then
             ' A sequence of zero or less becomes one more than the last ITEMSEQN key; for example,
             ' a last key of 41 gives 42. The caller's item is changed, so it sees the new number.
             If entItem.ITEMSEQN <= 0 Then entItem.ITEMSEQN = Val(_dbEngine.GetLastTagValue(_offcItem, "ITEMSEQN")) + 1
             _retCode = _dbEngine.AddRecordStart(_offcItem)
             If _retCode = 0 Then
-                Set_Field_Values(entItem)
+                Try
+                    Set_Field_Values(entItem)
+                Catch ex As Exception
+                    CloseDatabase()
+                    Throw
+                End Try
                 _retCode = _dbEngine.AddRecordFinish(_offcItem)
             End If
             CloseDatabase()
