@@ -35,6 +35,7 @@ Public Class OldRepublicAddNotesDocs
 
     Private Sub uxSubmit_Click(sender As Object, e As EventArgs) Handles uxSubmit.Click
         Dim fileDocIds As New List(Of Long)
+        Dim handledRows As New List(Of Telerik.WinControls.UI.GridViewRowInfo)
         For Each row As Telerik.WinControls.UI.GridViewRowInfo In uxAttachDocumentsGridView.Rows
             ' Cells follow the designer column order: 0 Selected, 1 DocName, 2 Path, 3 DocumentId.
             ' A nonzero Selected means the row is checked.
@@ -45,21 +46,23 @@ Public Class OldRepublicAddNotesDocs
                 If docsInCloud Then
                     If row.Cells(3).Value = 0 Then
                         docId = UploadDocument(row.Cells(2).Value)
+                        If docId = 0 Then Exit Sub
                         fileDocIds.Add(docId)
                         row.Cells(3).Value = docId
-                        ' Unchecking marks the row as handled, so a later Submit in this dialog
-                        ' skips it.
-                        row.Cells(0).Value = 0
+                        ' The row is unchecked once every request succeeds, so a later Submit in
+                        ' this dialog skips it.
+                        handledRows.Add(row)
                     Else
                         docId = row.Cells(3).Value
                         fileDocIds.Add(docId)
-                        row.Cells(0).Value = 0
+                        handledRows.Add(row)
                     End If
                 Else
                     docId = UploadDocument(row.Cells(2).Value)
+                    If docId = 0 Then Exit Sub
                     fileDocIds.Add(docId)
                     row.Cells(3).Value = docId
-                    row.Cells(0).Value = 0
+                    handledRows.Add(row)
                 End If
             End If
 
@@ -150,6 +153,9 @@ Public Class OldRepublicAddNotesDocs
                 End If
 
                 ' Reached only when every request above succeeded.
+                For Each handledRow As Telerik.WinControls.UI.GridViewRowInfo In handledRows
+                    handledRow.Cells(0).Value = 0
+                Next
                 Me.Close()
 
             Catch ex As Exception
