@@ -11,6 +11,8 @@ Partial Public Class OrderExpress
     Inherits Telerik.WinControls.UI.RadForm
 
     Public bZoccamOrder As Boolean
+    Private buyerPartyTypes As New List(Of String)
+    Private sellerPartyTypes As New List(Of String)
 
     Private Sub OrderExpress_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -30,7 +32,7 @@ Partial Public Class OrderExpress
 
         Using Wait = New WaitCursor
             ' Any exception in this block, for example CDec on a non-numeric amount or CInt
-            ' overflow on a fee, ends Load quietly. Every control after the failing step stays
+            ' overflow on a fee, ends Load with an error message. Every control after the failing step stays
             ' empty or at its designer state.
             Try
                 ' The searcher controls are shown only for these two client ids. For every other
@@ -129,15 +131,27 @@ Partial Public Class OrderExpress
                             Select Case party.partytype
                                 Case "Borrower"
                                     ' Buyers are added in party order and unnamed ones are
-                                    ' skipped. The list index therefore need not match the
-                                    ' Borrower/CoBorrower mapping used on selection.
-                                    If party.name <> String.Empty Then uxBuyers.Items.Add(party.name)
+                                    ' skipped. The party type of each added buyer is recorded
+                                    ' by list position for use on selection.
+                                    If party.name <> String.Empty Then
+                                        buyerPartyTypes.Add("Borrower")
+                                        uxBuyers.Items.Add(party.name)
+                                    End If
                                 Case "CoBorrower"
-                                    If party.name <> String.Empty Then uxBuyers.Items.Add(party.name)
+                                    If party.name <> String.Empty Then
+                                        buyerPartyTypes.Add("CoBorrower")
+                                        uxBuyers.Items.Add(party.name)
+                                    End If
                                 Case "Seller"
-                                    If party.name <> String.Empty Then uxSellers.Items.Add(party.name)
+                                    If party.name <> String.Empty Then
+                                        sellerPartyTypes.Add("Seller")
+                                        uxSellers.Items.Add(party.name)
+                                    End If
                                 Case "CoSeller"
-                                    If party.name <> String.Empty Then uxSellers.Items.Add(party.name)
+                                    If party.name <> String.Empty Then
+                                        sellerPartyTypes.Add("CoSeller")
+                                        uxSellers.Items.Add(party.name)
+                                    End If
                                 Case "Lender"
                                     ' Only the first Lender fills the lender boxes. Later lenders
                                     ' are counted and skipped.
@@ -255,7 +269,7 @@ Partial Public Class OrderExpress
                 HelperFunctions.ResizeGridColumns(uxRequiredItems)
 
                 ' Selecting index 0 raises SelectedIndexChanged, which fills the detail boxes for
-                ' the Borrower. The same happens for the Seller on the next line.
+                ' the first listed buyer. The same happens for the sellers on the next line.
                 If uxBuyers.Items.Count > 0 Then uxBuyers.SelectedIndex = 0
                 If uxSellers.Items.Count > 0 Then uxSellers.SelectedIndex = 0
                 ' Order notes come last, after property owner, broker commissions, total
@@ -314,6 +328,7 @@ Partial Public Class OrderExpress
                 End If
 
             Catch ex As Exception
+                RadMessageBox.Show(ex.Message)
                 Return
             End Try
 
@@ -323,12 +338,11 @@ Partial Public Class OrderExpress
 
 
     Private Sub uxBuyers_SelectedIndexChanged(sender As Object, e As PositionChangedEventArgs) Handles uxBuyers.SelectedIndexChanged
-        Select Case e.Position
-            ' The list position, not the party, picks the record. Position 0 always shows the
-            ' Borrower and 1 the CoBorrower, whatever order the names were added in. Positions
-            ' above 1 change nothing. If several parties share the type, the last one in the loop
-            ' wins.
-            Case 0
+        If e.Position < 0 OrElse e.Position >= buyerPartyTypes.Count Then Return
+        Select Case buyerPartyTypes(e.Position)
+            ' The party type recorded for the list position picks the record. If several parties
+            ' share the type, the last one in the loop wins.
+            Case "Borrower"
                 For Each party In myResponse.parties
                     Select Case party.partytype
                         Case "Borrower"
@@ -357,7 +371,7 @@ Partial Public Class OrderExpress
                             uxBuyerSsn.Text = party.SSN
                     End Select
                 Next
-            Case 1
+            Case "CoBorrower"
                 For Each party In myResponse.parties
                     Select Case party.partytype
                         Case "CoBorrower"
@@ -386,10 +400,11 @@ Partial Public Class OrderExpress
     End Sub
 
     Private Sub uxSellers_SelectedIndexChanged(sender As Object, e As PositionChangedEventArgs) Handles uxSellers.SelectedIndexChanged
-        Select Case e.Position
-            ' Same mapping as the buyer list: position 0 is the Seller and 1 the CoSeller, and the
-            ' last matching party overwrites earlier ones.
-            Case 0
+        If e.Position < 0 OrElse e.Position >= sellerPartyTypes.Count Then Return
+        Select Case sellerPartyTypes(e.Position)
+            ' Same mapping as the buyer list: the party type recorded for the list position picks
+            ' the record, and the last matching party overwrites earlier ones.
+            Case "Seller"
                 For Each party In myResponse.parties
                     Select Case party.partytype
                         Case "Seller"
@@ -416,7 +431,7 @@ Partial Public Class OrderExpress
                             uxSellerSsn.Text = party.SSN
                     End Select
                 Next
-            Case 1
+            Case "CoSeller"
                 For Each party In myResponse.parties
                     Select Case party.partytype
                         Case "CoSeller"
@@ -471,7 +486,7 @@ Partial Public Class OrderExpress
             If f.cancel Then Return
             Dim reason As String = If(f.reason.Trim = String.Empty, "N/A", f.reason.Trim)
             Try
-                Dim request As Net.WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressCancelWithReason?orderNumber=" & orderNumber & "&clientId=" & uwClientId & "&orderStatus=Rejected&cancelReason=" & Uri.EscapeDataString(reason) & "&actedByUser=" & creds.userName & "&isCanceledByTitlePlant=true"))
+                Dim request As Net.WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressCancelWithReason?orderNumber=" & orderNumber & "&clientId=" & uwClientId & "&orderStatus=Rejected&cancelReason=" & Uri.EscapeDataString(reason) & "&actedByUser=" & Uri.EscapeDataString(creds.userName) & "&isCanceledByTitlePlant=true"))
                 request.Method = "GET"
                 request.Timeout = 60000
                 Using reader As New IO.StreamReader(request.GetResponse.GetResponseStream)
