@@ -10,8 +10,8 @@ Partial Public Class OrderExpress
         Dim origLen As Integer
         Dim intStr As String, ret As String
         nCnt = 0 : tLast = String.Empty : ret = String.Empty
-        ' Any failing statement is skipped and execution carries on.
-        On Error Resume Next
+        ' Any failing statement stops the lookup and empty is returned.
+        On Error GoTo ErrHandler
         '-----------------------------------------------------------------------------
         'check if cc users has been assigned yo different file groups
         '-----------------------------------------------------------------------------
@@ -127,6 +127,8 @@ Partial Public Class OrderExpress
             srw.WriteLine(ret)
         End Using
         Return ret
+ErrHandler:
+        Return String.Empty
     End Function
 
     Private widestSearcher As Integer = 0
