@@ -19,6 +19,7 @@ Partial Public Class OrderExpressClassicImport
     ''' runs.
     ''' </summary>
     Private Sub OrderExpressClassicImport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim selectedFile As String = String.Empty
         Using fileDlg = New OpenFileDialog()
             ' Ensure existing file
             fileDlg.AddExtension = True
@@ -37,9 +38,15 @@ Partial Public Class OrderExpressClassicImport
             End If
 
             Dim crd As New Xml.XmlDocument()
-            ' A file that is not well-formed XML throws here. That is outside the Try below, so
-            ' the exception leaves the Load handler.
-            crd.Load(fileDlg.FileName)
+            ' A file that is not well-formed XML throws here. It is reported as invalid and the
+            ' form closes.
+            Try
+                crd.Load(fileDlg.FileName)
+            Catch ex As Xml.XmlException
+                MessageBox.Show("Invalid xml file.")
+                Me.Close()
+                Exit Sub
+            End Try
 
             ' XPath names are case-sensitive. So this check needs exactly
             ' CC_Export/CC_File/CCMASTER even though the child switches below ignore case. Only
@@ -49,6 +56,7 @@ Partial Public Class OrderExpressClassicImport
                 Me.Close()
                 Exit Sub
             End If
+            selectedFile = fileDlg.FileName
         End Using
 
         Me.Text = $"Services Gateway - Order Express Accept Order"
@@ -61,7 +69,7 @@ Partial Public Class OrderExpressClassicImport
             Try
 
                 Dim xndoc As Xml.XmlDocument = New Xml.XmlDocument()
-                xndoc.Load(ImportFile)
+                xndoc.Load(selectedFile)
 
                 ' Locate order node
                 Dim fileNode As Xml.XmlNode = xndoc.SelectSingleNode("CC_Export/CC_File")
@@ -1001,7 +1009,7 @@ Partial Public Class OrderExpressClassicImport
                 If uxSellers.Items.Count > 0 Then uxSellers.SelectedIndex = 0
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Using
 
