@@ -1250,10 +1250,10 @@ Partial Class OrderExpressClassicImport
         '
         'uxReceivedBy
         '
-        Me.uxReceivedBy.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.uxReceivedBy.CharacterCasing = System.Windows.Forms.CharacterCasing.Normal
         Me.uxReceivedBy.Location = New System.Drawing.Point(129, 53)
         Me.uxReceivedBy.Margin = New System.Windows.Forms.Padding(1)
-        Me.uxReceivedBy.MaxLength = 14
+        Me.uxReceivedBy.MaxLength = 32767
         Me.uxReceivedBy.Name = "uxReceivedBy"
         Me.uxReceivedBy.Size = New System.Drawing.Size(260, 20)
         Me.uxReceivedBy.TabIndex = 59
