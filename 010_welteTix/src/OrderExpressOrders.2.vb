@@ -38,7 +38,7 @@ Partial Public Class OrderExpressOrders
                     Using client As New TelteNexClient
                         Dim c As ccLink.tblClient = client.GetClientByClientID(clientId)
 
-                        If (c.DoesClientDoTitleSearch.HasValue) Then
+                        If (c IsNot Nothing AndAlso c.DoesClientDoTitleSearch.HasValue) Then
                             If (c.DoesClientDoTitleSearch) Then
                                 uxImport.Visible = True
                             End If
@@ -85,11 +85,11 @@ Partial Public Class OrderExpressOrders
 
                 oeSponsorsOnly = ViewForSponsorsOnly()
 
-                ' Any exception in this block is swallowed. Steps after the failing one are
-                ' skipped, and _docsInCloud stays False.
+                ' Any exception in this block is shown to the user and the form closes.
                 _docsInCloud = APIFunctions.AreDocsInCloudForAClient(args(0))
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "OrderExpressOrders")
+                Me.Close()
             End Try
         End Using
     End Sub
@@ -256,7 +256,7 @@ Partial Public Class OrderExpressOrders
                             Dim c As ccLink.tblClient = Nothing
                             c = client.GetClientByClientID(rowView.UnderWriterClientID)
                             If c IsNot Nothing Then
-                                useOrderExpressCompleteWebUI = c.DoesClientDoTitleSearch.Value
+                                useOrderExpressCompleteWebUI = c.DoesClientDoTitleSearch.GetValueOrDefault(False)
                             End If
 
                             _completedOrdersDict.Add(rowView.UnderWriterClientID, useOrderExpressCompleteWebUI)
@@ -354,8 +354,8 @@ Partial Public Class OrderExpressOrders
             'set up webrequest
             Dim request As System.Net.WebRequest = _
                 System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/" & _
-            "revertOrderFromCompletedToInProcessWithUser?orderNumber=" & orderNumber & "&underwriterClientID=" & _
-                        uwClientId.ToString() & "&actedByUser=" & creds.userName))
+            "revertOrderFromCompletedToInProcessWithUser?orderNumber=" & Uri.EscapeDataString(orderNumber) & "&underwriterClientID=" & _
+                        uwClientId.ToString() & "&actedByUser=" & Uri.EscapeDataString(creds.userName)))
             'set the Method property of the Request to GET.
             request.Method = "GET"
             request.Timeout = 60000
@@ -375,6 +375,11 @@ Partial Public Class OrderExpressOrders
             Using sr As New IO.StreamReader(request.GetResponse().GetResponseStream())
                 reponseResults = sr.ReadToEnd()
             End Using
+
+            If (reponseResults = False) Then
+                MessageBox.Show("File: " + fileNo + " could not be re-opened.", "ReopenOrder")
+                Return
+            End If
 
             'read the options file
             Dim doc As New System.Xml.XmlDocument()
