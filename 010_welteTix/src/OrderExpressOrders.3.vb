@@ -65,12 +65,14 @@ Partial Public Class OrderExpressOrders
                     f.ShowDialog()
                 End Using
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End If
-        ' This runs whether or not the dialog opened or the request failed. RunWorkerAsync throws
-        ' InvalidOperationException if this worker is still busy from an earlier load.
-        _newOrdersThread.RunWorkerAsync()
+        ' This runs whether or not the dialog opened or the request failed. A new load starts
+        ' only when this worker is not still busy from an earlier load.
+        If Not _newOrdersThread.IsBusy Then
+            _newOrdersThread.RunWorkerAsync()
+        End If
         RefreshAllGrids()
     End Sub
 
@@ -108,7 +110,7 @@ Partial Public Class OrderExpressOrders
     Private Function GetUserInfo(ByVal userEmail As String) As AspNetUser
         Dim retUser As AspNetUser = Nothing
         Try
-            Dim request As Net.WebRequest = Net.WebRequest.Create(MakeRequestPath($"user/getUserByEmail?useremailAddress={userEmail}"))
+            Dim request As Net.WebRequest = Net.WebRequest.Create(MakeRequestPath($"user/getUserByEmail?useremailAddress={Uri.EscapeDataString(userEmail)}"))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
