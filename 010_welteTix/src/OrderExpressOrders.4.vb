@@ -78,18 +78,18 @@ Partial Public Class OrderExpressOrders
         End If
     End Sub
     ''' <summary>
-    ''' This leaves out the new-orders worker. RunWorkerAsync throws if the same worker is still
-    ''' running from an earlier call.
+    ''' This leaves out the new-orders worker. A worker that is still running from an earlier
+    ''' call is not started again.
     ''' </summary>
     Private Sub RefreshAllGrids()
 
-        _inProgressOrdersThread.RunWorkerAsync()
-        _updateOrdersThread.RunWorkerAsync()
-        _checkdownOrdersThread.RunWorkerAsync()
-        _completedOrdersThread.RunWorkerAsync()
-        _rejectedOrdersThread.RunWorkerAsync()
-        _canceledOrdersThread.RunWorkerAsync()
-        _reviewOrdersThread.RunWorkerAsync()
+        If Not _inProgressOrdersThread.IsBusy Then _inProgressOrdersThread.RunWorkerAsync()
+        If Not _updateOrdersThread.IsBusy Then _updateOrdersThread.RunWorkerAsync()
+        If Not _checkdownOrdersThread.IsBusy Then _checkdownOrdersThread.RunWorkerAsync()
+        If Not _completedOrdersThread.IsBusy Then _completedOrdersThread.RunWorkerAsync()
+        If Not _rejectedOrdersThread.IsBusy Then _rejectedOrdersThread.RunWorkerAsync()
+        If Not _canceledOrdersThread.IsBusy Then _canceledOrdersThread.RunWorkerAsync()
+        If Not _reviewOrdersThread.IsBusy Then _reviewOrdersThread.RunWorkerAsync()
 
     End Sub
     Private Sub OrderExpressOrders_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
@@ -210,11 +210,11 @@ Partial Public Class OrderExpressOrders
                     Dim rowItem As New List(Of String)
                     ' Each value is wrapped in double quotes so that commas inside a field, such
                     ' as in an address, do not split it into extra columns.
-                    rowItem.Add("""" & row.AgentFileNum & """")
+                    rowItem.Add("""" & ("" & row.AgentFileNum).Replace("""", """""") & """")
                     rowItem.Add("""" & row.CreatedDateTime & """")
                     rowItem.Add("""" & row.dueDate & """")
-                    rowItem.Add("""" & row.searchersName & """")
-                    rowItem.Add("""" & row.PropertyAddress & """")
+                    rowItem.Add("""" & ("" & row.searchersName).Replace("""", """""") & """")
+                    rowItem.Add("""" & ("" & row.PropertyAddress).Replace("""", """""") & """")
                     Dim rowOutput As String = String.Join(",", rowItem.ToArray)
                     sw.WriteLine(rowOutput)
                 Next
@@ -250,7 +250,7 @@ Partial Public Class OrderExpressOrders
                         If currentRow IsNot Nothing Then
                             Using New WaitCursor
                                 Try
-                                    Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressCancelWithReason?orderNumber=" & currentRow.OrderNumber & "&clientId=" & currentRow.UnderWriterClientID & "&orderStatus=Canceled&cancelReason=" & reason & "&actedByUser=" & creds.userName & "&isCanceledByTitlePlant=true"))
+                                    Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressCancelWithReason?orderNumber=" & currentRow.OrderNumber & "&clientId=" & currentRow.UnderWriterClientID & "&orderStatus=Canceled&cancelReason=" & Uri.EscapeDataString(reason) & "&actedByUser=" & Uri.EscapeDataString(creds.userName) & "&isCanceledByTitlePlant=true"))
                                     request.Method = "GET"
                                     request.Timeout = 60000
                                     request.ContentType = "application/json"
@@ -288,7 +288,7 @@ Partial Public Class OrderExpressOrders
                         Dim foundClient As ccLink.tblClient = Nothing
                         foundClient = cc.GetClientByClientID(currentRow.UnderWriterClientID)
                         If foundClient IsNot Nothing Then
-                            value = foundClient.DoesClientDoTitleSearch
+                            value = foundClient.DoesClientDoTitleSearch.GetValueOrDefault(False)
                         End If
                         ' A client that is not found is cached as False, so its buttons stay
                         ' disabled and the lookup is not repeated.
@@ -327,6 +327,18 @@ Partial Public Class OrderExpressOrders
         uxNewOrdersGrid.Dock = DockStyle.Fill
     End Sub
 
+    Private ReadOnly _tabFonts As New Dictionary(Of Tuple(Of Font, FontStyle), Font)
+
+    Private Function GetTabFont(baseFont As Font, style As FontStyle) As Font
+        Dim key As Tuple(Of Font, FontStyle) = Tuple.Create(baseFont, style)
+        Dim tabFont As Font = Nothing
+        If Not _tabFonts.TryGetValue(key, tabFont) Then
+            tabFont = New Font(baseFont, style)
+            _tabFonts.Add(key, tabFont)
+        End If
+        Return tabFont
+    End Function
+
     Private Sub uxMainPageView_SelectedPageChanging(sender As Object, e As RadPageViewCancelEventArgs) Handles uxMainPageView.SelectedPageChanging
         ' Any error in the loop is skipped, so a page whose font cannot be changed does not stop
         ' the others.
@@ -340,13 +352,13 @@ Partial Public Class OrderExpressOrders
                 ' The page being selected turns bold and every other named page turns regular, so
                 ' only the active tab stands out.
                 If currentPage.Name = e.Page.Name Then
-                    Dim boldFont As New Font(currentPage.Font, FontStyle.Bold)
+                    Dim boldFont As Font = GetTabFont(currentPage.Font, FontStyle.Bold)
                     currentPage.Item.Font = boldFont
                     If currentPage.Tag = False Then
                         currentPage.Tag = True
                     End If
                 Else
-                    Dim regularFont As New Font(currentPage.Font, FontStyle.Regular)
+                    Dim regularFont As Font = GetTabFont(currentPage.Font, FontStyle.Regular)
                     currentPage.Item.Font = regularFont
                 End If
             End If
@@ -373,7 +385,7 @@ Partial Public Class OrderExpressOrders
                     If isAdmin Then
                         request = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/getUnworkedOrderExpressOrdersByClientID") & "?clientid=" & clientId)
                     Else
-                        request = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/getSponsorUnworkedOrderExpressOrdersByAgentEmailAddress") & "?clientid=" & clientId.ToString & "&agentEmailAddress=" & creds.userName)
+                        request = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/getSponsorUnworkedOrderExpressOrdersByAgentEmailAddress") & "?clientid=" & clientId.ToString & "&agentEmailAddress=" & Uri.EscapeDataString(creds.userName))
                     End If
                 End If
 
@@ -386,6 +398,7 @@ Partial Public Class OrderExpressOrders
                     newOrders = jsSerializer.Deserialize(Of List(Of tblTitlePlantRequest))(json)
                 End Using
             Catch ex As Exception
+                Me.BeginInvoke(New Action(Sub() MessageBox.Show(ex.Message)))
             End Try
 
         End Using
@@ -424,7 +437,7 @@ Partial Public Class OrderExpressOrders
                     If (isAdmin) Then
                         request = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/getAcceptedOrderExpressOrdersByClientID") & "?clientid=" & clientId)
                     Else
-                        request = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/getSponsorAcceptedOrderExpressOrdersByAgentEmailAddress") & "?clientid=" & clientId.ToString & "&agentEmailAddress=" & creds.userName)
+                        request = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/getSponsorAcceptedOrderExpressOrdersByAgentEmailAddress") & "?clientid=" & clientId.ToString & "&agentEmailAddress=" & Uri.EscapeDataString(creds.userName))
                     End If
                 End If
 
@@ -438,6 +451,7 @@ Partial Public Class OrderExpressOrders
                 End Using
 
             Catch ex As Exception
+                Me.BeginInvoke(New Action(Sub() MessageBox.Show(ex.Message)))
             End Try
 
         End Using
@@ -476,6 +490,7 @@ Partial Public Class OrderExpressOrders
                 End Using
 
             Catch ex As Exception
+                Me.BeginInvoke(New Action(Sub() MessageBox.Show(ex.Message)))
             End Try
 
         End Using
@@ -515,6 +530,7 @@ Partial Public Class OrderExpressOrders
                 End Using
 
             Catch ex As Exception
+                Me.BeginInvoke(New Action(Sub() MessageBox.Show(ex.Message)))
             End Try
 
         End Using
