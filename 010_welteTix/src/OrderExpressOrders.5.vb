@@ -33,9 +33,9 @@ Partial Public Class OrderExpressOrders
 
     'completed orders
     Private Sub _completedOrdersThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _completedOrdersThread.DoWork
-        ' The list is emptied before the request. If any step below throws, the catch returns and
-        ' this empty list is what the grid binds to, so a failed load shows as no orders rather
-        ' than stale ones.
+        ' The list is emptied before the request. If any step below throws, the catch shows the
+        ' error and this empty list is what the grid binds to, so a failed load shows no stale
+        ' orders.
         completedOrders.Clear()
         Dim request As WebRequest = Nothing
         Using New WaitCursor
@@ -48,7 +48,7 @@ Partial Public Class OrderExpressOrders
                     If isAdmin Then
                         request = WebRequest.Create(MakeRequestPath("client/orderexpress/getCompletedOrderExpressOrdersByClientID") & "?clientid=" & clientId)
                     Else
-                        request = WebRequest.Create(MakeRequestPath("client/orderexpress/getSponsorCompletedOrderExpressOrdersByAgentEmailAddress") & "?clientid=" & clientId.ToString & "&agentEmailAddress=" & creds.userName)
+                        request = WebRequest.Create(MakeRequestPath("client/orderexpress/getSponsorCompletedOrderExpressOrdersByAgentEmailAddress") & "?clientid=" & clientId.ToString & "&agentEmailAddress=" & Uri.EscapeDataString(creds.userName))
                     End If
                 End If
                 request.Method = "GET"
@@ -71,7 +71,7 @@ Partial Public Class OrderExpressOrders
                 End Using
 
             Catch ex As Exception
-                Return
+                Me.BeginInvoke(New Action(Sub() MessageBox.Show(ex.Message)))
             End Try
         End Using
 
@@ -108,7 +108,7 @@ Partial Public Class OrderExpressOrders
                     If isAdmin Then
                         request = WebRequest.Create(MakeRequestPath("client/orderexpress/getRejectedOrderExpressOrdersByClientID") & "?clientid=" & clientId)
                     Else
-                        request = WebRequest.Create(MakeRequestPath("client/orderexpress/getSponsorRejectedOrderExpressOrdersByAgentEmailAddress") & "?clientid=" & clientId.ToString & "&agentEmailAddress=" & creds.userName)
+                        request = WebRequest.Create(MakeRequestPath("client/orderexpress/getSponsorRejectedOrderExpressOrdersByAgentEmailAddress") & "?clientid=" & clientId.ToString & "&agentEmailAddress=" & Uri.EscapeDataString(creds.userName))
                     End If
                 End If
                 request.Method = "GET"
@@ -127,13 +127,16 @@ Partial Public Class OrderExpressOrders
                 End Using
 
             Catch ex As Exception
-                Return
+                Throw
             End Try
         End Using
 
     End Sub
 
     Private Sub _rejectedOrdersThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _rejectedOrdersThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            RadMessageBox.Show("Rejected orders could not be loaded: " & e.Error.Message)
+        End If
         uxRejectedOrdersGrid.TableElement.BeginUpdate()
         uxRejectedOrdersGrid.SortDescriptors.Clear()
         ' Unlike the other grids, rejected orders are sorted by OrderNumber, newest number first.
@@ -181,7 +184,7 @@ Partial Public Class OrderExpressOrders
                 End Using
 
             Catch ex As Exception
-                Return
+                Me.BeginInvoke(New Action(Sub() MessageBox.Show(ex.Message)))
             End Try
         End Using
     End Sub
@@ -228,7 +231,7 @@ Partial Public Class OrderExpressOrders
                 End Using
 
             Catch ex As Exception
-                Return
+                Me.BeginInvoke(New Action(Sub() MessageBox.Show(ex.Message)))
             End Try
         End Using
     End Sub
