@@ -44,6 +44,8 @@ Partial Public Class OrderExpressSubmitDocuments
                 End Using
 
             Catch ex As Exception
+                retVal = False
+                MessageBox.Show(ex.Message)
             End Try
         End Using
 
@@ -312,9 +314,8 @@ Partial Public Class OrderExpressSubmitDocuments
             Next
 
             xmlParty = Nothing
-            ' NEEDBYDATE is appended to whatever node xmlNodeParties holds last: the final
-            ' SEARCHER_NOTES element when any QAPP note exists, otherwise the PRIORITY element.
-            xmlParty = xmlNodeParties.AppendChild(xmlDoc.CreateElement("NEEDBYDATE"))
+            ' NEEDBYDATE is appended to the ORDER element under TRANSACTION.
+            xmlParty = xmlNodeOrderNumber.Item("ORDER").AppendChild(xmlDoc.CreateElement("NEEDBYDATE"))
             If ccFile.CCMaster.ORDBACKDAT.HasValue Then xmlParty.InnerText = ccFile.CCMaster.ORDBACKDAT.Value.ToString("MM/dd/yyyy")
             ' The order file is saved to the temp folder under the cleaned file number, and that
             ' same path is uploaded next; a later export for the same file number overwrites it.
@@ -347,8 +348,7 @@ Partial Public Class OrderExpressSubmitDocuments
                 ccFile = ccLinkClient.GetFullFileInfoByClientIDAndFileNo(args(0), fileNo)
             End Using
 
-            ' Exceptions anywhere in this export are swallowed, so a failure returns an empty list
-            ' instead of showing a message.
+            ' Exceptions anywhere in this export show a message and return an empty list.
             Using sw = File.CreateText(Path.GetTempPath() & HelperFunctions.ValidFileName(fileNo) & ".pxt")
 
 
@@ -582,6 +582,7 @@ Partial Public Class OrderExpressSubmitDocuments
             docIds.Add(iRtn)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         Return docIds
