@@ -345,6 +345,12 @@ Partial Public Class LienSearch
                     If eprResponse.Result <> 0 Then
                         errorDesc = "**ERROR**"
                         MessageBox.Show("Could not submit order." & vbCrLf & eprResponse.ErrorDescription)
+                        If eprResponse.ErrorDescription.Contains("Credentials") Then
+                            credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, creds, credsCollab, partner)
+                            If credsCollab Is Nothing Then
+                                Exit Sub
+                            End If
+                        End If
                     Else
                         Dim dal = New CritItemsDAL(args(2), dbEngine)
                         Dim entity = dal.Initialize_Field_Values
@@ -361,12 +367,6 @@ Partial Public Class LienSearch
                         Dim Result As Integer = CInt(CBool(dal.AddRecord(entity, args(1).Trim)))
                         If Result Then
                             MessageBox.Show("Error: " & Result.ToString & " adding record to required items.")
-                            If eprResponse.ErrorDescription.Contains("Credentials") Then
-                                credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, creds, credsCollab, partner)
-                                If credsCollab Is Nothing Then
-                                    Exit Sub
-                                End If
-                            End If
                         End If
                         SyncCriticalItem()
                     End If
