@@ -224,6 +224,16 @@ Partial Public Class SkyLineLienSearch
                 If lienSearchResponse.Result <> Result.Success Then
                     errorDesc = "**ERROR**"
                     MessageBox.Show("Could not submit order." & vbNewLine & lienSearchResponse.ErrorDescription)
+                    If lienSearchResponse.ErrorDescription.Contains("Credentials") Then
+                        'Update credentials
+                        credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, creds, credsCollab, partner)
+                        ' Returning here leaves the Using, so the wait cursor is still
+                        ' disposed. It also skips clearing the instructions and refreshing the
+                        ' order list below.
+                        If credsCollab Is Nothing Then
+                            Return
+                        End If
+                    End If
                 Else
 
                     'New critical Item here
@@ -245,16 +255,6 @@ Partial Public Class SkyLineLienSearch
                     Dim nReturn As Integer = CBool(da.AddRecord(row, args(1).Trim))
                     If nReturn Then
                         MessageBox.Show("Error: " & nReturn.ToString() & " adding record to required items.")
-                        If lienSearchResponse.ErrorDescription.Contains("Credentials") Then
-                            'Update credentials
-                            credsCollab = HelperFunctions.ChangeCollaborationCredentials(clientId, creds, credsCollab, partner)
-                            ' Returning here leaves the Using, so the wait cursor is still
-                            ' disposed. It also skips clearing the instructions and refreshing the
-                            ' order list below.
-                            If credsCollab Is Nothing Then
-                                Return
-                            End If
-                        End If
                     End If
                     ' Reached whether or not AddRecord succeeded, as long as the order was
                     ' accepted.
