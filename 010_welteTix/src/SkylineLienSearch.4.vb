@@ -59,10 +59,8 @@ Partial Public Class SkyLineLienSearch
     Private Sub _propertyThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _propertyThread.RunWorkerCompleted
         Try
 
-            ' A missing record starts the lookup again. IsBusy stays true meanwhile, so closing is
-            ' cancelled until a record arrives.
+            ' A missing record leaves the address fields empty.
             If e.Result Is Nothing Then
-                _propertyThread.RunWorkerAsync()
             Else
                 ' e.Result is Object, so these members are late-bound.
                 uxStreetTextBox.Text = e.Result.PROPSTREET
