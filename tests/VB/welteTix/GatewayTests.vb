@@ -115,6 +115,23 @@ Public Class GatewayTests
             End Using
         End Function
 
+        ''' <summary>
+        ''' The survey form's property lookup comes back with no record, as for a file without a
+        ''' property: answers whether the lookup is running again (which keeps the form from closing).
+        ''' </summary>
+        Public Function EliteSurveyWithoutProperty() As String
+            APIFunctions.SaveStoredCredentials(1, ann, New StoredCredentialResponse With {
+                .Credential = New ccLink.tblCollaborationUserCredential With {.CollabUserName = "annEPR", .CollabPassword = "pw", .APIKey = "key-1"}}, "Elite Property Research")
+            Using gateway As New MainForm() With {.SelectedSection = "Survey", .Args = Args, .DbEngine = engine, .CcMasterId = 1, .ClientId = 1, .Creds = ann}
+                Return Seen(Of EPRSurvey)(
+                    Sub() gateway.GetType().GetMethod("btnSurvey_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(gateway, {New CommandBarButton With {.ToolTipText = "EliteSurvey1"}, EventArgs.Empty}),
+                    Function(survey)
+                        survey.GetType().GetMethod("_propertyThread_RunWorkerCompleted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(survey, {Nothing, New RunWorkerCompletedEventArgs(Nothing, Nothing, False)})
+                        Return If(CType(Member(survey, "_propertyThread"), BackgroundWorker).IsBusy, "looking again", "left empty")
+                    End Function)
+            End Using
+        End Function
+
         Public Function PropLogixSurvey() As String
             Using form As New PropLogixSurvey With {.args = Args, .creds = ann, .dbEngine = engine, .partner = "PropLogix"}
                 Return Shown(form, Function(f)
@@ -155,6 +172,11 @@ Public Class GatewayTests
     <Fact>
     Public Sub EliteSurveyOpensTheSurveyFormOnItsOrderType()
         Assert.Equal("Survey", InBackEnd(5286, Function(job) job.EliteSurveyOrderTypes()))
+    End Sub
+
+    <Fact>
+    Public Sub EliteSurveyLeavesTheAddressEmptyWhenTheFileHasNoProperty()
+        Assert.Equal("left empty", InBackEnd(6091, Function(job) job.EliteSurveyWithoutProperty()))
     End Sub
 
     <Fact>
