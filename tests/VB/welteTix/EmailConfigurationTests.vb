@@ -76,4 +76,77 @@ Public Class EmailConfigurationTests
         End Try
     End Sub
 
+    ''' <summary>Runs in that domain: opens the configuration, picks SMTP with the personal login, saves.</summary>
+    Public Class SmtpJob
+        Inherits MarshalByRefObject
+
+        Public Function Run() As Boolean
+            Dim entered = False
+            Dim timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       For Each box In Application.OpenForms.Cast(Of Form)().ToList()
+                                           If TypeOf box IsNot welteTix.EmailConfiguration Then
+                                               box.Close() ' a message box
+                                           ElseIf box.Visible AndAlso Not entered Then
+                                               entered = True
+                                               CType(box.Controls.Find("uxUseSMTP", True)(0), CheckBox).Checked = True
+                                               Dim save = CType(box.Controls.Find("uxSaveButton", True)(0), Button)
+                                               box.BeginInvoke(New Action(AddressOf save.PerformClick))
+                                           End If
+                                       Next
+                                   End Sub
+            timer.Start()
+            Dim saved = New welteTix.ccData().ShowEmailConfiguration("Main", "1001")
+            timer.Stop()
+            Return saved
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' A branch on modern authentication that kept its SMTP password (stored encrypted) switches to
+    ''' SMTP: the password saved is the one stored, not its encrypted text encrypted again.
+    ''' </summary>
+    <Fact>
+    Public Sub SwitchingToSmtpKeepsTheStoredPassword()
+        Dim bin = Path.GetDirectoryName(GetType(EmailConfigurationTests).Assembly.Location)
+        Dim store = Path.Combine(Path.GetTempPath(), "mailcfg-" & Guid.NewGuid().ToString("N"))
+        Dim company = Path.Combine(store, "COMPANY") & "/"
+        Dim sample = Path.Combine(bin, "..", "data", "Company")
+        For Each f In Directory.GetFiles(sample, "*", SearchOption.AllDirectories)
+            Dim target = company & f.Substring(sample.Length + 1)
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.Copy(f, target)
+        Next
+        Dim settings = store & "/settings/" & Environment.UserName & "/"
+        Directory.CreateDirectory(settings)
+        Dim stored = New welteTix.ccData().Encrypt("s3cret", "ann@example.com")
+        File.WriteAllText(settings & "Branches.xml", $"<Branches><Branch name=""Main""><Path>{company}</Path><EmailAddress>ann@example.com</EmailAddress><EmailAuthenticationMode>2</EmailAuthenticationMode>" &
+                          $"<EmailAuthenticationLogin>ann</EmailAuthenticationLogin><EmailAuthenticationPassword>{stored}</EmailAuthenticationPassword><BrariZaUser>ann@example.com</BrariZaUser></Branch></Branches>")
+        Directory.CreateDirectory(store & "/clients")
+        File.WriteAllText(store & "/clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"" }")
+        Dim address = "http://127.0.0.1:6090/"
+        File.WriteAllText(store & "/job.config", File.ReadAllText(Path.Combine(bin, "welviLix.exe.config")).Replace("http://127.0.0.1:5080/", address))
+        Dim azureFile = Path.Combine(bin, "ccAzure.dat")
+        Dim savedAzureFile = If(File.Exists(azureFile), File.ReadAllText(azureFile), Nothing)
+        File.WriteAllText(azureFile, store & "/settings/" & Environment.NewLine)
+        Dim server = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(bin, "BackEnd.exe")}"" ""{store}"" {address}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim domain As AppDomain = Nothing
+        Try
+            Assert.NotNull(server.StandardOutput.ReadLine())
+            domain = AppDomain.CreateDomain("EmailConfiguration", Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = store & "/job.config"})
+            Dim job = CType(domain.CreateInstanceAndUnwrap(GetType(SmtpJob).Assembly.FullName, GetType(SmtpJob).FullName), SmtpJob)
+            Assert.True(job.Run())
+
+            Dim branch = XDocument.Load(settings & "Branches.xml").Descendants("Branch").Single()
+            Assert.Equal("1", branch.Element("EmailAuthenticationMode").Value)
+            Assert.Equal("s3cret", New welteTix.ccData().Decrypt(branch.Element("EmailAuthenticationPassword").Value, "ann@example.com"))
+        Finally
+            If domain IsNot Nothing Then AppDomain.Unload(domain)
+            server.Kill()
+            server.WaitForExit()
+            If savedAzureFile Is Nothing Then File.Delete(azureFile) Else File.WriteAllText(azureFile, savedAzureFile)
+            Directory.Delete(store, True)
+        End Try
+    End Sub
+
 End Class
