@@ -102,7 +102,7 @@ Public Class ExistMtgAtDAL
     Public Function GetExistMtgAt(ByVal id As Integer) As List(Of EXISTMTGAT)
         Dim elistMtgAt As List(Of EXISTMTGAT)
         Try
-            OpenDatabase()
+            If Not OpenDatabase() Then Return New List(Of EXISTMTGAT)()
             elistMtgAt = Get_Field_Values(id)
         Finally
             CloseDatabase()
