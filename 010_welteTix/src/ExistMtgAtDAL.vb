@@ -11,6 +11,7 @@ Public Class ExistMtgAtDAL
     Private _existMtgAt As Integer = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
     Private _emtgAId As Integer = 0
     Private _emtgADesc As Integer = 0
@@ -23,6 +24,7 @@ Public Class ExistMtgAtDAL
         _dataPath = dataPath
         If (dbEngine Is Nothing) Then
             _dbEngine = New DbRoutines()
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -119,8 +121,8 @@ Public Class ExistMtgAtDAL
         ' The data path must end with a path separator.
         _existMtgAt = _dbEngine.OpenDatabase(_dataPath & "EXISTMTGAT.DBF")
         If (_existMtgAt = 0) Then
-            ' This closes every table on a shared engine, not just this one.
-            _dbEngine.CloseDatabasesAll()
+            ' Every table is closed only on an engine this class made, not on a caller's.
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         End If
 
