@@ -21,6 +21,7 @@ Public Class ExistMtgDAL
     ''' "no record".
     ''' </summary>
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
     ' Exist Mtg Field Pointers
     Private _emtgFileNo As Integer = 0
@@ -56,6 +57,7 @@ Public Class ExistMtgDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -393,13 +395,13 @@ Public Class ExistMtgDAL
     End Function
 
     ''' <summary>
-    ''' A failed open closes every table on the engine, not just this one, which affects any other
-    ''' class sharing it. Field pointers are set only after a successful open.
+    ''' A failed open closes every table on the engine only when this class made it, so a caller's
+    ''' shared engine keeps its tables. Field pointers are set only after a successful open.
     ''' </summary>
     Private Function OpenDatabase() As Boolean
         _existMtg = _dbEngine.OpenDatabase(_dataPath & "EXISTMTG.DBF")
         If _existMtg = 0 Then
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             OpenDatabase = False
         Else
             Set_Field_Pointers()
