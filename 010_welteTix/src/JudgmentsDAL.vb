@@ -12,6 +12,7 @@ Public Class JudgmentsDAL
     Private _judgments As Integer = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
     'Judgments Database
     Private _judgFileNo As Integer = 0
@@ -33,6 +34,7 @@ Public Class JudgmentsDAL
         'Create a new instance
         If (dbEngine Is Nothing) Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -202,9 +204,10 @@ Public Class JudgmentsDAL
 
     Private Function OpenDatabase() As Boolean
         _judgments = _dbEngine.OpenDatabase(_dataPath & "JUDGMENTS.DBF")
-        ' A zero handle means the open failed, and then all open tables are closed.
+        ' A zero handle means the open failed, and then all open tables of an engine this class
+        ' made are closed.
         If (_judgments = 0) Then
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         Else
             Set_Field_Pointers()
