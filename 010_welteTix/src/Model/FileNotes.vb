@@ -6,6 +6,7 @@ Namespace Model
     Private _fileNotes As Integer = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
     Dim _fileNo As Integer = 0
     Dim _noteType As Integer = 0
     Dim _key As Integer = 0
@@ -16,6 +17,7 @@ Namespace Model
       _dataPath = dataPath
       If dbEngine Is Nothing Then
         _dbEngine = New DbRoutines
+        _ownsEngine = True
       Else
         _dbEngine = dbEngine
       End If
@@ -199,7 +201,7 @@ Namespace Model
       ' _dataPath is joined without a separator, so it must already end with one.
       _fileNotes = _dbEngine.OpenDatabase(_dataPath & "FILENOTES.DBF")
       If _fileNotes = 0 Then
-        _dbEngine.CloseDatabasesAll()
+        If _ownsEngine Then _dbEngine.CloseDatabasesAll()
         Return False
       Else
         ' Field pointers are re-read on every open because they come from the handle just
