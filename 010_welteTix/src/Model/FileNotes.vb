@@ -60,7 +60,7 @@ Namespace Model
         entItem = ConvertFileNote(entItem)
 
       Catch ex As Exception
-        MsgBox(ex.InnerException.ToString)
+        MsgBox(If(ex.InnerException, ex).ToString)
       End Try
 
       Return entItem
