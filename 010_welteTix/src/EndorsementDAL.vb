@@ -122,7 +122,7 @@ Public Class EndorsementDAL
 
 
         Catch ex As Exception
-            MsgBox(ex.InnerException.ToString)
+            MsgBox(If(ex.InnerException, ex).ToString)
         End Try
 
         Return transDet
@@ -156,7 +156,7 @@ Public Class EndorsementDAL
 
             End With
         Catch ex As Exception
-            MsgBox(ex.InnerException.ToString)
+            MsgBox(If(ex.InnerException, ex).ToString)
         End Try
 
     End Sub
