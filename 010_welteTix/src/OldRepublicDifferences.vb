@@ -1369,7 +1369,7 @@ Public Class OldRepublicDifferences
                     _textControl.Selection.Underline = FontUnderlineStyle.Single Or FontUnderlineStyle.WordsOnly Or FontUnderlineStyle.ColorOn
                     _textControl.Refresh()
                     Dim newNote As New ccLink.FILENOTE
-                    newNote.KEY = dateStamp.ToString("yyyyMMddhhmmss") & "(" & creds.userName & ")"
+                    newNote.KEY = dateStamp.ToString("yyyyMMddHHmmss") & "(" & creds.userName & ")"
                     newNote.NOTEDESC = notes
                     newNote.NOTETYPE = "NOTE"
                     _textControl.Save(newNote.TEXT, StringStreamType.RichTextFormat)
