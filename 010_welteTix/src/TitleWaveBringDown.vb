@@ -36,10 +36,10 @@ Public Class TitleWaveBringDown
             If CloseDate.HasValue = False Then
                 closeDay = Date.Now.AddDays(2)
             Else
-                ' The string round trip drops the time of day. Then 17:00 is set on the date
+                ' Only the date is kept, dropping the time of day. Then 17:00 is set on the date
                 ' alone.
                 closeDay = CDate(CloseDate).AddDays(-1)
-                closeDay = CDate(closeDay.ToString("MM/dd/yyyy"))
+                closeDay = closeDay.Date
             End If
             Dim needByDate As New DateTime(closeDay.Year, closeDay.Month, closeDay.Day, 17, 0, 0)
             uxNeedByDatePicker.Value = needByDate
