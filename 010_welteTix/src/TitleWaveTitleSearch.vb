@@ -185,8 +185,8 @@ Public Class TitleWaveTitleSearch
                 ' criticalDateDays, else today plus criticalDateDaysAfterOrderDate. A closing on
                 ' the 20th with 3 days gives the 17th.
                 If entCcMaster.ORDBACKDAT IsNot Nothing Then
-                    ' Formatting and reparsing drops the time of day.
-                    uxNeedByDatePicker.Value = CDate(entCcMaster.ORDBACKDAT.Value.ToString("MM/dd/yyyy"))
+                    ' Only the date is kept; the time of day is dropped.
+                    uxNeedByDatePicker.Value = entCcMaster.ORDBACKDAT.Value.Date
                 Else
                     If entCcMaster.CLOSEDATE IsNot Nothing Then
                         uxNeedByDatePicker.Value = entCcMaster.CLOSEDATE.Value.AddDays(-criticalDateDays)
