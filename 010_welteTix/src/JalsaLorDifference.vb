@@ -956,7 +956,7 @@ Public Class JalsaLorDifference
                                 ' An empty new value leaves the effective date and time unchanged.
                                 If row.Cells("New").Value <> String.Empty Then
                                     Dim effDate As Date = Convert.ToDateTime(row.Cells("New").Value.ToString.Replace(".", String.Empty))
-                                    Me.ccFile.TiCommit.EFFDATE = CDate(effDate.ToString("MM/dd/yyyy"))
+                                    Me.ccFile.TiCommit.EFFDATE = effDate.Date
                                     ' The new value is in "MM/dd/yyyy hh:mm tt" form. Its time is
                                     ' stored as an HHmmss integer, so "04:30 PM" becomes 163000
                                     ' and "08:00 AM" becomes 80000. The load step pads that back
