@@ -792,7 +792,7 @@ Public Class RedVisionDifferences
                             Case "cheffectivedate"
                                 If row.Cells("New").Value <> String.Empty Then
                                     Dim dtDate As DateTime = Convert.ToDateTime(row.Cells("New").Value.ToString().Replace(".", String.Empty))
-                                    ccFile.TiCommit.EFFDATE = CDate(dtDate.ToString("MM/dd/yyyy"))
+                                    ccFile.TiCommit.EFFDATE = dtDate.Date
                                     ' The time is stored back as an HHmmss integer; 09:30:00
                                     ' becomes 93000. The load path pads it back to six digits.
                                     ccFile.TiCommit.EFFTIME = CInt(dtDate.ToString("HHmmss"))
