@@ -85,10 +85,9 @@ Partial Public Class WestcorDifferences
                                     ' does not set commitUpdate.
                                     If row.Cells("New").Value <> String.Empty Then
                                         Dim tmp As Date = CDate(row.Cells("New").Value)
-                                        ' Formatting to MM/dd/yyyy and parsing back keeps only the
-                                        ' date part in EFFDATE. The time of day goes to EFFTIME
-                                        ' below.
-                                        ccFile.TiCommit.EFFDATE = CDate(tmp.ToString("MM/dd/yyyy"))
+                                        ' Only the date part is kept in EFFDATE. The time of day
+                                        ' goes to EFFTIME below.
+                                        ccFile.TiCommit.EFFDATE = tmp.Date
                                         ' "hh" is the 12-hour hour, so 2:30:15 PM formats as
                                         ' "023015" and is stored as 23015. CInt drops the leading
                                         ' zero.
