@@ -95,4 +95,14 @@ Public Class WelteTixDalTests
         Assert.Empty(parties.GetRecord("T-200"))
     End Sub
 
+    <Fact>
+    Public Sub AnOfficeWithoutEscrowAccountingKeepsTheCallersOpenTables()
+        ' The sample company has no ESCROW ACCOUNTING folder, so the bank and wire tables don't open.
+        Dim master = engine.OpenDatabase(dataPath & "CCMASTER.DBF")
+        Assert.NotEqual(0, master)
+        Assert.Null(New EscrowBanksDAL(dataPath, engine).GetRecords("01").BankName)
+        Assert.Empty(New EscrowWiresDAL(dataPath, engine).GetRecords("T-100", "01"))
+        Assert.Equal(0S, engine.CloseDatabase(master))
+    End Sub
+
 End Class
