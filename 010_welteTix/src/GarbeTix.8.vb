@@ -7,7 +7,7 @@ Partial Public Class GarbeTix
 
     ''' <summary>The file and the user, and the order of the row picked, as the GarbeTix routes take them.</summary>
     Private Function OrderParameters() As String
-        Return "CCMasterID=" & CcMasterId.ToString & "&ClientID=" & ClientId.ToString & "&emailAddress=" & Creds.userName & "&orderID=" & selectedOrdersGridRowData.PolicyId
+        Return "CCMasterID=" & CcMasterId.ToString & "&ClientID=" & ClientId.ToString & "&emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&orderID=" & selectedOrdersGridRowData.PolicyId
     End Function
 
     ''' <summary>
@@ -69,7 +69,7 @@ Partial Public Class GarbeTix
         End If
         Using options As New GarbeTixUpdateOptions With {.args = Args, .dbEngine = DbEngine, .UseCPL = values.useCPLAddress}
             options.LoadGUIValues()
-            options.GetGarbeTixEndorsements("CCMasterID=" & CcMasterId.ToString & "&ClientID=" & ClientId.ToString & "&emailAddress=" & Creds.userName & "&agentID=" & values.agentID &
+            options.GetGarbeTixEndorsements("CCMasterID=" & CcMasterId.ToString & "&ClientID=" & ClientId.ToString & "&emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&agentID=" & values.agentID &
                 "&stateID=" & values.stateID & "&transactionTypeID=" & values.transactionTypeID & "&fileTypeID=" & values.fileTypeID & "&productCategoryID=" & values.productCategoryID)
             Dim saved = GetGarbeTixOrderEndorsements(selectedOrdersGridRowData.PolicyId)
             If saved IsNot Nothing Then options.SelectEndorsements(saved)
