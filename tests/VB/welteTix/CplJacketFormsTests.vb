@@ -70,7 +70,7 @@ Public Class CplJacketFormsTests
         ''' A lender jacket as FidelityCPLJackets opens it: pick the form, add two endorsements and a
         ''' fee, remove the second endorsement, submit.
         ''' </summary>
-        Public Function FidelityJacket(data As String) As String()
+        Public Function FidelityJacket(data As String, Optional mortgageDate As Date? = Nothing) As String()
             Dim db = Engine(data)
             Dim master = New CcMasterDAL(data, db).GetRecord("FJ-1")
             master.BNAMESJOIN = "Ann Buyer"
@@ -81,7 +81,7 @@ Public Class CplJacketFormsTests
                 .creds = New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}, .partner = "Fidelity", .clientId = 1, .ccMasterId = 1,
                 .userInfo = New FidelityUserInfo With {.user_token = "tok"}, .userToken = "tok", .propertyTYpe = "1", .NameForDocument = "Sample Title",
                 .agent = New JacketAgent With {.agentNumber = "A-1"}, .ccM = master, .tiOwner = New ccLink.TIOWNER,
-                .tiLender = New ccLink.TILENDER With {.COVERAGE = 200000D, .PREMIUM = 800D, .EFFDATE = #5/1/2024#},
+                .tiLender = New ccLink.TILENDER With {.COVERAGE = 200000D, .PREMIUM = 800D, .EFFDATE = #5/1/2024#, .INSTRDATE = mortgageDate},
                 .formFields = New JacketAgentFormDropdowns With {.forms = New List(Of Form) From {New Form With {.formCode = "LP1", .formName = "Loan Policy", .policyTypeCode = "LOAN"}}},
                 .formText = "Fidelity CPL/Jackets - Lender Policy"}
                 seen = PartnerFormHost.Answering(form, AddressOf form.Show)
@@ -235,6 +235,23 @@ Public Class CplJacketFormsTests
             For Each part In {"""CPLorJacket"": ""PolicyJacket""", """PolicyNumber"": ""LP-555""", """PolicyId"": ""J-77""", """CheckNumber"": ""1001""", """UnderWriter"": ""Fidelity"""}
                 Assert.Contains(part, order)
             Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FidelityLenderJacketIsOrderedWithTheLendersMortgageDate()
+        Using api As New PartnerAnswers(6201, New Dictionary(Of String, String) From {
+                {"Fidelity/CPLJacket/getJacketOptions", "{""success"": true, " &
+                    """endorsements"": [{""endorsementCode"": ""E8"", ""description"": ""ALTA 8.1"", ""flatFee"": 50, ""flatFeeApplicable"": true}, " &
+                                      "{""endorsementCode"": ""E9"", ""description"": ""ALTA 9"", ""value"": 75}], " &
+                    """otherFees"": [{""otherFeeCode"": ""F1"", ""description"": ""Recording"", ""flatFee"": 25, ""value"": ""25""}], " &
+                    """formFields"": [{""key"": ""MortgageDate"", ""name"": ""Mortgage Date"", ""required"": true, ""dataType"": ""Date""}]}"},
+                {"Fidelity/CPLJacket/CreateJacket", "{""success"": true, ""jacketId"": ""J-77"", ""policies"": [{""policyNumber"": ""LP-555"", ""policyType"": ""Loan""}], ""content"": """ & JacketPdf & """}"}}),
+              host As New PartnerFormHost(6200, api.Address)
+            AddFile(host, "FJ-1")
+            host.Job(Of FormsJob)().FidelityJacket(host.DataPath, #4/15/2024#)
+            ' The lender record's instrument date fills the Mortgage Date field the jacket is sent with.
+            Assert.Contains("""value"":""" & CStr(#4/15/2024#) & """", api.Received("Fidelity/CPLJacket/CreateJacket"))
         End Using
     End Sub
 
