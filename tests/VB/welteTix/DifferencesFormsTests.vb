@@ -85,6 +85,18 @@ Public Class DifferencesFormsTests
             Return shown.Concat(written).ToArray()
         End Function
 
+        ''' <summary>Shows Holly's dialog (Load) on the reply and gives the rows it lists and any message.</summary>
+        Public Function Hollys(data As String, reply As String) As String()
+            Open(data)
+            Using form As New HollysTitleDifference With {.args = {"1001", "HT-1", dataPath}, .dbEngine = engine,
+                .responses = {New ccLink.tblTitlePartnerResponse With {.id = 5, .OrderId = "77", .TitleAgentXML = reply}}}
+                Dim messages = PartnerFormHost.Answering(form, AddressOf form.Show)
+                Dim rows = String.Join(";", Control(Of RadGridView)(form, "uxChangesGrid").Rows.Select(Function(r) $"{r.Cells("Name").Value}={r.Cells("Current").Value}>{r.Cells("New").Value}"))
+                engine.FinishCodebase()
+                Return {rows, String.Join("|", messages)}
+            End Using
+        End Function
+
         Public Function OrderExpress(data As String, button As String) As String()
             Open(data)
             Dim shown As String()
@@ -188,6 +200,22 @@ Public Class DifferencesFormsTests
             Assert.Equal({"00000", "11111", "True", ""}, result.Skip(1).Take(4))
             ' The unticked sales price stays.
             Assert.Equal({"First Bank", "0", "2 Oak Ave", "Bob Buyer", "Bob"}, result.Skip(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HollysComparesEachBuyerAndSellerWithTheCityAndStateOfItsList()
+        Using host As New PartnerFormHost(6202)
+            AddFile(host, "HT-1")
+            host.Put("files", "1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": ""HT-1"", ""LOANAMOUNT"": 100000}, ""Property"": [{""PROPIDENT"": 1}], ""Parcel"": [], ""BSInfo"": [" &
+                     "{""BSFLAG"": ""B"", ""BSORDER"": 1, ""BSFIRST"": ""Ann"", ""BSMIDDLE"": """", ""BSLASTNAME"": ""Buyer"", ""BSCITY"": ""Austin"", ""BSSTATE"": ""TX""}, " &
+                     "{""BSFLAG"": ""S"", ""BSORDER"": 1, ""BSFIRST"": ""Bob"", ""BSMIDDLE"": """", ""BSLASTNAME"": ""Seller"", ""BSCITY"": ""Dallas"", ""BSSTATE"": """"}], ""Bscorp"": []}")
+            Dim result = host.Job(Of DifferencesJob)().Hollys(host.DataPath,
+                "<APPLICATION><BUYERS><CITY_STATE>Austin,TX</CITY_STATE><BUYER0><FIRSTNAME>Ann</FIRSTNAME><MIDDLENAME/><LASTNAME>Buyer</LASTNAME></BUYER0></BUYERS>" &
+                "<SELLERS><CITY_STATE>Dallas</CITY_STATE><SELLER0><FIRSTNAME>Bob</FIRSTNAME><MIDDLENAME/><LASTNAME>Seller</LASTNAME></SELLER0></SELLERS>" &
+                "<LENDER><NAME>First Bank</NAME></LENDER><REQUIREMENTS/><EXCEPTIONS/><DESCRIPTIONS/></APPLICATION>")
+            ' The parties agree with the file (a city with no state included), so only the new lender is listed, with no error.
+            Assert.Equal({"LENDNAME=>First Bank", ""}, result)
         End Using
     End Sub
 
