@@ -205,8 +205,9 @@ Partial Public Class JALROVIORemittanceList
             dataSource = data
             Grid.DataSource = dataSource
             Grid.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.Fill
-            ' Existing child templates and summary rows are cleared first so that a repeated call
-            ' does not stack duplicates.
+            ' Existing relations, child templates and summary rows are cleared first so that a
+            ' repeated call does not stack duplicates.
+            Grid.Relations.Clear()
             Grid.MasterTemplate.Templates.Clear()
             Dim Jackets As New GridViewTemplate
             Jackets.Caption = "Jackets"
