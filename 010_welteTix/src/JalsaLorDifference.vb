@@ -96,9 +96,7 @@ Public Class JalsaLorDifference
                         Case "TextFontSize"
                             Me.fontSize = childnode.InnerText
                         Case "TextTabStops"
-                            ' The TextTabStops value from the options file is not read. tabs
-                            ' becomes 0.5, so every tab stop below is half an inch apart.
-                            Me.tabs = (0.5)
+                            Me.tabs = childnode.InnerText
                         Case "TextMarginLeft"
                             leftMargin = childnode.InnerText
                         Case "TextMarginRight"
