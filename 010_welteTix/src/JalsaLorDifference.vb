@@ -220,7 +220,7 @@ Public Class JalsaLorDifference
                                         ' padded to "093000" and becomes "09:30:00". The Accept
                                         ' step writes it back through CInt, which drops the zero
                                         ' again.
-                                        If currentTime.Length < 6 Then currentTime = "0" & currentTime
+                                        If currentTime.Length < 6 Then currentTime = currentTime.PadLeft(6, "0"c)
                                         currentTime = Mid(currentTime, 1, 2) & ":" & Mid(currentTime, 3, 2) & ":" & Mid(currentTime, 5)
                                         currentEffective = CDate("#" & currentDate & " " & currentTime & "#")
                                     End If
