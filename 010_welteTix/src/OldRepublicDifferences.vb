@@ -522,7 +522,7 @@ Public Class OldRepublicDifferences
                                         ' 10 o'clock. For example, 93000 is padded to "093000" and
                                         ' then split into "09:30:00".
                                         If effTime.Length < 6 Then
-                                            effTime = "0" & effTime
+                                            effTime = effTime.PadLeft(6, "0"c)
                                         End If
                                         effTime = Mid(effTime, 1, 2) + ":" + Mid(effTime, 3, 2) + ":" + Mid(effTime, 5)
                                         effDateTime = CType("#" & effDate & " " & effTime & "#", Date)
