@@ -183,7 +183,7 @@ Public Class RedVisionDifferences
                                     If eftime = "-1" Then
                                         ccDate = CDate("#" & efdate & "#")
                                     Else
-                                        If eftime.Length < 6 Then eftime = "0" & eftime
+                                        If eftime.Length < 6 Then eftime = eftime.PadLeft(6, "0"c)
                                         eftime = Mid(eftime, 1, 2) + ":" + Mid(eftime, 3, 2) + ":" + Mid(eftime, 5)
                                         ccDate = CDate("#" & efdate & " " & eftime & "#")
                                     End If
