@@ -272,11 +272,11 @@ Partial Public Class TitleWaveDifferences
                                     Else
                                         'add leading 0 if necessary
                                         If ccFileEffTime.Length < 6 Then
-                                            ' Only one zero is added. For example, 93000 becomes
-                                            ' "093000", which the next line splits into
+                                            ' Zeros are added up to six digits. For example, 93000
+                                            ' becomes "093000", which the next line splits into
                                             ' "09:30:00". Mid(…, 5) takes everything from the
                                             ' fifth character on.
-                                            ccFileEffTime = "0" + ccFileEffTime
+                                            ccFileEffTime = ccFileEffTime.PadLeft(6, "0"c)
                                         End If
                                         'split time into HH:MM:SS
                                         ccFileEffTime = Mid(ccFileEffTime, 1, 2) + ":" + Mid(ccFileEffTime, 3, 2) + ":" + Mid(ccFileEffTime, 5)
