@@ -200,9 +200,9 @@ Partial Public Class WFGDifferences
                         'Modifying the time to 00:00:00 format by adding 0 if needed
 
                         If currentEffectiveTime.Length < 6 Then
-                            ' The time is stored as digits in the form HHMMSS. One leading zero is
+                            ' The time is stored as digits in the form HHMMSS. Leading zeros are
                             ' added, so 93000 becomes 093000 and then reads as 09:30:00.
-                            currentEffectiveTime = $"0{currentEffectiveTime}"
+                            currentEffectiveTime = currentEffectiveTime.PadLeft(6, "0"c)
                         End If
 
                         currentEffectiveTime = Mid(currentEffectiveTime, 1, 2) + ":" + Mid(currentEffectiveTime, 3, 2) + ":" + Mid(currentEffectiveTime, 5)
