@@ -259,6 +259,20 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub RemittanceListShowsAPolicyIssuedJustAfterMidnightAtItsTime()
+        Using run As New GatewayRun("GW-9", "FL", "Pinellas")
+            run.Put("files/1.json", "{ ""CCMaster"": { ""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": ""GW-9"" }, ""Property"": [ { ""PROPSTREET"": ""12 Main St"" } ] }")
+            run.Put("cpljackets/1.json", $"{{ ""Id"": 1, ""CPLorJacket"": ""Jacket"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""JALROVIO"", ""CreatedDateTIme"": ""{Date.Now:s}"" }}")
+            ' ISSUETIME 3015 is 00:30:15.
+            run.LenderPolicy("GW-9", 850D, New Date(2026, 3, 2), 3015)
+
+            Dim noted = run.Start(38, "", "MainForm|partners", "MainForm|partner|JALROVIO", "JALROVIORemittanceList|press|btnList",
+                "JALROVIORemittanceList|rows|uxFilesList|1|FileNo,PolicyDate", "JALROVIORemittanceList|close")
+            Assert.Equal({"partners: JALROVIO, WestcorTitleSearch", "row: GW-9 03/02/2026 00:30:15", "result: **SUCCESS**"}, noted)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SafeEscrowSendsTheChecksWorkupOnceTheUnderwriterIsPickedAndShowsTheTransaction()
         Using run As New GatewayRun("SE-1", "FL", "Pinellas", 5460)
             run.Put("partnerlists/branches.json", "{ ""Partner"": ""SafeEscrow"", ""List"": ""Branches"", ""Items"": [ { ""Branch"": ""Tampa"", ""UnderwritersList"": [""Old Republic"", ""Fidelity""] } ] }")

@@ -102,12 +102,14 @@ Public NotInheritable Class GatewayRun
     End Sub
 
     ''' <summary>The file's lender policy (TILENDER) with its premium.</summary>
-    Public Sub LenderPolicy(fileNo As String, premium As Decimal)
+    Public Sub LenderPolicy(fileNo As String, premium As Decimal, Optional issued As Date? = Nothing, Optional issueTime As Integer = -1)
         Dim engine As New DbRoutines
         engine.InitializeCodebase(DataPath)
         Dim policies As New welteTix.TiLendersDAL(DataPath, engine)
         Dim policy = policies.Initialize_Field_Values()
         policy.PREMIUM = premium
+        policy.ISSUEDATE = issued
+        policy.ISSUETIME = issueTime
         policies.AddRecord(policy, fileNo)
         engine.FinishCodebase()
     End Sub
