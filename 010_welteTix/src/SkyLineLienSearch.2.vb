@@ -158,6 +158,7 @@ Partial Public Class SkyLineLienSearch
                 ' filling in file details failed.
                 SetupPartnerScreen()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End Using
     End Sub
