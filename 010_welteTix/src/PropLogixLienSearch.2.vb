@@ -195,7 +195,7 @@ Partial Public Class PropLogixLienSearch
                 SetupPartnerScreen()
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Using
     End Sub
