@@ -83,8 +83,8 @@ Public Class PropLogixSurvey
                 Dim xmlDoc = New Xml.XmlDocument
                 ' The last six characters of args(2) are dropped and Options.xml is read from the
                 ' folder that remains. The path is upper-cased first, and args(2) must be at least
-                ' six characters long or Substring throws. Any exception in this load ends it with
-                ' no message, because the outer Catch is empty.
+                ' six characters long or Substring throws. Any exception in this load ends it, and
+                ' the outer Catch shows the error.
                 xmlDoc.Load(args(2).ToUpper.Substring(0, args(2).Length - 6) & "\Options.xml")
                 nodeList = xmlDoc.DocumentElement.SelectSingleNode("/CompanyOptions/CriticalDateDays")
                 If Not nodeList Is Nothing Then
@@ -166,7 +166,7 @@ Public Class PropLogixSurvey
 
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Using
     End Sub
