@@ -5,7 +5,8 @@ Imports Telerik.WinControls.UI
 ''' <summary>
 ''' 010's forms as a user drives them: RejectForm, a dialog its own buttons hide, hands back what was
 ''' typed and gives the calling window back; PropLogixLienSearch picks its default order type in the
-''' list it binds under BeginUpdate.
+''' list it binds under BeginUpdate; NextDealReplace closed by its close box counts as cancel;
+''' NexsysParticipant updated keeps the stored values it shows.
 ''' </summary>
 <Collection("Forms")>
 Public Class DialogTests
@@ -63,6 +64,32 @@ Public Class DialogTests
             Dim list = CType(Member(form, "uxOrderTypesDropDown"), RadDropDownList)
             Assert.Equal({"31", "HOA ID"}, {CStr(list.SelectedValue), list.Text})
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub NextDealReplaceClosedByItsCloseBoxCountsAsCancelNotAsAddAsNew()
+        Using dialog As New welteTix.NextDealReplace With {.entityType = "B", .buyersSellers = New List(Of welteTix.ccLink.BSINFO)}
+            Using closer As New Timer With {.Interval = 50}
+                AddHandler closer.Tick, Sub()
+                                            If Not dialog.Visible Then Return
+                                            closer.Stop()
+                                            dialog.Close()
+                                        End Sub
+                closer.Start()
+                dialog.ShowDialog()
+            End Using
+            Assert.True(dialog.cancel)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NexsysParticipantUpdatedWithoutPickingAPartyKeepsItsStoredSsn()
+        Dim participant As New welteTix.Models.Nexsys.Participant With {.role = "WITNESS", .firstName = "Ann", .signatureName = "Ann Witness", .email = "ann@example.com", .pin = "1234", .ssn = "6789"}
+        Using form As New welteTix.NexsysParticipant With {.selected = participant}
+            form.Show()
+            CType(Member(form, "btnAdd"), RadButton).PerformClick()
+        End Using
+        Assert.Equal({"1234", "6789"}, {participant.pin, participant.ssn})
     End Sub
 
 End Class
