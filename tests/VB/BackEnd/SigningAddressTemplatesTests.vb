@@ -112,4 +112,25 @@ Public Class SigningAddressTemplatesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub NtsOrderForAFileNumberWithASlashIsFiledUnderItsValidNameAndMailed()
+        Dim mail As New MailCatcher(6440)
+        Using blobs As New Azurite(6441), run As New GatewayRun("NT/2", "FL", "Pinellas", 6442, blobs.Port)
+            blobs.Upload("591/-1000/NTS - Lien Search Order Form.pdf", Path.Combine(Templates, "NTS - Lien Search Order Form.pdf"))
+            run.Put("documents/1.json", "{ ""DocumentID"": 1, ""ClientID"": 591, ""CCMasterId"": -1000, ""DocumentName"": ""NTS - Lien Search Order Form.pdf"" }")
+            run.Put("gatewaypartners/nts.json", "{ ""Section"": ""Lien"", ""ShortName"": ""NetworkTransactionSolutions"", ""States"": [""FL""] }")
+            run.Put("partnerlists/nts.json", "{ ""Partner"": ""NetworkTransactionSolutions"", ""List"": ""EmailAddress"", ""Items"": ""orders@nts.example.com"" }")
+            Dim options = run.Company & "OptionsEmail.xml"
+            File.WriteAllText(options, File.ReadAllText(options).Replace("<SMTPServer />", "<SMTPServer>127.0.0.1</SMTPServer>").Replace("<SMTPPort>25<", $"<SMTPPort>{mail.Port}<"))
+
+            Dim noted = run.Start(1, "NT/2", "MainForm|partner|NetworkTransactionSolutions", "LienSearchNTS|press|uxSubmitLienSearchButton")
+
+            Assert.Equal({"result: **SUCCESS**"}, noted)
+            Assert.True(mail.Received.Wait(30000))
+            Assert.Contains("NT!2.pdf", mail.Received.Result)
+            Assert.Equal("In Process", run.Records("liensearches").Single()("OrderStatus").ToString())
+            Assert.True(File.Exists(run.Company & "DATA/ARCHIVE DOCUMENTS/NT!2/Downloads/NT!2.pdf"))
+        End Using
+    End Sub
+
 End Class
