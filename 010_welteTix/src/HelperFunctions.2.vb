@@ -275,7 +275,7 @@ Partial Public Class HelperFunctions
     Public Shared Function GetUserInfo(ByVal userEmail As String) As AspNetUser
         Dim retUser As AspNetUser = Nothing
         Try
-            Dim request As Net.WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath($"user/getUserByEmail?useremailAddress={userEmail}"))
+            Dim request As Net.WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath($"user/getUserByEmail?useremailAddress={Uri.EscapeDataString(userEmail)}"))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
