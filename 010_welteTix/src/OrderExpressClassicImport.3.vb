@@ -98,7 +98,8 @@ Partial Public Class OrderExpressClassicImport
         Dim timesChecked As Integer
         Dim maxToCheck As Integer
 
-        On Error Resume Next
+        ' Any failing statement stops the lookup and empty is returned.
+        On Error GoTo ErrHandler
 
         ' Each non-empty line of USERGRP.DAT counts as one group. With no groups, the shared
         ' NEXTFILE.DAT is always used and no group prompt is shown.
@@ -231,6 +232,9 @@ Partial Public Class OrderExpressClassicImport
         ofs.Close()
 
         GetNextFileNumber = retVal
+        Exit Function
+ErrHandler:
+        Return String.Empty
     End Function
     Private Sub uxAcceptOrder_Click(sender As Object, e As EventArgs) Handles uxAcceptOrder.Click
         If Me.uxFileNumber.Text.Trim.ToUpper = String.Empty Then
