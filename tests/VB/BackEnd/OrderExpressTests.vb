@@ -88,6 +88,36 @@ Public Class OrderExpressTests
                 Answering(Sub() Invoke(form, "uxSend_Click", form, EventArgs.Empty))
             End Using
         End Sub
+
+        ''' <summary>A sponsor user's (not an admin's) new, in-progress, completed and rejected tabs: the order numbers on each.</summary>
+        Public Function SponsorOrders(user As String) As String
+            Using form As New welteTix.OrderExpressOrders With {.clientId = 7, .creds = New welteTix.Models.Credentials.LinkCredentials With {.userName = user}}
+                SetMember(form, "oeSponsorsOnly", True)
+                Dim tabs As New List(Of String)
+                For Each kind In {"new", "inProgress", "completed", "rejected"}
+                    Invoke(form, $"_{kind}OrdersThread_DoWork", form, New DoWorkEventArgs(Nothing))
+                    tabs.Add(String.Join(",", CType(Member(form, kind & "Orders"), List(Of welteTix.tblTitlePlantRequest)).Select(Function(o) o.OrderNumber)))
+                Next
+                Return String.Join(" ", tabs)
+            End Using
+        End Function
+
+        ''' <summary>The Accept Order screen on an order whose parties are given (type and name): each buyer and seller listed, picked in turn, with the name it shows.</summary>
+        Public Function PartiesShown(ParamArray parties As String()) As String()
+            Dim order As New welteTix.TitlePlantCreate With {.parties = parties.Select(Function(p) New welteTix.Party With {.partytype = p.Split(":"c)(0), .name = p.Split(":"c)(1)}).ToList()}
+            Using form As New welteTix.OrderExpress With {.args = {"1007", "", ""}, .email = "ann@example.com", .creds = ann, .myResponse = order}
+                Answering(Sub() Invoke(form, "OrderExpress_Load", form, EventArgs.Empty))
+                Dim shown As New List(Of String)
+                For Each side In {"Buyer", "Seller"}
+                    Dim list = CType(Member(form, $"ux{side}s"), Telerik.WinControls.UI.RadListControl)
+                    For i = list.Items.Count - 1 To 0 Step -1
+                        list.SelectedIndex = i
+                        shown.Add(list.Items(i).Text & "=" & CType(Member(form, $"ux{side}FullName"), Telerik.WinControls.UI.RadTextBox).Text)
+                    Next
+                Next
+                Return shown.ToArray()
+            End Using
+        End Function
     End Class
 
     <Fact>
@@ -136,6 +166,28 @@ Public Class OrderExpressTests
             backEnd.Job(Of OrderExpressJob)().SendNote(backEnd.DataPath, 4, "Survey attached")
             Dim sent = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(Path.Combine(backEnd.Store, "orderexpressorders", "4.json")))("NotesDocs").Single()
             Assert.Equal({"Survey attached", "ann@example.com"}, {CStr(sent("Notes")), CStr(sent("emailID"))})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASponsorWhoseAddressHasAPlusSeesTheOrdersHeSent()
+        Using backEnd As New BackEndStandIn(6531)
+            For Each order In {"1 Created", "2 In Progress", "3 Completed", "4 Rejected"}
+                Dim n = order.Split({" "c}, 2)
+                backEnd.Put("orderexpressorders", n(0), $"{{ ""TitlePlantRequestID"": {n(0)}, ""OrderNumber"": ""OE-{n(0)}"", ""UnderWriterClientID"": 7, ""OrderStatus"": ""{n(1)}"",
+                    ""CreatedBy"": ""ann+orders@example.com"", ""CreatedDateTime"": ""2024-05-01T09:00:00"" }}")
+            Next
+            Assert.Equal("OE-1 OE-2 OE-3 OE-4", backEnd.Job(Of OrderExpressJob)().SponsorOrders("ann+orders@example.com"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EachBuyerAndSellerPickedOnTheAcceptScreenShowsThatPartysDetails()
+        Using backEnd As New BackEndStandIn(6532)
+            ' The co-borrower and co-seller come first in the order; a borrower without a name is not listed.
+            Dim shown = backEnd.Job(Of OrderExpressJob)().PartiesShown("CoBorrower:Cora Co", "Borrower:Bob Main", "CoSeller:Cole Co", "Seller:Sue Main")
+            Assert.Equal({"Bob Main=Bob Main", "Cora Co=Cora Co", "Sue Main=Sue Main", "Cole Co=Cole Co"}, shown)
+            Assert.Equal({"Cora Co=Cora Co"}, backEnd.Job(Of OrderExpressJob)().PartiesShown("Borrower:", "CoBorrower:Cora Co"))
         End Using
     End Sub
 
