@@ -118,6 +118,31 @@ Public Class OrderExpressTests
                 Return shown.ToArray()
             End Using
         End Function
+        ''' <summary>Order Express's classic import on an export file picked in its dialog: the property street and loan number it shows.</summary>
+        Public Function ClassicImport(file As String) As String()
+            Using form As New welteTix.OrderExpressClassicImport With {.args = {"1007", "", ""}, .uwClientId = 7}
+                Using picker As New Timer With {.Interval = 50}
+                    Dim typed = 0
+                    AddHandler picker.Tick, Sub()
+                                                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form AndAlso f.Visible).ToList()
+                                                    Dim all = Controls(box)
+                                                    Dim open = all.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Open")
+                                                    If open Is Nothing Then box.Close() : Continue For
+                                                    all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = If(typed = 0, Path.GetDirectoryName(file), file)
+                                                    typed += 1
+                                                    open.PerformClick()
+                                                Next
+                                            End Sub
+                    picker.Start()
+                    Invoke(form, "OrderExpressClassicImport_Load", form, EventArgs.Empty)
+                End Using
+                Return {CType(Member(form, "uxPropertyStreet"), Control).Text, CType(Member(form, "uxLoanNumber"), Control).Text}
+            End Using
+        End Function
+
+        Private Shared Function Controls(parent As Control) As List(Of Control)
+            Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c))).ToList()
+        End Function
     End Class
 
     <Fact>
@@ -188,6 +213,15 @@ Public Class OrderExpressTests
             Dim shown = backEnd.Job(Of OrderExpressJob)().PartiesShown("CoBorrower:Cora Co", "Borrower:Bob Main", "CoSeller:Cole Co", "Seller:Sue Main")
             Assert.Equal({"Bob Main=Bob Main", "Cora Co=Cora Co", "Sue Main=Sue Main", "Cole Co=Cole Co"}, shown)
             Assert.Equal({"Cora Co=Cora Co"}, backEnd.Job(Of OrderExpressJob)().PartiesShown("Borrower:", "CoBorrower:Cora Co"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheClassicImportShowsTheExportFilePickedInItsDialog()
+        Using backEnd As New BackEndStandIn(6533)
+            Dim export = Path.Combine(backEnd.DataPath, "export.xml")
+            File.WriteAllText(export, "<CC_Export><CC_File><CCMASTER><LOANNO>LN-77</LOANNO></CCMASTER><PROPERTY><PROPIDENT/><PROPSTREET>9 Bay Rd</PROPSTREET></PROPERTY></CC_File></CC_Export>")
+            Assert.Equal({"9 Bay Rd", "LN-77"}, backEnd.Job(Of OrderExpressJob)().ClassicImport(export.Replace("\"c, "/"c)))
         End Using
     End Sub
 
