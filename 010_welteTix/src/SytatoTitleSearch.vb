@@ -129,10 +129,10 @@ Public Class SytatoTitleSearch
             End If
 
             If entCcMaster.ORDBACKDAT.HasValue Then
-                ' Formatting the date and parsing it back drops its time of day. The order-back
+                ' Only the date part is kept, dropping its time of day. The order-back
                 ' date wins, then closing date minus ndays (closing on the 10th with 3 days gives
                 ' the 7th), then today plus afterOrderDateDays.
-                uxNeedByDatePicker.Value = CDate(entCcMaster.ORDBACKDAT.Value.ToString("MM/dd/yyyy"))
+                uxNeedByDatePicker.Value = entCcMaster.ORDBACKDAT.Value.Date
             ElseIf entCcMaster.CLOSEDATE.HasValue Then
                 uxNeedByDatePicker.Value = entCcMaster.CLOSEDATE.Value.AddDays(-ndays)
             Else
@@ -197,7 +197,7 @@ Public Class SytatoTitleSearch
 
                     entrec.TYPE = "Title Search - Sytato"
                     entrec.NAMEADDRX = "Sytato"
-                    entrec.ORDERDATE = CDate(Format(Now, "MM/dd/yyyy"))
+                    entrec.ORDERDATE = Now.Date
                     ' The picker's text is in MM/dd/yyyy form and is parsed with the current
                     ' culture.
                     entrec.CRITDATE = CDate(uxNeedByDatePicker.Text)
