@@ -69,10 +69,10 @@ Public Class TalveRiaSearch
         If Not ccMasterRecord Is Nothing Then
             ' The need-by date is chosen in this order: the order-back date, then the closing date
             ' minus CriticalDateDays, then today plus CriticalDateDaysAfterOrderDate. For example,
-            ' a closing date on the 10th with 3 critical days gives the 7th. Formatting to
-            ' MM/dd/yyyy here removes the time of day.
+            ' a closing date on the 10th with 3 critical days gives the 7th. Only the date
+            ' part is kept here, removing the time of day.
             If ccMasterRecord.ORDBACKDAT IsNot Nothing AndAlso ccMasterRecord.ORDBACKDAT <> DateTime.MinValue Then
-                uxNeedByDatePicker.Value = CDate(ccMasterRecord.ORDBACKDAT.Value.ToString("MM/dd/yyyy"))
+                uxNeedByDatePicker.Value = ccMasterRecord.ORDBACKDAT.Value.Date
             ElseIf ccMasterRecord.CLOSEDATE IsNot Nothing Then
                 ' _closingDate is only set in this branch. Otherwise it stays DateTime.MinValue
                 ' when it is passed to the amend form.
