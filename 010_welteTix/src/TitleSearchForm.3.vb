@@ -234,8 +234,8 @@ Partial Public Class TitleSearchForm
 
                 newCriteria.TYPE = "Title Search - Beacon"
                 newCriteria.NAMEADDRX = "Beacon"
-                ' The format-and-parse round trip keeps today's date and drops the time of day.
-                newCriteria.ORDERDATE = CDate(Format(Now(), "MM/dd/yyyy"))
+                ' Only today's date is kept, dropping the time of day.
+                newCriteria.ORDERDATE = Now.Date
                 ' Parses the picker's displayed text, so an empty or unparseable value throws and
                 ' no required item is added.
                 newCriteria.CRITDATE = CDate(uxNeedByDatePicker.Text)
