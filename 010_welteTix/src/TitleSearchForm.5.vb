@@ -135,9 +135,9 @@ Partial Public Class TitleSearchForm
                         Dim newCrit As ccLink.CRITITEM = critdal.Initialize_Field_Values()
                         newCrit.TYPE = "Title Search - RedVision"
                         newCrit.NAMEADDRX = "RedVision"
-                        ' Formatting and reparsing drops the time of day, so ORDERDATE is today at
+                        ' Only the date is kept, dropping the time of day, so ORDERDATE is today at
                         ' midnight.
-                        newCrit.ORDERDATE = CDate(Format(Now, "MM/dd/yyyy"))
+                        newCrit.ORDERDATE = Now.Date
                         ' The due date is parsed from the picker's displayed text. The request
                         ' itself sends Value.ToShortDateString.
                         newCrit.CRITDATE = CDate(uxNeedByDatePicker.Text)
@@ -237,7 +237,7 @@ Partial Public Class TitleSearchForm
                         Dim newCrit As ccLink.CRITITEM = critdal.Initialize_Field_Values()
                         newCrit.TYPE = "Title Search - Entrust Property Research"
                         newCrit.NAMEADDRX = "Entrust Property Research"
-                        newCrit.ORDERDATE = CDate(Format(Now, "MM/dd/yyyy"))
+                        newCrit.ORDERDATE = Now.Date
                         newCrit.CRITDATE = CDate(uxNeedByDatePicker.Text)
                         newCrit.NOTES = uxInstructionsTextBox.Text.Trim
                         newCrit.OrderID = response.OrderIDFromTitleSearchPartner
@@ -357,7 +357,7 @@ Partial Public Class TitleSearchForm
                         Dim newCrit As ccLink.CRITITEM = critdal.Initialize_Field_Values()
                         newCrit.TYPE = "Title Search - Westcor"
                         newCrit.NAMEADDRX = "Westcor"
-                        newCrit.ORDERDATE = CDate(Format(Now, "MM/dd/yyyy"))
+                        newCrit.ORDERDATE = Now.Date
                         newCrit.CRITDATE = CDate(uxNeedByDatePicker.Text)
                         newCrit.NOTES = uxInstructionsTextBox.Text.Trim
                         newCrit.OrderID = response.orderId
@@ -476,7 +476,7 @@ Partial Public Class TitleSearchForm
                         Dim newCrit As ccLink.CRITITEM = critdal.Initialize_Field_Values()
                         newCrit.TYPE = "Title Search - The Fund"
                         newCrit.NAMEADDRX = "The Fund"
-                        newCrit.ORDERDATE = CDate(Format(Now, "MM/dd/yyyy"))
+                        newCrit.ORDERDATE = Now.Date
                         newCrit.CRITDATE = CDate(uxNeedByDatePicker.Text)
                         newCrit.NOTES = uxInstructionsTextBox.Text.Trim
                         newCrit.OrderID = response.orderId
