@@ -62,8 +62,8 @@ Partial Public Class WFGDifferences
                                     ' The date is parsed with the current culture after every "."
                                     ' is removed. For example, "07-06-2016 14:05:09." becomes
                                     ' 07-06-2016 14:05:09, giving EFFDATE 07/06/2016 with the time
-                                    ' dropped. That is why the date is formatted and re-read.
-                                    ccFile.TiCommit.EFFDATE = CDate(dt.ToString("MM/dd/yyyy"))
+                                    ' dropped. That is why only the date part is kept.
+                                    ccFile.TiCommit.EFFDATE = dt.Date
                                     ' The time is stored as an HHmmss integer, so leading zeros
                                     ' vanish. For example, 14:05:09 gives 140509, 09:05:00 gives
                                     ' 90500, and a value with no time gives 0.
