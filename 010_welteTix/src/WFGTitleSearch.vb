@@ -283,9 +283,9 @@ Public Class WFGTitleSearch
                     Dim critItems As ccLink.CRITITEM = critDal.Initialize_Field_Values()
                     critItems.TYPE = "Title Search - " + Me.Partner
                     critItems.NAMEADDRX = Me.Partner
-                    ' Formatting and re-parsing strips the time, so ORDERDATE holds midnight of
+                    ' Only the date is kept, dropping the time, so ORDERDATE holds midnight of
                     ' today.
-                    critItems.ORDERDATE = CDate(Format(Now, "MM/dd/yyyy"))
+                    critItems.ORDERDATE = Now.Date
                     ' Parsed from the picker's MM/dd/yyyy text rather than Value.
                     critItems.CRITDATE = CDate(uxNeedByDatePicker.Text)
                     critItems.NOTES = uxInstructionsTextBox.Text.Trim
