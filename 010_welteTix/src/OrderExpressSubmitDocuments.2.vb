@@ -371,10 +371,10 @@ Partial Public Class OrderExpressSubmitDocuments
                         Case "0", "-1", String.Empty
                         Case Else
                             Dim sTime As String = ccFile.TiCommit.ISSUETIME.ToString
-                            ' ISSUETIME is read as digits in HHMMSS form; a five-digit value gets
-                            ' one leading zero, so 93000 becomes 093000 and then 09:30:00, while
+                            ' ISSUETIME is read as digits in HHMMSS form; a shorter value is padded
+                            ' with leading zeros, so 93000 becomes 093000 and then 09:30:00, while
                             ' 143015 becomes 14:30:15.
-                            If sTime.Length < 6 Then sTime = "0" & sTime
+                            If sTime.Length < 6 Then sTime = sTime.PadLeft(6, "0"c)
                             sTime = Mid(sTime, 1, 2) & ":" & Mid(sTime, 3, 2) & ":" & Mid(sTime, 5)
                             sw.WriteLine("CTEFFTIM=" & sTime)
                     End Select
