@@ -1147,7 +1147,7 @@ Partial Public Class CcDifferences
                                                     If DiffCurrentValue = "0" OrElse DiffCurrentValue = "-1" OrElse DiffCurrentValue = String.Empty Then
                                                         DiffCurrentValue = String.Empty
                                                     Else
-                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = "0" & DiffCurrentValue
+                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = DiffCurrentValue.PadLeft(6, "0"c)
                                                         DiffCurrentValue = Mid(DiffCurrentValue, 1, 2) & ":" & Mid(DiffCurrentValue, 3, 2) & ":" & Mid(DiffCurrentValue, 5)
                                                     End If
                                                 End If
@@ -1198,7 +1198,7 @@ Partial Public Class CcDifferences
                                                     If DiffCurrentValue = "0" OrElse DiffCurrentValue = "-1" OrElse DiffCurrentValue = String.Empty Then
                                                         DiffCurrentValue = String.Empty
                                                     Else
-                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = "0" & DiffCurrentValue
+                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = DiffCurrentValue.PadLeft(6, "0"c)
                                                         DiffCurrentValue = Mid(DiffCurrentValue, 1, 2) & ":" & Mid(DiffCurrentValue, 3, 2) & ":" & Mid(DiffCurrentValue, 5)
                                                     End If
                                                 End If
@@ -1291,7 +1291,7 @@ Partial Public Class CcDifferences
                                                     If DiffCurrentValue = "0" OrElse DiffCurrentValue = "-1" OrElse DiffCurrentValue = String.Empty Then
                                                         DiffCurrentValue = String.Empty
                                                     Else
-                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = "0" & DiffCurrentValue
+                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = DiffCurrentValue.PadLeft(6, "0"c)
                                                         DiffCurrentValue = Mid(DiffCurrentValue, 1, 2) & ":" & Mid(DiffCurrentValue, 3, 2) & ":" & Mid(DiffCurrentValue, 5)
                                                     End If
                                                 End If
@@ -1345,7 +1345,7 @@ Partial Public Class CcDifferences
                                                     If DiffCurrentValue = "0" OrElse DiffCurrentValue = "-1" OrElse DiffCurrentValue = String.Empty Then
                                                         DiffCurrentValue = String.Empty
                                                     Else
-                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = "0" & DiffCurrentValue
+                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = DiffCurrentValue.PadLeft(6, "0"c)
                                                         DiffCurrentValue = Mid(DiffCurrentValue, 1, 2) & ":" & Mid(DiffCurrentValue, 3, 2) & ":" & Mid(DiffCurrentValue, 5)
                                                     End If
                                                 End If
@@ -1439,7 +1439,7 @@ Partial Public Class CcDifferences
                                                     If DiffCurrentValue = "0" OrElse DiffCurrentValue = "-1" OrElse DiffCurrentValue = String.Empty Then
                                                         DiffCurrentValue = String.Empty
                                                     Else
-                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = "0" & DiffCurrentValue
+                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = DiffCurrentValue.PadLeft(6, "0"c)
                                                         DiffCurrentValue = Mid(DiffCurrentValue, 1, 2) & ":" & Mid(DiffCurrentValue, 3, 2) & ":" & Mid(DiffCurrentValue, 5)
 
                                                     End If
@@ -1494,7 +1494,7 @@ Partial Public Class CcDifferences
                                                     If DiffCurrentValue = "0" OrElse DiffCurrentValue = "-1" OrElse DiffCurrentValue = String.Empty Then
                                                         DiffCurrentValue = String.Empty
                                                     Else
-                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = "0" & DiffCurrentValue
+                                                        If DiffCurrentValue.Length < 6 Then DiffCurrentValue = DiffCurrentValue.PadLeft(6, "0"c)
                                                         DiffCurrentValue = Mid(DiffCurrentValue, 1, 2) & ":" & Mid(DiffCurrentValue, 3, 2) & ":" & Mid(DiffCurrentValue, 5)
                                                     End If
                                                 End If
