@@ -341,8 +341,8 @@ Module Closers_Choice_Routines
 
         If nTimeValue <> 0 AndAlso nTimeValue <> -1 Then
             Dim sTimeOutput As String = nTimeValue.ToString()
-            ' A 5-digit time gets one leading zero: 93000 becomes "093000", which is 09:30:00.
-            If sTimeOutput.Length < 6 Then sTimeOutput = "0" & sTimeOutput
+            ' A shorter time gets leading zeros: 93000 becomes "093000", which is 09:30:00.
+            If sTimeOutput.Length < 6 Then sTimeOutput = sTimeOutput.PadLeft(6, "0"c)
             tTimeOutput = DateTime.ParseExact(sTimeOutput, "HHmmss", System.Globalization.CultureInfo.InvariantCulture)
         End If
 
