@@ -475,7 +475,7 @@ Partial Public Class OrderExpressOrders
                 If (System.IO.Directory.Exists(archiveDirectory)) Then
                     ' The file name uses the same timestamp, user and "[]" pattern as the database
                     ' note KEY below, with ".sfn" added.
-                    Dim fileName As String = archiveDirectory + "\" + ccDateTime.ToString("yyyyMMddhhmmss") + "(" + creds.userName + ")" + "[].sfn"
+                    Dim fileName As String = archiveDirectory + "\" + ccDateTime.ToString("yyyyMMddHHmmss") + "(" + creds.userName + ")" + "[].sfn"
 
                     _textControl.Save(fileName, TXTextControl.StreamType.RichTextFormat)
                 Else
@@ -492,7 +492,7 @@ Partial Public Class OrderExpressOrders
                     Dim fileNote As New ccLink.FILENOTE
 
                     With fileNote
-                        .KEY = ccDateTime.ToString("yyyyMMddhhmmss") + "(" + creds.userName + ")" + "[]"
+                        .KEY = ccDateTime.ToString("yyyyMMddHHmmss") + "(" + creds.userName + ")" + "[]"
                         .NOTETYPE = "NOTE"
                         .NOTEDESC = reopenOrderMessage
                         _textControl.Save(.TEXT, TXTextControl.StringStreamType.RichTextFormat)
