@@ -1001,7 +1001,7 @@ Partial Public Class OrderExpressClassicImport
                 uxListingBroker.Text = ccMaster.REALTYCO1
                 uxListingAgent.Text = ccMaster.REALTYAGT1
                 uxSellingBroker.Text = ccMaster.REALTYCO2
-                uxSellingBroker.Text = ccMaster.REALTYAGT2
+                uxSellingAgent.Text = ccMaster.REALTYAGT2
 
                 ' Setting SelectedIndex on an empty list would throw, so the first entry is
                 ' selected only when one exists.
