@@ -372,7 +372,7 @@ Partial Public Class MainForm1
                     uxByTask.IsChecked = True
                 End If
                 ' The permission lookup is keyed by the user's email address and client id.
-                Dim permission As WF.WorkFlowpermissionResponse = JsonConvert.DeserializeObject(Of WF.WorkFlowpermissionResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "/WorkFlow/GetWorkFlowpermission?emailAddress=" & creds.userName & "&ClientID=" & CStr(_clientId), ""))
+                Dim permission As WF.WorkFlowpermissionResponse = JsonConvert.DeserializeObject(Of WF.WorkFlowpermissionResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "/WorkFlow/GetWorkFlowpermission?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & CStr(_clientId), ""))
                 ' Either admin flag shows the supervisor tab. Only client admins get the workflow
                 ' admin button.
                 If permission.isWorkFlowAdmin OrElse permission.isClientAdmin Then

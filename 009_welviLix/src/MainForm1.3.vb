@@ -276,7 +276,7 @@ Partial Public Class MainForm1
                         End If
 
                         '[29355] Add Admin to Final and reviews
-                        Dim isadmin As WF.WorkFlowpermissionResponse = Newtonsoft.Json.JsonConvert.DeserializeObject(Of WF.WorkFlowpermissionResponse)(welteTix.APIFunctions.CallBrariZaAPI(welteTix.WebMethods.GETMethod, "/WorkFlow/GetWorkFlowpermission?emailAddress=" & creds.userName & "&ClientID=" & _clientId, ""))
+                        Dim isadmin As WF.WorkFlowpermissionResponse = Newtonsoft.Json.JsonConvert.DeserializeObject(Of WF.WorkFlowpermissionResponse)(welteTix.APIFunctions.CallBrariZaAPI(welteTix.WebMethods.GETMethod, "/WorkFlow/GetWorkFlowpermission?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & _clientId, ""))
                         ' Workflow admins and client admins see the supervisor page. The admin
                         ' button below is for client admins only.
                         If isadmin.isWorkFlowAdmin = True OrElse isadmin.isClientAdmin = True Then

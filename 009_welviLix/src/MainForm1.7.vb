@@ -298,13 +298,13 @@ Partial Public Class MainForm1
     Private Sub AssignedTasksThread_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles AssignedTasksThread.DoWork
         Try
             If uxMyCompletedFiles.IsChecked = True Then
-                e.Result = JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"/WorkFlow/GetCompletedFiles?emailAddress={creds.userName}&ClientID={_clientId}", ""))
+                e.Result = JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"/WorkFlow/GetCompletedFiles?emailAddress={Uri.EscapeDataString(creds.userName)}&ClientID={_clientId}", ""))
             ElseIf uxReassignFiles.IsChecked = True Then
-                e.Result = JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetAssignedFiles?emailAddress=" & creds.userName & "&ClientID=" & _clientId & "&byUser=True", ""))
+                e.Result = JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetAssignedFiles?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & _clientId & "&byUser=True", ""))
             ElseIf uxAllTasks.IsChecked = True Then
                 e.Result = JsonConvert.DeserializeObject(Of WF.GetTasksAssignedToUserresponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"/WorkFlow/GetAllTasks?ClientID={_clientId}", ""))
             Else
-                e.Result = JsonConvert.DeserializeObject(Of WF.GetTasksAssignedToUserresponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"/WorkFlow/GetTasksAssignedToUser?emailAddress={creds.userName}&ClientID={_clientId}", ""))
+                e.Result = JsonConvert.DeserializeObject(Of WF.GetTasksAssignedToUserresponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"/WorkFlow/GetTasksAssignedToUser?emailAddress={Uri.EscapeDataString(creds.userName)}&ClientID={_clientId}", ""))
             End If
             ' The users-by-area list is fetched only while it is still Nothing, then reused for
             ' the life of the form.

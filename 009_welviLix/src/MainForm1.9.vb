@@ -66,19 +66,19 @@ Partial Public Class MainForm1
 
 
         If uxShowAssignedFiles.IsChecked Then
-            Dim assignedFilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetAssignedFiles?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString + "&byUser=" + "false", "")
+            Dim assignedFilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetAssignedFiles?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + _clientId.ToString + "&byUser=" + "false", "")
             Dim assignedFilesReponse As WF.AssignedFilesResponse =
                 Json.JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(assignedFilesResponseJson)
 
             e.Result = assignedFilesReponse
 
         ElseIf uxShowUnassignedFiles.IsChecked Then
-            Dim unassignedFilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetUnAssignedFiles?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString, "")
+            Dim unassignedFilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetUnAssignedFiles?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + _clientId.ToString, "")
             Dim unAssignedFilesReponse As WF.AssignedFilesResponse =
                 Json.JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(unassignedFilesResponseJson)
             e.Result = unAssignedFilesReponse
         ElseIf uxSVCompletedFiles.IsChecked Then
-            Dim completedfilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetCompletedFiles?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString, "")
+            Dim completedfilesResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "WorkFlow/GetCompletedFiles?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + _clientId.ToString, "")
             Dim completedFilesReponse As WF.AssignedFilesResponse =
                 Json.JsonConvert.DeserializeObject(Of WF.AssignedFilesResponse)(completedfilesResponseJson)
             e.Result = completedFilesReponse
@@ -390,7 +390,7 @@ Partial Public Class MainForm1
     Private Sub uxTasksCreatedbyme_ToggleStateChanged(ByVal sender As Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles uxTasksCreatedbyme.ToggleStateChanged
         If uxTasksCreatedbyme.IsChecked Then
             ' This view loads its data directly instead of through the refresh button.
-            Dim tasksByMeResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Workflow/GetTasksCreatedBy?emailAddress=" + creds.userName + "&ClientID=" + _clientId.ToString, "")
+            Dim tasksByMeResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Workflow/GetTasksCreatedBy?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + _clientId.ToString, "")
             Dim taskResponse As WF.GetTasksAssignedToUserresponse = Json.JsonConvert.DeserializeObject(Of WF.GetTasksAssignedToUserresponse)(tasksByMeResponseJson)
 
             uxMyAssignedTasks.DataSource = taskResponse.tasks
@@ -519,7 +519,7 @@ Partial Public Class MainForm1
             ElseIf e.Column.Name = "Cancel" Then
                 ' The reply is read as a bare JSON Boolean. Anything other than true shows the
                 ' error and leaves the list as it was.
-                Dim resp As Boolean = Json.JsonConvert.DeserializeObject(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, String.Format("WorkFlow\CancelWFFile?emailAddress={0}&ClientID={1}&ccMasterID={2}", creds.userName, _clientId, row.ccmasterid), ""))
+                Dim resp As Boolean = Json.JsonConvert.DeserializeObject(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, String.Format("WorkFlow\CancelWFFile?emailAddress={0}&ClientID={1}&ccMasterID={2}", Uri.EscapeDataString(creds.userName), _clientId, row.ccmasterid), ""))
                 If resp Then
                     btnRefreshSupervisorView.PerformClick()
                 Else

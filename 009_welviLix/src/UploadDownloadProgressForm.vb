@@ -335,7 +335,7 @@ Public Class UploadDownloadProgressForm
     Private Function GetUserNameByUserId(ByVal userId As String)
         Dim userName As String = String.Empty
         Try
-            Dim request As WebRequest = WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("user/getusernamebyuseremail?useremail=" + userId))
+            Dim request As WebRequest = WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("user/getusernamebyuseremail?useremail=" + Uri.EscapeDataString(userId)))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"

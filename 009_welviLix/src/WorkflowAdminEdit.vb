@@ -69,7 +69,7 @@ Partial Public Class WorkflowAdminEdit
     ' load all the file defaults
     Private WithEvents _GetAreasThread As New System.ComponentModel.BackgroundWorker
     Private Sub _GetAreasThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _GetAreasThread.DoWork
-        e.Result = JsonConvert.DeserializeObject(Of GetAreasResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, String.Format("/WorkFlow/GetAreasByClientIdCCmasterID?ccMasterID={0}&clientID={1}&reAssign={2}&emailAddress={3}", ccMasterID, _clientID, isreassign, creds.userName), ""))
+        e.Result = JsonConvert.DeserializeObject(Of GetAreasResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, String.Format("/WorkFlow/GetAreasByClientIdCCmasterID?ccMasterID={0}&clientID={1}&reAssign={2}&emailAddress={3}", ccMasterID, _clientID, isreassign, Uri.EscapeDataString(creds.userName)), ""))
 
     End Sub
     Private Sub _GetAreasThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _GetAreasThread.RunWorkerCompleted

@@ -24,7 +24,7 @@ Public Class AddDocumentsAmTrust
 
     Private Sub GetDocumentTypes()
         Dim data As List(Of OptionItems) = New List(Of OptionItems)()
-        Dim request = WebRequest.Create(APIFunctions.MakeRequestPath($"Underwriter/Amtrust/TitleSearch/GetDocumentTypes?emailAddress={creds.userName}&clientid={clientId}"))
+        Dim request = WebRequest.Create(APIFunctions.MakeRequestPath($"Underwriter/Amtrust/TitleSearch/GetDocumentTypes?emailAddress={Uri.EscapeDataString(creds.userName)}&clientid={clientId}"))
         request.Method = "GET"
 
         ' The timeout is in milliseconds: 60000 is 60 seconds.

@@ -191,7 +191,7 @@ Public Class AmTrustTitleSearchForm
     ''' </summary>
     Private Sub GetDocumentTypes()
         Dim docTypes As List(Of OptionItems) = New List(Of OptionItems)
-        Dim request = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetDocumentTypes?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString()))
+        Dim request = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetDocumentTypes?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString()))
 
         request.Method = "GET"
         request.Timeout = 60000
@@ -223,7 +223,7 @@ Public Class AmTrustTitleSearchForm
         Try
             ' Loan types are requested without a state code, unlike the product, property and
             ' transaction lists.
-            request = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetLoanTypes?emailAddress=" & Me.creds.userName & "&ClientID=" & Me.clientId))
+            request = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetLoanTypes?emailAddress=" & Uri.EscapeDataString(Me.creds.userName) & "&ClientID=" & Me.clientId))
             request.Method = "Get"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -255,7 +255,7 @@ Public Class AmTrustTitleSearchForm
 
         Me.errorDesc = "**SUCCESS**"
         Try
-            request = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetTransactionTypes?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Me.creds.userName & "&ClientID=" & Me.clientId))
+            request = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetTransactionTypes?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Uri.EscapeDataString(Me.creds.userName) & "&ClientID=" & Me.clientId))
             request.Method = "Get"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -289,7 +289,7 @@ Public Class AmTrustTitleSearchForm
         Me.errorDesc = "**SUCCESS**"
 
         Try
-            request = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetPropertyTypes?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Me.creds.userName & "&ClientID=" & Me.clientId))
+            request = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetPropertyTypes?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Uri.EscapeDataString(Me.creds.userName) & "&ClientID=" & Me.clientId))
             request.Method = "Get"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -322,7 +322,7 @@ Public Class AmTrustTitleSearchForm
         Me.errorDesc = "**SUCCESS**"
 
         Try
-            request = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetProducts?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Me.creds.userName & "&ClientID=" & Me.clientId))
+            request = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Underwriter/Amtrust/TitleSearch/GetProducts?stateCode=" & StateRoutinesClass.StateNameToInitials(entProperty.PROPSTATE) & "&emailAddress=" & Uri.EscapeDataString(Me.creds.userName) & "&ClientID=" & Me.clientId))
             request.Method = "Get"
             request.Timeout = 60000
             request.ContentType = "application/json"

@@ -450,7 +450,7 @@ Public Class CATICTitleSearch
             ' prop must already be set by Load, since PROPSTATE is part of the query. On an
             ' exception Result stays Nothing, and the completed handler then only hides the
             ' waiting bar.
-            e.Result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of CATICTitleIntialize)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Title/CATIC/GetProductTypes" & "?emailAddress=" & creds.userName & "&PropertyState=" & prop.PROPSTATE & "&ClientID=" & clientId, ""))
+            e.Result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of CATICTitleIntialize)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Title/CATIC/GetProductTypes" & "?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&PropertyState=" & prop.PROPSTATE & "&ClientID=" & clientId, ""))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -184,7 +184,7 @@ Partial Public Class CplJackets
         ' The prerequisites are fetched once and then reused for every later toggle. The file
         ' number is trimmed and URL-encoded because it is placed in the query string.
         If optionsFirstNational Is Nothing Then
-            Dim jsonReturn As String = CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/FirstNational/getFNTIPreRequisites?emailAddress=" & creds.userName & "&ClientID=" & clientId & "&fileNumber=" & HttpUtility.UrlEncode(args(1).Trim), String.Empty)
+            Dim jsonReturn As String = CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/FirstNational/getFNTIPreRequisites?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&fileNumber=" & HttpUtility.UrlEncode(args(1).Trim), String.Empty)
             optionsFirstNational = javaScriptSerializer.Deserialize(Of ReturnPreRequisitesClass)(jsonReturn)
         End If
 

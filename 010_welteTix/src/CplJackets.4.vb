@@ -338,7 +338,7 @@ Partial Public Class CplJackets
         Dim js As System.Web.Script.Serialization.JavaScriptSerializer = New System.Web.Script.Serialization.JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
         'Get Jacket Types based on the state
         If policyTypesWestcor Is Nothing OrElse policyTypesWestcor.Count = 0 Then
-            Dim response As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/Westcor/getJacketTypes?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString() & "&ccmasterid=" & ccMasterId.ToString + "&state=" + prop.PROPSTATE, String.Empty)
+            Dim response As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/Westcor/getJacketTypes?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString() & "&ccmasterid=" & ccMasterId.ToString + "&state=" + prop.PROPSTATE, String.Empty)
             policyTypesWestcor = js.Deserialize(Of List(Of CplJackets.NVPair))(response)
         End If
 
@@ -380,7 +380,7 @@ Partial Public Class CplJackets
             ' cached.
             If uxCplRadioButton.IsChecked AndAlso cplAlliant Is Nothing Then
 
-                Dim resp As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/AlliantNational/GetCPLInfo?emailAddress=" & creds.userName & "&ClientID=" & clientId & "&ccmasterid=" & ccMasterId & "&PropState=" & prop.PROPSTATE, String.Empty)
+                Dim resp As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/AlliantNational/GetCPLInfo?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&ccmasterid=" & ccMasterId & "&PropState=" & prop.PROPSTATE, String.Empty)
                 cplAlliant = js.Deserialize(Of CPLInfoResponse)(resp)
             End If
 
@@ -388,7 +388,7 @@ Partial Public Class CplJackets
             If uxJacketsRadioButton.IsChecked AndAlso jacketResponseAlliant Is Nothing Then
                 ' The file number is URL-encoded because it comes from args(1) and may contain
                 ' characters with meaning in a query string.
-                Dim resp As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/AlliantNational/InitializeJacket?emailAddress=" & creds.userName & "&ClientID=" & clientId & "&fileNo=" & Web.HttpUtility.UrlEncode(args(1)) & "&Propstate=" & prop.PROPSTATE, String.Empty)
+                Dim resp As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/AlliantNational/InitializeJacket?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&fileNo=" & Web.HttpUtility.UrlEncode(args(1)) & "&Propstate=" & prop.PROPSTATE, String.Empty)
                 jacketResponseAlliant = js.Deserialize(Of PjResponse)(resp)
             End If
 

@@ -80,7 +80,7 @@ Partial Public Class CplJackets
                     End Using
                 Else
                     ' Investors voids are keyed by PolicyId, sent as orderID.
-                    Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/Investors/VoidProduct?emailAddress=" & creds.userName & "&CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId & "&orderID=" & row.PolicyId, "")
+                    Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/Investors/VoidProduct?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId & "&orderID=" & row.PolicyId, "")
                     Dim responses As InvestorsVoidProductResponse = js.Deserialize(Of InvestorsVoidProductResponse)(responseString)
                     If responses IsNot Nothing AndAlso Not responses.hasErrors Then
                         Using cl As New TelteNexClient
@@ -139,7 +139,7 @@ Partial Public Class CplJackets
                 ' In CPL mode the void is sent by PolicyNumber. In jacket mode it is sent by
                 ' PolicyId. Both send the branch currently selected in the PRIBETOR dropdown.
                 If uxCplRadioButton.ToggleState = Enumerations.ToggleState.On Then
-                    Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/PRIBETOR/VoidNCTICPL?emailAddress=" & creds.userName & "&ClientID=" & clientId & "&cplNumber=" & row.PolicyNumber & "&branchid=" & uxBranchesPRIBETOR.SelectedValue, String.Empty)
+                    Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/PRIBETOR/VoidNCTICPL?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&cplNumber=" & row.PolicyNumber & "&branchid=" & uxBranchesPRIBETOR.SelectedValue, String.Empty)
 
                     Dim response As PRIBETORVoidCPLResponse = js.Deserialize(Of PRIBETORVoidCPLResponse)(responseString)
                     If response IsNot Nothing AndAlso Not response.hasErrors Then
@@ -162,7 +162,7 @@ Partial Public Class CplJackets
                         MessageBox.Show(response.errorString)
                     End If
                 Else
-                    Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/PRIBETOR/VoidPRIBETORJacket?emailAddress=" & creds.userName & "&ClientID=" & clientId & "&jacketNumber=" & row.PolicyId & "&branchid=" & uxBranchesPRIBETOR.SelectedValue, String.Empty)
+                    Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/PRIBETOR/VoidPRIBETORJacket?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&jacketNumber=" & row.PolicyId & "&branchid=" & uxBranchesPRIBETOR.SelectedValue, String.Empty)
 
                     Dim response As PRIBETORVoidCPLResponse = js.Deserialize(Of PRIBETORVoidCPLResponse)(responseString)
                     If response IsNot Nothing AndAlso Not response.hasErrors Then
@@ -207,7 +207,7 @@ Partial Public Class CplJackets
 
                 ' The file number is URL-encoded here because it can hold characters that are not
                 ' valid in a query string.
-                Dim response As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/FirstNational/FNTIVoid?CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId & "&emailAddress=" & creds.userName & "&policyNumber=" & row.PolicyNumber & "&fileNumber=" & Web.HttpUtility.UrlEncode(args(1).Trim), "")
+                Dim response As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/FirstNational/FNTIVoid?CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId & "&emailAddress=" & Uri.EscapeDataString(creds.userName) & "&policyNumber=" & row.PolicyNumber & "&fileNumber=" & Web.HttpUtility.UrlEncode(args(1).Trim), "")
                 ' The JSON payload is a string that holds the provider's XML reply. Success is
                 ' detected by finding the SUCCEED status text in it.
                 Dim EscrowArray As String = js.Deserialize(Of String)(response)
@@ -251,7 +251,7 @@ Partial Public Class CplJackets
                 Select Case _headerText
                     Case "REVISE"
                         Dim row As tblCPLJacket = TryCast(e.Row.DataBoundItem, tblCPLJacket)
-                        Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/ReviseCATICCPL?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&cplType=" & row.PolicyType & "&cplid=" & row.PolicyId, "")
+                        Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/ReviseCATICCPL?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&cplType=" & row.PolicyType & "&cplid=" & row.PolicyId, "")
                         Dim responses As ICLEnvelope = js.Deserialize(Of ICLEnvelope)(responseString)
 
                         ' A failed status stops here only when the reply has no documents and has
@@ -312,7 +312,7 @@ Partial Public Class CplJackets
                         End If
                     Case "RESUBMIT"
                         Dim row As tblCPLJacket = TryCast(e.Row.DataBoundItem, tblCPLJacket)
-                        Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/ResubmitCATICCPL?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&cplType=" & row.PolicyType & "&cplid=" & row.PolicyId, "")
+                        Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/ResubmitCATICCPL?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&cplType=" & row.PolicyType & "&cplid=" & row.PolicyId, "")
                         Dim responses As ICLEnvelope = js.Deserialize(Of ICLEnvelope)(responseString)
 
                         If responses.Status <> GarbeTix.EnvelopeStatus.Success Then
@@ -382,7 +382,7 @@ Partial Public Class CplJackets
                                 Dim _selectedReasonId As Long = voidReason.uxVoidReasonsDropdown.SelectedValue
                                 Dim _selectedReason As String = voidReason.uxVoidReason.Text.Trim()
 
-                                Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/VoidCATICJacket?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&policyid=" & data.PolicyId & "&policyNumber=" & data.PolicyNumber & "&voidComment=" & Web.HttpUtility.UrlEncode(_selectedReason) & "&voidReasonID=" & _selectedReasonId, "")
+                                Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/VoidCATICJacket?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&policyid=" & data.PolicyId & "&policyNumber=" & data.PolicyNumber & "&voidComment=" & Web.HttpUtility.UrlEncode(_selectedReason) & "&voidReasonID=" & _selectedReasonId, "")
                                 Dim responses As EJacketsRequestEnvelope = js.Deserialize(Of EJacketsRequestEnvelope)(responseString)
 
                                 ' Any returned message aborts before the records change. Exit Sub
@@ -434,9 +434,9 @@ Partial Public Class CplJackets
                         ' The radio button chooses between the CPL and jacket endpoints. Both send
                         ' the row's PolicyNumber.
                         If uxCplRadioButton.IsChecked Then
-                            responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/AlliantNational/VoidCPL?emailAddress=" & creds.userName & "&CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId & "&cplid=" & row.PolicyNumber, "")
+                            responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/AlliantNational/VoidCPL?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId & "&cplid=" & row.PolicyNumber, "")
                         Else
-                            responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/AlliantNational/VoidJacket?emailAddress=" & creds.userName & "&CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId & "&jacketid=" & row.PolicyNumber, "")
+                            responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/AlliantNational/VoidJacket?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId & "&jacketid=" & row.PolicyNumber, "")
                         End If
 
                         Dim responses As Response = js.Deserialize(Of Response)(responseString)

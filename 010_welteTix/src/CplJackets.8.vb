@@ -273,7 +273,7 @@ Partial Public Class CplJackets
     ''' </summary>
     Private Sub _branchesPRIBETORThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _branchesPRIBETORThread.DoWork
         Dim js As New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
-        Dim query As String = "?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString
+        Dim query As String = "?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString
         Dim errors As New List(Of String)
         If branchesPRIBETOR Is Nothing OrElse branchesPRIBETOR.Count = 0 Then
             Dim branches = js.Deserialize(Of PRIBETORBranchAgencyResponse)(CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/PRIBETOR/GetPRIBETORBranches" & query))
@@ -326,7 +326,7 @@ Partial Public Class CplJackets
     Private Sub uxPolicyTypesCaticDropDown_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxPolicyTypesCaticDropDown.SelectedIndexChanged
         coverageTypesCatic = Nothing
         If uxPolicyTypesCaticDropDown.SelectedItem IsNot Nothing Then
-            Dim json As String = CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetCoverageTypes?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString & "&jacketID=" & uxPolicyTypesCaticDropDown.SelectedValue)
+            Dim json As String = CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetCoverageTypes?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&jacketID=" & uxPolicyTypesCaticDropDown.SelectedValue)
             coverageTypesCatic = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}.Deserialize(Of List(Of XRefCoverageTypesDto))(json)
         End If
         uxCoverageTypesCaticDropDown.DisplayMember = "CoverageType"
@@ -343,7 +343,7 @@ Partial Public Class CplJackets
         If office IsNot Nothing Then
             uxCoverageAmountInvestors.Text = office.defaultCPLCoverageAmount.ToString
             Dim products = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}.Deserialize(Of InvestorsProductsResponse)(
-                CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/Investors/GetListOfProducts?emailAddress=" & creds.userName & "&CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId.ToString & "&issuingOfficeValue=" & QueryValue(office.id)))
+                CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/Investors/GetListOfProducts?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId.ToString & "&issuingOfficeValue=" & QueryValue(office.id)))
             If products IsNot Nothing AndAlso products.hasErrors Then
                 MsgBox(products.errorDescription, MsgBoxStyle.Critical, Me.Text)
             ElseIf products IsNot Nothing Then
@@ -362,7 +362,7 @@ Partial Public Class CplJackets
     Private Sub uxOffices_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxOffices.SelectedIndexChanged
         If partner <> "AlliantNational" OrElse uxOffices.SelectedItem Is Nothing Then Exit Sub
         Dim js As New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
-        Dim query As String = "?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&officeId=" & uxOffices.SelectedValue
+        Dim query As String = "?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&officeId=" & uxOffices.SelectedValue
         If uxCplRadioButton.IsChecked Then
             Dim office = js.Deserialize(Of ChangeCPLOfficeResponse)(CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/AlliantNational/ChangeCPLOffice" & query))
             If office Is Nothing OrElse Not office.success Then
@@ -405,7 +405,7 @@ Partial Public Class CplJackets
     ''' clause. Called by the mode handlers, on the UI thread.
     ''' </summary>
     Private Sub LoadTheFundOptions()
-        Dim query As String = "?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString
+        Dim query As String = "?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString
         Dim cpl As Boolean = uxCplRadioButton.IsChecked
         For Each c As Control In {uxSignatory, lblSignatory, uxCPLJacketTypesAlliant, lblCPLType, uxBuyers, uxBuyersLabel, uxSellers, uxSellersLabel}
             c.Visible = False

@@ -456,7 +456,7 @@ Public Class CplJacketsTRGC
             ' the grid is refreshed.
             If e.Column.Name = "Void" Then
                 Dim jsonContract As String =
-                    CallBrariZaAPI(WebMethods.GETMethod, "TRGC/PolicyJacket/TRGCVoidPolicyRequest?emailAddress=" & Me.creds.userName &
+                    CallBrariZaAPI(WebMethods.GETMethod, "TRGC/PolicyJacket/TRGCVoidPolicyRequest?emailAddress=" & Uri.EscapeDataString(Me.creds.userName) &
                           "&ClientID=" & Me.clientId.ToString &
                           "&ccMasterID=" & Me.ccMasterId.ToString &
                           "&policyNumber=" & row.PolicyNumber, "")
@@ -487,7 +487,7 @@ Public Class CplJacketsTRGC
             If e.Column.Name = "Update" Then
                 Dim jsonContract As String =
                     CallBrariZaAPI(WebMethods.GETMethod,
-                        "TRGC/CPL/TRGCUpdateCPLRequest?emailAddress=" & Me.creds.userName &
+                        "TRGC/CPL/TRGCUpdateCPLRequest?emailAddress=" & Uri.EscapeDataString(Me.creds.userName) &
                               "&ClientID=" & Me.clientId.ToString &
                               "&ccMasterID=" & Me.ccMasterId.ToString &
                               "&cplLetterID=" & row.PolicyNumber, "")
@@ -586,7 +586,7 @@ Public Class CplJacketsTRGC
 
             Dim wr As System.Net.WebRequest
 
-            wr = WebRequest.Create(APIFunctions.MakeRequestPath("TRGC/GetTRGCInitialValues?emailAddress=" & creds.userName &
+            wr = WebRequest.Create(APIFunctions.MakeRequestPath("TRGC/GetTRGCInitialValues?emailAddress=" & Uri.EscapeDataString(creds.userName) &
                         "&ClientID=" & clientId.ToString &
                          "&ccMasterID=" & ccMasterId.ToString))
 
@@ -653,12 +653,12 @@ Public Class CplJacketsTRGC
 
                 ' Booleans concatenate as "True" or "False", so a checked box sends
                 ' "&useCPLAddress=True".
-                wr = WebRequest.Create(APIFunctions.MakeRequestPath("TRGC/CPL/TRGCCPLRequest?emailAddress=" & Me.creds.userName &
+                wr = WebRequest.Create(APIFunctions.MakeRequestPath("TRGC/CPL/TRGCCPLRequest?emailAddress=" & Uri.EscapeDataString(Me.creds.userName) &
                         "&ClientID=" & Me.clientId.ToString &
                          "&ccMasterID=" & Me.ccMasterId.ToString &
                          "&CPLDefaultID=" & uxCplDefaults.SelectedValue &
                          "&CPLTemplateCode=" & uxCplTemplates.SelectedValue &
-                         "&CPLDetailsAgentEmail=" & selectedDefault.AgentEmail &
+                         "&CPLDetailsAgentEmail=" & Uri.EscapeDataString(selectedDefault.AgentEmail) &
                          "&useCPLAddress=" & uxInvestorUseCPL.Checked))
 
                 wr.Method = "GET"
@@ -864,7 +864,7 @@ Public Class CplJacketsTRGC
 
             policyDetails = Newtonsoft.Json.JsonConvert.DeserializeObject(Of TRGCPolicyDetailsResponse)(
            CallBrariZaAPI(WebMethods.GETMethod,
-                "TRGC/PolicyJacket/TRGCGetPolicyDetails?emailAddress=" & Me.creds.userName &
+                "TRGC/PolicyJacket/TRGCGetPolicyDetails?emailAddress=" & Uri.EscapeDataString(Me.creds.userName) &
                         "&ClientID=" & Me.clientId.ToString &
                         "&ccMasterID=" & Me.ccMasterId.ToString &
                         "&AgentNo=" & Me.uxIssuingAgent.SelectedValue &

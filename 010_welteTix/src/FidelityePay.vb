@@ -37,9 +37,9 @@ Public Class FidelityePay
 
             ' 1 loads issuing agents for the state; 2 loads banks for the selected agent.
             If _responseType = 1 Then
-                e.Result = JsonConvert.DeserializeObject(Of GetJacketAgentsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Fidelity/EscrowTrax/GetJacketAgents?state={uxState.Text}&emailAddress={creds.userName}", String.Empty))
+                e.Result = JsonConvert.DeserializeObject(Of GetJacketAgentsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Fidelity/EscrowTrax/GetJacketAgents?state={uxState.Text}&emailAddress={Uri.EscapeDataString(creds.userName)}", String.Empty))
             ElseIf _responseType = 2 Then
-                e.Result = JsonConvert.DeserializeObject(Of BanksePayResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Fidelity/ePay/GetBanksForePay?agentNumber={uxJacketAgent.SelectedItem.Value}&emailAddress={creds.userName}", String.Empty))
+                e.Result = JsonConvert.DeserializeObject(Of BanksePayResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Fidelity/ePay/GetBanksForePay?agentNumber={uxJacketAgent.SelectedItem.Value}&emailAddress={Uri.EscapeDataString(creds.userName)}", String.Empty))
             End If
 
         Catch ex As Exception
@@ -96,7 +96,7 @@ Public Class FidelityePay
     End Sub
     Private Sub _filesThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _filesThread.DoWork
         Try
-            e.Result = JsonConvert.DeserializeObject(Of FileInfoForEpayResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Fidelity/ePay/GetFileBalancesForEPay?agentNumber={uxJacketAgent.SelectedItem.Value}&emailAddress={creds.userName}", String.Empty))
+            e.Result = JsonConvert.DeserializeObject(Of FileInfoForEpayResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Fidelity/ePay/GetFileBalancesForEPay?agentNumber={uxJacketAgent.SelectedItem.Value}&emailAddress={Uri.EscapeDataString(creds.userName)}", String.Empty))
 
         Catch ex As Exception
             Console.WriteLine(ex.Message)

@@ -144,7 +144,7 @@ Public Class FloridaHomestead
         uxRepresentative.ValueMember = "Key"
         ' The reps list must stay a Dictionary(Of Short, String), because
         ' uxUsers_SelectedIndexChanged casts the DataSource back to that type.
-        uxRepresentative.DataSource = JsonConvert.DeserializeObject(Of Dictionary(Of Short, String))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TelteNexApi/GetHomeSteadMarketingRepsByClientID?ClientID=" & clientId & "&emailAddress=" & creds.userName, ""))
+        uxRepresentative.DataSource = JsonConvert.DeserializeObject(Of Dictionary(Of Short, String))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TelteNexApi/GetHomeSteadMarketingRepsByClientID?ClientID=" & clientId & "&emailAddress=" & Uri.EscapeDataString(creds.userName), ""))
 
         uxUsers.DataSource = JsonConvert.DeserializeObject(Of List(Of String))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TelteNexApi/GetAllUsersByClientID?ClientID=" & clientId, ""))
         uxccemailaddress.Text = creds.userName
@@ -485,12 +485,12 @@ Public Class FloridaHomestead
         ' One endpoint serves both Add and Remove. The button text only picks the message shown.
         ' The reply is read with CBool, so any text other than a Boolean raises an
         ' InvalidCastException.
-        If CBool(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"TelteNexApi/AddHomeSteadMarketingRepsByClientID?ClientID={clientId}&MarketingRep={uxUsers.Text}&emailAddress={creds.userName}", "")) Then
+        If CBool(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"TelteNexApi/AddHomeSteadMarketingRepsByClientID?ClientID={clientId}&MarketingRep={uxUsers.Text}&emailAddress={Uri.EscapeDataString(creds.userName)}", "")) Then
             ' The DataSource is cleared first so the member names apply to the fresh binding.
             uxRepresentative.DataSource = Nothing
             uxRepresentative.DisplayMember = "Value"
             uxRepresentative.ValueMember = "Key"
-            uxRepresentative.DataSource = JsonConvert.DeserializeObject(Of Dictionary(Of Short, String))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TelteNexApi/GetHomeSteadMarketingRepsByClientID?ClientID=" & clientId & "&emailAddress=" & creds.userName, ""))
+            uxRepresentative.DataSource = JsonConvert.DeserializeObject(Of Dictionary(Of Short, String))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TelteNexApi/GetHomeSteadMarketingRepsByClientID?ClientID=" & clientId & "&emailAddress=" & Uri.EscapeDataString(creds.userName), ""))
 
             If btnAddRemoveMarkRep.Text = "Remove" Then
                 MsgBox("Marketing Rep removed", vbInformation, Me.Text)
@@ -534,7 +534,7 @@ Public Class FloridaHomestead
                         ' Grid rows are bound to the orders list, so each row's item is a
                         ' tblFloridaHomesteadCheck.
                         Dim item As tblFloridaHomesteadCheck = CType(e.Row.DataBoundItem, tblFloridaHomesteadCheck)
-                        Dim request As Net.WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/FloridaHomesteadCheck/cancelFloridaHomesteadCheckOrder?repEmailAddress=" & creds.userName & "&telteNexID=" & item.OrderID & "&reason=" & Uri.EscapeDataString(rejReason) & "&CCMasterID=" & item.CCMasterID & "&ClientID=" & clientId))
+                        Dim request As Net.WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/FloridaHomesteadCheck/cancelFloridaHomesteadCheckOrder?repEmailAddress=" & Uri.EscapeDataString(creds.userName) & "&telteNexID=" & item.OrderID & "&reason=" & Uri.EscapeDataString(rejReason) & "&CCMasterID=" & item.CCMasterID & "&ClientID=" & clientId))
                         request.Method = "GET"
                         ' The timeout is 60000 ms, which is 60 seconds.
                         request.Timeout = 60000

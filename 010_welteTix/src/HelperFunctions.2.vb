@@ -257,7 +257,7 @@ Partial Public Class HelperFunctions
     Private Shared Function UserDisplayName(ByVal userEmail As String) As String
         Try
             Using web As New Net.WebClient()
-                Return New JavaScriptSerializer().Deserialize(Of String)(web.DownloadString(APIFunctions.MakeRequestPath("user/getusernamebyuseremail?useremail=" & userEmail)))
+                Return New JavaScriptSerializer().Deserialize(Of String)(web.DownloadString(APIFunctions.MakeRequestPath("user/getusernamebyuseremail?useremail=" & Uri.EscapeDataString(userEmail))))
             End Using
         Catch ex As Exception
             Return String.Empty
@@ -298,7 +298,7 @@ Partial Public Class HelperFunctions
     Public Shared Function IsUserClientAdmin(ByVal clientId As Integer, ByVal userName As String) As Boolean
         Dim result As Boolean = False
         Try
-            result = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "user/isUserClientAdministrator?emailAddress=" & userName & "&ClientID=" & clientId.ToString, "")
+            result = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "user/isUserClientAdministrator?emailAddress=" & Uri.EscapeDataString(userName) & "&ClientID=" & clientId.ToString, "")
         Catch ex As Exception
             MessageBox.Show("isClientAdmin" & vbNewLine & ex.Message)
         End Try

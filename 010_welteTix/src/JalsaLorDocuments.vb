@@ -806,7 +806,7 @@ Public Class JalsaLorDocuments
                                                                                                                     & "&ClientID=" & clientId.ToString() _
                                                                                        & "&CCMasterID=" & ccMasterId _
                                                                                        & "&orderID=" & orderId _
-                                                                                       & "&telteNexEmailID=" & creds.userName))
+                                                                                       & "&telteNexEmailID=" & Uri.EscapeDataString(creds.userName)))
 
             'Prepare the return result...
             request.Method = "GET"
@@ -859,7 +859,7 @@ Public Class JalsaLorDocuments
                                                                                                                     & "&ClientID=" & clientId.ToString() _
                                                                                        & "&CCMasterID=" & ccMasterId _
                                                                                        & "&orderID=" & orderId _
-                                                                                       & "&telteNexEmailID=" & creds.userName))
+                                                                                       & "&telteNexEmailID=" & Uri.EscapeDataString(creds.userName)))
 
             'Prepare the return result...
             request.Method = "GET"
@@ -914,7 +914,7 @@ Public Class JalsaLorDocuments
                                                                                                                     & "&ClientID=" & clientId.ToString() _
                                                                                        & "&CCMasterID=" & ccMasterId _
                                                                                        & "&orderID=" & orderId _
-                                                                                       & "&telteNexEmailID=" & creds.userName))
+                                                                                       & "&telteNexEmailID=" & Uri.EscapeDataString(creds.userName)))
 
             'Prepare the return result...
             request.Method = "GET"

@@ -1599,7 +1599,7 @@ Public Class JalsaLorTitleSearch
             uxBTInitializingBar.StartWaiting()
             _loadFirmOfficeThread.RunWorkerAsync("0")
 
-            Counties = JsonConvert.DeserializeObject(Of List(Of AgentNetTypeData))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TItle/JALROVIO/GetCountiesByState?StateCode=" & propertyState & "&emailAddress=" & creds.userName & "&ClientID=" & clientId, ""))
+            Counties = JsonConvert.DeserializeObject(Of List(Of AgentNetTypeData))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TItle/JALROVIO/GetCountiesByState?StateCode=" & propertyState & "&emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId, ""))
             uxCounty.DisplayMember = "Description"
             uxCounty.ValueMember = "Description"
             uxCounty.DataSource = Counties

@@ -505,7 +505,7 @@ Partial Public Class MainForm
     Private Function VerifyCSCLoginCredentials(cscClientId As Integer) As Boolean
 
         Try
-            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("User/ERecording/CSC/VerifyCSCLoginCredentials?emailAddress=" + Creds.userName + "&clientID=" + cscClientId.ToString))
+            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("User/ERecording/CSC/VerifyCSCLoginCredentials?emailAddress=" + Uri.EscapeDataString(Creds.userName) + "&clientID=" + cscClientId.ToString))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -556,7 +556,7 @@ Partial Public Class MainForm
 
             'GET FIPS CODE
 
-            request = WebRequest.Create(APIFunctions.MakeRequestPath("User/ERecording/CSC/GetFIPSCodeForStateAndCounty?state=" + property1.PROPSTATE + "&countyName=" + property1.PROPCOUNTY + "&emailAddress=" + Creds.userName + "&clientID=" + cscClientId.ToString))
+            request = WebRequest.Create(APIFunctions.MakeRequestPath("User/ERecording/CSC/GetFIPSCodeForStateAndCounty?state=" + property1.PROPSTATE + "&countyName=" + property1.PROPCOUNTY + "&emailAddress=" + Uri.EscapeDataString(Creds.userName) + "&clientID=" + cscClientId.ToString))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -618,7 +618,7 @@ Partial Public Class MainForm
             wfgCount = 0
         End If
 
-        request = WebRequest.Create(APIFunctions.MakeRequestPath("Title/WFG/AuthenticateUserWithWFG?emailAddress=" + Creds.userName + "&clientID=" + ClientId.ToString))
+        request = WebRequest.Create(APIFunctions.MakeRequestPath("Title/WFG/AuthenticateUserWithWFG?emailAddress=" + Uri.EscapeDataString(Creds.userName) + "&clientID=" + ClientId.ToString))
         request.Method = "GET"
         request.Timeout = 60000
         request.ContentType = "application/json"

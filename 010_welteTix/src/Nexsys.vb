@@ -151,7 +151,7 @@ Public Class Nexsys
         Try
             Dim response As ParticipantsResponse
             Dim tempOrderid As String = CStr(uxOrders.Invoke(New Func(Of Object)(Function() uxOrders.SelectedItem.Value)))
-            response = JsonConvert.DeserializeObject(Of ParticipantsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/GetParticipants?OrderID={tempOrderid}&ClientID={clientId}&emailAddress={creds.userName}", ""))
+            response = JsonConvert.DeserializeObject(Of ParticipantsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/GetParticipants?OrderID={tempOrderid}&ClientID={clientId}&emailAddress={Uri.EscapeDataString(creds.userName)}", ""))
             e.Result = response
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -175,7 +175,7 @@ Public Class Nexsys
     Private Sub _ordersThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _ordersThread.DoWork
         Dim response As OrdersResponse
         Try
-            response = JsonConvert.DeserializeObject(Of OrdersResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"RemoteSigning/GetOrders?ccMasterID={ccMasterId}&ClientID={clientId}&emailAddress={creds.userName}&partner=Nexsys", ""))
+            response = JsonConvert.DeserializeObject(Of OrdersResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"RemoteSigning/GetOrders?ccMasterID={ccMasterId}&ClientID={clientId}&emailAddress={Uri.EscapeDataString(creds.userName)}&partner=Nexsys", ""))
             e.Result = response
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -340,7 +340,7 @@ Public Class Nexsys
             Dim selected As Participant = e.Row.DataBoundItem
             ' The delete call returns a JSON string. An empty string means success; any other text
             ' is shown as the error.
-            Dim response As String = JsonConvert.DeserializeObject(Of String)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Nexsys/DeleteParticipant?participantID=" & CStr(selected.Id) & "&emailAddress=" & creds.userName & "&ClientID=" & CStr(clientId), ""))
+            Dim response As String = JsonConvert.DeserializeObject(Of String)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Nexsys/DeleteParticipant?participantID=" & CStr(selected.Id) & "&emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & CStr(clientId), ""))
 
             If String.IsNullOrEmpty(response) Then
                 _ReloadParticipantThread.RunWorkerAsync()
@@ -427,7 +427,7 @@ Public Class Nexsys
 
         ' This runs on the UI thread and blocks it for the service call. Both grids are rebound
         ' from the one response.
-        Dim data As OrdersResponse = JsonConvert.DeserializeObject(Of OrdersResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"RemoteSigning/GetOrderDetail?orderID={uxOrders.SelectedItem.Value}&ClientID={clientId}&emailAddress={creds.userName}", ""))
+        Dim data As OrdersResponse = JsonConvert.DeserializeObject(Of OrdersResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"RemoteSigning/GetOrderDetail?orderID={uxOrders.SelectedItem.Value}&ClientID={clientId}&emailAddress={Uri.EscapeDataString(creds.userName)}", ""))
 
         If data.success Then
 
@@ -455,7 +455,7 @@ Public Class Nexsys
             ' Rows without a positive id are ignored. Document deletion has no confirmation
             ' prompt.
             If selected.id > 0 Then
-                Dim result As Response = JsonConvert.DeserializeObject(Of Response)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/DeleteDocument?DocumentID={selected.id}&emailAddress={creds.userName}&ClientID={clientId}", ""))
+                Dim result As Response = JsonConvert.DeserializeObject(Of Response)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/DeleteDocument?DocumentID={selected.id}&emailAddress={Uri.EscapeDataString(creds.userName)}&ClientID={clientId}", ""))
 
                 If result.success Then
                     LoadOrder()
@@ -479,7 +479,7 @@ Public Class Nexsys
             If cellElement.CommandButton.Text = "View URL" Then
                 ShowuRL(JsonConvert.DeserializeObject(Of SessionURL)(selected.ParticipantURL), selected.OrderID)
             Else
-                Dim response As SessionURL = JsonConvert.DeserializeObject(Of SessionURL)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/GetsessionURL?OrderID={selected.OrderID}&ClientID={clientId}&emailAddress={creds.userName}", ""))
+                Dim response As SessionURL = JsonConvert.DeserializeObject(Of SessionURL)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/GetsessionURL?OrderID={selected.OrderID}&ClientID={clientId}&emailAddress={Uri.EscapeDataString(creds.userName)}", ""))
 
                 If response.success Then
                     ShowuRL(response, selected.OrderID)
@@ -491,7 +491,7 @@ Public Class Nexsys
             Dim selected As tblRemoteSigningOrder = CType(e.Row.DataBoundItem, tblRemoteSigningOrder)
             ' Cancelling has no confirmation prompt. On success the orders reload, and the
             ' cancelled order's buttons become disabled.
-            Dim result As Response = JsonConvert.DeserializeObject(Of Response)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/CancelOrder?OrderID={selected.OrderID}&ClientID={clientId}&emailAddress={creds.userName}", ""))
+            Dim result As Response = JsonConvert.DeserializeObject(Of Response)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/CancelOrder?OrderID={selected.OrderID}&ClientID={clientId}&emailAddress={Uri.EscapeDataString(creds.userName)}", ""))
 
             If result.success Then
                 _ordersThread.RunWorkerAsync()
@@ -571,7 +571,7 @@ Public Class Nexsys
     End Sub
 
     Private Sub btnDownload_Click(sender As Object, e As EventArgs) Handles btnDownload.Click
-        Dim response As DownloadDocsResponse = JsonConvert.DeserializeObject(Of DownloadDocsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/DownloadDocuments?OrderID={uxOrders.SelectedValue}&ClientID={clientId}&emailAddress={creds.userName}", ""))
+        Dim response As DownloadDocsResponse = JsonConvert.DeserializeObject(Of DownloadDocsResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/DownloadDocuments?OrderID={uxOrders.SelectedValue}&ClientID={clientId}&emailAddress={Uri.EscapeDataString(creds.userName)}", ""))
 
         If response.success Then
             Dim documents As New List(Of Documentbyte)
@@ -607,7 +607,7 @@ Public Class Nexsys
     End Sub
 
     Private Sub btnGetLatestURL_Click(sender As Object, e As EventArgs) Handles btnGetLatestURL.Click
-        Dim response As SessionURL = JsonConvert.DeserializeObject(Of SessionURL)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/GetsessionURL?OrderID={btnGetLatestURL.Tag}&ClientID={clientId}&emailAddress={creds.userName}", ""))
+        Dim response As SessionURL = JsonConvert.DeserializeObject(Of SessionURL)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"Nexsys/GetsessionURL?OrderID={btnGetLatestURL.Tag}&ClientID={clientId}&emailAddress={Uri.EscapeDataString(creds.userName)}", ""))
 
         If response.success Then
             ShowuRL(response, btnGetLatestURL.Tag)

@@ -169,7 +169,7 @@ Partial Public Class PartnerEmailForm
 
         ' Next we want to grab the token to make another request.
         Try
-            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("Survey/MELand/GetMELandToken?emailAddress=" & creds.userName & "&clientid=" & clientId.ToString))
+            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("Survey/MELand/GetMELandToken?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&clientid=" & clientId.ToString))
             request.Method = "GET"
             ' The timeout is in milliseconds, so this allows 60 seconds.
             request.Timeout = 60000

@@ -157,14 +157,14 @@ Partial Public Class PartnerEmailForm
                                                     "&notes=" & uxNotesTextBox.Text.Trim &
                                                     "&productName=" & exactaProductName &
                                                     "&purchaser=" & uxBuyerInfoTextBox.Text.Trim &
-                                                    "&purchaserEmail=" & uxBuyerEmail.Text.Trim &
+                                                    "&purchaserEmail=" & Uri.EscapeDataString(uxBuyerEmail.Text.Trim) &
                                                     "&sellerOwnerName=" & uxSellerInfoTextBox.Text.Trim &
-                                                    "&sellerOwnerEmail=" & uxSellerEmail.Text.Trim &
+                                                    "&sellerOwnerEmail=" & Uri.EscapeDataString(uxSellerEmail.Text.Trim) &
                                                     "&lenderName=" & uxLenderNameTextBox.Text.Trim &
                                                     "&listingAgent=" & uxListingAgent.Text.Trim &
                                                     "&sellingAgent=" & uxSellingAgent.Text.Trim &
-                                                    "&userEmail=" & creds.userName &
-                                                    "&contactEmail=" & uxEmailTextBox.Text.Trim)
+                                                    "&userEmail=" & Uri.EscapeDataString(creds.userName) &
+                                                    "&contactEmail=" & Uri.EscapeDataString(uxEmailTextBox.Text.Trim))
                                                     )
                 request.Method = "Get"
                 ' 60000 milliseconds gives 60 seconds for the call to respond.

@@ -187,7 +187,7 @@ Partial Public Class PartnerEmailForm
                 Try
                     ' The status reply is shown as returned. The survey list is reloaded
                     ' afterwards even if this call failed.
-                    Dim resp = JsonConvert.DeserializeObject(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Survey/TargetSurvey/GetOrderStatus?emailAddress=" & creds.userName & "&ClientID=" & clientId & "&orderID=" & e.Row.Cells("OrderID").Value & "&CCMasterID=" & ccMasterId, ""))
+                    Dim resp = JsonConvert.DeserializeObject(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Survey/TargetSurvey/GetOrderStatus?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&orderID=" & e.Row.Cells("OrderID").Value & "&CCMasterID=" & ccMasterId, ""))
                     MsgBox(CStr(resp), MsgBoxStyle.Information, Me.Text)
                 Catch ex As Exception
                     MsgBox("Error refreshing order : " & ex.Message, MsgBoxStyle.Critical, Me.Text)

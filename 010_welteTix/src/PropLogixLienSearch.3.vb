@@ -24,15 +24,15 @@ Partial Public Class PropLogixLienSearch
 
                 Select Case PropLogixSelection
                     Case 0
-                        request = WebRequest.Create(APIFunctions.MakeRequestPath("User/LienSearch/PropLogix/HoldPropLogixOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & creds.userName & "&ClientID=" & clientId.ToString))
+                        request = WebRequest.Create(APIFunctions.MakeRequestPath("User/LienSearch/PropLogix/HoldPropLogixOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString))
                     Case 1
-                        request = WebRequest.Create(APIFunctions.MakeRequestPath("User/HOAID/PropLogix/HoldPropLogixHOAIDOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & creds.userName & "&ClientID=" & clientId.ToString))
+                        request = WebRequest.Create(APIFunctions.MakeRequestPath("User/HOAID/PropLogix/HoldPropLogixHOAIDOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString))
                     Case 2
-                        request = WebRequest.Create(APIFunctions.MakeRequestPath("User/TaxCertificate/PropLogix/HoldPropLogixTaxCertificateOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & creds.userName & "&ClientID=" & clientId.ToString))
+                        request = WebRequest.Create(APIFunctions.MakeRequestPath("User/TaxCertificate/PropLogix/HoldPropLogixTaxCertificateOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString))
                     Case 3
-                        request = WebRequest.Create(APIFunctions.MakeRequestPath("User/PayoffTracking/PropLogix/HoldPropLogixPayoffTrackingOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & creds.userName & "&ClientID=" & clientId.ToString))
+                        request = WebRequest.Create(APIFunctions.MakeRequestPath("User/PayoffTracking/PropLogix/HoldPropLogixPayoffTrackingOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString))
                     Case 4
-                        request = WebRequest.Create(APIFunctions.MakeRequestPath("User/TitleCurative/PropLogix/HoldPropLogixTitleCurativeOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & creds.userName & "&ClientID=" & clientId.ToString))
+                        request = WebRequest.Create(APIFunctions.MakeRequestPath("User/TitleCurative/PropLogix/HoldPropLogixTitleCurativeOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString))
                 End Select
 
                 ' A PropLogixSelection outside 0 to 4 leaves request as Nothing, and the exception
@@ -117,15 +117,15 @@ Partial Public Class PropLogixLienSearch
 
             Select Case PropLogixSelection
                 Case 0
-                    request = WebRequest.Create(APIFunctions.MakeRequestPath("user/LienSearch/PropLogix/CancelPropLogixOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & creds.userName & "&ClientID=" & clientId.ToString))
+                    request = WebRequest.Create(APIFunctions.MakeRequestPath("user/LienSearch/PropLogix/CancelPropLogixOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString))
                 Case 1
-                    request = WebRequest.Create(APIFunctions.MakeRequestPath("user/HOAID/PropLogix/CancelPropLogixHOAIDOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & creds.userName & "&ClientID=" & clientId.ToString))
+                    request = WebRequest.Create(APIFunctions.MakeRequestPath("user/HOAID/PropLogix/CancelPropLogixHOAIDOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString))
                 Case 2
-                    request = WebRequest.Create(APIFunctions.MakeRequestPath("user/TaxCertificate/PropLogix/CancelPropLogixTaxCertificateOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & creds.userName & "&ClientID=" & clientId.ToString))
+                    request = WebRequest.Create(APIFunctions.MakeRequestPath("user/TaxCertificate/PropLogix/CancelPropLogixTaxCertificateOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString))
                 Case 3
-                    request = WebRequest.Create(APIFunctions.MakeRequestPath("user/PayoffTracking/PropLogix/CancelPropLogixPayoffTrackingOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & creds.userName & "&ClientID=" & clientId.ToString))
+                    request = WebRequest.Create(APIFunctions.MakeRequestPath("user/PayoffTracking/PropLogix/CancelPropLogixPayoffTrackingOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString))
                 Case 4
-                    request = WebRequest.Create(APIFunctions.MakeRequestPath("user/TitleCurative/PropLogix/CancelPropLogixTitleCurativeOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & creds.userName & "&ClientID=" & clientId.ToString))
+                    request = WebRequest.Create(APIFunctions.MakeRequestPath("user/TitleCurative/PropLogix/CancelPropLogixTitleCurativeOrder?OrderId=" & e.Row.Cells("OrderId").Value & "&email=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString))
             End Select
 
             request.Method = "GET"

@@ -217,7 +217,7 @@ Public Class PropLogixSurvey
         Return documentId
     End Function
     Private Sub _InitializeThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles _InitializeThread.DoWork
-        e.Result = JsonConvert.DeserializeObject(Of PropLogixSurveyReq)(CallBrariZaAPI(WebMethods.GETMethod, "/User/Survey/PropLogix/GetSurveyData?email=" + creds.userName + "&ClientID=" & clientId, ""))
+        e.Result = JsonConvert.DeserializeObject(Of PropLogixSurveyReq)(CallBrariZaAPI(WebMethods.GETMethod, "/User/Survey/PropLogix/GetSurveyData?email=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" & clientId, ""))
     End Sub
     Private Sub _InitializeThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _InitializeThread.RunWorkerCompleted
         ' If DoWork threw, reading e.Result raises an exception rather than returning Nothing.
@@ -596,7 +596,7 @@ Public Class PropLogixSurvey
             Select Case e.Column.Name
                 Case "Cancel"
                     ' The order list is refreshed whatever the cancel call returns.
-                    Dim res = JsonConvert.DeserializeObject(Of Boolean)(CallBrariZaAPI(WebMethods.GETMethod, $"user/Survey/PropLogix/CancelPropLogixOrder?OrderId={e.Row.Cells("OrderId").Value}&ccMasterID={ccMasterId}&email={creds.userName}&ClientID={clientId.ToString}", ""))
+                    Dim res = JsonConvert.DeserializeObject(Of Boolean)(CallBrariZaAPI(WebMethods.GETMethod, $"user/Survey/PropLogix/CancelPropLogixOrder?OrderId={e.Row.Cells("OrderId").Value}&ccMasterID={ccMasterId}&email={Uri.EscapeDataString(creds.userName)}&ClientID={clientId.ToString}", ""))
                     ' RunWorkerAsync throws while the worker is still running, so a refresh is
                     ' started only when it is idle.
                     If Not _lienSearchDocuments.IsBusy Then

@@ -21,7 +21,7 @@ Public Class RadForm1
 
         Try
 
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("user/getusernamebyuseremail?useremail=" + userId))
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("user/getusernamebyuseremail?useremail=" + Uri.EscapeDataString(userId)))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"

@@ -100,7 +100,7 @@ Public Class RennoMexPatriotSearch
         Me.uxParties.DataSource = partyList
         'get office and underwriter for the dropdowns
         Dim prop As ccLink.PROPERTY = New PropertyDAL(args(2), dbEngine).GetRecord(args(1), 1)
-        Dim officesResp As JALROVIOOfficesresponse = JsonConvert.DeserializeObject(Of JALROVIOOfficesresponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, String.Format("JALROVIO/CPLJacket/JALROVIOGetOffices?emailAddress={0}&ClientID={1}&CCMasterID={2}&PropState={3}&includeCPL=false", creds.userName, clientId, ccMasterId, HelperFunctions.StateNameToInitials(prop.PROPSTATE)), String.Empty))
+        Dim officesResp As JALROVIOOfficesresponse = JsonConvert.DeserializeObject(Of JALROVIOOfficesresponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, String.Format("JALROVIO/CPLJacket/JALROVIOGetOffices?emailAddress={0}&ClientID={1}&CCMasterID={2}&PropState={3}&includeCPL=false", Uri.EscapeDataString(creds.userName), clientId, ccMasterId, HelperFunctions.StateNameToInitials(prop.PROPSTATE)), String.Empty))
         ' On failure both dropdowns stay unbound, so their SelectedValue is Nothing when a search
         ' is sent.
         If officesResp.success Then

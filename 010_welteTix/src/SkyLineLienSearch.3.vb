@@ -12,7 +12,7 @@ Partial Public Class SkyLineLienSearch
     Private Sub RefreshOrder(e As Telerik.WinControls.UI.GridViewCellEventArgs)
         ' On success, every returned document is uploaded before the order status is saved and the
         ' list is refreshed.
-        Dim lienSearch As SkylineLienRefreshResponse = JsonConvert.DeserializeObject(Of SkylineLienRefreshResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "LienSearch/SkylineLien/RefreshOrderStatus?orderID=" & e.Row.Cells("OrderId").Value & "&emailAddress=" & creds.userName & "&ClientID=" & clientId & "&CCMasterID=" & ccMasterId, ""))
+        Dim lienSearch As SkylineLienRefreshResponse = JsonConvert.DeserializeObject(Of SkylineLienRefreshResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "LienSearch/SkylineLien/RefreshOrderStatus?orderID=" & e.Row.Cells("OrderId").Value & "&emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&CCMasterID=" & ccMasterId, ""))
 
         If lienSearch.success Then
             For Each docResp As document In lienSearch.docs
@@ -433,7 +433,7 @@ Partial Public Class SkyLineLienSearch
         Try
 
             ' lienType is the displayed order type name, not SelectedValue.
-            request = WebRequest.Create(APIFunctions.MakeRequestPath("LienSearch/SkylineLien/GetLienOrderTypeServices?emailAddress=" & creds.userName & "&CCMasterID=" & ccMasterId & "&ClientID=" & clientId & "&lienType=" & uxOrderTypesDropDown.Text))
+            request = WebRequest.Create(APIFunctions.MakeRequestPath("LienSearch/SkylineLien/GetLienOrderTypeServices?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&CCMasterID=" & ccMasterId & "&ClientID=" & clientId & "&lienType=" & uxOrderTypesDropDown.Text))
 
             request.Method = "Get"
             request.Timeout = 60000
@@ -462,7 +462,7 @@ Partial Public Class SkyLineLienSearch
         errorDesc = "**SUCCESS**"
         Try
 
-            request = WebRequest.Create(APIFunctions.MakeRequestPath("LienSearch/SkylineLien/GetPropertyTypes?emailAddress=" & creds.userName & "&CCMasterID=" & ccMasterId & "&ClientID=" & clientId))
+            request = WebRequest.Create(APIFunctions.MakeRequestPath("LienSearch/SkylineLien/GetPropertyTypes?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&CCMasterID=" & ccMasterId & "&ClientID=" & clientId))
 
             request.Method = "Get"
             request.Timeout = 60000
@@ -489,7 +489,7 @@ Partial Public Class SkyLineLienSearch
         errorDesc = "**SUCCESS**"
         Try
 
-            request = WebRequest.Create(APIFunctions.MakeRequestPath("LienSearch/SkylineLien/GetOrderTypes?emailAddress=" & creds.userName & "&CCMasterID=" & ccMasterId & "&ClientID=" & clientId))
+            request = WebRequest.Create(APIFunctions.MakeRequestPath("LienSearch/SkylineLien/GetOrderTypes?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&CCMasterID=" & ccMasterId & "&ClientID=" & clientId))
 
             request.Method = "Get"
             request.Timeout = 60000

@@ -186,7 +186,7 @@ Partial Public Class SytatoCplJacket
 
         ' Agencies are fetched for the current user, client and file. The call runs on the UI
         ' thread, so the form waits for it.
-        Dim jResponse As String = CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetAllSettlementAgencies?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString() & "&CCMasterID=" & ccMasterId, "")
+        Dim jResponse As String = CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetAllSettlementAgencies?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString() & "&CCMasterID=" & ccMasterId, "")
 
         Dim tmpData As sytatoSettlementAgencyResponse = JsonConvert.DeserializeObject(Of sytatoSettlementAgencyResponse)(jResponse)
 

@@ -355,7 +355,7 @@ Partial Public Class SytatoCplJacket
         If uxCplAgencyDropDown.SelectedItem Is Nothing Then Exit Sub
         ' No metadata is requested when the selected value is "-1".
         If uxCplAgencyDropDown.SelectedValue <> "-1" Then
-            metadata = Newtonsoft.Json.JsonConvert.DeserializeObject(Of sytatoMetaDataResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetAllMetadataByAgencyID?emailAddress=" + creds.userName + "&ClientID=" + clientId.ToString() + "&CCMasterID=" & ccMasterId & "&agencyID=" & uxCplAgencyDropDown.SelectedValue, ""))
+            metadata = Newtonsoft.Json.JsonConvert.DeserializeObject(Of sytatoMetaDataResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetAllMetadataByAgencyID?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + clientId.ToString() + "&CCMasterID=" & ccMasterId & "&agencyID=" & uxCplAgencyDropDown.SelectedValue, ""))
             If metadata.success Then
                 If metadata.lAgency IsNot Nothing AndAlso metadata.lAgency.Count > 0 Then
                     ' Only the first agency entry in the response is used.
@@ -478,7 +478,7 @@ Partial Public Class SytatoCplJacket
     ''' is left empty and the message is shown; the text box keeps the file's own clause.
     ''' </summary>
     Private Sub GetSuccessorLanguage()
-        Dim successors = Newtonsoft.Json.JsonConvert.DeserializeObject(Of SuccessorLanguageListMetaDataResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetSuccessorLanguageList?emailAddress=" + creds.userName + "&ClientID=" + clientId.ToString() + "&CCMasterID=" & ccMasterId & "&agencyID=" & uxCplAgencyDropDown.SelectedValue, ""))
+        Dim successors = Newtonsoft.Json.JsonConvert.DeserializeObject(Of SuccessorLanguageListMetaDataResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetSuccessorLanguageList?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + clientId.ToString() + "&CCMasterID=" & ccMasterId & "&agencyID=" & uxCplAgencyDropDown.SelectedValue, ""))
         uxSuccessorDropDown.DataSource = Nothing
         If successors IsNot Nothing AndAlso successors.success Then
             uxSuccessorDropDown.DisplayMember = "Text"

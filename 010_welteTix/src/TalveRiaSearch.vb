@@ -123,7 +123,7 @@ Public Class TalveRiaSearch
     End Sub
 
     Private Sub _initializeThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _initializeThread.DoWork
-        e.Result = JsonConvert.DeserializeObject(Of TalveRiaAvailableissuingofficeResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, String.Format("Client/TitleSearch/Investors/GetIssuingOfficesList?emailAddress={0}&CCMasterID={1}&ClientID={2}", Me.creds.userName, Me.ccMasterId, Me.clientId), ""))
+        e.Result = JsonConvert.DeserializeObject(Of TalveRiaAvailableissuingofficeResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, String.Format("Client/TitleSearch/Investors/GetIssuingOfficesList?emailAddress={0}&CCMasterID={1}&ClientID={2}", Uri.EscapeDataString(Me.creds.userName), Me.ccMasterId, Me.clientId), ""))
     End Sub
 
     Private Sub _initializeThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _initializeThread.RunWorkerCompleted
@@ -151,7 +151,7 @@ Public Class TalveRiaSearch
             Dim getProductsOutput As InvestorsProductsResponse = JsonConvert.DeserializeObject(Of InvestorsProductsResponse)(APIFunctions.CallBrariZaAPI(
                                                                  WebMethods.GETMethod,
                                                                  String.Format("Client/TitleSearch/Investors/GetListOfProducts?emailAddress={0}&CCMasterID={1}&ClientID={2}&issuingOfficeValue={3}",
-                                                                               Me.creds.userName, Me.ccMasterId, Me.clientId, uxOffice.SelectedValue), ""))
+                                                                               Uri.EscapeDataString(Me.creds.userName), Me.ccMasterId, Me.clientId, uxOffice.SelectedValue), ""))
 
             If getProductsOutput.success = False Then
                 MsgBox(getProductsOutput.errorDescription, MsgBoxStyle.Critical, Me.Text)
@@ -512,7 +512,7 @@ Public Class TalveRiaSearch
         Try
             ' This call uses "Investors" as the partner name, while re-authentication uses the
             ' partner field.
-            Dim delResponse As Boolean = JsonConvert.DeserializeObject(Of Boolean)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"CCData/DeleteCollabCredentials?emailID={Me.creds.userName}&Partner=Investors&ClientID={Me.clientId}", ""))
+            Dim delResponse As Boolean = JsonConvert.DeserializeObject(Of Boolean)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, $"CCData/DeleteCollabCredentials?emailID={Uri.EscapeDataString(Me.creds.userName)}&Partner=Investors&ClientID={Me.clientId}", ""))
             If delResponse Then
                 credsCollab = HelperFunctions.AuthenticateCollaborationCredentials(clientId, creds, partner)
                 ' Re-runs the whole setup, including starting all three workers. If any worker is

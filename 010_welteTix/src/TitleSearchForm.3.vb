@@ -202,7 +202,7 @@ Partial Public Class TitleSearchForm
                 queryParameterRequestUrl = queryParameterRequestUrl & "CCMasterID=" & CcMasterId.ToString
                 queryParameterRequestUrl = queryParameterRequestUrl & "&ClientID=" & ClientId.ToString
 
-                queryParameterRequestUrl = queryParameterRequestUrl & "&emailAddress=" & Creds.userName
+                queryParameterRequestUrl = queryParameterRequestUrl & "&emailAddress=" & Uri.EscapeDataString(Creds.userName)
 
                 request = WebRequest.Create(APIFunctions.MakeRequestPath("Client/New/CPLJacket/GarbeTix/Beacon/RealSearch/SubmitBeaconTitleSearch?" & queryParameterRequestUrl))
 

@@ -25,7 +25,7 @@ Public Class VoidReasonCatic
     Private Sub VoidReasonCatic_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' clientId and emailAddress must be set before the form loads, because this query string
         ' is built from them.
-        Dim response As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetAllVoidReasons?emailAddress=" & emailAddress & "&ClientID=" & CStr(clientId), String.Empty)
+        Dim response As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/GetAllVoidReasons?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&ClientID=" & CStr(clientId), String.Empty)
         Dim ser As JavaScriptSerializer = New JavaScriptSerializer With {
             .MaxJsonLength = Int32.MaxValue
             }

@@ -95,7 +95,7 @@ Public Class WFGCplJackets
             Dim Response As String
             Dim serializer As JavaScriptSerializer
             Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod,
-                "Client/CPLJacket/WFG/WFGGetAgentStates?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&instrumentType=CPL&AgentID=" & uxCplAgencyDropDown.SelectedValue, String.Empty)
+                "Client/CPLJacket/WFG/WFGGetAgentStates?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&instrumentType=CPL&AgentID=" & uxCplAgencyDropDown.SelectedValue, String.Empty)
             ' JavaScriptSerializer rejects JSON longer than its default MaxJsonLength of 2,097,152
             ' characters. The limit is raised so large responses still parse.
             serializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
@@ -116,7 +116,7 @@ Public Class WFGCplJackets
             Dim Response As String
             Dim serializer As JavaScriptSerializer
             Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod,
-                "Client/CPLJacket/WFG/WFGGetAgentStates?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&instrumentType=Jacket&AgentID=" & uxJacketAgencyDropDown.SelectedValue, String.Empty)
+                "Client/CPLJacket/WFG/WFGGetAgentStates?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&instrumentType=Jacket&AgentID=" & uxJacketAgencyDropDown.SelectedValue, String.Empty)
             serializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
             Dim ResponseObject As WFGDataResponse
             ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
@@ -141,7 +141,7 @@ Public Class WFGCplJackets
 
             ' First get the clauses
             Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod,
-                "Client/CPLJacket/WFG/WFGCPLGetMortgageClauses?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&StateID=" & uxCplStateDropDown.SelectedValue, String.Empty)
+                "Client/CPLJacket/WFG/WFGCPLGetMortgageClauses?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&StateID=" & uxCplStateDropDown.SelectedValue, String.Empty)
             serializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
             ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
             If Not ResponseObject.HasErrors Then
@@ -155,7 +155,7 @@ Public Class WFGCplJackets
             ' Now get the letter types
             If uxCplAgencyDropDown.SelectedItem IsNot Nothing AndAlso uxCplStateDropDown.SelectedItem IsNot Nothing Then
                 Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod,
-                    "Client/CPLJacket/WFG/WFGGetAgentLetterTypes?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&instrumentType=CPL&AgentID=" & uxCplAgencyDropDown.SelectedValue & "&StateID=" & uxCplStateDropDown.SelectedValue, String.Empty)
+                    "Client/CPLJacket/WFG/WFGGetAgentLetterTypes?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&instrumentType=CPL&AgentID=" & uxCplAgencyDropDown.SelectedValue & "&StateID=" & uxCplStateDropDown.SelectedValue, String.Empty)
                 ' This reuses the serializer created for the clauses call.
                 ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
                 If Not ResponseObject.HasErrors Then
@@ -179,7 +179,7 @@ Public Class WFGCplJackets
 
             ' Get the Letter Types
             Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod,
-                "Client/CPLJacket/WFG/WFGGetAgentLetterTypes?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&instrumentType=Jacket&AgentID=" & uxJacketAgencyDropDown.SelectedValue & "&StateID=" & uxJacketStateDropDown.SelectedValue, String.Empty)
+                "Client/CPLJacket/WFG/WFGGetAgentLetterTypes?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&instrumentType=Jacket&AgentID=" & uxJacketAgencyDropDown.SelectedValue & "&StateID=" & uxJacketStateDropDown.SelectedValue, String.Empty)
             serializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
             ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
             If Not ResponseObject.HasErrors Then
@@ -218,14 +218,14 @@ Public Class WFGCplJackets
                 ' Address" check box shown on screen.
                 If uxUseCplName.ToggleState = ToggleState.Off Then
                     Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod,
-                        "Client/CPLJacket/WFG/WFGCreateCPL?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString &
+                        "Client/CPLJacket/WFG/WFGCreateCPL?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString &
                         "&CCMasterID=" & CcMasterId & "&agency=" & uxCplAgencyDropDown.SelectedValue & "&StateID=" & uxCplStateDropDown.SelectedValue &
                         "&typeproperty=" & entProperty.PROPTYPE & "&letterTypeValue=" & uxCplLetterTypes.SelectedValue &
                         "&letterTypeName=" & uxCplLetterTypes.Text & "&mortgageclause=" & uxCplClausesDropDown.SelectedValue &
                         "&approvedattorney=" & uxCplAttorneyDropDown.SelectedValue & "&cplLendName=false", String.Empty)
                 Else
                     Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod,
-                        "Client/CPLJacket/WFG/WFGCreateCPL?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString &
+                        "Client/CPLJacket/WFG/WFGCreateCPL?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString &
                         "&CCMasterID=" & CcMasterId & "&agency=" & uxCplAgencyDropDown.SelectedValue & "&StateID=" & uxCplStateDropDown.SelectedValue &
                         "&typeproperty=" & entProperty.PROPTYPE & "&letterTypeValue=" & uxCplLetterTypes.SelectedValue &
                         "&letterTypeName=" & uxCplLetterTypes.Text & "&mortgageclause=" & uxCplClausesDropDown.SelectedValue &
@@ -507,7 +507,7 @@ Public Class WFGCplJackets
             ' Get the Agencies
             Dim Response As String
             Dim serializer As JavaScriptSerializer
-            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGGetAgencies?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&instrumentType=CPL", String.Empty)
+            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGGetAgencies?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&instrumentType=CPL", String.Empty)
             serializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
             Dim ResponseObject As WFGDataResponse
             ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
@@ -538,7 +538,7 @@ Public Class WFGCplJackets
             ' Get the Agencies
             Dim Response As String
             Dim serializer As JavaScriptSerializer
-            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGGetAgencies?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&instrumentType=Jacket", String.Empty)
+            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGGetAgencies?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&instrumentType=Jacket", String.Empty)
             serializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
             Dim ResponseObject As WFGDataResponse
             ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
@@ -628,7 +628,7 @@ Public Class WFGCplJackets
         If uxCplAgencyDropDown.SelectedItem IsNot Nothing AndAlso uxCplStateDropDown.SelectedItem IsNot Nothing AndAlso uxCplLetterTypes.SelectedItem IsNot Nothing Then
             Dim Response As String
             Dim serializer As JavaScriptSerializer
-            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGCPLGetAprAtty?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&AgentID=" & uxCplAgencyDropDown.SelectedValue & "&StateID=" & uxCplStateDropDown.SelectedValue & "&letterTypeID=" & uxCplLetterTypes.SelectedValue, String.Empty)
+            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGCPLGetAprAtty?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&AgentID=" & uxCplAgencyDropDown.SelectedValue & "&StateID=" & uxCplStateDropDown.SelectedValue & "&letterTypeID=" & uxCplLetterTypes.SelectedValue, String.Empty)
             serializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
             Dim ResponseObject As WFGDataResponse
             ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
@@ -664,7 +664,7 @@ Public Class WFGCplJackets
             Dim ResponseObject As WFGDataResponse
 
             ' Get the Clauses
-            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGJacketGetInsuredClauses?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&StateID=" & uxJacketStateDropDown.SelectedValue & "&JacketID=" & uxJacketLetterTypes.SelectedValue, String.Empty)
+            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGJacketGetInsuredClauses?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&StateID=" & uxJacketStateDropDown.SelectedValue & "&JacketID=" & uxJacketLetterTypes.SelectedValue, String.Empty)
             serializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
             ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
             If Not ResponseObject.HasErrors Then
@@ -676,7 +676,7 @@ Public Class WFGCplJackets
             End If
 
             ' See if we need stat codes
-            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGJacketGetUIMetaData?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&StateID=" & uxJacketStateDropDown.SelectedValue & "&JacketID=" & uxJacketLetterTypes.SelectedValue, String.Empty)
+            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGJacketGetUIMetaData?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&StateID=" & uxJacketStateDropDown.SelectedValue & "&JacketID=" & uxJacketLetterTypes.SelectedValue, String.Empty)
             ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
             ' The stat code controls start hidden for each jacket type. They are shown only when
             ' the metadata has a "statisticalcodes" pair whose value is not "hidden", compared
@@ -690,7 +690,7 @@ Public Class WFGCplJackets
                             uxJacketCodesDropDown.Visible = True
                             uxJacketCodesLabel.Visible = True
                             Dim StatCodes As WFGDataResponse = Nothing
-                            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGJacketGetStatisticalCodes?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&StateID=" & uxJacketStateDropDown.SelectedValue & "&JacketID=" & uxJacketLetterTypes.SelectedValue, String.Empty)
+                            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGJacketGetStatisticalCodes?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&StateID=" & uxJacketStateDropDown.SelectedValue & "&JacketID=" & uxJacketLetterTypes.SelectedValue, String.Empty)
                             StatCodes = serializer.Deserialize(Of WFGDataResponse)(Response)
 
                             uxJacketCodesDropDown.DisplayMember = "Name"
@@ -705,7 +705,7 @@ Public Class WFGCplJackets
             End If
 
             ' Get the types
-            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGJacketGetPropertyTypes?emailAddress=" & Creds.userName & "&ClientID=" & ClientId.ToString & "&StateID=" & uxJacketStateDropDown.SelectedValue & "&JacketID=" & uxJacketLetterTypes.SelectedValue, String.Empty)
+            Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGJacketGetPropertyTypes?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString & "&StateID=" & uxJacketStateDropDown.SelectedValue & "&JacketID=" & uxJacketLetterTypes.SelectedValue, String.Empty)
             Dim Types As WFGDataResponse = serializer.Deserialize(Of WFGDataResponse)(Response)
             ' see if we got something
             If Not Types.HasErrors Then

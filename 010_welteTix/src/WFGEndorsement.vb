@@ -38,7 +38,7 @@ Public Class WFGEndorsement
     End Sub
 
     Private Sub WFGEndorsement_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim response As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGJacketGetEndorsements?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString & "&StateID=" & stateID & "&JacketID=" & jacketID, String.Empty)
+        Dim response As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/WFG/WFGJacketGetEndorsements?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&StateID=" & stateID & "&JacketID=" & jacketID, String.Empty)
         Dim endorsements = serializer.Deserialize(Of WFGCplJackets.WFGDataResponse)(response)
         If endorsements Is Nothing Then Exit Sub
         If endorsements.HasErrors Then

@@ -419,7 +419,7 @@ Public Class WorkflowAdmin
 
   Private Sub GetTasksAndAreas(UpdateArea As Boolean)
     ' The service is queried by clientID and the current user's name.
-    tasksandusers = JsonConvert.DeserializeObject(Of GetAreasAndTasksByClientIDResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "workflow/GetAreasAndTasksByClientID?ClientID=" & clientID & "&emailAddress=" & creds.userName, ""))
+    tasksandusers = JsonConvert.DeserializeObject(Of GetAreasAndTasksByClientIDResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "workflow/GetAreasAndTasksByClientID?ClientID=" & clientID & "&emailAddress=" & Uri.EscapeDataString(creds.userName), ""))
     If tasksandusers.success Then
       ' Every user starts unchecked. Checks come from userassignedtoArea when an area is
       ' selected.

@@ -50,7 +50,7 @@ Partial Public Class ccData
             End Using
 
             'Make API Call
-            result = CallBrariZaAPI(WebMethods.GETMethod, "user/isUserClientAdministrator?emailAddress=" & userName & "&ClientID=" & clientId.ToString, "")
+            result = CallBrariZaAPI(WebMethods.GETMethod, "user/isUserClientAdministrator?emailAddress=" & Uri.EscapeDataString(userName) & "&ClientID=" & clientId.ToString, "")
         Catch ex As Exception
             MessageBox.Show("isClientAdmin" & vbNewLine & ex.Message)
         End Try
@@ -72,7 +72,7 @@ Partial Public Class ccData
             End Using
 
             'Make API Call
-            result = CallBrariZaAPI(WebMethods.GETMethod, "user/isUserClientAdministrator?emailAddress=" & creds.userName & "&ClientID=" & clientId.ToString, "")
+            result = CallBrariZaAPI(WebMethods.GETMethod, "user/isUserClientAdministrator?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString, "")
         Catch ex As Exception
             MessageBox.Show("isClientAdmin" & vbNewLine & ex.Message)
         End Try
@@ -83,7 +83,7 @@ Partial Public Class ccData
         Dim result As Boolean = False
         Try
             'Make API Call
-            result = CallBrariZaAPI(WebMethods.GETMethod, "user/doesPlayerHaveUnderwriterRoles?emailAddress=" & email, "")
+            result = CallBrariZaAPI(WebMethods.GETMethod, "user/doesPlayerHaveUnderwriterRoles?emailAddress=" & Uri.EscapeDataString(email), "")
         Catch ex As Exception
             MessageBox.Show("DoesPlayerHaveUwRoles" & vbNewLine & ex.Message)
         End Try
@@ -96,7 +96,7 @@ Partial Public Class ccData
             Using cc As New ccLink.TelteNexClient()
                 Dim clientid As Integer = cc.GetClientIDByClientNo(clientNo)
                 'Make API Call
-                result = CallBrariZaAPI(WebMethods.GETMethod, "user/giveUnderwriterRoles?&clientid=" & clientid & "&emailAddress=" & email, "")
+                result = CallBrariZaAPI(WebMethods.GETMethod, "user/giveUnderwriterRoles?&clientid=" & clientid & "&emailAddress=" & Uri.EscapeDataString(email), "")
             End Using
         Catch ex As Exception
             MessageBox.Show("GivePlayerUwRoles" & vbNewLine & ex.Message)
@@ -118,7 +118,7 @@ Partial Public Class ccData
 
         Try
             'Make API Call
-            result = CallBrariZaAPI(WebMethods.GETMethod, "user/isPlayerAlreadySponsored?emailAddress=" & email, "")
+            result = CallBrariZaAPI(WebMethods.GETMethod, "user/isPlayerAlreadySponsored?emailAddress=" & Uri.EscapeDataString(email), "")
         Catch ex As Exception
             MessageBox.Show("isPlayerSponsored" & vbNewLine & ex.Message)
         End Try
@@ -137,7 +137,7 @@ Partial Public Class ccData
             Using cc As New ccLink.TelteNexClient()
                 Dim clientid As Integer = cc.GetClientIDByClientNo(clientNo)
                 'Make API Call
-                result = CallBrariZaAPI(WebMethods.GETMethod, "user/isPlayerAlreadySponsoredAndLinkedToClient?emailAddress=" & email & "&clientid=" & clientid, "")
+                result = CallBrariZaAPI(WebMethods.GETMethod, "user/isPlayerAlreadySponsoredAndLinkedToClient?emailAddress=" & Uri.EscapeDataString(email) & "&clientid=" & clientid, "")
             End Using
 
         Catch ex As Exception

@@ -648,7 +648,7 @@ Partial Public Class ccData
                 ccMasterId = clink.GetCcMasterIdByClientIdAndFileNo(clientId, fileNo)
             End Using
 
-            retVal = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/WarnUserOfMissingEmailAddresses?CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId.ToString & "&emailAddress=" & emailAddress.ToString, "")
+            retVal = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/WarnUserOfMissingEmailAddresses?CCMasterID=" & ccMasterId.ToString & "&ClientID=" & clientId.ToString & "&emailAddress=" & Uri.EscapeDataString(emailAddress.ToString), "")
 
         Catch ex As Exception
             Console.WriteLine(ex.Message)

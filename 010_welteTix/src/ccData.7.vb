@@ -24,7 +24,7 @@ Partial Public Class ccData
         Dim Result As InvestorsAuthenticationResponse = Nothing
 
         Try
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/Investors/Authentication" & "?emailAddress=" & emailAddress & "&CCMasterID=" & CCMasterID.ToString + "&ClientID=" & clientId.ToString & "&FileNo=" & fileNo))
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/Investors/Authentication" & "?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&CCMasterID=" & CCMasterID.ToString + "&ClientID=" & clientId.ToString & "&FileNo=" & fileNo))
             request.Method = "GET"
             ' Timeout is in milliseconds: 60000 is 60 seconds.
             request.Timeout = 60000
@@ -52,7 +52,7 @@ Partial Public Class ccData
         Dim Result As Response = Nothing
 
         Try
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/AlliantNational/ValidateAlliantNationalCredentials" & "?emailAddress=" & emailAddress & "&ccmasterid=" & CCMasterID.ToString + "&ClientID=" & clientId.ToString & "&FileNo=" & fileNo))
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/AlliantNational/ValidateAlliantNationalCredentials" & "?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&ccmasterid=" & CCMasterID.ToString + "&ClientID=" & clientId.ToString & "&FileNo=" & fileNo))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -78,7 +78,7 @@ Partial Public Class ccData
         Dim Result As PRIBETORAuthenticationResponse = Nothing
 
         Try
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/PRIBETOR/GetPRIBETORAccessToken" & "?emailAddress=" & emailAddress & "&ClientID=" & clientId))
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/PRIBETOR/GetPRIBETORAccessToken" & "?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&ClientID=" & clientId))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -103,7 +103,7 @@ Partial Public Class ccData
         Dim Result As String = String.Empty
 
         Try
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/CATIC/GetAuthCookie" & "?emailAddress=" & emailAddress & "&ClientID=" & clientId))
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/CATIC/GetAuthCookie" & "?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&ClientID=" & clientId))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -512,7 +512,7 @@ Partial Public Class ccData
             Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/file/values/insertIntoTblFileValuesLog" & _
                                                                                                               "?clientid=" & clientID.ToString() & _
                                                                                                               "&ccmasterid=" & ccMasterID.ToString() & _
-                                                                                                              "&userEmailAddress=" & credentials.userName & _
+                                                                                                              "&userEmailAddress=" & Uri.EscapeDataString(credentials.userName) & _
                                                                                                               "&fieldName=" & field & _
                                                                                                               "&oldValue=" & oldValue & _
                                                                                                               "&newValue=" & newValue & _

@@ -70,7 +70,7 @@ Partial Public Class ccData
         linkCreds = Classes.Credentials.GetLinkCredentials(dataPath)
 
 
-        Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath($"user/isUserClientAdministrator?emailAddress={linkCreds.userName}&clientID=" & lClientID.ToString))
+        Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath($"user/isUserClientAdministrator?emailAddress={Uri.EscapeDataString(linkCreds.userName)}&clientID=" & lClientID.ToString))
         request.Method = "GET"
         request.Timeout = 60000
         request.ContentType = "application/json"
@@ -89,7 +89,7 @@ Partial Public Class ccData
             Return 6
         Else
             'Check if Terms of use is already accepted. if yes then dont show pop up again
-            request = WebRequest.Create(APIFunctions.MakeRequestPath($"client/TermsOfUse/DidUserAcceptTermsOfUse?clientID=" & lClientID.ToString & "&emailAddress=" & linkCreds.userName))
+            request = WebRequest.Create(APIFunctions.MakeRequestPath($"client/TermsOfUse/DidUserAcceptTermsOfUse?clientID=" & lClientID.ToString & "&emailAddress=" & Uri.EscapeDataString(linkCreds.userName)))
             result = False
             'using keyword would dispose the Stream automatically
             Using responses = New StreamReader(request.GetResponse().GetResponseStream())
@@ -234,7 +234,7 @@ Partial Public Class ccData
         ' made.
         dbRoutines.FinishCodebase()
         For Each value In operatorsList
-            APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/Operators/InsertIntoTblOperators?clientID=" & clientID.ToString & "&operatorEmailAddress=" & value.operEmail & "&operatorLicense=" & value.operLic & "&operatorName=" & value.operName & "&operatorNumber=" & value.operNumber, "")
+            APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/Operators/InsertIntoTblOperators?clientID=" & clientID.ToString & "&operatorEmailAddress=" & Uri.EscapeDataString(value.operEmail) & "&operatorLicense=" & value.operLic & "&operatorName=" & value.operName & "&operatorNumber=" & value.operNumber, "")
         Next
 
         ' True only means the client was found; the results of the API calls are not checked.
@@ -266,7 +266,7 @@ Partial Public Class ccData
             Return False
         End If
 
-        APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CaptureUserAndLicenseInfoForAClient?ClientID=" & clientID.ToString & "&loginName=" & loginName & "&registrationNumber=" & clientNo & "&ClientName=" & clientName & "&userEmailAddress=" & userEmail & "&userLicenseCount=" & licenseCount.ToString, "")
+        APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CaptureUserAndLicenseInfoForAClient?ClientID=" & clientID.ToString & "&loginName=" & loginName & "&registrationNumber=" & clientNo & "&ClientName=" & clientName & "&userEmailAddress=" & Uri.EscapeDataString(userEmail) & "&userLicenseCount=" & licenseCount.ToString, "")
         Return True
 
     End Function

@@ -635,7 +635,7 @@ Partial Public Class ccData
             End If
 
             ' The reason and IDs are passed in the query string of a GET request.
-            CallBrariZaAPI(WebMethods.GETMethod, "Client/File/Email/CancelOrders?EmailID=" & linkCreds.userName & "&FileNo=" & args(1).Trim & "&ccMasterID=" & ccMasterID.ToString & "&FileClientID=" & clientId.ToString &
+            CallBrariZaAPI(WebMethods.GETMethod, "Client/File/Email/CancelOrders?EmailID=" & Uri.EscapeDataString(linkCreds.userName) & "&FileNo=" & args(1).Trim & "&ccMasterID=" & ccMasterID.ToString & "&FileClientID=" & clientId.ToString &
                                "&notes=" & cancelReason, "")
 
 
@@ -724,7 +724,7 @@ Partial Public Class ccData
 
         Try
 
-            Dim request As WebRequest = WebRequest.Create(MakeRequestPath("User/ERecording/CSC/VerifyCSCLoginCredentials?emailAddress=" & creds.userName & "&clientID=" & clientId.ToString))
+            Dim request As WebRequest = WebRequest.Create(MakeRequestPath("User/ERecording/CSC/VerifyCSCLoginCredentials?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&clientID=" & clientId.ToString))
             request.Method = "GET"
             ' Each call waits up to 60 seconds.
             request.Timeout = 60000
@@ -754,7 +754,7 @@ Partial Public Class ccData
 
             ' The state and county come from the file's property record, which is why the
             ' record must exist first.
-            request = WebRequest.Create(MakeRequestPath("User/ERecording/CSC/VerifyIfCSCWorksInThisStateAndCounty?state=" & prop.PROPSTATE & "&countyName=" & prop.PROPCOUNTY & "&emailAddress=" & creds.userName & "&clientID=" & clientId.ToString))
+            request = WebRequest.Create(MakeRequestPath("User/ERecording/CSC/VerifyIfCSCWorksInThisStateAndCounty?state=" & prop.PROPSTATE & "&countyName=" & prop.PROPCOUNTY & "&emailAddress=" & Uri.EscapeDataString(creds.userName) & "&clientID=" & clientId.ToString))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
@@ -772,7 +772,7 @@ Partial Public Class ccData
                 Return result
             End If
 
-            request = WebRequest.Create(MakeRequestPath("User/ERecording/CSC/GetFIPSCodeForStateAndCounty?state=" & prop.PROPSTATE & "&countyName=" & prop.PROPCOUNTY & "&emailAddress=" & creds.userName & "&clientID=" & clientId.ToString))
+            request = WebRequest.Create(MakeRequestPath("User/ERecording/CSC/GetFIPSCodeForStateAndCounty?state=" & prop.PROPSTATE & "&countyName=" & prop.PROPCOUNTY & "&emailAddress=" & Uri.EscapeDataString(creds.userName) & "&clientID=" & clientId.ToString))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"

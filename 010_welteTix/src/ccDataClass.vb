@@ -155,7 +155,7 @@ Partial Public Class ccData
             ' length limit.
             ser.MaxJsonLength = Int32.MaxValue
 
-            Dim googleSearchResults As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "user/getusernamebyuseremail?useremail=" + userId, "")
+            Dim googleSearchResults As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "user/getusernamebyuseremail?useremail=" + Uri.EscapeDataString(userId), "")
             ' The response is a JSON string literal. Any failure returns an empty user name.
             userName = ser.Deserialize(Of String)(googleSearchResults)
 
@@ -270,7 +270,7 @@ Partial Public Class ccData
                 _clientID = ccLinkClient.GetClientIDByClientNo(clientNo)
             End Using
             ' The user email comes from the credentials stored at dataPath.
-            APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/setusercountbacktominusone?clientID=" & _clientID.ToString & "&useremail=" & creds.userName, "")
+            APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/setusercountbacktominusone?clientID=" & _clientID.ToString & "&useremail=" & Uri.EscapeDataString(creds.userName), "")
         Catch ex As Exception
 
         End Try
@@ -485,7 +485,7 @@ Partial Public Class ccData
     Private Sub SendEmailToNotaryLoop(clientId As Integer, creds As LinkCredentials)
         Try
 
-            Dim result As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "User/notaryloop/sendemailtonotaryloop?ClientID=" + clientId.ToString + "&senderEmailAddress=" + creds.userName, "")
+            Dim result As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "User/notaryloop/sendemailtonotaryloop?ClientID=" + clientId.ToString + "&senderEmailAddress=" + Uri.EscapeDataString(creds.userName), "")
 
         Catch ex As Exception
             MessageBox.Show(ex.Message + vbCrLf + "at SendEmailToNotaryLoop")

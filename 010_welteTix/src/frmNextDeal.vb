@@ -390,7 +390,7 @@ Public Class frmNextDeal
             loanType = "Refinance"
         End If
         ' Runs synchronously on the UI thread, so the form waits for this call.
-        reclist = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Dictionary(Of String, String))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/NextDeal/DigitalDocs/GetDocTypesForAClient?emailAddress=" & creds.userName & "&ClientID=" & clientId & "&loanType=" & loanType, ""))
+        reclist = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Dictionary(Of String, String))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/NextDeal/DigitalDocs/GetDocTypesForAClient?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&loanType=" & loanType, ""))
         Dim comboBox As GridViewComboBoxColumn = CType(uxAttachDocumentsGridView.Columns("DocType"), GridViewComboBoxColumn)
         comboBox.DisplayMember = "Value"
         comboBox.ValueMember = "Key"

@@ -24,7 +24,7 @@ Public Class APIFunctions
 
         ' Lifts the serializer's default length limit so that a long response is not rejected.
         jsSerializer.MaxJsonLength = Int32.MaxValue
-        Dim responsestring As String = Helper.SendBrariZaWebRequest(WebMethods.GETMethod, "user/getstoredcredentials?emailaddress=" + creds.userName + "&collabAgentName=" + partner + "&ClientID=" & clientId, "")
+        Dim responsestring As String = Helper.SendBrariZaWebRequest(WebMethods.GETMethod, "user/getstoredcredentials?emailaddress=" + Uri.EscapeDataString(creds.userName) + "&collabAgentName=" + partner + "&ClientID=" & clientId, "")
         responseCredentials = jsSerializer.Deserialize(Of StoredCredentialResponse)(responsestring)
 
         ' Ensure Credential isn't null

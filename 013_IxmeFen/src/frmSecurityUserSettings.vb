@@ -334,14 +334,14 @@ Public Class frmSecurityUserSettings
         If txtUserName.Enabled Then
             cmdSave.Enabled = False
             If Not String.IsNullOrEmpty(txtUserName.Text) Then
-                Dim userExistsResp = JsonConvert.DeserializeObject(Of Response)(Helper.SendBrariZaWebRequest(WebMethods.GETMethod, "/ccdata/UserExists?emailAddress=" & txtUserName.Text, ""))
+                Dim userExistsResp = JsonConvert.DeserializeObject(Of Response)(Helper.SendBrariZaWebRequest(WebMethods.GETMethod, "/ccdata/UserExists?emailAddress=" & Uri.EscapeDataString(txtUserName.Text), ""))
                 If userExistsResp.success Then
                     'This aleady exists
                     If MsgBox("This user already exists. Would you like to associate this user with Client " & FileInfo.Instance.tblclient.ClientNo & "?", vbYesNoCancel, Me.Text) = MsgBoxResult.Yes Then
                         ' The form closes only when the association succeeds. Otherwise it stays
                         ' open with Save disabled.
                         Dim associateuserResp = JsonConvert.DeserializeObject(Of Response)(Helper.SendBrariZaWebRequest(WebMethods.GETMethod, String.Format("/ccdata/AssociateUserWithClient?emailAddress={0}&currentuser={1}&ClientID={2}",
-                                                                                                                    txtUserName.Text, "", FileInfo.Instance.tblclient.ClientId), ""))
+                                                                                                                    Uri.EscapeDataString(txtUserName.Text), "", FileInfo.Instance.tblclient.ClientId), ""))
                         If associateuserResp.success Then
                             MsgBox("User has been associated with this client")
                             Me.Close()

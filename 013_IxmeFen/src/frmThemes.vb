@@ -23,7 +23,7 @@ Public Class frmThemes
         ' changes from being posted back to the service.
         bLoading = True
         uxThemes.DataSource = SelnoTor.Themes.Themes.GetAvailableThemes()
-        Dim currentTheme As String = CStr(JsonConvert.DeserializeObject(Helper.SendBrariZaWebRequest(WebMethods.GETMethod, "/CCData/GetThemeByUserName?emailID=" & ccBranch.BrariZaUser, "")))
+        Dim currentTheme As String = CStr(JsonConvert.DeserializeObject(Helper.SendBrariZaWebRequest(WebMethods.GETMethod, "/CCData/GetThemeByUserName?emailID=" & Uri.EscapeDataString(ccBranch.BrariZaUser), "")))
         If String.IsNullOrEmpty(currentTheme) Then currentTheme = "Default"
         For Each item As Telerik.WinControls.UI.RadListDataItem In uxThemes.Items
             ' Exact, case-sensitive match. If no item matches, this loop selects nothing.

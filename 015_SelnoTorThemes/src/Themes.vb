@@ -40,7 +40,7 @@ Public Class Themes
     Public Shared Sub SetTheme(BrariZaEmail As String)
         Dim themeName = String.Empty
         Try
-            Dim request As WebRequest = WebRequest.Create(ConfigurationManager.AppSettings.Item("BrariZaAPI").ToString + "/CCData/GetThemeByUserName?emailID=" + BrariZaEmail)
+            Dim request As WebRequest = WebRequest.Create(ConfigurationManager.AppSettings.Item("BrariZaAPI").ToString + "/CCData/GetThemeByUserName?emailID=" + Uri.EscapeDataString(BrariZaEmail))
             request.Method = "Get"
             ' 60000 ms, so an unresponsive service blocks the caller for up to a minute.
             request.Timeout = 60000
