@@ -32,6 +32,7 @@ Public Class BsCorpDAL
     ''' </summary>
     Dim _dataPath As String = String.Empty
     Dim _retCode As Short = 0
+    Dim _ownsEngine As Boolean = False
     '
     Dim _corpFileNo As Integer = 0        '   1000 C CORPFILENO"
     Dim _corpFlag As Integer = 0        '   1001 C CORPFLAG"
@@ -61,6 +62,7 @@ Public Class BsCorpDAL
         ' caller, so opens and closes here act on the caller's engine.
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -679,10 +681,10 @@ Public Class BsCorpDAL
         '   open database
         '
         _bsCorp = _dbEngine.OpenDatabase(_dataPath & "BSCORP.DBF")
-        ' Zero means the open failed. CloseDatabasesAll acts on the whole engine, which may be the
-        ' caller's shared instance.
+        ' Zero means the open failed. CloseDatabasesAll acts on the whole engine, so it is called
+        ' only when this class made the engine, never on a caller's shared instance.
         If _bsCorp = 0 Then
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         Else
             ' The pointers are refreshed here because they belong to the new handle.
