@@ -15,6 +15,7 @@ Public Class BsInfoDAL
 	Private _bsInfo As Int32 = 0
 	Private _dataPath As String = String.Empty
 	Private _retCode As Short = 0
+	Private _ownsEngine As Boolean = False
 
 	''' <summary>
 	''' Field pointers are valid only for the handle that was open when Set_Field_Pointers ran.
@@ -66,6 +67,7 @@ Public Class BsInfoDAL
 		_dataPath = dataPath
 		If (dbEngine Is Nothing) Then
 			_dbEngine = New DbRoutines()
+			_ownsEngine = True
 		Else
 			_dbEngine = dbEngine
 		End If
@@ -476,8 +478,8 @@ Public Class BsInfoDAL
 		' handle of 0 means the open failed.
 		_bsInfo = _dbEngine.OpenDatabase(_dataPath & "BSINFO.DBF")
 		If (_bsInfo = 0) Then
-			' After a failed open, every table the engine holds is closed, not just this one.
-			_dbEngine.CloseDatabasesAll()
+			' After a failed open, every table of an engine this class made is closed, not just this one.
+			If _ownsEngine Then _dbEngine.CloseDatabasesAll()
 			Exit Function
 		End If
 		' Field pointers depend on the handle just opened, so they are looked up again on every
