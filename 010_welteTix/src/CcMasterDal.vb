@@ -26,6 +26,7 @@ Partial Public Class CcMasterDAL
    ''' DbRoutines.RetCode.Success.
    ''' </summary>
    Private _retCode As Short = 0
+   Private _ownsEngine As Boolean = False
 
    ''' <summary>
    ''' Column pointers returned by GetFieldPointer. Each is valid only for the handle it was fetched
@@ -295,6 +296,7 @@ Partial Public Class CcMasterDAL
 
       If dbEngine Is Nothing Then
          Me._dbEngine = New DbRoutines
+         Me._ownsEngine = True
       Else
          Me._dbEngine = dbEngine
       End If
@@ -2661,9 +2663,9 @@ Partial Public Class CcMasterDAL
       ' "data\" gives "data\CCMASTER.DBF". A handle of 0 means the open failed.
       Me._ccMaster = _dbEngine.OpenDatabase(Me._dataPath + "CCMASTER.DBF")
       If Me._ccMaster = 0 Then
-         ' On failure, CloseDatabasesAll is called on the engine. That engine may be the one
-         ' passed to the constructor and shared with other code.
-         _dbEngine.CloseDatabasesAll()
+         ' On failure, CloseDatabasesAll is called only on an engine this class made. An engine
+         ' passed to the constructor and shared with other code keeps its tables open.
+         If _ownsEngine Then _dbEngine.CloseDatabasesAll()
          Return False
       Else
          ' The pointers are refreshed on every open because each public method opens and closes
