@@ -12,6 +12,7 @@ Public Class DiscItemsDAL
     Private _discItems As Int32 = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Int16 = 0
+    Private _ownsEngine As Boolean = False
 
     Private _id As Int32 = 0
     Private _fileNo As Int32 = 0
@@ -56,6 +57,7 @@ Public Class DiscItemsDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -717,8 +719,8 @@ Public Class DiscItemsDAL
         Dim retValue As Boolean
         _discItems = _dbEngine.OpenDatabase(_dataPath & "DISCITEMS.DBF")
         If _discItems = 0 Then
-            ' A failed open closes every database the engine has open, not only this table.
-            _dbEngine.CloseDatabasesAll()
+            ' A failed open closes every database of an engine this class made, not only this table.
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             retValue = False
         Else
             Set_Field_Pointers()
