@@ -3,6 +3,7 @@ Public Class DeedsDAL
     Dim _deeds As Int32 = 0
     Dim _dataPath As String = String.Empty
     Dim _retCode As Int16 = 0
+    Dim _ownsEngine As Boolean = False
 
     Dim _fileNo As Int32 = 0
     Dim _propId As Int32 = 0 : Dim _identify As Int32 = 0 : Dim _grantee As Int32 = 0 : Dim _grantor As Int32 = 0
@@ -18,6 +19,7 @@ Public Class DeedsDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -402,9 +404,9 @@ Public Class DeedsDAL
     Private Function OpenDatabase() As Boolean
         _deeds = _dbEngine.OpenDatabase(_dataPath & "DEEDS.DBF")
         ' A zero handle means the open failed, and CloseDatabasesAll is then called on the engine,
-        ' not just on this table.
+        ' not just on this table, when this object owns the engine.
         If _deeds = 0 Then
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         Else
             ' Field pointers are fetched again on every open, because the table handle can differ
