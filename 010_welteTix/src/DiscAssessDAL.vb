@@ -3,6 +3,7 @@ Public Class DiscAssessDAL
     Dim _discAssess As Int32 = 0
     Dim _dataPath As String = String.Empty
     Dim _retCode As Int16 = 0
+    Dim _ownsEngine As Boolean = False
 
     Dim _id As Int32 = 0 : Dim _fileNo As Int32 = 0 : Dim _assessName As Int32 = 0 : Dim _assessKey As Int32 = 0
     Dim _isEscrow As Int32 = 0 : Dim _isSome As Int32 = 0
@@ -11,6 +12,7 @@ Public Class DiscAssessDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -100,9 +102,9 @@ Public Class DiscAssessDAL
 
     Private Function OpenDatabase() As Boolean
         _discAssess = _dbEngine.OpenDatabase(_dataPath & "DISCASSESS.DBF")
-        ' A zero handle means the open failed, and every table in the engine is then closed.
+        ' A zero handle means the open failed, and every table in an engine this class made is then closed.
         If _discAssess = 0 Then
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         Else
             Set_Field_Pointers()
