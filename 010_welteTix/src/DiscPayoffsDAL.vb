@@ -15,6 +15,7 @@ Public Class DiscPayoffsDAL
     Private _discPayoffs As Integer = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
     ''' <summary>
     ''' Field pointers belong to the current table handle. They are refreshed by
@@ -53,13 +54,14 @@ Public Class DiscPayoffsDAL
 #Region "Constructor"
 
     ''' <summary>
-    ''' When no engine is passed, this instance gets its own DbRoutines. A shared engine is also
-    ''' affected by CloseDatabasesAll in OpenDatabase.
+    ''' When no engine is passed, this instance gets its own DbRoutines. A shared engine is not
+    ''' closed by CloseDatabasesAll in OpenDatabase.
     ''' </summary>
     Public Sub New(ByVal dataPath As String, ByVal dbEngine As DbRoutines)
         _dataPath = dataPath
         If (dbEngine Is Nothing) Then
             _dbEngine = New DbRoutines()
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -319,9 +321,9 @@ Public Class DiscPayoffsDAL
         ' separator.
         _discPayoffs = _dbEngine.OpenDatabase(_dataPath & "DISCPAYOFF.DBF")
         If (_discPayoffs = 0) Then
-            ' This closes every table on the engine, including tables opened by other classes
-            ' that share it.
-            _dbEngine.CloseDatabasesAll()
+            ' This closes every table on the engine, so it runs only when this instance made the
+            ' engine; a shared one keeps the tables other classes opened.
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         End If
 
