@@ -28,6 +28,7 @@ Public Class DisclosureDAL
     ''' Holds the code from the last find, seek or unlock call.
     ''' </summary>
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
     ''' <summary>
     ''' Field pointers. Each holds what GetFieldPointer returned for the handle that is open now.
@@ -292,6 +293,7 @@ Public Class DisclosureDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -1121,13 +1123,13 @@ Public Class DisclosureDAL
 
     ''' <summary>
     ''' Opens DISCLOSURE.DBF under _dataPath and loads the field pointers. A zero handle means the
-    ''' open failed. In that case every database the engine has open is closed, not just this one,
-    ''' and False is returned with no pointers set.
+    ''' open failed. In that case every database of an engine this instance made is closed, not just
+    ''' this one, and False is returned with no pointers set.
     ''' </summary>
     Private Function OpenDatabase() As Boolean
         _disclosure = _dbEngine.OpenDatabase(_dataPath & "DISCLOSURE.DBF")
         If _disclosure = 0 Then
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         End If
         ' Pointers are reloaded on every open because they belong to the new handle.
