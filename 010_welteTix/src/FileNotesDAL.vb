@@ -11,6 +11,7 @@ Public Class FileNotesDAL
     Private _fileNotes As Integer = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
     ' File Notes Field Pointers
     Private _fileNo As Integer = 0
@@ -23,6 +24,7 @@ Public Class FileNotesDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -205,12 +207,12 @@ Public Class FileNotesDAL
     End Function
 
     ''' <summary>
-    ''' A failed open closes every table on the engine, not just this one.
+    ''' A failed open closes every table on an engine this class made, not just this one.
     ''' </summary>
     Private Function OpenDatabase() As Boolean
         _fileNotes = _dbEngine.OpenDatabase(_dataPath & "FILENOTES.DBF")
         If _fileNotes = 0 Then
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             OpenDatabase = False
         Else
             Set_Field_Pointers()
