@@ -8,12 +8,14 @@ Public Class ParcelDAL
     Private _parcels As Integer = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Int16 = 0
+    Private _ownsEngine As Boolean = False
 
     Public Sub New(dataPath As String, dbEngine As DbRoutines)
         _dataPath = dataPath
 
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -262,10 +264,11 @@ Public Class ParcelDAL
 
         _parcels = _dbEngine.OpenDatabase(_dataPath & "PARCEL.DBF")
 
-        ' A zero handle means the open failed. All tables are closed and the caller gets False.
+        ' A zero handle means the open failed. All tables of an engine this class made are closed
+        ' and the caller gets False.
         If (_parcels = 0) Then
 
-            Call _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then Call _dbEngine.CloseDatabasesAll()
 
             Return False
 
