@@ -173,8 +173,7 @@ Public Class PayoffReqdDAL
     Public Function OpenDatabase() As Boolean
         _payoffsReqd = _dbEngine.OpenDatabase(String.Format("{0}PAYOFFSREQD.DBF", _dataPath))
         If _payoffsReqd = 0 Then
-            ' A failed open closes every database on the shared engine, not just this one.
-            _dbEngine.CloseDatabasesAll()
+            ' The engine is always the caller's, so a failed open leaves its other tables open.
             Return False
         End If
         ' Field pointers are looked up again after each open, because they come from the handle
