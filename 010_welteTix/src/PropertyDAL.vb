@@ -9,12 +9,14 @@ Partial Public Class PropertyDAL
     Private _property As Integer = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Int16 = 0
+    Private _ownsEngine As Boolean = False
 
     Public Sub New(dataPath As String, dbEngine As DbRoutines)
         _dataPath = dataPath
 
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -619,11 +621,11 @@ Partial Public Class PropertyDAL
 
         _property = _dbEngine.OpenDatabase(_dataPath & "PROPERTY.DBF")
 
-        ' A zero handle means the open failed. All tables are closed and callers skip their work
-        ' and return their empty or False result.
+        ' A zero handle means the open failed. All tables of an engine this class made are closed,
+        ' and callers skip their work and return their empty or False result.
         If (_property = 0) Then
 
-            Call _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then Call _dbEngine.CloseDatabasesAll()
 
             Return False
 
