@@ -23,6 +23,7 @@ Public Class StateCountyDAL
     ''' searches in this class.
     ''' </summary>
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
     ''' <summary>
     ''' A Nothing engine makes this instance create its own DbRoutines. A passed engine is used as
@@ -34,6 +35,7 @@ Public Class StateCountyDAL
 
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -1588,10 +1590,10 @@ Public Class StateCountyDAL
         _stateCounties = _dbEngine.OpenDatabase(_dataPath & "STATE_COUNTIES.DBF")
         If _stateCounties = 0 Then
 
-            ' When the open fails, the engine is told to close all of its databases, not just this
-            ' table. If an engine was passed into the constructor and is shared, tables opened
-            ' through it elsewhere are affected too.
-            _dbEngine.CloseDatabasesAll()
+            ' When the open fails, an engine this instance made is told to close all of its
+            ' databases, not just this table. An engine passed into the constructor is left alone,
+            ' so tables opened through it elsewhere stay open.
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
 
             Return False
 
