@@ -10,6 +10,7 @@ Public Class TiCommitsDAL
     Private _tiCommit As Integer = Nothing
     Private _dataPath As String = String.Empty
     Private _retCode As Short = Nothing
+    Private _ownsEngine As Boolean = False
 
     Private _fileNo As Integer = Nothing
     Private _uwCode As Integer = Nothing
@@ -30,6 +31,7 @@ Public Class TiCommitsDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines()
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -244,8 +246,8 @@ Public Class TiCommitsDAL
     Private Function OpenDatabase() As Boolean
         _tiCommit = _dbEngine.OpenDatabase(_dataPath + "TICOMMITS.DBF")
         If _tiCommit = 0 Then
-            ' This runs on the engine given to the constructor, which other objects may also hold.
-            _dbEngine.CloseDatabasesAll()
+            ' This runs only on an engine this object made, not on one given to the constructor.
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         Else
             Set_Field_Pointers()
