@@ -9,6 +9,7 @@ Public Class TiEndorsementsDAL
     Private _tiEndorsements As Integer = Nothing
     Private _dataPath As String = String.Empty
     Private _retCode As Short = Nothing
+    Private _ownsEngine As Boolean = False
 
     Private _fileNo As Integer = Nothing
     Private _uwCode As Integer = Nothing
@@ -33,6 +34,7 @@ Public Class TiEndorsementsDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines()
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -253,8 +255,8 @@ Public Class TiEndorsementsDAL
     Private Function OpenDatabase() As Boolean
         _tiEndorsements = _dbEngine.OpenDatabase(_dataPath + "TIENDORSEMENTS.DBF")
         If _tiEndorsements = 0 Then
-            ' This runs on the engine given to the constructor, which other objects may also hold.
-            _dbEngine.CloseDatabasesAll()
+            ' This runs only on an engine this object made, not on one given to the constructor.
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         Else
             Set_Field_Pointers()
