@@ -11,6 +11,7 @@ Public Class TiLendersDAL
     Private _tiLenders As Integer = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
 #Region "Field Pointers"
     Private _fileNo As Integer = 0
@@ -79,6 +80,7 @@ Public Class TiLendersDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -482,8 +484,8 @@ Public Class TiLendersDAL
     End Sub
 
     ''' <summary>
-    ''' Failure calls CloseDatabasesAll on the engine, which is shared when one is passed to the
-    ''' constructor, so other tables open through that same engine are closed too. The data path is
+    ''' Failure calls CloseDatabasesAll only on an engine this class made; an engine passed to the
+    ''' constructor is shared, so other tables open through it stay open. The data path is
     ''' joined to the file name with no separator added, so it must already end with one.
     ''' </summary>
     Private Function OpenDatabase() As Boolean
@@ -491,7 +493,7 @@ Public Class TiLendersDAL
         If _tiLenders = 0 Then
             ' On failure the handle stays 0, so the Finally blocks in the public methods skip
             ' CloseDatabase.
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             OpenDatabase = False
         Else
             ' Field pointers are fetched from the handle just opened, so they are refreshed on
