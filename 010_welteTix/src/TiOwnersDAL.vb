@@ -14,6 +14,7 @@ Public Class TiOwnersDAL
     Private _dataPath As String = String.Empty
 
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
     Private _fileNo As Integer = 0
     Private _uwCode As Integer = 0
@@ -76,6 +77,7 @@ Public Class TiOwnersDAL
 
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines()
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -655,7 +657,7 @@ Public Class TiOwnersDAL
         ' A handle of 0 means the open failed. Callers then return False or Nothing, or write
         ' nothing.
         If _tiOwners = 0 Then
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         End If
 
