@@ -11,6 +11,7 @@ Public Class TrackActDAL
 	Private _trackAct		As Int32 = 0
 	Private _dataPath As String = String.Empty
 	Private _retCode        As Int16 = 0
+	Private _ownsEngine As Boolean = False
 
 	Dim _tactFileNo As Integer = 0                 				' Database field pointers
 	Dim _tactCode As Integer = 0
@@ -32,6 +33,7 @@ Public Class TrackActDAL
 		_dataPath = dataPath
 		If (dbEngine Is Nothing) Then
 			_dbEngine = New DbRoutines()
+			_ownsEngine = True
 		Else
 			_dbEngine = dbEngine
 		End If
@@ -42,10 +44,10 @@ Public Class TrackActDAL
 	Private Function OpenDatabase() As Boolean
 		' dataPath is joined directly to the file name, so it must end with a separator. For
 		' example, "C:\data\" gives "C:\data\TRACKACT.DBF". A handle of 0 means the open failed,
-		' and then every open table is closed, not just this one.
+		' and then every open table of an engine this class made is closed, not just this one.
 		_trackAct = _dbEngine.OpenDatabase(_dataPath & "TRACKACT.DBF")
 		If (_trackAct = 0) Then
-			_dbEngine.CloseDatabasesAll()
+			If _ownsEngine Then _dbEngine.CloseDatabasesAll()
 			Return False
 		Else
 			' Sets the global database field pointers for the table.
