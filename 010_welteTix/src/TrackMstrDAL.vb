@@ -5,6 +5,7 @@ Public Class TrackMstrDAL
     Private _trackMstr As Int32 = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Int16 = 0
+    Private _ownsEngine As Boolean = False
 
     Private _trakCode As Int32 = 0
     Private _trakName As Int32 = 0
@@ -16,12 +17,13 @@ Public Class TrackMstrDAL
 
     ''' <summary>
     ''' With no engine given, the class creates its own. Otherwise the caller's engine is shared,
-    ''' and its other tables are affected by OpenDatabase.
+    ''' and a failed OpenDatabase leaves its other tables open.
     ''' </summary>
     Public Sub New(ByVal dataPath As String, ByVal dbEngine As DbRoutines)
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines()
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -138,13 +140,13 @@ Public Class TrackMstrDAL
 #Region "Private Functions"
 
     ''' <summary>
-    ''' If the open fails, every table on this engine is closed, including tables that other classes
-    ''' opened through a shared engine.
+    ''' If the open fails, every table on an engine this class made is closed; a shared engine keeps
+    ''' the tables that other classes opened through it.
     ''' </summary>
     Private Function OpenDatabase() As Boolean
         _trackMstr = _dbEngine.OpenDatabase(_dataPath + "TRACKMSTR.DBF")
         If (_trackMstr = Nothing) Then
-            _dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         Else
             Set_Field_Pointers()
