@@ -6,6 +6,7 @@ Public Class UserValuesDAL
     Private _userValues As Int32 = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Int16 = 0
+    Private _ownsEngine As Boolean = False
     Private _fileNo As Int32 = 0
     Private _userVar As Int32 = 0
     Private _userValue As Int32 = 0
@@ -13,6 +14,7 @@ Public Class UserValuesDAL
         _dataPath = dataPath
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines()
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
@@ -78,8 +80,8 @@ Public Class UserValuesDAL
         ' The path is joined without a separator, so dataPath must end with one.
         _userValues = _dbEngine.OpenDatabase(_dataPath & "USERVALUES.DBF")
         If (_userValues = 0) Then
-            ' A failed open closes every table this engine holds, not only this one.
-            _dbEngine.CloseDatabasesAll()
+            ' A failed open closes every table of an engine this class made, not only this one.
+            If _ownsEngine Then _dbEngine.CloseDatabasesAll()
             Return False
         Else
             Set_Field_Pointers()
