@@ -6,6 +6,7 @@ Public Class UwCodesDAL
     Private _uwCodes As Integer = 0
     Private _dataPath As String = String.Empty
     Private _retCode As Short = 0
+    Private _ownsEngine As Boolean = False
 
 #End Region
 
@@ -309,10 +310,10 @@ Public Class UwCodesDAL
         ' "C:\Data\" gives "C:\Data\UWCODES.DBF".
         _uwCodes = Me._dbEngine.OpenDatabase(_dataPath & "UWCODES.DBF")
 
-        ' A handle of 0 means the open failed. In that case every open database is closed, not
-        ' just this table.
+        ' A handle of 0 means the open failed. In that case every open database of an engine this
+        ' class made is closed, not just this table.
         If _uwCodes = 0 Then
-            Me._dbEngine.CloseDatabasesAll()
+            If _ownsEngine Then Me._dbEngine.CloseDatabasesAll()
             rtn = False
         Else
             rtn = True
@@ -348,6 +349,7 @@ Public Class UwCodesDAL
         ' construction.
         If dbEngine Is Nothing Then
             _dbEngine = New DbRoutines()
+            _ownsEngine = True
         Else
             _dbEngine = dbEngine
         End If
