@@ -106,7 +106,7 @@ Partial Public Class FidelityCPLJackets
             .CoverLender = ckCoverLender.Checked
             .CoverSeller = ckCoverSeller.Checked
             .DeliverToAgentViaEmail = ckDeliverToAgentViaEmail.Checked
-            .DeliverToAgentViaFax = ckDeliverToLenderViaFax.Checked
+            .DeliverToAgentViaFax = rcDeliverViaFax.Checked
             .DeliverToClosingAttorneyViaFax = ckDeliverToClosingAttorneyViaFax.Checked
             .DeliverToLenderViaEmail = ckDeliverToLenderViaEmail.Checked
             .DeliverToLenderViaFax = ckDeliverToLenderViaFax.Checked
