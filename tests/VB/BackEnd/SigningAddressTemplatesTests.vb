@@ -87,10 +87,13 @@ Public Class SigningAddressTemplatesTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub NtsOrderIsMailedWithItsTemplateFilledAndFiled()
-        Dim mail As New MailCatcher(5645)
-        Using blobs As New Azurite(5646), run As New GatewayRun("NT-1", "FL", "Pinellas", 5647, blobs.Port)
+    ''' <summary>
+    ''' An NTS lien order on file fileNo, as MainForm starts it (extra steps before the submit), with the
+    ''' order form template stored and the company mailing through a catcher on port.
+    ''' </summary>
+    Private Shared Sub NtsOrder(fileNo As String, port As Integer, steps As String(), check As Action(Of MailCatcher, GatewayRun, String()))
+        Dim mail As New MailCatcher(port)
+        Using blobs As New Azurite(port + 1), run As New GatewayRun(fileNo, "FL", "Pinellas", port + 2, blobs.Port)
             blobs.Upload("591/-1000/NTS - Lien Search Order Form.pdf", Path.Combine(Templates, "NTS - Lien Search Order Form.pdf"))
             run.Put("documents/1.json", "{ ""DocumentID"": 1, ""ClientID"": 591, ""CCMasterId"": -1000, ""DocumentName"": ""NTS - Lien Search Order Form.pdf"" }")
             run.Put("gatewaypartners/nts.json", "{ ""Section"": ""Lien"", ""ShortName"": ""NetworkTransactionSolutions"", ""States"": [""FL""] }")
@@ -98,39 +101,37 @@ Public Class SigningAddressTemplatesTests
             Dim options = run.Company & "OptionsEmail.xml"
             File.WriteAllText(options, File.ReadAllText(options).Replace("<SMTPServer />", "<SMTPServer>127.0.0.1</SMTPServer>").Replace("<SMTPPort>25<", $"<SMTPPort>{mail.Port}<"))
 
-            Dim noted = run.Start(1, "NT-1", "MainForm|partner|NetworkTransactionSolutions", "LienSearchNTS|set|uxNotes|Gate 12", "LienSearchNTS|press|uxSubmitLienSearchButton")
-
-            Assert.Equal({"result: **SUCCESS**"}, noted)
-            Assert.True(mail.Received.Wait(30000))
-            Assert.Contains("orders@nts.example.com", mail.Received.Result)
-            Assert.Contains("NT-1.pdf", mail.Received.Result)
-            Dim order = run.Records("liensearches").Single()
-            Assert.Equal({"NetworkTransactionSolutions", "In Process"}, {order("Partner").ToString(), order("OrderStatus").ToString()})
-            Dim filled = File.ReadAllText(run.Company & "DATA/ARCHIVE DOCUMENTS/NT-1/Downloads/NT-1.pdf")
-            Assert.Contains("Gate 12", filled)
-            Assert.Contains("12 Main St", filled)
+            Dim noted = run.Start(1, fileNo, {"MainForm|partner|NetworkTransactionSolutions"}.Concat(steps).Concat({"LienSearchNTS|press|uxSubmitLienSearchButton"}).ToArray())
+            check(mail, run, noted)
         End Using
     End Sub
 
     <Fact>
+    Public Sub NtsOrderIsMailedWithItsTemplateFilledAndFiled()
+        NtsOrder("NT-1", 5645, {"LienSearchNTS|set|uxNotes|Gate 12"},
+                 Sub(mail, run, noted)
+                     Assert.Equal({"result: **SUCCESS**"}, noted)
+                     Assert.True(mail.Received.Wait(30000))
+                     Assert.Contains("orders@nts.example.com", mail.Received.Result)
+                     Assert.Contains("NT-1.pdf", mail.Received.Result)
+                     Dim order = run.Records("liensearches").Single()
+                     Assert.Equal({"NetworkTransactionSolutions", "In Process"}, {order("Partner").ToString(), order("OrderStatus").ToString()})
+                     Dim filled = File.ReadAllText(run.Company & "DATA/ARCHIVE DOCUMENTS/NT-1/Downloads/NT-1.pdf")
+                     Assert.Contains("Gate 12", filled)
+                     Assert.Contains("12 Main St", filled)
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub NtsOrderForAFileNumberWithASlashIsFiledUnderItsValidNameAndMailed()
-        Dim mail As New MailCatcher(6440)
-        Using blobs As New Azurite(6441), run As New GatewayRun("NT/2", "FL", "Pinellas", 6442, blobs.Port)
-            blobs.Upload("591/-1000/NTS - Lien Search Order Form.pdf", Path.Combine(Templates, "NTS - Lien Search Order Form.pdf"))
-            run.Put("documents/1.json", "{ ""DocumentID"": 1, ""ClientID"": 591, ""CCMasterId"": -1000, ""DocumentName"": ""NTS - Lien Search Order Form.pdf"" }")
-            run.Put("gatewaypartners/nts.json", "{ ""Section"": ""Lien"", ""ShortName"": ""NetworkTransactionSolutions"", ""States"": [""FL""] }")
-            run.Put("partnerlists/nts.json", "{ ""Partner"": ""NetworkTransactionSolutions"", ""List"": ""EmailAddress"", ""Items"": ""orders@nts.example.com"" }")
-            Dim options = run.Company & "OptionsEmail.xml"
-            File.WriteAllText(options, File.ReadAllText(options).Replace("<SMTPServer />", "<SMTPServer>127.0.0.1</SMTPServer>").Replace("<SMTPPort>25<", $"<SMTPPort>{mail.Port}<"))
-
-            Dim noted = run.Start(1, "NT/2", "MainForm|partner|NetworkTransactionSolutions", "LienSearchNTS|press|uxSubmitLienSearchButton")
-
-            Assert.Equal({"result: **SUCCESS**"}, noted)
-            Assert.True(mail.Received.Wait(30000))
-            Assert.Contains("NT!2.pdf", mail.Received.Result)
-            Assert.Equal("In Process", run.Records("liensearches").Single()("OrderStatus").ToString())
-            Assert.True(File.Exists(run.Company & "DATA/ARCHIVE DOCUMENTS/NT!2/Downloads/NT!2.pdf"))
-        End Using
+        NtsOrder("NT/2", 6440, {},
+                 Sub(mail, run, noted)
+                     Assert.Equal({"result: **SUCCESS**"}, noted)
+                     Assert.True(mail.Received.Wait(30000))
+                     Assert.Contains("NT!2.pdf", mail.Received.Result)
+                     Assert.Equal("In Process", run.Records("liensearches").Single()("OrderStatus").ToString())
+                     Assert.True(File.Exists(run.Company & "DATA/ARCHIVE DOCUMENTS/NT!2/Downloads/NT!2.pdf"))
+                 End Sub)
     End Sub
 
 End Class
