@@ -166,21 +166,8 @@ Partial Public Class GarbeTix
             ' fills a lone row named "ALTA 9-06". An empty ENDNAME matches nothing. When several
             ' endorsements match one row, the last one in tiendorsers wins.
             For Each endorser As TIENDORSEMENT In tiendorsers
-                If String.IsNullOrEmpty(endorser.ENDNAME) Then Continue For
-                Dim endName As String = endorser.ENDNAME.ToLower
-                Dim matchedRow As Telerik.WinControls.UI.GridViewRowInfo = Nothing
-                Dim matchCount As Integer = 0
-                For Each row As Telerik.WinControls.UI.GridViewRowInfo In uxJacketEndorsementsRadGridView.Rows
-                    If row.Cells("Name").Value.ToString.ToLower.Contains(endName) Then
-                        matchedRow = row
-                        matchCount += 1
-                        If row.Cells("Name").Value.ToString.ToLower = endName Then
-                            matchCount = 1
-                            Exit For
-                        End If
-                    End If
-                Next
-                If matchCount = 1 Then
+                Dim matchedRow = GarbeTixUpdateOptions.EndorsementRow(uxJacketEndorsementsRadGridView.Rows, endorser.ENDNAME)
+                If matchedRow IsNot Nothing Then
                     matchedRow.Cells("colNet").Value = endorser.PREMIUMDLR
                     matchedRow.Cells("colRemittance").Value = endorser.REMITDLR
                 End If

@@ -126,26 +126,9 @@ Public Class GarbeTixUpdateOptions
 
         For Each tiEnd As TIENDORSEMENT In TiEndorsements
 
-            If String.IsNullOrEmpty(tiEnd.ENDNAME) Then Continue For
-            Dim endName As String = tiEnd.ENDNAME.ToLower
-            Dim matchedRow As Telerik.WinControls.UI.GridViewRowInfo = Nothing
-            Dim matchCount As Integer = 0
-
-            For Each gv As Telerik.WinControls.UI.GridViewRowInfo In uxJacketEndorsementsRadGridView.Rows
-                ' Rows already ticked from the saved order keep their saved prices. Another row
-                ' takes the order's prices when its Name equals ENDNAME, ignoring case, or when it
-                ' is the only such row whose Name contains ENDNAME. An empty ENDNAME matches nothing.
-                If gv.Cells("colSelected").Value <> True AndAlso gv.Cells("Name").Value.ToString.ToLower.Contains(endName) Then
-                    matchedRow = gv
-                    matchCount += 1
-                    If gv.Cells("Name").Value.ToString.ToLower = endName Then
-                        matchCount = 1
-                        Exit For
-                    End If
-                End If
-            Next
-
-            If matchCount = 1 Then
+            ' Rows already ticked from the saved order keep their saved prices.
+            Dim matchedRow = EndorsementRow(uxJacketEndorsementsRadGridView.Rows.Where(Function(gv) gv.Cells("colSelected").Value <> True), tiEnd.ENDNAME)
+            If matchedRow IsNot Nothing Then
                 matchedRow.Cells("colNet").Value = tiEnd.PREMIUMDLR
                 matchedRow.Cells("colRemittance").Value = tiEnd.REMITDLR
             End If
@@ -153,6 +136,25 @@ Public Class GarbeTixUpdateOptions
         Next
 
     End Sub
+
+    ''' <summary>
+    ''' The row that takes an endorsement's prices: the one whose Name equals endName, ignoring case,
+    ''' else the only one whose Name contains it. Nothing when none or several do, or endName is empty.
+    ''' </summary>
+    Friend Shared Function EndorsementRow(rows As IEnumerable(Of Telerik.WinControls.UI.GridViewRowInfo), endName As String) As Telerik.WinControls.UI.GridViewRowInfo
+        If String.IsNullOrEmpty(endName) Then Return Nothing
+        endName = endName.ToLower
+        Dim matchedRow As Telerik.WinControls.UI.GridViewRowInfo = Nothing
+        Dim matchCount As Integer = 0
+        For Each row In rows
+            If row.Cells("Name").Value.ToString.ToLower.Contains(endName) Then
+                If row.Cells("Name").Value.ToString.ToLower = endName Then Return row
+                matchedRow = row
+                matchCount += 1
+            End If
+        Next
+        Return If(matchCount = 1, matchedRow, Nothing)
+    End Function
 
     ''' <summary>
     ''' The parameter args hides the field args here, so use Me.args for the command-line values.
