@@ -57,7 +57,7 @@ Partial Public Class OrderExpressSubmitDocuments
             elem2 = Nothing
             ' Points to the schema by name without a namespace, so every element in this
             ' document is created without a namespace.
-            elem2 = doc.CreateAttribute("xsi:noNamespaceSchemaLocation") : elem2.Value = "doubleTimeWebInterfaceSchema.xsd" : proc.Attributes.SetNamedItem(elem2)
+            elem2 = doc.CreateAttribute("xsi", "noNamespaceSchemaLocation", "http://www.w3.org/2001/XMLSchema-instance") : elem2.Value = "doubleTimeWebInterfaceSchema.xsd" : proc.Attributes.SetNamedItem(elem2)
 
             'Sender Info
             group1 = Nothing
@@ -91,7 +91,7 @@ Partial Public Class OrderExpressSubmitDocuments
             itemRef = Nothing
             ' xsi:nil marks the branch number as having no value, not as an empty string. The
             ' same marker is used for the other always-empty numbers and dates below.
-            itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : elem.Attributes.SetNamedItem(itemRef)
+            itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : elem.Attributes.SetNamedItem(itemRef)
             elem = Nothing
             elem = group1.AppendChild(doc.CreateElement("userID"))
             elem = Nothing
@@ -155,11 +155,11 @@ Partial Public Class OrderExpressSubmitDocuments
             subgroup1 = elem.AppendChild(doc.CreateElement("openDate"))
             If fullMasterInfo.CCMaster.ORDMADEDAT Is Nothing Then
                 itemRef = Nothing
-                itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
+                itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
             Else
-                ' In a custom format the "/" is the current culture's date separator. The
-                ' output uses slashes only where that separator is a slash.
-                subgroup1.InnerText = fullMasterInfo.CCMaster.ORDMADEDAT.Value.ToString("MM/dd/yyyy")
+                ' In a custom format the "/" is the culture's date separator. The invariant
+                ' culture is used, so the output always uses slashes.
+                subgroup1.InnerText = fullMasterInfo.CCMaster.ORDMADEDAT.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             End If
 
             subgroup1 = Nothing
@@ -182,7 +182,7 @@ Partial Public Class OrderExpressSubmitDocuments
             ' reads it back with the same culture, so the round trip holds.
             If CDbl(subgroup1.InnerText) = 0 Then
                 itemRef = Nothing
-                itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
+                itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
             End If
             subgroup1 = Nothing
             subgroup1 = elem.AppendChild(doc.CreateElement("willCallNumber"))
@@ -190,32 +190,32 @@ Partial Public Class OrderExpressSubmitDocuments
             subgroup1 = elem.AppendChild(doc.CreateElement("closingDate"))
             If fullMasterInfo.CCMaster.CLOSEDATE Is Nothing Then
                 itemRef = Nothing
-                itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
+                itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
             Else
-                subgroup1.InnerText = fullMasterInfo.CCMaster.CLOSEDATE.Value.ToString("MM/dd/yyyy")
+                subgroup1.InnerText = fullMasterInfo.CCMaster.CLOSEDATE.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             End If
             subgroup1 = Nothing
             subgroup1 = elem.AppendChild(doc.CreateElement("disbursementDate"))
             If fullMasterInfo.CCMaster.DISBURSEDT Is Nothing Then
                 itemRef = Nothing
-                itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
+                itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
             Else
-                subgroup1.InnerText = fullMasterInfo.CCMaster.DISBURSEDT.Value.ToString("MM/dd/yyyy")
+                subgroup1.InnerText = fullMasterInfo.CCMaster.DISBURSEDT.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             End If
 
             subgroup1 = Nothing
             subgroup1 = elem.AppendChild(doc.CreateElement("prorationDate"))
             ' No source value is mapped for the proration, taxes-paid and contract dates, so
             ' all three are always nil.
-            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
+            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
 
             subgroup1 = Nothing
             subgroup1 = elem.AppendChild(doc.CreateElement("taxesPaidThruDate"))
-            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
+            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
 
             subgroup1 = Nothing
             subgroup1 = elem.AppendChild(doc.CreateElement("salesContractDate"))
-            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
+            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
 
             subgroup1 = Nothing
             subgroup1 = elem.AppendChild(doc.CreateElement("trustAccountName"))
@@ -918,13 +918,13 @@ Partial Public Class OrderExpressSubmitDocuments
             If fullMasterInfo.CCMaster.LOANAMOUNT IsNot Nothing Then
                 If fullMasterInfo.CCMaster.LOANAMOUNT = 0 Then
                     itemRef = Nothing
-                    itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : item.Attributes.SetNamedItem(itemRef)
+                    itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : item.Attributes.SetNamedItem(itemRef)
                 Else
                     item.InnerText = fullMasterInfo.CCMaster.LOANAMOUNT.Value
                 End If
             Else
                 itemRef = Nothing
-                itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : item.Attributes.SetNamedItem(itemRef)
+                itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : item.Attributes.SetNamedItem(itemRef)
             End If
 
             item = Nothing
@@ -939,13 +939,21 @@ Partial Public Class OrderExpressSubmitDocuments
 
             item = Nothing
             item = subgroup1.AppendChild(doc.CreateElement("interestRate"))
-            ' INTRATE.Value throws when the rate is Nothing, and that ends the whole export in
-            ' the Catch. The same holds for INTERPERDY below.
-            item.InnerText = fullMasterInfo.CCMaster.INTRATE.Value
+            ' A missing rate is sent as xsi:nil, like a missing loan amount. The same holds
+            ' for INTERPERDY below.
+            If fullMasterInfo.CCMaster.INTRATE IsNot Nothing Then
+                item.InnerText = fullMasterInfo.CCMaster.INTRATE.Value
+            Else
+                itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : item.Attributes.SetNamedItem(itemRef)
+            End If
 
             item = Nothing
             item = subgroup1.AppendChild(doc.CreateElement("interestRatePerDay"))
-            item.InnerText = fullMasterInfo.CCMaster.INTERPERDY.Value
+            If fullMasterInfo.CCMaster.INTERPERDY IsNot Nothing Then
+                item.InnerText = fullMasterInfo.CCMaster.INTERPERDY.Value
+            Else
+                itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : item.Attributes.SetNamedItem(itemRef)
+            End If
 
             item = Nothing
             item = subgroup1.AppendChild(doc.CreateElement("contact"))
@@ -1127,7 +1135,7 @@ Partial Public Class OrderExpressSubmitDocuments
             subgroup1 = elem.AppendChild(doc.CreateElement("branchNumber"))
             ' The closing agent branch number is always nil. Every other closing agent field
             ' is written empty.
-            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
+            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
             subgroup1 = Nothing
             subgroup1 = elem.AppendChild(doc.CreateElement("closingAgentCompanyName"))
             subgroup1 = Nothing
@@ -1419,16 +1427,16 @@ Partial Public Class OrderExpressSubmitDocuments
             item2 = Nothing
             item2 = item.AppendChild(doc.CreateElement("policyExposureAmount"))
             ' The policy amounts are always sent as nil.
-            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : item2.Attributes.SetNamedItem(itemRef)
+            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : item2.Attributes.SetNamedItem(itemRef)
             item2 = Nothing
             item2 = item.AppendChild(doc.CreateElement("policyCalculatedAmount"))
-            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : item2.Attributes.SetNamedItem(itemRef)
+            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : item2.Attributes.SetNamedItem(itemRef)
             item2 = Nothing
             item2 = item.AppendChild(doc.CreateElement("policyChargedAmount"))
-            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : item2.Attributes.SetNamedItem(itemRef)
+            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : item2.Attributes.SetNamedItem(itemRef)
             item2 = Nothing
             item2 = item.AppendChild(doc.CreateElement("policyUnderwriterFee"))
-            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : item2.Attributes.SetNamedItem(itemRef)
+            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : item2.Attributes.SetNamedItem(itemRef)
 
             '-----
             item2 = Nothing
@@ -1437,7 +1445,7 @@ Partial Public Class OrderExpressSubmitDocuments
             item3 = Nothing
             item3 = item2.AppendChild(doc.CreateElement("recordingDate"))
             ' The recording date is always nil. The other recording fields are written empty.
-            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : item3.Attributes.SetNamedItem(itemRef)
+            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : item3.Attributes.SetNamedItem(itemRef)
             item3 = Nothing
             item3 = item2.AppendChild(doc.CreateElement("state"))
             item3 = Nothing
@@ -1476,13 +1484,13 @@ Partial Public Class OrderExpressSubmitDocuments
             ' With applies the attribute to the element that AppendChild returns, so there is
             ' no need for a cursor variable.
             With item3.AppendChild(doc.CreateElement("endorsementCalculatedAmount"))
-                itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : .Attributes.SetNamedItem(itemRef)
+                itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : .Attributes.SetNamedItem(itemRef)
             End With
             With item3.AppendChild(doc.CreateElement("endorsementChargedAmount"))
-                itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : .Attributes.SetNamedItem(itemRef)
+                itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : .Attributes.SetNamedItem(itemRef)
             End With
             With item3.AppendChild(doc.CreateElement("endorsementUnderwriterFee"))
-                itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : .Attributes.SetNamedItem(itemRef)
+                itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : .Attributes.SetNamedItem(itemRef)
             End With
 
             '----------
@@ -1645,7 +1653,7 @@ Partial Public Class OrderExpressSubmitDocuments
             subgroup1 = elem.AppendChild(doc.CreateElement("branchNumber"))
             ' The agent branch number is always nil, the same as in fundNetInformation and
             ' closingAgent.
-            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi:nil") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
+            itemRef = Nothing : itemRef = doc.CreateAttribute("xsi", "nil", "http://www.w3.org/2001/XMLSchema-instance") : itemRef.Value = "true" : subgroup1.Attributes.SetNamedItem(itemRef)
             'Agent address Info
             subgroup1 = Nothing
             subgroup1 = elem.AppendChild(doc.CreateElement("address1"))
