@@ -278,7 +278,7 @@ Partial Public Class OrderExpressSubmitDocuments
                         ' other length, shorter ones included, gives midnight as "00:00:00".
                         If fullFile.TiCommit.EFFDATE IsNot Nothing AndAlso fullFile.TiCommit.EFFDATE.Value.ToString("yyyy-MM-dd") <> String.Empty Then
 
-                            Dim TimeString As String = fullFile.TiCommit.EFFTIME.Value.ToString
+                            Dim TimeString As String = If(fullFile.TiCommit.EFFTIME IsNot Nothing, fullFile.TiCommit.EFFTIME.Value.ToString, String.Empty)
 
                             Select Case TimeString.Length
                                 Case 5
@@ -402,7 +402,7 @@ Partial Public Class OrderExpressSubmitDocuments
                         ' the commitment.
                         If fullFile.TiCommit.ISSUEDATE IsNot Nothing AndAlso fullFile.TiCommit.ISSUEDATE.Value.ToString("yyyy-MM-dd") <> String.Empty Then
 
-                            Dim TimeString As String = fullFile.TiCommit.ISSUETIME.Value.ToString
+                            Dim TimeString As String = If(fullFile.TiCommit.ISSUETIME IsNot Nothing, fullFile.TiCommit.ISSUETIME.Value.ToString, String.Empty)
 
                             Select Case TimeString.Length
                                 Case 5
@@ -680,7 +680,7 @@ Partial Public Class OrderExpressSubmitDocuments
                         ' and ISSUETIME.
                         If fullFile.TiOwner.ISSUEDATE IsNot Nothing AndAlso fullFile.TiOwner.ISSUEDATE.Value.ToString("yyyy-MM-dd") <> String.Empty Then
 
-                            Dim TimeString As String = fullFile.TiOwner.ISSUETIME.Value.ToString
+                            Dim TimeString As String = If(fullFile.TiOwner.ISSUETIME IsNot Nothing, fullFile.TiOwner.ISSUETIME.Value.ToString, String.Empty)
 
                             Select Case TimeString.Length
                                 Case 5
@@ -717,7 +717,7 @@ Partial Public Class OrderExpressSubmitDocuments
                         ' and ISSUETIME.
                         If fullFile.TiLender.ISSUEDATE IsNot Nothing AndAlso fullFile.TiLender.ISSUEDATE.Value.ToString("yyyy-MM-dd") <> String.Empty Then
 
-                            Dim TimeString As String = fullFile.TiLender.ISSUETIME.Value.ToString
+                            Dim TimeString As String = If(fullFile.TiLender.ISSUETIME IsNot Nothing, fullFile.TiLender.ISSUETIME.Value.ToString, String.Empty)
 
                             Select Case TimeString.Length
                                 Case 5
