@@ -335,11 +335,13 @@ Partial Public Class OrderExpressSubmitDocuments
         End If
       Catch ex As Exception
         Console.WriteLine(ex.Message)
+        MessageBox.Show(ex.Message)
+        Return
       End Try
 
     End Using
 
-    ' The form closes whether or not the post succeeded.
+    ' The form closes unless the post raised an error.
     Me.Close()
   End Sub
 
