@@ -206,7 +206,7 @@ Partial Public Class PartnerEmailForm
                 surveyVal = surveyVal.Substring(0, surveyVal.Length - 1)
             End If
 
-            Dim quoteOnly As String = " false"
+            Dim quoteOnly As String = "false"
             If uxQuoteOnly.ToggleState = ToggleState.On Then
                 quoteOnly = "true"
             End If
@@ -227,12 +227,13 @@ Partial Public Class PartnerEmailForm
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+            Return
         End Try
 
 
-        ' This is reached after a good submission and also when anything in the Try block throws.
-        ' Only missing contact fields, a "0" token or an error response return before it.
+        ' This is reached only after a good submission.
+        ' Missing contact fields, a "0" token, an error response or an exception return before it.
         If Not _surveyDocuments.IsBusy Then
             _surveyDocuments.RunWorkerAsync()
         End If
