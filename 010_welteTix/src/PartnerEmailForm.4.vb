@@ -141,6 +141,7 @@ Partial Public Class PartnerEmailForm
                             If r.Cells("DocumentId").Value = 0 Then
                                 'upload it
                                 docId = UploadDocument(r.Cells("Path").Value)
+                                If docId = 0 Then Continue For
                                 attachments.Add(docId)
                                 ' Storing the new id on the row means a later Update reuses it
                                 ' instead of uploading the file a second time.
@@ -154,6 +155,7 @@ Partial Public Class PartnerEmailForm
                         Else
                             'directly upload the doc
                             docId = UploadDocument(r.Cells("Path").Value)
+                            If docId = 0 Then Continue For
                             attachments.Add(docId)
                             r.Cells("DocumentId").Value = docId
                             r.Cells(0).Value = 0
@@ -188,7 +190,7 @@ Partial Public Class PartnerEmailForm
                     ' The status reply is shown as returned. The survey list is reloaded
                     ' afterwards even if this call failed.
                     Dim resp = JsonConvert.DeserializeObject(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Survey/TargetSurvey/GetOrderStatus?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&orderID=" & e.Row.Cells("OrderID").Value & "&CCMasterID=" & ccMasterId, ""))
-                    MsgBox(CStr(resp), MsgBoxStyle.Information, Me.Text)
+                    MsgBox(Convert.ToString(resp), MsgBoxStyle.Information, Me.Text)
                 Catch ex As Exception
                     MsgBox("Error refreshing order : " & ex.Message, MsgBoxStyle.Critical, Me.Text)
                 End Try
@@ -430,7 +432,7 @@ Partial Public Class PartnerEmailForm
 
     End Sub
     Private Sub _parcelThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _parcelThread.RunWorkerCompleted
-        If e.Result IsNot Nothing Then
+        If e.Error Is Nothing AndAlso e.Result IsNot Nothing Then
             ' Legal text stored as RTF is turned into plain text through a ServerTextControl,
             ' which must be created before it can load anything.
             If HelperFunctions.IsRTFText(e.Result.TEXT) Then
