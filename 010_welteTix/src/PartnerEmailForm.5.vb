@@ -108,7 +108,7 @@ Partial Public Class PartnerEmailForm
             End Using
 
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MessageBox.Show("Could Not load Title Search Documents" & vbCrLf & ex.Message)
         End Try
         e.Result = tsDocuments
 
@@ -182,7 +182,7 @@ Partial Public Class PartnerEmailForm
             End Using
 
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MessageBox.Show("Could Not load Documents" & vbCrLf & ex.Message)
         End Try
         ' The result type follows the same section test as the request, so the grid binds to the
         ' type that matches the endpoint called.
@@ -237,7 +237,7 @@ Partial Public Class PartnerEmailForm
             End Using
 
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MessageBox.Show("Could Not load Survey Documents" & vbCrLf & ex.Message)
         End Try
         e.Result = lsDocuments
     End Sub
@@ -341,7 +341,7 @@ Partial Public Class PartnerEmailForm
 
     Private Sub PartnerEmailForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If isThreadRunning() Then
-            e.Cancel = False
+            e.Cancel = True
         End If
     End Sub
 
