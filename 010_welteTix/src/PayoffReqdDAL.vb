@@ -33,12 +33,13 @@ Public Class PayoffReqdDAL
             entItem.POREQDITEM = _dbEngine.GetFieldValue_String(_poReqdItem)
             entItem.POREQDDOC = _dbEngine.GetFieldValue_String(_poReqdDoc)
         Catch ex As Exception
+            Throw
         End Try
 
         Return entItem
     End Function
     ''' <summary>
-    ''' A write failure is swallowed, so AddRecordFinish still runs with whatever fields were set.
+    ''' A write failure is passed on to the caller, so AddRecordFinish does not run.
     ''' </summary>
     Private Sub Set_Field_Values(ByVal entItem As ccLink.PAYOFFSREQD)
         Try
@@ -47,6 +48,7 @@ Public Class PayoffReqdDAL
                 _dbEngine.SetFieldValue(_poReqdDoc, .POREQDDOC, 0)
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Public Function AddRecord(ByVal entItem As ccLink.PAYOFFSREQD) As Boolean
