@@ -259,7 +259,7 @@ Partial Public Class PayoffTrackingForm
 
     ''' <summary>
     ''' The upload dialog is modal, and the id is then looked up by file name alone. If the lookup
-    ''' throws, the message is shown and 0 is returned.
+    ''' throws, the message is shown and the exception is passed on to the caller.
     ''' </summary>
     Private Function UploadDocument(docName As String) As Long
         Dim uploadedDocument As Long = 0
@@ -274,6 +274,7 @@ Partial Public Class PayoffTrackingForm
             uploadedDocument = APIFunctions.GetDocumentIdByName(args(0), args(1).Trim(), IO.Path.GetFileName(docName), creds.userName, creds.userPassword)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Throw
         End Try
         Return uploadedDocument
     End Function
