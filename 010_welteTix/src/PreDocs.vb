@@ -179,13 +179,17 @@ Public Class PreDocs
     End Sub
 
     Private Sub _ordersThread_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _ordersThread.RunWorkerCompleted
-        ' Cleared on every reload so a later submit is sent as "Submit" unless an order comes back
-        ' below.
-        orderID = String.Empty
+        If e.Error IsNot Nothing Then
+            MsgBox("Error loading orders : " & e.Error.Message)
+            Exit Sub
+        End If
         If e.Result IsNot Nothing Then
             Dim ord As NextDealOrders = CType(e.Result, NextDealOrders)
             ' A failed reply leaves the grid as it was and only shows the service's error text.
             If ord.success Then
+                ' Cleared on every successful reload so a later submit is sent as "Submit" unless an
+                ' order comes back below.
+                orderID = String.Empty
                 'get the latest response from the database
                 Using db As New ccLink.TelteNexClient
                     refreshResponses = db.GetTitlePartnerResponseByCCMasterID(ccMasterId, clientId).ToList
@@ -458,7 +462,8 @@ Public Class PreDocs
                         Where i.OrderId = BaseOrder.orderID).Count()
 
             dgvc.UseDefaultText = True
-            dgvc.DefaultText = "Refresh (" & responses & ")"
+            Dim cmdCell As GridCommandCellElement = TryCast(e.CellElement, GridCommandCellElement)
+            If cmdCell IsNot Nothing Then cmdCell.CommandButton.Text = "Refresh (" & responses & ")"
 
             uxNextDealOrders.TableElement.Update(GridUINotifyAction.StateChanged)
         End If
