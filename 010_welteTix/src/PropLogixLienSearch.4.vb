@@ -292,8 +292,6 @@ Partial Public Class PropLogixLienSearch
                         .LienSearchPartner = "PropertyDebtResearch"
                     Case "ProLienSearch", "PropLogix"
                         .LienSearchPartner = "PropLogix"
-                        uxLienSearchDocumentsGridView.Columns("PartnerOrderId").IsVisible = True
-                        uxLienSearchDocumentsGridView.Columns("Hold").IsVisible = True
                 End Select
 
             End With
@@ -333,6 +331,7 @@ Partial Public Class PropLogixLienSearch
         Catch ex As Exception
 
             Console.WriteLine(ex.Message)
+            MsgBox("Error getting documents: " & ex.Message)
         End Try
 
         e.Result = response
@@ -510,6 +509,7 @@ Partial Public Class PropLogixLienSearch
                 ' item afterwards.
                 uxProductTypesListBox.SelectedIndex = 0
             Catch ex As Exception
+                MessageBox.Show("Error getting default product options: " & ex.Message)
             End Try
 
         End Using
