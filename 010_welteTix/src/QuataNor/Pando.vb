@@ -61,11 +61,11 @@ Public Class Pando
             Dim myApplicationData As New ApplicationResponseAPIMessage
             myApplicationData._Application = New Application
             Dim ApplicationInfo As Application = myApplicationData._Application
-            ' If the JSON is malformed, the empty message with a new Application is sent instead,
-            ' and both file flags are still set.
+            ' If the JSON is malformed, an ERROR string is returned and no request is sent.
             Try
                 myApplicationData = JsonConvert.DeserializeObject(Of ApplicationResponseAPIMessage)(strApplicationData)
             Catch ex As Exception
+                Return "ERROR " & ex.Message
             End Try
             requestToken.ApplicationData = myApplicationData
             requestToken.UpdateFile = True
@@ -88,8 +88,8 @@ Public Class Pando
         End If
         request.ContentType = "application/json"
         request.Method = requestMethod
-        ' A failure while writing the body is not reported here. Any resulting failure from
-        ' GetResponse below becomes ERROR.
+        ' A failure while writing the body is returned as ERROR with the exception message.
+        ' Any failure from GetResponse below becomes ERROR.
         Try
             If (requestMethod = "POST" Or requestMethod = "PUT") And poststring.Length > 0 Then
                 request.Method = requestMethod
@@ -100,7 +100,7 @@ Public Class Pando
                 End Using
             End If
         Catch ex As Exception
-
+            Return "ERROR " & ex.Message
         End Try
 
         Try
