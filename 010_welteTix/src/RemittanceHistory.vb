@@ -25,7 +25,7 @@ Public Class RemittanceHistory
 
     Private Sub btnList_Click(sender As Object, e As EventArgs) Handles btnList.Click
         ' A reversed range starts nothing and shows no message.
-        If uxFromDate.Value <= uxToDate.Value Then
+        If uxFromDate.Value <= uxToDate.Value AndAlso Not _remitHistoryThread.IsBusy Then
             uxWaitingBar.StartWaiting()
             uxWaitingBar.Visible = True
             _remitHistoryThread.RunWorkerAsync()
@@ -42,13 +42,14 @@ Public Class RemittanceHistory
 
             e.Result = remitHistoryResponse
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
     Private Sub _remitHistoryThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _remitHistoryThread.RunWorkerCompleted
         ' e.Result is typed Object, so success, history and ErrorMessage are resolved late-bound
         ' at run time.
-        If e.Result.success = True Then
+        If e.Error Is Nothing AndAlso e.Result.success = True Then
             rgvOrders.TableElement.BeginUpdate()
             Dim lstRemitHistory As List(Of RemittanceHistoryResponse) = e.Result.history
             Dim lstRemitDocs As New List(Of Tuple(Of String, String))
@@ -75,7 +76,8 @@ Public Class RemittanceHistory
             lstRemitHistory = lstRemitHistory.OrderByDescending(Function(i) i.CreatedDateTime).ToList()
             rgvOrders.DataSource = lstRemitHistory
 
-            ' Cleared before adding so that repeated listings do not stack extra child templates.
+            ' Cleared before adding so that repeated listings do not stack extra child templates or relations.
+            rgvOrders.Relations.Clear()
             rgvOrders.MasterTemplate.Templates.Clear()
 
             Dim gvTemplate As New GridViewTemplate()
@@ -121,7 +123,7 @@ Public Class RemittanceHistory
                 btnPolicyDocs.Visible = False
             End If
         Else
-            RadMessageBox.Show("Error loading Remittance history" & vbNewLine & e.Result.ErrorMessage)
+            RadMessageBox.Show("Error loading Remittance history" & vbNewLine & If(e.Error IsNot Nothing, e.Error.Message, e.Result.ErrorMessage))
         End If
         uxWaitingBar.StopWaiting()
         uxWaitingBar.Visible = False
@@ -142,17 +144,17 @@ Public Class RemittanceHistory
 
             e.Result = submitResponse
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
     Private Sub _policyDocsThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _policyDocsThread.RunWorkerCompleted
-        If e.Result.Success Then
+        If e.Error Is Nothing AndAlso e.Result.Success Then
             ' Reloads the list so PolicyDocs and the counts reflect what was just submitted.
             btnList_Click(btnList, New EventArgs)
             MsgBox(e.Result.ErrorMessage, MsgBoxStyle.Information, "Policy Documents")
         Else
-            MsgBox(e.Result.ErrorMessage, MsgBoxStyle.Critical, "Policy Documents")
+            MsgBox(If(e.Error IsNot Nothing, e.Error.Message, e.Result.ErrorMessage), MsgBoxStyle.Critical, "Policy Documents")
         End If
         uxWaitingBar.StopWaiting()
         uxWaitingBar.Visible = False
@@ -174,6 +176,7 @@ Public Class RemittanceHistory
         If resp.Result <> Models.Credentials.Result.Success Then
             MsgBox("Invalid Brariza Credentials")
             Me.Close()
+            Return
         End If
 
         docTypes = New List(Of String)
@@ -384,7 +387,7 @@ Public Class RemittanceHistory
         Else
             MsgBox("Please select files to create Transmittal sheet.", MsgBoxStyle.Exclamation, "Transmittal Sheet")
         End If
-        btnPolicyDocs.Enabled = True
+        btnPolicyDocs.Enabled = Not _policyDocsThread.IsBusy
     End Sub
 
     Private Sub rgvOrders_RowFormatting(sender As Object, e As RowFormattingEventArgs) Handles rgvOrders.RowFormatting
