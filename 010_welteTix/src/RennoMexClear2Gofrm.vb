@@ -69,9 +69,8 @@ Public Class RennoMexClear2Gofrm
     Private Sub btnUpdateSSN_Click(sender As Object, e As EventArgs) Handles btnUpdateSSN.Click
 
         Dim bSsn As BSINFOSSN = rgBuyersSellers.SelectedRows(0).DataBoundItem
-        ' Rows are matched by name, so when two parties share a name only the first match receives
-        ' the new value.
-        Dim updateBsssn As BSINFOSSN = SSNs.Where(Function(i) i.BSNAME = bSsn.BSNAME).FirstOrDefault
+        ' The selected row's own item receives the new value, even when two parties share a name.
+        Dim updateBsssn As BSINFOSSN = SSNs.Where(Function(i) i Is bSsn).FirstOrDefault
         ' The mask leaves "_" in unfilled places, so "12__" becomes "12" and is rejected for being
         ' under four digits.
         Dim ssn As String = txtSSN.Text.Replace("_", "")
