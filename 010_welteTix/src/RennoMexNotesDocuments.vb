@@ -54,10 +54,11 @@ Public Class RennoMexNotesDocuments
                             ' id is written back to cell 3 so a later submit reuses it instead
                             ' of uploading again.
                             If row.Cells(3).Value = 0 Then 'if document id is 0 then upload doc to cloud
-                                ' UploadDocument returns 0 when it fails. That 0 is still
-                                ' added to docs, and cell 3 stays 0, so the next submit
-                                ' retries the upload.
+                                ' UploadDocument returns 0 when it fails. The row is then
+                                ' skipped and stays selected, and cell 3 stays 0, so the next
+                                ' submit retries the upload.
                                 id = UploadDocument(row.Cells(2).Value)
+                                If id = 0 Then Continue For
                                 docs.Add(id)
                                 row.Cells(3).Value = id
                                 row.Cells(0).Value = 0 'Deselect
@@ -70,6 +71,7 @@ Public Class RennoMexNotesDocuments
                             ' Outside cloud mode the file is uploaded on every submit, even
                             ' when cell 3 already holds an id.
                             id = UploadDocument(row.Cells(2).Value)
+                            If id = 0 Then Continue For
                             docs.Add(id)
                             row.Cells(3).Value = id 'getting id for use on other partners
                             row.Cells(0).Value = 0 'Deselect
@@ -198,6 +200,7 @@ Public Class RennoMexNotesDocuments
                     End Using
                     If resp.success = False Then
                         MsgBox("Error submitting Notes/Documents: " & resp.errormessage, MsgBoxStyle.Critical, Me.Text)
+                        Exit Sub
                     Else
                         MsgBox(resp.plantActionResponse, MsgBoxStyle.Information, Me.Text)
                     End If
