@@ -92,6 +92,11 @@ Partial Public Class SafeEscrow
 
         ' An empty reply leaves the result as Nothing. Returning here means the history, document
         ' and XML workers are never started.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "SafeEscrow")
+            Return
+        End If
+
         If e.Result Is Nothing Then
             MsgBox("No response")
             Return
@@ -171,16 +176,16 @@ Partial Public Class SafeEscrow
     End Sub
     Private Sub _OrderDetailsThread_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _OrderDetailsThread.RunWorkerCompleted
         Try
-            ' The tabs change only when a history result arrives. If the fetch fails, the grids
-            ' and waiting bars stay as they were.
-            If e.Result IsNot Nothing Then
-                uxHoldsWaitingBar.StopWaiting()
-                uxHoldsWaitingBar.Visible = False
-                uxExceptionsWaitingBar.StopWaiting()
-                uxExceptionsWaitingBar.Visible = False
-                uxOrderswaitingBar.StopWaiting()
-                uxOrderswaitingBar.Visible = False
+            ' The waiting bars stop in every case. The tabs change only when a history result
+            ' arrives; if the fetch fails, the grids stay as they were.
+            uxHoldsWaitingBar.StopWaiting()
+            uxHoldsWaitingBar.Visible = False
+            uxExceptionsWaitingBar.StopWaiting()
+            uxExceptionsWaitingBar.Visible = False
+            uxOrderswaitingBar.StopWaiting()
+            uxOrderswaitingBar.Visible = False
 
+            If e.Result IsNot Nothing Then
                 Dim result As TransactionHistory = e.Result
                 uxSafeEscrowOrders.DataSource = result.history
 
@@ -326,7 +331,9 @@ Partial Public Class SafeEscrow
     Private Sub _SubmitThread_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _SubmitThread.RunWorkerCompleted
         Dim result As Response = e.Result
 
-        If Not result.success Then
+        If result Is Nothing Then
+            ' The worker has already shown the error message.
+        ElseIf Not result.success Then
             MsgBox(result.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
         Else
             MsgBox("Order Submitted Successfully", MsgBoxStyle.Information, "New Order")
@@ -430,7 +437,7 @@ Partial Public Class SafeEscrow
 
     End Sub
     Private Sub btnUploadDocs_Click(sender As Object, e As EventArgs) Handles btnUploadDocs.Click
-        HelperFunctions.DocumentsBrowse(OpenFileDialog2, args(2) & "Archive Documents\" + HelperFunctions.ValidFileName(args(1).Trim()))
+        HelperFunctions.DocumentsBrowse(OpenFileDialog2, Path.Combine(args(2), "Archive Documents", HelperFunctions.ValidFileName(args(1).Trim())))
     End Sub
     Private Sub OpenFileDialog2_FileOk(sender As Object, e As CancelEventArgs) Handles OpenFileDialog2.FileOk
         _docs = HelperFunctions.DocumentsSelected(OpenFileDialog2, _docs)
@@ -446,7 +453,7 @@ Partial Public Class SafeEscrow
         HelperFunctions.ResizeGridColumns(uxDocs)
     End Sub
     Private Sub uxUploadDocumentsButton_Click(sender As Object, e As EventArgs) Handles uxUploadDocumentsButton.Click
-        HelperFunctions.DocumentsBrowse(OpenFileDialog1, args(2) & "Archive Documents\" + HelperFunctions.ValidFileName(args(1).Trim()))
+        HelperFunctions.DocumentsBrowse(OpenFileDialog1, Path.Combine(args(2), "Archive Documents", HelperFunctions.ValidFileName(args(1).Trim())))
     End Sub
     Private Sub OpenFileDialog1_FileOk(sender As Object, e As CancelEventArgs) Handles OpenFileDialog1.FileOk
         _docs = HelperFunctions.DocumentsSelected(OpenFileDialog1, _docs)
