@@ -44,6 +44,13 @@ Partial Public Class SafeEscrow
             Exit Sub
         End If
 
+        For Each row As GridViewRowInfo In uxAttachDocumentsGridView.Rows
+            If row.Cells("Selected").Value <> 0 AndAlso row.Cells("DocumentType").Value = String.Empty Then
+                MsgBox("Please select document Type", MsgBoxStyle.Critical, Me.Text)
+                Exit Sub
+            End If
+        Next
+
         ' The document list is rebuilt on every submit, so only rows selected now are sent.
         req.documents = New List(Of SEDocument)
 
@@ -88,9 +95,9 @@ Partial Public Class SafeEscrow
                     row.Cells("DocumentId").Value = DoxId
                     row.Cells("Selected").Value = 0
                 End If
-                ' This check runs after the upload and after Selected is cleared. Leaving here
-                ' keeps this row and earlier rows uploaded and unselected, and the request is not
-                ' sent.
+                ' This check runs after the upload and after Selected is cleared. Selected rows
+                ' are checked for a document type before any upload, so leaving here is not
+                ' expected, and the request is not sent if it does.
                 If tmpDoc.DocumentType = String.Empty Then
                     MsgBox("Please select document Type", MsgBoxStyle.Critical, Me.Text)
                     Exit Sub
