@@ -113,6 +113,7 @@ Partial Public Class SafeEscrow
                         If docsInCloud Then
                             If r.Cells("DocumentId").Value = 0 Then
                                 docId = UploadDocument(r.Cells("Path").Value)
+                                If docId = 0 Then Return
                                 d.DocumentID = docId
                                 d.DocumentName = r.Cells("DocName").Value
                                 d.DocumentType = r.Cells("DocumentType").Value
@@ -127,6 +128,7 @@ Partial Public Class SafeEscrow
                             End If
                         Else
                             docId = UploadDocument(r.Cells("Path").Value)
+                            If docId = 0 Then Return
                             d.DocumentID = docId
                             d.DocumentName = r.Cells("DocName").Value
                             d.DocumentType = r.Cells("DocumentType").Value
@@ -292,7 +294,7 @@ Partial Public Class SafeEscrow
 
                     ' FirstOrDefault returns Nothing when no branch matches the text, and reading
                     ' UnderwritersList then throws.
-                    Dim uws As List(Of String) = branches.Branches.Where(Function(i) i.Branch = uxBranch.Text).FirstOrDefault().UnderwritersList
+                    Dim uws As List(Of String) = New List(Of String)(branches.Branches.Where(Function(i) i.Branch = uxBranch.Text).FirstOrDefault().UnderwritersList)
                     uws.Insert(0, "--- Please Select ---")
                     uxUnderwriter.DataSource = uws
                     ' The underwriter stored on the file takes priority. Without it, the
