@@ -32,6 +32,15 @@ Partial Public Class SafeEscrow
 
         For Each row As GridViewRowInfo In Me.uxDocs.Rows
             If row.Cells("Selected").Value <> 0 Then
+                If CStr(row.Cells("DocumentType").Value) = String.Empty Then
+                    MsgBox("Please select document Type", vbCritical + vbOKOnly, "Upload Documents")
+                    Exit Sub
+                End If
+            End If
+        Next
+
+        For Each row As GridViewRowInfo In Me.uxDocs.Rows
+            If row.Cells("Selected").Value <> 0 Then
                 Dim docID As Long = 0
                 Dim doc As New SEDocument
                 ' In cloud mode, a row that already has a DocumentId is sent with that id and not
@@ -63,9 +72,8 @@ Partial Public Class SafeEscrow
                 End If
 
 
-                ' The type check runs after the row has been uploaded and unselected. Leaving here
-                ' sends no request for any row, while this row and earlier ones keep their new
-                ' DocumentId.
+                ' Selected rows are checked for a type before any upload, so this check is not
+                ' expected to leave here.
                 If doc.DocumentType = String.Empty Then
                     MsgBox("Please select document Type", vbCritical + vbOKOnly, "Upload Documents")
                     Exit Sub
@@ -93,9 +101,8 @@ Partial Public Class SafeEscrow
             Me.uxExceptionsWaitingBar.StartWaiting()
             Me.uxOrderswaitingBar.Visible = True
             Me.uxOrderswaitingBar.StartWaiting()
-            ' RunWorkerAsync throws InvalidOperationException if the worker is still busy from an
-            ' earlier refresh.
-            Me._OrderDetailsThread.RunWorkerAsync()
+            ' RunWorkerAsync is skipped if the worker is still busy from an earlier refresh.
+            If Not Me._OrderDetailsThread.IsBusy Then Me._OrderDetailsThread.RunWorkerAsync()
         Else
             MsgBox("Error :" + response1.ErrorMessage, vbCritical + vbOKOnly, "Upload Documents")
             Exit Sub
@@ -197,9 +204,9 @@ Partial Public Class SafeEscrow
         Me.uxExceptionsWaitingBar.StartWaiting()
         Me.uxOrderswaitingBar.Visible = True
         Me.uxOrderswaitingBar.StartWaiting()
-        ' Clicking again before the previous refresh finishes throws, since RunWorkerAsync refuses
-        ' a busy worker.
-        Me._OrderDetailsThread.RunWorkerAsync()
+        ' Clicking again before the previous refresh finishes starts nothing, since RunWorkerAsync
+        ' refuses a busy worker.
+        If Not Me._OrderDetailsThread.IsBusy Then Me._OrderDetailsThread.RunWorkerAsync()
     End Sub
 
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
@@ -276,7 +283,8 @@ Partial Public Class SafeEscrow
         Dim rec As List(Of Disbursement) = SEModel.Receipts
         ' The grouped lists are swapped into the model only for serialization, because
         ' XmlSerializer reads the Disbursements and Receipts properties. The originals saved above
-        ' are put back after the file is written.
+        ' are put back once this work ends, whether or not it succeeds.
+        Try
         SEModel.Disbursements = SEModel.groupedDisbursements
         SEModel.Receipts = SEModel.groupedReceipts
         Dim outputWriter As StringWriter = New StringWriter()
@@ -294,13 +302,15 @@ Partial Public Class SafeEscrow
         ' earlier export.
         Dim xmlPath As String = Me.args(2) & "Archive Documents\" & HelperFunctions.ValidFileName(Me.args(1).Trim()) & "\SafeEscrow.xml"
         System.IO.File.WriteAllText(xmlPath, serializedImportBatch)
-        SEModel.Disbursements = disb
-        SEModel.Receipts = rec
         ' The "open" verb hands the file to whatever program Windows associates with .xml files.
         Process.Start(New ProcessStartInfo() With {
                     .FileName = xmlPath,
                     .Verb = "open"
                             })
+        Finally
+        SEModel.Disbursements = disb
+        SEModel.Receipts = rec
+        End Try
     End Sub
 
 
