@@ -61,6 +61,7 @@ Public Class SearchStDAL
 				.SRCHSCONTY = _dbEngine.GetFieldValue_String(_srchsConty)
 			End With
 		Catch ex As Exception
+			Throw
 		End Try
 
 		Return entity
@@ -75,7 +76,7 @@ Public Class SearchStDAL
 				_dbEngine.SetFieldValue(_srchsConty, .SRCHSCONTY, 0)
 			End With
 		Catch ex As Exception
-
+			Throw
 		End Try
 	End Sub
 
