@@ -112,8 +112,10 @@ Public Class SetCollaborationCredentials
 
                 If Not String.IsNullOrEmpty(Me.credsCollab.Credential.APIKey) Then
                     sKey = Me.credsCollab.Credential.APIKey.Split(";"c)
-                    userName = sKey(0)
-                    password = sKey(1)
+                    If sKey.Length >= 2 Then
+                        userName = sKey(0)
+                        password = sKey(1)
+                    End If
                     ' A key with only two parts leaves the member ID box empty.
                     If sKey.Length = 3 Then Me.uxEmailTextBox.Text = sKey(2)
                     If String.IsNullOrEmpty(userName) Then
