@@ -195,7 +195,7 @@ Public Class SetLinkCredentials
             If Me.uxPasswordNewTextBox.Text.Trim() <> String.Empty Then
                 If Me.uxPasswordConfirmTextBox.Text = Me.uxPasswordNewTextBox.Text Then
                     Me.uxConfirmPasswordPictureBox.Image = My.Resources.completed
-                    Me.uxChangePasswordButton.Enabled = True
+                    Me.uxChangePasswordButton.Enabled = Me.uxNewPasswordPictureBox.Image IsNot Nothing
                 Else
                     Me.uxConfirmPasswordPictureBox.Image = My.Resources.delete
                     Me.uxChangePasswordButton.Enabled = False
@@ -281,7 +281,7 @@ Public Class SetLinkCredentials
             If Me.uxPasswordConfirmTextBox.Text.Trim() <> String.Empty Then
                 If String.Compare(Me.uxPasswordNewTextBox.Text, Me.uxPasswordConfirmTextBox.Text, False) = 0 Then
                     Me.uxConfirmPasswordPictureBox.Image = My.Resources.completed
-                    Me.uxChangePasswordButton.Enabled = True
+                    Me.uxChangePasswordButton.Enabled = Me.uxNewPasswordPictureBox.Image IsNot Nothing
                 Else
                     Me.uxConfirmPasswordPictureBox.Image = My.Resources.delete
                     Me.uxChangePasswordButton.Enabled = False
@@ -320,7 +320,7 @@ Public Class SetLinkCredentials
             Exit Sub
         End If
 
-        ' Created before the Try so the Catch block can reference it.
+        ' Created before the Try so it is in scope throughout the method.
         Dim response = New Response
 
         Try
@@ -398,7 +398,7 @@ Public Class SetLinkCredentials
                 End If
             End If
         Catch ex As Exception
-            MessageBox.Show("Could not create Closers' Link Account" & Chr(13) & Chr(10) & response.ErrorMessage)
+            MessageBox.Show("Could not create Closers' Link Account" & Chr(13) & Chr(10) & ex.Message)
             HelperFunctions.SendFailedAuthentication(clientNo, Me.uxUserEmailTextBox.Text.Trim, String.Empty)
 
             Me.result = False
