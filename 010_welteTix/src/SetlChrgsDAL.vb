@@ -280,7 +280,7 @@ Public Class SetlChrgsDAL
 
     ''' <summary>
     ''' Walks the file's lines and stops at the first whose description matches, ignoring case. If
-    ''' none matches, the last line read is returned, and Nothing when the file has no lines.
+    ''' none matches, or the file has no lines, Nothing is returned.
     ''' </summary>
     Public Function GetRecord(ByVal fileNo As String, ByVal itemDesc As String) As SETLCHRG
         Dim entItem As SETLCHRG = Nothing
@@ -293,9 +293,10 @@ Public Class SetlChrgsDAL
                 _retCode = _dbEngine.FindDatabase(_setlChrgs, accessStr)
                 Do While (_retCode = 0)
                     entItem = Get_Field_Values()
-                    If (entItem.SITMDESC.ToLower = "florida homestead check") Then
+                    If String.Equals(entItem.SITMDESC, itemDesc, StringComparison.OrdinalIgnoreCase) Then
                         Exit Do
                     End If
+                    entItem = Nothing
                     _retCode = _dbEngine.FindDatabaseNext(_setlChrgs, accessStr)
                 Loop
             End If
