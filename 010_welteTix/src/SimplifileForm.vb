@@ -38,6 +38,8 @@ Public Class SimplifileForm
     Public creds As LinkCredentials = Nothing
     Dim simplifileCredentials As SimplifileCreds = Nothing
     Private types As New List(Of String)
+    Private sidLookupFailed As Boolean = False
+    Private boldRowFont As Font = Nothing
     Dim dbEngine As DbRoutines
 
 
@@ -52,7 +54,7 @@ Public Class SimplifileForm
         ToolTip1.SetToolTip(Me.btnCredentials, "View/Update Credentials")
         ToolTip1.SetToolTip(Me.uxAddPackage, "Create Package")
         ToolTip1.SetToolTip(Me.uxDeletePackage, "Delete Package")
-        ToolTip1.SetToolTip(Me.uxAddPackage, "View Package Details")
+        ToolTip1.SetToolTip(Me.uxViewPackage, "View Package Details")
         ToolTip1.SetToolTip(Me.PictureBox1, "Login to Simplifile")
 
         btnCredentials.Visible = True
@@ -152,7 +154,7 @@ Public Class SimplifileForm
         Me.uxViewPackage.Enabled = False
 
         GetSimplifileSids()
-        If sidList.Count = 0 Then
+        If sidList.Count = 0 AndAlso Not sidLookupFailed Then
             Me.uxStatusLabel.Text = "No Packages Found"
             Me.uxDocGroup.Enabled = True
             Me.uxUploadedGroup.Enabled = True
@@ -255,6 +257,7 @@ Public Class SimplifileForm
                 End If
             End If
         Catch ex As Exception
+            UpdateMessageLog(False, True, ex.Message.ToString)
             isValid = False
         End Try
         Return isValid
@@ -326,6 +329,7 @@ Public Class SimplifileForm
 
     Private Sub GetSimplifileSids()
         Dim fileNotesSids As New List(Of String)
+        sidLookupFailed = False
 
         Try
             sidList.Clear()
@@ -388,7 +392,8 @@ Public Class SimplifileForm
             End Select
 
         Catch ex As Exception
-
+            sidLookupFailed = True
+            UpdateMessageLog(False, True, ex.Message.ToString)
         End Try
     End Sub
 
@@ -562,7 +567,9 @@ Public Class SimplifileForm
     Private Sub uxDocsGridView_CellEditorInitialized(sender As Object, e As GridViewCellEventArgs) Handles uxDocsGridView.CellEditorInitialized
 
         If e.Column.Name = "DocType" Then
-            AddHandler CType(CType(Me.uxDocsGridView.ActiveEditor, RadDropDownListEditor).EditorElement, RadDropDownListEditorElement).PopupOpening, AddressOf AdjustWidth_PopupOpened
+            Dim editorElement As RadDropDownListEditorElement = CType(CType(Me.uxDocsGridView.ActiveEditor, RadDropDownListEditor).EditorElement, RadDropDownListEditorElement)
+            RemoveHandler editorElement.PopupOpening, AddressOf AdjustWidth_PopupOpened
+            AddHandler editorElement.PopupOpening, AddressOf AdjustWidth_PopupOpened
         End If
     End Sub
 
@@ -615,6 +622,7 @@ Public Class SimplifileForm
             Else
 
                 UpdateMessageLog(False, False, "Package " & FileNo & " created successfully.")
+                bSuccess = True
 
                 Dim critDal As New CritItemsDAL(DataPath, dbEngine)
 
@@ -844,7 +852,9 @@ Public Class SimplifileForm
                     bSuccess = ccDalClient.SaveRecordingOrderForACCMasterID(Me.FileNo, clientId, ccMasterId, Me.uxSidsDropDown.Text.Substring(4), "In Process", creds.userName, sDocShortName, "Simplifile", sDocType, String.Empty, String.Empty, xmlDoc.InnerText, url, doc.InnerXml)
                 End Using
 
-                bSuccess = True
+                If Not bSuccess Then
+                    UpdateMessageLog(False, True, sDocShortName & " recording order could not be saved.")
+                End If
 
             End If
 
@@ -1122,7 +1132,10 @@ Public Class SimplifileForm
 
                 If doc IsNot Nothing Then
                     e.RowElement.ForeColor = Color.Blue
-                    Dim currentCellStyleInfo As Font = New Font(Me.uxDocsGridView.Font, FontStyle.Bold)
+                    If boldRowFont Is Nothing Then
+                        boldRowFont = New Font(Me.uxDocsGridView.Font, FontStyle.Bold)
+                    End If
+                    Dim currentCellStyleInfo As Font = boldRowFont
                     e.RowElement.Font = currentCellStyleInfo
                     e.RowElement.Data.Cells(2).Value = doc.instrumentType
                     TryCast(e.RowElement.RowInfo.DataBoundItem, Models.Simplifile.Documents).Opened = True
@@ -1139,6 +1152,13 @@ Public Class SimplifileForm
     Private Sub SimplifileForm_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Me.Cursor = Cursors.Default
         Application.DoEvents()
+    End Sub
+
+    Private Sub SimplifileForm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If boldRowFont IsNot Nothing Then
+            boldRowFont.Dispose()
+            boldRowFont = Nothing
+        End If
     End Sub
 
     Private Sub uxDeletePackage_Click(sender As Object, e As EventArgs) Handles uxDeletePackage.Click
