@@ -367,7 +367,7 @@ Public Class SimplifileRecordedSelection
         ' Enter picks the current row the same way a double-click does. Escape hides the grid and
         ' leaves the slot as it was.
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Return) Then
-            If RadGridView1.CurrentRow.Cells("selected").Value = "false" Then
+            If RadGridView1.CurrentRow IsNot Nothing AndAlso RadGridView1.CurrentRow.Cells("selected").Value = "false" Then
                 Dim docName As String = RadGridView1.CurrentRow.Cells("docName").Value.ToString()
                 RadGridView1.Visible = False
                 RadGridView1.CurrentRow = Nothing
