@@ -83,6 +83,7 @@ Public Class SytatoQuestions
                 ' popup opens.
                 AdjustWidth_PopupOpened(editor, New EventArgs())
 
+                RemoveHandler editor.PopupOpening, AddressOf AdjustWidth_PopupOpened
                 AddHandler editor.PopupOpening, AddressOf AdjustWidth_PopupOpened
             ElseIf q.inputMethod = "Date" OrElse q.inputMethod = "Number" OrElse q.inputMethod = "Currency" Then
                 'do nothing default works well. We should not attempt to alter the default formatting applied in cell formatting
@@ -98,6 +99,7 @@ Public Class SytatoQuestions
                 editor.DisplayMember = "Key"
                 editor.ValueMember = "Value"
                 editor.DataSource = values
+                RemoveHandler editor.PopupOpening, AddressOf AdjustWidth_PopupOpened
                 AddHandler editor.PopupOpening, AddressOf AdjustWidth_PopupOpened
             End If
         End If
