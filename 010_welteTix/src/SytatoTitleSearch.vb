@@ -149,6 +149,11 @@ Public Class SytatoTitleSearch
     Private Sub uxExport_Click(sender As Object, e As EventArgs) Handles uxExport.Click
         Dim ccXmlDocument As String = String.Empty
 
+        If RadListView1.SelectedItem Is Nothing Then
+            MessageBox.Show("Please select a product.")
+            Exit Sub
+        End If
+
         ccXmlDocument = CreateXml(False)
 
 
@@ -581,7 +586,7 @@ Public Class SytatoTitleSearch
     ''' </summary>
     Private Sub LoadProducts(stateAbbv As String, countyFip As String)
         Dim objSytatoService As WebServicesSoapClient = New WebServicesSoapClient()
-        If objSytatoService Is Nothing Then
+        If objSytatoService Is Nothing OrElse countyFip = String.Empty Then
             MessageBox.Show("Could Not retrieve products")
         Else
             ' CInt requires countyFip to hold a number.
@@ -689,12 +694,13 @@ Public Class SytatoTitleSearch
                 End If
             Next
         Catch ex As Exception
-            ' Any failure in the lookups or the request only reaches the console. The grid is then
-            ' bound to an empty or partly labelled list.
+            ' Any failure in the lookups or the request is written to the console and passed on
+            ' to RunWorkerCompleted.
             Console.WriteLine(ex.Message)
+            Throw
         End Try
-        ' This runs outside the Try, so after a failed request it works on whatever titleSearches
-        ' held. An empty list gives canUpdate True.
+        ' This runs outside the Try, only after the request succeeded. An empty list gives
+        ' canUpdate True.
         canUpdate = False
         ' canUpdate is True only when no order is outside "Complete", and that includes an empty
         ' list. updateID then takes the highest id among complete orders and is left unchanged
@@ -710,6 +716,13 @@ Public Class SytatoTitleSearch
     End Sub
 
     Private Sub _titleSearchDocsThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _titleSearchDocsThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            uxExport.Enabled = False
+            uxFilesWaitingBar.StopWaiting()
+            uxFilesWaitingBar.Visible = False
+            MessageBox.Show("Could not retrieve existing orders: " & e.Error.Message)
+            Exit Sub
+        End If
         uxTitleSearchDocumentsGridView.TableElement.BeginUpdate()
         uxTitleSearchDocumentsGridView.SortDescriptors.Clear()
         ' The descriptor is reset on every refresh so the newest order stays first.
@@ -768,8 +781,9 @@ Public Class SytatoTitleSearch
                 End Using
                 If responses.Count > 0 Then
                     Dim dal As CritItemsDAL = New CritItemsDAL(args(2), dbEngine)
-                    ' The received date goes on the required item of the first response's order.
-                    dal.UpdateRecordReceivedDate(responses(0).OrderId, CStr(Now), args(1).Trim())
+                    ' The received date goes on the required item saved for this file's master and
+                    ' client ids.
+                    dal.UpdateRecordReceivedDate(ccMasterId.ToString() & "-" & clientId, CStr(Now), args(1).Trim())
                     ' This matches the tag with or without attributes, and only the first such
                     ' response is offered.
                     Dim refreshresponse = responses.Where(Function(i) i.TitleAgentXML.Contains("<CCMASTER")).FirstOrDefault()
@@ -1112,6 +1126,7 @@ Public Class SytatoTitleSearch
 
     Private Sub uxDocsGridView_CellEditorInitialized(ByVal sender As System.Object, ByVal e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles uxDocsGridView.CellEditorInitialized
         If e.Column.Name = "DocType" Then
+            RemoveHandler CType(CType(uxDocsGridView.ActiveEditor, RadDropDownListEditor).EditorElement, RadDropDownListEditorElement).PopupOpening, AddressOf AdjustWidth_PopupOpened
             AddHandler CType(CType(uxDocsGridView.ActiveEditor, RadDropDownListEditor).EditorElement, RadDropDownListEditorElement).PopupOpening, AddressOf AdjustWidth_PopupOpened
         End If
 
