@@ -99,18 +99,20 @@ Public Class TheFundRemitDocs
                     HelperFunctions.DownloadDocumentFromCloud(fileno, clientId, ccMasterId, args(2), creds, CStr(selAttachment.DocumentId))
                     Dim docPath As String = args(2) & "ARCHIVE DOCUMENTS\" & (HelperFunctions.ValidFileName(fileno) & "\Downloads\" & selAttachment.DocName)
                     If IO.File.Exists(docPath) Then
-                        Dim _frm As New DocViewer
-                        _frm.docPath = docPath
-                        _frm.documentName = selAttachment.DocName
-                        _frm.ShowDialog()
+                        Using _frm As New DocViewer
+                            _frm.docPath = docPath
+                            _frm.documentName = selAttachment.DocName
+                            _frm.ShowDialog()
+                        End Using
                     End If
                 Else
                     Dim docPath As String = args(2) & "ARCHIVE DOCUMENTS\" & (HelperFunctions.ValidFileName(fileno) & "\" & selAttachment.DocName)
                     If IO.File.Exists(docPath) Then
-                        Dim _frm As New DocViewer
-                        _frm.docPath = docPath
-                        _frm.documentName = selAttachment.DocName
-                        _frm.ShowDialog()
+                        Using _frm As New DocViewer
+                            _frm.docPath = docPath
+                            _frm.documentName = selAttachment.DocName
+                            _frm.ShowDialog()
+                        End Using
                     End If
                 End If
 
@@ -836,6 +838,7 @@ Public Class TheFundRemitDocs
                 fundRemitobject.priorPolicyDocument = _f.Atts(0)
 
             End If
+            _f.Dispose()
             _f = Nothing
         Else
 
@@ -991,11 +994,12 @@ Public Class TheFundRemitDocs
         endorsements = New List(Of ValidEndorsement)
         For Each tiend In tiendos
             If Not String.IsNullOrEmpty(tiend.ENDNAME) Then
-                ' The service object itself is filled and added. Two rows with the same ENDNAME
-                ' give the same instance twice, holding the later row's amounts.
+                ' A copy of the service object is filled and added, so two rows with the same
+                ' ENDNAME give two entries, each holding its own row's amounts.
                 Dim valid As ValidEndorsement = validendos.Where(Function(i) i.Form_Desc = tiend.ENDNAME).FirstOrDefault()
+                If valid IsNot Nothing Then valid = JsonConvert.DeserializeObject(Of ValidEndorsement)(JsonConvert.SerializeObject(valid))
                 If valid Is Nothing Then
-                    MissingEndorsements = MissingEndorsements & " ," & tiend.ENDNAME
+                    MissingEndorsements = MissingEndorsements & tiend.ENDNAME & ","
 
                 Else
                     valid.Premium = tiend.PREMIUMDLR
@@ -1067,6 +1071,7 @@ Public Class TheFundRemitDocs
             _f.dbEngine = dbEngine
             _f.ShowDialog()
             selEnd.documents = _f.Atts
+            _f.Dispose()
             _f = Nothing
 
         Else
@@ -1102,8 +1107,8 @@ Public Class TheFundRemitDocs
             End Using
         End If
 
-        ' The match is by Form_type, first hit. Rebinding redraws the DocName and button cells.
-        Dim dataitem As ValidEndorsement = endorsements.Where(Function(i) i.Form_type = selEnd.Form_type).FirstOrDefault()
+        ' The match is by instance. Rebinding redraws the DocName and button cells.
+        Dim dataitem As ValidEndorsement = endorsements.Where(Function(i) i Is selEnd).FirstOrDefault()
         dataitem.documents = selEnd.documents
 
         rgEndorsements.DataSource = Nothing
