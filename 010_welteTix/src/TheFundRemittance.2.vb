@@ -57,7 +57,7 @@ Partial Public Class TheFundRemittance
                             ownerRemit.RemitType = "Owner Remittance"
                             ownerRemit.RemitAmount = GetValue(tiOwner.REMITTANCE)
                             ownerRemit.Premium = GetValue(tiOwner.PREMIUM)
-                            If ccMaster.USENEWHUD = 2 Then
+                            If ccMaster IsNot Nothing AndAlso ccMaster.USENEWHUD = 2 Then
                                 ' This is True only when REISSUEAPP is explicitly False. When it
                                 ' is Nothing or True, no reissue credit is taken.
                                 If CBool(If(tiOwner.REISSUEAPP Is Nothing, False, Not tiOwner.REISSUEAPP)) Then
@@ -108,7 +108,7 @@ Partial Public Class TheFundRemittance
                     End Using
                     If tempCpls IsNot Nothing Then
                         If tempCpls.Count > 0 Then
-                            If ccMaster IsNot Nothing Then
+                            If ccMaster IsNot Nothing AndAlso prop IsNot Nothing Then
                                 Dim stateInitials = StateRoutinesClass.StateNameToInitials(prop.PROPSTATE)
                                 Dim bComm = isCPLFeeByTransaction(stateInitials)
                                 ' Jackets are excluded. The newest CPL comes first, which sets the
@@ -163,12 +163,14 @@ Partial Public Class TheFundRemittance
                 Next
             End If
             Grid.TableElement.BeginUpdate()
+            Try
             dataSource = data
             Grid.DataSource = dataSource
             Grid.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.Fill
             Dim masterTemplate As GridViewTemplate = CType(Grid.MasterTemplate, GridViewTemplate)
-            ' The templates and summary rows are cleared first so that repeated calls do not stack
-            ' child grids or summary rows.
+            ' The relations, templates and summary rows are cleared first so that repeated calls do
+            ' not stack relations, child grids or summary rows.
+            Grid.Relations.Clear()
             masterTemplate.Templates.Clear()
 
             Dim template1 As New Telerik.WinControls.UI.GridViewTemplate()
@@ -287,7 +289,9 @@ Partial Public Class TheFundRemittance
             ' ChildRows(0) exists only when there is at least one file. An empty result skips the
             ' selection.
             If data.Count > 0 Then Grid.ChildRows(0).IsCurrent = True
-            Grid.TableElement.EndUpdate()
+            Finally
+                Grid.TableElement.EndUpdate()
+            End Try
             HelperFunctions.ResizeGridColumns(Grid)
         Catch ex As Exception
             ' Any failure, including a single file's lookup, stops the whole build and is reported
