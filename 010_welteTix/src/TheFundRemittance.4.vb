@@ -11,12 +11,12 @@ Partial Public Class TheFundRemittance
     Public Function GenerateXML(fileNo As String, ClientNo As String) As String
 
         'Create database object
-        Dim cc As CCMASTER = New CcMasterDAL(args(2), dbEngine).GetRecord(args(1))
+        Dim cc As CCMASTER = New CcMasterDAL(args(2), dbEngine).GetRecord(fileNo)
 
-        ' The cc, tl and ti records are keyed by args(1), while property, parcels and endorsements
-        ' use fileNo. Both must name the same file.
-        Dim tl As TILENDER = New TiLendersDAL(args(2), dbEngine).GetRecord(args(1).Trim())
-        Dim ti As TIOWNER = New TiOwnersDAL(args(2), dbEngine).GetRecord(args(1).Trim())
+        ' The cc, tl and ti records are keyed by fileNo, as are property, parcels and endorsements,
+        ' so all of them name the same file.
+        Dim tl As TILENDER = New TiLendersDAL(args(2), dbEngine).GetRecord(fileNo.Trim())
+        Dim ti As TIOWNER = New TiOwnersDAL(args(2), dbEngine).GetRecord(fileNo.Trim())
 
         Dim prop = New PropertyDAL(args(2), dbEngine).GetRecord(fileNo)
         Dim bparcels = New ParcelDAL(args(2), dbEngine).GetParcels(fileNo)
@@ -69,8 +69,8 @@ Partial Public Class TheFundRemittance
             .ClosingType = "Sale"
 
             If cc.CLOSEDATE IsNot Nothing Then
-                ' In a custom format, "/" is replaced by the current culture's date separator.
-                .ClosingDate = cc.CLOSEDATE.Value.ToString("MM/dd/yyyy")
+                ' The invariant culture keeps "/" as the date separator.
+                .ClosingDate = cc.CLOSEDATE.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             End If
 
             Dim uwpath As String = String.Empty
@@ -453,8 +453,8 @@ Partial Public Class TheFundRemittance
                 Next
 
                 Dim sv As New TXTextControl.SaveSettings()
-                ' This branch does not create the archive folder, so Save depends on the folder
-                ' already existing.
+                ' The archive folder is created when it does not exist yet.
+                Directory.CreateDirectory(args(2) + "ARCHIVE DOCUMENTS\" + HelperFunctions.ValidFileName(fileNo))
                 Dim Path As String = String.Concat(args(2), "ARCHIVE DOCUMENTS\", HelperFunctions.ValidFileName(fileNo), "\", mergeDocName)
                 serverTextControl.Save(Path, TXTextControl.StreamType.AdobePDFA, sv)
             End Using
