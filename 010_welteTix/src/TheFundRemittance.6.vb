@@ -48,6 +48,7 @@ Partial Public Class TheFundRemittance
             ' Deserialize JSON response
             e.Result = JsonConvert.DeserializeObject(Of RemitResponse)(jsonResponseString)
         Catch ex As Exception
+            e.Result = ex.Message
         End Try
     End Sub
 
@@ -57,10 +58,10 @@ Partial Public Class TheFundRemittance
     ''' </summary>
     Private Sub _submitremittancePartialThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _submitremittancePartialThread.RunWorkerCompleted
         SetButtons(True)
-        Dim response As RemitResponse = DirectCast(e.Result, RemitResponse)
+        Dim response As RemitResponse = TryCast(e.Result, RemitResponse)
 
         ' Update Remittance Results
-        If response.response IsNot Nothing AndAlso response.response.Count > 0 Then
+        If response IsNot Nothing AndAlso response.response IsNot Nothing AndAlso response.response.Count > 0 Then
             Dim responses As List(Of RemittanceResponse) = e.Result.response
             Dim currentList As List(Of ExportExcel) = uxFilesList.DataSource
             Dim results As New List(Of ExportExcel)
@@ -108,7 +109,7 @@ Partial Public Class TheFundRemittance
                 btnSubmit.ButtonElement.ToolTipText = "Submit files that are ready to Remit"
             End If
         Else
-            MessageBox.Show("Error Remitting -" & vbNewLine & e.Result.ErrorMessage)
+            MessageBox.Show("Error Remitting -" & vbNewLine & If(response IsNot Nothing, response.ErrorMessage, CStr(e.Result)))
         End If
 
         ' The results grid becomes visible only after a non-empty response. Otherwise the file
