@@ -86,7 +86,7 @@ Partial Public Class TheFundRemittance
                 Dim matchPolicy = policyDocs.Where(Function(i) i.Item1 = dis.FileNo).Select(Function(i) i.Item2).FirstOrDefault
 
                 If matchPolicy Is Nothing OrElse matchPolicy.Count = 0 Then
-                    CType(e.Column, GridViewCheckBoxColumn).Checked = ToggleState.Off
+                    e.Row.Cells("Select").Value = False
                 End If
             End If
         End If
@@ -113,8 +113,8 @@ Partial Public Class TheFundRemittance
     Private Sub _remittanceListThread_DoWork(sender As Object, e As ComponentModel.DoWorkEventArgs) Handles _remittanceListThread.DoWork
         Try
             Dim request As RemittanceFileListRequest = New RemittanceFileListRequest()
-            request.FromDate = uxFromDate.Value
-            request.ToDate = uxToDate.Value
+            request.FromDate = CDate(Me.Invoke(New Func(Of DateTime)(Function() uxFromDate.Value)))
+            request.ToDate = CDate(Me.Invoke(New Func(Of DateTime)(Function() uxToDate.Value)))
             request.ClientID = ClientID
             request.partner = partner
             Dim response As String = String.Empty
@@ -134,7 +134,9 @@ Partial Public Class TheFundRemittance
 
         ' e.Result is an Object, so success, files and ErrorMessage are looked up at run time. A
         ' successful reply with no files clears the grid rather than keeping the previous list.
-        If e.Result.success = True AndAlso e.Result.files IsNot Nothing Then
+        If e.Result Is Nothing Then
+            MessageBox.Show("Error loading Remittance files list")
+        ElseIf e.Result.success = True AndAlso e.Result.files IsNot Nothing Then
             SetDataSource(e.Result.files, uxFilesList, True)
             uxFilesList.Visible = True
             btnReview.Visible = True
