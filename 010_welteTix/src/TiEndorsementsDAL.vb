@@ -131,8 +131,8 @@ Public Class TiEndorsementsDAL
     End Function
 
     ''' <summary>
-    ''' Exceptions are shown and swallowed, so AddRecord still calls AddRecordFinish after a failed
-    ''' field write.
+    ''' Exceptions are shown and then rethrown, so AddRecord does not call AddRecordFinish after a
+    ''' failed field write.
     ''' </summary>
     Private Sub Set_Field_Values(entItem As ccLink.TIENDORSEMENT, fileNo As String)
         Try
@@ -167,9 +167,13 @@ Public Class TiEndorsementsDAL
                     _dbEngine.SetFieldValue(Me._effTime, .EFFTIME.Value)
                 End If
                 _dbEngine.SetFieldValue(Me._status, .STATUS, 0)
+                _dbEngine.SetFieldValue(Me._batchId, .BATCHID, 0)
+                _dbEngine.SetFieldValue(Me._agentCode, .AGENTCODE, 0)
+                _dbEngine.SetFieldValue(Me._endHud, .ENDHUD, 0)
             End With
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString())
+            Throw
         End Try
     End Sub
 
