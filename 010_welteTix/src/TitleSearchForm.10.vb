@@ -144,7 +144,7 @@ Partial Public Class TitleSearchForm
 
     Private Sub TitleSearch_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If (IsThreadRunning()) Then
-            e.Cancel = False
+            e.Cancel = True
         End If
     End Sub
 
