@@ -157,6 +157,8 @@ Partial Public Class TitleSearchForm
                 SetupPartnerScreen()
 
             Catch Exp As Exception
+                MessageBox.Show("Could Not load Title Search" + vbCrLf + Exp.Message)
+                ErrorDesc = "**Error**"
             End Try
         End Using
     End Sub
@@ -570,7 +572,7 @@ Partial Public Class TitleSearchForm
 
             If properties IsNot Nothing AndAlso properties.Count > 0 Then
                 ' Only the first property on the file is used.
-                zipcode = properties(0).PROPZIP
+                zipcode = If(properties(0).PROPZIP, String.Empty)
             End If
         End Using
 
