@@ -76,7 +76,7 @@ Partial Public Class TitleSearchForm
                         ' This stamp is written as CCORDERID, sent as TitleWriteOrderId and
                         ' converted with CLng for the upload. It must therefore stay all digits.
                         ' Its 14 digits fit well inside a Long.
-                        TitleWriteOrderId = Now.ToString("yyyyMMddhhmmss")
+                        TitleWriteOrderId = Now.ToString("yyyyMMddHHmmss")
                         fld.InnerText = TitleWriteOrderId
                         fldattr = twdoc.CreateAttribute("Field_Type")
                         fldattr.InnerText = "C"
@@ -638,7 +638,7 @@ Partial Public Class TitleSearchForm
                             fld.Attributes.SetNamedItem(fldattr)
 
                             fld = xlcmnod.AppendChild(twdoc.CreateElement("ESTATETYP"))
-                            fld.InnerText = TitleWriteFullFile.TiOwner.ESTATETYP
+                            fld.InnerText = TitleWriteFullFile.TiLender.ESTATETYP
                             fldattr = twdoc.CreateAttribute("Field_Type")
                             fldattr.InnerText = "C"
                             fld.Attributes.SetNamedItem(fldattr)
@@ -646,10 +646,10 @@ Partial Public Class TitleSearchForm
                         End If
                         ' Args(2) is joined without a separator, so it must end with a backslash.
                         ' Example: "C:\Data\" and file "24-100" give "C:\Data\ARCHIVE
-                        ' DOCUMENTS\24-100\24-100.xml". Only the folder name goes through
-                        ' ValidFileName.
+                        ' DOCUMENTS\24-100\24-100.xml". Both the folder name and the file name go
+                        ' through ValidFileName.
                         Dim twDir As String = Args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(Args(1).Trim)
-                        Dim twDocName As String = twDir & "\" & Args(1).Trim & ".xml"
+                        Dim twDocName As String = twDir & "\" & HelperFunctions.ValidFileName(Args(1).Trim) & ".xml"
                         If Not System.IO.Directory.Exists(twDir) Then
                             IO.Directory.CreateDirectory(twDir)
                         End If
@@ -782,7 +782,8 @@ Partial Public Class TitleSearchForm
                     MessageBox.Show("Could Not submit order." & vbCrLf & xRes.ErrorMessage)
                 Else
                     ' The required item is logged only after the service accepted the order. Any
-                    ' exception in this block is ignored, so the submit still counts as a success.
+                    ' exception in this block is shown to the user, but the submit still counts as a
+                    ' success.
                     Try
                         'create the dal 
                         Dim dal As New CritItemsDAL(Args(2), DbEngine)
@@ -797,12 +798,12 @@ Partial Public Class TitleSearchForm
                         ' The order id returned by the service links the required item to the
                         ' partner order.
                         rec.OrderID = xRes.orderId
-                        Dim recResponse As Integer = CBool(dal.AddRecord(rec, Args(1).Trim))
+                        Dim recResponse As Integer = dal.AddRecord(rec, Args(1).Trim)
                         If recResponse Then
                             MessageBox.Show("Error: " & recResponse.ToString & " adding record to required items.")
                         End If
                     Catch ex As Exception
-
+                        MessageBox.Show("Could not add record to required items." & vbCrLf & ex.Message)
                     End Try
                 End If
 
