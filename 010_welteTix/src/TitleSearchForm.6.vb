@@ -232,7 +232,7 @@ Partial Public Class TitleSearchForm
                                 ' The ID is taken from the first title search already stored for
                                 ' this file and Partner. If none exists, the required item is
                                 ' saved with an empty OrderID.
-                                If submitResult.providerOrderIDField.Trim = String.Empty Then
+                                If String.IsNullOrWhiteSpace(submitResult.providerOrderIDField) Then
                                     ' Filters on the Partner field, not on the trading partner
                                     ' chosen in the dropdown.
                                     Dim titleorders As List(Of ccLink.TitleSearch) = TelteNexClient.getTitleSearchesByCCMasterIDAndPartner(ClientId, CcMasterId, Partner).ToList()
@@ -417,6 +417,7 @@ Partial Public Class TitleSearchForm
                             End If
 
                         Catch ex As Exception
+                            MessageBox.Show(ex.Message)
 
                         End Try
 
@@ -554,6 +555,7 @@ Partial Public Class TitleSearchForm
                         End If
 
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message)
 
                     End Try
 
