@@ -77,7 +77,7 @@ Partial Public Class TitleSearchForm
                     Case "WestcorTitleSearch"
                         CType(e.CellElement, GridCommandCellElement).Enabled = True
                         ' Only Westcor relabels the notes button.
-                        CType(TryCast(sender, GridCommandCellElement).CommandButton, RadButtonElement).Text = "Add Notes/Docs"
+                        CType(TryCast(e.CellElement, GridCommandCellElement).CommandButton, RadButtonElement).Text = "Add Notes/Docs"
                     Case Else
                         CType(e.CellElement, GridCommandCellElement).Enabled = False
                 End Select
