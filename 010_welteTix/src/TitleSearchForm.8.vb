@@ -74,8 +74,9 @@ Partial Public Class TitleSearchForm
                             Dim fDAL As New CritItemsDAL(Args(2), DbEngine)
                             fDAL.UpdateRecordReceivedDate(dictResponses(0).OrderId, Now, Args(1).Trim)
 
-                            Dim dForm As New RedVisionDifferences With {.args = Args, .responses = dictResponses, .dbEngine = DbEngine}
-                            dForm.ShowDialog()
+                            Using dForm As New RedVisionDifferences With {.args = Args, .responses = dictResponses, .dbEngine = DbEngine}
+                                dForm.ShowDialog()
+                            End Using
                         End If
 
                     ' Old Republic and Independence share one differences form, and this is the
@@ -274,9 +275,9 @@ Partial Public Class TitleSearchForm
                                 o.OrderStatus = "Canceled"
                             End If
                         End Using
-                    ' In this branch the response body only goes to the console and an exception
-                    ' only shows a message; in both cases execution continues to the status change
-                    ' below.
+                    ' In this branch the response body only goes to the console and execution
+                    ' continues to the status change below; an exception shows a message and
+                    ' leaves before it.
                     Case Else
                         Using reasonForm As New RejectForm
                             reasonForm.isCancelOrder = True
@@ -306,6 +307,7 @@ Partial Public Class TitleSearchForm
                                             End Using
                                         Catch ex As Exception
                                             MessageBox.Show(ex.Message)
+                                            Exit Sub
                                         End Try
                                     End Using
                                 End If
