@@ -39,6 +39,7 @@ Partial Public Class TitleSearchForm
                         Using cs = New ccLink.TelteNexClient
                             cp = cs.GetCCMASTERByCCMasterID(ClientId, CcMasterId)
                         End Using
+                        If cp Is Nothing Then cp = New ccLink.CCMASTER
                         uxLoanCommitmentDate.Value = Date.Now
                         uxSpecialEffDate.Value = Date.Now
                         uxEscrowDeadlineDate.Value = Date.Now
@@ -54,8 +55,8 @@ Partial Public Class TitleSearchForm
                         uxSecondEscrowDeadlineDate.NullDate = Date.MinValue
                         ' Each picker ends up holding either the stored deadline or the null date.
                         ' The Date.Now values above are only kept if a later step does not replace
-                        ' them. If cp comes back Nothing, this line throws, and the empty Catch
-                        ' skips everything after it, including GetOldRepublicTradingPartners.
+                        ' them. If cp comes back Nothing, an empty record is used instead, so each
+                        ' picker is set to the null date and the checkboxes are cleared.
                         If Not cp.loanCommitmentDeadline Is Nothing Then
                             ckLoanCmmitDeadline.Checked = True
                             uxLoanCommitmentDate.Value = cp.loanCommitmentDeadline
@@ -221,18 +222,24 @@ Partial Public Class TitleSearchForm
 
             End Select
         Catch ex As Exception
-
+            MessageBox.Show("Error setting up the screen" & vbNewLine & ex.Message)
         End Try
     End Sub
 
     ''' <summary>
-    ''' This always reruns TitleSearchDocsThread, whatever the partner, and throws if that worker is
-    ''' still busy.
+    ''' This reruns the orders worker that SetupPartnerScreen uses for the partner, and does nothing
+    ''' if that worker is still busy.
     ''' </summary>
     Private Sub uxRefreshOrders_Click(sender As Object, e As EventArgs) Handles uxRefreshOrders.Click
+        Dim ordersThread As BackgroundWorker = ChangeDocsThread
+        Select Case Partner
+            Case "OldRepublicTitleSearch", "IndependenceTitleSearch", "EntrustPropertyResearchTitleSearch", "RedVisionTitleSearch", "WestcorTitleSearch", "TheFund"
+                ordersThread = TitleSearchDocsThread
+        End Select
+        If ordersThread.IsBusy Then Return
         uxFilesWaitingBar.StartWaiting()
         uxFilesWaitingBar.Visible = True
-        TitleSearchDocsThread.RunWorkerAsync()
+        ordersThread.RunWorkerAsync()
     End Sub
     Private Sub TitleInitializeThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles TitleInitializeThread.DoWork
         e.Result = GetWestcorOrderTypes()
@@ -336,23 +343,28 @@ Partial Public Class TitleSearchForm
                 summaryOrders = tspSerializer.Deserialize(Of List(Of ccLink.TitleSearch))(tspResults)
             End Using
         Catch ex As Exception
-            ' On any failure an empty list is still returned, so the grid clears instead of
-            ' keeping old rows. The error text only goes to the console.
+            ' Any failure is passed on to RunWorkerCompleted, which clears the grid instead of
+            ' keeping old rows and shows the error.
             Console.WriteLine(ex.Message)
+            Throw
         End Try
         e.Result = summaryOrders
     End Sub
 
     Private Sub titleSearchDocsThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles TitleSearchDocsThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Error loading current Orders" & vbNewLine & e.Error.Message)
+        End If
+        Dim result = If(e.Error Is Nothing, e.Result, Nothing)
         uxTitleSearchDocumentsGridView.TableElement.BeginUpdate()
         uxTitleSearchDocumentsGridView.SortDescriptors.Clear()
         ' Newest orders come first, so ChildRows(0) below selects the most recent order.
         uxTitleSearchDocumentsGridView.SortDescriptors.Add(New Telerik.WinControls.Data.SortDescriptor("CreateDateTime", ListSortDirection.Descending))
         uxTitleSearchDocumentsGridView.EnableSorting = True
-        uxTitleSearchDocumentsGridView.DataSource = e.Result
-        ' Deserializing the JSON text "null" yields Nothing, which is why e.Result is checked
+        uxTitleSearchDocumentsGridView.DataSource = result
+        ' Deserializing the JSON text "null" yields Nothing, which is why result is checked
         ' before Count.
-        If e.Result IsNot Nothing AndAlso e.Result.Count > 0 Then
+        If result IsNot Nothing AndAlso result.Count > 0 Then
             uxTitleSearchDocumentsGridView.ChildRows(0).IsCurrent = True
         End If
         uxTitleSearchDocumentsGridView.TableElement.EndUpdate()
