@@ -61,7 +61,7 @@ Partial Public Class TitleWaveDifferences
                                     ' Periods are removed before parsing, so abbreviations ending
                                     ' in a period don't block the parse. A value that still can't
                                     ' be parsed throws into the Catch. Then nothing from this
-                                    ' click is written, and the form still closes.
+                                    ' click is written, and the form stays open.
                                     Dim effDate As Date = Convert.ToDateTime(row.Cells("New").Value.ToString.Replace(".", String.Empty))
                                     ' The parsed value is split into a date part stored as
                                     ' MM/dd/yyyy and a time part stored as HHmmss.
@@ -412,7 +412,13 @@ Partial Public Class TitleWaveDifferences
                 ' All writes come after the loop, so a later row can still change a record before
                 ' it is saved. Every DAL gets args(2) with dbEngine, and args(1) trimmed.
                 If updateHappendCom Then Dim resp = New CcMasterDAL(args(2), dbEngine).UpdateRecord(ccFile.CCMaster, args(1).Trim())
-                If updateHappendProp Then Dim resp = New PropertyDAL(args(2), dbEngine).UpdateRecord(ccFile.Property(0), args(1).Trim())
+                If updateHappendProp Then
+                    ' The blank slots added above for response properties the file lacks carry no
+                    ' identifier and get no rows, so only the file's own properties are written.
+                    For Each prop As ccLink.PROPERTY In ccFile.Property.Where(Function(fileProp) fileProp.PROPIDENT.HasValue)
+                        Dim resp = New PropertyDAL(args(2), dbEngine).UpdateRecord(prop, args(1).Trim())
+                    Next
+                End If
                 If updateHappendCommit Then Dim resp1 As String = New TiCommitsDAL(args(2), dbEngine).UpdateRecord(ccFile.TiCommit, args(1).Trim())
                 If updateHappendLender Then Dim resp As String = New TiLendersDAL(args(2), dbEngine).UpdateRecord(ccFile.TiLender, args(1).Trim())
                 ' The info record and its corp record are always assigned in the same case. So
@@ -506,11 +512,12 @@ Partial Public Class TitleWaveDifferences
                 End If
 
             Catch ex As Exception
-
+                RadMessageBox.Show(ex.Message)
+                Return
             End Try
 
-            ' The form closes outside the Try. It closes whether the writes above finished or an
-            ' exception stopped them part way.
+            ' The form closes outside the Try. It closes only when the writes above finished; an
+            ' exception shows its message and keeps the form open.
             Me.Close()
         End Using
     End Sub
