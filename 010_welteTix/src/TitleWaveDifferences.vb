@@ -71,11 +71,14 @@ Partial Public Class TitleWaveDifferences
                             uploadDoc.ShowDialog()
 
 
-                            ' The local copy is deleted after the dialog closes, whatever the
-                            ' dialog returned. The dialog reads the file through
+                            ' The local copy is deleted after the dialog closes, only when the
+                            ' upload recorded the document. The dialog reads the file through
                             ' uploadDocumentFullName, so the delete must stay after ShowDialog.
-                            ' With cloud storage on, no response file stays in the archive folder.
-                            File.Delete(documentName)
+                            ' With cloud storage on, an uploaded response file does not stay in
+                            ' the archive folder.
+                            If uploadDoc.documentIDCreated > 0 Then
+                                File.Delete(documentName)
+                            End If
                         End Using
                     End If
                 End If
@@ -102,7 +105,7 @@ Partial Public Class TitleWaveDifferences
                         Case "TextFontSize"
                             fontSize = tcChildNode.InnerText
                         Case "TextTabStops"
-                            tabs = .25
+                            tabs = tcChildNode.InnerText
                         Case "TextMarginLeft"
                             marginLeft = tcChildNode.InnerText
                         Case "TextMarginRight"
