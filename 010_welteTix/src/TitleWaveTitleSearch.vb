@@ -377,7 +377,7 @@ Public Class TitleWaveTitleSearch
 
                 ' The escrow deadline checks also depend on the record's REFINANCE flag and are
                 ' skipped when it is True.
-                If entCcMaster.REFINANCE Is Nothing OrElse Not entCcMaster.REFINANCE Then
+                If entCcMaster Is Nothing OrElse entCcMaster.REFINANCE Is Nothing OrElse Not entCcMaster.REFINANCE Then
                     If uxEscrowDeadlineApplicable.Checked = True AndAlso uxEscrowDeadlineDate.Value = DateTime.MinValue Then
                         MsgBox("Please enter Escrow Deadline Date", , Nothing)
                         Exit Sub
@@ -460,7 +460,7 @@ Public Class TitleWaveTitleSearch
                 rec.OrderID = ccMasterId.ToString & "-" & clientId
 
                 ' Add record to the critical items data file.
-                Dim addRes As Integer = CBool(critItems.AddRecord(rec, args(1).Trim))
+                Dim addRes As Integer = critItems.AddRecord(rec, args(1).Trim)
                 If addRes <> 0 Then
                     MessageBox.Show("Error: " & addRes.ToString & " adding record to required items.")
                 End If
@@ -681,7 +681,9 @@ Public Class TitleWaveTitleSearch
 
                     frmBringDown.OrderID = e.Row.Cells("OrderId").Value
                     frmBringDown.StartPosition = FormStartPosition.CenterParent
-                    frmBringDown.CloseDate = entCcMaster.CLOSEDATE
+                    If entCcMaster IsNot Nothing Then
+                        frmBringDown.CloseDate = entCcMaster.CLOSEDATE
+                    End If
                     frmBringDown.ShowDialog()
                 End Using
 
