@@ -120,17 +120,20 @@ Public Class TrackMstrDAL
             End If
         Catch ex As Exception
             Throw
+        Finally
+            CloseDatabase()
         End Try
-        CloseDatabase()
         Return items
     End Function
 
     Public Function GetTrackMstr() As List(Of TRACKMSTR)
 
         OpenDatabase()
-        Dim items = Get_Field_Values_All()
-        CloseDatabase()
-        Return items
+        Try
+            Return Get_Field_Values_All()
+        Finally
+            CloseDatabase()
+        End Try
 
     End Function
 
