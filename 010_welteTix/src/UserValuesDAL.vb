@@ -71,10 +71,13 @@ Public Class UserValuesDAL
     End Function
     Public Function GetUserValues(ByVal fileNo As String) As List(Of ccLink.UserValue)
         fileNo = fileNo.ToUpper()
-        OpenDatabase()
-        Dim uvs As List(Of ccLink.UserValue) = Get_Field_Values(fileNo)
-        CloseDatabase()
-        Return uvs
+        Try
+            OpenDatabase()
+            Dim uvs As List(Of ccLink.UserValue) = Get_Field_Values(fileNo)
+            Return uvs
+        Finally
+            CloseDatabase()
+        End Try
     End Function
     Private Function OpenDatabase() As Boolean
         ' The path is joined without a separator, so dataPath must end with one.
