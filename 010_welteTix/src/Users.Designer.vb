@@ -311,7 +311,7 @@ Partial Class Users
         '
         Me.uxZip.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.uxZip.Location = New System.Drawing.Point(308, 205)
-        Me.uxZip.Mask = "99999-0000"
+        Me.uxZip.Mask = "00000-9999"
         Me.uxZip.MaskType = Telerik.WinControls.UI.MaskType.Standard
         Me.uxZip.Name = "uxZip"
         Me.uxZip.Size = New System.Drawing.Size(120, 23)
