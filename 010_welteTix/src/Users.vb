@@ -206,7 +206,7 @@ Public Class Users
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Error Adding User")
         End Try
 
         GetUsersByCompany()
@@ -326,16 +326,21 @@ Public Class Users
 
         ' The user to delete is identified only by the email in uxEmail, which the list selection
         ' fills in.
-        Dim request As WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath("user/deleteuser") & "?emailaddress=" & HttpUtility.UrlEncode(uxEmail.Text.Trim))
-        request.Method = "GET"
-        request.Timeout = 60000
-        request.ContentType = "application/json"
+        Try
+            Dim request As WebRequest = Net.WebRequest.Create(APIFunctions.MakeRequestPath("user/deleteuser") & "?emailaddress=" & HttpUtility.UrlEncode(uxEmail.Text.Trim))
+            request.Method = "GET"
+            request.Timeout = 60000
+            request.ContentType = "application/json"
 
-        Dim serializer As JavaScriptSerializer = New JavaScriptSerializer With {.MaxJsonLength = Integer.MaxValue}
-        Dim result As String
-        Using reader = New StreamReader(request.GetResponse().GetResponseStream())
-            result = reader.ReadToEnd()
-        End Using
+            Dim serializer As JavaScriptSerializer = New JavaScriptSerializer With {.MaxJsonLength = Integer.MaxValue}
+            Dim result As String
+            Using reader = New StreamReader(request.GetResponse().GetResponseStream())
+                result = reader.ReadToEnd()
+            End Using
+        Catch ex As WebException
+            MessageBox.Show(ex.Message, "Error Deleting User")
+            Exit Sub
+        End Try
 
         uxEmail.Text = String.Empty
         uxEmail.Enabled = False
