@@ -6,31 +6,51 @@ Imports AgentNetInterfaceHelper
 
 <DataContract>
 Public Class tblTaxCertificate
+    <DataMember>
     Public Property id As Integer
+    <DataMember>
     Public Property OrderID As String
+    <DataMember>
     Public Property Documentname As String
+    <DataMember>
     Public Property CCMasterID As Long
+    <DataMember>
     Public Property OrderStatus As String
+    <DataMember>
     Public Property Userid As String
+    <DataMember>
     Public Property Partner As String
+    <DataMember>
     Public Property CreateDatetime As Date
+    <DataMember>
     Public Property DocumentType As String
+    <DataMember>
     Public Property DocumentID As String
+    <DataMember>
     Public Property CloudStorageId As Long
     ''' <summary>
     ''' Price is held as text, so nothing here checks that it parses as a number.
     ''' </summary>
+    <DataMember>
     Public Property Price As String
+    <DataMember>
     Public Property PartnerInvoiceNumber As String
+    <DataMember>
     Public Property NeedByDate As String
+    <DataMember>
     Public Property UserNote As String
     ''' <summary>
     ''' ClientId and hasBeenBilled are nullable, so Nothing stays distinct from zero and False.
     ''' </summary>
+    <DataMember>
     Public Property ClientId As Integer?
+    <DataMember>
     Public Property PartnerOrderID As String
+    <DataMember>
     Public Property InvoiceDocumentID As String
+    <DataMember>
     Public Property hasBeenBilled As Boolean?
+    <DataMember>
     Public Property propertyAddress As String
 
     Public tblTaxCertificateRequestContents As List(Of tblTaxCertificateRequestContent)
@@ -58,25 +78,45 @@ End Class
 
 <DataContract>
 Public Class tblHOAID
+    <DataMember>
     Public Property id As Integer
+    <DataMember>
     Public Property OrderID As String
+    <DataMember>
     Public Property Documentname As String
+    <DataMember>
     Public Property CCMasterID As Long
+    <DataMember>
     Public Property OrderStatus As String
+    <DataMember>
     Public Property Userid As String
+    <DataMember>
     Public Property Partner As String
+    <DataMember>
     Public Property CreateDatetime As Date
+    <DataMember>
     Public Property DocumentType As String
+    <DataMember>
     Public Property DocumentID As String
+    <DataMember>
     Public Property CloudStorageId As Long
+    <DataMember>
     Public Property Price As String
+    <DataMember>
     Public Property PartnerInvoiceNumber As String
+    <DataMember>
     Public Property NeedByDate As String
+    <DataMember>
     Public Property UserNote As String
+    <DataMember>
     Public Property ClientId As Integer?
+    <DataMember>
     Public Property PartnerOrderID As String
+    <DataMember>
     Public Property InvoiceDocumentID As String
+    <DataMember>
     Public Property hasBeenBilled As Boolean?
+    <DataMember>
     Public Property propertyAddress As String
     Public tblHOAIDRequestContents As List(Of tblHOAIDRequestContent)
 End Class
