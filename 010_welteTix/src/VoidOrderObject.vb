@@ -7,7 +7,7 @@ Imports System.Runtime.Serialization
 <DataContract()> Public Class AgOrderVoid
     Private BooleanRequest As Boolean
 
-    Public Property request As Boolean
+    <DataMember()> Public Property request As Boolean
         Get
             Return BooleanRequest
         End Get
