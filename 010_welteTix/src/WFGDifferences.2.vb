@@ -118,7 +118,7 @@ Partial Public Class WFGDifferences
                         Case "TextFontSize"
                             fontSize = optionNode.InnerText
                         Case "TextTabStops"
-                            tabs = 0.25
+                            tabs = optionNode.InnerText
                         Case "TextMarginLeft"
                             sMarginleft = optionNode.InnerText
                         Case "TextMarginRight"
