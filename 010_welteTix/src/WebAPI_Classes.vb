@@ -105,10 +105,12 @@ Public Class JacketAgent
     ''' members.
     ''' </summary>
     <DataMember>
-    Public ReadOnly Property Display As String
+    Public Property Display As String
         Get
             Return agentNumber & " " & customer & " " & location & " " & underwriter
         End Get
+        Private Set(value As String)
+        End Set
     End Property
 
     ''' <summary>
