@@ -51,9 +51,10 @@ End Class
 Public Class WestCorResponse
     Inherits Response
     ''' <summary>
-    ''' Without DataMember this property is skipped by DataContractSerializer and is never written
-    ''' to or read from the payload.
+    ''' With DataMember this property is included by DataContractSerializer and is written
+    ''' to and read from the payload.
     ''' </summary>
+    <DataMember>
     Public Property jsonresponse As String = String.Empty
 End Class
 
