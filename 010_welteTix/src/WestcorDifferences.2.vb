@@ -238,7 +238,7 @@ Partial Public Class WestcorDifferences
                                         ' 93000 becomes "093000" and then "09:30:00", which is
                                         ' joined to the date and parsed.
                                         tEffDate = CDate("#" + xeffDate + " " + tTime + "#")
-                                        effDate = tEffDate.ToString("MM/dd/yyyy hh:mm:ss")
+                                        effDate = tEffDate.ToString("MM/dd/yyyy HH:mm:ss")
                                     End If
                                 End If
 
@@ -248,7 +248,7 @@ Partial Public Class WestcorDifferences
                                     ' stored date with time, so the comparison is on formatted
                                     ' text rather than on Date values.
                                     Dim nDate As Date = CDate("#" + tvItem.InnerText + "#")
-                                    newDate = nDate.ToString("MM/dd/yyyy hh:mm:ss")
+                                    newDate = nDate.ToString("MM/dd/yyyy HH:mm:ss")
                                 End If
 
                                 If String.Equals(effDate, newDate, StringComparison.CurrentCultureIgnoreCase) Then
@@ -276,7 +276,7 @@ Partial Public Class WestcorDifferences
                                         differences.Add(diff)
                                     End If
                                 Else
-                                    If String.Equals(tvItem.InnerText, ccFile.TiLender.ESTATETYP, StringComparison.CurrentCultureIgnoreCase) Then
+                                    If String.Equals(tvItem.InnerText, ccFile.TiOwner.ESTATETYP, StringComparison.CurrentCultureIgnoreCase) Then
                                     Else
                                         diff = New DataDifferences
                                         diff.Code = tvItem.Name
