@@ -88,10 +88,10 @@ Partial Public Class WestcorDifferences
                                         ' Only the date part is kept in EFFDATE. The time of day
                                         ' goes to EFFTIME below.
                                         ccFile.TiCommit.EFFDATE = tmp.Date
-                                        ' "hh" is the 12-hour hour, so 2:30:15 PM formats as
-                                        ' "023015" and is stored as 23015. CInt drops the leading
+                                        ' "HH" is the 24-hour hour, so 2:30:15 PM formats as
+                                        ' "143015" and is stored as 143015. CInt drops any leading
                                         ' zero.
-                                        ccFile.TiCommit.EFFTIME = CInt(tmp.ToString("hhmmss"))
+                                        ccFile.TiCommit.EFFTIME = CInt(tmp.ToString("HHmmss"))
                                         commitUpdate = True
                                     End If
                                 Case "ESTATE"
