@@ -92,6 +92,7 @@ Public Class WorkflowAdmin
   End Sub
 
   Private Sub btnUpdateArea_Click(sender As Object, e As EventArgs) Handles btnUpdateArea.Click
+    If SaveInProgress() Then Exit Sub
     Dim Area As New tlkpArea
     If NewArea Then
       If String.IsNullOrEmpty(txtAreaDesc.Text) Then
@@ -174,6 +175,7 @@ Public Class WorkflowAdmin
   End Sub
 
   Private Sub uxAddUpdateTask_Click(sender As Object, e As EventArgs) Handles uxAddUpdateTask.Click
+    If SaveInProgress() Then Exit Sub
     Dim task As New tlkpTask
     ' Add mode needs a selected area, because the new task takes that area's lkpAreaID. Without
     ' one, the click is handled as an edit of the selected task.
@@ -229,6 +231,7 @@ Public Class WorkflowAdmin
   ''' list must be in grid row order, which holds because it is bound sorted by SortOrder.
   ''' </summary>
   Private Sub btnTaskUp_Click(sender As Object, e As EventArgs) Handles btnTaskUp.Click
+    If SaveInProgress() Then Exit Sub
     ' Row 0 has no row above it.
     If uxTasks.SelectedRows IsNot Nothing AndAlso uxTasks.SelectedRows.Count > 0 AndAlso uxTasks.SelectedRows(0).Index <> 0 Then
       Dim task As tlkpTask = uxTasks.SelectedRows(0).DataBoundItem
@@ -256,6 +259,7 @@ Public Class WorkflowAdmin
   End Sub
 
   Private Sub btnTaskDown_Click(sender As Object, e As EventArgs) Handles btnTaskDown.Click
+    If SaveInProgress() Then Exit Sub
     ' The last row has no row below it.
     If uxTasks.SelectedRows IsNot Nothing AndAlso uxTasks.SelectedRows.Count > 0 AndAlso uxTasks.SelectedRows(0).Index <> uxTasks.Rows.Count - 1 Then
       Dim task As tlkpTask = uxTasks.SelectedRows(0).DataBoundItem
@@ -300,6 +304,11 @@ Public Class WorkflowAdmin
   End Sub
 
   Private Sub _UpdateThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _UpdateThread.RunWorkerCompleted
+    If e.Error IsNot Nothing Then
+      StopWaitingBars()
+      MsgBox(e.Error.Message, MsgBoxStyle.Critical, "Add/Update Area")
+      Exit Sub
+    End If
     Dim resp As Response = e.Result
     If resp.success Then
       Try
@@ -334,15 +343,33 @@ Public Class WorkflowAdmin
           rwbTaskWaitingBar.Visible = False
         End If
       Catch ex As Exception
-
+        StopWaitingBars()
+        MsgBox(ex.Message, MsgBoxStyle.Critical, "Add/Update Area")
       End Try
 
     Else
+      StopWaitingBars()
       MsgBox(resp.ErrorMessage, MsgBoxStyle.Critical, "Add/Update Area")
     End If
   End Sub
 
+  Private Sub StopWaitingBars()
+    rwbAreaWaitingBar.StopWaiting()
+    rwbAreaWaitingBar.Visible = False
+    rwbTaskWaitingBar.StopWaiting()
+    rwbTaskWaitingBar.Visible = False
+  End Sub
+
+  Private Function SaveInProgress() As Boolean
+    If _UpdateThread.IsBusy Then
+      MsgBox("Please wait until the current save has finished.", MsgBoxStyle.Exclamation, Me.Text)
+      Return True
+    End If
+    Return False
+  End Function
+
   Private Sub btnAreaUp_Click(sender As Object, e As EventArgs) Handles btnAreaUp.Click
+    If SaveInProgress() Then Exit Sub
     If uxAreas.SelectedRows IsNot Nothing AndAlso uxAreas.SelectedRows.Count > 0 AndAlso uxAreas.SelectedRows(0).Index <> 0 Then
       Dim tlkpArea As tlkpArea = uxAreas.SelectedRows(0).DataBoundItem
       Dim areas As List(Of tlkpArea) = uxAreas.DataSource
@@ -373,6 +400,7 @@ Public Class WorkflowAdmin
   End Sub
 
   Private Sub btnAreaDown_Click(sender As Object, e As EventArgs) Handles btnAreaDown.Click
+    If SaveInProgress() Then Exit Sub
     If uxAreas.SelectedRows IsNot Nothing AndAlso uxAreas.SelectedRows.Count > 0 AndAlso uxAreas.SelectedRows(0).Index <> uxAreas.Rows.Count - 1 Then
       Dim tlkpArea As tlkpArea = uxAreas.SelectedRows(0).DataBoundItem
       Dim areas As List(Of tlkpArea) = uxAreas.DataSource
@@ -421,17 +449,18 @@ Public Class WorkflowAdmin
     ' The service is queried by clientID and the current user's name.
     tasksandusers = JsonConvert.DeserializeObject(Of GetAreasAndTasksByClientIDResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "workflow/GetAreasAndTasksByClientID?ClientID=" & clientID & "&emailAddress=" & Uri.EscapeDataString(creds.userName), ""))
     If tasksandusers.success Then
-      ' Every user starts unchecked. Checks come from userassignedtoArea when an area is
-      ' selected.
-      users = tasksandusers.AllUsers.Select(Function(e) New WFUsers With {.selected = False, .User = e}).ToList
-
-      Dim userlist = New BindingList(Of String)(tasksandusers.AllUsers)
-      ' Placeholder at index 0. Code elsewhere treats index 0 as no default user.
-      userlist.Insert(0, "--Please Select--")
-      uxDefaultUser.DataSource = userlist
-      uxDefaultUser.SelectedIndex = 0
-      rgAssignedusers.DataSource = users
       If UpdateArea Then
+        ' Every user starts unchecked. Checks come from userassignedtoArea when an area is
+        ' selected.
+        users = tasksandusers.AllUsers.Select(Function(e) New WFUsers With {.selected = False, .User = e}).ToList
+
+        Dim userlist = New BindingList(Of String)(tasksandusers.AllUsers)
+        ' Placeholder at index 0. Code elsewhere treats index 0 as no default user.
+        userlist.Insert(0, "--Please Select--")
+        uxDefaultUser.DataSource = userlist
+        uxDefaultUser.SelectedIndex = 0
+        rgAssignedusers.DataSource = users
+
         uxAreas.DataSource = tasksandusers.areas.OrderBy(Function(i) i.SortOrder).ToList
         ' With no areas, the form opens in add-area mode.
         If uxAreas.Rows.Count = 0 Then
