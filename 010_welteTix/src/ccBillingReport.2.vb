@@ -157,6 +157,7 @@ Partial Public Class ccBillingReport
 
                 UpdateCounts()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub
@@ -195,6 +196,8 @@ Partial Public Class ccBillingReport
                     ' billableDate, and the compare ignores case.
                     If recordsSortedInvoicing(0).billOnType.ToLower <> "on close" Then
                         uxInvoicingNoteLabel.Visible = False
+                    Else
+                        uxInvoicingNoteLabel.Visible = True
                     End If
                 Else
                     uxInvoicingNoteLabel.Visible = False
@@ -202,6 +205,7 @@ Partial Public Class ccBillingReport
 
                 UpdateCounts()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub
@@ -238,7 +242,7 @@ Partial Public Class ccBillingReport
 
             UpdateCounts()
         Catch ex As Exception
-            ' Unlike the other two reports, a failure here is shown to the user in a message box.
+            ' As with the other two reports, a failure here is shown to the user in a message box.
             MessageBox.Show(ex.Message)
         End Try
 
