@@ -87,6 +87,8 @@ Partial Public Class ccBillingReport
 
                 If recordsSortedInvoicing(0).billOnType.ToLower <> "on close" Then
                     uxInvoicingNoteLabel.Visible = False
+                Else
+                    uxInvoicingNoteLabel.Visible = True
                 End If
             Else
                 uxInvoicingNoteLabel.Visible = False
