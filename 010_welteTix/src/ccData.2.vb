@@ -117,7 +117,7 @@ Partial Public Class ccData
                 r = ccClient.GetCCMasterIdByClientIdAndFileNo(clientId, strFileNo)
             End Using
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Return r
     End Function
@@ -181,12 +181,16 @@ Partial Public Class ccData
 
                             ' The local file is removed only when the service returns a nonzero
                             ' document ID for its name.
-                            If APIFunctions.GetDocumentIdByName(threadParams.clientNo, threadParams.fileNo.Trim, fil.Name, creds.userName, creds.userPassword) <> 0 Then
-                                ' File.Delete fails on read-only files, so attributes are reset
-                                ' first.
-                                File.SetAttributes(fil.FullName, FileAttributes.Normal)
-                                File.Delete(fil.FullName)
-                            End If
+                            Try
+                                If APIFunctions.GetDocumentIdByName(threadParams.clientNo, threadParams.fileNo.Trim, fil.Name, creds.userName, creds.userPassword) <> 0 Then
+                                    ' File.Delete fails on read-only files, so attributes are reset
+                                    ' first.
+                                    File.SetAttributes(fil.FullName, FileAttributes.Normal)
+                                    File.Delete(fil.FullName)
+                                End If
+                            Catch fileEx As Exception
+                                MessageBox.Show(fileEx.Message)
+                            End Try
                         End If
 
                     Next
@@ -206,7 +210,7 @@ Partial Public Class ccData
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Public Sub UploadArchivedDocumentsAsync(threadParams As ThreadParameters)
