@@ -235,6 +235,8 @@ Partial Public Class ccBillingReport
             If recordsSortedInvoicingCurrent.Count > 0 Then
                 If recordsSortedInvoicingCurrent(0).billOnType.ToLower <> "on close" Then
                     uxInvoicingNoteLabel.Visible = False
+                Else
+                    uxInvoicingNoteLabel.Visible = True
                 End If
             Else
                 uxInvoicingNoteLabel.Visible = False
