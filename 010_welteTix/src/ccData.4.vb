@@ -13,7 +13,7 @@ Partial Public Class ccData
 
     ''' <summary>
     ''' Copies the service's critical items for this order into the local database for fileNo. The
-    ''' return is always "**SUCCESS**" once the calls finish; there is no Try, so service or
+    ''' return is always "**SUCCESS**" once the calls finish; there is no Catch, so service or
     ''' database errors reach the caller.
     ''' </summary>
     Private Function UpdateCriticalItems(clientId As Integer, ccMasterId As Long, fileNo As String, dataPath As String) As String
@@ -28,10 +28,13 @@ Partial Public Class ccData
         If critItems IsNot Nothing AndAlso critItems.Count > 0 Then
             Dim dbEngine As New DbRoutines()
             dbEngine.InitializeCodebase(dataPath)
-            Dim critItemsDal As New CritItemsDAL(dataPath, dbEngine)
-            critItemsDal.UpdateRecord(critItems.ToList(), fileNo)
-            dbEngine.CloseDatabasesAll()
-            dbEngine.FinishCodebase()
+            Try
+                Dim critItemsDal As New CritItemsDAL(dataPath, dbEngine)
+                critItemsDal.UpdateRecord(critItems.ToList(), fileNo)
+            Finally
+                dbEngine.CloseDatabasesAll()
+                dbEngine.FinishCodebase()
+            End Try
         End If
 
         Return "**SUCCESS**"
