@@ -618,6 +618,7 @@ Partial Public Class ccData
                 result = fr.ErrorDesc
             End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         If dbEngine IsNot Nothing Then
