@@ -34,6 +34,24 @@ Public Class WorkflowTests
             End Using
         End Function
 
+        ''' <summary>The area, selected on load, gets its task edited (Update Task), then Update Area: the area's
+        ''' users and default user as the back end keeps them after.</summary>
+        Public Function EditTaskThenUpdateArea() As String
+            Using admin As New welteTix.WorkflowAdmin With {.clientID = 7, .creds = ann}
+                Invoke(admin, "WorkflowAdmin_Load", admin, EventArgs.Empty)
+                Dim worker = CType(Member(admin, "_UpdateThread"), BackgroundWorker)
+                CType(Member(admin, "txtTaskDesc"), Telerik.WinControls.UI.RadTextBox).Text = "Order title and tax certificate"
+                For Each button In {"uxAddUpdateTask_Click", "btnUpdateArea_Click"}
+                    Invoke(admin, button, admin, EventArgs.Empty)
+                    While worker.IsBusy
+                        Application.DoEvents()
+                    End While
+                Next
+                Dim tasksandusers = CType(Member(admin, "tasksandusers"), welteTix.GetAreasAndTasksByClientIDResponse)
+                Return String.Join(",", tasksandusers.userassignedtoArea.Select(Function(u) u.User)) & " " & tasksandusers.areas.Single().DefaultAssigneduser
+            End Using
+        End Function
+
         Public Function SaveFile(fileNo As String) As Long
             Using c As New welteTix.ccLink.TelteNexClient
                 c.SaveFullFile(fileNo, "1007", New welteTix.ccLink.FullFile With {
@@ -114,6 +132,17 @@ Public Class WorkflowTests
             Assert.Equal("", job.Supervisor("uxShowAssignedFiles"))
             Assert.Equal("WF-1", job.Supervisor("uxSVCompletedFiles"))
             Assert.Equal("", job.WorkMyTasks())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UpdatingAnAreaAfterEditingItsTaskKeepsItsUsers()
+        Using backEnd As New BackEndStandIn(7200)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"", ""EnableWorkFlow"": 1 }")
+            backEnd.Put("users", "ann@example.com", "{ ""Email"": ""ann@example.com"", ""Password"": ""pw"", ""Active"": true, ""ClientID"": 7 }")
+            Dim job = backEnd.Job(Of WorkflowJob)()
+            Assert.Equal({"True", "Title", "True"}, job.SetUpArea())
+            Assert.Equal("ann@example.com ann@example.com", job.EditTaskThenUpdateArea())
         End Using
     End Sub
 
