@@ -108,9 +108,9 @@ Public Class TiEndorsementsDAL
                 .REMITDLR = CDec(_dbEngine.GetFieldValue_Double(_remitDlr))
                 Dim issueDate As String = _dbEngine.GetFieldValue_Date(_issueDate)
                 If issueDate <> String.Empty Then
-                    ' The "#" wrappers make the engine's date text parse as a Visual Basic date
-                    ' literal.
-                    .ISSUEDATE = CDate("#" + issueDate + "#")
+                    ' The engine's date text is month first, so it is parsed with the invariant
+                    ' culture.
+                    .ISSUEDATE = Date.Parse(issueDate, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .ISSUETIME = _dbEngine.GetFieldValue_Integer(_issueTime)
                 ' The same variable is reused for the effective date, so it is cleared first to
@@ -118,7 +118,7 @@ Public Class TiEndorsementsDAL
                 issueDate = String.Empty
                 issueDate = _dbEngine.GetFieldValue_Date(_effDate)
                 If issueDate <> String.Empty Then
-                    .EFFDATE = CDate("#" + issueDate + "#")
+                    .EFFDATE = Date.Parse(issueDate, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .EFFTIME = _dbEngine.GetFieldValue_Integer(_effTime)
                 .STATUS = _dbEngine.GetFieldValue_String(_status).Trim()

@@ -245,14 +245,14 @@ Public Class TiLendersDAL
             .REMITTANCE = CDec(_dbEngine.GetFieldValue_Double(_remittance))
 
             ' An empty date string means a blank date, and the property stays null. Otherwise the
-            ' text is wrapped in # before CDate; if that parse fails, the date also stays null.
+            ' month-first text is parsed with the invariant culture; if that fails, the date stays null.
             dataString = _dbEngine.GetFieldValue_Date(_issueDate)
-            If dataString <> String.Empty Then .ISSUEDATE = CDate("#" & dataString & "#")
+            If dataString <> String.Empty Then .ISSUEDATE = Date.Parse(dataString, Globalization.CultureInfo.InvariantCulture)
 
             .ISSUETIME = _dbEngine.GetFieldValue_Integer(_issueTime)
 
             dataString = _dbEngine.GetFieldValue_Date(_effDate)
-            If dataString <> String.Empty Then .EFFDATE = CDate("#" & dataString & "#")
+            If dataString <> String.Empty Then .EFFDATE = Date.Parse(dataString, Globalization.CultureInfo.InvariantCulture)
 
             .EFFTIME = _dbEngine.GetFieldValue_Integer(_effTime)
 
@@ -260,10 +260,10 @@ Public Class TiLendersDAL
             .INSTRNAME = _dbEngine.GetFieldValue_String(_instrName)
 
             dataString = _dbEngine.GetFieldValue_Date(_instrDate)
-            If dataString <> String.Empty Then .INSTRDATE = CDate("#" & dataString & "#")
+            If dataString <> String.Empty Then .INSTRDATE = Date.Parse(dataString, Globalization.CultureInfo.InvariantCulture)
 
             dataString = _dbEngine.GetFieldValue_Date(_recDate)
-            If dataString <> String.Empty Then .RECDATE = CDate("#" & dataString & "#")
+            If dataString <> String.Empty Then .RECDATE = Date.Parse(dataString, Globalization.CultureInfo.InvariantCulture)
 
             .RECTIME = _dbEngine.GetFieldValue_Integer(_recTime)
             .BOOKNO = _dbEngine.GetFieldValue_String(_bookNo)
@@ -292,10 +292,10 @@ Public Class TiLendersDAL
             .ENCUMAMT2 = CDec(_dbEngine.GetFieldValue_Double(_encumAmt2))
 
             dataString = _dbEngine.GetFieldValue_Date(_instrDate2)
-            If dataString <> String.Empty Then .INSTRDATE2 = CDate("#" & dataString & "#")
+            If dataString <> String.Empty Then .INSTRDATE2 = Date.Parse(dataString, Globalization.CultureInfo.InvariantCulture)
 
             dataString = _dbEngine.GetFieldValue_Date(_recDate2)
-            If dataString <> String.Empty Then .RECDATE2 = CDate("#" & dataString & "#")
+            If dataString <> String.Empty Then .RECDATE2 = Date.Parse(dataString, Globalization.CultureInfo.InvariantCulture)
 
             .RECTIME2 = _dbEngine.GetFieldValue_Integer(_recTime2)
             .BOOKNO2 = _dbEngine.GetFieldValue_String(_bookNo2)
@@ -304,10 +304,10 @@ Public Class TiLendersDAL
             .ENCUMAMT3 = CDec(_dbEngine.GetFieldValue_Double(_encumAmt3))
 
             dataString = _dbEngine.GetFieldValue_Date(_instrDate3)
-            If dataString <> String.Empty Then .INSTRDATE3 = CDate("#" & dataString & "#")
+            If dataString <> String.Empty Then .INSTRDATE3 = Date.Parse(dataString, Globalization.CultureInfo.InvariantCulture)
 
             dataString = _dbEngine.GetFieldValue_Date(_recDate3)
-            If dataString <> String.Empty Then .RECDATE3 = CDate("#" & dataString & "#")
+            If dataString <> String.Empty Then .RECDATE3 = Date.Parse(dataString, Globalization.CultureInfo.InvariantCulture)
 
             .RECTIME3 = _dbEngine.GetFieldValue_Integer(_recTime3)
             .BOOKNO3 = _dbEngine.GetFieldValue_String(_bookNo3)

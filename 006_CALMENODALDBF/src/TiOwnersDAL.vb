@@ -220,22 +220,22 @@ Public Class TiOwnersDAL
       ' and a later write leaves that field as it is.
       Dim fieldDateString As String = _dbEngine.GetFieldValue_Date(_issueDate)
       If fieldDateString <> String.Empty Then
-        .issueDate = CDate("#" & fieldDateString & "#")
+        .issueDate = Date.Parse(fieldDateString, Globalization.CultureInfo.InvariantCulture)
       End If
       .issueTime = _dbEngine.GetFieldValue_Integer(_issueTime)
       fieldDateString = _dbEngine.GetFieldValue_Date(_effDate)
       If fieldDateString <> String.Empty Then
-        .effDate = CDate("#" & fieldDateString & "#")
+        .effDate = Date.Parse(fieldDateString, Globalization.CultureInfo.InvariantCulture)
       End If
       .effTime = _dbEngine.GetFieldValue_Integer(_effTime)
       .instrName = _dbEngine.GetFieldValue_String(_instrName)
       fieldDateString = _dbEngine.GetFieldValue_Date(_instrDate)
       If fieldDateString <> String.Empty Then
-        .instrDate = CDate("#" & fieldDateString & "#")
+        .instrDate = Date.Parse(fieldDateString, Globalization.CultureInfo.InvariantCulture)
       End If
       fieldDateString = _dbEngine.GetFieldValue_Date(_recDate)
       If fieldDateString <> String.Empty Then
-        .recDate = CDate("#" & fieldDateString & "#")
+        .recDate = Date.Parse(fieldDateString, Globalization.CultureInfo.InvariantCulture)
       End If
       .recTime = _dbEngine.GetFieldValue_Integer(_recTime)
       .bookNo = _dbEngine.GetFieldValue_String(_bookNo)
@@ -259,11 +259,11 @@ Public Class TiOwnersDAL
       .encumAmt2 = _dbEngine.GetFieldValue_Double(_encumAmt2)
       fieldDateString = _dbEngine.GetFieldValue_Date(_instrDate2)
       If fieldDateString <> String.Empty Then
-        .instrDate2 = CDate("#" & fieldDateString & "#")
+        .instrDate2 = Date.Parse(fieldDateString, Globalization.CultureInfo.InvariantCulture)
       End If
       fieldDateString = _dbEngine.GetFieldValue_Date(_recDate2)
       If fieldDateString <> String.Empty Then
-        .recDate2 = CDate("#" & fieldDateString & "#")
+        .recDate2 = Date.Parse(fieldDateString, Globalization.CultureInfo.InvariantCulture)
       End If
       .recTime2 = _dbEngine.GetFieldValue_Integer(_recTime2)
       .bookNo2 = _dbEngine.GetFieldValue_String(_bookNo2)
@@ -272,11 +272,11 @@ Public Class TiOwnersDAL
       .encumAmt3 = _dbEngine.GetFieldValue_Double(_encumAmt3)
       fieldDateString = _dbEngine.GetFieldValue_Date(_instrDate3)
       If fieldDateString <> String.Empty Then
-        .instrDate3 = CDate("#" & fieldDateString & "#")
+        .instrDate3 = Date.Parse(fieldDateString, Globalization.CultureInfo.InvariantCulture)
       End If
       fieldDateString = _dbEngine.GetFieldValue_Date(_recDate3)
       If fieldDateString <> String.Empty Then
-        .recDate3 = CDate("#" & fieldDateString & "#")
+        .recDate3 = Date.Parse(fieldDateString, Globalization.CultureInfo.InvariantCulture)
       End If
       .recTime3 = _dbEngine.GetFieldValue_Integer(_recTime3)
       .bookNo3 = _dbEngine.GetFieldValue_String(_bookNo3)

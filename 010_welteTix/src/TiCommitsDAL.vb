@@ -86,12 +86,12 @@ Public Class TiCommitsDAL
             Dim dateVal As String = _dbEngine.GetFieldValue_Date(Me._issueDate)
             ' An empty string marks a blank date field, and the property then stays Nothing.
             If dateVal <> String.Empty Then
-                .ISSUEDATE = CDate("#" & dateVal & "#")
+                .ISSUEDATE = Date.Parse(dateVal, Globalization.CultureInfo.InvariantCulture)
             End If
             .ISSUETIME = _dbEngine.GetFieldValue_Integer(Me._issueTime)
             dateVal = _dbEngine.GetFieldValue_Date(Me._effDate)
             If dateVal <> String.Empty Then
-                .EFFDATE = CDate("#" & dateVal & "#")
+                .EFFDATE = Date.Parse(dateVal, Globalization.CultureInfo.InvariantCulture)
             End If
             .EFFTIME = _dbEngine.GetFieldValue_Integer(Me._effTime)
             .STATUS = _dbEngine.GetFieldValue_String(Me._status).Trim()

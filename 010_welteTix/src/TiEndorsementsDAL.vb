@@ -110,13 +110,13 @@ Public Class TiEndorsementsDAL
                 .REMITDLR = CDec(_dbEngine.GetFieldValue_Double(_remitDlr))
                 Dim dateVal As String = _dbEngine.GetFieldValue_Date(_issueDate)
                 If dateVal <> String.Empty Then
-                    .ISSUEDATE = CDate("#" & dateVal & "#")
+                    .ISSUEDATE = Date.Parse(dateVal, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .ISSUETIME = _dbEngine.GetFieldValue_Integer(_issueTime)
                 dateVal = String.Empty
                 dateVal = _dbEngine.GetFieldValue_Date(_effDate)
                 If dateVal <> String.Empty Then
-                    .EFFDATE = CDate("#" & dateVal & "#")
+                    .EFFDATE = Date.Parse(dateVal, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .EFFTIME = _dbEngine.GetFieldValue_Integer(_effTime)
                 .STATUS = _dbEngine.GetFieldValue_String(_status).Trim()

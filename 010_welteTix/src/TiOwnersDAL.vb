@@ -222,7 +222,7 @@ Public Class TiOwnersDAL
             ' A blank date leaves the property Nothing, so an empty date field reads back as no
             ' date rather than a default date.
             If dateString <> String.Empty Then
-                .ISSUEDATE = CDate("#" + dateString + "#")
+                .ISSUEDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
 
             End If
 
@@ -230,7 +230,7 @@ Public Class TiOwnersDAL
 
             dateString = _dbEngine.GetFieldValue_Date(_effDate)
             If dateString <> String.Empty Then
-                .EFFDATE = CDate("#" + dateString + "#")
+                .EFFDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .EFFTIME = _dbEngine.GetFieldValue_Integer(_effTime)
@@ -238,12 +238,12 @@ Public Class TiOwnersDAL
 
             dateString = _dbEngine.GetFieldValue_Date(_instrDate)
             If dateString <> String.Empty Then
-                .INSTRDATE = CDate("#" + dateString + "#")
+                .INSTRDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
             End If
 
             dateString = _dbEngine.GetFieldValue_Date(_recDate)
             If dateString <> String.Empty Then
-                .RECDATE = CDate("#" + dateString + "#")
+                .RECDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .RECTIME = _dbEngine.GetFieldValue_Integer(_recTime)
@@ -266,12 +266,12 @@ Public Class TiOwnersDAL
 
             dateString = _dbEngine.GetFieldValue_Date(_instrDate2)
             If dateString <> String.Empty Then
-                .INSTRDATE2 = CDate("#" + dateString + "#")
+                .INSTRDATE2 = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
             End If
 
             dateString = _dbEngine.GetFieldValue_Date(_recDate2)
             If dateString <> String.Empty Then
-                .RECDATE2 = CDate("#" + dateString + "#")
+                .RECDATE2 = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
 
             End If
             .RECTIME2 = _dbEngine.GetFieldValue_Integer(_recTime2)
@@ -282,12 +282,12 @@ Public Class TiOwnersDAL
 
             dateString = _dbEngine.GetFieldValue_Date(_instrDate3)
             If dateString <> String.Empty Then
-                .INSTRDATE3 = CDate("#" + dateString + "#")
+                .INSTRDATE3 = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
             End If
 
             dateString = _dbEngine.GetFieldValue_Date(_recDate3)
             If dateString <> String.Empty Then
-                .RECDATE3 = CDate("#" + dateString + "#")
+                .RECDATE3 = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .RECTIME3 = _dbEngine.GetFieldValue_Integer(_recTime3)
