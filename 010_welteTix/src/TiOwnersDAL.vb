@@ -201,10 +201,7 @@ Public Class TiOwnersDAL
     End Sub
 
     Private Function Get_Field_Values() As TIOWNER
-        ' Any read that fails is skipped and the next statement runs. A field that cannot be read
-        ' keeps its value from Initialize_Field_Values, and no error reaches GetRecord.
-        On Error Resume Next
-
+        ' A read that fails raises its error to GetRecord, whose Finally still closes the table.
         Dim entTiOwner = Initialize_Field_Values()
         Dim dateString As String
         With entTiOwner
