@@ -154,10 +154,12 @@ Public Class TiCommitsDAL
                     End If
                 Else
                     _retCode = _dbEngine.AddRecordStart(_tiCommit)
-                    Set_Field_Values(entItem, fileNo)
-                    _retCode = _dbEngine.AddRecordFinish(_tiCommit)
                     If _retCode = 0 Then
-                        retVal = True
+                        Set_Field_Values(entItem, fileNo)
+                        _retCode = _dbEngine.AddRecordFinish(_tiCommit)
+                        If _retCode = 0 Then
+                            retVal = True
+                        End If
                     End If
                 End If
             End If
