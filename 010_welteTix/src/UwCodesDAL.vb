@@ -288,12 +288,13 @@ Public Class UwCodesDAL
 
 
             End If
-            ' The table is opened and closed on every call, so no handle is held between lookups.
-            CloseDatabase()
         Catch ex As Exception
             ' Any error is shown to the user and the lookup returns whatever was read before the
             ' failure, which is usually an empty string.
             MsgBox(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString))
+        Finally
+            ' The table is opened and closed on every call, so no handle is held between lookups.
+            CloseDatabase()
         End Try
 
         Return rtnStr
