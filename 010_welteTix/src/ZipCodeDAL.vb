@@ -452,13 +452,15 @@ Public Class ZipCodeDAL
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                 Do While _retCode = 0
-                    Dim zipcode = Get_Field_Values()
-                    zipcode.STATE = "D.C."
-                    Set_Field_Values(zipcode)
+                    If _dbEngine.LockTheRecord(_zipCodes) Then
+                        Dim zipcode = Get_Field_Values()
+                        zipcode.STATE = "D.C."
+                        Set_Field_Values(zipcode)
 
-                    _retCode = _dbEngine.UnlockTheRecord(_zipCodes)
-                    If _retCode = 0 Then
-                        UpdateZipsForDC = True
+                        _retCode = _dbEngine.UnlockTheRecord(_zipCodes)
+                        If _retCode = 0 Then
+                            UpdateZipsForDC = True
+                        End If
                     End If
 
                     _retCode = _dbEngine.FindDatabaseNext(_zipCodes, searchString)
