@@ -585,12 +585,14 @@ Public Class ZipCodeDAL
 
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
                 Do While _retCode = 0
-                    Dim enitem As ZIPCODE = Get_Field_Values()
-                    enitem.STATE = "D.C."
-                    Set_Field_Values(enitem)
-                    _retCode = _dbEngine.UnlockTheRecord(_zipCodes)
-                    If _retCode = 0 Then
-                        UpdateZipsForDC = True
+                    If _dbEngine.LockTheRecord(_zipCodes) Then
+                        Dim enitem As ZIPCODE = Get_Field_Values()
+                        enitem.STATE = "D.C."
+                        Set_Field_Values(enitem)
+                        _retCode = _dbEngine.UnlockTheRecord(_zipCodes)
+                        If _retCode = 0 Then
+                            UpdateZipsForDC = True
+                        End If
                     End If
 
                     _retCode = _dbEngine.FindDatabaseNext(_zipCodes, searchField)
