@@ -348,8 +348,8 @@ Partial Public Class JALROVIORemittanceList
                 ' Documents are keyed by file number, as the Docs command stores them.
                 Dim docNames = policyDocs.Where(Function(i) i.Item1 = ExportObj.FileNo).Select(Function(i) i.Item2).FirstOrDefault
                 If (docNames Is Nothing OrElse docNames.Count = 0) Then
-                    ' Turns the column's header check off when this row has no documents.
-                    CType(e.Column, GridViewCheckBoxColumn).Checked = Enumerations.ToggleState.Off
+                    ' Unticks this row when it has no documents.
+                    e.Row.Cells("Select").Value = False
                 End If
             End If
 
