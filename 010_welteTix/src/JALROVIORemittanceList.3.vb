@@ -222,8 +222,8 @@ Partial Public Class JALROVIORemittanceList
     Private Sub _remittanceListThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _remittanceListThread.DoWork
         Try
             Dim newReq As New RemittanceFileListRequest
-            newReq.FromDate = uxFromDate.Value
-            newReq.ToDate = uxToDate.Value
+            newReq.FromDate = CDate(Me.Invoke(New Func(Of DateTime)(Function() uxFromDate.Value)))
+            newReq.ToDate = CDate(Me.Invoke(New Func(Of DateTime)(Function() uxToDate.Value)))
             newReq.ClientID = ClientID
             newReq.partner = partner
 

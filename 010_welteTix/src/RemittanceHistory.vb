@@ -36,7 +36,7 @@ Public Class RemittanceHistory
         Try
             ' Dates are cut to midnight so the range covers whole days; clientID keeps its own
             ' name in the JSON.
-            Dim postData = New With {clientID, .FromDate = uxFromDate.Value.Date, .ToDate = uxToDate.Value.Date, .Partner = partner}
+            Dim postData = New With {clientID, .FromDate = CDate(Me.Invoke(New Func(Of DateTime)(Function() uxFromDate.Value))).Date, .ToDate = CDate(Me.Invoke(New Func(Of DateTime)(Function() uxToDate.Value))).Date, .Partner = partner}
             Dim remitHistoryResponse As RemitHistoryResponse = JsonConvert.DeserializeObject(Of RemitHistoryResponse) _
                 (APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Remittance\GetRemittanceHistory", JsonConvert.SerializeObject(postData)))
 
