@@ -283,6 +283,25 @@ Public Class DbfTests
     End Sub
 
     <Fact>
+    Public Sub PolicyDatesAreReadMonthFirstOnADayFirstMachine()
+        Dim lenders As New welteTix.TiLendersDAL(dataPath, engine)
+        Dim owners As New welteTix.TiOwnersDAL(dataPath, engine)
+        Dim lender = lenders.Initialize_Field_Values()
+        lender.ISSUEDATE = #3/4/2024#
+        Assert.True(lenders.AddRecord(lender, "CC-5"))
+        Dim owner = owners.Initialize_Field_Values()
+        owner.ISSUEDATE = #3/4/2024#
+        Assert.True(owners.AddRecord(owner, "CC-5"))
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Equal({#3/4/2024#, #3/4/2024#}, {lenders.GetRecord("CC-5").ISSUEDATE.Value, owners.GetRecord("CC-5").ISSUEDATE.Value})
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DisclosureItemsAreAddedNumberedByTheirOwnSectionAndUpdatedInPlace()
         Dim dal As New welteTix.DiscItemsDAL(dataPath, engine)
         For Each section In {"B", "BX", "BX", "BX"}
