@@ -146,12 +146,14 @@ Partial Public Class TitleSearchForm
                         ' follow-up to the order.
                         newCrit.OrderID = response.OrderIDFromTitleSearchPartner
 
-                        Dim reply = CInt(critdal.AddRecord(newCrit, Args(1).Trim) <> 0)
+                        Dim reply = CInt(critdal.AddRecord(newCrit, Args(1).Trim))
 
                         If reply <> 0 Then
                             MessageBox.Show("Error: " + reply.ToString() + " adding record to required items.")
                         End If
                     Catch ex As Exception
+                        MessageBox.Show("Error adding record to required items." & vbNewLine & ex.Message)
+                        ErrorDesc = "**ERROR**"
                     End Try
                 End If
             Catch ex As Exception
@@ -242,12 +244,14 @@ Partial Public Class TitleSearchForm
                         newCrit.NOTES = uxInstructionsTextBox.Text.Trim
                         newCrit.OrderID = response.OrderIDFromTitleSearchPartner
 
-                        Dim reply = CInt(critdal.AddRecord(newCrit, Args(1).Trim) <> 0)
+                        Dim reply = CInt(critdal.AddRecord(newCrit, Args(1).Trim))
 
                         If reply <> 0 Then
                             MessageBox.Show("Error: " + reply.ToString() + " adding record to required items.")
                         End If
                     Catch ex As Exception
+                        MessageBox.Show("Error adding record to required items." & vbNewLine & ex.Message)
+                        ErrorDesc = "**ERROR**"
                     End Try
                 End If
             Catch ex As Exception
@@ -362,12 +366,14 @@ Partial Public Class TitleSearchForm
                         newCrit.NOTES = uxInstructionsTextBox.Text.Trim
                         newCrit.OrderID = response.orderId
 
-                        Dim reply = CInt(critdal.AddRecord(newCrit, Args(1).Trim) <> 0)
+                        Dim reply = CInt(critdal.AddRecord(newCrit, Args(1).Trim))
 
                         If reply <> 0 Then
                             MessageBox.Show("Error: " + reply.ToString() + " adding record to required items.")
                         End If
                     Catch ex As Exception
+                        MessageBox.Show("Error adding record to required items." & vbNewLine & ex.Message)
+                        ErrorDesc = "**ERROR**"
                     End Try
                 End If
             Catch ex As Exception
@@ -481,12 +487,14 @@ Partial Public Class TitleSearchForm
                         newCrit.NOTES = uxInstructionsTextBox.Text.Trim
                         newCrit.OrderID = response.orderId
 
-                        Dim reply = CInt(critdal.AddRecord(newCrit, Args(1).Trim) <> 0)
+                        Dim reply = CInt(critdal.AddRecord(newCrit, Args(1).Trim))
 
                         If reply <> 0 Then
                             MessageBox.Show("Error: " + reply.ToString() + " adding record to required items.")
                         End If
                     Catch ex As Exception
+                        MessageBox.Show("Error adding record to required items." & vbNewLine & ex.Message)
+                        ErrorDesc = "**ERROR**"
                     End Try
                 End If
             Catch ex As Exception
