@@ -242,9 +242,7 @@ Partial Public Class TitleSearchForm
                 newCriteria.NOTES = Me.uxInstructionsTextBox.Text.Trim
                 newCriteria.OrderID = CType(orderResponse.orderID, String)
 
-                ' CBool turns any nonzero AddRecord result into True, which becomes -1 as an
-                ' Integer, so addReturnCode is only ever 0 or -1.
-                Dim addReturnCode As Integer = CBool(critDal.AddRecord(newCriteria, Args(1).Trim()))
+                Dim addReturnCode As Integer = critDal.AddRecord(newCriteria, Args(1).Trim())
 
                 If addReturnCode Then
                     MessageBox.Show("Error: " & addReturnCode.ToString & " adding record to required items.")
