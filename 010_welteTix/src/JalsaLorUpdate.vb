@@ -181,9 +181,7 @@ Public Class JalsaLorUpdate
                     crit.NOTES = uxInstructionsTextBox.Text.Trim()
                     ' For example, ccMasterID 12345 and ClientID 7 give "12345-7".
                     crit.OrderID = ccMasterID.ToString & "-" & ClientID
-                    ' CBool then CInt maps True to -1 and False to 0. The error shows "-1"
-                    ' whenever AddRecord returns a true or nonzero value.
-                    Dim addRes As Integer = CInt(CBool(critDal.AddRecord(crit, args(1).Trim())))
+                    Dim addRes As Integer = critDal.AddRecord(crit, args(1).Trim())
                     If (addRes <> 0) Then
                         MessageBox.Show("Error: " & addRes.ToString & " adding record to required items.")
                     End If
