@@ -249,10 +249,7 @@ Partial Public Class SkyLineLienSearch
                     row.CRITDATE = uxNeedByDatePicker.Text
                     row.NOTES = uxInstructionsTextBox.Text.Trim
                     row.OrderID = lienSearchResponse.OrderID
-                    ' CBool turns any non-zero AddRecord result into True, and storing True in an
-                    ' Integer gives -1. So a failed add reaches this branch as -1, and the message
-                    ' shows -1 rather than the value AddRecord returned.
-                    Dim nReturn As Integer = CBool(da.AddRecord(row, args(1).Trim))
+                    Dim nReturn As Integer = da.AddRecord(row, args(1).Trim)
                     If nReturn Then
                         MessageBox.Show("Error: " & nReturn.ToString() & " adding record to required items.")
                     End If
