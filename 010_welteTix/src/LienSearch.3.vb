@@ -362,9 +362,7 @@ Partial Public Class LienSearch
                         entity.CRITDATE = uxNeedByDatePicker.Text
                         entity.NOTES = uxInstructionsTextBox.Text.Trim
                         entity.OrderID = eprResponse.OrderID
-                        ' CInt(CBool(...)) turns False into 0 and True into -1, so Result is only
-                        ' ever 0 or -1, and any nonzero value shows the message as "Error: -1".
-                        Dim Result As Integer = CInt(CBool(dal.AddRecord(entity, args(1).Trim)))
+                        Dim Result As Integer = dal.AddRecord(entity, args(1).Trim)
                         If Result Then
                             MessageBox.Show("Error: " & Result.ToString & " adding record to required items.")
                         End If
@@ -445,7 +443,7 @@ Partial Public Class LienSearch
                         entity.CRITDATE = uxNeedByDatePicker.Text
                         entity.NOTES = uxInstructionsTextBox.Text.Trim
                         entity.OrderID = orderResponse.OrderIDFromLienSearchPartner
-                        Dim Result As Integer = CInt(CBool(dal.AddRecord(entity, args(1).Trim)))
+                        Dim Result As Integer = dal.AddRecord(entity, args(1).Trim)
                         If Result Then MessageBox.Show("Error: " & Result.ToString & " adding record to required items.")
                         SyncCriticalItem()
                     End If
