@@ -350,7 +350,7 @@ Partial Public Class MainForm
             ' Exacta has to have an OrderID
             cityItem.OrderID = orderId
 
-            Dim addError As Integer = CInt(CBool(CritDal.AddRecord(cityItem, Args(1).Trim)))
+            Dim addError As Integer = CritDal.AddRecord(cityItem, Args(1).Trim)
 
             If addError Then
                 MessageBox.Show("Error: " & addError.ToString & " adding record to required items.")
