@@ -120,7 +120,7 @@ Public Class OldRepublicDifferences
                         Case "TextFontSize"
                             fontSize = oneNode.InnerText
                         Case "TextTabStops"
-                            tabs = 0.25
+                            tabs = oneNode.InnerText
                     End Select
                 Next
                 Dim tabPosition As Integer = 0
