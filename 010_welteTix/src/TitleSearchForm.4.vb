@@ -662,7 +662,7 @@ Partial Public Class TitleSearchForm
                             twdoc.Save(twDocName)
                             ' In cloud mode the export is uploaded through a modal dialog. The
                             ' local copy is then deleted, so the archive folder keeps it only when
-                            ' documents are not in the cloud.
+                            ' documents are not in the cloud or the upload failed.
                             If DocsInCloud Then
                                 Using uploadForm As New RadForm1()
                                     uploadForm.creds = Creds
@@ -674,9 +674,9 @@ Partial Public Class TitleSearchForm
                                     ' links the uploaded XML to this order.
                                     uploadForm.orderId = CLng(TitleWriteOrderId)
                                     uploadForm.ShowDialog()
-                                    ' This runs after the dialog closes, whatever the upload
-                                    ' result was.
-                                    IO.File.Delete(twDocName)
+                                    ' This runs after the dialog closes, only when the upload
+                                    ' recorded the document.
+                                    If uploadForm.documentIDCreated > 0 Then IO.File.Delete(twDocName)
                                 End Using
                                 ' The storage id is found by document name after the dialog has
                                 ' closed. If no document matches, the export is simply not
