@@ -101,8 +101,8 @@ Public Class OldRepublicDifferences
                             rf1.orderId = orderId
                             rf1.ShowDialog()
                             ' In cloud mode the saved response file is deleted after RadForm1
-                            ' closes, whatever its result.
-                            File.Delete(responseFile)
+                            ' closes, when the upload recorded it.
+                            If rf1.documentIDCreated > 0 Then File.Delete(responseFile)
                         End Using
                     End If
                 End If
@@ -187,9 +187,9 @@ Public Class OldRepublicDifferences
                                                         rf1.orderId = orderId
                                                         rf1.ShowDialog()
                                                         ' The local copy is deleted once RadForm1 closes,
-                                                        ' whatever its result, so in cloud mode the archive
-                                                        ' folder keeps no copy.
-                                                        File.Delete(fullPath)
+                                                        ' when the upload recorded it, so in cloud mode the
+                                                        ' archive folder keeps no uploaded copy.
+                                                        If rf1.documentIDCreated > 0 Then File.Delete(fullPath)
                                                     End Using
                                                 End If
                                             Else
