@@ -84,8 +84,8 @@ Partial Public Class WFGDifferences
                             container.clientId = clientId
                             container.ShowDialog()
                             ' In cloud mode the local copy is deleted once the upload dialog
-                            ' closes, so only the cloud copy is kept.
-                            File.Delete($"{archivePath}\WFG_Response.xml")
+                            ' closes with the document recorded, so only the cloud copy is kept.
+                            If container.documentIDCreated > 0 Then File.Delete($"{archivePath}\WFG_Response.xml")
                         End Using
                     End If
                 End If
