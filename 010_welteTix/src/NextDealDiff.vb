@@ -403,9 +403,9 @@ Partial Public Class NextDealDiff
                                 uploadFormToCloud.clientId = ClientId
                                 uploadFormToCloud.orderId = OrderId
                                 uploadFormToCloud.ShowDialog()
-                                ' The local copy is deleted whenever it still exists after the
-                                ' upload dialog closes, whatever the user did in that dialog.
-                                If File.Exists(documentPath) Then
+                                ' The local copy is deleted when it still exists after the
+                                ' upload dialog closes and the upload recorded the document.
+                                If uploadFormToCloud.documentIDCreated > 0 AndAlso File.Exists(documentPath) Then
                                     File.Delete(documentPath)
                                 End If
                             End Using
