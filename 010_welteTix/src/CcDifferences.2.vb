@@ -103,7 +103,7 @@ Partial Public Class CcDifferences
                                 uploadDialog.orderId = OrderId
 
                                 uploadDialog.ShowDialog()
-                                IO.File.Delete(partnerFile)
+                                If uploadDialog.documentIDCreated > 0 Then IO.File.Delete(partnerFile)
                             End Using
                         End If
                     End If
@@ -300,7 +300,7 @@ Partial Public Class CcDifferences
                                             uploadDialog.orderId = OrderId
 
                                             uploadDialog.ShowDialog()
-                                            If IO.File.Exists(String.Concat(ccFileDir, "\", drg.documentName)) Then IO.File.Delete(String.Concat(ccFileDir, "\", drg.documentName))
+                                            If uploadDialog.documentIDCreated > 0 AndAlso IO.File.Exists(String.Concat(ccFileDir, "\", drg.documentName)) Then IO.File.Delete(String.Concat(ccFileDir, "\", drg.documentName))
                                         End Using
 
                                     End If
@@ -2140,8 +2140,8 @@ Partial Public Class CcDifferences
                         uploadDialog.clientId = ClientId
                         uploadDialog.orderId = rsp.OrderId
                         uploadDialog.ShowDialog()
+                        If uploadDialog.documentIDCreated > 0 Then IO.File.Delete(fullName)
                     End Using
-                    IO.File.Delete(fullName)
                 End If
             Next
         Next
