@@ -418,7 +418,7 @@ Public Class JalsaLorDocuments
 
                                         ' With docsInCloud, the local file is only a staging copy.
                                         ' RadForm1 receives its path, and the file is deleted once
-                                        ' that dialog closes, whatever happened inside it.
+                                        ' that dialog closes with the document recorded.
                                         If docsInCloud Then
                                             Using form As New RadForm1
                                                 form.creds = creds
@@ -428,7 +428,7 @@ Public Class JalsaLorDocuments
                                                 form.clientId = clientId
                                                 form.orderId = orderId
                                                 form.ShowDialog()
-                                                System.IO.File.Delete(documentPath)
+                                                If form.documentIDCreated > 0 Then System.IO.File.Delete(documentPath)
                                             End Using
                                         End If
 
@@ -452,7 +452,7 @@ Public Class JalsaLorDocuments
                                                 form.clientId = clientId
                                                 form.orderId = orderId
                                                 form.ShowDialog()
-                                                System.IO.File.Delete(documentPath)
+                                                If form.documentIDCreated > 0 Then System.IO.File.Delete(documentPath)
                                             End Using
                                         End If
 
@@ -737,7 +737,7 @@ Public Class JalsaLorDocuments
                                                             form.clientId = clientId
                                                             form.orderId = orderId
                                                             form.ShowDialog()
-                                                            System.IO.File.Delete(documentPath)
+                                                            If form.documentIDCreated > 0 Then System.IO.File.Delete(documentPath)
                                                         End Using
                                                     End If
                                                 End If
@@ -759,7 +759,7 @@ Public Class JalsaLorDocuments
                                                             form.clientId = clientId
                                                             form.orderId = orderId
                                                             form.ShowDialog()
-                                                            System.IO.File.Delete(documentPath)
+                                                            If form.documentIDCreated > 0 Then System.IO.File.Delete(documentPath)
                                                         End Using
                                                     End If
                                                 End If
