@@ -135,20 +135,20 @@ Partial Public Class HelperFunctions
         docName = WriteArchiveDocument(args(2), args(1), docName, docBytes)
         If Not docsInCloud Then Return 0
         Dim docId As Long = UploadWithProgress(clientId, ccMasterId, creds, docName, docType)
-        ' The local copy goes whenever cloud storage is on, even when no upload was made.
-        If File.Exists(docName) Then File.Delete(docName)
+        ' The local copy goes once the upload is recorded.
+        If docId > 0 AndAlso File.Exists(docName) Then File.Delete(docName)
         Return docId
     End Function
 
     ''' <summary>
     ''' The same for a caller that has the file number and data folder apart, and that already
     ''' knows the client keeps documents in the cloud: the upload always runs, and the local copy
-    ''' is deleted afterwards only when deleteLocalFile is set.
+    ''' is deleted afterwards only when deleteLocalFile is set and the upload was recorded.
     ''' </summary>
     Public Shared Function UploadDocumentToCloud(fileNo As String, clientId As Integer, ccMasterId As Long, dataPath As String, creds As LinkCredentials, docName As String, docType As String, docBytes As String, deleteLocalFile As Boolean) As Long
         docName = WriteArchiveDocument(dataPath, fileNo, docName, docBytes)
         Dim docId As Long = UploadWithProgress(clientId, ccMasterId, creds, docName, docType)
-        If deleteLocalFile AndAlso File.Exists(docName) Then File.Delete(docName)
+        If deleteLocalFile AndAlso docId > 0 AndAlso File.Exists(docName) Then File.Delete(docName)
         Return docId
     End Function
 
