@@ -56,9 +56,9 @@ Public Class HelperFunctions
                 End Using
 
             End If
-            ' The local file is deleted whenever cloud storage is on, even when no upload was
-            ' attempted, including a file the caller passed in by path.
-            If File.Exists(docName) Then
+            ' The local file is deleted once its upload is recorded, including a file the caller
+            ' passed in by path.
+            If docId > 0 AndAlso File.Exists(docName) Then
                 File.Delete(docName)
             End If
         End If
