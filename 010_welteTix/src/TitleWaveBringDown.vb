@@ -65,25 +65,31 @@ Public Class TitleWaveBringDown
         req.ccMasterID = ccMasterId
         req.emailID = creds.userName
         req.orderNumber = OrderID
-        Dim bringdownHistory =
-            JsonConvert.DeserializeObject(Of List(Of TitleSearchContent))(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod,
-            "Title/Bringdown/GetOrderBringdownHistory",
-            JsonConvert.SerializeObject(req)))
+        Try
+            Dim bringdownHistory =
+                JsonConvert.DeserializeObject(Of List(Of TitleSearchContent))(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod,
+                "Title/Bringdown/GetOrderBringdownHistory",
+                JsonConvert.SerializeObject(req)))
+            If bringdownHistory Is Nothing Then bringdownHistory = New List(Of TitleSearchContent)
 
-        Dim bringdowns As New List(Of TWBringDownRequest)
-        For Each row In bringdownHistory
-            Dim bringdownReq As TWBringDownRequest = JsonConvert.DeserializeObject(Of TWBringDownRequest)(row.TitleSearchRequestcontent)
-            ' Only the exact value "No" shows as Submitted. Any other value, including Nothing,
-            ' shows as Accepted.
-            If row.AcceptedByPartner = "No" Then
-                bringdownReq.Status = "Submitted"
-            Else
-                bringdownReq.Status = "Accepted"
-            End If
+            Dim bringdowns As New List(Of TWBringDownRequest)
+            For Each row In bringdownHistory
+                Dim bringdownReq As TWBringDownRequest = JsonConvert.DeserializeObject(Of TWBringDownRequest)(row.TitleSearchRequestcontent)
+                ' Only the exact value "No" shows as Submitted. Any other value, including Nothing,
+                ' shows as Accepted.
+                If row.AcceptedByPartner = "No" Then
+                    bringdownReq.Status = "Submitted"
+                Else
+                    bringdownReq.Status = "Accepted"
+                End If
 
-            bringdowns.Add(bringdownReq)
-        Next
-        rgBringdownHistory.DataSource = bringdowns
+                bringdowns.Add(bringdownReq)
+            Next
+            bringdownExists = bringdowns.Count > 0
+            rgBringdownHistory.DataSource = bringdowns
+        Catch ex As Exception
+            MsgBox("Error getting bringdown history : " & ex.Message)
+        End Try
     End Sub
     Private Sub LoadBringDownList()
         Me.Text = "Bringdown" & " - " & args(1).Trim & ", OrderNo- " & OrderID
