@@ -154,6 +154,7 @@ Public Class BringDown
         }
 
         Dim bringDownHistory As List(Of TitleSearchContent) = JsonConvert.DeserializeObject(Of List(Of TitleSearchContent))(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Title/Bringdown/GetOrderBringdownHistory", JsonConvert.SerializeObject(bringDownReq)))
+        If bringDownHistory Is Nothing Then bringDownHistory = New List(Of TitleSearchContent)
 
         If partner = "WestcorTitleSearch" Then
             Dim bringDownHistoryList As List(Of WCBringDownRequest) = New List(Of WCBringDownRequest)
