@@ -58,6 +58,20 @@ Public Class BringDownsTests
             End Using
         End Function
 
+        ''' <summary>010's TitleWaveBringDown on an order: submits its first type, then a second time, answering
+        ''' the question about the bringdowns already submitted with No; the types in its history.</summary>
+        Public Function OrderTitleWaveAgain(fileNo As String, ccMasterId As Long, orderId As String) As String
+            Using form As New welteTix.TitleWaveBringDown With {.args = {"1007", fileNo}, .partner = "TitleWave", .OrderID = orderId, .clientId = 7,
+                .ccMasterId = ccMasterId, .creds = New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}}
+                Answering(Sub() Invoke(form, "BringDown_Load", form, EventArgs.Empty))
+                CType(Member(form, "cboBringDownType"), Telerik.WinControls.UI.RadDropDownList).SelectedIndex = 1
+                Answering(Sub() Invoke(form, "uxSubmit_Click", form, EventArgs.Empty))
+                Answering(Sub() Invoke(form, "uxSubmit_Click", form, EventArgs.Empty), "No")
+                Dim history = CType(CType(Member(form, "rgBringdownHistory"), Telerik.WinControls.UI.RadGridView).DataSource, List(Of welteTix.TWBringDownRequest))
+                Return String.Join(",", history.Select(Function(h) h.bringdownType))
+            End Using
+        End Function
+
         ''' <summary>010's BringDownSytato on an order: the products offered, then the first ordered as an update.</summary>
         Public Function OrderSytato(ccMasterId As Long, orderGuid As String) As String
             Using form As New welteTix.BringDownSytato With {.OrderGuid = orderGuid, .OrderID = "1", .clientId = 7, .ccMasterId = ccMasterId,
@@ -102,6 +116,19 @@ Public Class BringDownsTests
             Dim update = Directory.GetFiles(Path.Combine(backEnd.Store, "titlesearches")).Select(Function(f) Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(f))).
                 Single(Function(o) CStr(o("RequestType")) = "Update")
             Assert.Equal({"1", "Received"}, {CStr(update("ParentOrderID")), CStr(update("OrderStatus"))})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASecondTitleWaveBringDownOnAnOrderIsOnlySentAfterTheUserAgrees()
+        Using backEnd As New BackEndStandIn(7102)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            backEnd.Put("partnerlists", "tw", "{ ""Partner"": ""TitleWave"", ""List"": ""BringdownTypes"", ""Items"": [ ""Standard"", ""Date Down"" ] }")
+            Dim job = backEnd.Job(Of BringDownsJob)()
+            Dim id = job.SaveFile("BD-3")
+            backEnd.Put("titlesearches", "6", $"{{ ""ClientID"": 7, ""CCMasterID"": {id}, ""Partner"": ""TitleWave"", ""OrderID"": ""TW-10"", ""Request"": ""{{\""FileNo\"":\""BD-3\"",\""ProductType\"":\""Owner Search\""}}"" }}")
+            ' The first bringdown is in the order's history, so the second asks first; No keeps it unsent.
+            Assert.Equal("Standard", job.OrderTitleWaveAgain("BD-3", id, "TW-10"))
         End Using
     End Sub
 
