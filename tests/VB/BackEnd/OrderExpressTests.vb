@@ -140,6 +140,27 @@ Public Class OrderExpressTests
             End Using
         End Function
 
+        ''' <summary>The Complete Order form's Double Time export of a file, run under a culture that writes dates with
+        ''' dots: the .fpx written to the temp folder, else the messages shown (its upload dialog and messages are closed).</summary>
+        Public Function DoubleTimeExport(fileNo As String) As String
+            Dim written = Path.Combine(Path.GetTempPath(), fileNo & ".fpx")
+            File.Delete(written)
+            Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+            Dim shown As New List(Of String)
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            Try
+                Using form As New welteTix.OrderExpressSubmitDocuments With {.args = {"1007", fileNo, ""}, .fileNo = fileNo, .clientId = 7, .creds = ann}
+                    shown = PartnerFormHost.Answering(form, Sub() Invoke(form, "ExportDoubleTime"))
+                End Using
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = culture
+            End Try
+            If Not File.Exists(written) Then Return String.Join(" | ", shown)
+            Dim text = File.ReadAllText(written)
+            File.Delete(written)
+            Return text
+        End Function
+
         Private Shared Function Controls(parent As Control) As List(Of Control)
             Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c))).ToList()
         End Function
@@ -222,6 +243,22 @@ Public Class OrderExpressTests
             Dim export = Path.Combine(backEnd.DataPath, "export.xml")
             File.WriteAllText(export, "<CC_Export><CC_File><CCMASTER><LOANNO>LN-77</LOANNO></CCMASTER><PROPERTY><PROPIDENT/><PROPSTREET>9 Bay Rd</PROPSTREET></PROPERTY></CC_File></CC_Export>")
             Assert.Equal({"9 Bay Rd", "LN-77"}, backEnd.Job(Of OrderExpressJob)().ClassicImport(export.Replace("\"c, "/"c)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheDoubleTimeExportOfACashSaleMarksTheMissingRateNilAndWritesDatesWithSlashes()
+        Using backEnd As New BackEndStandIn(6701)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            backEnd.Put("files", "1", "{ ""CCMaster"": { ""CCMasterID"": 1, ""ClientID"": 7, ""FILENO"": ""DT-1"", ""CLOSEDATE"": ""2024-05-31T00:00:00"" }, ""BSInfo"": [], ""Bscorp"": [], ""Property"": [], ""Parcel"": [] }")
+            Dim exported = backEnd.Job(Of OrderExpressJob)().DoubleTimeExport("DT-1")
+            Assert.StartsWith("<?xml", exported)
+            Dim doc As New Xml.XmlDocument
+            doc.LoadXml(exported)
+            Dim xsi = "http://www.w3.org/2001/XMLSchema-instance"
+            Assert.Equal("true", CType(doc.SelectSingleNode("//interestRate"), Xml.XmlElement).GetAttribute("nil", xsi))
+            Assert.Equal("true", CType(doc.SelectSingleNode("//loanAmount"), Xml.XmlElement).GetAttribute("nil", xsi))
+            Assert.Equal("05/31/2024", doc.SelectSingleNode("//closingDate").InnerText)
         End Using
     End Sub
 
