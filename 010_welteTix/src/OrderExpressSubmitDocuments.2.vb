@@ -185,7 +185,7 @@ Partial Public Class OrderExpressSubmitDocuments
             xmlCurrentNode.Attributes.SetNamedItem(xmlAttr)
 
             xmlAttr = Nothing
-            xmlAttr = xmlDoc.CreateAttribute("xsi:noNamespaceSchemaLocation")
+            xmlAttr = xmlDoc.CreateAttribute("xsi", "noNamespaceSchemaLocation", "http://www.w3.org/2001/XMLSchema-instance")
             xmlAttr.InnerText = "RVS_Standard_Order.xsd"
             xmlCurrentNode.Attributes.SetNamedItem(xmlAttr)
 
@@ -316,7 +316,7 @@ Partial Public Class OrderExpressSubmitDocuments
             xmlParty = Nothing
             ' NEEDBYDATE is appended to the ORDER element under TRANSACTION.
             xmlParty = xmlNodeOrderNumber.Item("ORDER").AppendChild(xmlDoc.CreateElement("NEEDBYDATE"))
-            If ccFile.CCMaster.ORDBACKDAT.HasValue Then xmlParty.InnerText = ccFile.CCMaster.ORDBACKDAT.Value.ToString("MM/dd/yyyy")
+            If ccFile.CCMaster.ORDBACKDAT.HasValue Then xmlParty.InnerText = ccFile.CCMaster.ORDBACKDAT.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             ' The order file is saved to the temp folder under the cleaned file number, and that
             ' same path is uploaded next; a later export for the same file number overwrites it.
             xmlDoc.Save(Path.GetTempPath() & HelperFunctions.ValidFileName(fileNo) & ".xml")
@@ -361,7 +361,7 @@ Partial Public Class OrderExpressSubmitDocuments
                 End If
 
                 If ccFile.TiCommit.EFFDATE IsNot Nothing Then
-                    sw.WriteLine("CTEFFDAT=" & ccFile.TiCommit.EFFDATE.Value.ToString("MM/dd/yyyy"))
+                    sw.WriteLine("CTEFFDAT=" & ccFile.TiCommit.EFFDATE.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture))
                 End If
 
                 If ccFile.TiCommit.ISSUETIME IsNot Nothing Then
