@@ -72,7 +72,7 @@ Partial Public Class OrderExpressSubmitDocuments
             child = rootNode.AppendChild(ccDoc.CreateElement("C_EFFECTIVEDATE"))
             ' The effective dates are nullable. A missing date leaves an empty element.
             If fullFile.TiCommit.EFFDATE IsNot Nothing Then
-                child.InnerText = fullFile.TiCommit.EFFDATE.Value.ToString("MM/dd/yyyy")
+                child.InnerText = fullFile.TiCommit.EFFDATE.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             End If
             child = rootNode.AppendChild(ccDoc.CreateElement("LENDERPOLICYNO"))
             If fullFile.TiLender.POLICYNO <> String.Empty Then
@@ -80,7 +80,7 @@ Partial Public Class OrderExpressSubmitDocuments
             End If
             child = rootNode.AppendChild(ccDoc.CreateElement("L_EFFECTIVEDATE"))
             If fullFile.TiLender.EFFDATE IsNot Nothing Then
-                child.InnerText = fullFile.TiLender.EFFDATE.Value.ToString("MM/dd/yyyy")
+                child.InnerText = fullFile.TiLender.EFFDATE.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             End If
             child = rootNode.AppendChild(ccDoc.CreateElement("OWNERPOLICYNO"))
             If fullFile.TiOwner.POLICYNO <> String.Empty Then
@@ -88,7 +88,7 @@ Partial Public Class OrderExpressSubmitDocuments
             End If
             child = rootNode.AppendChild(ccDoc.CreateElement("O_EFFECTIVEDATE"))
             If fullFile.TiOwner.EFFDATE IsNot Nothing Then
-                child.InnerText = fullFile.TiOwner.EFFDATE.Value.ToString("MM/dd/yyyy")
+                child.InnerText = fullFile.TiOwner.EFFDATE.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             End If
             ' Buyer Info
             Dim seqNode As XmlNode = Nothing
