@@ -41,7 +41,7 @@ Partial Public Class TheFundRemittance
                             lenderRemit.RemitAmount = GetValue(tiLender.REMITTANCE)
                             lenderRemit.Premium = GetValue(tiLender.PREMIUM)
                             If tiLender.ISSUEDATE IsNot Nothing Then
-                                fileinfo.PolicyDate = GetDateTime(CStr(tiLender.ISSUEDATE.Value), tiLender.ISSUETIME.Value)
+                                fileinfo.PolicyDate = GetDateTime(CStr(tiLender.ISSUEDATE.Value), If(tiLender.ISSUETIME, -1))
                             End If
                             remits.Add(lenderRemit)
                             remitAmount += lenderRemit.RemitAmount
@@ -75,7 +75,7 @@ Partial Public Class TheFundRemittance
                             If tiOwner.ISSUEDATE IsNot Nothing Then
                                 ' When both policies have an issue date, the owner date overwrites
                                 ' the lender date set above.
-                                fileinfo.PolicyDate = GetDateTime(CStr(tiOwner.ISSUEDATE.Value), tiOwner.ISSUETIME.Value)
+                                fileinfo.PolicyDate = GetDateTime(CStr(tiOwner.ISSUEDATE.Value), If(tiOwner.ISSUETIME, -1))
                             End If
                             remits.Add(ownerRemit)
                             remitAmount += ownerRemit.RemitAmount
