@@ -79,7 +79,7 @@ Partial Public Class JALROVIORemittanceList
                             lr.RemitAmount = GetValue(liensurance.REMITTANCE)
                             lr.Premium = GetValue(liensurance.PREMIUM)
                             If liensurance.ISSUEDATE.HasValue Then
-                                exp.PolicyDate = GetDateTime(liensurance.ISSUEDATE.Value, liensurance.ISSUETIME.Value)
+                                exp.PolicyDate = GetDateTime(liensurance.ISSUEDATE.Value, If(liensurance.ISSUETIME, -1))
                             End If
                             remits.Add(lr)
                             remitAmount += lr.RemitAmount
@@ -114,9 +114,8 @@ Partial Public Class JALROVIORemittanceList
                             ow.FileNo = file.fileNo
                             If ownInsurance.ISSUEDATE.HasValue Then
                                 ' When a file has both policies, the owner issue date replaces the
-                                ' lender date. ISSUETIME must have a value whenever ISSUEDATE
-                                ' does.
-                                exp.PolicyDate = GetDateTime(ownInsurance.ISSUEDATE.Value, ownInsurance.ISSUETIME.Value)
+                                ' lender date. A missing ISSUETIME is passed as -1 (no time).
+                                exp.PolicyDate = GetDateTime(ownInsurance.ISSUEDATE.Value, If(ownInsurance.ISSUETIME, -1))
                             End If
                             remits.Add(ow)
                             remitAmount += ow.RemitAmount
