@@ -111,10 +111,9 @@ Public Class JALROVIORemittance
             txtLoanPolicyCoverage.Text = GetDecimalFormatted(Tilenders.COVERAGE)
             txtLoanPremium.Text = GetDecimalFormatted(Tilenders.PREMIUM)
             txtLoanRemittance.Text = GetDecimalFormatted(Tilenders.REMITTANCE)
-            ' EFFTIME must have a value whenever EFFDATE does, because .Value is read without a
-            ' check.
+            ' A missing EFFTIME is passed as -1, which GetDateTime reads as no time.
             If Tilenders.EFFDATE IsNot Nothing Then
-                txtLoanEffDateTime.Text = GetDateTime(Tilenders.EFFDATE, Tilenders.EFFTIME.Value)
+                txtLoanEffDateTime.Text = GetDateTime(Tilenders.EFFDATE, If(Tilenders.EFFTIME, -1))
             End If
         End If
 
@@ -151,7 +150,7 @@ Public Class JALROVIORemittance
             txtOwnerRemittance.Text = GetDecimalFormatted(remittance)
             txtOwnerPremium.Text = GetDecimalFormatted(premium)
             If TiOwners.EFFDATE IsNot Nothing Then
-                txtOwnerEffDate.Text = GetDateTime(TiOwners.EFFDATE, TiOwners.EFFTIME.Value)
+                txtOwnerEffDate.Text = GetDateTime(TiOwners.EFFDATE, If(TiOwners.EFFTIME, -1))
             End If
         End If
 
