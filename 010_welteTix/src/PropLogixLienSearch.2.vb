@@ -47,7 +47,7 @@ Partial Public Class PropLogixLienSearch
                 End Select
 
                 ' The credentials button exists only when partner credentials were supplied. The
-                ' partner-login status items below follow its visibility.
+                ' partner-login status items below follow the same test.
                 btnCredentials.Visible = (credsCollab IsNot Nothing)
 
                 ToolTip1.SetToolTip(btnCredentials, "View/Update Credentials")
@@ -63,7 +63,7 @@ Partial Public Class PropLogixLienSearch
                 CommandBarSeparator1.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                 uxDocsInCloud.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
 
-                If btnCredentials.Visible = False Then
+                If credsCollab Is Nothing Then
                     uxPartnerLoginSep.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                     uxPartnerLoginLabel.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                     uxPartnerLogin.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
@@ -132,6 +132,7 @@ Partial Public Class PropLogixLienSearch
                 Try
                     _bsThread.RunWorkerAsync()
                     _propertyThread.RunWorkerAsync()
+                    If record IsNot Nothing Then
                     uxBuyerInfoTextBox.Text = record.BNAMES
                     uxSellerInfoTextBox.Text = record.SNAMES
                     uxLenderNameTextBox.Text = record.LENDNAME
@@ -188,6 +189,7 @@ Partial Public Class PropLogixLienSearch
                     Dim UwDAL As UwCodesDAL = New UwCodesDAL(uwFilePath, dbEngine)
 
                     uxUnderwriterNameTextBox.Text = UwDAL.GetUwName(record.UWCODE)
+                    End If
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                 End Try
