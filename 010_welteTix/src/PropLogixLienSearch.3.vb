@@ -187,7 +187,7 @@ Partial Public Class PropLogixLienSearch
             End Using
 
             ' The id is looked up by bare file name after the modal upload form closes. If
-            ' anything throws, 0 is returned and the caller adds that 0 to the list unchanged.
+            ' anything throws, 0 is returned and the caller leaves that row out of the order.
             docId = APIFunctions.GetDocumentIdByName(args(0), args(1).Trim, IO.Path.GetFileName(docName), creds.userName, creds.userPassword)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -220,6 +220,7 @@ Partial Public Class PropLogixLienSearch
                             ' uploading. Only rows with an id of 0 are uploaded.
                             If d.Cells("DocumentId").Value = 0 Then
                                 docId = UploadDocument(d.Cells("Path").Value)
+                                If docId = 0 Then Continue For
                                 documentIDList.Add(docId)
                                 d.Cells("DocumentId").Value = docId
                                 d.Cells(0).Value = 0
@@ -230,6 +231,7 @@ Partial Public Class PropLogixLienSearch
                             End If
                         Else
                             docId = UploadDocument(d.Cells("Path").Value)
+                            If docId = 0 Then Continue For
                             documentIDList.Add(docId)
                             d.Cells("DocumentId").Value = docId
                             d.Cells(0).Value = 0
@@ -361,7 +363,7 @@ Partial Public Class PropLogixLienSearch
 
                     Select Case PropLogixSelection
                         Case 0
-                            CritItemRec.TYPE = uxOrderTypesDropDown.SelectedValue & " - " & partnerName
+                            CritItemRec.TYPE = uxOrderTypesDropDown.SelectedItem.Text & " - " & partnerName
                         Case 1
                             CritItemRec.TYPE = "HOA Identification - " + partnerName
                         Case 2
@@ -373,9 +375,9 @@ Partial Public Class PropLogixLienSearch
                     End Select
 
                     CritItemRec.NAMEADDRX = partnerName
-                    ' Formatting to a date string and converting back drops the time of day, so
-                    ' the order date is midnight today.
-                    CritItemRec.ORDERDATE = CType(Format(Now(), "MM/dd/yyyy"), DateTime)
+                    ' Taking only the date part drops the time of day, so the order date is
+                    ' midnight today.
+                    CritItemRec.ORDERDATE = Now().Date
                     CritItemRec.CRITDATE = uxNeedByDatePicker.Text
                     CritItemRec.NOTES = uxInstructionsTextBox.Text.Trim
                     CritItemRec.OrderID = retVal.OrderIDFromLienSearchPartner
@@ -401,11 +403,11 @@ Partial Public Class PropLogixLienSearch
             uxProductTypesListBox.UncheckAllItems()
 
             ' The saved document list is reloaded only in cloud mode, where rows now carry new
-            ' DocumentIds. The order grid always reloads.
-            If docsInCloud Then _savedDocumentsThread.RunWorkerAsync()
+            ' DocumentIds. The order grid reloads unless a reload is already running.
+            If docsInCloud AndAlso Not _savedDocumentsThread.IsBusy Then _savedDocumentsThread.RunWorkerAsync()
             uxFilesWaitingBar.StartWaiting()
             uxFilesWaitingBar.Visible = True
-            _lienSearchDocuments.RunWorkerAsync()
+            If Not _lienSearchDocuments.IsBusy Then _lienSearchDocuments.RunWorkerAsync()
         End Using
     End Sub
 
