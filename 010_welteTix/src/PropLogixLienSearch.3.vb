@@ -53,7 +53,7 @@ Partial Public Class PropLogixLienSearch
                     If retVal Then
                         uxFilesWaitingBar.StartWaiting()
                         uxFilesWaitingBar.Visible = True
-                        _lienSearchDocuments.RunWorkerAsync()
+                        If Not _lienSearchDocuments.IsBusy Then _lienSearchDocuments.RunWorkerAsync()
                     End If
                 End Using
             Catch ex As Exception
@@ -142,10 +142,11 @@ Partial Public Class PropLogixLienSearch
             MessageBox.Show(ex.Message + vbCrLf + "at CancelOrder")
         End Try
 
-        ' This runs outside the Try, so the order grid reloads even when the cancel call failed.
+        ' This runs outside the Try, so the order grid reloads even when the cancel call failed,
+        ' unless a reload is already running.
         uxFilesWaitingBar.StartWaiting()
         uxFilesWaitingBar.Visible = True
-        _lienSearchDocuments.RunWorkerAsync()
+        If Not _lienSearchDocuments.IsBusy Then _lienSearchDocuments.RunWorkerAsync()
     End Sub
 
     Private Sub ViewDocument(e As GridViewCellEventArgs)
