@@ -67,6 +67,7 @@ Partial Public Class SafeEscrow
                     ' nonzero id is reused without uploading again.
                     If row.Cells("DocumentId").Value = 0 Then
                         DoxId = UploadDocument(row.Cells("Path").Value)
+                        If DoxId = 0 Then Exit Sub
 
                         tmpDoc.DocumentID = DoxId
                         tmpDoc.DocumentName = row.Cells("DocName").Value
@@ -88,6 +89,7 @@ Partial Public Class SafeEscrow
                     ' Outside cloud mode every selected row is uploaded, whatever DocumentId it
                     ' already holds.
                     DoxId = UploadDocument(row.Cells("Path").Value)
+                    If DoxId = 0 Then Exit Sub
                     tmpDoc.DocumentID = DoxId
                     tmpDoc.DocumentName = row.Cells("DocName").Value
                     tmpDoc.DocumentType = row.Cells("DocumentType").Value

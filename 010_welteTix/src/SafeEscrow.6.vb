@@ -48,6 +48,7 @@ Partial Public Class SafeEscrow
                 If docsInCloud Then
                     If row.Cells("DocumentId").Value = 0 Then
                         docID = UploadDocument(row.Cells("Path").Value)
+                        If docID = 0 Then Exit Sub
                         doc.DocumentID = docID
                         doc.DocumentName = CStr(row.Cells("DocName").Value)
                         doc.DocumentType = CStr(row.Cells("DocumentType").Value)
@@ -64,6 +65,7 @@ Partial Public Class SafeEscrow
                     End If
                 Else
                     docID = UploadDocument(row.Cells("Path").Value)
+                    If docID = 0 Then Exit Sub
                     doc.DocumentID = docID
                     doc.DocumentName = CStr(row.Cells("DocName").Value)
                     doc.DocumentType = CStr(row.Cells("DocumentType").Value)
