@@ -99,6 +99,13 @@ Partial Public Class SafeEscrow
                 End If
 
             Case "update"
+                For Each r In uxDocs.Rows
+                    If r.Cells("Selected").Value <> 0 AndAlso r.Cells("DocumentType").Value = String.Empty Then
+                        MsgBox("Please select document Type", MsgBoxStyle.Critical, Text)
+                        Return
+                    End If
+                Next
+
                 req.documents = New List(Of SEDocument)
                 ' Each selected row gets a document id. With cloud documents, a row whose
                 ' DocumentId is already set is reused rather than uploaded again. Otherwise the
