@@ -346,7 +346,7 @@ Partial Public Class SafeEscrow
             uxOrderswaitingBar.Visible = True
             uxOrderswaitingBar.StartWaiting()
             ' The history is reloaded so the new order, its holds and its exceptions appear.
-            _OrderDetailsThread.RunWorkerAsync()
+            If Not _OrderDetailsThread.IsBusy Then _OrderDetailsThread.RunWorkerAsync()
         End If
 
         GridWaitingBar.StopWaiting()

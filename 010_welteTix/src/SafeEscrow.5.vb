@@ -195,9 +195,8 @@ Partial Public Class SafeEscrow
                     uxOrderswaitingBar.Visible = True
                     uxOrderswaitingBar.StartWaiting()
                     ' BackgroundWorker throws InvalidOperationException if RunWorkerAsync is
-                    ' called while it is still busy. A second action submitted before the refresh
-                    ' finishes will hit this.
-                    _OrderDetailsThread.RunWorkerAsync()
+                    ' called while it is still busy, so a refresh still running is left to finish.
+                    If Not _OrderDetailsThread.IsBusy Then _OrderDetailsThread.RunWorkerAsync()
                 Else
                     MsgBox(clResponse.ErrorMessage, MsgBoxStyle.Critical, "Update Transaction")
                 End If
@@ -218,7 +217,7 @@ Partial Public Class SafeEscrow
 
                     uxOrderswaitingBar.Visible = True
                     uxOrderswaitingBar.StartWaiting()
-                    _OrderDetailsThread.RunWorkerAsync()
+                    If Not _OrderDetailsThread.IsBusy Then _OrderDetailsThread.RunWorkerAsync()
                 Else
                     MsgBox(brarizaResponse.ErrorMessage, MsgBoxStyle.Critical, "Cancel Transaction")
                 End If
@@ -503,7 +502,7 @@ Partial Public Class SafeEscrow
         ' service's current state.
         uxOrderswaitingBar.Visible = True
         uxOrderswaitingBar.StartWaiting()
-        _OrderDetailsThread.RunWorkerAsync()
+        If Not _OrderDetailsThread.IsBusy Then _OrderDetailsThread.RunWorkerAsync()
 
     End Sub
 
@@ -547,7 +546,7 @@ Partial Public Class SafeEscrow
 
             uxOrderswaitingBar.Visible = True
             uxOrderswaitingBar.StartWaiting()
-            _OrderDetailsThread.RunWorkerAsync()
+            If Not _OrderDetailsThread.IsBusy Then _OrderDetailsThread.RunWorkerAsync()
         Else
             MsgBox(ledgerResponse.ErrorMessage, MsgBoxStyle.Critical, "Error Printing Checks")
         End If
