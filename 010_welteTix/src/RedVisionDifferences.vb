@@ -193,14 +193,14 @@ Public Class RedVisionDifferences
                                     ' empty effective dates.
                                     If node.InnerText <> String.Empty Then
                                         Dim dtDate As DateTime = CDate(node.InnerText)
-                                        oldDate = dtDate.ToString("MM/dd/yyyy hh:mm:ss")
+                                        oldDate = dtDate.ToString("MM/dd/yyyy HH:mm:ss")
                                     End If
-                                    If Not String.Equals(oldDate, ccDate.ToString("MM/dd/yyyy hh:mm:ss"), StringComparison.CurrentCultureIgnoreCase) Then
+                                    If Not String.Equals(oldDate, ccDate.ToString("MM/dd/yyyy HH:mm:ss"), StringComparison.CurrentCultureIgnoreCase) Then
                                         diff = New DataDifferences
                                         diff.Code = node.Name
                                         diff.Name = node.Name
                                         diff.NewValue = oldDate
-                                        diff.CurrentValue = ccDate.ToString("MM/dd/yyyy hh:mm:ss")
+                                        diff.CurrentValue = ccDate.ToString("MM/dd/yyyy HH:mm:ss")
                                         diff.Description = "Commitment Effective Date"
                                         differences.Add(diff)
                                     End If
