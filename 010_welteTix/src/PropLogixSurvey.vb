@@ -220,8 +220,10 @@ Public Class PropLogixSurvey
         e.Result = JsonConvert.DeserializeObject(Of PropLogixSurveyReq)(CallBrariZaAPI(WebMethods.GETMethod, "/User/Survey/PropLogix/GetSurveyData?email=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" & clientId, ""))
     End Sub
     Private Sub _InitializeThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _InitializeThread.RunWorkerCompleted
-        ' If DoWork threw, reading e.Result raises an exception rather than returning Nothing.
-        If Not e.Result Is Nothing Then
+        ' If DoWork threw, its error is shown; reading e.Result would raise it again.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, Me.Text)
+        ElseIf Not e.Result Is Nothing Then
             Dim data = CType(e.Result, PropLogixSurveyReq)
             If data.success Then
                 uxSurveyType.DisplayMember = "Key"
@@ -373,7 +375,7 @@ Public Class PropLogixSurvey
         If e.Column.Index = 0 Then
             ' The lowercased Key of the chosen party type decides which field fills the name cell.
             Dim keyvaluepair = certparty.Where(Function(i) i.Value = e.Row.Cells(0).Value).FirstOrDefault
-            Select Case keyvaluepair.Key.ToLower
+            Select Case If(keyvaluepair.Key, String.Empty).ToLower
                 Case "buyer"
                     e.Row.Cells(1).Value = ccm.BNAMES
                 Case "lender"
@@ -422,7 +424,7 @@ Public Class PropLogixSurvey
             ' submission before any document is uploaded.
             If row.Cells(0).Value <> String.Empty Then
                 If row.Cells(1).Value = String.Empty Then
-                    MsgBox("Please enter Name for Certified Party - " & certparty(row.Cells(0).Value))
+                    MsgBox("Please enter Name for Certified Party - " & certparty.FirstOrDefault(Function(i) i.Value = row.Cells(0).Value).Key)
                     Exit Sub
                 End If
                 cert.CertifiedPartyType = row.Cells(0).Value
@@ -431,6 +433,11 @@ Public Class PropLogixSurvey
             End If
         Next
 
+        ' The file names are read before the upload loop: unticking a document there takes its
+        ' name out of these lists.
+        Dim titleCommitFile As String = If(uxTitleCommitFileName.SelectedIndex <> 0, uxTitleCommitFileName.Text, Nothing)
+        Dim schedBFile As String = If(uxSchedBFileName.SelectedIndex <> 0, uxSchedBFileName.Text, Nothing)
+        Dim tableAFile As String = If(uxTableAfilename.SelectedIndex <> 0, uxTableAfilename.Text, Nothing)
         Dim docuemntids = New List(Of Long)
         For Each documents In uxAttachDocumentsGridView.Rows
             ' Cells(0) is the selection flag, and any non-zero value means selected. It is reset
@@ -478,14 +485,14 @@ Public Class PropLogixSurvey
             .TitleCommitmentReview = uxTitleComitReview.Value
             .isRushBorder = uxRushCheckBox.Checked
             .isRefinance = uxisRefinance.Checked
-            If uxTitleCommitFileName.SelectedIndex <> 0 Then
-                .TitleCommitmentFileName = uxTitleCommitFileName.Text
+            If titleCommitFile IsNot Nothing Then
+                .TitleCommitmentFileName = titleCommitFile
             End If
-            If uxSchedBFileName.SelectedIndex <> 0 Then
-                .ScheduleBExceptionsFileName = uxSchedBFileName.Text
+            If schedBFile IsNot Nothing Then
+                .ScheduleBExceptionsFileName = schedBFile
             End If
-            If uxTableAfilename.SelectedIndex <> 0 Then
-                .TableAFIleName = uxTableAfilename.Text
+            If tableAFile IsNot Nothing Then
+                .TableAFIleName = tableAFile
             End If
             .documentIds = docuemntids
             .OrderTypeDescription = uxSurveyType.Text
@@ -498,9 +505,11 @@ Public Class PropLogixSurvey
             errorDesc = "**ERROR**"
             MessageBox.Show("Could not submit order." & vbCrLf & res.ErrorDescription)
         End If
-        uxFilesWaitingBar.StartWaiting()
-        uxFilesWaitingBar.Visible = True
-        _lienSearchDocuments.RunWorkerAsync()
+        If Not _lienSearchDocuments.IsBusy Then
+            uxFilesWaitingBar.StartWaiting()
+            uxFilesWaitingBar.Visible = True
+            _lienSearchDocuments.RunWorkerAsync()
+        End If
 
     End Sub
 
@@ -555,9 +564,11 @@ Public Class PropLogixSurvey
         credsCollab = ChangeCollaborationCredentials(clientId, creds, credsCollab, partner)
         uxPartnerLogin.Text = credsCollab.Credential.CollabUserName
 
-        uxFilesWaitingBar.StartWaiting()
-        uxFilesWaitingBar.Visible = True
-        _InitializeThread.RunWorkerAsync()
+        If Not _InitializeThread.IsBusy Then
+            uxFilesWaitingBar.StartWaiting()
+            uxFilesWaitingBar.Visible = True
+            _InitializeThread.RunWorkerAsync()
+        End If
     End Sub
 
     Private Sub uxLienSearchDocumentsGridView_CellFormatting(sender As Object, e As CellFormattingEventArgs) Handles uxLienSearchDocumentsGridView.CellFormatting
