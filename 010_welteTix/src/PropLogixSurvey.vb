@@ -451,6 +451,7 @@ Public Class PropLogixSurvey
                     ' is uploaded again.
                     If documents.Cells("DocumentId").Value = 0 Then
                         docId = UploadDocument(documents.Cells("Path").Value)
+                        If docId = 0 Then Continue For
                         docuemntids.Add(docId)
                         documents.Cells("DocumentId").Value = docId
                         documents.Cells(0).Value = 0
@@ -462,6 +463,7 @@ Public Class PropLogixSurvey
 
                 Else
                     docId = UploadDocument(documents.Cells("Path").Value)
+                    If docId = 0 Then Continue For
                     docuemntids.Add(docId)
                     documents.Cells("DocumentId").Value = docId
                     documents.Cells(0).Value = 0
