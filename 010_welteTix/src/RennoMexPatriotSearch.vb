@@ -147,11 +147,15 @@ Public Class RennoMexPatriotSearch
             'refresh grids
             Me.uxOrdersWaitingBar.StartWaiting()
             Me.uxOrdersWaitingBar.Visible = True
-            Me._patriotOrdersThread.RunWorkerAsync()
+            If Not Me._patriotOrdersThread.IsBusy Then
+                Me._patriotOrdersThread.RunWorkerAsync()
+            End If
 
             Me.uxDocumentsWaitingBar.StartWaiting()
             Me.uxDocumentsWaitingBar.Visible = True
-            Me._DocumentsThread.RunWorkerAsync()
+            If Not Me._DocumentsThread.IsBusy Then
+                Me._DocumentsThread.RunWorkerAsync()
+            End If
         Else
             MsgBox("Please select atleast 1 party to search", MsgBoxStyle.Critical, "SDN Search")
         End If
@@ -189,14 +193,19 @@ Public Class RennoMexPatriotSearch
         Me.uxOrdersWaitingBar.StopWaiting()
         Me.uxOrdersWaitingBar.Visible = False
 
-        Me.uxOrdersGridView.DataSource = patriotOrders
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, Me.Text)
+        Else
+            Me.uxOrdersGridView.DataSource = patriotOrders
+        End If
     End Sub
 
     Private Sub _DocumentsThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _DocumentsThread.DoWork
-        ' The list is rebuilt on every run, so a refresh does not leave duplicate rows.
-        docs.Clear()
+        ' A new list is built on every run, so a refresh does not leave duplicate rows and the list
+        ' the grid shows is not changed under it.
+        docs = New List(Of ccLink.tblDocument)
         If docsInCloud Then
-            docs = JsonConvert.DeserializeObject(Of List(Of ccLink.tblDocument))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "PatriotSearch/GetPatriotDocuments?CCMasterID=" & ccMasterId & "&clientID=" & clientId.ToString & "&Partner=" & partner, ""))
+            docs = If(JsonConvert.DeserializeObject(Of List(Of ccLink.tblDocument))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "PatriotSearch/GetPatriotDocuments?CCMasterID=" & ccMasterId & "&clientID=" & clientId.ToString & "&Partner=" & partner, "")), New List(Of ccLink.tblDocument))
         Else
             Dim archiveDocsPath As String = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(args(1).Trim), files() As System.IO.FileInfo
             If System.IO.Directory.Exists(archiveDocsPath) Then
