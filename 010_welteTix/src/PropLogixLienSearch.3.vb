@@ -379,7 +379,7 @@ Partial Public Class PropLogixLienSearch
                     ' Taking only the date part drops the time of day, so the order date is
                     ' midnight today.
                     CritItemRec.ORDERDATE = Now().Date
-                    CritItemRec.CRITDATE = uxNeedByDatePicker.Text
+                    CritItemRec.CRITDATE = uxNeedByDatePicker.Value.Date
                     CritItemRec.NOTES = uxInstructionsTextBox.Text.Trim
                     CritItemRec.OrderID = retVal.OrderIDFromLienSearchPartner
                     Dim HasDuplicateRecs As Integer
