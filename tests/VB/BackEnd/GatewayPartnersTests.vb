@@ -27,6 +27,25 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub PropLogixLienSearchIsKeptAsARequiredItemNamedByItsOrderType()
+        Using run As New GatewayRun("PL-1", "FL", "Pinellas", 6802)
+            run.Put("gatewaypartners/pl.json", "{ ""Section"": ""Lien"", ""ShortName"": ""PropLogix"", ""States"": [""FL""] }")
+            run.Put("partnerlists/pl.json", "{ ""Partner"": ""PropLogix"", ""List"": ""OrderTypes"", ""Items"": { ""Lien Search"": ""1"", ""Municipal Search"": ""5"" } }")
+            run.Credentials("ProLienSearch")
+
+            Dim noted = run.Start(1, "PL-1", "MainForm|partner|PropLogix", "PropLogixLienSearch|await|uxOrderTypesDropDown|Lien Search",
+                "PropLogixLienSearch|press|uxGetLienSearchButton", "PropLogixLienSearch|rows|uxLienSearchDocumentsGridView|1|OrderID", "PropLogixLienSearch|close")
+            Assert.Equal({"uxOrderTypesDropDown: Lien Search", "row: 1", "result: **SUCCESS**"}, noted)
+            Dim engine As New CALMENO.DAL.DBF.DbRoutines
+            engine.InitializeCodebase(run.DataPath)
+            Dim items = New welteTix.CritItemsDAL(run.DataPath, engine).GetRecord("PL-1")
+            engine.FinishCodebase()
+            ' TYPE is 20 characters wide: "Lien Search - PropLogix" is kept as far as it fits.
+            Assert.Equal({$"Lien Search - PropLo {Today:MM/dd/yyyy}"}, items.Select(Function(c) $"{c.TYPE.Trim()} {c.ORDERDATE:MM/dd/yyyy}").ToArray())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SurveyOrderFormAsksForThePhoneThenFilesTheOrderThatTheNextVisitLists()
         Using run As New GatewayRun("GW-2", "FL", "Pinellas")
             run.Put("gatewaypartners/williams.json", "{ ""Section"": ""Survey"", ""ShortName"": ""Williams Surveying"", ""States"": [""FL""], ""Counties"": [""Pinellas""] }")

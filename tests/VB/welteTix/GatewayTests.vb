@@ -143,6 +143,30 @@ Public Class GatewayTests
             End Using
         End Function
 
+        ''' <summary>
+        ''' The file's buyer and seller share a name (a transfer to oneself): the last four digits typed
+        ''' for the party picked in Clear2Go's list; answers each party's type and the digits it holds.
+        ''' </summary>
+        Public Function Clear2GoDigitsOfTheSecondOfTwoNamesakes() As String
+            Dim parties As New BsInfoDAL(Company & "DATA\", Engine)
+            For Each flag In {"B", "S"}
+                Dim person = parties.Initialize_Field_Values()
+                person.BSFLAG = flag : person.BSORDER = 1 : person.BSFIRST = "Pat" : person.BSLASTNAME = "Lee" : person.BSNAME = "Pat Lee"
+                parties.AddRecord(person, "CC-1001")
+            Next
+            Using form As New RennoMexClear2Gofrm With {.args = Args, .dbEngine = Engine}
+                Return Shown(form, Function(f)
+                                       Dim grid = CType(Member(f, "rgBuyersSellers"), RadGridView)
+                                       If grid.Rows.Count < 2 Then Return Nothing
+                                       grid.Rows(0).IsSelected = False
+                                       grid.Rows(1).IsSelected = True
+                                       Member(f, "txtSSN").Text = "4321"
+                                       CType(Member(f, "btnUpdateSSN"), RadButton).PerformClick()
+                                       Return String.Join("|", f.SSNs.Select(Function(p) p.TYPE & ":" & p.SSN))
+                                   End Function)
+            End Using
+        End Function
+
         Public Function JalsaLorTitleSearch() As String
             Using form As New JalsaLorTitleSearch With {.args = Args, .creds = ann, .dbEngine = engine, .partner = "JALROVIO"}
                 Return Shown(form, Function(f) String.Join("|", f.Text, Member(f, "txtStreetNum").Text, Member(f, "txtStreetName").Text, Member(f, "txtCity").Text,
@@ -183,6 +207,11 @@ Public Class GatewayTests
     Public Sub PropLogixSurveyOpensOnTheFilesPropertyAndDates()
         Assert.Equal("Services Gateway - Survey (PropLogix) - CC-1001|12 Oak Lane Unit 3|Leon|05/17/2026|-- Please Select --",
                      InBackEnd(5286, Function(job) job.PropLogixSurvey()))
+    End Sub
+
+    <Fact>
+    Public Sub Clear2GoPutsTheDigitsOnThePartyPickedWhenBuyerAndSellerShareAName()
+        Assert.Equal("Buyer 1:|Seller 1:4321", InBackEnd(6801, Function(job) job.Clear2GoDigitsOfTheSecondOfTwoNamesakes(), False))
     End Sub
 
     <Fact>
