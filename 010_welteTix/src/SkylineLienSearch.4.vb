@@ -74,7 +74,7 @@ Partial Public Class SkyLineLienSearch
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(If(e.Error, ex).Message)
         End Try
     End Sub
 
