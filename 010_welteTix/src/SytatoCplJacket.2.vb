@@ -211,7 +211,7 @@ Partial Public Class SytatoCplJacket
 
 
                 uxCplAgencyDropDown.DataSource = tmpData.settlementAgencyList
-                uxCplAgencyDropDown.SelectedIndex = 0
+                If tmpData.settlementAgencyList.Count > 0 Then uxCplAgencyDropDown.SelectedIndex = 0
 
             End If
 
@@ -259,9 +259,9 @@ Partial Public Class SytatoCplJacket
     ''' </summary>
     Private Sub _cplJacketDocumentsThread_DoWork(sender As Object, e As DoWorkEventArgs) Handles _cplJacketDocumentsThread.DoWork
 
-        ' The cloud branch replaces the list, but the archive branch appends to it, so it must
-        ' start empty.
-        docs.Clear()
+        ' The cloud branch replaces the list, but the archive branch appends to it, so it starts
+        ' from a new, empty one; the grid keeps the old one until RunWorkerCompleted.
+        docs = New List(Of ccLink.tblDocument)
 
         If docsInCloud = True Then
 
