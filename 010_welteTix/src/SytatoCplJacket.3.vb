@@ -32,6 +32,12 @@ Partial Public Class SytatoCplJacket
     End Sub
 
     Private Sub _cplJacketsOrdersThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _cplJacketsOrdersThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            ordersWaitingBar.Visible = False
+            ordersWaitingBar.StopWaiting()
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, Text)
+            Exit Sub
+        End If
         'rebind the grid with the data
         uxOrdersGridView.TableElement.BeginUpdate()
         ' Clearing first keeps repeated refreshes from stacking sort descriptors. Newest orders
@@ -257,17 +263,22 @@ Partial Public Class SytatoCplJacket
             Dim jacketRes As SytatoAccessIntegrationNewJacketResponse = Nothing
 
 
-            ' GetResponse throws a WebException on an error status, so only successful responses
-            ' reach the success check.
-            Using sr As StreamReader = New StreamReader(httpReq.GetResponse().GetResponseStream())
-                Dim result = sr.ReadToEnd()
-                jacketRes = serializer.Deserialize(Of SytatoAccessIntegrationNewJacketResponse)(result)
-                ' Exiting here also skips the grid refresh at the end of this method.
-                If jacketRes.success = False Then
-                    MsgBox(jacketRes.errorMessage, MsgBoxStyle.Critical, Text)
-                    Exit Sub
-                End If
-            End Using
+            ' GetResponse throws a WebException on an error status or a timeout, which is shown
+            ' like a refused order; only successful responses reach the success check.
+            Try
+                Using sr As StreamReader = New StreamReader(httpReq.GetResponse().GetResponseStream())
+                    Dim result = sr.ReadToEnd()
+                    jacketRes = serializer.Deserialize(Of SytatoAccessIntegrationNewJacketResponse)(result)
+                    ' Exiting here also skips the grid refresh at the end of this method.
+                    If jacketRes.success = False Then
+                        MsgBox(jacketRes.errorMessage, MsgBoxStyle.Critical, Text)
+                        Exit Sub
+                    End If
+                End Using
+            Catch ex As System.Net.WebException
+                MsgBox(ex.Message, MsgBoxStyle.Critical, Text)
+                Exit Sub
+            End Try
 
             ' In VB, a string equal to Nothing compares equal to String.Empty, so a missing field
             ' also skips the upload and the insert.
@@ -322,6 +333,7 @@ Partial Public Class SytatoCplJacket
             sJacket.dbEngine = dbEngine
             sJacket.args = args
             sJacket.ShowDialog()
+            sJacket.Dispose()
 
         End If
 
@@ -355,7 +367,7 @@ Partial Public Class SytatoCplJacket
         If uxCplAgencyDropDown.SelectedItem Is Nothing Then Exit Sub
         ' No metadata is requested when the selected value is "-1".
         If uxCplAgencyDropDown.SelectedValue <> "-1" Then
-            metadata = Newtonsoft.Json.JsonConvert.DeserializeObject(Of sytatoMetaDataResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetAllMetadataByAgencyID?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + clientId.ToString() + "&CCMasterID=" & ccMasterId & "&agencyID=" & uxCplAgencyDropDown.SelectedValue, ""))
+            metadata = Newtonsoft.Json.JsonConvert.DeserializeObject(Of sytatoMetaDataResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetAllMetadataByAgencyID?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + clientId.ToString() + "&CCMasterID=" & ccMasterId & "&agencyID=" & Uri.EscapeDataString(CStr(uxCplAgencyDropDown.SelectedValue)), ""))
             If metadata.success Then
                 If metadata.lAgency IsNot Nothing AndAlso metadata.lAgency.Count > 0 Then
                     ' Only the first agency entry in the response is used.
@@ -449,6 +461,7 @@ Partial Public Class SytatoCplJacket
         form.ShowDialog()
         ' SelAtty is Nothing when nothing was chosen, which clears the label below.
         selApprovedAttorney = form.SelAtty
+        form.Dispose()
         form = Nothing
         If selApprovedAttorney IsNot Nothing Then
             Dim vendor As New System.Text.StringBuilder
@@ -478,7 +491,7 @@ Partial Public Class SytatoCplJacket
     ''' is left empty and the message is shown; the text box keeps the file's own clause.
     ''' </summary>
     Private Sub GetSuccessorLanguage()
-        Dim successors = Newtonsoft.Json.JsonConvert.DeserializeObject(Of SuccessorLanguageListMetaDataResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetSuccessorLanguageList?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + clientId.ToString() + "&CCMasterID=" & ccMasterId & "&agencyID=" & uxCplAgencyDropDown.SelectedValue, ""))
+        Dim successors = Newtonsoft.Json.JsonConvert.DeserializeObject(Of SuccessorLanguageListMetaDataResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Sytato/CPLJacket/GetSuccessorLanguageList?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + clientId.ToString() + "&CCMasterID=" & ccMasterId & "&agencyID=" & Uri.EscapeDataString(CStr(uxCplAgencyDropDown.SelectedValue)), ""))
         uxSuccessorDropDown.DataSource = Nothing
         If successors IsNot Nothing AndAlso successors.success Then
             uxSuccessorDropDown.DisplayMember = "Text"
