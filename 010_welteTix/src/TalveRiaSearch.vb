@@ -27,6 +27,7 @@ Public Class TalveRiaSearch
     Private WithEvents _initializeThread As New System.ComponentModel.BackgroundWorker()
     Private WithEvents _updateThread As New System.ComponentModel.BackgroundWorker()
     Private responses() As ccLink.tblTitlePartnerResponse = Nothing
+    Private _reloadTitleSearchDocs As Boolean = False
 
     Private Sub TalveRiaSearch_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = String.Format("Services Gateway - SearchCONNECT - {0}", args(1).Trim)
@@ -95,12 +96,14 @@ Public Class TalveRiaSearch
         If String.IsNullOrEmpty(property1.PROPCOUNTY) Then
             MsgBox("Property County is missing. Please enter the value before ordering Title Search", MsgBoxStyle.Critical, Me.Text)
             Me.Close()
+            Return
         End If
         Dim bsInfoDao As New BsInfoDAL(Me.args(2), Me.dbEngine)
         Dim bsInfoList As List(Of BSINFO) = bsInfoDao.GetRecord(Me.args(1))
         If bsInfoList Is Nothing OrElse bsInfoList.Count = 0 Then
             MsgBox("Buyer or Seller Information is required. Please enter the value before ordering Title Search", MsgBoxStyle.Critical, Me.Text)
             Me.Close()
+            Return
         End If
 
         Dim zipDao As New ZipCodeDAL(Me.args(2), Me.dbEngine)
@@ -129,8 +132,8 @@ Public Class TalveRiaSearch
     Private Sub _initializeThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _initializeThread.RunWorkerCompleted
         uxInitialLoadWaitingbar.Visible = False
         uxInitialLoadWaitingbar.StopWaiting()
-        ' e.Result is Nothing when the worker threw, and then no office list is bound.
-        If e.Result IsNot Nothing Then
+        ' When the worker threw or returned Nothing, no office list is bound.
+        If e.Error Is Nothing AndAlso e.Result IsNot Nothing Then
             Dim initializeOutput As TalveRiaAvailableissuingofficeResponse = DirectCast(e.Result, TalveRiaAvailableissuingofficeResponse)
             If initializeOutput.success Then
                 ' Display and value members are set before the data source, so the bound items use
@@ -189,7 +192,7 @@ Public Class TalveRiaSearch
     ''' <summary>
     ''' Besides the order list, this worker fills the responses field. Because that happens before
     ''' RunWorkerCompleted binds the grid, the Refresh cell formatting already sees the responses.
-    ''' Any exception leaves e.Result as Nothing, and the grid is then bound to Nothing.
+    ''' Any exception is passed to RunWorkerCompleted, which reports it and leaves the grid as it is.
     ''' </summary>
     Private Sub TitleSearchDocsThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles TitleSearchDocsThread.DoWork
         Try
@@ -204,6 +207,7 @@ Public Class TalveRiaSearch
             End Using
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -231,6 +235,17 @@ Public Class TalveRiaSearch
     Private Sub TitleSearchDocsThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles TitleSearchDocsThread.RunWorkerCompleted
         uxFilesWaitingBar.Visible = False
         uxFilesWaitingBar.StopWaiting()
+        If _reloadTitleSearchDocs Then
+            _reloadTitleSearchDocs = False
+            uxFilesWaitingBar.Visible = True
+            uxFilesWaitingBar.StartWaiting()
+            TitleSearchDocsThread.RunWorkerAsync()
+            Return
+        End If
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, Me.Text)
+            Return
+        End If
         Me.uxTitleSearchDocumentsGridView.AutoGenerateColumns = False
         Me.uxTitleSearchDocumentsGridView.DataSource = e.Result
         HelperFunctions.ResizeGridColumns(uxTitleSearchDocumentsGridView)
@@ -293,7 +308,7 @@ Public Class TalveRiaSearch
         End If
 
         Dim errMsg As String = String.Empty
-        Dim EMAIL_ADDRESS_VALIDATOR_RGX As String = "^[\w!#$%&'*+\-/=?\^_`{|}~]+(\.[\w!#$%&'*+\-/=?\^_`{|}~]+)*" & "@((([\-\w]+\.)+[a-zA-Z]{2,4})|(([0-9]{1,3}\.){3}[0-9]{1,3}))\z"
+        Dim EMAIL_ADDRESS_VALIDATOR_RGX As String = "^[\w!#$%&'*+\-/=?\^_`{|}~]+(\.[\w!#$%&'*+\-/=?\^_`{|}~]+)*" & "@((([\-\w]+\.)+[a-zA-Z]{2,})|(([0-9]{1,3}\.){3}[0-9]{1,3}))\z"
 
         Dim EMAIL_ADDRESS_VALIDATOR As Regex = New Regex(EMAIL_ADDRESS_VALIDATOR_RGX)
         Dim AdditionalNoticicationEmails As New List(Of String)
@@ -309,7 +324,7 @@ Public Class TalveRiaSearch
                     Dim matchEmails As MatchCollection = EMAIL_ADDRESS_VALIDATOR.Matches(emlntf)
 
                     If (matchEmails.Count = 0) Then
-                        errEmlMsg = emlntf & Environment.NewLine
+                        errEmlMsg &= emlntf & Environment.NewLine
                     End If
                 End If
             Next
@@ -330,6 +345,7 @@ Public Class TalveRiaSearch
                     ' nonzero id is reused without uploading again.
                     If documentToUpload.Cells(3).Value = 0 Then
                         documentId = UploadDocument(documentToUpload.Cells(2).Value)
+                        If documentId = 0 Then Return
                         documentsList.Add(documentId)
                         documentToUpload.Cells(3).Value = documentId
                         documentToUpload.Cells(0).Value = 0
@@ -340,6 +356,7 @@ Public Class TalveRiaSearch
                     End If
                 Else
                     documentId = UploadDocument(documentToUpload.Cells(2).Value)
+                    If documentId = 0 Then Return
                     documentsList.Add(documentId)
                     documentToUpload.Cells(3).Value = documentId
                     documentToUpload.Cells(0).Value = 0
@@ -372,11 +389,15 @@ Public Class TalveRiaSearch
             MsgBox(errMsg, MsgBoxStyle.Critical, Me.Text)
         End If
 
-        ' The order list is reloaded whether or not the order succeeded. RunWorkerAsync throws if
-        ' the worker is still busy from an earlier load.
-        uxFilesWaitingBar.Visible = True
-        uxFilesWaitingBar.StartWaiting()
-        TitleSearchDocsThread.RunWorkerAsync()
+        ' The order list is reloaded whether or not the order succeeded. If the worker is still
+        ' busy from an earlier load, the reload runs when that load completes.
+        If TitleSearchDocsThread.IsBusy Then
+            _reloadTitleSearchDocs = True
+        Else
+            uxFilesWaitingBar.Visible = True
+            uxFilesWaitingBar.StartWaiting()
+            TitleSearchDocsThread.RunWorkerAsync()
+        End If
         ' Clears the product checks so the next order starts with none selected.
         For Each node As Telerik.WinControls.UI.RadTreeNode In uxProducts.CheckedNodes
             node.Checked = False
