@@ -10,6 +10,7 @@ Public Class SimplifileDocument
     Public types As New List(Of String)
 
     Public selDocs As New List(Of Models.Simplifile.Documents)
+    Private boldRowFont As Font
 
     ''' <summary>
     ''' The combo source and the grid rows are bound once, here. Callers must fill types and myDocs
@@ -38,6 +39,7 @@ Public Class SimplifileDocument
     End Sub
     Private Sub uxDocsGridView_CellEditorInitialized(sender As Object, e As GridViewCellEventArgs) Handles uxDocsGridView.CellEditorInitialized
         If e.Column.Name = "DocType" Then
+            RemoveHandler CType(CType(Me.uxDocsGridView.ActiveEditor, RadDropDownListEditor).EditorElement, RadDropDownListEditorElement).PopupOpening, AddressOf AdjustWidth_PopupOpened
             AddHandler CType(CType(Me.uxDocsGridView.ActiveEditor, RadDropDownListEditor).EditorElement, RadDropDownListEditorElement).PopupOpening, AddressOf AdjustWidth_PopupOpened
         End If
     End Sub
@@ -135,8 +137,8 @@ Public Class SimplifileDocument
             Dim pkgDoc = (From d In packageDocs Where d.name.ToLower = e.RowElement.RowInfo.Cells(1).Value.ToString.ToLower).SingleOrDefault
             If pkgDoc IsNot Nothing Then ' this doc already exists in package, don't allow to upload it
                 e.RowElement.ForeColor = Color.Blue
-                Dim newfont As Font = New Font(uxDocsGridView.Font, FontStyle.Bold)
-                e.RowElement.Font = newfont
+                If boldRowFont Is Nothing Then boldRowFont = New Font(uxDocsGridView.Font, FontStyle.Bold)
+                e.RowElement.Font = boldRowFont
                 e.RowElement.Data.Cells(2).Value = pkgDoc.instrumentType
                 Dim doc As Models.Simplifile.Documents = TryCast(e.RowElement.RowInfo.DataBoundItem, Models.Simplifile.Documents)
                 doc.Opened = True
