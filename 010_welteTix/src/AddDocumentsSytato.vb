@@ -161,6 +161,7 @@ Public Class AddDocumentsSytato
         If e.Column.Name = "DocType" Then
             Dim editorElement As RadDropDownListEditorElement = _
                DirectCast(DirectCast(Me.uxDocsGridView.ActiveEditor, RadDropDownListEditor).EditorElement, RadDropDownListEditorElement)
+            RemoveHandler editorElement.PopupOpening, AddressOf AdjustWidth_PopupOpened
             AddHandler editorElement.PopupOpening, AddressOf AdjustWidth_PopupOpened
         End If
 
