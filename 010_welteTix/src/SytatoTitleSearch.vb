@@ -227,7 +227,7 @@ Public Class SytatoTitleSearch
 
     ''' <summary>
     ''' Sends each checked document to the order, one POST at a time. Rows whose Id is 0 are local
-    ''' files and are uploaded first; a failed upload sends docID 0.
+    ''' files and are uploaded first; a failed upload is not sent.
     ''' </summary>
     Private Sub SubmitDocuments(orderGuid As String)
         Dim noDocsAreChecked As Boolean = False
@@ -269,6 +269,7 @@ Public Class SytatoTitleSearch
 
                     .docType = "Customer Hidden"
                 End With
+                If sytatoDocUpdateRequest.docID = 0 Then Continue For
 
                 Dim requestSerializer As JavaScriptSerializer = New JavaScriptSerializer()
                 requestSerializer.MaxJsonLength = Integer.MaxValue
