@@ -186,6 +186,19 @@ Public Class DbfTests
     End Sub
 
     <Fact>
+    Public Sub ASettlementLineIsFoundByTheDescriptionAskedForAndNoneWhenNoLineHasIt()
+        ' FloridaHomestead adds its line when this lookup gives Nothing, else adds to the line given.
+        Dim dal As New welteTix.SetlChrgsDAL(dataPath, engine)
+        For Each line In {(1301, "Recording Fees"), (1302, "Tax Stamps")}
+            Dim charge = dal.Initialize_Field_Values()
+            charge.SITMNO = line.Item1 : charge.SITMDESC = line.Item2 : charge.SITMBUYER = 10
+            Assert.True(dal.AddRecord(charge, "CC-7"))
+        Next
+        Assert.Equal(1301, dal.GetRecord("CC-7", "recording fees").SITMNO)
+        Assert.Null(dal.GetRecord("CC-7", "Florida Homestead Check"))
+    End Sub
+
+    <Fact>
     Public Sub DeletingAServiceAnotherUserHasLockedFailsInsteadOfHanging()
         Dim services As New ServicesDAL(dataPath, engine)
         Assert.True(services.AddRecord(New SERVICE With {.STATE = "FL", .NAME = "Courier", .TYPE = "F", .AMOUNT = 25, .GROUP = 1, .ID = 7, .UPGRADE = False}, False))
