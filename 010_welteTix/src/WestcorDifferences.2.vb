@@ -231,10 +231,10 @@ Partial Public Class WestcorDifferences
                                     If tTime = "-1" Then
                                         effDate = xeffDate
                                     Else
-                                        If tTime.Length < 6 Then tTime = "0" + tTime
+                                        If tTime.Length < 6 Then tTime = tTime.PadLeft(6, "0"c)
                                         tTime = Mid(tTime, 1, 2) + ":" + Mid(tTime, 3, 2) + ":" + Mid(tTime, 5)
-                                        ' EFFTIME holds the time as HHMMSS digits. One leading
-                                        ' zero is added to a five-digit value before splitting, so
+                                        ' EFFTIME holds the time as HHMMSS digits. Leading zeros
+                                        ' are restored to six digits before splitting, so
                                         ' 93000 becomes "093000" and then "09:30:00", which is
                                         ' joined to the date and parsed.
                                         tEffDate = CDate("#" + xeffDate + " " + tTime + "#")
