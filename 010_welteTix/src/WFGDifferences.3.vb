@@ -439,70 +439,68 @@ Partial Public Class WFGDifferences
 
 
                             Case "PROPSTREET2"
-                                ' At most one property is added here. Index 1 exists only if the
-                                ' file already held a property or a first-property row was applied
-                                ' earlier in the grid.
-                                If ccFile.Property.Count < 2 Then
+                                ' Blank properties are added here until index 1 exists.
+                                While ccFile.Property.Count < 2
                                     Dim pr As New ccLink.PROPERTY
                                     properties.Add(pr)
                                     ccFile.Property = properties.ToArray
-                                End If
+                                End While
                                 ccFile.Property(1).PROPSTREET = row.Cells("New").Value
                                 updateProperty = True
                             Case "PROPCITY2"
-                                If ccFile.Property.Count < 2 Then
+                                While ccFile.Property.Count < 2
                                     Dim pr As New ccLink.PROPERTY
                                     properties.Add(pr)
                                     ccFile.Property = properties.ToArray
-                                End If
+                                End While
                                 ccFile.Property(1).PROPCITY = row.Cells("New").Value
                                 updateProperty = True
                             Case "PROPSTATE2"
-                                If ccFile.Property.Count < 2 Then
+                                While ccFile.Property.Count < 2
                                     Dim pr As New ccLink.PROPERTY
                                     properties.Add(pr)
                                     ccFile.Property = properties.ToArray
-                                End If
+                                End While
                                 ccFile.Property(1).PROPSTATE = row.Cells("New").Value
                                 updateProperty = True
                             Case "PROPZIP2"
-                                If ccFile.Property.Count < 2 Then
+                                While ccFile.Property.Count < 2
                                     Dim pr As New ccLink.PROPERTY
                                     properties.Add(pr)
                                     ccFile.Property = properties.ToArray
-                                End If
+                                End While
                                 ccFile.Property(1).PROPZIP = row.Cells("New").Value
                                 updateProperty = True
                             Case "UNITNO2"
-                                If ccFile.Property.Count < 2 Then
+                                While ccFile.Property.Count < 2
                                     Dim pr As New ccLink.PROPERTY
                                     properties.Add(pr)
                                     ccFile.Property = properties.ToArray
-                                End If
+                                End While
                                 ccFile.Property(1).UNITNO = row.Cells("New").Value
                                 updateProperty = True
                             Case "PARCELID2"
-                                If ccFile.Property.Count < 2 Then
+                                While ccFile.Property.Count < 2
                                     Dim pr As New ccLink.PROPERTY
                                     properties.Add(pr)
                                     ccFile.Property = properties.ToArray
-                                End If
+                                End While
                                 ccFile.Property(1).PARCELID = row.Cells("New").Value
                                 updateProperty = True
                             Case "PROPCOUNTY2"
-                                If ccFile.Property.Count < 2 Then
+                                While ccFile.Property.Count < 2
                                     Dim pr As New ccLink.PROPERTY
                                     properties.Add(pr)
                                     ccFile.Property = properties.ToArray
-                                End If
+                                End While
                                 ccFile.Property(1).PROPCOUNTY = row.Cells("New").Value
                                 updateProperty = True
                             Case "SHORTLEGAL2"
-                                If ccFile.Property.Count < 2 Then
+                                While ccFile.Property.Count < 2
                                     Dim pr As New ccLink.PROPERTY
                                     properties.Add(pr)
                                     ccFile.Property = properties.ToArray
-                                End If
+                                End While
                                 ccFile.Property(1).SHORTLEGAL = row.Cells("New").Value
                                 updateProperty = True
                         End Select
@@ -587,12 +585,12 @@ Partial Public Class WFGDifferences
 
                 ' The legal text is saved only when its box is ticked and the text is not empty.
                 ' It is stored as parcel type "LGL" against the first property.
-                If uxLegalCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On AndAlso legal <> String.Empty Then
+                If uxLegalCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On AndAlso legal <> String.Empty AndAlso ccFile.Property.Count > 0 AndAlso ccFile.Property(0).PROPIDENT IsNot Nothing Then
                     'Save the legal
                     Dim parcel As New ccLink.PARCEL
                     parcel.TYPECODE = "LGL"
-                    ' This needs at least one property. PROPID.Value throws when the first
-                    ' property has no PROPIDENT, which ends the Try and skips the texts after it.
+                    ' This needs at least one property whose PROPIDENT is set, so the text is
+                    ' skipped otherwise.
                     parcel.PROPID = ccFile.Property(0).PROPIDENT
                     parcel.TEXT = legal
                     Dim parcelDal As New ParcelDAL(args(2), dbEngine)
@@ -603,7 +601,7 @@ Partial Public Class WFGDifferences
 
                 ' The requirements text is saved the same way as type "CAR". It is skipped when
                 ' unticked or empty.
-                If uxRequirementsCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On AndAlso resultReq <> String.Empty Then
+                If uxRequirementsCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On AndAlso resultReq <> String.Empty AndAlso ccFile.Property.Count > 0 AndAlso ccFile.Property(0).PROPIDENT IsNot Nothing Then
                     Dim parcel As New ccLink.PARCEL
                     parcel.TYPECODE = "CAR"
                     parcel.PROPID = ccFile.Property(0).PROPIDENT
@@ -614,7 +612,7 @@ Partial Public Class WFGDifferences
 
                 ' The exceptions text is saved the same way as type "CE". It is skipped when
                 ' unticked or empty.
-                If uxExceptionsCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On AndAlso resultExc <> String.Empty Then
+                If uxExceptionsCheckBox.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On AndAlso resultExc <> String.Empty AndAlso ccFile.Property.Count > 0 AndAlso ccFile.Property(0).PROPIDENT IsNot Nothing Then
                     Dim parcel As New ccLink.PARCEL
                     parcel.TYPECODE = "CE"
                     parcel.PROPID = ccFile.Property(0).PROPIDENT
@@ -623,7 +621,7 @@ Partial Public Class WFGDifferences
                     Dim result As String = parcelDal.SaveParcel(parcel, args(1).Trim, parcel.PROPID.Value, parcel.TYPECODE)
                 End If
             Catch ex As Exception
-
+                System.Windows.Forms.MessageBox.Show("Not all changes could be saved." & Environment.NewLine & ex.Message)
             End Try
 
 
