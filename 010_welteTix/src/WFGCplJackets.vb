@@ -221,14 +221,14 @@ Public Class WFGCplJackets
                         "Client/CPLJacket/WFG/WFGCreateCPL?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString &
                         "&CCMasterID=" & CcMasterId & "&agency=" & uxCplAgencyDropDown.SelectedValue & "&StateID=" & uxCplStateDropDown.SelectedValue &
                         "&typeproperty=" & entProperty.PROPTYPE & "&letterTypeValue=" & uxCplLetterTypes.SelectedValue &
-                        "&letterTypeName=" & uxCplLetterTypes.Text & "&mortgageclause=" & uxCplClausesDropDown.SelectedValue &
+                        "&letterTypeName=" & Uri.EscapeDataString(uxCplLetterTypes.Text) & "&mortgageclause=" & uxCplClausesDropDown.SelectedValue &
                         "&approvedattorney=" & uxCplAttorneyDropDown.SelectedValue & "&cplLendName=false", String.Empty)
                 Else
                     Response = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod,
                         "Client/CPLJacket/WFG/WFGCreateCPL?emailAddress=" & Uri.EscapeDataString(Creds.userName) & "&ClientID=" & ClientId.ToString &
                         "&CCMasterID=" & CcMasterId & "&agency=" & uxCplAgencyDropDown.SelectedValue & "&StateID=" & uxCplStateDropDown.SelectedValue &
                         "&typeproperty=" & entProperty.PROPTYPE & "&letterTypeValue=" & uxCplLetterTypes.SelectedValue &
-                        "&letterTypeName=" & uxCplLetterTypes.Text & "&mortgageclause=" & uxCplClausesDropDown.SelectedValue &
+                        "&letterTypeName=" & Uri.EscapeDataString(uxCplLetterTypes.Text) & "&mortgageclause=" & uxCplClausesDropDown.SelectedValue &
                         "&approvedattorney=" & uxCplAttorneyDropDown.SelectedValue & "&cplLendName=true", String.Empty)
                 End If
                 CplResponse = serializer.Deserialize(Of WFGCPLResponse)(Response)
@@ -298,6 +298,7 @@ Public Class WFGCplJackets
                                                              .partner = Me.Partner,
                                                              .dbEngine = Me.DbEngine}
                 Endorsements.ShowDialog()
+                Endorsements.Dispose()
             End If
         End If
         ' Both order paths end here so the grids show the new order. Validation failures and CPL
@@ -311,7 +312,7 @@ Public Class WFGCplJackets
     ''' RunWorkerCompleted.
     ''' </summary>
     Private Sub CplJacketDocumentsThread_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles CplJacketDocumentsThread.DoWork
-        docs.Clear()
+        docs = New List(Of tblDocument)
 
         If DocsInCloud Then
             Using ccService As New TelteNexClient
@@ -376,6 +377,10 @@ Public Class WFGCplJackets
     End Sub
 
     Private Sub CplJacketDocumentsThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CplJacketDocumentsThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, Me.Text)
+            Exit Sub
+        End If
         uxDocumentsGridView.TableElement.BeginUpdate()
         uxDocumentsGridView.SortDescriptors.Clear()
         uxDocumentsGridView.SortDescriptors.Add(New SortDescriptor("CreatedDateTime", System.ComponentModel.ListSortDirection.Descending))
@@ -405,6 +410,10 @@ Public Class WFGCplJackets
     End Sub
 
     Private Sub CplJacketsOrdersThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CplJacketsOrdersThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, Me.Text)
+            orders = New List(Of tblCPLJacket)
+        End If
         uxOrdersGridView.TableElement.BeginUpdate()
         uxOrdersGridView.SortDescriptors.Clear()
         uxOrdersGridView.SortDescriptors.Add(New SortDescriptor("CreatedDateTime", System.ComponentModel.ListSortDirection.Descending))
@@ -511,7 +520,7 @@ Public Class WFGCplJackets
             serializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
             Dim ResponseObject As WFGDataResponse
             ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
-            If Not ResponseObject.HasErrors Then
+            If ResponseObject Is Nothing OrElse Not ResponseObject.HasErrors Then
                 If ResponseObject IsNot Nothing Then
                     uxCplAgencyDropDown.DisplayMember = "Name"
                     uxCplAgencyDropDown.ValueMember = "Value"
@@ -542,7 +551,7 @@ Public Class WFGCplJackets
             serializer = New JavaScriptSerializer With {.MaxJsonLength = Int32.MaxValue}
             Dim ResponseObject As WFGDataResponse
             ResponseObject = serializer.Deserialize(Of WFGDataResponse)(Response)
-            If Not ResponseObject.HasErrors Then
+            If ResponseObject Is Nothing OrElse Not ResponseObject.HasErrors Then
                 If ResponseObject IsNot Nothing Then
                     uxJacketAgencyDropDown.DisplayMember = "Name"
                     uxJacketAgencyDropDown.ValueMember = "Value"
