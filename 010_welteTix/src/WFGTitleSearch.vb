@@ -162,7 +162,7 @@ Public Class WFGTitleSearch
                 ' The list font is set to match the label.
                 Me.uxOrderTypesDropDown.ListElement.Font = uxOrderTypesLabel.Font
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "Error")
             End Try
         End Using
     End Sub
@@ -299,11 +299,12 @@ Public Class WFGTitleSearch
 
                 End If
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "Error")
+                Exit Sub
             End Try
 
         End Using
-        ' The form is reset whether or not the submit succeeded.
+        ' The form is reset once the submit completes without an exception.
         If uxOrderTypesDropDown.Items.Count > 0 Then
             uxOrderTypesDropDown.SelectedIndex = 0
         End If
@@ -325,9 +326,9 @@ Public Class WFGTitleSearch
 
         Dim wfgTitleSearchRequest As WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Title/WFG/GetWFGTitleSearchOrderStatus" & "?AuthenticationToken=" & Me.AuthToken & "&TransactionID=" & transactionID))
         wfgTitleSearchRequest.Method = "GET"
-        ' Integer.MaxValue ms is about 24.8 days. This has no handler, so network and parse errors
+        ' The request times out after 60 seconds. This has no handler, so network and parse errors
         ' reach the caller; both callers catch them.
-        wfgTitleSearchRequest.Timeout = Integer.MaxValue
+        wfgTitleSearchRequest.Timeout = 60000
         wfgTitleSearchRequest.ContentType = "application/json"
         Dim serializer = New System.Web.Script.Serialization.JavaScriptSerializer With {
                 .MaxJsonLength = Integer.MaxValue
@@ -485,6 +486,7 @@ Public Class WFGTitleSearch
             End Select
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message, "Error")
         End Try
     End Sub
 
@@ -537,7 +539,7 @@ Public Class WFGTitleSearch
                 dataStream.Write(byteArray, 0, byteArray.Length)
             End Using
 
-            titleSearchDocs.Clear()
+            titleSearchDocs = New List(Of ccLink.TitleSearch)
             Using reader As StreamReader = New StreamReader(request.GetResponse().GetResponseStream())
                 Dim responseString As String = reader.ReadToEnd()
 
@@ -560,10 +562,15 @@ Public Class WFGTitleSearch
             Next
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
     Private Sub TitleSearchDocsThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles TitleSearchDocsThread.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Error")
+            Exit Sub
+        End If
         Me.uxTitleSearchDocumentsGridView.AutoGenerateColumns = False
         Me.uxTitleSearchDocumentsGridView.DataSource = titleSearchDocs
 
@@ -668,11 +675,16 @@ Public Class WFGTitleSearch
                                  .MaxJsonLength = Integer.MaxValue
                                  }
             Dim productTypes As New List(Of TransactionProductClass)
-            Using reader As StreamReader = New StreamReader(request.GetResponse().GetResponseStream())
-                Dim responseString As String = reader.ReadToEnd()
+            Try
+                Using reader As StreamReader = New StreamReader(request.GetResponse().GetResponseStream())
+                    Dim responseString As String = reader.ReadToEnd()
 
-                productTypes = serializer.Deserialize(Of List(Of TransactionProductClass))(responseString)
-            End Using
+                    productTypes = serializer.Deserialize(Of List(Of TransactionProductClass))(responseString)
+                End Using
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "Error")
+                Exit Sub
+            End Try
             If productTypes Is Nothing OrElse productTypes.Count = 0 Then
                 MessageBox.Show("Could not load Products.")
                 Exit Sub
