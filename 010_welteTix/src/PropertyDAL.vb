@@ -459,9 +459,9 @@ Partial Public Class PropertyDAL
 #Region " Update Functions "
 
     ''' <summary>
-    ''' A PROPIDENT of 0 or less is treated as new and appended with the next identifier. Any other
-    ''' value is located under the PROPIDENT tag, locked, overwritten and unlocked. The Boolean
-    ''' status is returned converted to String, either "True" or "False".
+    ''' A PROPIDENT that is not set, or 0 or less, is treated as new and appended with the next
+    ''' identifier. Any other value is located under the PROPIDENT tag, locked, overwritten and
+    ''' unlocked. The Boolean status is returned converted to String, either "True" or "False".
     ''' </summary>
     Public Function UpdateRecord(entProperty As ccLink.PROPERTY, fileNo As String) As String
 
@@ -475,7 +475,7 @@ Partial Public Class PropertyDAL
 
             If (isOpen) Then
 
-                If entProperty.PROPIDENT <= 0 Then
+                If If(entProperty.PROPIDENT, 0) <= 0 Then
 
                     ' Example: a last indexed PROPIDENT of 41 gives 42. The new identifier is
                     ' written back into entProperty, so the caller can see it.
