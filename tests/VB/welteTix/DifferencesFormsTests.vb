@@ -128,6 +128,40 @@ Public Class DifferencesFormsTests
             engine.FinishCodebase()
             Return shown.Concat(written).ToArray()
         End Function
+
+        ''' <summary>Westcor's form on a reply, driven to its Accept Changes; then the commitment's effective date and time and the owner's estate type.</summary>
+        Public Function WestcorAccepted(data As String, reply As String) As String()
+            Open(data)
+            Dim shown As String()
+            Dim responses = {New ccLink.tblTitlePartnerResponse With {.id = 3, .OrderId = "12", .Partner = "WestcorTitleSearch", .TitleAgentXML = reply}}
+            Using form As New WestcorDifferences With {.args = {"1001", "WC-1", dataPath}, .dbEngine = engine, .responses = responses}
+                shown = Drive(form, "uxAcceptChanges")
+            End Using
+            Dim commit = New TiCommitsDAL(dataPath, engine).GetRecord("WC-1")
+            Dim written = {commit?.EFFDATE?.ToString("MM/dd/yyyy"), commit?.EFFTIME.ToString(), New TiOwnersDAL(dataPath, engine).GetRecord("WC-1")?.ESTATETYP}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
+
+        ''' <summary>
+        ''' WFG's form on a response that lists two properties, 1 Main St and 2 Oak Ave, driven to its
+        ''' Accept Changes with the rows of the codes given unticked; then the file's property streets
+        ''' and its commitment number.
+        ''' </summary>
+        Public Function WfgAccepted(data As String, ParamArray untick As String()) As String()
+            Open(data)
+            Dim shown As String()
+            Dim response As New WFGData With {.Data = New WFGResponseData With {.WFGFileNumber = "WFG-1", .CommitDate = #5/1/2024#, .CountyName = "",
+                .Properties = {New Property1 With {.Address = "1 Main St", .City = "", .State = "", .Zip = ""}, New Property1 With {.Address = "2 Oak Ave", .City = "", .State = "", .Zip = ""}},
+                .Buyers = {}, .Sellers = {}, .RequirementsAndExceptions = {}, .AttachedDocuments = {}}}
+            Using form As New WFGDifferences With {.args = {"1001", "WF-1", dataPath, "", "", "False"}, .dbEngine = engine, .responses = response}
+                shown = Drive(form, "uxAcceptChanges", untick)
+            End Using
+            Dim written = {String.Join(",", New PropertyDAL(dataPath, engine).GetRecord("WF-1").Select(Function(p) p.PROPSTREET?.Trim())),
+                           New TiCommitsDAL(dataPath, engine).GetRecord("WF-1")?.COMMITNO}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
     End Class
 
     ''' <summary>
@@ -236,6 +270,45 @@ Public Class DifferencesFormsTests
             AddFile(host, "TW-1")
             Dim result = host.Job(Of DifferencesJob)().Cancelled(host.DataPath, "WestcorTitleSearch", "{""tvDTO"": {""COMMITNO"": ""W-1"", ""TITLEVESTED"": ""Ann Seller""}}")
             Assert.Equal({"COMMITNO=>W-1;TITLEVESTED=Old Vesting>Ann Seller", "00", "11", "True", "", "Old Vesting", Nothing}, result)
+        End Using
+    End Sub
+
+    ''' <summary>A file in the company's tables with no property (another file has one); the back end's copy is given.</summary>
+    Private Shared Sub AddBareFile(host As PartnerFormHost, fileNo As String, stored As String)
+        Dim engine As New DbRoutines
+        engine.InitializeCodebase(host.DataPath)
+        Dim files As New CcMasterDAL(host.DataPath, engine)
+        Assert.True(files.AddRecord(files.Initialize_Field_Values(), fileNo))
+        Dim props As New PropertyDAL(host.DataPath, engine)
+        Assert.True(props.AddRecord(props.Initialize_Field_Values(), "OTHER-1"))
+        engine.FinishCodebase()
+        host.Put("files", "1", stored)
+    End Sub
+
+    <Fact>
+    Public Sub WestcorAcceptStoresAnAfternoonEffectiveTimeAndARefinancesOwnerEstate()
+        Using host As New PartnerFormHost(7300)
+            ' A refinance whose commitment is effective at 2:30:15 AM, its lender's estate Fee Simple and its owner's Leasehold.
+            AddBareFile(host, "WC-1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": ""WC-1"", ""REFINANCE"": true}, ""Property"": [], ""Parcel"": [], ""BSInfo"": [], ""Bscorp"": []," &
+                        """TiCommit"": {""EFFDATE"": ""2024-05-01T00:00:00"", ""EFFTIME"": 23015}, ""TiOwner"": {""ESTATETYP"": ""Leasehold""}, ""TiLender"": {""ESTATETYP"": ""Fee Simple""}}")
+            Dim result = host.Job(Of DifferencesJob)().WestcorAccepted(host.DataPath, "{""tvDTO"": {""COMMITMENTEFFECTIVEDATE"": ""05/01/2024 2:30:15 PM"", ""ESTATE"": ""Fee Simple""}}")
+            Assert.Equal("", result(4))
+            ' The reply's 2:30:15 PM differs from the stored morning time, and its estate from the owner's.
+            Assert.Equal("COMMITMENTEFFECTIVEDATE=05/01/2024 02:30:15>05/01/2024 14:30:15;ESTATE=Leasehold>Fee Simple", result(0))
+            Assert.Equal({"05/01/2024", "143015", "Fee Simple"}, result.Skip(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WfgAcceptAddsASecondPropertyToAFileWithNone()
+        Using host As New PartnerFormHost(7301)
+            AddBareFile(host, "WF-1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": ""WF-1""}, ""Property"": [], ""Parcel"": [], ""BSInfo"": [], ""Bscorp"": [], ""TiCommit"": {}, ""TiOwner"": {}, ""TiLender"": {}}")
+            Dim result = host.Job(Of DifferencesJob)().WfgAccepted(host.DataPath, "PROPSTREET1", "PROPCITY1", "PROPSTATE1", "PROPZIP1", "UNITNO1", "PROPCOUNTY1")
+            Assert.Equal("", result(4))
+            Assert.Equal("COMMITNO=>WFG-1;EFFECTIVEDATE=>05/01/2024 12:00 AM;PROPSTREET1=>1 Main St;PROPCITY1=>;PROPSTATE1=>;PROPZIP1=>;UNITNO1=>;PROPCOUNTY1=>;" &
+                         "PROPSTREET2=>2 Oak Ave;PROPCITY2=>;PROPSTATE2=>;PROPZIP2=>;UNITNO2=>;PROPCOUNTY2=>", result(0))
+            ' Every row of the first property is declined, so a blank property is added before the second.
+            Assert.Equal({",2 Oak Ave", "WFG-1"}, result.Skip(5))
         End Using
     End Sub
 
