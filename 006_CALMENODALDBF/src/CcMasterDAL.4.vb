@@ -44,11 +44,11 @@ Partial Public Class CcMasterDAL
 
                 ' Dates come back as strings, and an empty string means the column is blank. A
                 ' blank date leaves the property at its initialized value instead of being
-                ' converted. A non-empty string that CDate cannot turn into a date throws
-                ' InvalidCastException, and every field after it is left unread.
+                ' converted. A non-empty string that cannot be parsed as a date throws
+                ' FormatException, and every field after it is left unread.
                 Dim result As String = _dbEngine.GetFieldValue_Date(_closeDate)
                 If result <> String.Empty Then
-                    .CLOSEDATE = CDate("#" & result & "#")
+                    .CLOSEDATE = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .CLOSETIME = _dbEngine.GetFieldValue_Integer(_closeTime)
                 .LOANNO = _dbEngine.GetFieldValue_String(_loanNo)
@@ -62,13 +62,13 @@ Partial Public Class CcMasterDAL
                 ' previous field's value.
                 result = _dbEngine.GetFieldValue_Date(_ordMadeDat)
                 If result <> String.Empty Then
-                    .ORDMADEDAT = CDate("#" & result & "#")
+                    .ORDMADEDAT = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .ORDMADETIM = _dbEngine.GetFieldValue_Integer(_ordMadeTim)
 
                 result = _dbEngine.GetFieldValue_Date(_dueBackDat)
                 If result <> String.Empty Then
-                    .DUEBACKDAT = CDate("#" & result & "#")
+                    .DUEBACKDAT = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .DUEBACKTIM = _dbEngine.GetFieldValue_Integer(_dueBackTim)
                 .FILESTATUS = _dbEngine.GetFieldValue_String(_fileStatus)
@@ -95,22 +95,22 @@ Partial Public Class CcMasterDAL
 
                 result = _dbEngine.GetFieldValue_Date(_fstPayDate)
                 If result <> String.Empty Then
-                    .FSTPAYDATE = CDate("#" & result & "#")
+                    .FSTPAYDATE = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
 
                 result = _dbEngine.GetFieldValue_Date(_maturDate)
                 If result <> String.Empty Then
-                    .MATURDATE = CDate("#" & result & "#")
+                    .MATURDATE = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
 
                 result = _dbEngine.GetFieldValue_Date(_recsnDate)
                 If result <> String.Empty Then
-                    .RECSNDATE = CDate("#" & result & "#")
+                    .RECSNDATE = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
 
                 result = _dbEngine.GetFieldValue_Date(_intBegDate)
                 If result <> String.Empty Then
-                    .INTBEGDATE = CDate("#" & result & "#")
+                    .INTBEGDATE = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
 
                 .PAYSCHEDUL = _dbEngine.GetFieldValue_Integer(_paySchedul)
@@ -126,12 +126,12 @@ Partial Public Class CcMasterDAL
 
                 result = _dbEngine.GetFieldValue_Date(_interFmDat)
                 If result <> String.Empty Then
-                    .INTERFMDAT = CDate("#" & result & "#")
+                    .INTERFMDAT = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
 
                 result = _dbEngine.GetFieldValue_Date(_interToDat)
                 If result <> String.Empty Then
-                    .INTERTODAT = CDate("#" & result & "#")
+                    .INTERTODAT = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
 
                 .INTERPERDY = _dbEngine.GetFieldValue_Double(_interPerDy)
@@ -302,7 +302,7 @@ Partial Public Class CcMasterDAL
                 ' initialized value rather than clearing it.
                 result = _dbEngine.GetFieldValue_Date(_canceledDt)
                 If result <> String.Empty Then
-                    .CANCELEDDT = CDate("#" & result & "#")
+                    .CANCELEDDT = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .AGENTCODE = _dbEngine.GetFieldValue_String(_agentCode)
                 .BSIGNHUD = _dbEngine.GetFieldValue_Memo(_bSignHud)
@@ -310,13 +310,13 @@ Partial Public Class CcMasterDAL
 
                 result = _dbEngine.GetFieldValue_Date(_ordBackDat)
                 If result <> String.Empty Then
-                    .ORDBACKDAT = CDate("#" & result & "#")
+                    .ORDBACKDAT = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .ORDBACKTIM = _dbEngine.GetFieldValue_Integer(_ordBackTim)
 
                 result = _dbEngine.GetFieldValue_Date(_disburseDt)
                 If result <> String.Empty Then
-                    .DISBURSEDT = CDate("#" & result & "#")
+                    .DISBURSEDT = Date.Parse(result, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .REVERSEMTG = Me.ConvertToBoolean(_dbEngine.GetFieldValue_String(_reverseMtg))
                 .REVMTGAMT = _dbEngine.GetFieldValue_Double(_revMtgAmt)

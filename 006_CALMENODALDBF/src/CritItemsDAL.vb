@@ -112,15 +112,15 @@ Public Class CritItemsDAL
                 ' An empty string means a blank date in the file, so the property stays unset
                 ' rather than taking a default date.
                 If sTemp <> String.Empty Then
-                    .ORDERDATE = CType("#" & sTemp & "#", Date)
+                    .ORDERDATE = Date.Parse(sTemp, Globalization.CultureInfo.InvariantCulture)
                 End If
                 sTemp = _dbEngine.GetFieldValue_Date(_critdate)
                 If sTemp <> String.Empty Then
-                    .CRITDATE = CType("#" & sTemp & "#", Date)
+                    .CRITDATE = Date.Parse(sTemp, Globalization.CultureInfo.InvariantCulture)
                 End If
                 sTemp = _dbEngine.GetFieldValue_Date(_recvdDate)
                 If sTemp <> String.Empty Then
-                    .RECVDDATE = CType("#" & sTemp & "#", Date)
+                    .RECVDDATE = Date.Parse(sTemp, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .TOCODE = _dbEngine.GetFieldValue_String(_toCode)
                 .NAMEADDRX = _dbEngine.GetFieldValue_String(_nameAddrx)
@@ -129,7 +129,7 @@ Public Class CritItemsDAL
                 .POLLOANNO = _dbEngine.GetFieldValue_String(_polLoanNo)
                 sTemp = _dbEngine.GetFieldValue_Date(_expMtgDate)
                 If sTemp <> String.Empty Then
-                    .EXPMTGDATE = CType("#" & sTemp & "#", Date)
+                    .EXPMTGDATE = Date.Parse(sTemp, Globalization.CultureInfo.InvariantCulture)
                 End If
 
                 .BOOKNO = _dbEngine.GetFieldValue_String(_bookNo)

@@ -148,10 +148,10 @@ Public Class DeedsDAL
                 .GRANTOR = _dbEngine.GetFieldValue_Memo(_grantor)
                 .IDENTIFY = _dbEngine.GetFieldValue_Integer(_identify)
                 ' An empty date string leaves INSTRDATE at Nothing instead of being passed to
-                ' CDate, which would fail on empty text.
+                ' Date.Parse, which would fail on empty text.
                 value = _dbEngine.GetFieldValue_Date(_instrDate)
                 If (value <> String.Empty) Then
-                    .INSTRDATE = CDate("#" & value & "#")
+                    .INSTRDATE = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .MANOFTITLE = _dbEngine.GetFieldValue_String(_manOfTitle)
                 .OTHERINFO = _dbEngine.GetFieldValue_Memo(_otherInfo)
@@ -159,7 +159,7 @@ Public Class DeedsDAL
                 .PROPID = _dbEngine.GetFieldValue_Integer(_propId)
                 value = _dbEngine.GetFieldValue_Date(_recDate)
                 If (value <> String.Empty) Then
-                    .RECDATE = CDate("#" & value & "#")
+                    .RECDATE = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .TYPEOFDEED = _dbEngine.GetFieldValue_String(_typeOfDeed)
             End With

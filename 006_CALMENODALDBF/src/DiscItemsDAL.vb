@@ -190,12 +190,12 @@ Public Class DiscItemsDAL
 				' An empty string means the field holds no date, so FROMDATE stays Nothing. The
 				' stored form is the MM/dd/yyyy text that Set_Field_Values writes.
 				If val <> String.Empty Then
-					.FROMDATE = CDate("#" & val & "#")
+					.FROMDATE = Date.Parse(val, Globalization.CultureInfo.InvariantCulture)
 				End If
 				' Field - THRUDATE
 				val = _dbEngine.GetFieldValue_Date(_thruDate)
 				If val <> String.Empty Then
-					.THRUDATE = CDate("#" & val & "#")
+					.THRUDATE = Date.Parse(val, Globalization.CultureInfo.InvariantCulture)
 				End If
 				' Field - PROCODE
 				.PROCODE = _dbEngine.GetFieldValue_String(_proCode)

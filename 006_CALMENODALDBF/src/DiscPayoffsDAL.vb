@@ -153,15 +153,15 @@ Public Class DiscPayoffsDAL
                 .AMOUNT = _dbEngine.GetFieldValue_Double(_amount)
                 .BALANCE = _dbEngine.GetFieldValue_Double(_balance)
                 .PERDIEM = _dbEngine.GetFieldValue_Double(_perDiem)
-                ' A blank date leaves the field unset. A non-blank date is wrapped in # to
-                ' match the form of a Visual Basic date literal.
+                ' A blank date leaves the field unset. A non-blank date is month first and is
+                ' parsed with the invariant culture.
                 value = _dbEngine.GetFieldValue_Date(_asOfDate)
                 If value <> String.Empty Then
-                    .ASOFDATE = "#" & value & "#"
+                    .ASOFDATE = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
                 End If
                 value = _dbEngine.GetFieldValue_Date(_paidOnDate)
                 If value <> String.Empty Then
-                    .PAIDONDATE = "#" & value & "#"
+                    .PAIDONDATE = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
                 End If
                 ' ISMORTPAY is read as a number, so any nonzero value counts as true.
                 .ISMORTPAY = ConvertToBoolean(_dbEngine.GetFieldValue_Integer(_isMortPay))

@@ -931,7 +931,7 @@ Public Class DisclosureDAL
                 dateStr = _dbEngine.GetFieldValue_Date(_dateIssued)
                 ' An empty date string leaves DATEISSUED as Nothing instead of failing the
                 ' conversion.
-                If dateStr <> String.Empty Then .DATEISSUED = CDate("#" & dateStr & "#")
+                If dateStr <> String.Empty Then .DATEISSUED = Date.Parse(dateStr, Globalization.CultureInfo.InvariantCulture)
 
                 .PURPOSEDES = _dbEngine.GetFieldValue_String(_purposeDes)
                 .PRODUCT = _dbEngine.GetFieldValue_String(_product)

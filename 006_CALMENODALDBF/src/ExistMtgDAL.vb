@@ -141,7 +141,7 @@ Public Class ExistMtgDAL
                 tempDate = Me._dbEngine.GetFieldValue_Date(Me._mtgDate)
                 ' An empty date field leaves MTGDATE unset instead of converting an empty
                 ' string.
-                If tempDate <> String.Empty Then : .MTGDATE = CType("#" & tempDate & "#", Date) : End If
+                If tempDate <> String.Empty Then : .MTGDATE = Date.Parse(tempDate, Globalization.CultureInfo.InvariantCulture) : End If
                 .MTGECITY = Me._dbEngine.GetFieldValue_String(Me._mtgeCity)
                 .MTGENAME = Me._dbEngine.GetFieldValue_Memo(Me._mtgeName)
                 .MTGESTATE = Me._dbEngine.GetFieldValue_String(Me._mtgeState)
@@ -154,7 +154,7 @@ Public Class ExistMtgDAL
                 .MTGPAGENO = Me._dbEngine.GetFieldValue_String(Me._mtgPageNo)
                 .MTGRCITY = Me._dbEngine.GetFieldValue_String(Me._mtgrCity)
                 tempDate = Me._dbEngine.GetFieldValue_Date(Me._mtgRecDate)
-                If tempDate <> String.Empty Then : .MTGRECDATE = CType("#" & tempDate & "#", Date) : End If
+                If tempDate <> String.Empty Then : .MTGRECDATE = Date.Parse(tempDate, Globalization.CultureInfo.InvariantCulture) : End If
                 .MTGRNAME = Me._dbEngine.GetFieldValue_Memo(Me._mtgrName)
                 .MTGRSTATE = Me._dbEngine.GetFieldValue_String(Me._mtgrState)
                 .MTGRSTREET = Me._dbEngine.GetFieldValue_String(Me._mtgrStreet)

@@ -90,11 +90,11 @@ Public Class JudgmentsDAL
                 .JUDGBKPG = _dbEngine.GetFieldValue_String(_judgBkPg)
                 Dim dateStr As String = _dbEngine.GetFieldValue_Date(_judgDate)
                 ' Only a non-empty date string is converted. An empty one leaves the default
-                ' Nothing instead of reaching CDate.
-                If dateStr <> String.Empty Then .JUDGDATE = CDate("#" & dateStr & "#")
+                ' Nothing instead of reaching Date.Parse.
+                If dateStr <> String.Empty Then .JUDGDATE = Date.Parse(dateStr, Globalization.CultureInfo.InvariantCulture)
 
                 dateStr = _dbEngine.GetFieldValue_Date(_judgRecDat)
-                If dateStr <> String.Empty Then .JUDGRECDAT = CDate("#" & dateStr & "#")
+                If dateStr <> String.Empty Then .JUDGRECDAT = Date.Parse(dateStr, Globalization.CultureInfo.InvariantCulture)
 
                 .JUDGNUMBER = _dbEngine.GetFieldValue_String(_judgNumber)
                 .JUDGINFO = _dbEngine.GetFieldValue_Memo(_judgInfo)

@@ -65,7 +65,7 @@ Public Class OffcItemDAL
             Dim _strDate As String = _dbEngine.GetFieldValue_Date(_itemDate)
             ' An empty date field leaves ItemDate at Date.MinValue.
             If _strDate <> String.Empty Then
-                entItem.ItemDate = CDate("#" & _strDate & "#")
+                entItem.ItemDate = Date.Parse(_strDate, Globalization.CultureInfo.InvariantCulture)
             End If
             entItem.ItemTime = _dbEngine.GetFieldValue_Integer(_itemTime)
             entItem.ItemSeqn = _dbEngine.GetFieldValue_Integer(_itemSeqn)

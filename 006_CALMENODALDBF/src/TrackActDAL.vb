@@ -74,15 +74,15 @@ Public Class TrackActDAL
                 Dim sDate As String = _dbEngine.GetFieldValue_Date(_tactStDate) 'TACTSTDATE date ' DBF and APP DATE MM-DD-YYYY
                 ' A blank DBF date comes back as an empty string, and the date property is
                 ' then left unset.
-                If Not sDate = String.Empty Then .TACTSTDATE = CDate("#" & sDate & "#")
+                If Not sDate = String.Empty Then .TACTSTDATE = Date.Parse(sDate, Globalization.CultureInfo.InvariantCulture)
                 .TACTSTTIME = _dbEngine.GetFieldValue_Integer(_tactStTime) 'TACTSTTIME numeric(6)
 
                 sDate = _dbEngine.GetFieldValue_Date(_tactNdDate) 'TACTNDDATE date ' DBF and APP DATE MM-DD-YYYY
-                If Not sDate = String.Empty Then .TACTNDDATE = CDate("#" & sDate & "#")
+                If Not sDate = String.Empty Then .TACTNDDATE = Date.Parse(sDate, Globalization.CultureInfo.InvariantCulture)
                 .TACTNDTIME = _dbEngine.GetFieldValue_Integer(_tactNdTime) 'TACTNDTIME numeric(6)
 
                 sDate = _dbEngine.GetFieldValue_Date(_tactEdDate) 'TACTEDDATE date ' DBF and APP DATE MM-DD-YYYY
-                If Not sDate = String.Empty Then .TACTEDDATE = CDate("#" & sDate & "#")
+                If Not sDate = String.Empty Then .TACTEDDATE = Date.Parse(sDate, Globalization.CultureInfo.InvariantCulture)
                 .TACTEDTIME = _dbEngine.GetFieldValue_Integer(_tactEdTime) 'TACTEDTIME numeric(6)
                 .TACTELAPSD = _dbEngine.GetFieldValue_String(_tactElapsd) 'TACTELAPSD char(15)
                 .TACTMANGER = _dbEngine.GetFieldValue_Integer(_tactManger) 'TACTMANGER numeric(3)

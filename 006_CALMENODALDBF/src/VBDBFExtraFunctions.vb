@@ -258,11 +258,11 @@ Public Class TiCommitsDAL
             Dim dateVal As String = _dbEngine.GetFieldValue_Date(_issueDate)
             ' An empty DBF date leaves ISSUEDATE without a value, so a later write does not touch
             ' it.
-            If dateVal <> String.Empty Then .ISSUEDATE = "#" & dateVal & "#"
+            If dateVal <> String.Empty Then .ISSUEDATE = Date.Parse(dateVal, Globalization.CultureInfo.InvariantCulture)
             .ISSUETIME = _dbEngine.GetFieldValue_Integer(_issueTime)
 
             dateVal = _dbEngine.GetFieldValue_Date(_EffDate)
-            If dateVal <> String.Empty Then .EFFDATE = "#" & dateVal & "#"
+            If dateVal <> String.Empty Then .EFFDATE = Date.Parse(dateVal, Globalization.CultureInfo.InvariantCulture)
             .EFFTIME = _dbEngine.GetFieldValue_Integer(_effTime)
 
             .STATUS = _dbEngine.GetFieldValue_String(_status).Trim
