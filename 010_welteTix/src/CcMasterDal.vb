@@ -907,7 +907,7 @@ Partial Public Class CcMasterDAL
             ' written back stays blank.
             Dim work As String = Me._dbEngine.GetFieldValue_Date(Me._closeDate)
             If work <> String.Empty Then
-               .CLOSEDATE = CDate("#" & work & "#")
+               .CLOSEDATE = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .LOANNO = Me._dbEngine.GetFieldValue_String(Me._loanNo)
@@ -918,14 +918,14 @@ Partial Public Class CcMasterDAL
 
             work = Me._dbEngine.GetFieldValue_Date(Me._ordMadeDat)
             If work <> String.Empty Then
-               .ORDMADEDAT = CDate("#" & work & "#")
+               .ORDMADEDAT = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .ORDMADETIM = Me._dbEngine.GetFieldValue_Integer(Me._ordMadeTim)
 
             work = Me._dbEngine.GetFieldValue_Date(Me._dueBackDat)
             If work <> String.Empty Then
-               .DUEBACKDAT = CDate("#" & work & "#")
+               .DUEBACKDAT = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .DUEBACKTIM = Me._dbEngine.GetFieldValue_Integer(Me._dueBackTim)
@@ -970,22 +970,22 @@ Partial Public Class CcMasterDAL
 
             work = Me._dbEngine.GetFieldValue_Date(Me._fstPayDate)
             If work <> String.Empty Then
-               .FSTPAYDATE = CDate("#" & work & "#")
+               .FSTPAYDATE = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             work = Me._dbEngine.GetFieldValue_Date(Me._maturDate)
             If work <> String.Empty Then
-               .MATURDATE = CDate("#" & work & "#")
+               .MATURDATE = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             work = Me._dbEngine.GetFieldValue_Date(Me._recsnDate)
             If work <> String.Empty Then
-               .RECSNDATE = CDate("#" & work & "#")
+               .RECSNDATE = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             work = Me._dbEngine.GetFieldValue_Date(Me._intBegDate)
             If work <> String.Empty Then
-               .INTBEGDATE = CDate("#" & work & "#")
+               .INTBEGDATE = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .PAYSCHEDUL = Me._dbEngine.GetFieldValue_Integer(Me._paySchedul)
@@ -1008,12 +1008,12 @@ Partial Public Class CcMasterDAL
 
             work = Me._dbEngine.GetFieldValue_Date(Me._interFmDat)
             If work <> String.Empty Then
-               .INTERFMDAT = CDate("#" & work & "#")
+               .INTERFMDAT = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             work = Me._dbEngine.GetFieldValue_Date(Me._interToDat)
             If work <> String.Empty Then
-               .INTERTODAT = CDate("#" & work & "#")
+               .INTERTODAT = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .INTERPERDY = Me._dbEngine.GetFieldValue_Double(Me._interPerDy)
@@ -1346,7 +1346,7 @@ Partial Public Class CcMasterDAL
 
             work = Me._dbEngine.GetFieldValue_Date(Me._canceledDt)
             If work <> String.Empty Then
-               .CANCELEDDT = CDate("#" & work & "#")
+               .CANCELEDDT = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .AGENTCODE = Me._dbEngine.GetFieldValue_String(Me._agentCode)
@@ -1357,14 +1357,14 @@ Partial Public Class CcMasterDAL
 
             work = Me._dbEngine.GetFieldValue_Date(Me._ordBackDat)
             If work <> String.Empty Then
-               .ORDBACKDAT = CDate("#" & work & "#")
+               .ORDBACKDAT = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .ORDBACKTIM = Me._dbEngine.GetFieldValue_Integer(Me._ordBackTim)
 
             work = Me._dbEngine.GetFieldValue_Date(Me._disburseDt)
             If work <> String.Empty Then
-               .DISBURSEDT = CDate("#" & work & "#")
+               .DISBURSEDT = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
             .REVERSEMTG = Me.ConvertToBoolean(Me._dbEngine.GetFieldValue_String(Me._reverseMtg))

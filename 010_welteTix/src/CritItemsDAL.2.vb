@@ -115,15 +115,15 @@ Public Class CritItemsDAL
             Dim dateValue = _dbEngine.GetFieldValue_Date(_orderDate)
             ' An empty string is a blank date field and leaves the property Nothing.
             If dateValue <> String.Empty Then
-               .ORDERDATE = CDate("#" & dateValue & "#")
+               .ORDERDATE = Date.Parse(dateValue, Globalization.CultureInfo.InvariantCulture)
             End If
             dateValue = _dbEngine.GetFieldValue_Date(_critdate)
             If dateValue <> String.Empty Then
-               .CRITDATE = CDate("#" & dateValue & "#")
+               .CRITDATE = Date.Parse(dateValue, Globalization.CultureInfo.InvariantCulture)
             End If
             dateValue = _dbEngine.GetFieldValue_Date(_recvdDate)
             If dateValue <> String.Empty Then
-               .RECVDDATE = CDate("#" & dateValue & "#")
+               .RECVDDATE = Date.Parse(dateValue, Globalization.CultureInfo.InvariantCulture)
             End If
             .TOCODE = _dbEngine.GetFieldValue_String(_toCode)
             .NAMEADDRX = _dbEngine.GetFieldValue_String(_nameAddrx)
@@ -132,7 +132,7 @@ Public Class CritItemsDAL
             .POLLOANNO = _dbEngine.GetFieldValue_String(_polLoanNo)
             dateValue = _dbEngine.GetFieldValue_Date(_expMtgDate)
             If dateValue <> String.Empty Then
-               .EXPMTGDATE = CDate("#" & dateValue & "#")
+               .EXPMTGDATE = Date.Parse(dateValue, Globalization.CultureInfo.InvariantCulture)
             End If
             .BOOKNO = _dbEngine.GetFieldValue_String(_bookNo)
             .PAGENO = _dbEngine.GetFieldValue_String(_pageNo)

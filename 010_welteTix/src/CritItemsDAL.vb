@@ -128,15 +128,15 @@ Public Class CritItemsDAL
                 ' A blank dBASE date comes back empty, which leaves the field Nothing.
                 Dim dateString As String = _dbEngine.GetFieldValue_Date(_orderDate)
                 If dateString <> String.Empty Then
-                    .ORDERDATE = CDate("#" + dateString + "#")
+                    .ORDERDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
                 End If
                 dateString = _dbEngine.GetFieldValue_Date(_critdate)
                 If dateString <> String.Empty Then
-                    .CRITDATE = CDate("#" + dateString + "#")
+                    .CRITDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
                 End If
                 dateString = _dbEngine.GetFieldValue_Date(_recvdDate)
                 If dateString <> String.Empty Then
-                    .RECVDDATE = CDate("#" + dateString + "#")
+                    .RECVDDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .TOCODE = _dbEngine.GetFieldValue_String(_toCode)
                 .NAMEADDRX = _dbEngine.GetFieldValue_String(_nameAddrx)
@@ -145,7 +145,7 @@ Public Class CritItemsDAL
                 .POLLOANNO = _dbEngine.GetFieldValue_String(_polLoanNo)
                 dateString = _dbEngine.GetFieldValue_Date(_expMtgDate)
                 If dateString <> String.Empty Then
-                    .EXPMTGDATE = CDate("#" + dateString + "#")
+                    .EXPMTGDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .BOOKNO = _dbEngine.GetFieldValue_String(_bookNo)
                 .PAGENO = _dbEngine.GetFieldValue_String(_pageNo)
@@ -202,11 +202,11 @@ Public Class CritItemsDAL
 
                         Dim dateString As String = _dbEngine.GetFieldValue_Date(_orderDate)
 
-                        If dateString <> String.Empty Then .ORDERDATE = CDate("#" + dateString + "#")
+                        If dateString <> String.Empty Then .ORDERDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
                         dateString = _dbEngine.GetFieldValue_Date(_critdate)
-                        If dateString <> String.Empty Then .CRITDATE = CDate("#" + dateString + "#")
+                        If dateString <> String.Empty Then .CRITDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
                         dateString = _dbEngine.GetFieldValue_Date(_recvdDate)
-                        If dateString <> String.Empty Then .RECVDDATE = CDate("#" + dateString + "#")
+                        If dateString <> String.Empty Then .RECVDDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
 
                         .TOCODE = _dbEngine.GetFieldValue_String(_toCode)
                         .NAMEADDRX = _dbEngine.GetFieldValue_String(_nameAddrx)
@@ -215,7 +215,7 @@ Public Class CritItemsDAL
 
                         .POLLOANNO = _dbEngine.GetFieldValue_String(_polLoanNo)
                         dateString = _dbEngine.GetFieldValue_Date(_expMtgDate)
-                        If dateString <> String.Empty Then .EXPMTGDATE = CDate("#" + dateString + "#")
+                        If dateString <> String.Empty Then .EXPMTGDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
 
                         .BOOKNO = _dbEngine.GetFieldValue_String(_bookNo)
                         .PAGENO = _dbEngine.GetFieldValue_String(_pageNo)
@@ -302,11 +302,11 @@ Public Class CritItemsDAL
                         .RECORDID = Guid.NewGuid
                         .RECVDDATESTRING = String.Empty
                         dateString = _dbEngine.GetFieldValue_Date(_orderDate)
-                        If dateString <> String.Empty Then .ORDERDATE = CDate("#" + dateString + "#")
+                        If dateString <> String.Empty Then .ORDERDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
                         dateString = _dbEngine.GetFieldValue_Date(_critdate)
-                        If dateString <> String.Empty Then .CRITDATE = CDate("#" + dateString + "#")
+                        If dateString <> String.Empty Then .CRITDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
                         dateString = _dbEngine.GetFieldValue_Date(_recvdDate)
-                        If dateString <> String.Empty Then .RECVDDATE = CDate("#" + dateString + "#")
+                        If dateString <> String.Empty Then .RECVDDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
                         .TOCODE = _dbEngine.GetFieldValue_String(_toCode)
                         .NAMEADDRX = _dbEngine.GetFieldValue_String(_nameAddrx)
                         .CONTACT = _dbEngine.GetFieldValue_String(_contact)
@@ -314,7 +314,7 @@ Public Class CritItemsDAL
 
                         .POLLOANNO = _dbEngine.GetFieldValue_String(_polLoanNo)
                         dateString = _dbEngine.GetFieldValue_Date(_expMtgDate)
-                        If dateString <> String.Empty Then .EXPMTGDATE = CDate("#" + dateString + "#")
+                        If dateString <> String.Empty Then .EXPMTGDATE = Date.Parse(dateString, Globalization.CultureInfo.InvariantCulture)
                         .BOOKNO = _dbEngine.GetFieldValue_String(_bookNo)
                         .PAGENO = _dbEngine.GetFieldValue_String(_pageNo)
                         .ZONE = _dbEngine.GetFieldValue_String(_zone)

@@ -183,11 +183,11 @@ Public Class DiscItemsDAL
                 ' date.
                 discDate = _dbEngine.GetFieldValue_Date(_fromDate)
                 If Not discDate = String.Empty Then
-                    .FROMDATE = CDate("#" & discDate & "#")
+                    .FROMDATE = Date.Parse(discDate, Globalization.CultureInfo.InvariantCulture)
                 End If
                 discDate = _dbEngine.GetFieldValue_Date(_thruDate)
                 If Not discDate = String.Empty Then
-                    .THRUDATE = CDate("#" & discDate & "#")
+                    .THRUDATE = Date.Parse(discDate, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .PROCODE = _dbEngine.GetFieldValue_String(_proCode)
                 .PROINITIAL = _dbEngine.GetFieldValue_Double(_proInitial)

@@ -81,7 +81,7 @@ Public Class DeedsDAL
                 ' An empty date string leaves INSTRDATE as Nothing.
                 Dim dateValue As String = _dbEngine.GetFieldValue_Date(_instrDate)
                 If dateValue <> String.Empty Then
-                    .INSTRDATE = CDate("#" & dateValue & "#")
+                    .INSTRDATE = Date.Parse(dateValue, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .MANOFTITLE = _dbEngine.GetFieldValue_String(_manOfTitle)
                 .OTHERINFO = _dbEngine.GetFieldValue_Memo(_otherInfo)
@@ -91,7 +91,7 @@ Public Class DeedsDAL
                 ' stored date is empty.
                 dateValue = _dbEngine.GetFieldValue_Date(_recDate)
                 If dateValue <> String.Empty Then
-                    .RECDATE = CDate("#" & dateValue & "#")
+                    .RECDATE = Date.Parse(dateValue, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .TYPEOFDEED = _dbEngine.GetFieldValue_String(_typeOfDeed)
             End With

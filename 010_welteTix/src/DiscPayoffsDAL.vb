@@ -170,14 +170,14 @@ Public Class DiscPayoffsDAL
                 ' rather than parsed.
                 Dim dateValue As String = _dbEngine.GetFieldValue_Date(_asOfDate)
                 If (dateValue <> String.Empty) Then
-                    ' If CDate cannot parse the text, the Catch below takes over, and no
+                    ' If Date.Parse cannot parse the text, the Catch below takes over, and no
                     ' record is returned.
-                    .ASOFDATE = New Nullable(Of DateTime)(CDate("#" & dateValue & "#"))
+                    .ASOFDATE = New Nullable(Of DateTime)(Date.Parse(dateValue, Globalization.CultureInfo.InvariantCulture))
                 End If
 
                 dateValue = _dbEngine.GetFieldValue_Date(_paidOnDate)
                 If (dateValue <> String.Empty) Then
-                    .PAIDONDATE = New Nullable(Of DateTime)(CDate("#" & dateValue & "#"))
+                    .PAIDONDATE = New Nullable(Of DateTime)(Date.Parse(dateValue, Globalization.CultureInfo.InvariantCulture))
                 End If
 
                 ' The flag is stored as an integer, so any nonzero value reads as True.

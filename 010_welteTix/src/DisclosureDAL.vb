@@ -774,11 +774,11 @@ Public Class DisclosureDAL
         Dim tmpInfo As ccLink.DISCLOSURE = Initialize_Field_Values()
         Try
             With tmpInfo
-                ' An empty date comes back as an empty string. Skipping it avoids a failed CDate
+                ' An empty date comes back as an empty string. Skipping it avoids a failed parse
                 ' and leaves DATEISSUED unset.
                 Dim temp As String = _dbEngine.GetFieldValue_Date(_dateIssued)
                 If temp <> String.Empty Then
-                    .DATEISSUED = CDate("#" & temp & "#")
+                    .DATEISSUED = Date.Parse(temp, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .PURPOSEDES = _dbEngine.GetFieldValue_String(_purposeDes)
                 .PRODUCT = _dbEngine.GetFieldValue_String(_product)

@@ -155,9 +155,9 @@ Public Class ExistMtgDAL
                 .MTGASSIGN = _dbEngine.GetFieldValue_Memo(_mtgAssign)
                 .MTGBOOKNO = _dbEngine.GetFieldValue_String(_mtgBookNo)
                 Dim dateValue As String = _dbEngine.GetFieldValue_Date(_mtgDate)
-                ' An empty stored date leaves the property unset instead of being passed to CDate.
+                ' An empty stored date leaves the property unset instead of being passed to Date.Parse.
                 If dateValue <> String.Empty Then
-                    .MTGDATE = CDate("#" & dateValue & "#")
+                    .MTGDATE = Date.Parse(dateValue, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .MTGECITY = _dbEngine.GetFieldValue_String(_mtgeCity)
                 .MTGENAME = _dbEngine.GetFieldValue_Memo(_mtgeName)
@@ -172,7 +172,7 @@ Public Class ExistMtgDAL
                 .MTGRCITY = _dbEngine.GetFieldValue_String(_mtgrCity)
                 dateValue = _dbEngine.GetFieldValue_Date(_mtgRecDate)
                 If dateValue <> String.Empty Then
-                    .MTGRECDATE = CDate("#" & dateValue & "#")
+                    .MTGRECDATE = Date.Parse(dateValue, Globalization.CultureInfo.InvariantCulture)
                 End If
                 .MTGRNAME = _dbEngine.GetFieldValue_Memo(_mtgrName)
                 .MTGRSTATE = _dbEngine.GetFieldValue_String(_mtgrState)

@@ -84,10 +84,10 @@ Public Class JudgmentsDAL
                 .JUDGBKPG = _dbEngine.GetFieldValue_String(_judgBkPg)
                 _putDate = _dbEngine.GetFieldValue_Date(_judgDate)
                 ' Dates come back as text. An empty string leaves the date null; otherwise the
-                ' text is parsed as a date literal.
-                If (_putDate <> String.Empty) Then .JUDGDATE = CDate("#" & _putDate & "#")
+                ' month-first text is parsed with the invariant culture.
+                If (_putDate <> String.Empty) Then .JUDGDATE = Date.Parse(_putDate, Globalization.CultureInfo.InvariantCulture)
                 _putDate = _dbEngine.GetFieldValue_Date(_judgRecDat)
-                If (_putDate <> String.Empty) Then .JUDGRECDAT = CDate("#" & _putDate & "#")
+                If (_putDate <> String.Empty) Then .JUDGRECDAT = Date.Parse(_putDate, Globalization.CultureInfo.InvariantCulture)
                 .JUDGNUMBER = _dbEngine.GetFieldValue_String(_judgNumber)
                 .JUDGINFO = _dbEngine.GetFieldValue_Memo(_judgInfo)
                 .JUDGPAGE = _dbEngine.GetFieldValue_String(_judgPage)

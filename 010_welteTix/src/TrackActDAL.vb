@@ -113,19 +113,19 @@ Public Class TrackActDAL
 					Dim value As String = _dbEngine.GetFieldValue_Date(_tactStDate)
 					' An empty string is a blank date and leaves the property Nothing.
 					If value <> String.Empty Then
-						.TACTSTDATE = CDate("#" & value & "#")
+						.TACTSTDATE = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
 					End If
 					.TACTSTTIME = _dbEngine.GetFieldValue_Integer(_tactStTime)
 
 					value = _dbEngine.GetFieldValue_Date(_tactNdDate)
 					If value <> String.Empty Then
-						.TACTNDDATE = CDate("#" & value & "#")
+						.TACTNDDATE = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
 					End If
 					.TACTNDTIME = _dbEngine.GetFieldValue_Integer(_tactNdTime)
 
 					value = _dbEngine.GetFieldValue_Date(_tactEdDate)
 					If value <> String.Empty Then
-						.TACTEDDATE = CDate("#" & value & "#")
+						.TACTEDDATE = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
 					End If
 					.TACTEDTIME = _dbEngine.GetFieldValue_Integer(_tactEdTime)
 					.TACTELAPSD = _dbEngine.GetFieldValue_String(_tactElapsd)
@@ -206,19 +206,19 @@ NextTrack:
 					.TACTOPER = _dbEngine.GetFieldValue_Integer(_tactOper)
 					Dim value As String = _dbEngine.GetFieldValue_Date(_tactStDate)
 					If value <> String.Empty Then
-						.TACTSTDATE = CDate("#" & value & "#")
+						.TACTSTDATE = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
 					End If
 					.TACTSTTIME = _dbEngine.GetFieldValue_Integer(_tactStTime)
 
 					value = _dbEngine.GetFieldValue_Date(_tactNdDate)
 					If value <> String.Empty Then
-						.TACTNDDATE = CDate("#" & value & "#")
+						.TACTNDDATE = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
 					End If
 					.TACTNDTIME = _dbEngine.GetFieldValue_Integer(_tactNdTime)
 
 					value = _dbEngine.GetFieldValue_Date(_tactEdDate)
 					If value <> String.Empty Then
-						.TACTEDDATE = CDate("#" & value & "#")
+						.TACTEDDATE = Date.Parse(value, Globalization.CultureInfo.InvariantCulture)
 					End If
 					.TACTEDTIME = _dbEngine.GetFieldValue_Integer(_tactEdTime)
 					.TACTELAPSD = _dbEngine.GetFieldValue_String(_tactElapsd)
