@@ -411,7 +411,7 @@ Public Class FundDifferences
                                 stringTime = ccFile.TiCommit.EFFTIME.ToString
                             End If
                             If stringTime = "-1" Then
-                                parsedDate = CDate("#" & stringDate & "#")
+                                parsedDate = Date.Parse(stringDate, Globalization.CultureInfo.InvariantCulture)
                             Else
                                 ' EFFTIME is an HHmmss number, so a morning time loses its leading
                                 ' zero. For example 93000 becomes "093000".
@@ -420,7 +420,7 @@ Public Class FundDifferences
                                 End If
                                 ' Mid is 1-based. "093000" becomes "09:30:00".
                                 stringTime = Mid(stringTime, 1, 2) & ":" & Mid(stringTime, 3, 2) & ":" & Mid(stringTime, 5)
-                                parsedDate = CDate("#" & stringDate & " " & stringTime & "#")
+                                parsedDate = Date.Parse(stringDate & " " & stringTime, Globalization.CultureInfo.InvariantCulture)
                             End If
                             stringDate = parsedDate.ToString("MM/dd/yyyy HH:mm:ss")
                         End If

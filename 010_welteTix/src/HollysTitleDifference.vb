@@ -114,7 +114,7 @@ Public Class HollysTitleDifference
                                     Dim closeTime As String = ccFile.CCMaster.CLOSETIME.ToString
                                     Dim setDate As Date = Date.MinValue
                                     If closeTime = "-1" Then
-                                        setDate = CType("#" & closeDate & "#", Date)
+                                        setDate = Date.Parse(closeDate, Globalization.CultureInfo.InvariantCulture)
                                     Else
                                         ' CLOSETIME is an HHmmss integer, with -1 meaning no time.
                                         ' One zero is prepended to a five-digit value: 93000
@@ -124,7 +124,7 @@ Public Class HollysTitleDifference
                                             closeTime = "0" & closeTime
                                         End If
                                         closeTime = Mid(closeTime, 1, 2) & ":" & Mid(closeTime, 3, 2) & ":" & Mid(closeTime, 5)
-                                        setDate = CType("#" & closeDate & " " & closeTime & "#", Date)
+                                        setDate = Date.Parse(closeDate & " " & closeTime, Globalization.CultureInfo.InvariantCulture)
                                     End If
 
                                     ' The partner text has its periods removed and is upper-cased,
@@ -190,13 +190,13 @@ Public Class HollysTitleDifference
                                     Dim commitEffectiveTime As String = ccFile.TiCommit.EFFTIME.ToString
                                     Dim setDate As Date = Date.MinValue
                                     If commitEffectiveTime = "-1" Then
-                                        setDate = CType("#" & commitEffectiveDate & "#", Date)
+                                        setDate = Date.Parse(commitEffectiveDate, Globalization.CultureInfo.InvariantCulture)
                                     Else
                                         If commitEffectiveTime.Length < 6 Then
                                             commitEffectiveTime = "0" & commitEffectiveTime
                                         End If
                                         commitEffectiveTime = Mid(commitEffectiveTime, 1, 2) & ":" & Mid(commitEffectiveTime, 3, 2) & ":" & Mid(commitEffectiveTime, 5)
-                                        setDate = CType("#" & commitEffectiveDate & " " & commitEffectiveTime & "#", Date)
+                                        setDate = Date.Parse(commitEffectiveDate & " " & commitEffectiveTime, Globalization.CultureInfo.InvariantCulture)
                                     End If
 
                                     If Not String.Equals(generalNode.InnerText.Replace(".", String.Empty).ToUpper, setDate.ToString("MM/dd/yyyy hh:mm tt"), System.StringComparison.CurrentCultureIgnoreCase) Then
@@ -223,13 +223,13 @@ Public Class HollysTitleDifference
                                     Dim lenderEffectiveTime As String = ccFile.TiLender.EFFTIME.ToString
                                     Dim setDate As Date = Date.MinValue
                                     If lenderEffectiveTime = "-1" Then
-                                        setDate = CType("#" & lenderEffectiveDate & "#", Date)
+                                        setDate = Date.Parse(lenderEffectiveDate, Globalization.CultureInfo.InvariantCulture)
                                     Else
                                         If lenderEffectiveTime.Length < 6 Then
                                             lenderEffectiveTime = "0" & lenderEffectiveTime
                                         End If
                                         lenderEffectiveTime = Mid(lenderEffectiveTime, 1, 2) & ":" & Mid(lenderEffectiveTime, 3, 2) & ":" & Mid(lenderEffectiveTime, 5)
-                                        setDate = CType("#" & lenderEffectiveDate & " " & lenderEffectiveTime & "#", Date)
+                                        setDate = Date.Parse(lenderEffectiveDate & " " & lenderEffectiveTime, Globalization.CultureInfo.InvariantCulture)
                                     End If
 
                                     If Not String.Equals(generalNode.InnerText.Replace(".", String.Empty).ToUpper, setDate.ToString("MM/dd/yyyy hh:mm tt"), System.StringComparison.CurrentCultureIgnoreCase) Then
@@ -256,13 +256,13 @@ Public Class HollysTitleDifference
                                     Dim ownerEffectiveTime As String = ccFile.TiOwner.EFFTIME.ToString
                                     Dim setDate As Date = Date.MinValue
                                     If ownerEffectiveTime = "-1" Then
-                                        setDate = CType("#" & ownerEffectiveDate & "#", Date)
+                                        setDate = Date.Parse(ownerEffectiveDate, Globalization.CultureInfo.InvariantCulture)
                                     Else
                                         If ownerEffectiveTime.Length < 6 Then
                                             ownerEffectiveTime = "0" & ownerEffectiveTime
                                         End If
                                         ownerEffectiveTime = Mid(ownerEffectiveTime, 1, 2) & ":" & Mid(ownerEffectiveTime, 3, 2) & ":" & Mid(ownerEffectiveTime, 5)
-                                        setDate = CType("#" & ownerEffectiveDate & " " & ownerEffectiveTime & "#", Date)
+                                        setDate = Date.Parse(ownerEffectiveDate & " " & ownerEffectiveTime, Globalization.CultureInfo.InvariantCulture)
                                     End If
 
                                     If Not String.Equals(generalNode.InnerText.Replace(".", String.Empty).ToUpper, setDate.ToString("MM/dd/yyyy hh:mm tt"), System.StringComparison.CurrentCultureIgnoreCase) Then

@@ -213,7 +213,7 @@ Public Class JalsaLorDifference
                                     End If
                                     Dim currentEffective As Date = Date.MinValue
                                     If currentTime = "-1" OrElse currentTime = "0" Then
-                                        currentEffective = CDate("#" & currentDate & "#")
+                                        currentEffective = Date.Parse(currentDate, Globalization.CultureInfo.InvariantCulture)
                                     Else
                                         ' EFFTIME is stored as an HHmmss integer, so a morning
                                         ' time loses its leading zero. For example, 93000 is
@@ -222,7 +222,7 @@ Public Class JalsaLorDifference
                                         ' again.
                                         If currentTime.Length < 6 Then currentTime = currentTime.PadLeft(6, "0"c)
                                         currentTime = Mid(currentTime, 1, 2) & ":" & Mid(currentTime, 3, 2) & ":" & Mid(currentTime, 5)
-                                        currentEffective = CDate("#" & currentDate & " " & currentTime & "#")
+                                        currentEffective = Date.Parse(currentDate & " " & currentTime, Globalization.CultureInfo.InvariantCulture)
                                     End If
                                     ' Periods are removed so "a.m." and "p.m." parse as AM and PM.
                                     ' A value with no time part comes out as 12:00 AM and is moved

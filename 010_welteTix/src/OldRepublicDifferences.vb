@@ -516,7 +516,7 @@ Public Class OldRepublicDifferences
                                     ' An EFFTIME of -1 or 0 stands for no time of day, and the
                                     ' date is used alone, at midnight.
                                     If effTime = "-1" OrElse effTime = "0" Then
-                                        effDateTime = CType("#" & effDate & "#", Date)
+                                        effDateTime = Date.Parse(effDate, Globalization.CultureInfo.InvariantCulture)
                                     Else
                                         ' EFFTIME is an HHmmss number with no leading zero before
                                         ' 10 o'clock. For example, 93000 is padded to "093000" and
@@ -525,7 +525,7 @@ Public Class OldRepublicDifferences
                                             effTime = effTime.PadLeft(6, "0"c)
                                         End If
                                         effTime = Mid(effTime, 1, 2) + ":" + Mid(effTime, 3, 2) + ":" + Mid(effTime, 5)
-                                        effDateTime = CType("#" & effDate & " " & effTime & "#", Date)
+                                        effDateTime = Date.Parse(effDate & " " & effTime, Globalization.CultureInfo.InvariantCulture)
                                     End If
                                     ' Periods are removed and the text is uppercased, so "a.m."
                                     ' reads "AM" before it is compared with the file value in

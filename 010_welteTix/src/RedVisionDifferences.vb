@@ -181,11 +181,11 @@ Public Class RedVisionDifferences
                                     ' time is stored. A value of 93000 is padded to "093000" and
                                     ' read as 09:30:00.
                                     If eftime = "-1" Then
-                                        ccDate = CDate("#" & efdate & "#")
+                                        ccDate = Date.Parse(efdate, Globalization.CultureInfo.InvariantCulture)
                                     Else
                                         If eftime.Length < 6 Then eftime = eftime.PadLeft(6, "0"c)
                                         eftime = Mid(eftime, 1, 2) + ":" + Mid(eftime, 3, 2) + ":" + Mid(eftime, 5)
-                                        ccDate = CDate("#" & efdate & " " & eftime & "#")
+                                        ccDate = Date.Parse(efdate & " " & eftime, Globalization.CultureInfo.InvariantCulture)
                                     End If
                                     Dim oldDate As String = String.Empty
                                     ' An empty report date gives an empty new value. Accepting

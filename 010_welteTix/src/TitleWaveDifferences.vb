@@ -271,7 +271,7 @@ Partial Public Class TitleWaveDifferences
                                     ' a difference.
                                     If ccFileEffTime = "-1" OrElse ccFileEffTime = "0" Then
                                         'ignore time
-                                        currentEffDateTime = CDate("#" + ccFileEffDate + "#")
+                                        currentEffDateTime = Date.Parse(ccFileEffDate, Globalization.CultureInfo.InvariantCulture)
                                     Else
                                         'add leading 0 if necessary
                                         If ccFileEffTime.Length < 6 Then
@@ -283,7 +283,7 @@ Partial Public Class TitleWaveDifferences
                                         End If
                                         'split time into HH:MM:SS
                                         ccFileEffTime = Mid(ccFileEffTime, 1, 2) + ":" + Mid(ccFileEffTime, 3, 2) + ":" + Mid(ccFileEffTime, 5)
-                                        currentEffDateTime = CDate("#" + ccFileEffDate + " " + ccFileEffTime + "#")
+                                        currentEffDateTime = Date.Parse(ccFileEffDate + " " + ccFileEffTime, Globalization.CultureInfo.InvariantCulture)
                                     End If
                                     ' The comparison includes seconds.
                                     If DateTime.Compare(currentEffDateTime, newEffDateTime) <> 0 Then

@@ -237,7 +237,7 @@ Partial Public Class WestcorDifferences
                                         ' are restored to six digits before splitting, so
                                         ' 93000 becomes "093000" and then "09:30:00", which is
                                         ' joined to the date and parsed.
-                                        tEffDate = CDate("#" + xeffDate + " " + tTime + "#")
+                                        tEffDate = Date.Parse(xeffDate + " " + tTime, Globalization.CultureInfo.InvariantCulture)
                                         effDate = tEffDate.ToString("MM/dd/yyyy HH:mm:ss")
                                     End If
                                 End If
