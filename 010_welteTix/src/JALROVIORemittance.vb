@@ -186,11 +186,11 @@ Public Class JALROVIORemittance
                 ' effTime is read as HHMMSS, so a five-digit value gets one leading zero: 93015
                 ' becomes "093015", then "09:30:15". A value of -1 means no time, and only the
                 ' date is used.
-                dtConvert = CDate("#" & dtStr & "#")
+                dtConvert = Date.Parse(dtStr, Globalization.CultureInfo.InvariantCulture)
             Else
                 If t.Length < 6 Then t = t.PadLeft(6, "0"c)
                 t = Mid(t, 1, 2) & ":" & Mid(t, 3, 2) & ":" & Mid(t, 5)
-                dtConvert = CDate("#" & dtStr & " " & t & "#")
+                dtConvert = Date.Parse(dtStr & " " & t, Globalization.CultureInfo.InvariantCulture)
             End If
             dtStr = dtConvert.ToString("MM/dd/yyyy hh:mm:ss tt")
         End If

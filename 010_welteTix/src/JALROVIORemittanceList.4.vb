@@ -347,13 +347,13 @@ Partial Public Class JALROVIORemittanceList
             Dim timeVal As String = "-1"
             timeVal = effTime.ToString()
             If timeVal = "-1" Then
-                result = CDate("#" & dateVal & "#")
+                result = Date.Parse(dateVal, Globalization.CultureInfo.InvariantCulture)
             Else
                 ' Fewer than six digits means the leading zeros were lost, so they are put back
                 ' to keep the hour in the first two characters.
                 If timeVal.Length < 6 Then timeVal = timeVal.PadLeft(6, "0"c)
                 timeVal = Mid(timeVal, 1, 2) & ":" & Mid(timeVal, 3, 2) & ":" & Mid(timeVal, 5)
-                result = CDate("#" & dateVal & " " & timeVal & "#")
+                result = Date.Parse(dateVal & " " & timeVal, Globalization.CultureInfo.InvariantCulture)
             End If
             dateVal = result.ToString("MM/dd/yyyy hh:mm:ss tt")
         End If

@@ -110,9 +110,9 @@ Partial Public Class TheFundRemittance
             Dim szTime As String = "-1"
             szTime = effTime.ToString()
             If szTime = "-1" Then
-                DateTimetoReturn = CDate("#" & workDate & "#")
+                DateTimetoReturn = Date.Parse(workDate, Globalization.CultureInfo.InvariantCulture)
             ElseIf (szTime.Length < 5) Then
-                DateTimetoReturn = CDate("#" & workDate & "#")
+                DateTimetoReturn = Date.Parse(workDate, Globalization.CultureInfo.InvariantCulture)
             Else
 
                 ' The time is HHMMSS held as an integer, so a leading zero is lost. For example,
@@ -121,7 +121,7 @@ Partial Public Class TheFundRemittance
                     szTime = "0" & szTime
                 End If
                 szTime = Mid(szTime, 1, 2) & ":" & Mid(szTime, 3, 2) & ":" & Mid(szTime, 5)
-                DateTimetoReturn = CDate("#" & workDate & " " & szTime & "#")
+                DateTimetoReturn = Date.Parse(workDate & " " & szTime, Globalization.CultureInfo.InvariantCulture)
             End If
             ' The result uses a 12-hour clock with AM/PM. An empty or Nothing effDate returns an
             ' empty string.
