@@ -1127,7 +1127,7 @@ Partial Public Class CcDifferences
                                                     DiffCurrentValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
                                                 If ticom.InnerText <> String.Empty AndAlso ticom.InnerText <> "  /  /    " Then
-                                                    docValue = CDate("#" & ticom.InnerText & "#")
+                                                    docValue = Date.Parse(ticom.InnerText, Globalization.CultureInfo.InvariantCulture)
                                                     newValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
 
@@ -1178,7 +1178,7 @@ Partial Public Class CcDifferences
                                                     DiffCurrentValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
                                                 If ticom.InnerText <> String.Empty AndAlso ticom.InnerText <> "  /  /    " Then
-                                                    docValue = CDate("#" & ticom.InnerText & "#")
+                                                    docValue = Date.Parse(ticom.InnerText, Globalization.CultureInfo.InvariantCulture)
                                                     newValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
 
@@ -1271,7 +1271,7 @@ Partial Public Class CcDifferences
                                                     DiffCurrentValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
                                                 If lender.InnerText <> String.Empty AndAlso lender.InnerText <> "  /  /    " Then
-                                                    docValue = CDate("#" & lender.InnerText & "#")
+                                                    docValue = Date.Parse(lender.InnerText, Globalization.CultureInfo.InvariantCulture)
                                                     newValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
 
@@ -1325,7 +1325,7 @@ Partial Public Class CcDifferences
                                                     DiffCurrentValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
                                                 If lender.InnerText <> String.Empty AndAlso lender.InnerText <> "  /  /    " Then
-                                                    docValue = CDate("#" & lender.InnerText & "#")
+                                                    docValue = Date.Parse(lender.InnerText, Globalization.CultureInfo.InvariantCulture)
                                                     newValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
 
@@ -1419,7 +1419,7 @@ Partial Public Class CcDifferences
                                                     DiffCurrentValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
                                                 If owner.InnerText <> String.Empty AndAlso owner.InnerText <> "  /  /    " Then
-                                                    docValue = CDate("#" & owner.InnerText & "#")
+                                                    docValue = Date.Parse(owner.InnerText, Globalization.CultureInfo.InvariantCulture)
                                                     newValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
 
@@ -1474,7 +1474,7 @@ Partial Public Class CcDifferences
                                                     DiffCurrentValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
                                                 If owner.InnerText <> String.Empty AndAlso owner.InnerText <> "  /  /    " Then
-                                                    docValue = CDate("#" & owner.InnerText & "#")
+                                                    docValue = Date.Parse(owner.InnerText, Globalization.CultureInfo.InvariantCulture)
                                                     newValue = docValue.ToString("MM/dd/yyyy")
                                                 End If
 
