@@ -2068,7 +2068,7 @@ Partial Public Class CcDifferences
         If type Is GetType(String) Then
             member.SetValue(record, value)
         ElseIf type Is GetType(Date) Then
-            member.SetValue(record, Date.ParseExact(value, "MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture))
+            member.SetValue(record, Date.ParseExact(value, "MM/dd/yyyy", Globalization.CultureInfo.CurrentCulture))
         Else
             member.SetValue(record, Convert.ChangeType(CDec(value.Replace(":", String.Empty)), type))
         End If

@@ -167,7 +167,7 @@ Partial Public Class InvestorTitleDifferences
                                 ccFile.TiCommit.COMMITNO = newValue
                                 tiCommitsUpdated = True
                             Case "CommitmentEffectiveDate"
-                                ccFile.TiCommit.EFFDATE = Date.ParseExact(newValue, "MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
+                                ccFile.TiCommit.EFFDATE = Date.ParseExact(newValue, "MM/dd/yyyy", Globalization.CultureInfo.CurrentCulture)
                                 tiCommitsUpdated = True
                             Case "TitleVesting"
                                 ccFile.CCMaster.TITLEVEST = newValue
