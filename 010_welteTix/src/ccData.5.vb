@@ -22,13 +22,15 @@ Partial Public Class ccData
             clientId = clLink.GetClientIDByClientNo(clientNo)
             ccMasterId = clLink.GetCCMASTERIDByFileNoAndClientID(fileNo, clientId)
             documents = clLink.GetDocumentsByCCMasterID(ccMasterId, clientId, String.Empty).ToList
-            ' The list is read again after each pass, so the loop ends only when the lookup
-            ' returns no documents.
+            ' The list is read again after each pass, so the loop ends when the lookup
+            ' returns no documents or a pass removes none of them.
             While documents.Count <> 0
+                Dim previousCount As Integer = documents.Count
                 For Each x In documents
                     retVal = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/deleteDocument?documentID=" & x.DocumentID.ToString & "&ClientID=" & clientId.ToString, "")
                 Next
                 documents = clLink.GetDocumentsByCCMasterID(ccMasterId, clientId, String.Empty).ToList
+                If documents.Count >= previousCount Then Exit While
             End While
 
         End Using
@@ -102,8 +104,6 @@ Partial Public Class ccData
             ' Only the first property record is used for the address.
             Dim address As String = propertyList(0).PROPSTREET & " " & propertyList(0).PROPCITY & " " & HelperFunctions.StateNameToInitials(propertyList(0).PROPSTATE) & " " & propertyList(0).PROPZIP
 
-            address = "100 EXAMPLE AVE, SAMPLEVILLE, FL"
-
             Dim serializer As New System.Web.Script.Serialization.JavaScriptSerializer
             ' JavaScriptSerializer limits input to 2,097,152 characters by default, and longer
             ' replies throw. Raising the limit lets large replies deserialize.
@@ -132,19 +132,25 @@ Partial Public Class ccData
 
         Dim db As New DbRoutines
         db.InitializeCodebase(e.Argument.datapath)
-        Call GetCriticalItemsUpdates(DirectCast(e.Argument, ThreadParameters), db)
-        Call CheckAndUpdatePolicyNumbers(DirectCast(e.Argument, ThreadParameters), db)
-        db.CloseDatabasesAll()
-        db.FinishCodebase()
+        Try
+            Call GetCriticalItemsUpdates(DirectCast(e.Argument, ThreadParameters), db)
+            Call CheckAndUpdatePolicyNumbers(DirectCast(e.Argument, ThreadParameters), db)
+        Finally
+            db.CloseDatabasesAll()
+            db.FinishCodebase()
+        End Try
     End Sub
     Private Sub _UpdatePolicyNumbers_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles _UpdatePolicyNumbers.DoWork
 
         Dim db As New DbRoutines
         db.InitializeCodebase(e.Argument.datapath)
-        Call CheckAndUpdatePolicyNumbers(DirectCast(e.Argument, ThreadParameters), db)
-        Call CheckAndChangeOrderMadeDate(DirectCast(e.Argument, ThreadParameters), db)
-        db.CloseDatabasesAll()
-        db.FinishCodebase()
+        Try
+            Call CheckAndUpdatePolicyNumbers(DirectCast(e.Argument, ThreadParameters), db)
+            Call CheckAndChangeOrderMadeDate(DirectCast(e.Argument, ThreadParameters), db)
+        Finally
+            db.CloseDatabasesAll()
+            db.FinishCodebase()
+        End Try
 
     End Sub
     Public Sub UpdatePolicyNumbersForTelteNex(clientNo As String, fileNo As String, dataPath As String)
@@ -224,7 +230,7 @@ Partial Public Class ccData
         Try
 
 
-            Dim request As WebRequest = WebRequest.Create(String.Format("https://maps.googleapis.com/maps/api/staticmap?size=480x480&zoom=19&maptype=hybrid&center={0}&markers=color:blue|label:P|" & address & "&key=YOUR_GOOGLE_MAPS_API_KEY", Uri.EscapeDataString(address)))
+            Dim request As WebRequest = WebRequest.Create(String.Format("https://maps.googleapis.com/maps/api/staticmap?size=480x480&zoom=19&maptype=hybrid&center={0}&markers=color:blue|label:P|{0}&key=YOUR_GOOGLE_MAPS_API_KEY", Uri.EscapeDataString(address)))
             request.Method = "Get"
             request.Timeout = 60000
             request.ContentType = "application/image"
@@ -258,16 +264,15 @@ Partial Public Class ccData
             If args.GetUpperBound(0) >= 2 Then p.dataPath = args(2)
             If args.GetUpperBound(0) >= 1 Then p.fileNo = args(1)
             If args.GetUpperBound(0) >= 3 Then p.friendlyName = args(3)
+            If args.GetUpperBound(0) >= 4 Then p.emailAddress = args(4)
+
+            p.clientId = clientId
             ' CBool throws on text that isn't Boolean or numeric. The Catch then skips every later
-            ' assignment, leaving emailAddress and clientId unset, because they come after the
-            ' flags.
+            ' flag assignment, leaving those flags at their defaults.
             If args.GetUpperBound(0) >= 19 Then p.uninsuredFile = CBool(args(19))
             If args.GetUpperBound(0) >= 20 Then p.quoteFile = CBool(args(20))
             If args.GetUpperBound(0) >= 21 Then p.secondMtgFile = CBool(args(21))
             If args.GetUpperBound(0) >= 22 Then p.emdFile = CBool(args(22))
-            If args.GetUpperBound(0) >= 4 Then p.emailAddress = args(4)
-
-            p.clientId = clientId
         Catch ex As Exception
 
         End Try
@@ -330,21 +335,34 @@ Partial Public Class ccData
 
                 End If
 
-                ' The return value reflects only the table rename. Exceptions in the later blob
-                ' steps are swallowed, so True can come back even when the blob was not moved.
+                ' The return value reflects the table rename. If a later blob step fails, the
+                ' table rename is undone and False is returned.
                 retVal = clink.UpdateTblDocumentChangeDocumentName(docId, clientId, newName, System.IO.Path.GetExtension(newName))
                 If retVal = True Then
-                    Dim ACInfo = clink.GetAzureAccountInfo
-                    Dim storageAccount As CloudStorageAccount = CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;AccountName=" + ACInfo.cloudAccountName + ";AccountKey=" + ACInfo.cloudAccountKey)
-                    Dim blobClient As Blob.CloudBlobClient = storageAccount.CreateCloudBlobClient()
-                    ' Blobs live under <container>/<clientId>/<ccMasterId>/<name>. For example,
-                    ' client 12 and master 345 give <container>/12/345/.
-                    Dim blobContainer As CloudBlobContainer = blobClient.GetContainerReference(ACInfo.cloudBlobContainer + "/" & clientId & "/" & ccMasterId & "/")
-                    Dim cbContainer As CloudBlobContainer = blobClient.GetContainerReference(ACInfo.cloudBlobContainer + "/" & clientId & "/" & ccMasterId & "/")
-                    Dim blob As CloudBlockBlob = blobContainer.GetBlockBlobReference(currentName)
-                    Dim DestBlob = cbContainer.GetBlockBlobReference(newName)
-                    DestBlob.StartCopy(blob)
-                    blob.DeleteIfExists()
+                    Try
+                        Dim ACInfo = clink.GetAzureAccountInfo
+                        Dim storageAccount As CloudStorageAccount = CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;AccountName=" + ACInfo.cloudAccountName + ";AccountKey=" + ACInfo.cloudAccountKey)
+                        Dim blobClient As Blob.CloudBlobClient = storageAccount.CreateCloudBlobClient()
+                        ' Blobs live under <container>/<clientId>/<ccMasterId>/<name>. For example,
+                        ' client 12 and master 345 give <container>/12/345/.
+                        Dim blobContainer As CloudBlobContainer = blobClient.GetContainerReference(ACInfo.cloudBlobContainer + "/" & clientId & "/" & ccMasterId & "/")
+                        Dim cbContainer As CloudBlobContainer = blobClient.GetContainerReference(ACInfo.cloudBlobContainer + "/" & clientId & "/" & ccMasterId & "/")
+                        Dim blob As CloudBlockBlob = blobContainer.GetBlockBlobReference(currentName)
+                        Dim DestBlob = cbContainer.GetBlockBlobReference(newName)
+                        DestBlob.StartCopy(blob)
+                        DestBlob.FetchAttributes()
+                        While DestBlob.CopyState.Status = CopyStatus.Pending
+                            System.Threading.Thread.Sleep(500)
+                            DestBlob.FetchAttributes()
+                        End While
+                        If DestBlob.CopyState.Status <> CopyStatus.Success Then
+                            Throw New InvalidOperationException("Copy of " & currentName & " did not complete.")
+                        End If
+                        blob.DeleteIfExists()
+                    Catch blobEx As Exception
+                        retVal = False
+                        clink.UpdateTblDocumentChangeDocumentName(docId, clientId, currentName, System.IO.Path.GetExtension(currentName))
+                    End Try
                 End If
 
             End Using
@@ -378,7 +396,7 @@ Partial Public Class ccData
     End Function
 
     ''' <summary>
-    ''' The application delete call runs whatever UpdateFileNumber returned, and its reply is
+    ''' The application delete call runs only when UpdateFileNumber returned True, and its reply is
     ''' ignored.
     ''' </summary>
     Public Function RenameFileNumber(currentFile As String, newFile As String, clientNo As String) As Boolean
@@ -393,7 +411,9 @@ Partial Public Class ccData
 
                 retVal = clink.UpdateFileNumber(currentFile, newFile, clientId)
                 'Update Applications
-                APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "SyncData/TitleFusion/DeleteRenamedSingleApplication?ClientID=" + clientId.ToString + "&fileNo=" + currentFile, "")
+                If retVal Then
+                    APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "SyncData/TitleFusion/DeleteRenamedSingleApplication?ClientID=" + clientId.ToString + "&fileNo=" + currentFile, "")
+                End If
             End Using
 
 
@@ -479,15 +499,16 @@ Partial Public Class ccData
                                         ' image from Image.FromStream needs its stream open for as
                                         ' long as the image is used; disposing memStream before
                                         ' ShowDialog would break drawing.
-                                        Dim bmp As Bitmap = CType(Image.FromStream(memStream), Bitmap)
-                                        Using f As New MessagesForm
-                                            f.PictureBox1.Image = bmp
-                                            f.Text = String.Empty
-                                            f.Delay = message.mediaDelay
-                                            f.ClientNo = clientNo
-                                            f.MsgId = message.messageID
-                                            f.UserLink = creds.userName
-                                            f.ShowDialog()
+                                        Using bmp As Bitmap = CType(Image.FromStream(memStream), Bitmap)
+                                            Using f As New MessagesForm
+                                                f.PictureBox1.Image = bmp
+                                                f.Text = String.Empty
+                                                f.Delay = message.mediaDelay
+                                                f.ClientNo = clientNo
+                                                f.MsgId = message.messageID
+                                                f.UserLink = creds.userName
+                                                f.ShowDialog()
+                                            End Using
                                         End Using
                                     End Using
 
@@ -580,11 +601,12 @@ Partial Public Class ccData
             End If
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            retVal = "0"
         End Try
 
 
         ' Double.Parse runs outside the Try and uses the current culture. A non-numeric reply
-        ' throws to the caller, and so does a failed lookup, because retVal is still empty.
+        ' throws to the caller, and a failed lookup returns 0.
         ' Rounding uses MidpointRounding.ToEven, for example 12.3456 becomes 12.35.
         Return Math.Round(Double.Parse(retVal), 2)
 
@@ -600,13 +622,16 @@ Partial Public Class ccData
             End Using
 
             retVal = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "user/doesClientHaveShowImportantFileNotes?&ClientID=" & clientId.ToString, "")
+            ' A failed call answers an empty string, which is read as False like a failed lookup.
+            If retVal = String.Empty Then retVal = "false"
 
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            retVal = "false"
         End Try
 
-        ' Boolean.Parse runs outside the Try. It accepts "true" or "false" in any case, but an
-        ' empty string, including the value left after any failure, throws FormatException.
+        ' Boolean.Parse runs outside the Try. It accepts "true" or "false" in any case; any other
+        ' reply throws FormatException. Any failure leaves "false", so False is returned.
         Return Boolean.Parse(retVal)
 
     End Function
