@@ -164,9 +164,11 @@ Partial Public Class ccData
                     End If
                 Next
                 msg.To = ac
-                For Each s As String In attachments
-                    msg.AddAttachment(s)
-                Next
+                If Not attachments Is Nothing Then
+                    For Each s As String In attachments
+                        msg.AddAttachment(s)
+                    Next
+                End If
                 Dim oSmtp As EASendMail.SmtpClient
                 oSmtp = New EASendMail.SmtpClient
                 oSmtp.LogFileName = dalreZa.Helper.GetSettingsFolder() + "EmailLog.txt"
@@ -285,7 +287,7 @@ Partial Public Class ccData
         End Try
 
         ' Only the first To recipient is described.
-        Return "to: " + msg.To(0).Email + " - " + msg.Subject
+        Return "to: " + If(msg.To.Count > 0, msg.To(0).Email, String.Empty) + " - " + msg.Subject
 
     End Function
 
@@ -636,7 +638,7 @@ Partial Public Class ccData
 
             ' The reason and IDs are passed in the query string of a GET request.
             CallBrariZaAPI(WebMethods.GETMethod, "Client/File/Email/CancelOrders?EmailID=" & Uri.EscapeDataString(linkCreds.userName) & "&FileNo=" & args(1).Trim & "&ccMasterID=" & ccMasterID.ToString & "&FileClientID=" & clientId.ToString &
-                               "&notes=" & cancelReason, "")
+                               "&notes=" & Uri.EscapeDataString(cancelReason), "")
 
 
         Catch ex As Exception
@@ -682,7 +684,7 @@ Partial Public Class ccData
             Uri.Append("user/InsertUserActivity?")
             Uri.Append("useremail=").Append(linkCreds.userName).Append("&")
             ' The activity text is prefixed with the local time to the millisecond.
-            Uri.Append("activity=").Append(DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff")).Append(" - ").Append(activity).Append("&")
+            Uri.Append("activity=").Append(DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff")).Append(" - ").Append(System.Uri.EscapeDataString(If(activity, String.Empty))).Append("&")
             Uri.Append("ClientID=").Append(clientId)
 
             InsertUserActivity = CallBrariZaAPI(WebMethods.GETMethod, Uri.ToString, "")
