@@ -222,9 +222,12 @@ Partial Public Class ccData
                             ' CloseDatabasesAll and then FinishCodebase, in that order.
                             Dim db As New DbRoutines
                             db.InitializeCodebase(parameters.dataPath)
-                            result = SaveCCMaster(parameters, db)
-                            db.CloseDatabasesAll()
-                            db.FinishCodebase()
+                            Try
+                                result = SaveCCMaster(parameters, db)
+                            Finally
+                                db.CloseDatabasesAll()
+                                db.FinishCodebase()
+                            End Try
                             UploadArchivedDocuments(parameters)
                         End If
                     End If
@@ -238,12 +241,15 @@ Partial Public Class ccData
                     Else
                         Dim db As New DbRoutines
                         db.InitializeCodebase(parameters.dataPath)
-                        parameters.ccMasterId = ccMasterId
-                        result = SaveCCMaster(parameters, db)
-                        ' Here the upload runs while the databases are still open.
-                        UploadArchivedDocuments(parameters)
-                        db.CloseDatabasesAll()
-                        db.FinishCodebase()
+                        Try
+                            parameters.ccMasterId = ccMasterId
+                            result = SaveCCMaster(parameters, db)
+                            ' Here the upload runs while the databases are still open.
+                            UploadArchivedDocuments(parameters)
+                        Finally
+                            db.CloseDatabasesAll()
+                            db.FinishCodebase()
+                        End Try
                     End If
                     ' The Informant always runs, for new and existing files alike. Its return
                     ' value replaces the save result.
@@ -267,10 +273,13 @@ Partial Public Class ccData
                     Else
                         Dim db As New DbRoutines
                         db.InitializeCodebase(parameters.dataPath)
-                        parameters.ccMasterId = ccMasterId
-                        result = SaveCCMaster(parameters, db)
-                        db.CloseDatabasesAll()
-                        db.FinishCodebase()
+                        Try
+                            parameters.ccMasterId = ccMasterId
+                            result = SaveCCMaster(parameters, db)
+                        Finally
+                            db.CloseDatabasesAll()
+                            db.FinishCodebase()
+                        End Try
                         Dim creds = ClassesCredentials.GetLinkCredentials(parameters.dataPath)
                         parameters.emailAddress = creds.userName
                         ' The upload runs in the background while the services gateway opens. The
@@ -340,8 +349,8 @@ Partial Public Class ccData
                     MessageBox.Show("Option " & methodToRun.ToString & " is not used.")
             End Select
         Catch ex As Exception
-            ' Any exception is shown and swallowed. The caller then gets the result as it stood
-            ' when the exception was thrown, often empty.
+            ' Any exception is shown and swallowed. The caller then gets "**ERROR**".
+            result = "**ERROR**"
             MsgBox(ex.Message.ToString)
         End Try
 
