@@ -90,7 +90,7 @@ End Class
     <DataMember()> Public Property Owners_Policy_Document As String
     <DataMember()> Public Property Owners_Policy_Document_Length As String
     <DataMember()> Public Property Owners_Policy_Document_Type As String
-    Public Property Loan_Policy_Number As String
+    <DataMember()> Public Property Loan_Policy_Number As String
     <DataMember()> Public Property Loan_Policy_Document As String
     <DataMember()> Public Property Loan_Policy_Document_Length As String
     <DataMember()> Public Property Loan_Policy_Document_Type As String
