@@ -58,6 +58,7 @@ Partial Public Class FileNumberInfo
                 requiredItem.RECVDDATE = Now
                 ' In this format, "/" is replaced by the current culture's date separator.
                 requiredItem.RECVDDATESTRING = CDate(requiredItem.RECVDDATE).ToString("MM/dd/yyyy")
+                requiredItem.ISCRITICAL = False
                 Dim critItemsDal As New CritItemsDAL(_dataPath, _dbEngine)
                 Call New CritItemsDAL(_dataPath, _dbEngine).UpdateRecord(requiredItem, requiredItem.FILENO)
                 e.Row.InvalidateRow()
