@@ -108,7 +108,7 @@ Public Class frmEscrowOffReport
                                                       .TotalPremium = g.Sum(Function(i) i.Premium),
                                                       .AvgSetlFeeBuyer = g.Average(Function(i) i.SetlFeeBuyer),
                                                       .AvgSetlFeeSeller = g.Average(Function(i) i.SetlFeeSeller),
-                                                      .ClosedFiles = g.Count(Function(i) i.ccMasterID.Value <> 0)}
+                                                      .ClosedFiles = g.Count(Function(i) i.ccMasterID.GetValueOrDefault() <> 0)}
             rep = report.ToList()
             uxReport.DataSource = rep
             uxReport.Templates.Item(0).DataSource = presult
@@ -119,7 +119,7 @@ Public Class frmEscrowOffReport
             relRealtor.ChildTemplate = GridViewTemplate1
             relRealtor.RelationName = "Custname"
             relRealtor.ParentColumnNames.Add("CloseOffcr")
-            relRealtor.ChildColumnNames.Add("CloseOffcr")
+            relRealtor.ChildColumnNames.Add("CustName")
             relRealtor.ParentColumnNames.Add("CustCode")
             relRealtor.ParentColumnNames.Add("CustEmail")
             relRealtor.ParentColumnNames.Add("CustPhone")
@@ -178,7 +178,7 @@ Public Class frmEscrowOffReport
         If Not _syncThread.IsBusy Then
             Me.rdWaitingBar.Visible = True
             Me.rdWaitingBar.StartWaiting()
-            _syncThread.RunWorkerAsync()
+            _syncThread.RunWorkerAsync(New DateTime() {Me.uxFromDate.Value, Me.uxToDate.Value})
         End If
     End Sub
 
@@ -187,7 +187,8 @@ Public Class frmEscrowOffReport
 
         Try
             ' Only files with status "P" in the selected range are pushed.
-            Dim ccFiles As List(Of ccLink.CCMASTER) = (New CcMasterDAL(args(2), dbEngine)).GetRecordsByFileStatus("P", Me.uxFromDate.Value, Me.uxToDate.Value)
+            Dim range As DateTime() = DirectCast(e.Argument, DateTime())
+            Dim ccFiles As List(Of ccLink.CCMASTER) = (New CcMasterDAL(args(2), dbEngine)).GetRecordsByFileStatus("P", range(0), range(1))
 
             Dim ccd As New ccData
 
@@ -219,8 +220,8 @@ Public Class frmEscrowOffReport
         Dim errMsg As String = String.Empty
         Dim oldCCID As Long = 0
 
-        ' A failed fetch is swallowed and leaves full as Nothing. The method then returns an empty
-        ' string below without saving or reporting a failure.
+        ' A failed fetch is posted as a sync failure, and the method then returns "**ERROR**"
+        ' without saving.
         Try
             ' A client ID of 0 stops here, before any service call.
             If clientId = 0 Then
@@ -233,7 +234,9 @@ Public Class frmEscrowOffReport
                 full = clnkClient.GetFullFileInfoByClientIDAndFileNo(clientNo, fileNo)
             End Using
         Catch ex As Exception
-
+            Dim fetchM = New With {.ccMasterID = oldCCID, .FileNo = fileNo, .ClientID = clientId, .exception = ex.Message & " " & ex.StackTrace.ToString()}
+            APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "/CCdata/SyncFailure", JsonConvert.SerializeObject(fetchM))
+            Return "**ERROR**"
         End Try
 
         Try
