@@ -182,12 +182,15 @@ Public Class oAuthWrapper
                 Application.DoEvents()
             End While
 
-            Dim resp As HttpWebResponse = TryCast(req.EndGetResponse(state2), HttpWebResponse)
-            Return New StreamReader(resp.GetResponseStream(), Text.Encoding.UTF8).ReadToEnd()
+            Using resp As HttpWebResponse = TryCast(req.EndGetResponse(state2), HttpWebResponse)
+                Using reader As New StreamReader(resp.GetResponseStream(), Text.Encoding.UTF8)
+                    Return reader.ReadToEnd()
+                End Using
+            End Using
         Catch ex As Exception
-            ' The request is logged and the error is rethrown, so the callers' catch blocks
+            ' The uri and error are logged and the error is rethrown, so the callers' catch blocks
             ' still run and show their messages.
-            Dim requestDataText As String = JsonConvert.SerializeObject(req)
+            Dim requestDataText As String = "uri: " & uri & " error: " & ex.Message
             File.AppendAllText(dalreZa.Helper.GetSettingsFolder & "EmailLog.txt", requestDataText)
             Throw ex
         End Try
