@@ -840,8 +840,7 @@ Partial Public Class CcMasterDAL
    End Sub
    Private Function Get_Field_Values() As ccLink.CCMASTER
       ' The record starts from the defaults, so any column not read below keeps its default value.
-      ' TOTCOMBASE, TOTCOMPCT, TOTCOMAMT and CLOSETIME are not read here, and UWNAME is not mapped
-      ' to any column in this class.
+      ' UWNAME is not mapped to any column in this class.
       Dim entItem As ccLink.CCMASTER = Me.Initialize_Field_Values
 
       Try
@@ -910,6 +909,8 @@ Partial Public Class CcMasterDAL
                .CLOSEDATE = Date.Parse(work, Globalization.CultureInfo.InvariantCulture)
             End If
 
+            .CLOSETIME = Me._dbEngine.GetFieldValue_Integer(Me._closeTime)
+
             .LOANNO = Me._dbEngine.GetFieldValue_String(Me._loanNo)
 
             .LOANAMOUNT = Me._dbEngine.GetFieldValue_Double(Me._loanAmount)
@@ -958,8 +959,7 @@ Partial Public Class CcMasterDAL
             .INTRATE = Me._dbEngine.GetFieldValue_Double(Me._intRate)
 
             ' CShort throws OverflowException for values outside -32768 to 32767, for example
-            ' 40000. The catch below then shows a message, and every field after this one keeps
-            ' its default.
+            ' 40000. The catch below then shows a message and rethrows the error.
             .LOANYEARS = CShort(Me._dbEngine.GetFieldValue_Integer(Me._loanYears))
 
             .LOANMONTHS = CShort(Me._dbEngine.GetFieldValue_Integer(Me._loanMonths))
@@ -1019,6 +1019,12 @@ Partial Public Class CcMasterDAL
             .INTERPERDY = Me._dbEngine.GetFieldValue_Double(Me._interPerDy)
 
             .INTINTERST = Me._dbEngine.GetFieldValue_Double(Me._intInterst)
+
+            .TOTCOMBASE = Me._dbEngine.GetFieldValue_Double(Me._totComBase)
+
+            .TOTCOMPCT = Me._dbEngine.GetFieldValue_Double(Me._totComPct)
+
+            .TOTCOMAMT = Me._dbEngine.GetFieldValue_Double(Me._totComAmt)
 
             .CUSHIONAMT = Me._dbEngine.GetFieldValue_Double(Me._cushionAmt)
 
@@ -1405,22 +1411,23 @@ Partial Public Class CcMasterDAL
          End With
 
       Catch ex As Exception
-         ' Errors are shown in a message box and are not rethrown. The partly filled record is
-         ' still returned, so a caller cannot tell a failed read from a good one. Since entItem
-         ' starts as a new object, this function never returns Nothing.
+         ' Errors are shown in a message box and then rethrown, so a partly filled record is
+         ' never returned. Since entItem starts as a new object, this function never returns
+         ' Nothing.
          If ex.InnerException IsNot Nothing Then
             MsgBox(ex.InnerException.ToString())
          Else
             MsgBox(ex.ToString())
          End If
+         Throw
       End Try
 
       Return entItem
    End Function
    Private Sub Set_Field_Values(ByVal entItem As ccLink.CCMASTER, ByVal fileNo As String)
 
-      ' Errors are shown with MsgBox and are not rethrown. The caller then goes on to
-      ' AddRecordFinish or UnlockTheRecord with only the fields written before the failure.
+      ' Errors are shown with MsgBox and then rethrown, so the caller does not go on to
+      ' AddRecordFinish or UnlockTheRecord after a failed field write.
       Try
 
          With entItem
@@ -2168,6 +2175,7 @@ Partial Public Class CcMasterDAL
 
       Catch ex As Exception
          MsgBox(ex.Message)
+         Throw
       End Try
 
    End Sub
@@ -2256,13 +2264,11 @@ Partial Public Class CcMasterDAL
             End If
 
             If _dbEngine.AddRecordStart(_ccMaster) = DbRoutines.RetCode.Success Then
-               ' Set_Field_Values reports its own errors in a message box and does not throw.
-               ' AddRecordFinish therefore still runs and can store a record in which the fields
-               ' after the failing one were never set.
+               ' Set_Field_Values reports its own errors in a message box and rethrows them, so
+               ' AddRecordFinish does not run after a failed field write.
                Me.Set_Field_Values(entMaster, fileNo)
 
-               ' Success depends only on AddRecordFinish. A field write that failed inside
-               ' Set_Field_Values does not change the result.
+               ' Success depends only on AddRecordFinish once every field has been written.
                Me._retCode = _dbEngine.AddRecordFinish(_ccMaster)
 
                If Me._retCode = DbRoutines.RetCode.Success Then
@@ -2380,9 +2386,8 @@ Partial Public Class CcMasterDAL
             While Me._retCode = DbRoutines.RetCode.Success
                Dim entMaster As ccLink.CCMASTER = Me.Get_Field_Values()
 
-               ' Get_Field_Values always returns an object, so this check always passes. A record
-               ' whose read failed part way is still added, carrying default values for the
-               ' columns it did not reach.
+               ' Get_Field_Values always returns an object, so this check always passes. A read
+               ' that fails part way throws, so no partly read record is added.
                If entMaster IsNot Nothing Then
                   list.Add(entMaster)
                End If
@@ -2504,9 +2509,9 @@ Partial Public Class CcMasterDAL
 
          _dbEngine.SelectTag(Me._ccMaster, "FILENO")
 
-         ' The record is located with FindDatabase, as in GetRecordPartial. The record tested is
-         ' the first one FindDatabase returns for this key under the FILENO tag.
-         Me._retCode = _dbEngine.FindDatabase(Me._ccMaster, fileNo)
+         ' The record is located with SeekDatabase, as in GetRecord, so only a record with
+         ' exactly this file number is tested.
+         Me._retCode = _dbEngine.SeekDatabase(Me._ccMaster, Me._fileNo, fileNo)
 
          If Me._retCode = DbRoutines.RetCode.Success Then
 
@@ -2547,8 +2552,8 @@ Partial Public Class CcMasterDAL
             Me._retCode = _dbEngine.SeekDatabase(Me._ccMaster, Me._fileNo, fileNo.ToUpper)
 
             ' For an existing record the fields are written in place while the lock is held. The
-            ' result follows the UnlockTheRecord return code, not Set_Field_Values, which reports
-            ' errors only through a message box.
+            ' result follows the UnlockTheRecord return code. Set_Field_Values rethrows a failed
+            ' field write, so the unlock is then skipped.
             If Me._retCode = DbRoutines.RetCode.Success Then
                ' If the lock is not granted, the record stays unchanged and False is returned. The
                ' insert branch is not tried.
