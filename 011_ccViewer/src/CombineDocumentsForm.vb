@@ -304,7 +304,11 @@ Public Class CombineDocumentsForm
             ' With no mergeable file, nothing is saved and the form stays open without a message.
             If mergeList.Count > 0 Then
                 Dim pdf = Spire.Pdf.PdfDocument.MergeFiles(mergeList.ToArray())
-                pdf.Save(saveFileName, Global.Spire.Pdf.FileFormat.PDF)
+                Try
+                    pdf.Save(saveFileName, Global.Spire.Pdf.FileFormat.PDF)
+                Finally
+                    pdf.Close()
+                End Try
 
 
                 If Not File.Exists(saveFileName) Then
