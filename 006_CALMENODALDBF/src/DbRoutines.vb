@@ -803,6 +803,7 @@ Public Class DbRoutines
     ''' <summary>
     ''' Retries a locked unlock the same way as AddRecordFinish: 500 ms apart, giving up after 11
     ''' locked results. When it gives up, the d4changed result is returned instead of the lock code.
+    ''' Any other nonzero code stops at once and is returned.
     ''' </summary>
     Public Function UnlockTheRecord(databasePointer As Integer) As Short
         Dim lockValue As Short = -1
@@ -819,9 +820,11 @@ Public Class DbRoutines
                         System.Threading.Thread.Sleep(500)
                         counter += 1
                         If counter > 10 Then Exit Do
+                    Case Else
+                        Exit Do
                 End Select
             Loop
-            If Not bDone Then lockValue = CodeBase.d4changed(databasePointer, 0)
+            If Not bDone AndAlso lockValue = CodeBase.r4locked Then lockValue = CodeBase.d4changed(databasePointer, 0)
         Catch ex As Exception
             Throw
         End Try
