@@ -62,6 +62,8 @@ Partial Public Class DocsPanelControl
                             ' Images are converted from the archived copy on disk, so that file
                             ' must already exist in Downloads.
                             Global.welteTix.HelperFunctions.ConvertImagetoPDF(_dataPaths.ArchivedDocumentsPath & lfileNo & "\Downloads\" & lFileName, lAttachment.FileName)
+                        Case Else
+                            lAttachment.FileName = _dataPaths.ArchivedDocumentsPath & lfileNo & "\Downloads\" & lFileName
                     End Select
                 End If
             Else    'we re working locally
@@ -74,6 +76,8 @@ Partial Public Class DocsPanelControl
                         Case ".bmp", ".dcx", ".dxf", ".eps", ".fpx", ".gif", ".img", ".jpg", ".jpeg", ".jp2", ".pcd", ".pcx", ".png", ".tga", ".tif", ".tiff", ".wmf", ".wpg"
                             Dim lImageViewer As Control = uxViewerPageView.SelectedPage.Controls(0)
                             Global.welteTix.HelperFunctions.ConvertImagetoPDF(_dataPaths.ArchivedDocumentsPath & lfileNo & "\" & lFileName, lAttachment.FileName)
+                        Case Else
+                            lAttachment.FileName = _dataPaths.ArchivedDocumentsPath & lfileNo & "\" & lFileName
                     End Select
                 End If
             End If
