@@ -99,7 +99,7 @@ Partial Public Class DocsPanelControl
                     If Not _docsInCloud Then
 
                         ' Locally, the clash check looks at the disk. In cloud mode (110) it looks
-                        ' in the e-mail list, not the document list.
+                        ' in the document list.
                         If File.Exists(importDocPath & filename2) Then
                             myResult = MessageBox.Show(Me, filename2 & " already exists. Overwrite?", "Already Exists", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                         End If
@@ -114,7 +114,7 @@ Partial Public Class DocsPanelControl
 
                     Else
 
-                        If _myEmails.Where(Function(d) d.Name = filename2).Select(Function(d) d).SingleOrDefault IsNot Nothing Then
+                        If _myDocs.Where(Function(d) d.Name = filename2).Select(Function(d) d).SingleOrDefault IsNot Nothing Then
                             myResult = MessageBox.Show(Me, filename2 & " already exists. Overwrite?", "Already Exists", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                         End If
 
@@ -312,6 +312,7 @@ Partial Public Class DocsPanelControl
     Private Sub uxRenameDocument_Click(sender As Object, e As EventArgs) Handles uxRenameDocument.Click
 
         If uxDocsGrid.CurrentRow IsNot Nothing Then
+            _isDoubleClick = False
             uxDocsGrid.CurrentRow.Cells(0).BeginEdit()
         End If
 
@@ -506,7 +507,7 @@ Partial Public Class DocsPanelControl
     ''' <summary>
     ''' A double-click opens the document and sets _isDoubleClick. The next edit attempt is
     ''' cancelled once and the flag cleared. If the grid starts no edit after the double-click, the
-    ''' flag stays set and cancels the next real edit, such as one started by Rename.
+    ''' flag stays set and cancels the next real edit, except one started by Rename, which clears it.
     ''' </summary>
     Private Sub uxDocsGrid_CellBeginEdit(sender As Object, e As Telerik.WinControls.UI.GridViewCellCancelEventArgs) Handles uxDocsGrid.CellBeginEdit
 
