@@ -45,6 +45,12 @@ Partial Public Class DocsPanelControl
         ' becomes "Deed.pdf". With no extension, ".pdf" is simply appended. The lowercased
         ' extension is used only for its length, so the name keeps its casing.
         Dim strNewImagePath As String = strImagePath.Substring(0, strImagePath.Length - ImageExtension.Length) & ".pdf"
+        ' An existing PDF of that name is overwritten only when the user agrees. It is removed
+        ' first, so the existence check below shows a real conversion. A PDF is not converted.
+        If IO.File.Exists(strNewImagePath) Then
+            If ImageExtension = ".pdf" OrElse MessageBox.Show(Me, IO.Path.GetFileName(strNewImagePath) & " already exists. Overwrite?", "Already Exists", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
+            IO.File.Delete(strNewImagePath)
+        End If
 
 
         'If conversion is text control, then save it. Otherwise use the image manager conversion
@@ -195,7 +201,6 @@ Partial Public Class DocsPanelControl
                     MainForm.viewerOptions.DocColWidth = uxDocsGrid.Columns("docname").Width
                 Case "createdate"
                     MainForm.viewerOptions.DateColWidth = uxDocsGrid.Columns("createdate").Width
-                    MainForm.viewerOptions.DateColWidth = uxDocsGrid.Columns("modifieddate").Width
                 Case "filesize"
                     MainForm.viewerOptions.SizeColWidth = uxDocsGrid.Columns("filesize").Width
                 Case "createdby"
@@ -491,7 +496,7 @@ Partial Public Class DocsPanelControl
             Dim Data As New ccData()
             Data.ShowNexsys(values, MainForm.personalOptions.MRUCompany)
         Catch ex As Exception
-
+            MessageBox.Show(Me, "Error opening legal document preparation : " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -585,7 +590,7 @@ Partial Public Class DocsPanelControl
 
                 For Each doc In docsList
                     Dim blockBlob As CloudBlockBlob = blobcontainer.GetBlockBlobReference(doc.DocumentName)
-                    If blockBlob Is Nothing Then
+                    If Not blockBlob.Exists() Then
                         errorMessage += $"Could not find document by document name : File No:{_fileNo}, Document Name: {doc.DocumentName}" & Environment.NewLine
                         Continue For
                     End If
@@ -598,7 +603,7 @@ Partial Public Class DocsPanelControl
                         errorMessage += $"Invalid document name : File No:{_fileNo}, Document Name: {doc.DocumentName}" & Environment.NewLine
                         Continue For
                     End If
-                    blockBlob.DownloadToFile(destFilePath, FileMode.OpenOrCreate)
+                    blockBlob.DownloadToFile(destFilePath, FileMode.Create)
                 Next
             Else
                 errorMessage += "No documents found for : " & _fileNo & Environment.NewLine
@@ -611,7 +616,9 @@ Partial Public Class DocsPanelControl
             If Not String.IsNullOrEmpty(errorMessage) Then
                 MsgBox(errorMessage, vbInformation + vbOKOnly, Me.Text)
 
-                Process.Start(docsPath)
+                If docsPath <> String.Empty Then
+                    Process.Start(docsPath)
+                End If
             Else
                 Process.Start(docsPath)
                 Exit Sub
