@@ -101,10 +101,9 @@ Partial Public Class DocsPanelControl
 
                         oDocs.Opened = String.Empty
                         Process.Start(startInfo)
-                        ' Return leaves the whole method. Selected rows after this one are not
-                        ' opened and bPrint is not acted on. Opened is cleared because no tab
-                        ' shows the file.
-                        Return
+                        ' Continue For moves on to the next selected row. Opened is cleared
+                        ' because no tab shows the file.
+                        Continue For
                     Else
                         If videoFilesExtn.Contains(sExtension) Then
                             Dim startInfo As New ProcessStartInfo()
@@ -114,7 +113,7 @@ Partial Public Class DocsPanelControl
                             Process.Start(startInfo)
                             ' Same early exit as for an external PDF. Video files never reach the
                             ' tab and toolbar code below.
-                            Return
+                            Continue For
                         End If
 
                         Dim UControlPage As New RadPageViewPage()
@@ -154,7 +153,7 @@ Partial Public Class DocsPanelControl
                                 iBrowser.SendToBack()
 
                                 UControlPage.Controls.Add(iBrowser)
-                                iBrowser.Url = New Uri("File: " & oDocs.FullName)
+                                iBrowser.Url = New Uri(oDocs.FullName)
 
                                 ' A web page is treated as one page for the "of N pages" label.
                                 iPageCount = 1
@@ -593,9 +592,9 @@ Partial Public Class DocsPanelControl
                                                                          })
                         End Select
 
-                        ' XML has only the three print and email items above, which is too few for
-                        ' these positions.
-                        If sExtension <> ".XML" AndAlso Not videoFilesExtn.Contains(sExtension) Then
+                        ' HTML and XML have only the three print and email items above, which is too
+                        ' few for these positions.
+                        If sExtension <> ".XML" AndAlso sExtension <> ".HTM" AndAlso sExtension <> ".HTML" AndAlso Not videoFilesExtn.Contains(sExtension) Then
                             ' These positions count from the arrays above, and the second count
                             ' includes the first insert. In the Word, PDF and image layouts, index
                             ' 7 puts the page box just before "of N pages". That moves the "Zoom
