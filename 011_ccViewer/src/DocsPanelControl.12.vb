@@ -458,6 +458,11 @@ Partial Public Class DocsPanelControl
     Private Sub uxViewerPageView_PageRemoved(sender As Object, e As RadPageViewEventArgs) Handles uxViewerPageView.PageRemoved
         ' Pages are disposed on removal so their hosted viewer controls are released. Every
         ' Pages.Remove in this class relies on this.
+        Dim itemFont As Font = Nothing
+        If _pageItemFonts.TryGetValue(e.Page, itemFont) Then
+            _pageItemFonts.Remove(e.Page)
+            itemFont.Dispose()
+        End If
         e.Page.Dispose()
     End Sub
 

@@ -28,6 +28,7 @@ Partial Public Class DocsPanelControl
     Inherits UserControl
 
 #Region "Member Variables"
+    Private ReadOnly _pageItemFonts As New Dictionary(Of RadPageViewPage, Font)
 
 
 #End Region
@@ -386,14 +387,19 @@ Partial Public Class DocsPanelControl
     Private Sub uxViewerPageView_SelectedPageChanging(ByVal sender As Object, ByVal e As RadPageViewCancelEventArgs) Handles uxViewerPageView.SelectedPageChanging
         Dim view As RadPageViewElement = uxViewerPageView.ViewElement
         For Each page As RadPageViewPage In Me.uxViewerPageView.Pages
+            Dim oldFont As Font = Nothing
+            _pageItemFonts.TryGetValue(page, oldFont)
             If page.Name = e.Page.Name Then
                 Dim fntItalic As New Font(page.Font, FontStyle.Bold)
                 page.Item.Font = fntItalic
+                _pageItemFonts(page) = fntItalic
             Else
 
                 Dim fntItalic As New Font(page.Font, FontStyle.Regular)
                 page.Item.Font = fntItalic
+                _pageItemFonts(page) = fntItalic
             End If
+            If oldFont IsNot Nothing Then oldFont.Dispose()
         Next
     End Sub
 
