@@ -526,12 +526,12 @@ Partial Public Class DocsPanelControl
 
                 Dim viewer As DTI.ImageMan.Winforms.Viewer = TryCast(uxViewerPageView.SelectedPage.Controls(0), DTI.ImageMan.Winforms.Viewer)
 
-                ' Images always turn by a fixed 270, and only the first image, whichever image is
-                ' current. _rotateAngle is not used here. Rotate left has no image branch.
+                ' Images always turn by a fixed 270, and only the image that is current.
+                ' _rotateAngle is not used here. Rotate left has no image branch.
                 Dim rotateCommand As New DTI.ImageMan.Commands.RotateCommand(270)
-                Dim im = rotateCommand.Process(viewer.Images(0))
+                Dim im = rotateCommand.Process(viewer.Images(viewer.Images.CurrentImageIndex))
 
-                viewer.Images(0) = im
+                viewer.Images(viewer.Images.CurrentImageIndex) = im
 
             End If
 
@@ -544,7 +544,7 @@ Partial Public Class DocsPanelControl
 
             Dim zoomddl As RadDropDownListElement = TryCast(sender, RadDropDownListElement)
 
-            If zoomddl Is Nothing = False Then
+            If zoomddl Is Nothing = False AndAlso zoomddl.TextBox.Text <> String.Empty Then
 
                 If uxViewerPageView.SelectedPage Is Nothing = False Then
 
@@ -645,7 +645,7 @@ Partial Public Class DocsPanelControl
                 Dim pg As Integer = 0
 
                 ' A typed 0 stays 0 and is raised to 1 by the clamps below.
-                If txtBox.Text <> "0" Then pg = CInt(txtBox.Text)
+                If txtBox.Text <> "0" Then Integer.TryParse(txtBox.Text, pg)
 
                 If uxViewerPageView.SelectedPage Is Nothing = False Then
 
