@@ -199,6 +199,7 @@ Partial Public Class DocsPanelControl
                 If Not Directory.Exists(strArchivePath) Then
                     Directory.CreateDirectory(strArchivePath)
                 End If
+                Err.Clear()
 
                 Dim mmMessage As New MailMessage
                 ' Converter 
@@ -207,6 +208,11 @@ Partial Public Class DocsPanelControl
                 Else
                     Dim cnvMsg1 As New MsgConvert("YOUR-MAILBEE-LICENSE-KEY")
                     mmMessage = cnvMsg1.MsgToMailMessage(strArchivePath + uxViewerPageView.SelectedPage.Text)
+                End If
+                If Err.Number <> 0 Then
+                    MessageBox.Show(Me, Err.Description)
+                    ms.Dispose()
+                    Exit Sub
                 End If
 
                 ' Test for Cc: if not empty increase table size by one
@@ -409,6 +415,7 @@ Partial Public Class DocsPanelControl
                     pd.DocumentName = uxViewerPageView.SelectedPage.Text
                     ms.Print(pd)
                 End If
+                ms.Dispose()
 
             End If   ' end of print 
 
@@ -440,7 +447,7 @@ Partial Public Class DocsPanelControl
                     Dim tx As TextControl = page.Controls.Item(0)
                     tx.FormattingPrinter = prFinal.PrinterName
                     Dim pd As New PrintDocument
-                    pd.PrinterSettings = prFinal
+                    pd.PrinterSettings = CType(prFinal.Clone(), PrinterSettings)
                     pd.PrinterSettings.ToPage = tx.Pages
                     pd.PrinterSettings.MaximumPage = tx.Pages
                     pd.DocumentName = page.Text
@@ -794,12 +801,13 @@ Partial Public Class DocsPanelControl
         ' more pages?
         If _printingMultiplePages AndAlso
            _imagePrint.Images.CurrentImageIndex <= _imagePrint.Images.Count - 1 Then
+            Dim printedIndex = _imagePrint.Images.CurrentImageIndex
             ' move to the next page
             Call _imagePrint.Images.MoveNext()
 
-            ' HasMorePages is decided from the index after MoveNext, compared with the dialog's
-            ' ToPage converted to a zero-based index.
-            If _imagePrint.Images.CurrentImageIndex < (e.PageSettings.PrinterSettings.ToPage - 1) Then
+            ' HasMorePages is decided from the index of the page just printed, compared with the
+            ' dialog's ToPage converted to a zero-based index.
+            If printedIndex < (e.PageSettings.PrinterSettings.ToPage - 1) Then
                 e.HasMorePages = True
             Else
                 e.HasMorePages = False
