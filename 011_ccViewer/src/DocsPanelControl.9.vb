@@ -66,7 +66,6 @@ Partial Public Class DocsPanelControl
                 End If
                 Dim emailDocName As String = String.Empty
                 Dim attachment As New welteTix.Attachments
-                attachment.Name = emailDocName
                 ' The extension is lowercased to match the lowercase Case lists below.
                 Dim ext As String = Path.GetExtension(emailingDocName).ToLower
                 If emailSameFormat = False Then 'generate a pdf file for the email
@@ -83,6 +82,7 @@ Partial Public Class DocsPanelControl
                         attachment.FileName = _dataPaths.ArchivedDocumentsPath & dirFileNo & "\" & emailDocName
                     End If
                 End If
+                attachment.Name = emailDocName
                 If emailSameFormat = False Then 'need to generate a pdf file
                     If _docsInCloud Then
                         attachment.FileName = _dataPaths.ArchivedDocumentsPath & dirFileNo & "\Downloads\" & emailDocName
@@ -121,23 +121,27 @@ Partial Public Class DocsPanelControl
                             Case ".bmp", ".dcx", ".dxf", ".eps", ".fpx", ".gif", ".img", ".jpg", ".jpeg", ".jp2", ".pcd", ".pcx", ".png", ".tga",
                              ".tif", ".tiff", ".wmf", ".wpg"
                                 ''image formats
-                                Dim formTabPage As System.Windows.Forms.Control = DirectCast(uxViewerPageView.SelectedPage, RadPageViewPage).Controls.Item(0)
+                                Dim formTabPage As System.Windows.Forms.Control = If(uxViewerPageView.SelectedPage Is Nothing, Nothing, DirectCast(uxViewerPageView.SelectedPage, RadPageViewPage).Controls.Item(0))
                                 'this will always be the original image
                                 welteTix.HelperFunctions.ConvertImagetoPDF(_dataPaths.ArchivedDocumentsPath & dirFileNo & "\Downloads\" & emailingDocName, attachment.FileName)
                         End Select
                     Else
                         attachment.FileName = _dataPaths.ArchivedDocumentsPath & dirFileNo & "\" & emailDocName
                         Select Case ext
-                            Case ".docx", ".doc", ".rtf", ".txt"
+                            Case ".docx", ".doc", ".rtf", ".txt", ".xml"
                                 ''Documents final type
-                                Dim txBox As TXTextControl.TextControl = TryCast(DirectCast(uxViewerPageView.SelectedPage, RadPageViewPage).Controls.Item(0), TXTextControl.TextControl)
-                                txBox.Save(attachment.FileName, StreamType.AdobePDF)
+                                Dim txBox As TXTextControl.TextControl = If(selectedDocFound, TryCast(DirectCast(uxViewerPageView.SelectedPage, RadPageViewPage).Controls.Item(0), TXTextControl.TextControl), Nothing)
+                                If txBox IsNot Nothing Then
+                                    txBox.Save(attachment.FileName, StreamType.AdobePDF)
+                                Else
+                                    SaveDocumentFileAsPdf(_dataPaths.ArchivedDocumentsPath & dirFileNo & "\" & emailingDocName, ext, attachment.FileName)
+                                End If
 
 
                             Case ".bmp", ".dcx", ".dxf", ".eps", ".fpx", ".gif", ".img", ".jpg", ".jpeg", ".jp2", ".pcd", ".pcx", ".png", ".tga",
                              ".tif", ".tiff", ".wmf", ".wpg"
                                 ''image formats
-                                Dim formTabPage As System.Windows.Forms.Control = DirectCast(uxViewerPageView.SelectedPage, RadPageViewPage).Controls.Item(0)
+                                Dim formTabPage As System.Windows.Forms.Control = If(uxViewerPageView.SelectedPage Is Nothing, Nothing, DirectCast(uxViewerPageView.SelectedPage, RadPageViewPage).Controls.Item(0))
                                 'this will always be the original image
                                 welteTix.HelperFunctions.ConvertImagetoPDF(_dataPaths.ArchivedDocumentsPath & dirFileNo & "\" & emailingDocName, attachment.FileName)
                         End Select
@@ -154,6 +158,27 @@ Partial Public Class DocsPanelControl
         ' The email form opens once, after the loop, with every attachment path.
         data.ShowEmailForms(attachmentList.ToArray, _clientNo, _fileNo, _dataPaths.DatabasesPath, MainForm.personalOptions.MRUCompany, _docsInCloud, String.Empty, 0, False, "", "", "")
 
+    End Sub
+
+    Private Sub SaveDocumentFileAsPdf(sourcePath As String, ext As String, pdfPath As String)
+        Using tx As New TXTextControl.ServerTextControl
+            tx.Create()
+            tx.Clear()
+            tx.FormattingPrinter = "Display"
+            Select Case ext.ToUpper
+                Case ".DOC"
+                    tx.Load(sourcePath, StreamType.MSWord)
+                Case ".DOCX"
+                    tx.Load(sourcePath, StreamType.WordprocessingML)
+                Case ".RTF"
+                    Dim loadSettings As New TXTextControl.LoadSettings
+                    loadSettings.ValidateFormat = True
+                    tx.Load(sourcePath, StreamType.RichTextFormat, loadSettings)
+                Case ".TXT", ".XML"
+                    tx.Load(sourcePath, StreamType.PlainText)
+            End Select
+            tx.Save(pdfPath, StreamType.AdobePDF)
+        End Using
     End Sub
 
 End Class
