@@ -196,7 +196,7 @@ Public Class EmailUserControl
                 End If
             Next
         Catch ex As Exception
-
+            MessageBox.Show("The attachment could not be opened." & Environment.NewLine & ex.Message, "Open Attachment", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -229,7 +229,7 @@ Public Class EmailUserControl
                 End If
             Next
         Catch ex As Exception
-
+            MessageBox.Show("The attachment could not be saved." & Environment.NewLine & ex.Message, "Save Attachment", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -242,9 +242,9 @@ Public Class EmailUserControl
                 Dim att As MailBee.Mime.Attachment = TryCast(uxAttachments.SelectedItem.DataBoundItem, MailBee.Mime.Attachment)
                 Using dialog As New SaveFileDialog
                     Dim ext As String = Path.GetExtension(att.Filename)
-                    ' For ".pdf" this gives "pdf file (*.pdf)|.pdf". With no extension, both parts
-                    ' are empty.
-                    Dim filter As String = ext.Replace(".", String.Empty) & " file (*" & ext & ")|" & ext
+                    ' For ".pdf" this gives "pdf file (*.pdf)|*.pdf". With no extension, the
+                    ' pattern is "*".
+                    Dim filter As String = ext.Replace(".", String.Empty) & " file (*" & ext & ")|*" & ext
                     dialog.Filter = filter
                     dialog.FilterIndex = 1
                     dialog.RestoreDirectory = True
@@ -295,7 +295,7 @@ Public Class EmailUserControl
                 End Using
             End If
         Catch ex As Exception
-
+            MessageBox.Show("The attachment could not be saved." & Environment.NewLine & ex.Message, "Save Attachment", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -388,7 +388,7 @@ Public Class EmailUserControl
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show("The attachment could not be opened." & Environment.NewLine & ex.Message, "Open Attachment", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -418,7 +418,10 @@ Public Class EmailUserControl
         ' TX Text Control measures image sizes in twips, 1440 per inch, so this is twips per
         ' screen pixel. At 96 DPI that is 15, so a 15000-twip image is 1000 pixels wide. In an
         ' 800-pixel control that gives a scale of 80 percent.
-        Dim twip As Integer = CInt(1440 / uxEmail.CreateGraphics.DpiX)
+        Dim twip As Integer
+        Using g As Graphics = uxEmail.CreateGraphics
+            twip = CInt(1440 / g.DpiX)
+        End Using
         ' Only images at least as wide as the control are scaled. Smaller images are never
         ' enlarged, and both axes get the same percentage so the aspect ratio is kept.
         If CSng(e.Image.Size.Width / twip) >= uxEmail.Width Then
@@ -433,8 +436,11 @@ Public Class EmailUserControl
         ' Applies the same width rule as ImageCreated to every image already in the document, each
         ' time the control changes size.
         If uxEmail.Images IsNot Nothing Then
+            Dim twip As Integer
+            Using g As Graphics = uxEmail.CreateGraphics
+                twip = CInt(1440 / g.DpiX)
+            End Using
             For Each image As TXTextControl.Image In uxEmail.Images
-                Dim twip As Integer = CInt(1440 / uxEmail.CreateGraphics.DpiX)
                 If CSng(image.Size.Width / twip) >= uxEmail.Width Then
                     Dim percent As Single = Convert.ToSingle(((uxEmail.Width) / CSng(image.Size.Width / twip) * 100))
                     image.VerticalScaling = Convert.ToInt32(percent)
