@@ -434,6 +434,7 @@ Public Class MainForm
 
     Private Sub RadGridView1_CellDoubleClick(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles RadGridView1.CellDoubleClick
         Dim cm As CCMASTER = CType(e.Row.DataBoundItem, CCMASTER)
+        If cm Is Nothing Then Exit Sub
         SelectFileNumber(cm.FILENO)
         RadGridView1.Visible = False
         RadGridView1.DataSource = Nothing
@@ -444,9 +445,13 @@ Public Class MainForm
             For Each page As Telerik.WinControls.UI.RadPageViewPage In uxMainPageView.Pages
                 ' Each open tab's Downloads folder is deleted on exit. Errors are ignored so
                 ' closing and saving settings still happen.
-                If Directory.Exists(dataPaths.DatabasesPath & "\ARCHIVE DOCUMENTS\" & page.Text & "\Downloads") Then
-                    System.IO.Directory.Delete(dataPaths.DatabasesPath & "\ARCHIVE DOCUMENTS\" & page.Text & "\Downloads", True)
-                End If
+                Try
+                    If Directory.Exists(dataPaths.DatabasesPath & "\ARCHIVE DOCUMENTS\" & page.Text & "\Downloads") Then
+                        System.IO.Directory.Delete(dataPaths.DatabasesPath & "\ARCHIVE DOCUMENTS\" & page.Text & "\Downloads", True)
+                    End If
+                Catch
+
+                End Try
             Next
         Catch ex As Exception
 
@@ -469,7 +474,7 @@ Public Class MainForm
 
     Private Sub MainForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' LastFile_1 is already open from Load, so this only selects its tab.
-        If Not String.IsNullOrEmpty(branchCurrent.Files.LastFile_1) Then
+        If branchCurrent.Files IsNot Nothing AndAlso Not String.IsNullOrEmpty(branchCurrent.Files.LastFile_1) Then
             AddNewFile(branchCurrent.Files.LastFile_1, False, True)
         End If
         RadAboutBox1.Close()
