@@ -69,7 +69,7 @@ Partial Public Class PropertyDAL
     ''' <summary>
     ''' propNo is 1-based, like propNumber in the reader. If there are fewer matches than propNo, or
     ''' the lock fails, nothing is written. Errors are shown in a message box and not thrown, and
-    ''' the result is 0 in every case.
+    ''' the result is 0 when the record was written and -1 otherwise.
     ''' </summary>
     Public Function Set_Field_Values(entProperty As [PROPERTY], propNo As Integer, fileNo As String) As Integer
         Dim recCount As Integer = 0
@@ -136,17 +136,18 @@ Partial Public Class PropertyDAL
 
                     ' Unlock record...
                     _retCode = _dbEngine.UnlockTheRecord(_property)
+                    If _retCode = 0 Then Return 0
                 End If
             End If
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString)
         End Try
-        Return 0
+        Return -1
     End Function
 
     ''' <summary>
     ''' Writes into the record started by AddRecordStart and does not lock anything. Errors are
-    ''' shown in a message box, and the result is always 0.
+    ''' shown in a message box, and the result is 0 when every field was set and -1 otherwise.
     ''' </summary>
     Public Function Set_Field_Values_Add(entProperty As [PROPERTY]) As Integer
         Try
@@ -190,19 +191,22 @@ Partial Public Class PropertyDAL
                 _dbEngine.SetFieldValue(_asesInfo, .ASESINFO, 2)
                 _dbEngine.SetFieldValue(_propType, .PROPTYPE)
             End With
+            Return 0
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString)
         End Try
-        Return 0
+        Return -1
     End Function
 
     ''' <summary>
     ''' Each public call opens the table, does one job and closes it again, so no handle or record
-    ''' position is kept between calls.
+    ''' position is kept between calls. A table that cannot be opened gives an empty list.
     ''' </summary>
     Public Function GetProperties(fileNo As String) As List(Of [PROPERTY])
         fileNo = fileNo.ToUpper
-        OpenDatabase()
+        If Not OpenDatabase() Then
+            Return New List(Of [PROPERTY])
+        End If
         Dim listProperty As List(Of [PROPERTY]) = Get_Field_Values(fileNo)
         CloseDatabase()
 
@@ -211,7 +215,9 @@ Partial Public Class PropertyDAL
 
     Public Function GetProperty(fileNo As String, propNumber As Short) As [PROPERTY]
         fileNo = fileNo.ToUpper
-        OpenDatabase()
+        If Not OpenDatabase() Then
+            Return Nothing
+        End If
         Dim entProperty As [PROPERTY] = Get_Field_Values(fileNo, propNumber)
         CloseDatabase()
 
@@ -220,9 +226,14 @@ Partial Public Class PropertyDAL
 
     Public Function SaveProperty(entProperty As [PROPERTY], propNumber As Short, fileNo As String) As String
         fileNo = fileNo.ToUpper
-        OpenDatabase()
+        If Not OpenDatabase() Then
+            Return "PROPERTY.DBF could not be opened."
+        End If
         _retCode = Set_Field_Values(entProperty, propNumber, fileNo)
         CloseDatabase()
+        If _retCode <> 0 Then
+            Return "The property record could not be saved."
+        End If
 
         Return String.Empty
     End Function
@@ -232,7 +243,9 @@ Partial Public Class PropertyDAL
     ''' </summary>
     Public Function CreateNewRecord(entProperty As [PROPERTY], fileNo As String) As Long
         fileNo = fileNo.ToUpper
-        OpenDatabase()
+        If Not OpenDatabase() Then
+            Return -1
+        End If
         ' The new ident is one more than the highest PROPIDENT in the index, so a last value of 41
         ' gives 42. It must be read after OpenDatabase and before AddRecordStart, and the entity
         ' is given it before its fields are copied.
@@ -242,6 +255,10 @@ Partial Public Class PropertyDAL
         ' Field values are only kept if they are set between AddRecordStart and AddRecordFinish.
         _retCode = _dbEngine.AddRecordStart(_property)
         _retCode = Set_Field_Values_Add(entProperty)
+        If _retCode <> 0 Then
+            CloseDatabase()
+            Return -1
+        End If
         ' Set_Field_Values_Add never writes PFILENO, so the file number is set here. It is stored
         ' upper-case so the upper-cased searches in the readers and in SaveProperty find it.
         _dbEngine.SetFieldValue(_pFileNo, fileNo)
