@@ -137,8 +137,8 @@ Public Class ScanningForm
     Private Sub uxDocRotateLeft_Click(sender As Object, e As EventArgs) Handles uxDocRotateLeft.Click
         Try
             ' The rotated result is stored back into the collection in place of the original.
-            Dim newImage As ImImage = New Commands.RotateCommand(90.0F, Color.White).Process(Me.viewer1.Images.Item(0))
-            Me.viewer1.Images.Item(0) = newImage
+            Dim newImage As ImImage = New Commands.RotateCommand(90.0F, Color.White).Process(Me.viewer1.Images.Item(Me.viewer1.Images.CurrentImageIndex))
+            Me.viewer1.Images.Item(Me.viewer1.Images.CurrentImageIndex) = newImage
         Catch ex As Exception
             MessageBox.Show(ex.Message + " @ RotateLeft")
         End Try
@@ -146,8 +146,8 @@ Public Class ScanningForm
 
     Private Sub uxDocRotateRight_Click(sender As Object, e As EventArgs) Handles uxDocRotateRight.Click
         Try
-            Dim newImage As ImImage = New Commands.RotateCommand(270.0F, Color.White).Process(Me.viewer1.Images.Item(0))
-            Me.viewer1.Images.Item(0) = newImage
+            Dim newImage As ImImage = New Commands.RotateCommand(270.0F, Color.White).Process(Me.viewer1.Images.Item(Me.viewer1.Images.CurrentImageIndex))
+            Me.viewer1.Images.Item(Me.viewer1.Images.CurrentImageIndex) = newImage
         Catch ex As Exception
             MessageBox.Show(ex.Message + " @ RotateRight")
         End Try
@@ -327,6 +327,7 @@ Public Class ScanningForm
 
             End If
         Catch ex As Exception
+            Me.RadCommandBar1.Enabled = True
             MessageBox.Show(ex.Message + " @ Scan")
         End Try
         ' This sits outside the Try so the source is closed even when scanning throws.
