@@ -105,6 +105,7 @@ Public Class ZipCodeDAL
             End With
 
         Catch ex1 As Exception
+            Throw
         End Try
     End Sub
 
@@ -516,17 +517,19 @@ Public Class ZipCodeDAL
 
         Try
             If OpenDatabase() Then
-                _dbEngine.SelectTag(_zipCodes, "ZIP")
+                _dbEngine.SelectTag(_zipCodes, "STCNTYCITY")
                 Dim searchStr As String = _dbEngine.PadSearch(_state, String.Empty) + _dbEngine.PadSearch(_county, "District of Columbia")
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchStr)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchStr)
                 While _retCode = 0
-                    Dim item As ZIPCODE = Get_Field_Values()
-                    item.STATE = "D.C."
-                    Set_Field_Values(item)
-                    _retCode = _dbEngine.UnlockTheRecord(_zipCodes)
-                    If _retCode = 0 Then
-                        retVal = True
+                    If _dbEngine.LockTheRecord(_zipCodes) Then
+                        Dim item As ZIPCODE = Get_Field_Values()
+                        item.STATE = "D.C."
+                        Set_Field_Values(item)
+                        _retCode = _dbEngine.UnlockTheRecord(_zipCodes)
+                        If _retCode = 0 Then
+                            retVal = True
+                        End If
                     End If
 
                     _retCode = _dbEngine.FindDatabaseNext(_zipCodes, searchStr)
