@@ -60,6 +60,7 @@ Public Class TsActivityDAL
 			End With
 
 		Catch ex As Exception
+			Throw
 
 		End Try
 	End Sub
