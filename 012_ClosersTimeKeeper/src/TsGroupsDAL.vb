@@ -62,6 +62,8 @@ Public Class TsGroupsDAL
                 _dbEngine.SetFieldValue(_tsGrpName, .tsGrpName)
             End With
         Catch ex As Exception
+            'rethrow the error for the Service Layer to deal with it
+            Throw
         End Try
     End Sub
 
