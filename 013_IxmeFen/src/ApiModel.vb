@@ -91,6 +91,7 @@ Public Class IRS1099DataStructure
         CorrectedReturn = New List(Of String)
         SellerPaidPropTaxes = New List(Of Decimal)
         ContactPerson = New List(Of String)
+        ContactPhone = New List(Of String)
         FilerAddress1 = String.Empty
         FilerAddress2 = String.Empty
         FilerCityStateZIP = String.Empty
