@@ -11,6 +11,7 @@ Public Class BrariZaMenu
         ' Names are lowercased before matching, so every Case label must be all lower case.
         Select Case btn.Name.ToLower
             Case "uxtitlesearch"
+                FileInfo.Instance.DataLink.StartProgram(3, getArgs)
             Case "uxcpljackets"
             Case "uxliensearch"
 
