@@ -112,6 +112,10 @@ Public Class CustomCell
 				Button1Element.Text = "Button1:" & value
 				Button2Element.Text = "Button2:" & value
 			End If
+		Else
+			Button1Element.Visibility = ElementVisibility.Visible
+			Button1Element.Text = "Button1"
+			Button2Element.Text = "Button2"
 		End If
 	End Sub
 
