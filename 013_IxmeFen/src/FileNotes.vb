@@ -33,6 +33,7 @@ Public Class FileNotes
 
         For Each arec As CALMENO.DAL.EDMX.Models.FileNotes In ccFileNotesList
 
+            sDateUsed = String.Empty
             FileNotes.GetPrettyNoteName(arec.KEY, sDateUsed, sUserUsed, sFlagUsed)
             ' Dropping the " @ " separator leaves the date as "MM/DD/YYYY hh:mm:ss".
             arec.Date = sDateUsed.Replace(" @ ", " ")
