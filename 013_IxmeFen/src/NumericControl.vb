@@ -13,8 +13,8 @@ Public Class NumericControl
 		InitializeComponent()
 		'
 		If RightJustified Then
-			' Only the field's initial value takes effect here, because the RightJustified setter
-			' never touches TextAlign.
+			' Applies the field's initial value; later changes are applied by the RightJustified
+			' setter.
 			Me.TextAlign = HorizontalAlignment.Right
 		End If
 		'
@@ -27,9 +27,8 @@ Public Class NumericControl
 	Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
 		MyBase.OnHandleCreated(e)
 		'
-		If BlankifZero Then
-			' Clears Value whatever it holds, so the control always starts empty when BlankifZero
-			' is set.
+		If BlankifZero AndAlso DecimalValue = 0 Then
+			' Clears a zero Value, so the control starts empty when BlankifZero is set.
 			Me.Value = Nothing
 		End If
 	End Sub
@@ -61,6 +60,7 @@ Public Class NumericControl
 		End Get
 		Set(ByVal value As Boolean)
 			_RightJustified = value
+			Me.TextAlign = If(value, HorizontalAlignment.Right, HorizontalAlignment.Left)
 		End Set
 	End Property
 	Dim _RightJustified As Boolean = True
@@ -92,7 +92,7 @@ Public Class NumericControl
 	Public ReadOnly Property IntValue As Integer
 		Get
 			Try
-				Dim x As Long = 0
+				Dim x As Decimal = 0D
 				'
 				Dim s As String = "0"
 				' A null Value is read as 0.
@@ -100,8 +100,8 @@ Public Class NumericControl
 					s = CStr(Me.Value)
 				End If
 				'
-				If Long.TryParse(s, x) Then
-					Return x
+				If Decimal.TryParse(s, x) Then
+					Return CInt(Math.Truncate(x))
 				Else
 					Return 0
 				End If
@@ -175,8 +175,9 @@ Public Class NumericControl
 	Protected Sub TextBoxOnKeyDown(sender As Object, e As KeyEventArgs)
 		Dim KC As New System.Windows.Forms.KeysConverter
 		'
-		If Char.IsDigit(Convert.ToChar(e.KeyCode)) Then
-			Dim m_value As String = KC.ConvertToString(e.KeyCode)
+		Dim isPad As Boolean = e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9
+		If isPad OrElse Char.IsDigit(Convert.ToChar(e.KeyCode)) Then
+			Dim m_value As String = If(isPad, CStr(CInt(e.KeyCode) - CInt(Keys.NumPad0)), KC.ConvertToString(e.KeyCode))
 			' Tests the text as it would read with the digit at the caret. For example, "12" with
 			' the caret at 1 and key 5 gives "152".
 			Dim Next_value As String = Me.Text.Insert(Me.SelectionStart, m_value)
