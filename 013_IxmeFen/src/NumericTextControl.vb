@@ -22,7 +22,7 @@ Friend Class NumericTextControl
 	'
 	Public Sub New()
 		' Separators and the sign come from the culture at construction time. Parsing elsewhere
-		' strips a literal "," and parentheses regardless of culture.
+		' strips the culture's group separator and parentheses.
 		numberFormatInfo = CultureInfo.CurrentCulture.NumberFormat
 		decimalSeparator = numberFormatInfo.NumberDecimalSeparator
 		groupSeparator = numberFormatInfo.NumberGroupSeparator
@@ -79,7 +79,7 @@ Friend Class NumericTextControl
 
 		ElseIf input.Equals(Me.decimalSeparator) Then
 			' decimal separator is pressed, prevent double decimal
-			If m_allowDecimal Then
+			If m_allowDecimal AndAlso Not Me.Text.Contains(Me.decimalSeparator) Then
 				UpdateText(next_value)
 			End If
 			e.Handled = True
@@ -114,13 +114,17 @@ Friend Class NumericTextControl
 		' Convert the formatting for the integer value back to a string using the current
 		' culture settings.
 		'
-		If Me.Text = "" Then Return
+		If Me.Text = "" Then
+			_preventevents = False
+			MyBase.OnLostFocus(e)
+			Return
+		End If
 		'
 		_preventevents = True
 		'
 		If Me.AllowDecimal Then
 			' For example, "1,234.5" with Precision 2 becomes "1,234.50".
-			Dim s As String = Convert.ToDecimal(Me.Text.Replace(",", "").Replace("(", "").Replace(")", "")).ToString("N" & Me.Precision)
+			Dim s As String = Convert.ToDecimal(Me.Text.Replace(Me.groupSeparator, "").Replace("(", "").Replace(")", "")).ToString("N" & Me.Precision)
 			If Me.ShowDecimalIfZero = False Then
 				' With ShowDecimalIfZero off, "1,234.00" becomes "1,234". When the decimals are
 				' not all zero, Text is left as it was.
@@ -131,7 +135,7 @@ Friend Class NumericTextControl
 				Me.Text = s
 			End If
 		Else
-			Me.Text = Convert.ToInt32(Me.Text.Replace(",", "").Replace("(", "").Replace(")", "")).ToString
+			Me.Text = Convert.ToInt32(Convert.ToDecimal(Me.Text.Replace(Me.groupSeparator, "").Replace("(", "").Replace(")", ""))).ToString
 		End If
 		'
 		_preventevents = False
@@ -153,11 +157,13 @@ Friend Class NumericTextControl
 	End Function
 	'
 	Private Function ValidateMaxValue(ByVal input As String) As Boolean
+		' A lone minus has no value yet and is not accepted.
+		If input = Me.negativeSign Then Return False
 		If Me.AllowDecimal Then
 			' A lone separator is allowed, so entry can start with ".".
-			If input.Replace(",", "") = "." Then
+			If input.Replace(Me.groupSeparator, "") = Me.decimalSeparator Then
 				Return True
-			ElseIf Convert.ToDecimal(input.Replace(",", "").Replace("(", "").Replace(")", "")) > Me.DecimalMaxValue Then
+			ElseIf Convert.ToDecimal(input.Replace(Me.groupSeparator, "").Replace("(", "").Replace(")", "")) > Me.DecimalMaxValue Then
 				Return False
 			ElseIf input.IndexOf(decimalSeparator) > -1 Then
 				' Counts the digits after the separator. "12.345" has 3, which exceeds Precision
@@ -167,7 +173,7 @@ Friend Class NumericTextControl
 				End If
 			End If
 		Else
-			If CLng(input.Replace(",", "").Replace("(", "").Replace(")", "")) > Me.IntMaxValue Then
+			If CLng(input.Replace(Me.groupSeparator, "").Replace("(", "").Replace(")", "")) > Me.IntMaxValue Then
 				Return False
 			End If
 		End If
@@ -305,7 +311,7 @@ Friend Class NumericTextControl
 				' Convert.ToInt32 is too finicky about format for Text
 				' with commas and parentheses. It will throw an exceptio
 				' just because it's not formatted "correctly".
-				Return Integer.Parse(Me.Text.Replace(",", "").Replace("(", "").Replace(")", ""), NumberStyles.AllowLeadingSign Or NumberStyles.AllowThousands)
+				Return Integer.Parse(Me.Text.Replace(Me.groupSeparator, "").Replace("(", "").Replace(")", ""), NumberStyles.AllowLeadingSign Or NumberStyles.AllowThousands)
 
 			Catch ex As FormatException
 				MessageBox.Show("invalid format 1: " & ex.Message.ToString)
@@ -327,7 +333,7 @@ Friend Class NumericTextControl
 				' Convert.ToDecimal is too finicky about format for Text
 				' with commas and parentheses. It will throw an exceptio
 				' just because it's not formatted "correctly".
-				Return Decimal.Parse(Me.Text.Replace(",", "").Replace("(", "").Replace(")", ""), NumberStyles.AllowLeadingSign Or NumberStyles.AllowDecimalPoint Or NumberStyles.AllowThousands)
+				Return Decimal.Parse(Me.Text.Replace(Me.groupSeparator, "").Replace("(", "").Replace(")", ""), NumberStyles.AllowLeadingSign Or NumberStyles.AllowDecimalPoint Or NumberStyles.AllowThousands)
 				'
 			Catch ex As FormatException
 				MessageBox.Show("invalid format 2: " & ex.Message.ToString)
@@ -374,8 +380,9 @@ Friend Class NumericTextControl
 				If Not (tempArray(j).ToString.Equals(Me.decimalSeparator) AndAlso (m_allowDecimal = False Or decimalCount > 0)) Then
 					If tempArray(j).ToString.Equals(Me.negativeSign) Then
 						' A minus is kept only as the last reversed character, which is the
-						' leading one. A minus anywhere else is dropped.
-						If j >= tempArray.Length - 1 Then
+						' leading one, or just before an opening parenthesis. A minus anywhere
+						' else is dropped.
+						If j >= tempArray.Length - 1 OrElse (j = tempArray.Length - 2 AndAlso tempArray(j + 1) = "("c) Then
 							integerBuilder.Insert(0, tempArray(j).ToString)
 							j += 1
 						End If
@@ -417,9 +424,9 @@ Friend Class NumericTextControl
 		' When the max-value or precision check fails, Text is not reassigned, so the keystroke
 		' has no visible effect.
 		If (ValidateMaxValue(newString)) Then
-			' newString holds only digits, separators and a leading minus, so removing "," leaves
-			' text the implicit conversion can read.
-			Dim newDecimal As Decimal = newString.Replace(",", "")
+			' newString holds only digits, separators and a leading minus, so removing the group
+			' separator leaves text the conversion can read. A lone separator counts as zero.
+			Dim newDecimal As Decimal = If(newString.Replace(Me.groupSeparator, "") = Me.decimalSeparator, 0D, CDec(newString.Replace(Me.groupSeparator, "")))
 
 			If (newDecimal < 0) Then
 				' N formatting keeps the minus, so -1234.5 shows as "(-1,234.50)".
