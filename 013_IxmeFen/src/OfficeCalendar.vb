@@ -47,18 +47,18 @@ Public Class OfficeCalendar
             ' PM".
             Case 4 '1136
                 sTime = sHr & ":" & Right(sItemTime, 2)
-                Dim dt = DateTime.ParseExact(sTime, "H:mm", Nothing)
-                sReturn = dt.ToString("hh:mm:ss tt")
+                Dim dt As DateTime
+                If DateTime.TryParseExact(sTime, "H:mm", Nothing, System.Globalization.DateTimeStyles.None, dt) Then sReturn = dt.ToString("hh:mm:ss tt")
             ' "113642" gives "11:36:42 AM", or "11:36 AM" without seconds.
             Case 6 '113642
                 sTime = sHr & ":" & Mid(sItemTime, 3, 2)
                 If bShowSeconds Then
                     sTime = sTime & ":" & Right(sItemTime, 2)
-                    Dim dt = DateTime.ParseExact(sTime, "H:mm:ss", Nothing)
-                    sReturn = dt.ToString("hh:mm:ss tt")
+                    Dim dt As DateTime
+                    If DateTime.TryParseExact(sTime, "H:mm:ss", Nothing, System.Globalization.DateTimeStyles.None, dt) Then sReturn = dt.ToString("hh:mm:ss tt")
                 Else
-                    Dim dt = DateTime.ParseExact(sTime, "H:mm", Nothing)
-                    sReturn = dt.ToString("hh:mm tt")
+                    Dim dt As DateTime
+                    If DateTime.TryParseExact(sTime, "H:mm", Nothing, System.Globalization.DateTimeStyles.None, dt) Then sReturn = dt.ToString("hh:mm tt")
                 End If
             Case Else
                 sReturn = "__:__"
