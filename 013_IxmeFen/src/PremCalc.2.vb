@@ -248,8 +248,8 @@ Partial Public Class PremCalc
                 With FileInfo.Instance.premCalcData
                     .Cancel = False
                     If cboRateCode.SelectedItem IsNot Nothing Then
-                        .policyTypeEstateCode = cboRateCode.SelectedItem.Text
-                        .policyTypeDescription = cboRateCode.SelectedItem.Value
+                        .policyTypeEstateCode = cboRateCode.SelectedItem.Value
+                        .policyTypeDescription = cboRateCode.SelectedItem.Text
 
                     Else
                         ' -1 marks that no rate code was selected.
@@ -259,9 +259,8 @@ Partial Public Class PremCalc
                     .rateFileHeader = PremiumCalc.premiumRateFileHeader
 
                     .ownersPolicyNo = txtOwnersNumber.Text
-                    ' CDec raises an error on empty or non-numeric text, whereas the other fields
-                    ' are read through DecimalValue.
-                    .ownersPolicyAmount = CDec(txtOwnersAmount.Text)
+                    ' The owner amount is read through DecimalValue, like the other fields.
+                    .ownersPolicyAmount = txtOwnersAmount.DecimalValue
                     If nTemp = 13 Then
                         .ownersPolicyPremium = 0
                     Else
