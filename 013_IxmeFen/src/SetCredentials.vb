@@ -118,7 +118,7 @@ Public Class SetCredentials
     End Sub
 
 
-    Private Sub uxEmailTextBox_Enter(sender As Object, e As EventArgs)
+    Private Sub uxEmailTextBox_Enter(sender As Object, e As EventArgs) Handles uxEmailTextBox.Enter
 
         If partner = "TheFund" Then
             ToolTip1.IsBalloon = True
