@@ -22,13 +22,13 @@ Public Class ShortFormLegalRoutines
         Dim legal As New ShortFormLegal
 
         If File.Exists(ShortFormLegalSequenceFileName) Then
-            ' Reading takes exactly the first 11 lines as parts, so the file is expected to hold
-            ' at least that many.
+            ' Reading takes up to the first 11 lines as parts; a shorter file, or blank lines that
+            ' pad a legal of fewer parts, gives fewer parts.
             Dim sShortFormLegalSequence() As String = File.ReadAllLines(ShortFormLegalSequenceFileName)
             If sShortFormLegalSequence IsNot Nothing AndAlso sShortFormLegalSequence.Count > 0 Then
                 legal.sSFLglParts = New List(Of String)
                 For i As Int32 = 0 To nMaxSFLglParts - 1
-                    legal.sSFLglParts.Add(sShortFormLegalSequence(i))
+                    If i < sShortFormLegalSequence.Length AndAlso sShortFormLegalSequence(i) <> String.Empty Then legal.sSFLglParts.Add(sShortFormLegalSequence(i))
                 Next
                 legal.sSFLglCountyParish = "County"
                 ' The county/parish and book lines are optional; when either is missing or blank,
@@ -82,18 +82,20 @@ Public Class ShortFormLegalRoutines
     End Function
 
     ''' <summary>
-    ''' Overwrites the file with nSFLglParts part lines and then the two labels. The reader takes 11
-    ''' part lines before the labels, so the labels only land on the right lines when nSFLglParts is
-    ''' 11.
+    ''' Overwrites the file with 11 part lines, blank where a legal has fewer parts, and then the two
+    ''' labels. The reader takes 11 part lines before the labels, so the labels land on the right lines.
     ''' </summary>
     Public Shared Sub PutShortFormLegalComposeSequence(legal As ShortFormLegal)
         Try
             Using streamWriter As New StreamWriter(ShortFormLegalSequenceFileName, False)
                 If legal.nSFLglParts > 0 Then
-                    For i As Int16 = 0 To legal.nSFLglParts - 1
+                    For i As Int32 = 0 To Math.Min(legal.nSFLglParts, nMaxSFLglParts) - 1
                         streamWriter.WriteLine(legal.sSFLglParts(i))
                     Next
                 End If
+                For i As Int32 = legal.nSFLglParts To nMaxSFLglParts - 1
+                    streamWriter.WriteLine(String.Empty)
+                Next
                 streamWriter.WriteLine(legal.sSFLglCountyParish)
                 streamWriter.WriteLine(legal.sSFLglBookDescription)
             End Using
