@@ -34,9 +34,7 @@ Public Class SpeedText
             ' "5551234567;" adds one number.
             If String.IsNullOrEmpty(txtOtherPhone.Text) = False AndAlso txtOtherPhone.Text.Length >= 10 Then
                 .SendToPhoneNumbers.AddRange(txtOtherPhone.Text.Split(";").Where(Function(i) Not i.Trim() = ""))
-                .SendToPhoneNumbers.ForEach(Sub(i)
-                                                i = Regex.Replace(i, "[^0-9]", "").Trim()
-                                            End Sub)
+                .SendToPhoneNumbers = .SendToPhoneNumbers.Select(Function(i) Regex.Replace(i, "[^0-9]", "").Trim()).ToList()
             End If
 
 
@@ -181,6 +179,7 @@ Public Class SpeedText
         txtOtherPhone.Text = ""
         txtMessage.Text = ""
         txtAttachFile.Text = ""
+        selectedDocs = Nothing
         radPhoneList.UncheckAllItems()
 
     End Sub
@@ -299,7 +298,7 @@ Public Class SpeedText
                 End If
 
                 ' For the lender, customer, agents and investor, only the PHONE2 field is offered.
-                number = Regex.Replace(FileInfo.Instance.ccMaster.LENDPHONE2, "[^0-9]", "")
+                number = Regex.Replace(If(FileInfo.Instance.ccMaster.LENDPHONE2, ""), "[^0-9]", "")
                 If Not String.IsNullOrEmpty(number) Then
                     str.Clear()
                     str.Append(FileInfo.Instance.ccMaster.LENDNAME)
@@ -309,7 +308,7 @@ Public Class SpeedText
                         phones.Add(New Tuple(Of String, String)(number, str.ToString()))
                     End If
                 End If
-                number = Regex.Replace(FileInfo.Instance.ccMaster.CUSTPHONE2, "[^0-9]", "")
+                number = Regex.Replace(If(FileInfo.Instance.ccMaster.CUSTPHONE2, ""), "[^0-9]", "")
                 If Not String.IsNullOrEmpty(number) Then
                     str.Clear()
                     str.Append(FileInfo.Instance.ccMaster.CUSTNAME)
@@ -319,7 +318,7 @@ Public Class SpeedText
                         phones.Add(New Tuple(Of String, String)(number, str.ToString()))
                     End If
                 End If
-                number = Regex.Replace(FileInfo.Instance.ccMaster.RLT2PHONE2, "[^0-9]", "")
+                number = Regex.Replace(If(FileInfo.Instance.ccMaster.RLT2PHONE2, ""), "[^0-9]", "")
                 If Not String.IsNullOrEmpty(number) Then
                     str.Clear()
                     str.Append(FileInfo.Instance.ccMaster.REALTYAGT2)
@@ -329,7 +328,7 @@ Public Class SpeedText
                         phones.Add(New Tuple(Of String, String)(number, str.ToString()))
                     End If
                 End If
-                number = Regex.Replace(FileInfo.Instance.ccMaster.RLT1PHONE2, "[^0-9]", "")
+                number = Regex.Replace(If(FileInfo.Instance.ccMaster.RLT1PHONE2, ""), "[^0-9]", "")
                 If Not String.IsNullOrEmpty(number) Then
                     str.Clear()
                     str.Append(FileInfo.Instance.ccMaster.REALTYAGT1)
@@ -339,7 +338,7 @@ Public Class SpeedText
                         phones.Add(New Tuple(Of String, String)(number, str.ToString()))
                     End If
                 End If
-                number = Regex.Replace(FileInfo.Instance.ccMaster.INVTPHONE2, "[^0-9]", "")
+                number = Regex.Replace(If(FileInfo.Instance.ccMaster.INVTPHONE2, ""), "[^0-9]", "")
                 If Not String.IsNullOrEmpty(number) Then
                     str.Clear()
                     str.Append(FileInfo.Instance.ccMaster.INVTNAME)
@@ -445,6 +444,7 @@ Public Class SpeedText
         End If
         ' Clearing first means a cancelled dialog leaves no attachment.
         txtAttachFile.Text = ""
+        selectedDocs = Nothing
 
         If dlg.ShowDialog() = DialogResult.OK Then
             Dim fileInfo As New System.IO.FileInfo(dlg.FileName)
