@@ -58,9 +58,10 @@ Public Class StartProgram
         FileInfo.Instance.CurrentFileNo = FileNo
         FileInfo.Instance.ClientNo = ClientNo
         Try
-            Dim frmSpeedText = New SpeedText()
-            frmSpeedText.StartPosition = FormStartPosition.CenterParent
-            frmSpeedText.ShowDialog()
+            Using frmSpeedText = New SpeedText()
+                frmSpeedText.StartPosition = FormStartPosition.CenterParent
+                frmSpeedText.ShowDialog()
+            End Using
         Catch ex As Exception
             MsgBox("Error : " + ex.Message)
         End Try
@@ -88,6 +89,7 @@ Public Class StartProgram
             form.FileSelected = FileSelected
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             MsgBox("Error : " + ex.Message)
         End Try
@@ -126,6 +128,7 @@ Public Class StartProgram
         Dim form = New SpeedOrder
         form.StartPosition = FormStartPosition.CenterParent
         form.ShowDialog()
+        form.Dispose()
 
 
         response.response.Success = True
@@ -207,6 +210,7 @@ Public Class StartProgram
 
             Dim form = New frmPostClose
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -218,6 +222,7 @@ Public Class StartProgram
             Dim form = New frmNotes
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -235,6 +240,7 @@ Public Class StartProgram
             frmSpeedTextTemplate.templateType = templateType
             frmSpeedTextTemplate.StartPosition = FormStartPosition.CenterParent
             frmSpeedTextTemplate.ShowDialog()
+            frmSpeedTextTemplate.Dispose()
             ' The template chosen in the dialog is returned from here. The String.Empty after the
             ' Try is reached only after an error.
             Return frmSpeedTextTemplate.SelectedTemplate
@@ -257,6 +263,7 @@ Public Class StartProgram
             form.bMergeVariables = True
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -270,6 +277,7 @@ Public Class StartProgram
             Dim form = New frmErnstRates
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -297,6 +305,7 @@ Public Class StartProgram
             response.iWhichWay = propForm.iWhichWay
             response.ipropIndex = propForm.propIndex
             response.iwindowState = propForm.WindowState
+            propForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message + " " + ex.StackTrace)
         End Try
@@ -318,6 +327,7 @@ Public Class StartProgram
                 dataPath.DatabasesPath, dbEngine).GetRecord(FileInfo.Instance.CurrentFileNo)
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -342,6 +352,7 @@ Public Class StartProgram
                 dataPath.DatabasesPath, dbEngine).GetRecord(FileInfo.Instance.CurrentFileNo)
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
@@ -497,6 +508,7 @@ Public Class StartProgram
 
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
             response = form.security
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -510,6 +522,7 @@ Public Class StartProgram
             form.emailAddress = emailAddress
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -519,11 +532,11 @@ Public Class StartProgram
     End Function
 
     Public Function SecurityUsers() As Integer
-        FileInfo.Instance.CurrentUser = "testuser@mail.example"
         Dim form As New frmSecurityUsers()
         Try
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -539,6 +552,7 @@ Public Class StartProgram
             form.GroupToClick = igroupSelector
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
             ' Callers should check cardCancel rather than the returned CARD. On cancel the card is
             ' empty, and after an exception cardCancel is forced to True.
             cardCancel = form.CardCancel
@@ -631,6 +645,7 @@ Public Class StartProgram
             form.GroupToClick = igroupSelector
             form.StartPosition = FormStartPosition.CenterParent
             form.ShowDialog()
+            form.Dispose()
             Return True
         Catch ex As Exception
             MsgBox(ex.Message)
