@@ -27,12 +27,14 @@ Public Class StateNamesRoutines
             ' the whole string. Example: "Springfield, IL 62701" has its comma at 12 and its last
             ' blank at 16, giving ZIP "62701" and state Trim(Mid(s, 13, 4)) = "IL".
             LastBlankPos = BlankInstr(StringLen + 1, CityStateZIP)    'Scan from last byte
-            If LastBlankPos > 0 Then
+            If LastBlankPos > NextCommaPos Then
                 ZIPCode = Trim(Mid(CityStateZIP, LastBlankPos))
                 Dim stateNameLength = LastBlankPos - NextCommaPos
                 If stateNameLength > 0 Then
                     stateName = Trim(Mid(CityStateZIP, NextCommaPos + 1, stateNameLength))
                 End If
+            Else
+                ZIPCode = Trim(Mid(CityStateZIP, NextCommaPos + 1))
             End If
 
             ' With "Springfield, IL", the last blank is at 13, so the ZIP slot gets "IL" and the
