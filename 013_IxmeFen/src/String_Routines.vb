@@ -19,7 +19,7 @@ Module String_Routines
         If loc = 0 Then loc = InStr(1, txtBoxValue, vbCr)
         If loc > 0 Then
             strAddr = RTrim$(Left$(txtBoxValue, loc - 1))
-            txtBoxValue = Mid$(txtBoxValue, loc + 2)
+            txtBoxValue = Mid$(txtBoxValue, loc + If(Mid$(txtBoxValue, loc, 2) = vbCrLf, 2, 1))
         Else
             strAddr = RTrim$(txtBoxValue)
             txtBoxValue = String.Empty
@@ -42,7 +42,7 @@ lockLinesFromText:
 
         If loc > 0 Then
             strAddr = RTrim$(Left$(txtBoxValue, loc - 1))
-            txtBoxValue = Mid$(txtBoxValue, loc + 2)
+            txtBoxValue = Mid$(txtBoxValue, loc + If(Mid$(txtBoxValue, loc, 2) = vbCrLf, 2, 1))
         Else
             strAddr = RTrim$(txtBoxValue)
             txtBoxValue = String.Empty
@@ -117,7 +117,7 @@ lockLinesFromText:
         If loc = 0 Then loc = InStr(1, txtBoxValue, vbCr)
         If loc > 0 Then
             strAddr = RTrim$(Left$(txtBoxValue, loc - 1))
-            txtBoxValue = Mid$(txtBoxValue, loc + 2)
+            txtBoxValue = Mid$(txtBoxValue, loc + If(Mid$(txtBoxValue, loc, 2) = vbCrLf, 2, 1))
         Else
             strAddr = RTrim$(txtBoxValue)
             txtBoxValue = String.Empty
@@ -135,7 +135,7 @@ lockLinesFromText:
 
         If loc > 0 Then
             strAddr = RTrim$(Left$(txtBoxValue, loc - 1))
-            txtBoxValue = Mid$(txtBoxValue, loc + 2)
+            txtBoxValue = Mid$(txtBoxValue, loc + If(Mid$(txtBoxValue, loc, 2) = vbCrLf, 2, 1))
         Else
             strAddr = RTrim$(txtBoxValue)
             txtBoxValue = String.Empty
@@ -183,9 +183,9 @@ lockLinesFromText:
             Case Is < 5
                 sTimeValue = String.Empty
             Case Is < 6
-                sTimeValue = String.Format(Left(sTimeValue, 1) & ":" & Mid(sTimeValue, 2, 2) & ":" & Right(sTimeValue, 2), "h:mm AMPM")
+                sTimeValue = Format(TimeSerial(CInt(Left(sTimeValue, 1)), CInt(Mid(sTimeValue, 2, 2)), CInt(Right(sTimeValue, 2))), "h:mm tt")
             Case Else
-                sTimeValue = String.Format(Left(sTimeValue, 2) & ":" & Mid(sTimeValue, 3, 2) & ":" & Right(sTimeValue, 2), "h:mm AMPM")
+                sTimeValue = Format(TimeSerial(CInt(Left(sTimeValue, 2)), CInt(Mid(sTimeValue, 3, 2)), CInt(Right(sTimeValue, 2))), "h:mm tt")
         End Select
 
         Return sTimeValue
