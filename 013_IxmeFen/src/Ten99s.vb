@@ -7,6 +7,8 @@ Public Class Ten99s
 
     Public ten99 As IRS1099DataStructure
 
+    Private bReadIRSFailed As Boolean
+
     Public Sub Check1099SettlementData(ByVal sFormCaption As String)
 
         ' The path is the work-up folder, then the cleaned current file number, then ".IRS".
@@ -16,8 +18,13 @@ Public Class Ten99s
         ' With no .IRS file for this closing, nothing is compared, shown or written.
         If System.IO.File.Exists(ten99DataFileName) Then
             ten99 = New IRS1099DataStructure
+            ' gw makes the empty payee lists that ReadIRSFile appends to.
+            ten99.gw()
 
             ReadIRSFile(ten99DataFileName)
+            If bReadIRSFailed Then
+                Exit Sub
+            End If
 
             Dim nSellers() As String
             ' ReDim n creates indexes 0 to n, so each array has one slot more than the payee
@@ -74,7 +81,12 @@ Public Class Ten99s
                 FileInfo.Instance.BSINFO = bsInfoService.GetRecord(FileInfo.Instance.CurrentFileNo)
             End If
 
-            For Each bsrecord In FileInfo.Instance.BSINFO
+            ' BSINFO holds the buyers too; only the sellers fill the slots, in their stored order.
+            ssCnt = 0
+            For Each bsrecord In FileInfo.Instance.BSINFO.Where(Function(i) i.BSFLAG = "S")
+                If ssCnt > nSellers.Count - 1 Then
+                    Exit For
+                End If
 
                 nSellers(ssCnt) = bsrecord.BSNAME
 
@@ -100,6 +112,7 @@ Public Class Ten99s
 
                 End If
 
+                ssCnt = ssCnt + 1
             Next
 
             ' The result is an empty string when nothing differs. Otherwise it holds one readable
@@ -113,7 +126,7 @@ Public Class Ten99s
                 ' The second button (No) is the default, so pressing Enter leaves the file
                 ' unchanged.
                 If MsgBox(bChangeTen99, vbYesNo + vbQuestion + vbDefaultButton2, sFormCaption) = vbYes Then
-                    Dim NumberOfSellers As Int16 = nSellers.Count - 1
+                    Dim NumberOfSellers As Int16 = ten99.NumberofPayees - 1
                     For ssCnt = 0 To NumberOfSellers
                         ' The loop also stops past the last index of the old arrays, so the update
                         ' never writes more entries than the old arrays hold.
@@ -150,6 +163,7 @@ Public Class Ten99s
             .PayorEIN = companyInfo.CompanyTaxIDNumber
             .ClosingFileName = FileInfo.Instance.CurrentFileNo
             .NumberofPayees = 0
+            bReadIRSFailed = False
 
             Try
                 Dim allLines() As String = System.IO.File.ReadAllLines(ten99DataFileName)
@@ -159,17 +173,17 @@ Public Class Ten99s
                 ' place.
                 Select Case .dbRecordVersion
                     Case "1.0"
-                        .PayorName = allLines(0)
-                        .PayorEIN = allLines(1)
-                        .ClosingFileName = allLines(2)
-                        .NumberofPayees = allLines(3)
+                        .PayorName = allLines(1)
+                        .PayorEIN = allLines(2)
+                        .ClosingFileName = allLines(3)
+                        .NumberofPayees = allLines(4)
 
-                        ' Layout: 17 lines per payee starting at index 4, then one tax line per
+                        ' Layout: 17 lines per payee starting at index 5, then one tax line per
                         ' payee, two contact lines per payee, three filer lines and one
-                        ' foreign-person line per payee. With 2 payees, the payee lines are 4–37,
-                        ' taxes 38–39, contacts 40–43, filer 44–46 and foreign 47–48.
+                        ' foreign-person line per payee. With 2 payees, the payee lines are 5–38,
+                        ' taxes 39–40, contacts 41–44, filer 45–47 and foreign 48–49.
                         If .NumberofPayees > 0 Then
-                            Dim linesCount As Integer = 4
+                            Dim linesCount As Integer = 5
                             Dim payeeCnt As Short
 
                             For payeeCnt = 0 To .NumberofPayees - 1
@@ -267,8 +281,10 @@ Public Class Ten99s
 
                 End Select
             Catch ex As Exception
-                ' Any failure, such as a short file or a non-numeric payee count, only shows this
-                ' message. The method then returns normally.
+                ' Any failure, such as a short file or a non-numeric payee count, shows this
+                ' message and is recorded so the caller does not compare or rewrite. The method
+                ' then returns normally.
+                bReadIRSFailed = True
                 MsgBox("Error reading IRS file")
             End Try
         End With
