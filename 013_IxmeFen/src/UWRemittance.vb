@@ -33,16 +33,12 @@ Public Class UWCodes
                     .sFileName = sFullFn
                     ' Seven lines are read in fixed order. A blank line, or a missing line at end
                     ' of file (Nothing compares equal to ""), keeps the value already held. A
-                    ' non-blank seventh line replaces the owner percent taken from the first.
+                    ' non-blank seventh line replaces the owner percent read before it.
                     sLI = objIn.ReadLine
                     If sLI = "" Then
                     Else
-                        .dOwnerRemitPercent = Convert.ToDouble(sLI)
-                    End If
-                    sLI = objIn.ReadLine
-                    If sLI = "" Then
-                    Else
-                        .dEndorsementRemitPercent = Convert.ToDouble(sLI)
+                        .dLoanRemitPercent = Convert.ToDouble(sLI)
+                        .dOwnerRemitPercent = .dLoanRemitPercent
                     End If
                     sLI = objIn.ReadLine
                     If sLI = "" Then
@@ -63,6 +59,11 @@ Public Class UWCodes
                     If sLI = "" Then
                     Else
                         .cEndorseEach3 = Convert.ToDecimal(sLI)
+                    End If
+                    sLI = objIn.ReadLine
+                    If sLI = "" Then
+                    Else
+                        .dOwnerRemitPercent = Convert.ToDouble(sLI)
                     End If
                     sLI = objIn.ReadLine
                     If sLI = "" Then
@@ -108,6 +109,8 @@ Public Class UWCodes
             End Using
         Catch excpError As Exception
             MsgBox(excpError.Message)
+        Finally
+            If objIn IsNot Nothing Then objIn.Close()
         End Try
         Return objUWRemit
     End Function
@@ -117,8 +120,7 @@ Public Class UWCodes
     ''' Charges.DAT; otherwise the folder is built from code, then state and area when given.
     ''' </summary>
     Public Shared Sub SetUWRemittanceRates(theUWCode As String, theUWState As String, theUWArea As String)
-        ' The folder is not created here. If it is missing, the write fails and the error is
-        ' silently skipped.
+        ' The folder is created here when missing. Other write errors are silently skipped.
         On Error Resume Next
         Dim sFn As String
         Dim myUWRem As UWRemittance
@@ -149,6 +151,7 @@ Public Class UWCodes
         OutFile(5) = myUWRem.dOwnerRemitPercent
         myUWRem = Nothing
 
+        System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(sFn))
         System.IO.File.WriteAllLines(sFn, OutFile)
 
     End Sub
