@@ -38,6 +38,7 @@ Public Class clsLogFile
             Catch ex As Exception
                 ' An unreadable log is renamed to .bad. Once moved, the name is free and a new log
                 ' is started below.
+                If IO.File.Exists(Replace(logFilename, ".xml", ".bad")) Then IO.File.Delete(Replace(logFilename, ".xml", ".bad"))
                 IO.File.Move(logFilename, Replace(logFilename, ".xml", ".bad"))
                 If IO.File.Exists(logFilename) Then
                     IO.File.Delete(logFilename)
