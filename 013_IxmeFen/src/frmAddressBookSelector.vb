@@ -21,7 +21,7 @@ Public Class frmAddressBookSelector
 
 #Region "Public Properties"
     ''' <summary>
-    ''' A value of -1 means no group is preselected. Any other value is selected on Load and makes
+    ''' A value of -1 means no group is preselected. Any other value is selected when shown and makes
     ''' Ok visible. Every hide resets it to -1, so each showing must set it again.
     ''' </summary>
     Public Property GroupToClick As Integer = -1
@@ -84,6 +84,12 @@ Public Class frmAddressBookSelector
         End If
 
 
+    End Sub
+    Private Sub frmAddressBookSelector_VisibleChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.VisibleChanged
+        ' Load runs only on the first showing, so each later showing applies GroupToClick here.
+        If Not Me.Visible Then Exit Sub
+        If GroupToClick <> -1 Then lstGroupNames.SelectedValue = GroupToClick
+        cmdOk.Visible = (GroupToClick <> -1)
     End Sub
     Private Sub _initializeThread_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles _initializeThread.DoWork
 
@@ -336,7 +342,9 @@ Public Class frmAddressBookSelector
         ' On an exact quick-name match, the group list jumps to that card's group, and that
         ' reloads the grid.
         If xList IsNot Nothing Then
+            txtCardCode.Tag = "Loading"
             lstGroupNames.SelectedValue = xList.CARDGROUP
+            txtCardCode.Tag = String.Empty
         End If
 
     End Sub
@@ -351,8 +359,8 @@ Public Class frmAddressBookSelector
 
     Private Sub lstAddressMembers_CurrentRowChanged(sender As Object, e As Telerik.WinControls.UI.CurrentRowChangedEventArgs) Handles lstAddressMembers.CurrentRowChanged
         ' Picking a row clears the quick-name box so the two cannot disagree. Its TextChanged then
-        ' runs with empty text.
-        txtCardCode.Text = String.Empty
+        ' runs with empty text. A reload started from the quick-name box keeps its text.
+        If txtCardCode.Tag <> "Loading" Then txtCardCode.Text = String.Empty
         EnableCmdOk()
     End Sub
 
@@ -377,8 +385,8 @@ Public Class frmAddressBookSelector
         Select Case cCellName
             Case "ADDRESS"
                 Dim sAddress As String = String.Empty
-                Dim sAddress1 = e.Row.Cells.Item("CARDSTRET1").Value.ToString
-                Dim sAddress2 = e.Row.Cells.Item("CARDSTRET2").Value.ToString
+                Dim sAddress1 = Convert.ToString(e.Row.Cells.Item("CARDSTRET1").Value)
+                Dim sAddress2 = Convert.ToString(e.Row.Cells.Item("CARDSTRET2").Value)
 
                 If sAddress1.Length Then
                     If sAddress2.Length Then
@@ -392,9 +400,9 @@ Public Class frmAddressBookSelector
                     End If
                 End If
 
-                Dim sCity = e.Row.Cells.Item("CARDCITY").Value.ToString
-                Dim sState = e.Row.Cells.Item("CARDSTATE").Value.ToString
-                Dim sZip = e.Row.Cells.Item("CARDZIP").Value.ToString
+                Dim sCity = Convert.ToString(e.Row.Cells.Item("CARDCITY").Value)
+                Dim sState = Convert.ToString(e.Row.Cells.Item("CARDSTATE").Value)
+                Dim sZip = Convert.ToString(e.Row.Cells.Item("CARDZIP").Value)
 
                 If sCity.Length Then
                     If sState.Length Then
@@ -546,6 +554,7 @@ Public Class frmAddressBookSelector
 
     Private Sub cmdLabels_Click(sender As Object, e As EventArgs) Handles cmdLabels.Click
         ' ReSharper disable once InconsistentNaming
+        If lstAddressMembers.SelectedRows.Count = 0 Then Exit Sub
         Using xLabels = New frmLabelPrinter
             xLabels.selectedCard = lstAddressMembers.SelectedRows(0).DataBoundItem
             xLabels.ShowDialog()
@@ -633,6 +642,7 @@ Public Class frmAddressBookSelector
     Private Sub cmdEnvelope_Click(sender As Object, e As EventArgs) Handles cmdEnvelope.Click
 
         ' ReSharper disable once InconsistentNaming
+        If lstAddressMembers.SelectedRows.Count = 0 Then Exit Sub
         Using xEnvelope = New frmEnvelopePrinter
             xEnvelope.selectedCard = lstAddressMembers.SelectedRows(0).DataBoundItem
             xEnvelope.ShowDialog()
