@@ -230,7 +230,7 @@ Partial Friend Class frmBuyersSellers
                 Call DisplayBuyerSellerMemoNames()
             End If
 
-            Me.BSGrid.CurrentRow.InvalidateRow()
+            If Me.BSGrid.CurrentRow IsNot Nothing Then Me.BSGrid.CurrentRow.InvalidateRow()
 
         End If
 
@@ -579,6 +579,7 @@ Partial Friend Class frmBuyersSellers
                             txtLastName.Text = lname
                             txtSuffix.Text = suffix
                         End If
+                        iCurrentBsType = iIndex
                     End If
 
                 End If
