@@ -179,7 +179,7 @@ Partial Friend Class frmBuyersSellers
 
                     Case "B"
 
-                        bs = buyers(iListIndex)
+                        bs = bsInfo.Where(Function(r) r.BSFLAG = "B" AndAlso r.BSSTREET <> String.Empty).ElementAt(iListIndex)
                         txtStreet.Text = bs.BSSTREET
                         cboCity.Text = bs.BSCITY
                         cboStates.Text = bs.BSSTATE
@@ -187,7 +187,7 @@ Partial Friend Class frmBuyersSellers
 
                     Case "S"
 
-                        bs = sellers(iListIndex)
+                        bs = bsInfo.Where(Function(r) r.BSFLAG = "S" AndAlso r.BSSTREET <> String.Empty).ElementAt(iListIndex)
                         txtStreet.Text = bs.BSSTREET
                         cboCity.Text = bs.BSCITY
                         cboStates.Text = bs.BSSTATE
@@ -195,7 +195,7 @@ Partial Friend Class frmBuyersSellers
 
                     Case "P"
 
-                        prop = FileInfo.Instance.Properties(iListIndex)
+                        prop = FileInfo.Instance.Properties.Where(Function(p) p.PROPSTREET <> String.Empty).ElementAt(iListIndex)
                         txtStreet.Text = prop.PROPSTREET
                         cboCity.Text = prop.PROPCITY
                         cboStates.Text = prop.PROPSTATE
