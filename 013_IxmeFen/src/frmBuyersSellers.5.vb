@@ -202,7 +202,7 @@ Partial Friend Class frmBuyersSellers
         _lblNames_3.Enabled = Not bState
         _lblNames_4.Enabled = Not bState
         If bState Then
-            txtTaxNumber.Mask = "99-999999999"
+            txtTaxNumber.Mask = "99-99999999"
         Else
             txtTaxNumber.Mask = "999-99-9999"
         End If
@@ -382,15 +382,15 @@ Partial Friend Class frmBuyersSellers
                                     buyersCorp.Add(corp)
                                 Else
                                     ' Order is 1-based and the list is 0-based, so order 3 is
-                                    ' inserted at index 2. Insert needs BSORDER - 1 to be no
-                                    ' greater than Count.
-                                    buyersCorp.Insert(.BSORDER - 1, corp)
+                                    ' inserted at index 2. The index is capped at Count, so the
+                                    ' record is appended when fewer records come before it.
+                                    buyersCorp.Insert(Math.Min(CInt(.BSORDER) - 1, buyersCorp.Count), corp)
                                 End If
                             Else
                                 If sellersCorp.Count = 0 Then
                                     sellersCorp.Add(corp)
                                 Else
-                                    sellersCorp.Insert(.BSORDER - 1, corp)
+                                    sellersCorp.Insert(Math.Min(CInt(.BSORDER) - 1, sellersCorp.Count), corp)
                                 End If
                             End If
                         End If
