@@ -64,8 +64,10 @@ Partial Friend Class frmBuyersSellers
         Next
       End With
     Else
-      ' These enable only the slots the data allows, so the phone and email frames are not
-      ' blanket-enabled here.
+      ' The phone and email frames are enabled, and these enable only the child slots the data
+      ' allows.
+      fraPhones.Enabled = True
+      fraEmails.Enabled = True
       PhoneNumberSync()
       EmailSync()
     End If
@@ -369,11 +371,13 @@ Partial Friend Class frmBuyersSellers
     If iTab = 0 Then
       ' Each new Font is built from the current one with only the style changed, so bold marks
       ' the selected tab.
+      uxBorrowersButton.ToggleState = ToggleState.On
       uxBorrowersButton.Font = New System.Drawing.Font(uxBorrowersButton.Font, FontStyle.Bold)
       uxSellersButton.Font = New System.Drawing.Font(uxSellersButton.Font, FontStyle.Regular)
       uxSellersButton.BackColor = ColorTranslator.FromOle(&HFCF1E9)
       cmdRefreshTitleVested.Text = "Title &Vested in Borrowers:"
     Else
+      uxSellersButton.ToggleState = ToggleState.On
       uxSellersButton.Font = New System.Drawing.Font(uxSellersButton.Font, FontStyle.Bold)
       uxBorrowersButton.Font = New System.Drawing.Font(uxBorrowersButton.Font, FontStyle.Regular)
       uxBorrowersButton.BackColor = ColorTranslator.FromOle(&HFCF1E9)
