@@ -136,6 +136,7 @@ Friend Class frmCopyUWEndorsementsFrom
                 ' underwriter are not left showing.
                 Me.lstUWStates.DataSource = Nothing
                 Me.lstUWStateAreas.DataSource = Nothing
+                uwCopyFromCodes.uwArea = String.Empty
                 Dim selectedCodes = New UWCodesBLL(dataPath.UnderwriterPath, dbEngine).GetRecordByCode(uwCopyFromCodes.UwCode)
                 ' Distinct lists each UWSTUSE value once, however many records share it.
                 Me.lstUWStates.DataSource = (From i In selectedCodes Select i.UWSTUSE).Distinct().ToList()
@@ -188,7 +189,8 @@ Friend Class frmCopyUWEndorsementsFrom
             End If
             If .SelectedIndex >= 0 Then
                 Me.lstUWStateAreas.DataSource = Nothing
-                Dim areas = New UWCodesBLL(dataPath.DatabasesPath, dbEngine).GetUWAreas(uwCopyFromCodes.UwCode, uwCopyFromCodes.uwState)
+                uwCopyFromCodes.uwArea = String.Empty
+                Dim areas = New UWCodesBLL(dataPath.UnderwriterPath, dbEngine).GetUWAreas(uwCopyFromCodes.UwCode, uwCopyFromCodes.uwState)
                 Me.lstUWStateAreas.DataSource = areas
 
                 CheckCopyToIsCopyFrom()
