@@ -21,13 +21,20 @@ Public Class frmDictionaryEdit
     End Sub
     ''' <summary>
     ''' Type 0 loads the user dictionary and any other value loads the variables dictionary. The
-    ''' list is rebuilt from the file on every call and blank lines are skipped. If the file is
+    ''' list is rebuilt from the file on every call unless it has unsaved edits, in which case
+    ''' the edited list is shown again. Blank lines are skipped. If the file is
     ''' missing, the list stays empty and unbound, and the count is blank.
     ''' </summary>
     Private Sub GetDictionary(Type As Integer)
         Dim filePath As String = ""
 
 
+        If (Type = 0 AndAlso userUpdated) OrElse (Type <> 0 AndAlso variablesUpdated) Then
+            lstDictionaryItems.DataSource = Nothing
+            lstDictionaryItems.DataSource = If(Type = 0, user, variables)
+            lblWordCount.Text = lstDictionaryItems.Items.Count
+            Exit Sub
+        End If
         If Type = 0 Then
             filePath = dataPath.DocumentsPath & "CCUSER.DCT"
             user = New List(Of String)()
