@@ -41,9 +41,9 @@ Partial Public Class frmErnstRates
             If rgDeed.Enabled Then
                 .NumberOfPages.Deed = txtPgesDeed.Text
             End If
-            ' A POA block is sent whenever POA pages are entered, even if chkPOA is unchecked. The
+            ' A POA block is sent only when chkPOA is checked and POA pages are entered. The
             ' chkPOA block below replaces it with the same page count.
-            If txtPOAPages.Text <> "" Then
+            If chkPOA.Checked AndAlso txtPOAPages.Text <> "" Then
                 .POA = New ErnstRequestPOA With {.Pages = txtPOAPages.Text}
             End If
             If chkAssignment.Checked Then
@@ -91,9 +91,9 @@ Partial Public Class frmErnstRates
             End Using
 
             ' The raw XML response is archived before its Error element is checked, so error
-            ' replies are uploaded too. The name uses "hh", a 12-hour clock, so a call at 1:05 AM
-            ' and one at 1:05 PM on the same day get the same name.
-            HelperFunctions.UploadDocumentToCloud(creds, ccMasterId, $"Ernst_{FileInfo.Instance.CurrentFileNo}_{Now.ToString("MMddyyyyhhmm")}.txt", "", Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(responseModel.xmlResponse)))
+            ' replies are uploaded too. The name uses "HH", a 24-hour clock, so a call at 1:05 AM
+            ' and one at 1:05 PM on the same day get different names.
+            HelperFunctions.UploadDocumentToCloud(creds, ccMasterId, $"Ernst_{FileInfo.Instance.CurrentFileNo}_{Now.ToString("MMddyyyyHHmm")}.txt", "", Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(responseModel.xmlResponse)))
             ' If the response has an Error element, the method stops after the message. No charge
             ' or disclosure lines are touched.
             If ernstResponse.Error Is Nothing Then
