@@ -31,7 +31,7 @@ Partial Public Class frmErnstRates
           Return "Transfer Taxes - Deed County"
         End If
       Case Model.Response.CFPB2015CFPBTaxTaxType.GranteeTax
-        Return "Transfer Taxes - Grantee "
+        Return "Transfer Taxes - Grantee"
       Case Model.Response.CFPB2015CFPBTaxTaxType.GrantorTax
         Return "Transfer Taxes - Grantor"
       Case Model.Response.CFPB2015CFPBTaxTaxType.LandBankTax
