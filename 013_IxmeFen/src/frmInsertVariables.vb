@@ -15,7 +15,7 @@ Public Class frmInsertVariables
     Public sCollectionIndex As String
 
     Private Sub frmInsertVariables_Load(sender As Object, e As EventArgs) Handles Me.Load
-        l_txtTarget = New TXTextControl.TextControl
+        If l_txtTarget Is Nothing Then l_txtTarget = New TXTextControl.TextControl
 
         If bFormLoaded = False Then
 
@@ -317,8 +317,8 @@ Public Class frmInsertVariables
     Private Sub ShowVariable()
         txtCtlInsertVariables.ResetContents()
 
-        ' The paragraph format is taken from l_txtTarget. Load replaces l_txtTarget with a new
-        ' TextControl, so any value set on it before Load is discarded.
+        ' The paragraph format is taken from l_txtTarget. Load creates a new TextControl only
+        ' when l_txtTarget was not set before Load.
         txtCtlInsertVariables.ParagraphFormat.TabPositions = New Integer(13) {}
         Dim l_TabTypes(13) As TabType
 
