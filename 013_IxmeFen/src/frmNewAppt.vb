@@ -83,6 +83,8 @@ Public Class frmNewAppt
         ' Zero means the caller set no position, so the saved window position is used.
         If nLeft = 0 Then nLeft = windowPosition.Left
         If nTop = 0 Then nTop = windowPosition.Top
+        Left = CInt(nLeft)
+        Top = CInt(nTop)
     End Sub
 
 
@@ -227,11 +229,11 @@ Public Class frmNewAppt
     End Sub
 
 
-    Private Sub txtFileNumber_TextChanged(eventSender As Object, eventArgs As System.EventArgs)
+    Private Sub txtFileNumber_TextChanged(eventSender As Object, eventArgs As System.EventArgs) Handles txtFileNumber.TextChanged
         NotifyUserChange()
     End Sub
 
-    Private Sub txtFileNumber_KeyPress(eventSender As Object, eventArgs As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtFileNumber_KeyPress(eventSender As Object, eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtFileNumber.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         KeyAscii = Asc(UCase(Chr(KeyAscii)))
         eventArgs.KeyChar = Chr(KeyAscii)
