@@ -18,8 +18,9 @@ Partial Public Class frmPlayersQuickEdit
   'Holds type of player to be edited
 
   ''' <summary>
-  ''' Under On Error Resume Next, any assignment or update that raises is skipped and the rest still
-  ''' run. A player type not listed below changes no fields, but the record is still written back.
+  ''' Under On Error Resume Next, any assignment that raises is skipped and the rest still run. An
+  ''' update that raises is reported to the user. A player type not listed below changes no fields,
+  ''' but the record is still written back.
   ''' </summary>
   Private Sub SaveScreenValues()
     'Update Player screen values into the file record and Disclosure record
@@ -152,6 +153,7 @@ Partial Public Class frmPlayersQuickEdit
 
     ' The master record is saved before the disclosure record, and both use the current file
     ' number.
+    On Error GoTo SaveScreenValues_Error
     Dim svc As BLL.CCMasterBLL = New BLL.CCMasterBLL(dataPath.DatabasesPath, dbEngine)
     svc.UpdateRecord(FileInfo.Instance.CurrentFileNo, ccMasterRecord)
 
@@ -159,6 +161,10 @@ Partial Public Class frmPlayersQuickEdit
       Dim svcD As BLL.DisclosureBLL = New BLL.DisclosureBLL(dataPath.DatabasesPath, dbEngine)
       svcD.UpdateRecord(cDisclosure, FileInfo.Instance.CurrentFileNo)
     End If
+    Exit Sub
+
+SaveScreenValues_Error:
+    MsgBox("Error saving player data: " & Err.Description, MsgBoxStyle.Critical, Me.Text)
 
   End Sub
 
