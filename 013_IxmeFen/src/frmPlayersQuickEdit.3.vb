@@ -111,7 +111,7 @@ Partial Public Class frmPlayersQuickEdit
                 uxContactType.ValueMember = "ID"
                 uxContactType.DataSource = addtlContacts.contactTypes
             End If
-            If Not addtlContacts.contactTypes Is Nothing Then
+            If Not addtlContacts.contacts Is Nothing AndAlso Not addtlContacts.contactTypes Is Nothing Then
                 ' Clearing the source first makes the grid rebind to the updated list.
                 uxAdditionalContacts.DataSource = Nothing
                 For Each contact In addtlContacts.contacts
