@@ -63,7 +63,7 @@ Public Class frmPrefixJoining
             Case ListsDatabases.iJoiningPhrases_ListsDB
                 RadLabel1.Text = "Name:"
                 txtPrefixJoining.MaxLength = 50
-                Me.Text = "Marketing Representatives"
+                Me.Text = "Joining Phrases"
                 mnuLists.Enabled = False
                 pnlExtended.Visible = False
                 pnlOne.Visible = True
@@ -71,7 +71,7 @@ Public Class frmPrefixJoining
             Case ListsDatabases.iOperationsStaff_ListsDB
 
                 txtPrefixJoining.MaxLength = 50
-                Me.Text = "Marketing Representatives"
+                Me.Text = "Operations Staff"
                 mnuLists.Enabled = False
                 pnlExtended.Visible = True
                 pnlOne.Visible = False
@@ -98,7 +98,9 @@ Public Class frmPrefixJoining
         txtPrefixJoining.Text = String.Empty
         txtExtra.Text = String.Empty
         txtExtra1.Text = ""
-        lblTextCaption.Text = String.Empty
+        If Not iPrefixDataBase = ListsDatabases.iOperationsStaff_ListsDB Then
+            lblTextCaption.Text = String.Empty
+        End If
         LoadListBox()
 
         bLoading = False
@@ -377,7 +379,7 @@ Public Class frmPrefixJoining
                     Exit Sub
                 End If
                 Dim lCtr As Integer = 0
-                If Addnew() Then
+                If Not Addnew() Then
                     lCtr = 0
                 Else
                     Dim cg As CALMENO.DAL.EDMX.CARDGROUP = Me.lstPrefixJoining.SelectedRows(0).DataBoundItem
@@ -430,7 +432,7 @@ Public Class frmPrefixJoining
                     Exit Sub
                 End If
                 Dim SPID As CALMENO.DAL.EDMX.SALESPERSN = New SALESPERSN
-                If Addnew() Then
+                If Not Addnew() Then
 
                     SPID.SALESNMBR = 0
                     SPID.SALESNAME = txtPrefixJoining.Text
@@ -538,7 +540,7 @@ Public Class frmPrefixJoining
 
                 Dim tMarkRep As String = txtprefix.Text
                 Dim lstsalesP As List(Of CALMENO.DAL.EDMX.[OPERATOR]) = Me.lstPrefixJoining.DataSource
-                If lstsalesP.Where(Function(i) i.OPERNAME.ToUpper = txtprefix.Text.ToUpper).Count > 0 Then
+                If lstsalesP.Where(Function(i) i.OPERNAME.ToUpper = txtprefix.Text.ToUpper AndAlso Not (Addnew() AndAlso i Is Me.lstPrefixJoining.SelectedRows(0).DataBoundItem)).Count > 0 Then
                     Me.lstPrefixJoining.ClearSelection()
                     Me.lstPrefixJoining.CurrentRow = Nothing
                     ctr = 0
@@ -552,7 +554,7 @@ Public Class frmPrefixJoining
                     Exit Sub
                 End If
                 Dim OprID As CALMENO.DAL.EDMX.[OPERATOR] = New [OPERATOR]
-                If Addnew() Then
+                If Not Addnew() Then
 
                     OprID.OPERNUMBER = 0
                     OprID.OPERNAME = txtprefix.Text
@@ -615,6 +617,9 @@ Public Class frmPrefixJoining
             Case ListsDatabases.iMarketingReps_ListsDB
                 Dim cg As CALMENO.DAL.EDMX.SALESPERSN = Me.lstPrefixJoining.SelectedRows(0).DataBoundItem
                 txtPrefixJoining.Text = cg.SALESNAME
+            Case ListsDatabases.iJoiningPhrases_ListsDB
+                Dim cg As CALMENO.DAL.EDMX.JOINING = Me.lstPrefixJoining.SelectedRows(0).DataBoundItem
+                txtPrefixJoining.Text = cg.JOINING1
 
         End Select
         ' bKeyDownClicked is a one-shot flag. When it is set, the entry box is not enabled or
@@ -651,6 +656,7 @@ Public Class frmPrefixJoining
 
     Private Sub lstPrefixJoining_UserDeletingRow(sender As Object, e As GridViewRowCancelEventArgs) Handles lstPrefixJoining.UserDeletingRow
         ' Row deletions made in the grid go through the same path as the Delete button.
+        e.Cancel = True
         Call Me.cmdDelete_Click(Me.cmdDelete, New EventArgs)
     End Sub
 End Class
