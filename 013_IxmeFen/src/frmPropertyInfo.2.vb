@@ -154,16 +154,20 @@ Partial Public Class frmPropertyInfo
 
 			If fileName.ToLower.IndexOf("https:") > -1 Then
 				Dim objWebClient As New System.Net.WebClient()
-				Dim arrRequestedHTML() As Byte
-				arrRequestedHTML = objWebClient.DownloadData(fileName)
-				' ASCII decoding turns every non-ASCII byte into "?".
-				htmlString = System.Text.Encoding.ASCII.GetString(arrRequestedHTML)
+				Using objWebClient
+					Dim arrRequestedHTML() As Byte
+					arrRequestedHTML = objWebClient.DownloadData(fileName)
+					' ASCII decoding turns every non-ASCII byte into "?".
+					htmlString = System.Text.Encoding.ASCII.GetString(arrRequestedHTML)
+				End Using
 			Else
 				Dim objStreamReader As IO.StreamReader
 				objStreamReader = New IO.StreamReader(fileName)
-				htmlString = objStreamReader.ReadToEnd()
+				Using objStreamReader
+					htmlString = objStreamReader.ReadToEnd()
 
-				objStreamReader.Close()
+					objStreamReader.Close()
+				End Using
 			End If
 
 		Catch ex As Exception
@@ -256,7 +260,8 @@ Partial Public Class frmPropertyInfo
 		If response.taxYear Is Nothing OrElse response.taxYear = "" OrElse response.taxYear.Length <> 4 Then
 			txtPropertyTaxYear.SetToNullValue()
 		Else
-			txtPropertyTaxYear.Value = DateTime.Parse(DateTime.Now.Month & "/" & DateTime.Now.Day & "/" & response.taxYear)
+			Dim taxYr As Integer = CInt(response.taxYear)
+			txtPropertyTaxYear.Value = New DateTime(taxYr, DateTime.Now.Month, Math.Min(DateTime.Now.Day, DateTime.DaysInMonth(taxYr, DateTime.Now.Month)))
 		End If
 		txtLand.Value = response.asLand
 		txtImprovements.Value = response.asImprovements
@@ -296,7 +301,8 @@ Partial Public Class frmPropertyInfo
 	Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 		' The ", USA" suffix of a suggestion is dropped before the address is sent. The result
 		' lands in the response field that RunWorkerCompleted reads.
-		Dim urlAddy = "client/retsly/getRetslySpeedOrderPropertyValuesByAddress?clientNo=" & FileInfo.Instance.ClientNo & "&FullAddress=" & System.Web.HttpUtility.UrlEncode(Me.uxPropertyAddress.Text.Trim.Replace(", USA", ""))
+		Dim addressText As String = CStr(Me.Invoke(New Func(Of String)(Function() Me.uxPropertyAddress.Text)))
+		Dim urlAddy = "client/retsly/getRetslySpeedOrderPropertyValuesByAddress?clientNo=" & FileInfo.Instance.ClientNo & "&FullAddress=" & System.Web.HttpUtility.UrlEncode(addressText.Trim.Replace(", USA", ""))
 		Dim result = Helper.SendBrariZaWebRequest(WebMethods.GETMethod, urlAddy, "")
 		response = JsonConvert.DeserializeObject(Of RetslyInfo)(result)
 
@@ -304,6 +310,12 @@ Partial Public Class frmPropertyInfo
 
 	Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 		workerrunning = False
+		If e.Error IsNot Nothing OrElse response Is Nothing Then
+			rwbWaitingBar.Visible = False
+			rwbWaitingBar.StopWaiting()
+			MsgBox("Zillow did not return any data for this property address.", vbInformation, Me.Text)
+			Exit Sub
+		End If
 		' Clearing first means fields the new response leaves empty do not keep values from the
 		' previous property.
 		ClearData()
@@ -519,8 +531,6 @@ Partial Public Class frmPropertyInfo
 							If Not String.IsNullOrEmpty(s) Then
 								s = s & ", "
 							End If
-
-							s = String.Empty
 
 							s = s & lblLandLot.Text.Substring(0, lblLandLot.Text.Length - 1) & " " & Trim(txtLandLot.Text)
 						End If
