@@ -42,7 +42,7 @@ Partial Public Class frmPropertyInfo
 
         'If there are instructions for state and county AND townshp combo then get it
         If sPROPTWNSHP <> String.Empty Then
-            scTax = stateCountyBll.GetRecord(Helper.GetStateAbbr(sCurrentState), sCurrentCounty, sCurrentCity)
+            scTax = stateCountyBll.GetRecord(Helper.GetStateAbbr(sCurrentState), sCurrentCounty, sCurrentTwnshp)
             If scTax IsNot Nothing Then Exit Sub
         End If
 
@@ -101,6 +101,7 @@ Partial Public Class frmPropertyInfo
             cc.Enabled = True
             cc.Visible = True
 
+            Dim storedTaxCategory As String = prop.TAXCATNM
             cc.Items.Clear()
 
             If scTax.DESC1204_1 <> String.Empty Then
@@ -122,13 +123,13 @@ Partial Public Class frmPropertyInfo
             ' With no stored category the first item is selected. A stored Chr(0) means a
             ' deliberately blank selection. Any other stored value is selected by its text.
             If cc.Items.Count > 0 Then
-                If prop.TAXCATNM = String.Empty Then
+                If storedTaxCategory = String.Empty Then
                     cc.SelectedIndex = 0
                 Else
-                    If prop.TAXCATNM = Chr(0) Then
+                    If storedTaxCategory = Chr(0) Then
                         cc.SelectedText = String.Empty
                     Else
-                        cboTaxCategory.SelectedText = prop.TAXCATNM
+                        cboTaxCategory.SelectedText = storedTaxCategory
                     End If
                 End If
 
@@ -206,7 +207,7 @@ Partial Public Class frmPropertyInfo
         Else
             ' Only the year is stored, so today's month and day are put in front of PROPTAXYR to
             ' give a full date the year picker can hold.
-            txtPropertyTaxYear.Value = DateTime.Parse(DateTime.Now.Month & "/" & DateTime.Now.Day & "/" & prop.PROPTAXYR)
+            txtPropertyTaxYear.Value = DateTime.Today.AddYears(CInt(prop.PROPTAXYR) - DateTime.Today.Year)
         End If
 
         txtTax.Text = prop.CTYTAXBASE
@@ -410,6 +411,7 @@ Partial Public Class frmPropertyInfo
         If prop Is Nothing Then
             ClearFields()
             MsgBox("Property ID " & previousProperty & "  Index " & cboProperty.SelectedIndex + 1 & " Not Found...", MsgBoxStyle.Critical, Text)
+            previousProperty = -1
             cboProperty.Items.Remove(cboProperty.SelectedItem)
         Else
             LoadScreenValues()
