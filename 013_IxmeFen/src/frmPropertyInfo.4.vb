@@ -543,7 +543,7 @@ Partial Public Class frmPropertyInfo
 						Next rec
 						cboCity.Text = listCounty(0).CITY
 						If cboCounty.Items.Count > 0 Then
-							cboCounty.SelectedIndex = 1
+							cboCounty.SelectedIndex = 0
 						End If
 					End If
 					cmdReloadLegal.PerformClick()
@@ -660,7 +660,6 @@ Partial Public Class frmPropertyInfo
 	Private Sub cboSubcondo_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles cboSubcondo.KeyPress
 		' Typed characters are upper-cased.
 		e.KeyChar = e.KeyChar.ToString.ToUpper.ToCharArray()(0)
-		e.Handled = True
 	End Sub
 
 	Private Sub frmPropertyInfo_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
@@ -705,11 +704,18 @@ Partial Public Class frmPropertyInfo
 	Private Sub UxPropertyAddress_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles uxPropertyAddress.KeyPress
 		' Once an address has been picked, only Delete and Backspace are accepted. Either one
 		' clears the flag so typing works again.
-		If (e.KeyChar <> Convert.ToChar(Keys.Delete)) AndAlso (e.KeyChar <> vbBack) AndAlso addressSelected Then
+		' Delete raises no KeyPress, so it is handled in KeyDown.
+		If (e.KeyChar <> vbBack) AndAlso addressSelected Then
 			e.Handled = True
-		ElseIf (e.KeyChar = Convert.ToChar(Keys.Delete)) OrElse (e.KeyChar = vbBack) Then
+		ElseIf (e.KeyChar = vbBack) Then
 			addressSelected = False
 
+		End If
+	End Sub
+
+	Private Sub UxPropertyAddress_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles uxPropertyAddress.KeyDown
+		If e.KeyCode = Keys.Delete Then
+			addressSelected = False
 		End If
 	End Sub
 
