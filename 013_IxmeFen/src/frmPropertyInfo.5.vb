@@ -109,6 +109,7 @@ Partial Public Class frmPropertyInfo
         frmDarwin.reportType = reportType.properties
         frmDarwin.ShowDialog()
         selProp = frmDarwin.selProperty
+        frmDarwin.Dispose()
         If selProp IsNot Nothing Then
             ' Parts are space-joined and suite or floor comma-joined, e.g. "12", "N", "Main",
             ' "St", "4B" gives "12 N Main St,4B".
