@@ -23,7 +23,7 @@ Friend Class frmSecurityPasswordRequirements
            Dim objReq As tblPasswordRequirement = JsonConvert.DeserializeObject(Of tblPasswordRequirement)(result)
            With objReq
                txtMinimumLength.Text = objReq.PasswordMinLength
-               txtPriorPasswords.Text = objReq.PriorPasswords.Value
+               If .PriorPasswords IsNot Nothing Then txtPriorPasswords.Text = objReq.PriorPasswords.Value
                ' A null expiry means passwords never expire, and the checkbox stays unchecked.
                If .ExpiresEvery IsNot Nothing Then
                    chkExpiresIn.Checked = True
@@ -89,21 +89,21 @@ Friend Class frmSecurityPasswordRequirements
            Close()
 	End Sub
 	
-	Private Sub SetChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkMustContainSpecial.CheckStateChanged, chkMustContainNumbers.CheckStateChanged, chkMustContainLower.CheckStateChanged, chkMustContainUpper.CheckStateChanged, txtExpiresDays.TextChanged, txtMinimumLength.TextChanged
+	Private Sub SetChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkMustContainSpecial.CheckStateChanged, chkMustContainNumbers.CheckStateChanged, chkMustContainLower.CheckStateChanged, chkMustContainUpper.CheckStateChanged, txtExpiresDays.TextChanged, txtMinimumLength.TextChanged, txtPriorPasswords.TextChanged
 		If bFormLoaded Then bChanged = True
 	End Sub
 	
 	Private Sub SaveSettings()
 		
            ' Property names of this anonymous object become the JSON keys, so renaming one
-           ' changes the request. Expiry days are sent as typed even when the box is unchecked.
+           ' changes the request. Expiry days are sent only when the box is checked.
            Dim objNewRequirement = New With {.ClientID = FileInfo.Instance.tblclient.ClientId,
                                              .UpperCase = chkMustContainUpper.Checked,
                                              .LowerCase = chkMustContainLower.Checked,
                                              .Numbers = chkMustContainNumbers.Checked,
                                              .SpecialChars = chkMustContainSpecial.Checked,
                                              .PasswordMinLength = txtMinimumLength.Text,
-                                             .ExpiresEvery = txtExpiresDays.Text,
+                                             .ExpiresEvery = If(chkExpiresIn.Checked, txtExpiresDays.Text, Nothing),
                                              .priorPasswords = txtPriorPasswords.Text,
                                              .emailAddress = FileInfo.Instance.CurrentUser}
 
