@@ -175,6 +175,7 @@ Friend Class frmSecurityUsers
 	
     Private Sub ID_AddUser_Click(sender As Object, e As EventArgs) Handles ID_AddUser.Click
         LoadUserDetails(True)
+        LoadUsers()
     End Sub
 
     Private Sub ID_DeleteUser_Click(sender As Object, e As EventArgs)
@@ -190,8 +191,9 @@ Friend Class frmSecurityUsers
     End Sub
 	
     Private Sub ID_PasswordOptions_Click(sender As Object, e As EventArgs) Handles ID_PasswordOptions.Click
-        Dim form As New frmSecurityPasswordRequirements
-        form.ShowDialog()
+        Using form As New frmSecurityPasswordRequirements
+            form.ShowDialog()
+        End Using
     End Sub
 
     Private Sub uxUsers_CommandCellClick(sender As Object, e As GridViewCellEventArgs) Handles uxUsers.CommandCellClick
