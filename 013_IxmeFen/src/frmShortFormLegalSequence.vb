@@ -110,6 +110,7 @@ Public Class frmShortFormLegalSequence
 
         bLoading = True
         rdToList.Items.Clear()
+        rdFromList.Items.Clear()
 
         legal = ShortFormLegalRoutines.GetShortFormLegalComposeSequence()
         Dim item As Telerik.WinControls.UI.ListViewDataItem
@@ -249,6 +250,7 @@ Public Class frmShortFormLegalSequence
                     Case False
                         Me.mnuCaptionUseBook.IsChecked = True
                         .Text = mnuCaptionUseOtherBook.Tag
+                        legal.sSFLglBookDescription = "Book"
                 End Select
             End With
             UpdateBookOtherCaption(sOldCaption)
@@ -353,11 +355,12 @@ Public Class frmShortFormLegalSequence
     Private Sub btnUp_Click(sender As Object, e As EventArgs) Handles btnUp.Click
         If rdToList.SelectedItems IsNot Nothing Then
             Dim selectedItems As List(Of ListViewDataItem) = rdToList.SelectedItems.ToList()
+            selectedItems.Sort(Function(a, b) rdToList.Items.IndexOf(a).CompareTo(rdToList.Items.IndexOf(b)))
             For Each item In selectedItems
                 ' The target index is computed before removal; an item already at the top stays
                 ' put. With A, B, C and C selected: remove at 2, insert at 1, giving A, C, B.
                 Dim i = rdToList.Items.IndexOf(item) - 1
-                If i >= 0 Then
+                If i >= 0 AndAlso Not selectedItems.Contains(rdToList.Items(i)) Then
                     rdToList.Items.RemoveAt(rdToList.Items.IndexOf(item))
                     rdToList.Items.Insert(i, item)
                 End If
@@ -370,12 +373,13 @@ Public Class frmShortFormLegalSequence
     Private Sub btnDown_Click(sender As Object, e As EventArgs) Handles btnDown.Click
         If rdToList.SelectedItems IsNot Nothing Then
             Dim selectedItems As List(Of ListViewDataItem) = rdToList.SelectedItems.ToList()
+            selectedItems.Sort(Function(a, b) rdToList.Items.IndexOf(b).CompareTo(rdToList.Items.IndexOf(a)))
             For Each item In selectedItems
                 ' Removing the item shifts the later ones down, so inserting at the old index plus
                 ' one puts it after its neighbour. With A, B, C and B selected: remove at 1,
                 ' insert at 2, giving A, C, B.
                 Dim i = rdToList.Items.IndexOf(item) + 1
-                If i < rdToList.Items.Count Then
+                If i < rdToList.Items.Count AndAlso Not selectedItems.Contains(rdToList.Items(i)) Then
                     rdToList.Items.RemoveAt(rdToList.Items.IndexOf(item))
                     rdToList.Items.Insert(i, item)
                 End If
