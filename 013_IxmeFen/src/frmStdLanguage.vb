@@ -24,9 +24,11 @@ Friend Class frmStdLanguage
 	
 	''' <summary>
 	''' Runs on every activation, not only the first, so the box is refilled from the stored text
-	''' each time the form regains focus.
+	''' each time the form regains focus, unless it holds unsaved edits.
 	''' </summary>
 	Private Sub frmStdLanguage_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+		
+		If bChanged Then Exit Sub
 		
 		' Suppresses HasChanged while the text is set below, so loading does not count as an edit.
 		bLoading = True
@@ -92,8 +94,9 @@ Friend Class frmStdLanguage
 			Select Case iReply
 				Case MsgBoxResult.Yes
 					cmdOk_Click(cmdOk, New System.EventArgs())
+					Cancel = bChanged
 				Case MsgBoxResult.No
-					Me.Close()
+					bChanged = False
 				Case MsgBoxResult.Cancel
 					Cancel = True
 			End Select
@@ -128,8 +131,8 @@ Friend Class frmStdLanguage
         Dim l_sLanguageText As String
         Dim l_iFileHandle As Integer
 
-        ' Any failure deleting, opening or writing is skipped, and bChanged is still cleared
-        ' below.
+        ' Any failure deleting, opening or writing is skipped here and reported below, before
+        ' bChanged is cleared.
         On Error Resume Next
 
         l_sLanguageText = StringStrippedTrailing(RTrim(txtStdLanguage.Text), vbCrLf)
@@ -171,6 +174,11 @@ Friend Class frmStdLanguage
                 FileClose(l_iFileHandle)
 
         End Select
+
+        If Err.Number <> 0 Then
+            MsgBox("The clause text could not be saved." & vbCrLf & Err.Description, MsgBoxStyle.Exclamation, Me.Text)
+            Exit Sub
+        End If
 
         bChanged = False
 
@@ -265,6 +273,7 @@ Friend Class frmStdLanguage
 				' Kill raises an error when the file is missing; On Error Resume Next lets the
 				' write go ahead.
 				Kill(dbNames.FHALoanClause)
+				Err.Clear()
 				l_iFileHandle = FreeFile
 				FileOpen(l_iFileHandle, dbNames.FHALoanClause, OpenMode.Binary)
 				FilePut(l_iFileHandle, l_sLanguageText)
@@ -273,6 +282,7 @@ Friend Class frmStdLanguage
 			Case 2
 				
 				Kill(dbNames.VALoanClause)
+				Err.Clear()
 				l_iFileHandle = FreeFile
 				FileOpen(l_iFileHandle, dbNames.VALoanClause, OpenMode.Binary)
 				FilePut(l_iFileHandle, l_sLanguageText)
@@ -281,6 +291,7 @@ Friend Class frmStdLanguage
 			Case 3
 				
 				Kill(dbNames.AssignmentExistingMtg)
+				Err.Clear()
 				l_iFileHandle = FreeFile
 				FileOpen(l_iFileHandle, dbNames.AssignmentExistingMtg, OpenMode.Binary)
 				FilePut(l_iFileHandle, l_sLanguageText)
@@ -289,12 +300,18 @@ Friend Class frmStdLanguage
 			Case 4
 				
 				Kill(dbNames.StandardLoanClause)
+				Err.Clear()
 				l_iFileHandle = FreeFile
 				FileOpen(l_iFileHandle, dbNames.StandardLoanClause, OpenMode.Binary)
 				FilePut(l_iFileHandle, l_sLanguageText)
 				FileClose(l_iFileHandle)
 				
 		End Select
+		
+		If Err.Number <> 0 Then
+			MsgBox("The clause text could not be saved." & vbCrLf & Err.Description, MsgBoxStyle.Exclamation, Me.Text)
+			Exit Sub
+		End If
 		
 		' bChanged is cleared before Close so FormClosing does not ask to save again. The Yes
 		' branch there relies on this.
