@@ -5,7 +5,7 @@ Public Class frmSubCondoMaintenance
 
     ''' <summary>
     ''' sPreviousCode and nPreviousID identify the record being edited. UpdateRecord receives
-    ''' nPreviousID, and both are reset after every save.
+    ''' nPreviousID. After every save sPreviousCode is reset and nPreviousID follows the selected code.
     ''' </summary>
     Private sPreviousCode As String, nPreviousID As Integer
     ''' <summary>
@@ -75,9 +75,13 @@ Public Class frmSubCondoMaintenance
         Dim Cancel As Boolean = eventArgs.Cancel
         Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
 
-        ' This saves every time the form closes, whether or not bChanged is set. Cancel is written
+        ' Pending edits are offered for saving when the form closes. Cancel is written
         ' back unchanged, so this handler never blocks the close.
-        SaveScreenValues(True)
+        If bChanged AndAlso Not String.IsNullOrEmpty(txtCode.Text) Then
+            If MsgBox("Save Changes?", MsgBoxStyle.YesNo, Me.Text) = MsgBoxResult.Yes Then
+                SaveScreenValues(True)
+            End If
+        End If
 
         eventArgs.Cancel = Cancel
 
@@ -213,7 +217,10 @@ Public Class frmSubCondoMaintenance
         oSubcondo.PARCELID = txtParcelID.Text
 
         Dim subcondoBLL = New SubCondoBLL(dataPath.DatabasesPath, dbEngine)
-        subcondoBLL.UpdateRecord(oSubcondo, nPreviousID)
+        If Not subcondoBLL.UpdateRecord(oSubcondo, nPreviousID) Then
+            MsgBox("Error saving '" & txtCode.Text & "'. Please try again.", MsgBoxStyle.Exclamation, Me.Text)
+            Exit Sub
+        End If
         sPreviousCode = txtCode.Text
 
         ' After Add (buttonClicked = 1) the list is rebound so the new code appears. bLoading
@@ -225,11 +232,11 @@ Public Class frmSubCondoMaintenance
         End If
 
         ' Selecting by text can raise cboCode_SelectedIndexChanged, which runs before the resets
-        ' below. That happens while bChanged is still True.
+        ' below. bChanged is cleared first, so no prompt appears.
+        bChanged = False
         cboCode.Text = sPreviousCode
         sPreviousCode = String.Empty
-        nPreviousID = 0
-        bChanged = False
+        nPreviousID = If(cboCode.SelectedIndex = -1, 0, CInt(cboCode.SelectedValue))
         ' updateCondolist is public and tells the caller that a save has happened.
         buttonClicked = 0: updateCondolist = True
 
@@ -272,6 +279,7 @@ Public Class frmSubCondoMaintenance
 
         ClearScreenValues()
         buttonClicked = 1
+        nPreviousID = 0
 
         With cboCode
             ' Clearing the selection runs cboCode_SelectedIndexChanged, which disables Delete and
@@ -300,26 +308,31 @@ Public Class frmSubCondoMaintenance
             Exit Sub
         End If
 
+        CurrentPostion = cboCode.SelectedIndex
         Dim subcondoBLL = New SubCondoBLL(dataPath.DatabasesPath, dbEngine)
         ' The delete passes both the displayed code and the integer key.
-        subcondoBLL.DeleteRecord(cboCode.Text, CInt(cboCode.SelectedItem.Value))
+        subcondoBLL.DeleteRecord(cboCode.Text, CInt(cboCode.SelectedValue))
 
         RefreshCondoCodes()
         DisplayCodesCount()
         ClearScreenValues()
 
+        If CurrentPostion >= cboCode.Items.Count Then CurrentPostion = cboCode.Items.Count - 1
         If CurrentPostion >= 0 Then
             cboCode.SelectedIndex = CurrentPostion
         End If
 
     End Sub
     Private Sub cmdOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
-        On Error Resume Next
-        SaveScreenValues(True)
+        Try
+            SaveScreenValues(True)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
+        End Try
     End Sub
     Private Sub cmdRefreshList_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRefreshList.Click
         ' Pending values are saved before the list is reloaded.
-        SaveScreenValues(True)
+        If bChanged AndAlso Not String.IsNullOrEmpty(txtCode.Text) Then SaveScreenValues(True)
         ClearScreenValues()
         RefreshCondoCodes()
         sPreviousCode = String.Empty
