@@ -1066,6 +1066,7 @@ Partial Friend Class frmUWLenderAgentCustomer
 
         'resource 436
 
+        SaveScreenValues()
         Using frmStdLanguage = New frmStdLanguage()
             frmStdLanguage.nLeft = Left
             frmStdLanguage.nTop = Top
@@ -1075,8 +1076,7 @@ Partial Friend Class frmUWLenderAgentCustomer
             frmStdLanguage.ShowDialog()
         End Using
 
-        ' The screen is reloaded from the file master after the dialog without saving first, so
-        ' edits not yet saved are replaced.
+        ' The screen is saved before the dialog and reloaded from the file master after it.
         LoadScreenValues()
 
     End Sub
@@ -1102,13 +1102,16 @@ Partial Friend Class frmUWLenderAgentCustomer
     ''' </summary>
     Public Sub mnuListsRefreshSelections_Click(eventSender As System.Object, eventArgs As System.EventArgs) Handles mnuListsRefreshSelections.Click
 
+        Dim sOperName As String
         With FileInfo.Instance.ccMaster
             If (ccApp.LockPlayerDropdown And LockPlayerDropdowns.nSellerInfo) = 0 Then
-                .TITLEOPER = CInt(cboOperator.Text)
+                .TITLEOPER = cboOperator.SelectedValue
+                sOperName = cboOperator.Text
                 .CLOSEPREP = cboPreparor.Text
                 .CLOSEOFCR = cboAttorney.Text
             Else
-                .TITLEOPER = CInt(cboOperatorLocked.Text)
+                .TITLEOPER = cboOperatorLocked.SelectedValue
+                sOperName = cboOperatorLocked.Text
                 .CLOSEPREP = cboPreparorLocked.Text
                 .CLOSEOFCR = cboAttorneyLocked.Text
             End If
@@ -1117,6 +1120,7 @@ Partial Friend Class frmUWLenderAgentCustomer
         Dim sOpers As List(Of [OPERATOR])
 
         sOpers = New OperatorBLL(dataPath.DatabasesPath, dbEngine).GetRecord
+        staff = sOpers
 
         Dim bs2 As New Windows.Forms.BindingSource
         bs2.DataSource = sOpers
@@ -1144,7 +1148,7 @@ Partial Friend Class frmUWLenderAgentCustomer
         cboAttorneyLocked.DataSource = bs6
 
         With FileInfo.Instance.ccMaster
-            Call SetOperationsStaffCBO((.TITLEOPER))
+            Call SetOperationsStaffCBO(sOperName)
             Call SetPreparedByCBO(.CLOSEPREP)
             Call SetAttorneyCBO(.CLOSEOFCR)
         End With
@@ -1454,9 +1458,9 @@ Partial Friend Class frmUWLenderAgentCustomer
         With txtInsured
             Select Case eventArgs.KeyCode
 
-                Case System.Windows.Forms.Keys.Alt
+                Case System.Windows.Forms.Keys.A
                     'control A in a multiline did not work
-                    If KeyCode = System.Windows.Forms.Keys.A Then
+                    If eventArgs.Control Then
                         If .SelectionLength = 0 Then
                             .SelectionStart = 0
                             .SelectionLength = Len(.Text)
@@ -1859,9 +1863,10 @@ Partial Friend Class frmUWLenderAgentCustomer
 
             ' Exceptions from showing the selector are swallowed so opening the dropdown cannot
             ' close the form.
-            Dim frmPickCard = New frmAddressBookSelector With {
+            Using frmPickCard = New frmAddressBookSelector With {
                 .GroupToClick = AddressbookEnum.CustTGroup}
-            frmPickCard.ShowDialog()
+                frmPickCard.ShowDialog()
+            End Using
 
         Catch ex As Exception
 
