@@ -388,6 +388,7 @@ Partial Friend Class frmUWMaintenance
         Me.fraUnderwriters.Controls.Add(Me.txtEmailAddr)
         Me.fraUnderwriters.Controls.Add(Me.cmdNew)
         Me.fraUnderwriters.Controls.Add(Me.cmdCancelAdd)
+        Me.fraUnderwriters.Controls.Add(Me.cmdDelete)
         Me.fraUnderwriters.Controls.Add(Me.cmdOKAdd)
         Me.fraUnderwriters.Controls.Add(Me.cmdBrowseDocsPath)
         Me.fraUnderwriters.Controls.Add(Me.txtUWDocsPath)
@@ -462,7 +463,6 @@ Partial Friend Class frmUWMaintenance
         '
         'cmdCancelAdd
         '
-        Me.cmdCancelAdd.Controls.Add(Me.cmdDelete)
         Me.cmdCancelAdd.Font = New System.Drawing.Font("Segoe UI", 11.25!, System.Drawing.FontStyle.Bold)
         Me.cmdCancelAdd.Location = New System.Drawing.Point(683, 19)
         Me.cmdCancelAdd.Name = "cmdCancelAdd"
@@ -474,7 +474,7 @@ Partial Friend Class frmUWMaintenance
         'cmdDelete
         '
         Me.cmdDelete.Font = New System.Drawing.Font("Segoe UI", 11.25!, System.Drawing.FontStyle.Bold)
-        Me.cmdDelete.Location = New System.Drawing.Point(0, 0)
+        Me.cmdDelete.Location = New System.Drawing.Point(683, 19)
         Me.cmdDelete.Name = "cmdDelete"
         Me.cmdDelete.Size = New System.Drawing.Size(80, 30)
         Me.cmdDelete.TabIndex = 8
