@@ -161,9 +161,9 @@ Partial Friend Class frmUWMaintenance
                     lblRemittanceRateFileMsg.Text = String.Empty
                 End If
             Else
-                txtPremRemit.ReadOnly = False
+                txtPremRemit.Enabled = True
                 txtPremRemit.BackColor = Color.White
-                txtOwnerPremRemit.ReadOnly = False
+                txtOwnerPremRemit.Enabled = True
                 txtOwnerPremRemit.BackColor = Color.White
                 lblRemittanceRateFileMsg.Text = String.Empty
                 lblPremiumRateFileMsg.Text = "Not Found..."
@@ -279,7 +279,7 @@ Partial Friend Class frmUWMaintenance
             If bUseSelectedUW = False Then
                 endorse.ID = 0
                 endorse.UWCODE = txtUWCode.Text
-                endorse.STATE = cboAddState.SelectedText
+                endorse.STATE = cboAddState.Text
                 endorse.AREA = txtAddArea.Text
             End If
         Next
