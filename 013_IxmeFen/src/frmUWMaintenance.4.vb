@@ -329,7 +329,7 @@ Partial Friend Class frmUWMaintenance
                 Dim sAdditional As String
                 Dim sTargetFolder As String
 
-                Dim dbModule As New UWCodesBLL(dataPath.DatabasesPath, dbEngine)
+                Dim dbModule As New UWCodesBLL(dataPath.UnderwriterPath, dbEngine)
 
                 ' The lookup is by code, state and area. A missing record, or one whose code
                 ' differs, is reported as already removed.
@@ -409,10 +409,10 @@ Partial Friend Class frmUWMaintenance
                         End If
                     End If
 
-                    Dim dbModuleEndorse As New EndorsementBLL(dataPath.UnderwriterPath, dbEngine)
-                    dbModuleEndorse.DeleteRecord(selectedUWCode, selectedUWState, selectedUWArea)
-
                 End If
+
+                Dim dbModuleEndorse As New EndorsementBLL(dataPath.UnderwriterPath, dbEngine)
+                dbModuleEndorse.DeleteRecord(selectedUWCode, selectedUWState, selectedUWArea)
 
                 'Remove the underwriter from the screen
                 ResetForNextSelection()
@@ -472,6 +472,7 @@ Partial Friend Class frmUWMaintenance
                         End If
                     End If
 
+                    If Not sSourcePath.EndsWith("\") Then sSourcePath &= "\"
                     sSourceFile = sSourcePath & "PREMIUMS.DAT"
 
                     ' PREMIUMS.DAT is required; PREMIUMS.REM and PREMIUMS.txt are copied only if
@@ -512,14 +513,19 @@ Partial Friend Class frmUWMaintenance
     Private Sub cmdNew_Click(eventSender As Object, eventArgs As EventArgs) Handles cmdNew.Click
 
         ' Errors while switching into add mode are ignored so the form still reaches its add
-        ' layout.
+        ' layout; a failed save of the current underwriter is reported and stops here.
         On Error Resume Next
         If txtUWCode.Text <> String.Empty Then
 
             'Save Present Controls
             SaveAllInputControls()
+            Err.Clear()
             SavePreviousEndorsements()
-            SavePreviousUW()
+            If Err.Number = 0 Then SavePreviousUW()
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Exclamation, Text)
+                Exit Sub
+            End If
 
         End If
 
