@@ -54,7 +54,7 @@ Partial Friend Class frmUWMaintenance
 
             ' These are captured so the new entry can be looked up again after the lists are
             ' cleared and reloaded below.
-            seekName = entItemUWCode.UWNAME
+            seekName = entItemUWCode.MUWCODE
             seekState = Trim(entItemUWCode.UWSTUSE)
             seekArea = entItemUWCode.UWAREA
 
@@ -85,9 +85,9 @@ Partial Friend Class frmUWMaintenance
             Me.LoadUWNames()
 
             lstUWNames.SelectedItem = lstUWNames.Items.Where(Function(s) s.Value = seekName).FirstOrDefault
-            If lstUWNames.SelectedIndex > 0 Then
+            If lstUWNames.SelectedIndex >= 0 Then
                 lstUWStates.SelectedItem = lstUWStates.Items.Where(Function(s) s.Value = seekState).FirstOrDefault
-                If lstUWNames.SelectedIndex > 0 Then
+                If lstUWStates.SelectedIndex >= 0 Then
                     lstUWStateAreas.SelectedItem = lstUWStateAreas.Items.Where(Function(s) s.Value = seekArea).FirstOrDefault
                 End If
             End If
@@ -98,8 +98,8 @@ Partial Friend Class frmUWMaintenance
 	
 	
 	''' <summary>
-	''' Saves nothing unless a code is present. Because of On Error Resume Next, a failure in any
-	''' save step is skipped and the form is still reset for the next selection.
+	''' Saves nothing unless a code is present. A failure in any save step is reported and the
+	''' form is left as it is so the edits are kept.
 	''' </summary>
 	Private Sub cmdOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
 
@@ -107,9 +107,14 @@ Partial Friend Class frmUWMaintenance
 
         If txtUWCode.Text <> String.Empty Then
             ' Input controls are saved first, then endorsements, then the underwriter record.
+            Err.Clear()
             Call SaveAllInputControls()
-            Call SavePreviousEndorsements()
-            Call SavePreviousUW()
+            If Err.Number = 0 Then Call SavePreviousEndorsements()
+            If Err.Number = 0 Then Call SavePreviousUW()
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Me.Text)
+                Exit Sub
+            End If
         End If
 
 		Call ResetForNextSelection()
@@ -361,6 +366,7 @@ Partial Friend Class frmUWMaintenance
         ' The old areas are cleared before selectedUWState changes, so the area list never shows
         ' areas of the previous state.
         lstUWStateAreas.DataSource = Nothing
+        selectedUWArea = String.Empty
         selectedUWState = lstUWStates.SelectedItem.Text
         Dim uwBll As New UWCodesBLL(dataPath.UnderwriterPath, dbEngine)
         lstUWStateAreas.DataSource = uwBll.GetUWAreas(selectedUWCode, selectedUWState)
