@@ -171,7 +171,7 @@ Partial Friend Class frmUWMaintenance
         ' cleared before the fields are filled. With no match, the screen is left as it was.
         entitiesUWCode = New UWCodesBLL(dataPath.UnderwriterPath, dbEngine).GetRecordByCode(txtUWCode.Text)
 
-        If entitiesUWCode.Count > 0 Then
+        If entitiesUWCode IsNot Nothing AndAlso entitiesUWCode.Count > 0 Then
             entItemUWCode = entitiesUWCode(0)
             entItemUWCode.UWSTUSE = String.Empty
             entItemUWCode.UWAREA = String.Empty
