@@ -20,6 +20,7 @@ Friend Class frmUserGroups
 
     Private sGroupFile As String
     Private iGroupCount As Short
+    Private bGroupFileUnreadable As Boolean
 
     Public nLeft As Single
     Public nTop As Single
@@ -91,6 +92,7 @@ Friend Class frmUserGroups
 
         If File.Exists(sGroupFile) Then
 
+            On Error GoTo GroupFileFailed
             Using fileStream As StreamReader = New StreamReader(sGroupFile)
                 While Not fileStream.EndOfStream
                     ' Every line is trimmed, and blank lines are kept as empty entries.
@@ -99,6 +101,8 @@ Friend Class frmUserGroups
             End Using
 
         End If
+GroupFileDone:
+        On Error Resume Next
 
         ' bSelectOnly must be set after construction and before the form loads. The constructor
         ' resets it to False.
@@ -121,6 +125,11 @@ Friend Class frmUserGroups
 
             Me.nTop = windowPosition.Top
         End If
+        Exit Sub
+
+GroupFileFailed:
+        bGroupFileUnreadable = True
+        Resume GroupFileDone
     End Sub
     '--------------------------------------------------------------------------------------------------
 
@@ -133,7 +142,7 @@ Friend Class frmUserGroups
         On Error Resume Next
 
         'If the SELECT User GROUP option is on the screen do nothing
-        If l_bSelectOnly = False Then
+        If l_bSelectOnly = False AndAlso Not bGroupFileUnreadable Then
 
             ' With errors ignored, a missing file does not stop the rewrite. If the list is empty,
             ' nothing is written afterwards, so the file stays deleted.
@@ -209,17 +218,20 @@ Friend Class frmUserGroups
         Else
 
             'Adding Groups Only
-            If lstGroupNames.SelectedItem IsNot Nothing Then
+            If lstGroupNames.DataSource IsNot Nothing Then
 
                 Dim myList As List(Of String) = lstGroupNames.DataSource
                 'checks to see if group name is in the list
                 If myList.IndexOf(txtGroupName.Text) = -1 Then
                     myList.Add(txtGroupName.Text)
+                    lstGroupNames.DataSource = Nothing
                     lstGroupNames.DataSource = myList
-                    lstGroupNames.SelectedValue = txtGroupName.Text
+                    lstGroupNames.SelectedIndex = myList.Count - 1
                 Else
 
-                    lstGroupNames.Items.Remove(lstGroupNames.SelectedIndex)
+                    myList.RemoveAt(lstGroupNames.SelectedIndex)
+                    lstGroupNames.DataSource = Nothing
+                    lstGroupNames.DataSource = myList
                     txtGroupName.Text = ""
 
                 End If
