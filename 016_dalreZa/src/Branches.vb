@@ -129,13 +129,13 @@ Partial Public Class Branches
 
                 Dim doc As New System.Xml.XmlDocument
                 doc.Load(memStream)
-                ' This overwrites any existing file. No error ever reaches the caller, so a failed
-                ' save looks the same as a successful one.
+                ' This overwrites any existing file. Any error is passed on to the caller, so a
+                ' failed save can be told apart from a successful one.
                 doc.Save(settingsFile)
             End Using
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -158,12 +158,12 @@ Partial Public Class Branches
                 Dim doc As New System.Xml.XmlDocument
                 doc.Load(memStream)
                 ' If the TelteNex folder does not exist, Save throws and the exception is
-                ' swallowed, so nothing is written.
+                ' passed on to the caller, so nothing is written.
                 doc.Save(settingsFile)
             End Using
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
