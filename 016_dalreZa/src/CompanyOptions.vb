@@ -33,10 +33,9 @@ Public Class CompanyOptions
             filePath = String.Format("{0}Options.xml", companyPath)
             If File.Exists(filePath) Then
                 Dim serializer As New XmlSerializer(GetType(CompanyOptions))
-                ' FileMode.Open on its own asks for read and write access. A read-only options
-                ' file, or one another process holds for writing, therefore throws, and the caller
-                ' gets Nothing.
-                Using fs As New FileStream(filePath, FileMode.Open)
+                ' The file is opened for reading only and shares write access, so a read-only
+                ' options file, or one another process holds for writing, can still be read.
+                Using fs As New FileStream(filePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                     ' The serializer runs the constructor and field initializers first, so any
                     ' element absent from the file keeps its default, such as DefaultNewHUD = 1.
                     companyOptions = CType(serializer.Deserialize(fs), CompanyOptions)
@@ -52,7 +51,7 @@ Public Class CompanyOptions
     End Function
 
     ''' <summary>
-    ''' All errors are swallowed, so the caller gets no sign that the file was not written.
+    ''' Errors are passed on to the caller, so a file that could not be written is reported.
     ''' </summary>
     Public Shared Sub SaveSettings(ByVal companyOptions As CompanyOptions, ByVal companyPath As String)
         Try
@@ -75,7 +74,7 @@ Public Class CompanyOptions
                 xmlDocument.Save(filePath)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
