@@ -227,11 +227,12 @@ Public Class CompanyOptionsEmail
                 Dim xmlDoc As XmlDocument = New XmlDocument
                 xmlDoc.Load(xmlMemoryStream)
                 ' Overwrites the existing file, but the folder must already exist. Errors are
-                ' swallowed, so a failed save is silent.
+                ' passed on to the caller.
                 xmlDoc.Save(xmlFileName)
 
             End Using
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
