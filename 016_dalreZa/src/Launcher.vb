@@ -51,7 +51,7 @@ Public Class Launcher
             Dim xmlFileName As String = String.Format("{0}Launcher.xml", Helper.GetSettingsFolder())
             If File.Exists(xmlFileName) Then
                 Dim serializer As New XmlSerializer(GetType(Launcher))
-                Using reader = New FileStream(xmlFileName, FileMode.Open)
+                Using reader = New FileStream(xmlFileName, FileMode.Open, FileAccess.Read)
                     loadedLauncher = DirectCast(serializer.Deserialize(reader), Launcher)
                 End Using
             End If
