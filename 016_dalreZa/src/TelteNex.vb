@@ -85,6 +85,7 @@ Public Class TelteNex
                 xmlDoc.Save(xmlFile)
             End Using
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
