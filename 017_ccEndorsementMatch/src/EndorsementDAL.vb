@@ -150,7 +150,7 @@ Public Class EndorsementDAL
                 _dbEngine.SetFieldValue(_rndFactor, CDbl(.RNDFACTOR))
             End With
         Catch ex As Exception
-            MsgBox(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ex.ToString()))
+            Throw
         End Try
     End Sub
 
@@ -233,7 +233,7 @@ Public Class EndorsementDAL
                         Dim key As String = _dbEngine.PadSearch(_id, entItem.ID)
                         _retCode = _dbEngine.FindDatabase(_endorsemnt, key)
 
-                        If _dbEngine.LockTheRecord(_endorsemnt) = True Then
+                        If _retCode = 0 AndAlso _dbEngine.LockTheRecord(_endorsemnt) = True Then
                             Set_Field_Values(entItem)
                             _retCode = _dbEngine.UnlockTheRecord(_endorsemnt)
 
@@ -283,6 +283,7 @@ Public Class EndorsementDAL
                 ' shares the key is removed, not just the first.
                 Do While _retCode = 0
                     _dbEngine.DeleteRecord(_endorsemnt)
+                    status = True
                     _retCode = _dbEngine.FindDatabase(_endorsemnt, key)
                 Loop
             End If
@@ -311,6 +312,7 @@ Public Class EndorsementDAL
                 _retCode = _dbEngine.FindDatabase(_endorsemnt, key)
                 Do While _retCode = 0
                     _dbEngine.DeleteRecord(_endorsemnt)
+                    status = True
                     _retCode = _dbEngine.FindDatabase(_endorsemnt, key)
                 Loop
             End If
