@@ -372,6 +372,10 @@ Public Class EndorsementDAL
         Public Sub New()
         End Sub
 
+        Public Function Copy() As Endorsement
+            Return CType(MemberwiseClone(), Endorsement)
+        End Function
+
         Public Property ID() As Integer
             Get
                 Return _id

@@ -138,16 +138,18 @@ Public Class MainForm
          cEnd.AREA = uxClientAreas.SelectedValue AndAlso
          cEnd.NAME = ends.NAME
          Select cEnd).SingleOrDefault
-      ' With no matching client record, the standard record is changed in place and sent for
-      ' writing. It keeps the standard state and area but takes the client code.
+      ' With no matching client record, a copy of the standard record is sent for writing, so
+      ' the standard list keeps its own code and ID. It keeps the standard state and area but
+      ' takes the client code.
       If client Is Nothing Then
-        ends.UWCODE = uxClientCodes.SelectedValue
-        ends.STATE = uxStandardStates.SelectedValue
-        ends.AREA = uxStandardAreas.SelectedValue
-        ends.ID = 0
+        Dim added As EndorsementDAL.Endorsement = ends.Copy()
+        added.UWCODE = uxClientCodes.SelectedValue
+        added.STATE = uxStandardStates.SelectedValue
+        added.AREA = uxStandardAreas.SelectedValue
+        added.ID = 0
         ' Both branches set -1, so every record written carries the rounding flag.
-        ends.RNDFACTOR = -1
-        jobEnds.Add(ends)
+        added.RNDFACTOR = -1
+        jobEnds.Add(added)
       Else
         'Exists, update the round factor of the client record
         client.RNDFACTOR = -1
@@ -157,6 +159,8 @@ Public Class MainForm
     ' Records are written to the client folder, using the shared engine.
     Dim endorseDal As New EndorsementDAL(uxClientPath.Text, dbEngine)
     endorseDal.UpdateRecord(jobEnds)
+    ' The copies written are now client records too, so a second Start finds them.
+    clientEnds.AddRange(jobEnds.Except(clientEnds).ToList)
     ' The count covers both reused client records and newly added standard ones.
     MessageBox.Show(jobEnds.Count.ToString & " endorsement(s) has been updated.")
   End Sub
