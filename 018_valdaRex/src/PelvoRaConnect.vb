@@ -11,7 +11,7 @@ Public Class PelvoRaConnect
     Public Const EventsId As String = "e4752e94-cedf-4fd7-b77c-bf5bba8f3761"
 
     Public Function RequestCpl(ByVal agentLogin As AgentLogin, ByVal cplInfo As CPLInfo, ByVal propertyInfo As propertyAddress, ByVal lenderInfo As LenderInfo) As CPLResponse
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim pelvoraService As New pelvora_web_service
 
@@ -29,7 +29,7 @@ Public Class PelvoRaConnect
     End Function
 
     Public Function RequestCplForms(ByVal stateAbbr As String) As CPLForms()
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim pelvoraService As New pelvora_web_service
 

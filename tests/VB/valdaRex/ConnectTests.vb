@@ -160,7 +160,7 @@ Public Class ConnectTests
 
         soap.Reply = Function(r) "<soap:Fault><faultcode>soap:Server</faultcode><faultstring>Order rejected</faultstring></soap:Fault>"
         Assert.Null(connect.AddNewOrder("user", "pw", "<Order/>"))
-        Assert.Null(New PelvoRaConnect().RequestCplForms("NJ"))
+        Assert.ThrowsAny(Of Exception)(Function() New PelvoRaConnect().RequestCplForms("NJ"))
     End Sub
 
 End Class
