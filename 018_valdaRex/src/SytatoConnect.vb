@@ -18,7 +18,7 @@ Public Class SytatoConnect
     End Structure
 
     Function AddNewOrder(ByVal userName As String, ByVal password As String, ByVal xmlText As String) As String
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim sytatoService As New WebServices
 
@@ -36,7 +36,7 @@ Public Class SytatoConnect
     End Function
 
     Function GetCountyProducts(ByVal userName As String, ByVal password As String, ByVal stateCode As String, ByVal countyFips As Integer) As String()
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim sytatoService As New WebServices
         Dim result As OptionGroupResult
@@ -60,7 +60,7 @@ Public Class SytatoConnect
     End Function
 
     Function GetCountyProductsTesting(ByVal userName As String, ByVal password As String, ByVal stateCode As String, ByVal countyFips As Integer) As String()
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim sytatoService As New com.brivatix.demo.WebServices
         Dim result As com.brivatix.demo.OptionGroupResult
@@ -84,7 +84,7 @@ Public Class SytatoConnect
     End Function
 
     Function GetOrderByFileNumber(ByVal userName As String, ByVal password As String, ByVal fileNumber As String) As String
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim sytatoService As New WebServices
 

@@ -152,14 +152,14 @@ Public Class ConnectTests
     End Sub
 
     <Fact>
-    Public Sub RefusedLoginAndFaultsBringNoResult()
+    Public Sub RefusedLoginAndFaultsRaiseAnError()
         Dim connect As New SytatoConnect()
         soap.Reply = Function(r) Response("GetCountyProducts", Tempuri, "<Message>You supplied an invalid user login</Message>")
-        ' No Data: under On Error Resume Next the loop still adds one entry, left Nothing.
-        Assert.Equal(New String() {Nothing}, connect.GetCountyProducts("user", "bad", "NJ", 25))
+        ' No Data: the caller gets an error, not an empty entry.
+        Assert.ThrowsAny(Of Exception)(Function() connect.GetCountyProducts("user", "bad", "NJ", 25))
 
         soap.Reply = Function(r) "<soap:Fault><faultcode>soap:Server</faultcode><faultstring>Order rejected</faultstring></soap:Fault>"
-        Assert.Null(connect.AddNewOrder("user", "pw", "<Order/>"))
+        Assert.ThrowsAny(Of Exception)(Function() connect.AddNewOrder("user", "pw", "<Order/>"))
         Assert.ThrowsAny(Of Exception)(Function() New PelvoRaConnect().RequestCplForms("NJ"))
     End Sub
 
