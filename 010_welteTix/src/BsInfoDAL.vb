@@ -172,6 +172,7 @@ Public Class BsInfoDAL
 			End With
 		Catch ex As Exception
 			MsgBox(If(ex.InnerException, ex).ToString)
+			Throw
 		End Try
 	End Function
 
