@@ -239,6 +239,8 @@ Public Class CritItemsDAL
             _retCode = _dbEngine.AddRecordFinish(_critItems)
          End If
          CloseDatabase()
+      Else
+         _retCode = -1
       End If
       Return _retCode
    End Function
@@ -259,6 +261,8 @@ Public Class CritItemsDAL
             End If
          Next
          CloseDatabase()
+      Else
+         _retCode = -1
       End If
       Return _retCode
    End Function
