@@ -236,6 +236,7 @@ Partial Public Class MainForm1
             ' dashboard.
             criticalItem.RECVDDATE = Now
             criticalItem.RECVDDATESTRING = criticalItem.RECVDDATE.Value.ToString("MM/dd/yyyy")
+            criticalItem.ISCRITICAL = False
             Dim recvdCritDal As New CritItemsDAL(dataPaths.DatabasesPath, dbEngine1)
             recvdCritDal.UpdateRecord(criticalItem, criticalItem.FILENO)
             e.Row.Delete()
