@@ -461,7 +461,7 @@ Partial Public Class ccData
         Try
             ' Timeout is in milliseconds, so 60000 allows 60 seconds. On any exception the message
             ' is shown and an empty string is returned.
-            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/FirstNational/ValidateCredentials?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&ClientID=" & clientId & "&fileNumber=" & fileNo))
+            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/FirstNational/ValidateCredentials?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&ClientID=" & clientId & "&fileNumber=" & Uri.EscapeDataString(fileNo)))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
