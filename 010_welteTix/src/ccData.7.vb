@@ -24,7 +24,7 @@ Partial Public Class ccData
         Dim Result As InvestorsAuthenticationResponse = Nothing
 
         Try
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/Investors/Authentication" & "?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&CCMasterID=" & CCMasterID.ToString + "&ClientID=" & clientId.ToString & "&FileNo=" & fileNo))
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/Investors/Authentication" & "?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&CCMasterID=" & CCMasterID.ToString + "&ClientID=" & clientId.ToString & "&FileNo=" & Uri.EscapeDataString(If(fileNo, String.Empty))))
             request.Method = "GET"
             ' Timeout is in milliseconds: 60000 is 60 seconds.
             request.Timeout = 60000
@@ -52,7 +52,7 @@ Partial Public Class ccData
         Dim Result As Response = Nothing
 
         Try
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/AlliantNational/ValidateAlliantNationalCredentials" & "?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&ccmasterid=" & CCMasterID.ToString + "&ClientID=" & clientId.ToString & "&FileNo=" & fileNo))
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("Client/CPLJacket/AlliantNational/ValidateAlliantNationalCredentials" & "?emailAddress=" & Uri.EscapeDataString(emailAddress) & "&ccmasterid=" & CCMasterID.ToString + "&ClientID=" & clientId.ToString & "&FileNo=" & Uri.EscapeDataString(If(fileNo, String.Empty))))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
