@@ -205,9 +205,9 @@ Partial Public Class ccData
             .zip = uspsZip5
         End With
 
-        ' Street, city and state are compared case-insensitively, and the zip exactly.
+        ' Street, city and state are compared case-insensitively, and the five-digit zip exactly.
         ' addressChanged is True whenever any of them differs from what the service returned.
-        If street1.ToUpper = uspsAddress.ToUpper AndAlso street2.ToUpper = uspsAddress2.ToUpper AndAlso uspsCity.ToUpper = city.ToUpper AndAlso uspsState.ToUpper = state.ToUpper AndAlso uspsZip5 = zip Then
+        If street1.ToUpper = uspsAddress.ToUpper AndAlso street2.ToUpper = uspsAddress2.ToUpper AndAlso uspsCity.ToUpper = city.ToUpper AndAlso uspsState.ToUpper = state.ToUpper AndAlso uspsZip5 = address2 Then
             addressChanged = False
         Else
             addressChanged = True
