@@ -426,12 +426,13 @@ Partial Public Class ccData
 
         ' The list is shown modally and centred on the calling window, with the partner value
         ' fixed to JALROVIO.
-        Dim list As New JALROVIORemittanceList
-        list.args = args
-        list.StartPosition = FormStartPosition.CenterParent
-        list.partner = "JALROVIO"
+        Using list As New JALROVIORemittanceList
+            list.args = args
+            list.StartPosition = FormStartPosition.CenterParent
+            list.partner = "JALROVIO"
 
-        list.ShowDialog()
+            list.ShowDialog()
+        End Using
 
 
     End Sub
@@ -440,12 +441,13 @@ Partial Public Class ccData
     ''' This overload always uses the JALROVIO partner. Use the overload below to pick another partner.
     ''' </summary>
     Public Sub StartRemittanceHistory(ByRef args() As String)
-        Dim list As New RemittanceHistory
-        list.args = args
-        list.StartPosition = FormStartPosition.CenterParent
-        list.partner = "JALROVIO"
+        Using list As New RemittanceHistory
+            list.args = args
+            list.StartPosition = FormStartPosition.CenterParent
+            list.partner = "JALROVIO"
 
-        list.ShowDialog()
+            list.ShowDialog()
+        End Using
 
     End Sub
 
@@ -453,35 +455,38 @@ Partial Public Class ccData
 
 
         ' WestCor reuses the JALROVIO remittance list and differs only in the partner value.
-        Dim list As New JALROVIORemittanceList
-        list.args = args
-        list.StartPosition = FormStartPosition.CenterParent
-        list.partner = "WestCor"
+        Using list As New JALROVIORemittanceList
+            list.args = args
+            list.StartPosition = FormStartPosition.CenterParent
+            list.partner = "WestCor"
 
-        list.ShowDialog()
+            list.ShowDialog()
+        End Using
 
     End Sub
 
     Public Sub StartTheFundRemittance(ByRef args() As String)
 
 
-        Dim list As New TheFundRemittance
-        list.args = args
-        list.StartPosition = FormStartPosition.CenterParent
-        list.partner = "TheFundCPLJacket"
+        Using list As New TheFundRemittance
+            list.args = args
+            list.StartPosition = FormStartPosition.CenterParent
+            list.partner = "TheFundCPLJacket"
 
-        list.ShowDialog()
+            list.ShowDialog()
+        End Using
 
     End Sub
 
     Public Sub StartRemittanceHistory(ByRef args() As String, Partner As String)
 
-        Dim list As New RemittanceHistory
-        list.args = args
-        list.StartPosition = FormStartPosition.CenterParent
-        list.partner = Partner
+        Using list As New RemittanceHistory
+            list.args = args
+            list.StartPosition = FormStartPosition.CenterParent
+            list.partner = Partner
 
-        list.ShowDialog()
+            list.ShowDialog()
+        End Using
 
     End Sub
 
