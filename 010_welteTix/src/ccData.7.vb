@@ -518,10 +518,10 @@ Partial Public Class ccData
                                                                                                               "?clientid=" & clientID.ToString() & _
                                                                                                               "&ccmasterid=" & ccMasterID.ToString() & _
                                                                                                               "&userEmailAddress=" & Uri.EscapeDataString(credentials.userName) & _
-                                                                                                              "&fieldName=" & field & _
-                                                                                                              "&oldValue=" & oldValue & _
-                                                                                                              "&newValue=" & newValue & _
-                                                                                                              "&fileNumber=" & fileNo))
+                                                                                                              "&fieldName=" & Uri.EscapeDataString(If(field, String.Empty)) & _
+                                                                                                              "&oldValue=" & Uri.EscapeDataString(If(oldValue, String.Empty)) & _
+                                                                                                              "&newValue=" & Uri.EscapeDataString(If(newValue, String.Empty)) & _
+                                                                                                              "&fileNumber=" & Uri.EscapeDataString(If(fileNo, String.Empty))))
             request.Method = "GET"
             request.Timeout = 60000
             request.ContentType = "application/json"
