@@ -176,11 +176,11 @@ Partial Public Class ccData
 
         Using ccLinkClient As New TelteNexClient
             Try
-                APIFunctions.AreDocsInCloudForAClient(sourceClientNo)
+                If Not APIFunctions.AreDocsInCloudForAClient(sourceClientNo) Then Exit Sub
 
                 _sourceClientId = ccLinkClient.GetClientIDByClientNo(sourceClientNo)
 
-                APIFunctions.AreDocsInCloudForAClient(targetClientNo)
+                If Not APIFunctions.AreDocsInCloudForAClient(targetClientNo) Then Exit Sub
                 _targetClientId = ccLinkClient.GetClientIDByClientNo(targetClientNo)
 
                 _sourceCCMasterId = ccLinkClient.GetCCMasterIdByClientIdAndFileNo(_sourceClientId, sourceFileNumber)
