@@ -255,7 +255,7 @@ Partial Public Class ccData
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End Using
     End Sub
