@@ -417,6 +417,7 @@ Public Class frmNextDeal
                     ' Determine if the document already exists in the cloud.
                     If record.Cells(3).Value = 0 Then
                         documentId = UploadDocument(record.Cells(2).Value)
+                        If documentId = 0 Then Continue For
                         doc.documentID = documentId
                         doc.documentType = record.Cells(4).Value()
                         doc.docTypeName = comboBox.GetLookupValue(doc.documentType)
@@ -434,6 +435,7 @@ Public Class frmNextDeal
                     End If
                 Else ' local agent scenario where docs are stored in windows folders
                     documentId = UploadDocument(record.Cells(2).Value)
+                    If documentId = 0 Then Continue For
                     doc.documentID = documentId
                     doc.documentType = record.Cells(4).Value()
                     doc.docTypeName = comboBox.GetLookupValue(doc.documentType)
