@@ -104,8 +104,8 @@ Public Class frmNextDeal
             For Each record As GridViewRowInfo In uxAttachDocumentsGridView.Rows
                 Dim doc As AttachDocuments = record.DataBoundItem
                 ' Checks at most one row: the first row that matches the ID from
-                ' SaveTriggerDocument, or else the one named "Close File Trigger.pdf".
-                If (triggerDocId > 0 AndAlso doc.DocumentId = triggerDocId) OrElse doc.DocName = "Close File Trigger.pdf" Then
+                ' SaveTriggerDocument, or, when no ID is known, the first one named "Close File Trigger.pdf".
+                If (triggerDocId > 0 AndAlso doc.DocumentId = triggerDocId) OrElse (triggerDocId = 0 AndAlso doc.DocName = "Close File Trigger.pdf") Then
                     record.IsSelected = True
                     record.Cells(0).Value = True
                     Exit For
