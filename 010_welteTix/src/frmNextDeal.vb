@@ -243,8 +243,10 @@ Public Class frmNextDeal
         ' Check if there is any ongoing order
         orderID = String.Empty
         ' Nothing when the response body deserializes to null. In that case neither the grid nor
-        ' the button changes.
-        If e.Result IsNot Nothing Then
+        ' the button changes. A failed call is shown instead.
+        If e.Error IsNot Nothing Then
+            MsgBox("Error loading orders : " & e.Error.Message)
+        ElseIf e.Result IsNot Nothing Then
             Dim ndResponse As NextDealOrders = CType(e.Result, NextDealOrders)
 
             If ndResponse.success Then
