@@ -257,7 +257,7 @@ Public Class frmNextDeal
                     Dim record As NextDeal = ndResponse.orders.OrderByDescending(Function(dal) dal.CreatedDateTime).FirstOrDefault
                     If record IsNot Nothing Then
                         uxSubmitLienSearchButton.Text = "Update Order"
-                        btnNextDealURI.Tag = ndResponse.orders(0).NextDealURI
+                        btnNextDealURI.Tag = record.NextDealURI
                         btnNextDealURI.Visible = True
                         orderID = record.orderID
                     End If
