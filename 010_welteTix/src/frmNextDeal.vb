@@ -409,6 +409,13 @@ Public Class frmNextDeal
         req.sellerInfo = New List(Of SellerDetails)
 
         Dim comboBox As GridViewComboBoxColumn = TryCast(uxAttachDocumentsGridView.Columns("DocType"), GridViewComboBoxColumn)
+        ' Every checked row needs a document type before anything is uploaded.
+        For Each record As GridViewRowInfo In uxAttachDocumentsGridView.Rows
+            If record.Cells(0).Value <> 0 AndAlso Convert.ToString(record.Cells(4).Value) = String.Empty Then
+                MsgBox("Please select document Type", MsgBoxStyle.Critical, Text)
+                Exit Sub
+            End If
+        Next
         For Each record As GridViewRowInfo In uxAttachDocumentsGridView.Rows
             ' Cell indexes follow the designer column order: 0 Selected, 2 Path, 3 DocumentId, 4
             ' DocType.
@@ -444,9 +451,7 @@ Public Class frmNextDeal
                     record.Cells(3).Value = documentId
                     record.Cells(0).Value = 0
                 End If
-                ' The type is checked only after the row was uploaded and unchecked. Exit Sub then
-                ' drops every document gathered so far, so a rejected row must be checked again
-                ' before resubmitting.
+                ' Every checked row was given a type before any upload started.
                 If doc.documentType = String.Empty Then
                     MsgBox("Please select document Type", MsgBoxStyle.Critical, Text)
                     Exit Sub
