@@ -127,7 +127,7 @@ Public Class CATICTitleSearch
 
                 ' Until the user accepts the licence terms, the form shows only the terms panel.
                 ' SetupPartnerScreen runs later, from btnAcceptEULA_Click.
-                Dim acceptedEULA As EULAResponse = Newtonsoft.Json.JsonConvert.DeserializeObject(Of EULAResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Title/CATIC/HasAcceptedEULA" & "?userName=" & creds.userName & "&ClientID=" & clientId, ""))
+                Dim acceptedEULA As EULAResponse = Newtonsoft.Json.JsonConvert.DeserializeObject(Of EULAResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Title/CATIC/HasAcceptedEULA" & "?userName=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId, ""))
                 If acceptedEULA.success Then
                     If Not acceptedEULA.EULAAccepted Then
                         eulaMessage.Visible = True
@@ -714,7 +714,7 @@ Public Class CATICTitleSearch
     Private Sub btnAcceptEULA_Click(sender As Object, e As EventArgs) Handles btnAcceptEULA.Click
         ' The response is ignored. The panel hides and setup runs even if recording the acceptance
         ' failed.
-        Newtonsoft.Json.JsonConvert.DeserializeObject(Of Response)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Title/CATIC/UpateEULAAccepted" & "?userName=" & creds.userName & "&ClientID=" & clientId, ""))
+        Newtonsoft.Json.JsonConvert.DeserializeObject(Of Response)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Title/CATIC/UpateEULAAccepted" & "?userName=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId, ""))
         eulaMessage.Visible = False
         SetupPartnerScreen()
     End Sub
@@ -736,7 +736,7 @@ Public Class CATICTitleSearch
     ''' </summary>
     Private Sub LoadRequestType()
 
-        Dim requestString As String = "userName=" & creds.userName & "&PropertyTypeID=" & uxPropertyType.SelectedValue & "&StateID=" & CATICStateID & "&TransactionType=" & uxTransactionType.SelectedValue & "&ClientID=" & clientId
+        Dim requestString As String = "userName=" & Uri.EscapeDataString(creds.userName) & "&PropertyTypeID=" & uxPropertyType.SelectedValue & "&StateID=" & CATICStateID & "&TransactionType=" & uxTransactionType.SelectedValue & "&ClientID=" & clientId
         Dim ctsResponse As CATICTitleIntialize = Newtonsoft.Json.JsonConvert.DeserializeObject(Of CATICTitleIntialize)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Title/CATIC/GetRequestType" & "?" & requestString, ""))
         If ctsResponse.success Then
             ucSubmitTitleSearch.Enabled = True

@@ -801,8 +801,8 @@ Public Class JalsaLorDocuments
 
         Try
 
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/oldRepublic/getOrderDocumentsForOldRepublicTitleSearchOrder?" & "emailID=" & credsCollab.Credential.CollabUserName _
-                                                                                                      & "&password=" & credsCollab.Credential.CollabPassword _
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/oldRepublic/getOrderDocumentsForOldRepublicTitleSearchOrder?" & "emailID=" & Uri.EscapeDataString(credsCollab.Credential.CollabUserName) _
+                                                                                                      & "&password=" & Uri.EscapeDataString(credsCollab.Credential.CollabPassword) _
                                                                                                                     & "&ClientID=" & clientId.ToString() _
                                                                                        & "&CCMasterID=" & ccMasterId _
                                                                                        & "&orderID=" & orderId _
@@ -854,8 +854,8 @@ Public Class JalsaLorDocuments
     Private Sub GetTitleSearchDocumentsFirstNational()
         Try
 
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/FirstNational/getOrderDocumentsForFirstNationalTitleSearchOrder?" & "emailID=" & credsCollab.Credential.CollabUserName _
-                                                                                                      & "&password=" & credsCollab.Credential.CollabPassword _
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/FirstNational/getOrderDocumentsForFirstNationalTitleSearchOrder?" & "emailID=" & Uri.EscapeDataString(credsCollab.Credential.CollabUserName) _
+                                                                                                      & "&password=" & Uri.EscapeDataString(credsCollab.Credential.CollabPassword) _
                                                                                                                     & "&ClientID=" & clientId.ToString() _
                                                                                        & "&CCMasterID=" & ccMasterId _
                                                                                        & "&orderID=" & orderId _
@@ -909,8 +909,8 @@ Public Class JalsaLorDocuments
 
         Try
 
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/independence/getOrderDocumentsForIndependenceTitleSearchOrder?" & "emailID=" & credsCollab.Credential.CollabUserName _
-                                                                                                      & "&password=" & credsCollab.Credential.CollabPassword _
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/independence/getOrderDocumentsForIndependenceTitleSearchOrder?" & "emailID=" & Uri.EscapeDataString(credsCollab.Credential.CollabUserName) _
+                                                                                                      & "&password=" & Uri.EscapeDataString(credsCollab.Credential.CollabPassword) _
                                                                                                                     & "&ClientID=" & clientId.ToString() _
                                                                                        & "&CCMasterID=" & ccMasterId _
                                                                                        & "&orderID=" & orderId _

@@ -81,7 +81,7 @@ Public Class MessagesForm
             Else
 
                 'set message as opened/closed
-                Dim request = WebRequest.Create(APIFunctions.MakeRequestPath("client/MediaMessage/AddSplashMessageReadByMsgIDAndClientNo?msgID=" & MsgId.ToString & "&clientNo=" & ClientNo & "&readUser=" & UserLink))
+                Dim request = WebRequest.Create(APIFunctions.MakeRequestPath("client/MediaMessage/AddSplashMessageReadByMsgIDAndClientNo?msgID=" & MsgId.ToString & "&clientNo=" & ClientNo & "&readUser=" & Uri.EscapeDataString(UserLink)))
 
                 request.Method = "GET"
                 ' The request runs on the UI thread inside Closing, so the window can stay

@@ -480,7 +480,7 @@ Partial Public Class ccData
                     ' the rest.
                     Try
 
-                        Dim haveSeen As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/MediaMessage/didUserSeeTheSplashMessage?msgID=" & message.messageID.ToString & "&clientNo=" & clientNo & "&user=" & creds.userName, "")
+                        Dim haveSeen As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/MediaMessage/didUserSeeTheSplashMessage?msgID=" & message.messageID.ToString & "&clientNo=" & clientNo & "&user=" & Uri.EscapeDataString(creds.userName), "")
                         ' Only the exact text "false" shows the message. Any other reply, such as
                         ' "False" or a quoted value, skips it.
                         If haveSeen = "false" Then

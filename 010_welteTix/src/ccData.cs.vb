@@ -682,7 +682,7 @@ Partial Public Class ccData
 
             Dim Uri As New StringBuilder
             Uri.Append("user/InsertUserActivity?")
-            Uri.Append("useremail=").Append(linkCreds.userName).Append("&")
+            Uri.Append("useremail=").Append(System.Uri.EscapeDataString(linkCreds.userName)).Append("&")
             ' The activity text is prefixed with the local time to the millisecond.
             Uri.Append("activity=").Append(DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff")).Append(" - ").Append(System.Uri.EscapeDataString(If(activity, String.Empty))).Append("&")
             Uri.Append("ClientID=").Append(clientId)
