@@ -16,7 +16,7 @@ Partial Public Class MainForm1
 
         ' Dates go out as MM/dd/yyyy. uxItemStatus needs a selected item, because its Value is
         ' read directly.
-        Dim notificationResponse = JsonConvert.DeserializeObject(Of NotificationResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Notifications/GetNotificationsForDateRangeAndTypeAndStatus?ClientID=" & _clientId & "&FromDate=" & uxNotificationFromDate.Value.ToString("MM/dd/yyyy") & "&ToDate=" & uxNotificationThruDate.Value.ToString("MM/dd/yyyy") & "&notificationType=" & uxNotificationTypes.Text & "&status=" & uxItemStatus.SelectedItem.Value & "&fileNo=" & uxFileNum4.Text, ""))
+        Dim notificationResponse = JsonConvert.DeserializeObject(Of NotificationResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Notifications/GetNotificationsForDateRangeAndTypeAndStatus?ClientID=" & _clientId & "&FromDate=" & uxNotificationFromDate.Value.ToString("MM/dd/yyyy") & "&ToDate=" & uxNotificationThruDate.Value.ToString("MM/dd/yyyy") & "&notificationType=" & uxNotificationTypes.Text & "&status=" & uxItemStatus.SelectedItem.Value & "&fileNo=" & Uri.EscapeDataString(uxFileNum4.Text), ""))
         Dim query As List(Of Notification) = notificationResponse.notifications.OrderByDescending(Function(i) i.CreatedDatetime).ToList()
         lblHIstoryCount.Text = "Total : " & query.Count()
         If (notificationResponse.showNotification = True AndAlso notificationResponse IsNot Nothing) Then
@@ -171,7 +171,7 @@ Partial Public Class MainForm1
             MsgBox("Please enter File Number", vbCritical + vbOKOnly, Me.Text)
             Exit Sub
         End If
-        Dim searchAttempt = JsonConvert.DeserializeObject(Of BringDownResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TitleSearch/GetAllTitleSearchTWWestCorByFileNumber?ClientID=" & _clientId & "&fileNo=" & System.Web.HttpUtility.UrlDecode(txtFileNum.Text), ""))
+        Dim searchAttempt = JsonConvert.DeserializeObject(Of BringDownResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TitleSearch/GetAllTitleSearchTWWestCorByFileNumber?ClientID=" & _clientId & "&fileNo=" & Uri.EscapeDataString(txtFileNum.Text), ""))
         ' A missing bringDown means the lookup gave nothing usable, and the response Message is
         ' shown instead.
         If searchAttempt.bringDown Is Nothing Then

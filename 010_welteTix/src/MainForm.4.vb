@@ -177,7 +177,7 @@ Partial Public Class MainForm
             Else
 
                 'Ask reQuire what happened to this file
-                request = WebRequest.Create(APIFunctions.MakeRequestPath("file/require/GetFileStatus?reQuireUserId=" + Uri.EscapeDataString(_credsCollab.Credential.CollabUserName) + "&reQuirePassword=" + System.Web.HttpUtility.UrlEncode(_credsCollab.Credential.CollabPassword)) + "&fileNumber=" + Args(1).Trim + "&ccmasterid=" & CcMasterId & "&clientID=" & ClientId)
+                request = WebRequest.Create(APIFunctions.MakeRequestPath("file/require/GetFileStatus?reQuireUserId=" + Uri.EscapeDataString(_credsCollab.Credential.CollabUserName) + "&reQuirePassword=" + System.Web.HttpUtility.UrlEncode(_credsCollab.Credential.CollabPassword)) + "&fileNumber=" + Uri.EscapeDataString(Args(1).Trim) + "&ccmasterid=" & CcMasterId & "&clientID=" & ClientId)
                 request.Method = "GET"
                 request.Timeout = 60000
                 request.ContentType = "application/json"

@@ -94,7 +94,7 @@ Partial Public Class OrderExpress
                             ' This report has its own Try, so a failed call only shows its message
                             ' and the form still closes. The completeOrder branch has no inner
                             ' Try; its errors go to the outer handler.
-                            Dim requst As WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressReadyForUpdates?orderNumber=" & orderNumber & "&clientId=" & uwClientId & "&orderStatus=In Progress&acceptedFileNo=" & fileNo & "&actedByUser=" & Uri.EscapeDataString(creds.userName)))
+                            Dim requst As WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressReadyForUpdates?orderNumber=" & orderNumber & "&clientId=" & uwClientId & "&orderStatus=In Progress&acceptedFileNo=" & Uri.EscapeDataString(fileNo) & "&actedByUser=" & Uri.EscapeDataString(creds.userName)))
                             requst.Method = "GET"
                             ' Timeout is in milliseconds, so 60000 waits up to 60 seconds for the
                             ' service.
@@ -1037,7 +1037,7 @@ Partial Public Class OrderExpress
                     If isTitleRequest Then
 
                         Try
-                            Dim requst As WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressReadyForUpdates?orderNumber=" & orderNumber & "&clientId=" & uwClientId & "&orderStatus=In Progress&acceptedFileNo=" & fileNo & "&actedByUser=" & Uri.EscapeDataString(creds.userName)))
+                            Dim requst As WebRequest = System.Net.WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressReadyForUpdates?orderNumber=" & orderNumber & "&clientId=" & uwClientId & "&orderStatus=In Progress&acceptedFileNo=" & Uri.EscapeDataString(fileNo) & "&actedByUser=" & Uri.EscapeDataString(creds.userName)))
                             requst.Method = "GET"
                             requst.Timeout = 60000
                             requst.ContentType = "application/json"
@@ -1117,7 +1117,7 @@ Partial Public Class OrderExpress
     ''' </summary>
     Private Sub AcceptTelteNexOrder()
         Try
-            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressReadyForUpdates?orderNumber=" & orderNumber & "&clientId=" & uwClientId & "&orderStatus=In Progress&acceptedFileNo=" & uxFileNumber.Text.Trim.ToUpper & "&actedByUser=" & Uri.EscapeDataString(creds.userName)))
+            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("client/orderexpress/updateOrderExpressReadyForUpdates?orderNumber=" & orderNumber & "&clientId=" & uwClientId & "&orderStatus=In Progress&acceptedFileNo=" & Uri.EscapeDataString(uxFileNumber.Text.Trim.ToUpper) & "&actedByUser=" & Uri.EscapeDataString(creds.userName)))
             request.Method = "GET"
             request.Timeout = 60000
             Using reader As New StreamReader(request.GetResponse.GetResponseStream)

@@ -412,7 +412,7 @@ Partial Public Class ccData
                 retVal = clink.UpdateFileNumber(currentFile, newFile, clientId)
                 'Update Applications
                 If retVal Then
-                    APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "SyncData/TitleFusion/DeleteRenamedSingleApplication?ClientID=" + clientId.ToString + "&fileNo=" + currentFile, "")
+                    APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "SyncData/TitleFusion/DeleteRenamedSingleApplication?ClientID=" + clientId.ToString + "&fileNo=" + Uri.EscapeDataString(currentFile), "")
                 End If
             End Using
 

@@ -637,7 +637,7 @@ Partial Public Class ccData
             End If
 
             ' The reason and IDs are passed in the query string of a GET request.
-            CallBrariZaAPI(WebMethods.GETMethod, "Client/File/Email/CancelOrders?EmailID=" & Uri.EscapeDataString(linkCreds.userName) & "&FileNo=" & args(1).Trim & "&ccMasterID=" & ccMasterID.ToString & "&FileClientID=" & clientId.ToString &
+            CallBrariZaAPI(WebMethods.GETMethod, "Client/File/Email/CancelOrders?EmailID=" & Uri.EscapeDataString(linkCreds.userName) & "&FileNo=" & Uri.EscapeDataString(args(1).Trim) & "&ccMasterID=" & ccMasterID.ToString & "&FileClientID=" & clientId.ToString &
                                "&notes=" & Uri.EscapeDataString(cancelReason), "")
 
 
