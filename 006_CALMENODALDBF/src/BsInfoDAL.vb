@@ -110,7 +110,7 @@ Public Class BsInfoDAL
     Private Function Get_Field_Values() As BSINFO
         ' Starting from the defaults means fields with no column in this table (BSNOTES,
         ' BSPRONOUN, BSNAMESJOINED, PROCESS1099) come back as empty strings instead of
-        ' Nothing. If a read fails part way, the partly filled item is still returned.
+        ' Nothing. If a read fails part way, the error is shown and rethrown.
         Dim item As BSINFO = Initialize_Field_Values()
         Try
             With item
@@ -154,6 +154,7 @@ Public Class BsInfoDAL
             End With
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString)
+            Throw
         End Try
         Return item
     End Function

@@ -4,10 +4,8 @@ Imports CALMENO.DAL.EDMX
 Partial Public Class CcMasterDAL
 
     ''' <summary>
-    ''' Reads the current record into a new CCMasterExt, one column per property. It never throws:
-    ''' on any failure it shows a message box and returns the object as far as it got. Properties
-    ''' read before the failing column hold record values; the rest keep whatever
-    ''' Initialize_Field_Values set. Callers cannot tell a partial read from a complete one.
+    ''' Reads the current record into a new CCMasterExt, one column per property. On any failure it
+    ''' shows a message box and rethrows, so a partly read record is never returned.
     ''' </summary>
     Private Function Get_Field_Values() As CCMasterExt
         ' Created before the Try so that Return always has an object to hand back, even when the
@@ -340,17 +338,16 @@ Partial Public Class CcMasterDAL
             End With
         Catch ex As Exception
             ' When there is an inner exception, only its full text is shown, not the outer
-            ' message. The exception is not rethrown or logged, so this path needs a user at the
-            ' screen. A non-interactive caller would block on the message box.
+            ' message. The error is then rethrown. A non-interactive caller would block on the
+            ' message box.
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString)
             Else
                 MsgBox(ex.ToString)
             End If
+            Throw
         End Try
 
-        ' Reached on success and after a caught error alike. On error the returned object mixes
-        ' record values and initial values.
         Return ce
 
     End Function

@@ -434,9 +434,10 @@ Partial Public Class CcMasterDAL
                 End If
             End With
         Catch ex As Exception
-            ' The exception is only shown to the user and is not rethrown, so the caller carries
-            ' on without knowing which fields were written.
+            ' The exception is shown to the user and rethrown, so the caller does not go on to
+            ' append or unlock a partly written record.
             MsgBox(ex.Message)
+            Throw
         End Try
 
     End Sub
