@@ -344,7 +344,7 @@ Partial Public Class CcMasterDAL
         If (OpenDatabase()) Then
 
             _dbEngine.SelectTag(_ccMaster, "FILENO")
-            _retCode = _dbEngine.FindDatabase(_ccMaster, fileNo)
+            _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, fileNo)
 
             If (_retCode = 0) Then
 
@@ -378,7 +378,7 @@ Partial Public Class CcMasterDAL
         If OpenDatabase() Then
 
             _dbEngine.SelectTag(_ccMaster, "FILENO")
-            _retCode = _dbEngine.FindDatabase(_ccMaster, fileno)
+            _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, fileno)
 
             If _retCode = 0 AndAlso _dbEngine.LockTheRecord(_ccMaster) Then
                 _retCode = _dbEngine.UnlockTheRecord(_ccMaster)
@@ -503,7 +503,7 @@ Partial Public Class CcMasterDAL
             If (OpenDatabase()) Then
 
                 _dbEngine.SelectTag(_ccMaster, "FILENO")
-                _retCode = _dbEngine.FindDatabase(_ccMaster, fileNo)
+                _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, fileNo)
 
                 If (_retCode = 0) Then
 
