@@ -96,6 +96,19 @@ Public Class WelteTixDalTests
     End Sub
 
     <Fact>
+    Public Sub AFilesCloseTimeAndCommissionsSurviveAReadAndSave()
+        Dim master As New CcMasterDAL(dataPath, engine)
+        Dim file = master.Initialize_Field_Values()
+        file.CLOSETIME = 1430 : file.TOTCOMBASE = 300000D : file.TOTCOMPCT = 6D : file.TOTCOMAMT = 18000D
+        Assert.True(master.AddRecord(file, "T-300"))
+        Dim read = master.GetRecord("T-300")
+        read.SNAMES = "New Seller"
+        Assert.True(master.UpdateRecord(read, "T-300"))
+        read = master.GetRecord("T-300")
+        Assert.Equal({1430D, 300000D, 6D, 18000D}, {CDec(read.CLOSETIME.Value), read.TOTCOMBASE.Value, read.TOTCOMPCT.Value, read.TOTCOMAMT.Value})
+    End Sub
+
+    <Fact>
     Public Sub AnOfficeWithoutEscrowAccountingKeepsTheCallersOpenTables()
         ' The sample company has no ESCROW ACCOUNTING folder, so the bank and wire tables don't open.
         Dim master = engine.OpenDatabase(dataPath & "CCMASTER.DBF")
