@@ -131,6 +131,8 @@ Partial Public Class DocsPanelControl
                             Case ".bmp", ".dcx", ".dxf", ".eps", ".fpx", ".gif", ".img", ".jpg", ".jpeg", ".jp2", ".pcd", ".pcx", ".png", ".tga", ".tif", ".tiff", ".wmf", ".wpg"
                                 Dim lImageViewer As Control = lPage.Controls(0)
                                 Global.welteTix.HelperFunctions.ConvertImagetoPDF(_dataPaths.ArchivedDocumentsPath & lfileNo & "\Downloads\" & lFileName, lAttachment.FileName)
+                            Case Else
+                                lAttachment.FileName = _dataPaths.ArchivedDocumentsPath & lfileNo & "\Downloads\" & lFileName
                         End Select
                     End If
                 Else    'we re working locally
@@ -143,6 +145,8 @@ Partial Public Class DocsPanelControl
                             Case ".bmp", ".dcx", ".dxf", ".eps", ".fpx", ".gif", ".img", ".jpg", ".jpeg", ".jp2", ".pcd", ".pcx", ".png", ".tga", ".tif", ".tiff", ".wmf", ".wpg"
                                 Dim lImageViewer As Control = lPage.Controls(0)
                                 Global.welteTix.HelperFunctions.ConvertImagetoPDF(_dataPaths.ArchivedDocumentsPath & lfileNo & "\" & lFileName, lAttachment.FileName)
+                            Case Else
+                                lAttachment.FileName = _dataPaths.ArchivedDocumentsPath & lfileNo & "\" & lFileName
                         End Select
                     End If
                     'get ready to email
