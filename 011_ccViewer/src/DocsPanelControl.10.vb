@@ -51,7 +51,7 @@ Partial Public Class DocsPanelControl
                 lAttachment.FileName = _dataPaths.ArchivedDocumentsPath & lfileNo & "\Downloads\" & lNewFileName    'so it tracks the pdf to the sent email
                 If uxEmailSameFormat.ToggleState = Enumerations.ToggleState.Off Then
                     Select Case lExtension
-                        Case ".docx", ".doc", ".rtf", ".txt"
+                        Case ".docx", ".doc", ".rtf", ".txt", ".xml"
                             ' Text pages are expected to hold the TX Text Control as their first
                             ' child; the PDF is saved from what the viewer shows, not from the
                             ' file on disk.
@@ -70,7 +70,7 @@ Partial Public Class DocsPanelControl
                 lAttachment.FileName = _dataPaths.ArchivedDocumentsPath & lfileNo & "\" & lNewFileName    'so it tracks the pdf to the sent email
                 If uxEmailSameFormat.ToggleState = Enumerations.ToggleState.Off Then
                     Select Case lExtension
-                        Case ".docx", ".doc", ".rtf", ".txt"
+                        Case ".docx", ".doc", ".rtf", ".txt", ".xml"
                             Dim lTextControl As TXTextControl.TextControl = uxViewerPageView.SelectedPage.Controls(0)
                             lTextControl.Save(lAttachment.FileName, TXTextControl.StreamType.AdobePDF)
                         Case ".bmp", ".dcx", ".dxf", ".eps", ".fpx", ".gif", ".img", ".jpg", ".jpeg", ".jp2", ".pcd", ".pcx", ".png", ".tga", ".tif", ".tiff", ".wmf", ".wpg"
@@ -123,7 +123,7 @@ Partial Public Class DocsPanelControl
                     lAttachment.FileName = _dataPaths.ArchivedDocumentsPath & lfileNo & "\Downloads\" & lNewFileName    'so it tracks the pdf to the sent email
                     If uxEmailSameFormat.ToggleState = Enumerations.ToggleState.Off Then
                         Select Case lExtension
-                            Case ".docx", ".doc", ".rtf", ".txt"
+                            Case ".docx", ".doc", ".rtf", ".txt", ".xml"
                                 ' Each text page must have its TextControl as the first child, or
                                 ' the cast fails for that page and the whole send stops.
                                 Dim lTextControl As TXTextControl.TextControl = lPage.Controls(0)
@@ -139,7 +139,7 @@ Partial Public Class DocsPanelControl
                     lAttachment.FileName = _dataPaths.ArchivedDocumentsPath & lfileNo & "\" & lNewFileName    'so it tracks the pdf to the sent email
                     If uxEmailSameFormat.ToggleState = Enumerations.ToggleState.Off Then
                         Select Case lExtension
-                            Case ".docx", ".doc", ".rtf", ".txt"
+                            Case ".docx", ".doc", ".rtf", ".txt", ".xml"
                                 Dim lTextControl As TXTextControl.TextControl = lPage.Controls(0)
                                 lTextControl.Save(lAttachment.FileName, TXTextControl.StreamType.AdobePDF)
                             Case ".bmp", ".dcx", ".dxf", ".eps", ".fpx", ".gif", ".img", ".jpg", ".jpeg", ".jp2", ".pcd", ".pcx", ".png", ".tga", ".tif", ".tiff", ".wmf", ".wpg"
