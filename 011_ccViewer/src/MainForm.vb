@@ -541,7 +541,7 @@ Public Class MainForm
             End If
         Next
 
-        If Not String.IsNullOrEmpty(branchCurrent.Files.LastFile_1) Then
+        If branchCurrent.Files IsNot Nothing AndAlso Not String.IsNullOrEmpty(branchCurrent.Files.LastFile_1) Then
             AddNewFile(branchCurrent.Files.LastFile_1, False, True)
         End If
     End Sub
