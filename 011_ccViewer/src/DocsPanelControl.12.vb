@@ -317,6 +317,7 @@ Partial Public Class DocsPanelControl
 
     Private Sub AddNotesEmail()
         If uxEmailsGrid.CurrentRow IsNot Nothing Then
+            _isDoubleClick = False
             uxEmailsGrid.CurrentRow.Cells("Notes").BeginEdit()
         End If
 
