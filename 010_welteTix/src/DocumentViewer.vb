@@ -397,9 +397,9 @@ Public Class DocumentViewer
 
         ElseIf uxGraphicViewer.Visible = True Then
             ' The angle given to RotateCommand is 90 for left and 270 for right. The result
-            ' replaces the first image in the collection.
-            Dim _img As DTIImageMan.ImImage = New DTIImageMan.Commands.RotateCommand(90, Color.White).Process(uxGraphicViewer.Images(0))
-            uxGraphicViewer.Images(0) = _img
+            ' replaces the image being shown.
+            Dim _img As DTIImageMan.ImImage = New DTIImageMan.Commands.RotateCommand(90, Color.White).Process(uxGraphicViewer.Images(uxGraphicViewer.Images.CurrentImageIndex))
+            uxGraphicViewer.Images(uxGraphicViewer.Images.CurrentImageIndex) = _img
         End If
     End Sub
 
@@ -412,8 +412,8 @@ Public Class DocumentViewer
 
             uxPdfViewer.Rotate(1)
         ElseIf uxGraphicViewer.Visible = True Then
-            Dim _img As DTIImageMan.ImImage = New DTIImageMan.Commands.RotateCommand(270, Color.White).Process(uxGraphicViewer.Images(0))
-            uxGraphicViewer.Images(0) = _img
+            Dim _img As DTIImageMan.ImImage = New DTIImageMan.Commands.RotateCommand(270, Color.White).Process(uxGraphicViewer.Images(uxGraphicViewer.Images.CurrentImageIndex))
+            uxGraphicViewer.Images(uxGraphicViewer.Images.CurrentImageIndex) = _img
         End If
     End Sub
 
