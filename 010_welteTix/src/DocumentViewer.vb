@@ -421,7 +421,7 @@ Public Class DocumentViewer
         If e.KeyChar = Chr(13) Then
             Dim _zoomControl As Telerik.WinControls.UI.RadDropDownListElement = TryCast(sender, Telerik.WinControls.UI.RadDropDownListElement)
 
-            If Not _zoomControl Is Nothing Then
+            If Not _zoomControl Is Nothing AndAlso _zoomControl.TextBox.Text <> String.Empty Then
                 If uxPdfViewer.Visible = True Then
                     ' The text is a percentage, so "150" becomes a factor of 1.5, clamped to
                     ' 0.25..4.
