@@ -862,8 +862,9 @@ Public Class DocumentViewer
 
         'Move the next page or stop printing
         If _printingMultiplePages = True AndAlso _imagePrint.Images.CurrentImageIndex <= _imagePrint.Images.Count - 1 Then
+            Dim printedIndex = _imagePrint.Images.CurrentImageIndex
             _imagePrint.Images.MoveNext()
-            If _imagePrint.Images.CurrentImageIndex < e.PageSettings.PrinterSettings.ToPage - 1 Then
+            If printedIndex < e.PageSettings.PrinterSettings.ToPage - 1 Then
                 e.HasMorePages = True
             Else
                 e.HasMorePages = False
