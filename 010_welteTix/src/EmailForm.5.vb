@@ -377,7 +377,11 @@ Partial Public Class EmailForm
 
                 Dim doc As Spire.Pdf.PdfDocument = Spire.Pdf.PdfDocument.MergeFiles(lstPDFs.ToArray())
 
-                doc.Save(fileName, Spire.Pdf.FileFormat.PDF)
+                Try
+                    doc.Save(fileName, Spire.Pdf.FileFormat.PDF)
+                Finally
+                    doc.Close()
+                End Try
                 ' The saved file is checked for on disk before it is added as an attachment.
                 If Not System.IO.File.Exists(fileName) Then
                     MessageBox.Show("PDF Creation Error.")
