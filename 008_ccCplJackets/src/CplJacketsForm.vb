@@ -34,6 +34,7 @@ Public Class CplJacketsForm
     ''' Default colour of the status panel, captured on load so a red error colour can be reset.
     ''' </summary>
     Private _foreColor As Color = Nothing
+    Private ReadOnly _pageItemFonts As New Dictionary(Of Telerik.WinControls.UI.RadPageViewPage, Font)
 
 #End Region
 
@@ -493,11 +494,15 @@ Public Class CplJacketsForm
         For Each apppage As Telerik.WinControls.UI.RadPageViewPage In uxFilePageView.Pages
             i += 1
             If apppage.Name <> String.Empty Then
+                Dim oldFont As Font = Nothing
+                _pageItemFonts.TryGetValue(apppage, oldFont)
                 If apppage.Name = e.Page.Name Then
                     apppage.Item.Font = New Font(apppage.Font, FontStyle.Bold)
                 Else
                     apppage.Item.Font = New Font(apppage.Font, FontStyle.Regular)
                 End If
+                _pageItemFonts(apppage) = apppage.Item.Font
+                If oldFont IsNot Nothing Then oldFont.Dispose()
             End If
         Next
     End Sub

@@ -12,7 +12,7 @@ Partial Public Class FileNumberInfo
     '### **************************************************
     '### MEMBER VARIABLES
     '### **************************************************
-
+    Private ReadOnly _pageItemFonts As New Dictionary(Of RadPageViewPage, Font)
 
     Private Sub uxDocsGrid_ContextMenuOpening(sender As Object, e As ContextMenuOpeningEventArgs) Handles uxDocsGrid.ContextMenuOpening
         If TypeOf e.ContextMenuProvider Is GridHeaderCellElement Then
@@ -87,11 +87,14 @@ Partial Public Class FileNumberInfo
         For Each p In uxMainFilePageView.Pages
             ' Pages with an empty Name are skipped, so their font is never changed.
             If p.Name <> String.Empty Then
+                Dim oldFont As Font = Nothing
+                _pageItemFonts.TryGetValue(p, oldFont)
                 If p.Name = e.Page.Name Then
 
                     Dim f As Font = New Font(p.Font, FontStyle.Bold)
 
                     p.Item.Font = f
+                    _pageItemFonts(p) = f
 
                     ' Tag acts as a loaded-once flag. A page loads its data on first selection and
                     ' then keeps it. This is also what stops the sort descriptors below from being
@@ -170,7 +173,9 @@ Partial Public Class FileNumberInfo
                     Dim f As Font = New Font(p.Font, FontStyle.Regular)
 
                     p.Item.Font = f
+                    _pageItemFonts(p) = f
                 End If
+                If oldFont IsNot Nothing Then oldFont.Dispose()
             End If
         Next
 

@@ -15,7 +15,8 @@ Partial Public Class MainForm1
     Inherits RadForm
 
 #Region " class wide dimensions"
-
+    Private ReadOnly _tabBoldFont As New Font("Segoe UI", 10, FontStyle.Bold)
+    Private ReadOnly _tabRegularFont As New Font("Segoe UI", 10, FontStyle.Regular)
 #End Region
 
     Private Sub uxAddCriticalItem_Click(sender As Object, e As EventArgs) Handles uxAddCriticalItem.Click
@@ -37,11 +38,9 @@ Partial Public Class MainForm1
             ' turn regular.
             If page.Name = String.Empty Then Continue For
             If page.Name = e.Page.Name Then
-                Dim myFont1 As New Font(New FontFamily("Segoe UI"), 10, FontStyle.Bold)
-                page.Item.Font = myFont1
+                page.Item.Font = _tabBoldFont
             Else
-                Dim myFont1 As New Font(New FontFamily("Segoe UI"), 10, FontStyle.Regular)
-                page.Item.Font = myFont1
+                page.Item.Font = _tabRegularFont
             End If
         Next
     End Sub
