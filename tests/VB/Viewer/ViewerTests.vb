@@ -153,6 +153,60 @@ Public Class ViewerTests
         Assert.Equal("", notes.Opened)
     End Sub
 
+    ''' <summary>Plat.png (4 x 2) opened in a tab, with two more pages added to its viewer.</summary>
+    Private Function ThreePagePicture() As (p As DocsPanelControl, viewer As DTI.ImageMan.Winforms.Viewer)
+        Using picture As New Bitmap(4, 2), png = File.Create(archive & "Plat.png")
+            picture.Save(png, Imaging.ImageFormat.Png)
+        End Using
+        Dim p = Panel()
+        Dim grid = CType(Member(p, "uxDocsGrid"), RadGridView)
+        grid.ClearSelection()
+        grid.Rows.First(Function(r) CType(r.DataBoundItem, welteTix.Documents).Name = "Plat.png").IsSelected = True
+        Run(p, "OpenSelectedDocuments", False)
+        Dim viewer = CType(CType(Member(p, "uxViewerPageView"), RadPageView).SelectedPage.Controls(0), DTI.ImageMan.Winforms.Viewer)
+        For i = 1 To 2
+            Dim page As New Bitmap(4, 2)
+            page.SetResolution(96, 96)
+            viewer.Images.Add(New DTI.ImageMan.ImImage(page))
+        Next
+        Return (p, viewer)
+    End Function
+
+    <Fact>
+    Public Sub RotateRightTurnsThePageBeingShown()
+        Dim t = ThreePagePicture()
+        Dim p = t.p, viewer = t.viewer
+        viewer.Images.CurrentImageIndex = 2
+        Run(p, "uxDocRotateRight_Click", Nothing, EventArgs.Empty)
+        Assert.Equal({"4x2", "4x2", "2x4"}, Enumerable.Range(0, 3).Select(Function(i) viewer.Images(i).Width & "x" & viewer.Images(i).Height))
+    End Sub
+
+    <Fact>
+    Public Sub PrintingPicturePagesOneToThreePrintsThreePages()
+        Dim t = ThreePagePicture()
+        Dim p = t.p, viewer = t.viewer
+        viewer.Images.CurrentImageIndex = 0
+        GetType(DocsPanelControl).GetField("_imagePrint", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(p, viewer)
+        GetType(DocsPanelControl).GetField("_printingMultiplePages", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(p, True)
+        Dim range As New Printing.PrinterSettings With {.FromPage = 1, .ToPage = 3}
+        Dim pages = 0
+        Using sheet As New Bitmap(85, 110), g = Graphics.FromImage(sheet)
+            Dim args As Printing.PrintPageEventArgs
+            Do
+                args = New Printing.PrintPageEventArgs(g, New Rectangle(0, 0, 850, 1100), New Rectangle(0, 0, 850, 1100), New Printing.PageSettings(range))
+                Run(p, "pDoc_PrintScaledPage", Nothing, args)
+                pages += 1
+            Loop While args.HasMorePages AndAlso pages < 10
+        End Using
+        Assert.Equal(3, pages)
+    End Sub
+
+    <Fact>
+    Public Sub TheWindowShowsForABranchWithNoRecentFilesList()
+        main.branchCurrent = New dalreZa.Branches.Branch
+        Run(main, "MainForm_Shown", Nothing, EventArgs.Empty)
+    End Sub
+
     <Fact>
     Public Sub ZoomingADocumentShowsTheZoomInTheBarsZoomBox()
         Dim p = Panel()
