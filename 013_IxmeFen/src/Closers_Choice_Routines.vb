@@ -463,7 +463,7 @@ Module Closers_Choice_Routines
         ' Fewer than 9 characters, after removing dashes and underscores, gives "".
         If sTaxId.Length < 9 Then Return ""
         If sTYPE = "C" Then
-            FormatTaxId = sTaxId.Substring(0, 3) & "-" & sTaxId.Substring(3, sTaxId.Length - 4)
+            FormatTaxId = sTaxId.Substring(0, 3) & "-" & sTaxId.Substring(3, sTaxId.Length - 3)
         Else
             ' A 3-2-4 grouping: "123456789" becomes "123-45-6789".
             FormatTaxId = sTaxId.Substring(0, 3) & "-" & sTaxId.Substring(3, 2) & "-" & sTaxId.Substring(5, 4)
