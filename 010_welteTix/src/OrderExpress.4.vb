@@ -970,8 +970,8 @@ Partial Public Class OrderExpress
                         ' data.
                         Dim reqDataString As String = JsonConvert.SerializeObject(Me.myResponse)
                         Dim docDestination As String = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(fileNo.Trim)
-                        ' The PDF name carries a 12-hour timestamp to the minute, MMddyyyyhhmm.
-                        Dim reqDatafileName As String = String.Concat("ClosingCostEstimator_Fees_", Date.Now.ToString("MMddyyyyhhmm"), ".pdf")
+                        ' The PDF name carries a 24-hour timestamp to the minute, MMddyyyyHHmm.
+                        Dim reqDatafileName As String = String.Concat("ClosingCostEstimator_Fees_", Date.Now.ToString("MMddyyyyHHmm"), ".pdf")
                         Dim pdfExportRenderer As Telerik.WinControls.Export.GridViewPdfExport = New Telerik.WinControls.Export.GridViewPdfExport(Me.uxFeesGrid)
 
                         pdfExportRenderer.FileExtension = ".pdf"
