@@ -103,6 +103,18 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub ACorporationsMaskedTaxIdKeepsItsLastFourDigits()
+        WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"B_SSNTAXIDENCRYPTED", "BSSSNTAXID", "C", "BSINFO"})
+        FileInfo.Instance.BSINFO = New List(Of CALMENO.DAL.EDMX.BSINFO) From {
+            New CALMENO.DAL.EDMX.BSINFO With {.BSFLAG = "B", .BSORDER = 1, .BSNAME = "Acme Holdings", .BSTYPE = "C", .BSSSNTAXID = "12-3456789"}}
+        Using document As New TXTextControl.TextControl
+            document.Text = "[CustomerName]|[B_SSNTAXIDENCRYPTED]"
+            Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
+            Assert.Equal("Acme Title|XXX-XX6789", document.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EachPictureTheInsertVariableDialogOffersFormatsAsItsNameSays()
         WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"ClosingDate", "CLOSEDATE", "D", "CCMASTER"}, {"SalesPrice", "SALESPRICE", "N", "CCMASTER"},
                        {"B_ADDRESS", "BSSTREET", "C", "BSINFO"})
