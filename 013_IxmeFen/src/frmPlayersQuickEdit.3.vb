@@ -331,6 +331,7 @@ Partial Public Class frmPlayersQuickEdit
         ' The dialog is modal, and selectedPerson stays Nothing when no person was picked.
         reportPersonForm.ShowDialog()
         selectedPerson = reportPersonForm.selectedPerson
+        reportPersonForm.Dispose()
         If selectedPerson IsNot Nothing Then
             With selectedPerson
                 txtContact.Text = selectedPerson.personName
