@@ -109,7 +109,7 @@ Public Class frmSecurityUserSettings
         txtUserName.Text = emailAddress
         If Not String.IsNullOrEmpty(emailAddress) Then
             ' Setting Text selects the role only if it is among the items added in Load.
-            cboGroups.Text = securityfeatures.user.Role
+            If securityfeatures.user IsNot Nothing Then cboGroups.Text = securityfeatures.user.Role
             If securityfeatures.UserDisabled Then
                 btnEnableDisableUser.Text = "Enable User"
                 ' The Tag holds the requestType sent to EnableDisableuser. "0" is stored while the
