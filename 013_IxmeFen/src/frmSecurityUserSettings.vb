@@ -137,8 +137,8 @@ Public Class frmSecurityUserSettings
     End Sub
 
     ''' <summary>
-    ''' Returns False only when a required field is empty, which leaves the form open for
-    ''' correction.
+    ''' Returns False when a required field is empty or the service rejects the save, which leaves
+    ''' the form open for correction.
     ''' </summary>
     Private Function SaveUserSettings() As Boolean 'Save basic login
         If (String.IsNullOrEmpty(txtUserName.Text)) Then
@@ -177,6 +177,7 @@ Public Class frmSecurityUserSettings
                 Me.Close()
             Else
                 MsgBox(RespUserResponse.ErrorMessage)
+                Return False
             End If
             Return True
         End If
