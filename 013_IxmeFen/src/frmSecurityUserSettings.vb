@@ -230,9 +230,10 @@ Public Class frmSecurityUserSettings
 
         For Each node As Telerik.WinControls.UI.RadTreeNode In tvwRestrictions.Nodes
             SetTreeNodeValueRecursive(node)
-            ' A top-level node becomes checked when none of its direct children is unchecked. For
-            ' example, with 3 of 3 children checked the parent is checked.
-            If node.Nodes.Where(Function(i) i.Checked = False).ToList().Count = 0 Then
+            ' A top-level node with children becomes checked when none of its direct children is
+            ' unchecked. For example, with 3 of 3 children checked the parent is checked. A node
+            ' without children keeps its own stored flag.
+            If node.Nodes.Count > 0 AndAlso node.Nodes.Where(Function(i) i.Checked = False).ToList().Count = 0 Then
                 node.Checked = True
                 node.Expand()
             End If
