@@ -1093,6 +1093,7 @@ Partial Friend Class frmUWLenderAgentCustomer
             .iPrefixDataBase = ListsDatabases.iOperationsStaff_ListsDB
             .ShowDialog()
         End With
+        pForm.Dispose()
 
 
     End Sub
