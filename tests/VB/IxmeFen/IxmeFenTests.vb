@@ -329,4 +329,18 @@ Public Class IxmeFenTests
         Assert.Equal({30.0, 30.0, 30.0}, {none.dLoanRemitPercent, none.dOwnerRemitPercent, none.dEndorsementRemitPercent})
         Assert.Equal(String.Empty, none.sFileName)
     End Sub
+
+    <Fact>
+    Public Sub AMarketingRepTypedAfterNewIsAddedBesideTheOthers()
+        Dim reps As New CALMENO.BLL.SalesPersnBLL(company & "\DATA\", engine)
+        Assert.True(reps.AddUpdateRecord(New CALMENO.DAL.EDMX.SALESPERSN With {.SALESNMBR = 1, .SALESNAME = "Bob Ray"}))
+        Using form As New frmPrefixJoining With {.iPrefixDataBase = ListsDatabases.iMarketingReps_ListsDB}
+            form.Show()
+            Dim press = Sub(name As String) form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            press("btnNew_Click")
+            form.Controls.Find("txtPrefixJoining", True)(0).Text = "Ann Lee"
+            press("cmdOK_Click")
+        End Using
+        Assert.Equal({"Ann Lee", "Bob Ray"}, reps.GetRecord().Select(Function(r) r.SALESNAME.Trim()).OrderBy(Function(n) n))
+    End Sub
 End Class
