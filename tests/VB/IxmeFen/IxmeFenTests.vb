@@ -343,4 +343,13 @@ Public Class IxmeFenTests
         End Using
         Assert.Equal({"Ann Lee", "Bob Ray"}, reps.GetRecord().Select(Function(r) r.SALESNAME.Trim()).OrderBy(Function(n) n))
     End Sub
+
+    <Fact>
+    Public Sub ClosingTheSubdivisionIndexUntouchedWritesNoRecord()
+        ' Its Load stops under Mono (a BindingSource over a Dictionary), so only the close is run.
+        Using form As New frmSubCondoMaintenance
+            form.GetType().GetMethod("frmSubCondoMaintenance_FormClosing", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, New FormClosingEventArgs(CloseReason.UserClosing, False)})
+        End Using
+        Assert.Empty(New SubCondoDAL(company & "\DATA\", engine).GetRecord())
+    End Sub
 End Class
