@@ -88,7 +88,7 @@ Partial Public Class HelperFunctions
                 End If
             Case 6
                 '"410333"  
-                sTimeWithColons = sHours & ":" & Mid(itemTimeStr, 3, 2)
+                sTimeWithColons = sHours & ":" & Mid(itemTimeStr, 3, 2) & ":" & Right(itemTimeStr, 2)
                 Dim dt As DateTime
                 If DateTime.TryParse(DateTime.Now.Month.ToString() & "/" & DateTime.Now.Day.ToString() & "/" & DateTime.Now.Year.ToString() & " " & sTimeWithColons, dt) Then
                     If bShowSeconds Then
