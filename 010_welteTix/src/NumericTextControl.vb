@@ -79,7 +79,7 @@ Class NumericTextControl
                     UpdateText(buildText)
                     e.Handled = True
                 ElseIf sKeyChar.Equals(decimalSeparator) Then
-                    If m_allowDecimal Then
+                    If m_allowDecimal AndAlso Not Me.Text.Contains(decimalSeparator) Then
                         UpdateText(buildText)
                     End If
                     ' The separator is swallowed even when it is not allowed, so it never
@@ -120,14 +120,14 @@ Class NumericTextControl
             If AllowDecimal Then
                 ' Brackets and commas are stripped before converting, and the conversion uses
                 ' the current culture.
-                Dim mydec As Decimal = Convert.ToDecimal(Me.Text.Replace(",", "").Replace("(", "").Replace(")", ""))
+                Dim mydec As Decimal = Convert.ToDecimal(Me.Text.Replace(groupSeparator, "").Replace("(", "").Replace(")", ""))
                 Dim sZeroPrefix As String = "N" & Precision
                 Dim sDecimalValue As String = mydec.ToString(sZeroPrefix)
                 If Not ShowDecimalIfZero AndAlso sDecimalValue.EndsWith(GetPrecisionZeroes()) Then
                     Me.Text = sDecimalValue.Replace(GetPrecisionZeroes(), "")
                 End If
             Else
-                Dim iNumber As Integer = Me.Text.Replace(",", "").Replace("(", "").Replace(")", "")
+                Dim iNumber As Integer = Me.Text.Replace(groupSeparator, "").Replace("(", "").Replace(")", "")
                 Me.Text = iNumber.ToString()
             End If
             _preventevents = False
@@ -147,15 +147,17 @@ Class NumericTextControl
     End Function
 
     Private Function ValidateMaxValue(ByVal input As String) As Boolean
+        ' A lone minus has no value yet and is not accepted.
+        If input = negativeSign Then Return False
         If AllowDecimal Then
             ' check if input is a single period
-            If (input.Replace(",", "")) = "." Then
+            If (input.Replace(groupSeparator, "")) = decimalSeparator Then
 
                 Return True
             End If
 
             ' Only an upper limit is checked here.
-            If Convert.ToDecimal(input.Replace(",", "").Replace("(", "").Replace(")", "")) > DecimalMaxValue Then
+            If Convert.ToDecimal(input.Replace(groupSeparator, "").Replace("(", "").Replace(")", "")) > DecimalMaxValue Then
                 Return False
             End If
 
@@ -166,7 +168,7 @@ Class NumericTextControl
                 Return False
             End If
         Else
-            If CLng(input.Replace(",", "").Replace("(", "").Replace(")", "")) > IntMaxValue Then
+            If CLng(input.Replace(groupSeparator, "").Replace("(", "").Replace(")", "")) > IntMaxValue Then
 
                 Return False
             End If
@@ -306,7 +308,7 @@ Class NumericTextControl
                 If Text = "" Then
                     Return 0
                 Else
-                    Return Integer.Parse(Me.Text.Replace(",", "").Replace("(", "").Replace(")", ""), System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowThousands)
+                    Return Integer.Parse(Me.Text.Replace(groupSeparator, "").Replace("(", "").Replace(")", ""), System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowThousands)
                 End If
 
             Catch ex As FormatException
@@ -330,7 +332,7 @@ Class NumericTextControl
                     ' Nothing assigned to a Decimal is 0.
                     Return Nothing
                 Else
-                    outValue = Decimal.Parse(Me.Text.Replace(",", "").Replace("(", "").Replace(")", ""), System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowDecimalPoint Or System.Globalization.NumberStyles.AllowThousands)
+                    outValue = Decimal.Parse(Me.Text.Replace(groupSeparator, "").Replace("(", "").Replace(")", ""), System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowDecimalPoint Or System.Globalization.NumberStyles.AllowThousands)
                 End If
 
             Catch ex As FormatException
@@ -387,9 +389,9 @@ Class NumericTextControl
                     If integerParts(idx).ToString().Equals(negativeSign) Then
 
                         ' A minus sign is kept only when it is the last reversed character,
-                        ' meaning it came first in the input. A minus sign anywhere else is
-                        ' dropped.
-                        If idx >= integerParts.Length - 1 Then
+                        ' meaning it came first in the input, or just before an opening
+                        ' parenthesis. A minus sign anywhere else is dropped.
+                        If idx >= integerParts.Length - 1 OrElse (idx = integerParts.Length - 2 AndAlso integerParts(idx + 1) = "("c) Then
                             stringBuilder.Insert(0, integerParts(idx).ToString())
                             idx = idx + 1
                         End If
@@ -440,7 +442,8 @@ Class NumericTextControl
         ' handled, so the keystroke has no effect.
         If ValidateMaxValue(validated) Then
 
-            Dim dNumber As Decimal = validated.Replace(",", "")
+            ' A lone separator counts as zero.
+            Dim dNumber As Decimal = If(validated.Replace(groupSeparator, "") = decimalSeparator, 0D, CDec(validated.Replace(groupSeparator, "")))
             If dNumber < 0 Then
                 Me.Text = String.Format("({0})", dNumber.ToString("N" & Precision))
                 Me.ForeColor = Color.Red
