@@ -352,4 +352,51 @@ Public Class IxmeFenTests
         End Using
         Assert.Empty(New SubCondoDAL(company & "\DATA\", engine).GetRecord())
     End Sub
+
+    <Fact>
+    Public Sub DefaultRemittanceRatesReadBackAsSaved()
+        FileInfo.Instance.UWRemittanceRates = New UWRemittance With {.dLoanRemitPercent = 12.5, .dEndorsementRemitPercent = 20,
+            .dEndorseEach1 = 3, .cEndorseEach2 = 4.5D, .cEndorseEach3 = 6, .dOwnerRemitPercent = 15}
+        ' An empty code saves Default Charges.DAT, which applies where no underwriter folder has rates.
+        UWCodes.SetUWRemittanceRates("", "", "")
+        Dim rates = UWCodes.GetUWRemittanceRates("ABC", "TX", "")
+        Assert.Equal({12.5, 20, 3, 15}, {rates.dLoanRemitPercent, rates.dEndorsementRemitPercent, rates.dEndorseEach1, rates.dOwnerRemitPercent})
+        Assert.Equal({4.5D, 6D}, {rates.cEndorseEach2, rates.cEndorseEach3})
+    End Sub
+
+    <Fact>
+    Public Sub A1099FileReadsBackAsWritten()
+        Dim irs = company & "/DATA/TEN99 WORKUP/CC-1001.IRS"
+        Directory.CreateDirectory(Path.GetDirectoryName(irs))
+        Dim written As New Ten99s With {.ten99 = New IRS1099DataStructure}
+        written.ten99.gw()
+        With written.ten99
+            .PayorName = "Acme Title" : .PayorEIN = "12-3456789" : .ClosingFileName = "CC-1001" : .NumberofPayees = 1
+            .NameControl.Add("SMIT") : .Individual.Add("T") : .IDNumber.Add("123-45-6789") : .PayeeName.Add("Jane Smith")
+            .MailAddress.Add("1 Main St") : .cityName.Add("Austin") : .StateAbbr.Add("TX") : .ZIPCode.Add("78701")
+            .PropertyDesc.Add("Lot 1") : .PaymentAmt.Add(250000D) : .ReceiveServices.Add("F") : .PrincipalResidence.Add("T")
+            .ClosingDate.Add("05/01/2024") : .ActualDate.Add("05/01/2024") : .PaymentYear.Add(2024S) : .ForeignCountry.Add("F")
+            .CorrectedReturn.Add("F") : .SellerPaidPropTaxes.Add(100D) : .ContactPerson.Add("Ann") : .ContactPhone.Add("5551234567")
+            .FilerAddress1 = "9 Elm St" : .ForeignPerson.Add("F")
+        End With
+        written.WriteIRSFile(irs)
+
+        ' A failed read shows a message, which is closed.
+        Dim read As New Ten99s With {.ten99 = New IRS1099DataStructure}
+        read.ten99.gw()
+        Answering(Sub() read.ReadIRSFile(irs))
+        With read.ten99
+            Assert.Equal({"Acme Title", "12-3456789", "CC-1001", "1"}, {.PayorName, .PayorEIN, .ClosingFileName, CStr(.NumberofPayees)})
+            Assert.Equal({"Jane Smith", "Austin", "9 Elm St"}, {.PayeeName.FirstOrDefault, .cityName.FirstOrDefault, .FilerAddress1})
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub AWholeNumberBoxKeepsItsNumberWhenLeft()
+        Using box = CType(Activator.CreateInstance(GetType(StartProgram).Assembly.GetType("IxmeFen.NumericTextControl"), True), Control)
+            Invoke(box, "UpdateText", "5")
+            Invoke(box, "OnLostFocus", EventArgs.Empty)
+            Assert.Equal("5", box.Text)
+        End Using
+    End Sub
 End Class
