@@ -20,7 +20,7 @@ Public Class PelvoRaConnect
 
 
     Public Function RequestCplTesting(ByVal agentLogin As com.pelvora.staging.AgentLogin, ByVal cplInfo As com.pelvora.staging.CPLInfo, ByVal propertyInfo As com.pelvora.staging.propertyAddress, ByVal lenderInfo As com.pelvora.staging.LenderInfo) As com.pelvora.staging.CPLResponse
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim pelvoraService As New com.pelvora.staging.pelvora_web_service
 
@@ -39,7 +39,7 @@ Public Class PelvoRaConnect
 
 
     Public Function RequestCplFormsTesting(ByVal stateAbbr As String) As com.pelvora.staging.CPLForms()
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim pelvoraService As New com.pelvora.staging.pelvora_web_service
 

@@ -27,7 +27,7 @@ Public Class SytatoConnect
     End Function
 
     Function AddNewOrderTesting(ByVal userName As String, ByVal password As String, ByVal xmlText As String) As String
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim sytatoService As New com.brivatix.demo.WebServices
 
@@ -93,7 +93,7 @@ Public Class SytatoConnect
     End Function
 
     Function GetOrderByFileNumberTesting(ByVal userName As String, ByVal password As String, ByVal fileNumber As String) As String
-        On Error Resume Next
+        On Error GoTo 0
 
         Dim sytatoService As New com.brivatix.demo.WebServices
 
