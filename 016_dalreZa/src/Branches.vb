@@ -61,7 +61,7 @@ Partial Public Class Branches
                 Dim ser As New XmlSerializer(GetType(dalreZa.Branches))
 
                 'Read File with a FileStream
-                Using fileStream As FileStream = New FileStream(settingsFile, FileMode.Open)
+                Using fileStream As FileStream = New FileStream(settingsFile, FileMode.Open, FileAccess.Read)
                     'Deserialize the object
                     settings = ser.Deserialize(fileStream)
                 End Using
@@ -94,7 +94,7 @@ Partial Public Class Branches
                 Dim ser As New XmlSerializer(GetType(dalreZa.Branches))
 
                 'Read File with a FileStream
-                Using fileStream As FileStream = New FileStream(settingsFile, FileMode.Open)
+                Using fileStream As FileStream = New FileStream(settingsFile, FileMode.Open, FileAccess.Read)
                     'Deserialize the object
                     settings = ser.Deserialize(fileStream)
                 End Using
@@ -187,7 +187,7 @@ Partial Public Class Branches
                 Dim ser As New XmlSerializer(GetType(dalreZa.Branches))
 
                 'Read File with a FileStream
-                Using fileStream As FileStream = New FileStream(settingsFile, FileMode.Open)
+                Using fileStream As FileStream = New FileStream(settingsFile, FileMode.Open, FileAccess.Read)
                     'Deserialize the object
                     settings = ser.Deserialize(fileStream)
                 End Using
@@ -229,7 +229,7 @@ Partial Public Class Branches
                 Dim ser As New XmlSerializer(GetType(dalreZa.Branches))
 
                 'Read File with a FileStream
-                Using fileStream As FileStream = New FileStream(settingsFile, FileMode.Open)
+                Using fileStream As FileStream = New FileStream(settingsFile, FileMode.Open, FileAccess.Read)
                     'Deserialize the object
                     settings = ser.Deserialize(fileStream)
                 End Using

@@ -200,7 +200,7 @@ Public Class CompanyOptionsEmail
             ' options, so callers must check for Nothing.
             If File.Exists(xmlFileName) Then
                 Dim serializer As New XmlSerializer(GetType(CompanyOptionsEmail))
-                Using reader = New FileStream(xmlFileName, FileMode.Open)
+                Using reader = New FileStream(xmlFileName, FileMode.Open, FileAccess.Read)
                     emailOptions = DirectCast(serializer.Deserialize(reader), CompanyOptionsEmail)
                 End Using
             End If

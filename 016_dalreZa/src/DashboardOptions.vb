@@ -14,7 +14,7 @@ Public Class DashboardOptions
             If IO.File.Exists(_settingsFileName) Then
                 Dim deserializer = New XmlSerializer(GetType(DashboardOptions))
 
-                Using txtReader = New IO.FileStream(_settingsFileName, IO.FileMode.Open)
+                Using txtReader = New IO.FileStream(_settingsFileName, IO.FileMode.Open, IO.FileAccess.Read)
                     _Settings = CType(deserializer.Deserialize(txtReader), DashboardOptions)
                 End Using
             End If

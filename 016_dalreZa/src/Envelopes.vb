@@ -15,7 +15,7 @@ Public Class Envelopes
             If IO.File.Exists(_settingsFileName) Then
                 Dim deserializer = New XmlSerializer(GetType(Envelopes))
 
-                Using txtReader = New IO.FileStream(_settingsFileName, IO.FileMode.Open)
+                Using txtReader = New IO.FileStream(_settingsFileName, IO.FileMode.Open, IO.FileAccess.Read)
                     _Settings = CType(deserializer.Deserialize(txtReader), Envelopes)
                 End Using
             End If

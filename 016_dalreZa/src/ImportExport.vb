@@ -119,7 +119,7 @@ Imports System.IO
 
             If File.Exists(fName) Then
                 Dim xs As New XmlSerializer(GetType(ImportExport))
-                Using rd As New FileStream(fName, FileMode.Open)
+                Using rd As New FileStream(fName, FileMode.Open, FileAccess.Read)
                     _ImportExportSettings = CType(xs.Deserialize(rd), ImportExport)
                 End Using
             Else

@@ -52,7 +52,7 @@ Imports System.Drawing
 
             If File.Exists(fName) Then
                 Dim xs As New XmlSerializer(GetType(Labels))
-                Using rd As New FileStream(fName, FileMode.Open)
+                Using rd As New FileStream(fName, FileMode.Open, FileAccess.Read)
                     _LabelSettings = CType(xs.Deserialize(rd), Labels)
                 End Using
             End If

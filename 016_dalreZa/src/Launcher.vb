@@ -70,7 +70,7 @@ Public Class Launcher
             Dim xmlFileName As String = String.Format("{0}TelteNex\Launcher.xml", path)
             If File.Exists(xmlFileName) Then
                 Dim serializer As New XmlSerializer(GetType(Launcher))
-                Using reader = New FileStream(xmlFileName, FileMode.Open)
+                Using reader = New FileStream(xmlFileName, FileMode.Open, FileAccess.Read)
                     loadedLauncher = DirectCast(serializer.Deserialize(reader), Launcher)
                 End Using
             End If
@@ -138,7 +138,7 @@ Public Class Launcher
             If File.Exists(xmlFileName) Then
                 Dim serializer As New XmlSerializer(GetType(Launcher))
                 Dim loadedLauncher As Launcher = Nothing
-                Using reader = New FileStream(xmlFileName, FileMode.Open)
+                Using reader = New FileStream(xmlFileName, FileMode.Open, FileAccess.Read)
                     loadedLauncher = DirectCast(serializer.Deserialize(reader), Launcher)
                 End Using
 

@@ -60,7 +60,7 @@ Public Class TelteNex
             Dim xmlFile As String = String.Format("{0}TelteNex.xml", Helper.GetSettingsFolder)
             If IO.File.Exists(xmlFile) Then
                 Dim serializer As Serialization.XmlSerializer = New Serialization.XmlSerializer(GetType(TelteNex))
-                Using fs As New IO.FileStream(xmlFile, IO.FileMode.Open)
+                Using fs As New IO.FileStream(xmlFile, IO.FileMode.Open, IO.FileAccess.Read)
                     settings = serializer.Deserialize(fs)
                 End Using
             End If

@@ -40,7 +40,7 @@ Imports System.Runtime.Serialization
 
                 ' Deserialize the object from the settings folder
                 Dim serializer As New Xml.Serialization.XmlSerializer(GetType(ViewerOptions))
-                Using fs As New FileStream(fileName, FileMode.Open)
+                Using fs As New FileStream(fileName, FileMode.Open, FileAccess.Read)
                     settings = serializer.Deserialize(fs)
                 End Using
 
