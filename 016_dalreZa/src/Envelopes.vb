@@ -39,6 +39,7 @@ Public Class Envelopes
                 xDoc.Save(_settingsFileName)
             End Using
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>

@@ -162,11 +162,11 @@ Imports System.IO
                 Dim doc = New Xml.XmlDocument()
                 doc.Load(ms)
                 ' This overwrites the file. Failures, including a missing ccImportExport folder,
-                ' are swallowed, so the caller gets no sign that nothing was saved.
+                ' are passed on to the caller.
                 doc.Save(fName)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub

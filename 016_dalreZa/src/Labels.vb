@@ -70,7 +70,7 @@ Imports System.Drawing
             Dim fName As String = String.Format("{0}Labels.xml", Helper.GetSettingsFolder)
             Dim xs As New XmlSerializer(GetType(Labels))
             ' The file is opened only after serialization has succeeded, and save failures are
-            ' swallowed.
+            ' passed on to the caller.
             Using ms As New MemoryStream
                 xs.Serialize(ms, settings)
                 ms.Position = 0
@@ -79,7 +79,7 @@ Imports System.Drawing
                 doc.Save(fName)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub

@@ -96,11 +96,12 @@ Public Class Launcher
                 Dim xmlDoc As XmlDocument = New XmlDocument
                 xmlDoc.Load(xmlMemoryStream)
                 ' Save overwrites an existing file but does not create the folder. Errors are
-                ' swallowed, so the caller cannot tell that a save failed.
+                ' passed on to the caller.
                 xmlDoc.Save(xmlFileName)
 
             End Using
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -122,6 +123,7 @@ Public Class Launcher
 
             End Using
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
