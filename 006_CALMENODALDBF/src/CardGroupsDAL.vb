@@ -50,6 +50,7 @@ Public Class CardGroupsDAL
                 _dbEngine.SetFieldValue(_crdGrpName, .CRDGRPNAME, 0)
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 

@@ -136,8 +136,8 @@ Public Class TiEndorsementsDAL
 
     ''' <summary>
     ''' FILENO is written from the parameter, not from entItem. The last argument is 1 only for the
-    ''' two date fields. Any exception is swallowed, so the fields after a failing one are not
-    ''' written.
+    ''' two date fields. Any exception is passed on, so the fields after a failing one are not
+    ''' written and the caller is told.
     ''' </summary>
     Private Sub Set_Field_Values(ByVal entItem As TIEndorsements, fileNo As String)
         Try
@@ -167,6 +167,7 @@ Public Class TiEndorsementsDAL
                 _dbEngine.SetFieldValue(_endHud, .ENDHUD, 0)
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 

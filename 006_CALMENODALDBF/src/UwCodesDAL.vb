@@ -380,7 +380,7 @@ Public Class UwCodesDAL
             _dbEngine.SetFieldValue(_uwZip, entItem.UWZIP)
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub

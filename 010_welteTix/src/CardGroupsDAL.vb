@@ -59,7 +59,7 @@ Public Class CardGroupsDAL
     End Function
 
     ''' <summary>
-    ''' Write errors are swallowed, so the record can still be finished with only some fields set.
+    ''' Write errors are passed on to the caller, so a record is not finished with only some fields set.
     ''' </summary>
     Private Sub Set_Field_Values(ByVal entItem As CardGroup)
         Try
@@ -68,7 +68,7 @@ Public Class CardGroupsDAL
                 _dbEngine.SetFieldValue(_crdGrpName, .crdGrpName, DbRoutines.GetStringMethodTypes.StringType)
             End With
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 

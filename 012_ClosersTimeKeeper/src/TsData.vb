@@ -336,7 +336,7 @@ Public Class TsDataDAL
         Try
             With entItem
                 ' Numeric fields are written as Double. Any failure skips the fields after it, and
-                ' the error is dropped.
+                ' the error is passed on to the caller.
                 _dbEngine.SetFieldValue(_tsDataId, CDbl(.tsDataId))
                 _dbEngine.SetFieldValue(_tsActId, CDbl(.tsActId))
                 _dbEngine.SetFieldValue(_tsFileNo, .tsFileNo, 0)
@@ -349,6 +349,7 @@ Public Class TsDataDAL
                 _dbEngine.SetFieldValue(_tsElapsed, CDbl(.tsElapsed))
             End With
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>
