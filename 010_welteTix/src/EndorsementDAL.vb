@@ -156,7 +156,7 @@ Public Class EndorsementDAL
 
             End With
         Catch ex As Exception
-            MsgBox(If(ex.InnerException, ex).ToString)
+            Throw
         End Try
 
     End Sub
@@ -246,9 +246,9 @@ Public Class EndorsementDAL
                         Dim pSearch As String = _dbEngine.PadSearch(_id, transDet.ID)
                         _retCode = _dbEngine.FindDatabase(_endorsemnt, pSearch)
 
-                        ' The record is written only if the lock is obtained. If it is not, the
-                        ' record stays unchanged and no success is counted for this item.
-                        If _dbEngine.LockTheRecord(_endorsemnt) = True Then
+                        ' The record is written only if it is found and the lock is obtained. If
+                        ' not, no record changes and no success is counted for this item.
+                        If _retCode = 0 AndAlso _dbEngine.LockTheRecord(_endorsemnt) = True Then
                             Set_Field_Values(transDet)
                             _retCode = _dbEngine.UnlockTheRecord(_endorsemnt)
                             If _retCode = 0 Then
@@ -308,7 +308,7 @@ Public Class EndorsementDAL
                     Dim pSearch As String = _dbEngine.PadSearch(_id, entItem.ID)
                     _retCode = _dbEngine.FindDatabase(_endorsemnt, pSearch)
 
-                    If _dbEngine.LockTheRecord(_endorsemnt) = True Then
+                    If _retCode = 0 AndAlso _dbEngine.LockTheRecord(_endorsemnt) = True Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_endorsemnt)
                         If _retCode = 0 Then
