@@ -85,4 +85,41 @@ Public Class EndorsementMatchTests
         Assert.Equal({"1 100 CA LA ALTA 4 -1.00", "4 100 CA LA ALTA 9 -1.00", "3 100 CA SF ALTA 8.1 0.00", "2 200 CA LA ALTA 9 0.00"}, rows)
     End Sub
 
+    <Fact>
+    Public Sub MergingIntoASecondClientCodeCopiesTheMissingOnesThereToo()
+        Dim standard = MakeTable("std", {"FNT", "CA", "LA", "ALTA 4"}, {"FNT", "CA", "LA", "ALTA 9"})
+        Dim client = MakeTable("cli", {"100", "CA", "LA", "ALTA 4"}, {"200", "CA", "LA", "ALTA 4"})
+
+        Using form As New MainForm
+            SetField(form, "dbEngine", engine)
+            LoadSide(form, "Standard", standard, "FNT", "CA", "LA")
+            LoadSide(form, "Client", client, "100", "CA", "LA")
+            Using closer As New Timer With {.Interval = 100}
+                AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList().ForEach(Sub(f) f.Close())
+                closer.Start()
+                Dim start = GetType(MainForm).GetMethod("uxStart_Click", BindingFlags.Instance Or BindingFlags.NonPublic)
+                start.Invoke(form, {Nothing, EventArgs.Empty})
+                ' Then the same standard records go to the client's other code.
+                For Each pick In {("Codes", "200"), ("States", "CA"), ("Areas", "LA")}
+                    CType(Member(form, "uxClient" & pick.Item1), Telerik.WinControls.UI.RadDropDownList).SelectedValue = pick.Item2
+                Next
+                start.Invoke(form, {Nothing, EventArgs.Empty})
+            End Using
+        End Using
+
+        Dim rows = New ccEndorsementMatch.EndorsementDAL(client, engine).GetRecord().Select(Function(r) $"{r.UWCODE} {r.NAME} {r.RNDFACTOR}").OrderBy(Function(r) r).ToList()
+        Assert.Equal({"100 ALTA 4 -1.00", "100 ALTA 9 -1.00", "200 ALTA 4 -1.00", "200 ALTA 9 -1.00"}, rows)
+    End Sub
+
+    <Fact>
+    Public Sub UpdatingAnIdNoLongerInTheTableLeavesTheOtherRecordsAlone()
+        Dim client = MakeTable("cli", {"100", "CA", "LA", "ALTA 4"}, {"100", "CA", "LA", "ALTA 9"})
+        Dim dal As New ccEndorsementMatch.EndorsementDAL(client, engine)
+        Assert.True(dal.DeleteRecord(1))
+
+        Dim stale As New ccEndorsementMatch.EndorsementDAL.Endorsement With {.ID = 1, .UWCODE = "100", .STATE = "CA", .AREA = "LA", .NAME = "ALTA 4", .RNDFACTOR = -1}
+        Assert.False(dal.UpdateRecord(New List(Of ccEndorsementMatch.EndorsementDAL.Endorsement) From {stale}))
+        Assert.Equal({"2 ALTA 9 0.00"}, dal.GetRecord().Select(Function(r) $"{r.ID} {r.NAME} {r.RNDFACTOR}"))
+    End Sub
+
 End Class
