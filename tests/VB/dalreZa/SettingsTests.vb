@@ -54,4 +54,9 @@ Public Class SettingsTests
         Assert.Null(dalreZa.CompanyOptions.GetSettings(root & "missing/"))
     End Sub
 
+    <Fact>
+    Public Sub SavingCompanyOptionsToAMissingFolderIsReported()
+        Assert.ThrowsAny(Of Exception)(Sub() dalreZa.CompanyOptions.SaveSettings(New dalreZa.CompanyOptions, root & "missing/"))
+    End Sub
+
 End Class
