@@ -22,6 +22,7 @@ namespace Telerik.WinControls.UI
         private int updateLevel;
         private bool itemsDirty;
         private bool sorting;
+        private bool selectFirst;
 
         public RadListElement()
         {
@@ -116,9 +117,10 @@ namespace Telerik.WinControls.UI
         public void EndUpdate()
         {
             if (updateLevel > 0 && --updateLevel == 0 && itemsDirty) OnItemsChanged();
+            if (updateLevel == 0 && selectFirst) SelectIndex(Items.Count > 0 ? 0 : -1);
         }
 
-        /// <summary>Makes the items again from the data source; the first one is selected.</summary>
+        /// <summary>Makes the items again from the data source; the first one is selected (under BeginUpdate, at EndUpdate).</summary>
         public void Rebind()
         {
             if (dataSource == null && Items.All(i => i.DataBoundItem == null)) return;
@@ -135,7 +137,8 @@ namespace Telerik.WinControls.UI
                 }
             }
             finally { EndUpdate(); }
-            if (Items.Count > 0) SelectIndex(0);
+            if (Items.Count > 0 && updateLevel > 0) selectFirst = true;
+            else if (Items.Count > 0) SelectIndex(0);
         }
 
         public int FindString(string text) => FindString(text, -1);
@@ -194,6 +197,7 @@ namespace Telerik.WinControls.UI
         /// <summary>Selects an index: SelectedIndexChanging may cancel; then the selection events follow.</summary>
         private void SelectIndex(int index, bool force = false)
         {
+            selectFirst = false;
             if (index == selectedIndex && !force) return;
             var changing = new PositionChangingCancelEventArgs(index);
             SelectedIndexChanging?.Invoke(this, changing);
