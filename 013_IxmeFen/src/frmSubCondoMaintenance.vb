@@ -173,7 +173,8 @@ Public Class frmSubCondoMaintenance
 
             Try
                 .BeginUpdate()
-                .DataSource = New BindingSource(dDictionary, Nothing)
+                ' A list, not the Dictionary itself: Mono's BindingSource throws over an empty Dictionary.
+                .DataSource = New BindingSource(dDictionary.ToList(), Nothing)
                 .DisplayMember = "Value"
                 .ValueMember = "Key"
                 With fraSubCondoCode
