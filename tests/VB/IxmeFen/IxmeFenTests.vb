@@ -346,10 +346,12 @@ Public Class IxmeFenTests
 
     <Fact>
     Public Sub ClosingTheSubdivisionIndexUntouchedWritesNoRecord()
-        ' Its Load stops under Mono (a BindingSource over a Dictionary), so only the close is run.
-        Using form As New frmSubCondoMaintenance
-            form.GetType().GetMethod("frmSubCondoMaintenance_FormClosing", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, New FormClosingEventArgs(CloseReason.UserClosing, False)})
-        End Using
+        ' A save prompt, had one come, is answered.
+        Answering(Sub()
+                      Dim form As New frmSubCondoMaintenance
+                      form.Show()
+                      form.Close()
+                  End Sub)
         Assert.Empty(New SubCondoDAL(company & "\DATA\", engine).GetRecord())
     End Sub
 
