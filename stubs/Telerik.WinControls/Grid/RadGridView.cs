@@ -646,7 +646,7 @@ namespace Telerik.WinControls.UI
                     else dgv.RowCount = display.Count;
                 }
                 dgv.ClearSelection();
-                for (int i = 0; i < display.Count; i++)
+                for (int i = 0; i < display.Count && i < dgv.RowCount; i++)
                     if (display[i].Kind == Kind.Data && display[i].Row.IsSelected) dgv.Rows[i].Selected = true;
                 if (currentRow != null && displayIndex.TryGetValue(currentRow, out var ci))
                 {
