@@ -311,14 +311,14 @@ Public Class SalesPersnDAL
             If OpenDatabase() Then
 
                 ' A number of 0 or less gets the last SALESNUMBR tag value plus 1, e.g. "17"
-                ' gives 18. An empty tag value gives 1, the same as in AddRecord; a
-                ' non-numeric value makes Convert.ToInt32 throw. A SALESNMBR of Nothing does
-                ' not pass this test, and .Value below then throws.
+                ' gives 18. A blank tag value (an empty table) gives 1, the same as in
+                ' AddRecord. A SALESNMBR of Nothing does not pass this test, and .Value below
+                ' then throws.
                 If entItem.SALESNMBR <= 0 Then
                     Dim lastId As String = _dbEngine.GetLastTagValue(_salesPersns, "SALESNUMBR")
                     If String.IsNullOrEmpty(lastId) Then lastId = "0"
 
-                    entItem.SALESNMBR = Convert.ToInt32(lastId) + 1
+                    entItem.SALESNMBR = Val(lastId) + 1
                 End If
 
                 ' Update Record
