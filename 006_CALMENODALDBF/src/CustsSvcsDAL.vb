@@ -184,7 +184,7 @@ Public Class CustsSvcsDAL
             If OpenDatabase() Then
 
                 'Get and increment last value reference
-                entItem.CSRVID = CLng(_dbEngine.GetLastTagValue(_custsSvcs, "CSRVID"))
+                entItem.CSRVID = CLng(Val(_dbEngine.GetLastTagValue(_custsSvcs, "CSRVID")))
                 ' The next ID is one past the highest on the CSRVID tag, e.g. a last value of 17
                 ' gives 18.
                 entItem.CSRVID += 1

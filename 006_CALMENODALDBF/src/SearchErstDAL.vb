@@ -156,10 +156,10 @@ Public Class SearchErstDAL
                 _retCode = _dbEngine.AddRecordStart(_searchErst)
 
                 If _retCode = 0 Then
-                    ' The ID is one more than the last tag value, so "41" gives 42. A value
-                    ' Convert.ToInt32 cannot parse throws after the add was started.
+                    ' The ID is one more than the last tag value, so "41" gives 42; a blank
+                    ' value (an empty table) gives 1.
                     Dim lastSearch As String = _dbEngine.GetLastTagValue(_searchErst, "SRCHSID")
-                    entItem.SRCHSID = Convert.ToInt32(lastSearch) + 1
+                    entItem.SRCHSID = Val(lastSearch) + 1
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_searchErst)
 

@@ -249,7 +249,7 @@ Partial Public Class PropertyDAL
         ' The new ident is one more than the highest PROPIDENT in the index, so a last value of 41
         ' gives 42. It must be read after OpenDatabase and before AddRecordStart, and the entity
         ' is given it before its fields are copied.
-        Dim newIdent As Long = (CType(_dbEngine.GetLastTagValue(_property, "PROPIDENT"), Double) + 1)
+        Dim newIdent As Long = (Val(_dbEngine.GetLastTagValue(_property, "PROPIDENT")) + 1)
         entProperty.PROPIDENT = newIdent
 
         ' Field values are only kept if they are set between AddRecordStart and AddRecordFinish.

@@ -479,7 +479,7 @@ Partial Public Class PropertyDAL
 
                     ' Example: a last indexed PROPIDENT of 41 gives 42. The new identifier is
                     ' written back into entProperty, so the caller can see it.
-                    Dim identNumber As Long = _dbEngine.GetLastTagValue(_property, "PROPIDENT") + 1
+                    Dim identNumber As Long = Val(_dbEngine.GetLastTagValue(_property, "PROPIDENT")) + 1
 
                     entProperty.PROPIDENT = identNumber
 

@@ -245,7 +245,7 @@ Public Class EndorsementDAL
                         ' A new ID is one more than the highest value in the ID tag, so a last ID
                         ' of 41 gives 42. The ID is written back to the caller's object, so the
                         ' caller can see it after the call.
-                        Dim newID As Long = CLng(CDbl(_dbEngine.GetLastTagValue(_endorsemnt, "ID")) + 1)
+                        Dim newID As Long = CLng(Val(_dbEngine.GetLastTagValue(_endorsemnt, "ID")) + 1)
                         entItem.ID = CInt(newID)
 
                         _retCode = _dbEngine.AddRecordStart(_endorsemnt)
