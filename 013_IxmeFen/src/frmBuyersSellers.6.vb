@@ -463,6 +463,7 @@ Partial Friend Class frmBuyersSellers
     Dim dtTime As DateTime = DateTime.Now
     Dim bsInfoBll As New BsInfoBLL(dataPath.databasesPath, dbEngine)
     FileInfo.Instance.BSINFO = bsInfoBll.GetRecord(FileInfo.Instance.CurrentFileNo)
+    bsInfo = FileInfo.Instance.BSINFO
 
     ' Parties are split by BSFLAG "B" or "S" and kept in BSORDER order, so the renumbering below
     ' follows the stored sequence.

@@ -36,7 +36,7 @@ Partial Friend Class frmBuyersSellers
 
     ''' <summary>
     ''' These parallel lists are typed on the BSINFO, BSCORP and FILENOTE entities and start empty,
-    ''' never Nothing.
+    ''' never Nothing. bsInfo takes the file's parties in LoadScreenValues, for the street popup.
     ''' </summary>
     Private bsInfo As New List(Of BSINFO)
     Private bsCorp As New List(Of BSCORP)
