@@ -806,8 +806,9 @@ Partial Public Class DocsPanelControl
             Call _imagePrint.Images.MoveNext()
 
             ' HasMorePages is decided from the index of the page just printed, compared with the
-            ' dialog's ToPage converted to a zero-based index.
-            If printedIndex < (e.PageSettings.PrinterSettings.ToPage - 1) Then
+            ' dialog's ToPage converted to a zero-based index, and with the last image, where
+            ' MoveNext stops.
+            If printedIndex < (Math.Min(e.PageSettings.PrinterSettings.ToPage, _imagePrint.Images.Count) - 1) Then
                 e.HasMorePages = True
             Else
                 e.HasMorePages = False
