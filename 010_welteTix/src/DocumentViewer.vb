@@ -864,7 +864,7 @@ Public Class DocumentViewer
         If _printingMultiplePages = True AndAlso _imagePrint.Images.CurrentImageIndex <= _imagePrint.Images.Count - 1 Then
             Dim printedIndex = _imagePrint.Images.CurrentImageIndex
             _imagePrint.Images.MoveNext()
-            If printedIndex < e.PageSettings.PrinterSettings.ToPage - 1 Then
+            If printedIndex < Math.Min(e.PageSettings.PrinterSettings.ToPage, _imagePrint.Images.Count) - 1 Then
                 e.HasMorePages = True
             Else
                 e.HasMorePages = False
