@@ -476,7 +476,8 @@ Partial Public Class DocsPanelControl
                     _imagePrint = wv
 
                     Dim pDoc As New PrintDocument
-                    pDoc.PrinterSettings = prFinal
+                    pDoc.PrinterSettings = CType(prFinal.Clone(), PrinterSettings)
+                    pDoc.PrinterSettings.ToPage = wv.Images.Count
                     pDoc.DocumentName = page.Text
 
                     AddHandler pDoc.PrintPage, AddressOf pDoc_PrintScaledPage
