@@ -183,12 +183,22 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub PrintingPicturePagesOneToThreePrintsThreePages()
+        Assert.Equal(3, PicturePagesPrinted(3))
+    End Sub
+
+    <Fact>
+    Public Sub PrintingPicturePagesOneToFiveOfThreeEndsAfterTheThird()
+        Assert.Equal(3, PicturePagesPrinted(5))
+    End Sub
+
+    ''' <summary>Pages printed from page 1 to toPage of the three-page picture, at most 10.</summary>
+    Private Function PicturePagesPrinted(toPage As Integer) As Integer
         Dim t = ThreePagePicture()
         Dim p = t.p, viewer = t.viewer
         viewer.Images.CurrentImageIndex = 0
         GetType(DocsPanelControl).GetField("_imagePrint", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(p, viewer)
         GetType(DocsPanelControl).GetField("_printingMultiplePages", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(p, True)
-        Dim range As New Printing.PrinterSettings With {.FromPage = 1, .ToPage = 3}
+        Dim range As New Printing.PrinterSettings With {.FromPage = 1, .ToPage = toPage}
         Dim pages = 0
         Using sheet As New Bitmap(85, 110), g = Graphics.FromImage(sheet)
             Dim args As Printing.PrintPageEventArgs
@@ -198,8 +208,8 @@ Public Class ViewerTests
                 pages += 1
             Loop While args.HasMorePages AndAlso pages < 10
         End Using
-        Assert.Equal(3, pages)
-    End Sub
+        Return pages
+    End Function
 
     <Fact>
     Public Sub TheWindowShowsForABranchWithNoRecentFilesList()
