@@ -316,7 +316,6 @@ Public Class SalesPersnDAL
                 ' then throws.
                 If entItem.SALESNMBR <= 0 Then
                     Dim lastId As String = _dbEngine.GetLastTagValue(_salesPersns, "SALESNUMBR")
-                    If String.IsNullOrEmpty(lastId) Then lastId = "0"
 
                     entItem.SALESNMBR = Val(lastId) + 1
                 End If
