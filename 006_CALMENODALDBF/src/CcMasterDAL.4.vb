@@ -8,12 +8,11 @@ Partial Public Class CcMasterDAL
     ''' shows a message box and rethrows, so a partly read record is never returned.
     ''' </summary>
     Private Function Get_Field_Values() As CCMasterExt
-        ' Created before the Try so that Return always has an object to hand back, even when the
-        ' first read fails.
+        ' Starts from the defaults set by Initialize_Field_Values.
         Dim ce As CCMasterExt = Initialize_Field_Values()
         Try
             ' Reads run strictly top to bottom. A conversion that throws skips every later
-            ' assignment, so moving a line changes which properties survive a bad record.
+            ' assignment, and the error is rethrown below.
             With ce
                 .FILENO = _dbEngine.GetFieldValue_String(_fileNo)
                 .TRACKNAME = _dbEngine.GetFieldValue_String(_trackName)
