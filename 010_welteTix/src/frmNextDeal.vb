@@ -451,11 +451,6 @@ Public Class frmNextDeal
                     record.Cells(3).Value = documentId
                     record.Cells(0).Value = 0
                 End If
-                ' Every checked row was given a type before any upload started.
-                If doc.documentType = String.Empty Then
-                    MsgBox("Please select document Type", MsgBoxStyle.Critical, Text)
-                    Exit Sub
-                End If
                 req.documentList.Add(doc)
             End If
 
