@@ -239,7 +239,8 @@ Partial Public Class PropertyDAL
     End Function
 
     ''' <summary>
-    ''' Returns the ident given to the new record. The file number is stored upper-case.
+    ''' Returns the ident given to the new record, or -1 when the table does not open or a field
+    ''' cannot be set. The file number is stored upper-case.
     ''' </summary>
     Public Function CreateNewRecord(entProperty As [PROPERTY], fileNo As String) As Long
         fileNo = fileNo.ToUpper
