@@ -89,34 +89,7 @@ Partial Public Class DocsPanelControl
                         Select Case ext
                             Case ".docx", ".doc", ".rtf", ".txt", ".xml"
                                 ''Documents final type
-                                Using tx As New TXTextControl.ServerTextControl
-                                    ' The server control has no window, so Create is needed before
-                                    ' Load.
-                                    tx.Create()
-                                    tx.Clear()
-                                    ' Formatting against the display keeps the layout independent
-                                    ' of the installed printers.
-                                    tx.FormattingPrinter = "Display"
-                                    Select Case ext.ToUpper
-                                        Case ".DOC"
-                                            tx.Load(selectedEmailDoc.FullName, StreamType.MSWord)
-                                        Case ".DOCX"
-                                            tx.Load(selectedEmailDoc.FullName, StreamType.WordprocessingML)
-                                        Case ".TXT"
-                                            tx.Load(selectedEmailDoc.FullName, StreamType.PlainText)
-                                        Case ".RTF"
-                                            Dim loadSettings As New TXTextControl.LoadSettings
-                                            ' ValidateFormat makes the load check that the file
-                                            ' really is RTF.
-                                            loadSettings.ValidateFormat = True
-                                            tx.Load(selectedEmailDoc.FullName, StreamType.RichTextFormat, loadSettings)
-                                        Case ".XML"
-                                            ' XML is loaded as plain text, so the PDF shows the
-                                            ' raw markup.
-                                            tx.Load(selectedEmailDoc.FullName, StreamType.PlainText)
-                                    End Select
-                                    tx.Save(attachment.FileName, StreamType.AdobePDF)
-                                End Using
+                                SaveDocumentFileAsPdf(selectedEmailDoc.FullName, ext, attachment.FileName)
 
                             Case ".bmp", ".dcx", ".dxf", ".eps", ".fpx", ".gif", ".img", ".jpg", ".jpeg", ".jp2", ".pcd", ".pcx", ".png", ".tga",
                              ".tif", ".tiff", ".wmf", ".wpg"
@@ -162,8 +135,11 @@ Partial Public Class DocsPanelControl
 
     Private Sub SaveDocumentFileAsPdf(sourcePath As String, ext As String, pdfPath As String)
         Using tx As New TXTextControl.ServerTextControl
+            ' The server control has no window, so Create is needed before Load.
             tx.Create()
             tx.Clear()
+            ' Formatting against the display keeps the layout independent of the installed
+            ' printers.
             tx.FormattingPrinter = "Display"
             Select Case ext.ToUpper
                 Case ".DOC"
@@ -172,9 +148,11 @@ Partial Public Class DocsPanelControl
                     tx.Load(sourcePath, StreamType.WordprocessingML)
                 Case ".RTF"
                     Dim loadSettings As New TXTextControl.LoadSettings
+                    ' ValidateFormat makes the load check that the file really is RTF.
                     loadSettings.ValidateFormat = True
                     tx.Load(sourcePath, StreamType.RichTextFormat, loadSettings)
                 Case ".TXT", ".XML"
+                    ' XML is loaded as plain text, so the PDF shows the raw markup.
                     tx.Load(sourcePath, StreamType.PlainText)
             End Select
             tx.Save(pdfPath, StreamType.AdobePDF)
