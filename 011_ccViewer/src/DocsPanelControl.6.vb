@@ -644,8 +644,8 @@ Partial Public Class DocsPanelControl
 
                 Dim pg As Integer = 0
 
-                ' A typed 0 stays 0 and is raised to 1 by the clamps below.
-                If txtBox.Text <> "0" Then Integer.TryParse(txtBox.Text, pg)
+                ' A typed 0, or a box with no number, leaves 0, which the clamps below raise to 1.
+                Integer.TryParse(txtBox.Text, pg)
 
                 If uxViewerPageView.SelectedPage Is Nothing = False Then
 
