@@ -111,8 +111,8 @@ Partial Public Class DocsPanelControl
                             startInfo.Verb = "open"
                             oDocs.Opened = String.Empty
                             Process.Start(startInfo)
-                            ' Same early exit as for an external PDF. Video files never reach the
-                            ' tab and toolbar code below.
+                            ' Same skip to the next row as for an external PDF. Video files never
+                            ' reach the tab and toolbar code below.
                             Continue For
                         End If
 
