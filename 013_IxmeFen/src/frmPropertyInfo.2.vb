@@ -153,20 +153,15 @@ Partial Public Class frmPropertyInfo
 		Try
 
 			If fileName.ToLower.IndexOf("https:") > -1 Then
-				Dim objWebClient As New System.Net.WebClient()
-				Using objWebClient
+				Using objWebClient As New System.Net.WebClient()
 					Dim arrRequestedHTML() As Byte
 					arrRequestedHTML = objWebClient.DownloadData(fileName)
 					' ASCII decoding turns every non-ASCII byte into "?".
 					htmlString = System.Text.Encoding.ASCII.GetString(arrRequestedHTML)
 				End Using
 			Else
-				Dim objStreamReader As IO.StreamReader
-				objStreamReader = New IO.StreamReader(fileName)
-				Using objStreamReader
+				Using objStreamReader As New IO.StreamReader(fileName)
 					htmlString = objStreamReader.ReadToEnd()
-
-					objStreamReader.Close()
 				End Using
 			End If
 
