@@ -255,8 +255,7 @@ Partial Public Class frmPropertyInfo
 		If response.taxYear Is Nothing OrElse response.taxYear = "" OrElse response.taxYear.Length <> 4 Then
 			txtPropertyTaxYear.SetToNullValue()
 		Else
-			Dim taxYr As Integer = CInt(response.taxYear)
-			txtPropertyTaxYear.Value = New DateTime(taxYr, DateTime.Now.Month, Math.Min(DateTime.Now.Day, DateTime.DaysInMonth(taxYr, DateTime.Now.Month)))
+			txtPropertyTaxYear.Value = DateTime.Today.AddYears(CInt(response.taxYear) - DateTime.Today.Year)
 		End If
 		txtLand.Value = response.asLand
 		txtImprovements.Value = response.asImprovements
