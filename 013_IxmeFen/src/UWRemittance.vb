@@ -71,7 +71,6 @@ Public Class UWCodes
                         .dOwnerRemitPercent = Convert.ToDouble(sLI)
                     End If
                 End With
-                objIn.Close()
             End If
 
             ' Four locations are tried, most specific first: code/state/area, code/state, code,
