@@ -336,10 +336,9 @@ Public Class IxmeFenTests
         Assert.True(reps.AddUpdateRecord(New CALMENO.DAL.EDMX.SALESPERSN With {.SALESNMBR = 1, .SALESNAME = "Bob Ray"}))
         Using form As New frmPrefixJoining With {.iPrefixDataBase = ListsDatabases.iMarketingReps_ListsDB}
             form.Show()
-            Dim press = Sub(name As String) form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
-            press("btnNew_Click")
+            Invoke(form, "btnNew_Click", Nothing, EventArgs.Empty)
             form.Controls.Find("txtPrefixJoining", True)(0).Text = "Ann Lee"
-            press("cmdOK_Click")
+            Invoke(form, "cmdOK_Click", Nothing, EventArgs.Empty)
         End Using
         Assert.Equal({"Ann Lee", "Bob Ray"}, reps.GetRecord().Select(Function(r) r.SALESNAME.Trim()).OrderBy(Function(n) n))
     End Sub
