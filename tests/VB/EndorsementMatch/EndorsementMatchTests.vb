@@ -94,17 +94,13 @@ Public Class EndorsementMatchTests
             SetField(form, "dbEngine", engine)
             LoadSide(form, "Standard", standard, "FNT", "CA", "LA")
             LoadSide(form, "Client", client, "100", "CA", "LA")
-            Using closer As New Timer With {.Interval = 100}
-                AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList().ForEach(Sub(f) f.Close())
-                closer.Start()
-                Dim start = GetType(MainForm).GetMethod("uxStart_Click", BindingFlags.Instance Or BindingFlags.NonPublic)
-                start.Invoke(form, {Nothing, EventArgs.Empty})
-                ' Then the same standard records go to the client's other code.
-                For Each pick In {("Codes", "200"), ("States", "CA"), ("Areas", "LA")}
-                    CType(Member(form, "uxClient" & pick.Item1), Telerik.WinControls.UI.RadDropDownList).SelectedValue = pick.Item2
-                Next
-                start.Invoke(form, {Nothing, EventArgs.Empty})
-            End Using
+            ' Each merge ends with a message box, which is closed.
+            Answering(Sub() Invoke(form, "uxStart_Click", Nothing, EventArgs.Empty))
+            ' Then the same standard records go to the client's other code.
+            For Each pick In {("Codes", "200"), ("States", "CA"), ("Areas", "LA")}
+                CType(Member(form, "uxClient" & pick.Item1), Telerik.WinControls.UI.RadDropDownList).SelectedValue = pick.Item2
+            Next
+            Answering(Sub() Invoke(form, "uxStart_Click", Nothing, EventArgs.Empty))
         End Using
 
         Dim rows = New ccEndorsementMatch.EndorsementDAL(client, engine).GetRecord().Select(Function(r) $"{r.UWCODE} {r.NAME} {r.RNDFACTOR}").OrderBy(Function(r) r).ToList()
