@@ -196,8 +196,8 @@ Public Class ViewerTests
         Dim t = ThreePagePicture()
         Dim p = t.p, viewer = t.viewer
         viewer.Images.CurrentImageIndex = 0
-        GetType(DocsPanelControl).GetField("_imagePrint", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(p, viewer)
-        GetType(DocsPanelControl).GetField("_printingMultiplePages", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(p, True)
+        SetMember(p, "_imagePrint", viewer)
+        SetMember(p, "_printingMultiplePages", True)
         Dim range As New Printing.PrinterSettings With {.FromPage = 1, .ToPage = toPage}
         Dim pages = 0
         Using sheet As New Bitmap(85, 110), g = Graphics.FromImage(sheet)
