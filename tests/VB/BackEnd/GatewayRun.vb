@@ -166,7 +166,7 @@ End Class
 ''' partners (notes the partner buttons), partner (clicks one), set (a control's text), pick (a list's
 ''' index, once the list has it), tick and untick (checks or unchecks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
 ''' ',' between them), ticks (notes a grid's first column, 1 for a ticked row), cell (clicks a grid row's cell, a command
-''' cell's button among them, once the grid has the row), paints (notes how often a grid painted over the next second), page (selects a page view's page by name), note (notes a control's text), await (waits until a control
+''' cell's button among them, once the grid has the row), paints (notes how often a grid painted in the second after a second to settle), page (selects a page view's page by name), note (notes a control's text), await (waits until a control
 ''' shows the text, then notes it), close.
 ''' </summary>
 Public Class GatewayJob
@@ -271,9 +271,9 @@ Public Class GatewayJob
                         Dim view = control.Controls.OfType(Of DataGridView)().First()
                         If since = Nothing Then
                             since = Date.Now
-                            AddHandler view.Paint, Sub(o, e) painted += 1
+                            AddHandler view.Paint, Sub(o, e) If Date.Now >= since.AddSeconds(1) Then painted += 1
                         End If
-                        If Date.Now < since.AddSeconds(1) Then Return
+                        If Date.Now < since.AddSeconds(2) Then Return
                         noted.Add("paints: " & painted)
                     Case "note"
                         noted.Add(s(2) & ": " & control.Text)
