@@ -168,13 +168,13 @@ namespace CALMENO.DAL
 
                         // Iterates stored rows; stored rows with no incoming match are not
                         // deleted.
-                        foreach (var bsinfo in fb)
+                        foreach (var dbbs in fb)
                         {
 
-                            bsinfo.CCMasterID = ccMasterID;
-                            var dbbs = Buyers.Where(i => i.BSORDER == bsinfo.BSORDER).FirstOrDefault();
+                            dbbs.CCMasterID = ccMasterID;
+                            var bsinfo = Buyers.Where(i => i.BSORDER == dbbs.BSORDER).FirstOrDefault();
 
-                            if (dbbs == null)
+                            if (bsinfo == null)
                             {
                                 continue;
 
@@ -182,11 +182,11 @@ namespace CALMENO.DAL
                             }
                             else
                             {
-                                dbbs.CCMasterID = ccMasterID;
-                                dbbs.BSInfoID = bsinfo.BSInfoID;
-                                ent.Entry(bsinfo).State = EntityState.Detached;
-                                ent.BSINFOes.Attach(dbbs);
-                                ent.Entry(dbbs).State = EntityState.Modified;
+                                bsinfo.CCMasterID = ccMasterID;
+                                bsinfo.BSInfoID = dbbs.BSInfoID;
+                                ent.Entry(dbbs).State = EntityState.Detached;
+                                ent.BSINFOes.Attach(bsinfo);
+                                ent.Entry(bsinfo).State = EntityState.Modified;
                             }
 
 
@@ -257,13 +257,13 @@ namespace CALMENO.DAL
                     else if (Sellers.Count() < fs.Count())
                     {
 
-                        foreach (var bsinfo in fs)
+                        foreach (var dbbs in fs)
                         {
 
-                            bsinfo.CCMasterID = ccMasterID;
-                            var dbbs = Sellers.Where(i => i.BSORDER == bsinfo.BSORDER).FirstOrDefault();
+                            dbbs.CCMasterID = ccMasterID;
+                            var bsinfo = Sellers.Where(i => i.BSORDER == dbbs.BSORDER).FirstOrDefault();
 
-                            if (dbbs == null)
+                            if (bsinfo == null)
                             {
                                 continue;
 
@@ -271,11 +271,11 @@ namespace CALMENO.DAL
                             }
                             else
                             {
-                                dbbs.CCMasterID = ccMasterID;
-                                dbbs.BSInfoID = bsinfo.BSInfoID;
-                                ent.Entry(bsinfo).State = EntityState.Detached;
-                                ent.BSINFOes.Attach(dbbs);
-                                ent.Entry(dbbs).State = EntityState.Modified;
+                                bsinfo.CCMasterID = ccMasterID;
+                                bsinfo.BSInfoID = dbbs.BSInfoID;
+                                ent.Entry(dbbs).State = EntityState.Detached;
+                                ent.BSINFOes.Attach(bsinfo);
+                                ent.Entry(bsinfo).State = EntityState.Modified;
                             }
 
 
