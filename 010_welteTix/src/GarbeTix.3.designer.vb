@@ -1,4 +1,0 @@
-Partial Class GarbeTix
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
