@@ -8,7 +8,7 @@ Imports System.Xml.Serialization
 ''' The shared helpers that 010's classes and the programs that use 010 call as
 ''' welteTix.HelperFunctions. This part holds the rules that need no dialog: file names, phone
 ''' numbers, state names, addresses, RTF text, times, the Boolean/Integer flags, buyer/seller
-''' name phrases, closing types, Westcor keys and XML. HelperFunctions.2.vb holds the members
+''' name phrases, closing types, Westcor keys and XML. HelperFunctions.DialogsAndDocuments.vb holds the members
 ''' that show dialogs, bind grids or reach the back end and the cloud store.
 ''' </summary>
 Partial Public Class HelperFunctions
