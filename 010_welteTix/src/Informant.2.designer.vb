@@ -1,4 +1,0 @@
-Partial Class Informant
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
