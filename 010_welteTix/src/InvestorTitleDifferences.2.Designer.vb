@@ -1,4 +1,0 @@
-Partial Class InvestorTitleDifferences
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
