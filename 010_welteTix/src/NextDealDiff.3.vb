@@ -1,4 +1,0 @@
-Partial Public Class NextDealDiff
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
