@@ -1,4 +1,0 @@
-Partial Class PartnerEmailForm
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
