@@ -92,7 +92,7 @@ Partial Public Class HelperFunctions
     Public Shared Sub ResizeGridColumns(ByVal grid As RadGridView)
         grid.AutoSizeColumnsMode = GridViewAutoSizeColumnsMode.None
         For Each column As GridViewDataColumn In grid.Columns
-            Select Case CType(column, RadObject).RadObjectType.Name
+            Select Case column.RadObjectType.Name
                 Case "GridViewCommandColumn", "GridViewCheckBoxColumn", "GridViewImageColumn"
                     column.MinWidth = column.Width
                     column.MaxWidth = column.Width
