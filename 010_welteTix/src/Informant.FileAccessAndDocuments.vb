@@ -501,7 +501,7 @@ Partial Public Class Informant
     Private Sub uxFileNotesGrid_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles uxFileNotesGrid.ValueChanged
         If _loading Then Exit Sub
         If TypeOf uxFileNotesGrid.ActiveEditor Is RadCheckBoxEditor Then
-            Dim editorValue As Object = (TryCast(uxFileNotesGrid.ActiveEditor, IValueEditor)).Value
+            Dim editorValue As Object = uxFileNotesGrid.ActiveEditor.Value
             ' The checkbox editor gives 0 when unchecked and 1 when checked. Any other value is
             ' ignored.
             If editorValue = 0 Then
