@@ -260,7 +260,7 @@ Public Class JalsaLorBackTitle
                         tabStops.Clear()
                         For x = 1 To 14
                             tabPosition = tabPosition + tabWidths
-                            tabStops.Add(CInt(tabPosition))
+                            tabStops.Add(tabPosition)
                         Next
                         Dim fileText As String = String.Empty
                         fileText = File.ReadAllText(filePath)
