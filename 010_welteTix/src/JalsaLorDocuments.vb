@@ -978,9 +978,9 @@ Public Class JalsaLorDocuments
         Else
             ' Grid cell elements are reused as rows scroll. The icon and layout set for
             ' DocumentName cells must be cleared here, or they would show up in other columns.
-            CType(e.CellElement, LightVisualElement).ResetValue(LightVisualElement.ImageProperty, ValueResetFlags.Local)
-            CType(e.CellElement, LightVisualElement).ResetValue(LightVisualElement.ImageAlignmentProperty, ValueResetFlags.Local)
-            CType(e.CellElement, LightVisualElement).ResetValue(LightVisualElement.TextImageRelationProperty, ValueResetFlags.Local)
+            e.CellElement.ResetValue(LightVisualElement.ImageProperty, ValueResetFlags.Local)
+            e.CellElement.ResetValue(LightVisualElement.ImageAlignmentProperty, ValueResetFlags.Local)
+            e.CellElement.ResetValue(LightVisualElement.TextImageRelationProperty, ValueResetFlags.Local)
         End If
     End Sub
 
