@@ -43,8 +43,8 @@ Public Class JudgmentsDAL
     'Judgments Database
     Private Function Initialize_Field_Values() As JUDGMENT
         ' JUDGIDENT -1 and null dates mark values that have not been read.
-        Dim _judgments As JUDGMENT = New JUDGMENT With {.JUDGIDENT = CType(-1, Integer?), .JUDGPLAIN = String.Empty, .JUDGDEFEND = String.Empty, .JUDGTYPE = String.Empty, .JUDGAMOUNT = 0D, _
-            .JUDGBKPG = String.Empty, .JUDGDATE = CType(Nothing, Date?), .JUDGRECDAT = CType(Nothing, Date?), .JUDGNUMBER = String.Empty, .JUDGINFO = String.Empty, .JUDGPAGE = String.Empty}
+        Dim _judgments As JUDGMENT = New JUDGMENT With {.JUDGIDENT = -1, .JUDGPLAIN = String.Empty, .JUDGDEFEND = String.Empty, .JUDGTYPE = String.Empty, .JUDGAMOUNT = 0D, _
+            .JUDGBKPG = String.Empty, .JUDGDATE = Nothing, .JUDGRECDAT = Nothing, .JUDGNUMBER = String.Empty, .JUDGINFO = String.Empty, .JUDGPAGE = String.Empty}
 
         Return _judgments
     End Function
