@@ -379,8 +379,8 @@ Partial Public Class MainForm
         If e.Button = MouseButtons.Right Then
             Dim cmd = DirectCast(sender, CommandBarButton)
             c.Tag = cmd
-            CType(cmd, RadItem).Select()
-            CType(cmd, RadElement).Focus()
+            cmd.Select()
+            cmd.Focus()
 
             ' The cursor position is converted to the form's client coordinates, and the menu
             ' is shown relative to the form.
