@@ -188,9 +188,9 @@ Public Class NexsysDocument
         Else
             ' Grid cell elements are reused for other columns, so an icon set for DocName must be
             ' cleared here or it would show in the wrong cell.
-            DirectCast(e.CellElement, Telerik.WinControls.RadObject).ResetValue(Telerik.WinControls.UI.LightVisualElement.ImageProperty, Telerik.WinControls.ValueResetFlags.Local)
-            DirectCast(e.CellElement, Telerik.WinControls.RadObject).ResetValue(Telerik.WinControls.UI.LightVisualElement.ImageAlignmentProperty, Telerik.WinControls.ValueResetFlags.Local)
-            DirectCast(e.CellElement, Telerik.WinControls.RadObject).ResetValue(Telerik.WinControls.UI.LightVisualElement.TextImageRelationProperty, Telerik.WinControls.ValueResetFlags.Local)
+            e.CellElement.ResetValue(Telerik.WinControls.UI.LightVisualElement.ImageProperty, Telerik.WinControls.ValueResetFlags.Local)
+            e.CellElement.ResetValue(Telerik.WinControls.UI.LightVisualElement.ImageAlignmentProperty, Telerik.WinControls.ValueResetFlags.Local)
+            e.CellElement.ResetValue(Telerik.WinControls.UI.LightVisualElement.TextImageRelationProperty, Telerik.WinControls.ValueResetFlags.Local)
         End If
     End Sub
 
