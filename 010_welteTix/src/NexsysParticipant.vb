@@ -69,7 +69,7 @@ Public Class NexsysParticipant
 
     Private Sub uxBuyerseller_CommandCellClick(sender As Object, e As GridViewCellEventArgs) Handles uxBuyerseller.CommandCellClick
         ' The grid is bound to a List(Of BSINFO), so each row's DataBoundItem is a BSINFO.
-        Dim info = CType(CType(e, GridViewCellEventArgs).Row.DataBoundItem, ccLink.BSINFO)
+        Dim info = CType(e.Row.DataBoundItem, ccLink.BSINFO)
         txtFirstName.Text = info.BSFIRST
         txtLastName.Text = info.BSLASTNAME
         txtMiddleName.Text = info.BSMIDDLE
