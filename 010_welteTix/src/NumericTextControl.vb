@@ -94,10 +94,10 @@ Class NumericTextControl
                     UpdateText(buildText)
                     e.Handled = True
                 Else
-                    If Not e.KeyChar = "" & vbBack & "" Then
+                    If Not e.KeyChar = vbBack Then
                         ' Enter reformats the text and is left unhandled. Every other key is
                         ' swallowed.
-                        If e.KeyChar = ChrW(13) Then
+                        If e.KeyChar = ControlChars.Cr Then
                             UpdateText(buildText)
                         Else
                             e.Handled = True
