@@ -289,7 +289,7 @@ Partial Public Class PayoffTrackingForm
             End If
             ' Icons are cached per extension, so the shell lookup runs once per extension.
             If Not ImageList1.Images.ContainsKey(extension) Then
-                ImageList1.Images.Add(extension, DirectCast(IconClass.GetSmallIconFromExtension(extension).ToBitmap(), Image))
+                ImageList1.Images.Add(extension, IconClass.GetSmallIconFromExtension(extension).ToBitmap())
             End If
             e.CellElement.Image = ImageList1.Images(extension)
             e.CellElement.ImageAlignment = ContentAlignment.MiddleLeft
