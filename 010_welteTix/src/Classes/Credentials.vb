@@ -183,7 +183,7 @@ Namespace Classes
                 request.Timeout = 60 * 1000
                 request.ContentType = "application/json"
 
-                ' Bug fix: 470 Can't validate.  This codeblock added to fix problems with .Net and TLS 1.2
+                ' This codeblock fixes problems with .Net and TLS 1.2 (the connection couldn't validate)
                 System.Net.ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12 'apply policies
 
                 ' Get the response.
@@ -220,7 +220,7 @@ Namespace Classes
                 request.Timeout = 60 * 1000
                 request.ContentType = "application/json"
 
-                ' Bug fix: 470 Can't validate.  This codeblock added to fix problems with .Net and TLS 1.2
+                ' This codeblock fixes problems with .Net and TLS 1.2 (the connection couldn't validate)
                 System.Net.ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12 'apply policies
 
                 ' Get the response.
@@ -259,7 +259,7 @@ Namespace Classes
                 api.Timeout = 60 * 1000
                 api.ContentType = "application/json"
 
-                ' Bug fix: 470 Can't validate.  This codeblock added to fix problems with .Net and TLS 1.2
+                ' This codeblock fixes problems with .Net and TLS 1.2 (the connection couldn't validate)
                 System.Net.ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12 'apply policies
 
                 ' Serialize the request
@@ -358,7 +358,7 @@ Namespace Classes
                 request.Timeout = 60 * 1000
                 request.ContentType = "application/json"
 
-                ' Bug fix: 470 Can't validate.  This codeblock added to fix problems with .Net and TLS 1.2
+                ' This codeblock fixes problems with .Net and TLS 1.2 (the connection couldn't validate)
                 System.Net.ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls Or SecurityProtocolType.Tls11 Or SecurityProtocolType.Tls12 'apply policies
 
                 ' The actual POST content.  Serialize the request
