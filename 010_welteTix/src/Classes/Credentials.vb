@@ -38,7 +38,7 @@ Namespace Classes
                 ' that SaveLinkCredentials passed to Encrypt.
                 results.userPassword = m.Decrypt(branch.BrariZaPassword, branch.BrariZaUser)
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString, "GetLinkCredentials")
+                MessageBox.Show(ex.Message, "GetLinkCredentials")
             End Try
 
             Return results
@@ -332,7 +332,7 @@ Namespace Classes
                     End If
                 Next
             Catch ex As Exception
-                MessageBox.Show(ex.Message.ToString, "SaveLinkCredentials")
+                MessageBox.Show(ex.Message, "SaveLinkCredentials")
             End Try
 
         End Sub
