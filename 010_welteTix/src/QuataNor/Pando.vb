@@ -21,12 +21,12 @@ Public Class Pando
             myResponse.success = False
             Return myResponse
         End If
-        Dim test As Object = New With {
+        Dim credentials As Object = New With {
             .userName = userName,
             .password = password
         }
 
-        Dim postString As String = JsonConvert.SerializeObject(test)
+        Dim postString As String = JsonConvert.SerializeObject(credentials)
         Dim responseString As String = SendHttpRequest("POST", "", GetPandoBaseURL() & "Authorization/token", postString)
         If Not responseString.StartsWith("ERROR") Then
             ' On success, orderId carries the token text that SendHttpRequest extracted.
