@@ -1,4 +1,0 @@
-Partial Class PremCalc
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
