@@ -1,4 +1,0 @@
-Partial Class frmPlayersQuickEdit
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
