@@ -499,7 +499,7 @@ Public Class SpeedText
                 e.Handled = True
                 r.SelectionStart = r.Text.Length
             End If
-        ElseIf Asc(e.KeyChar) = 8 OrElse Convert.ToChar(Keys.Back) = e.KeyChar Then
+        ElseIf Asc(e.KeyChar) = Keys.Back OrElse Convert.ToChar(Keys.Back) = e.KeyChar Then
 
             ' Backspace is handled manually. It removes the single character before the caret,
             ' regardless of any selection length.
