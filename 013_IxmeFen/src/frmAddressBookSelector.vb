@@ -112,7 +112,7 @@ Public Class frmAddressBookSelector
         ' Enter is swallowed as a character (code 0 sets Handled). Characters typed into
         ' txtCardCode are upper-cased.
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        If KeyAscii = 13 Then
+        If KeyAscii = Keys.Enter Then
             KeyAscii = 0
         ElseIf Me.ActiveControl.Name = "txtCardCode" Then
             KeyAscii = UpperCaseAscii(KeyAscii)
