@@ -134,7 +134,7 @@ Partial Friend Class frmBuyersSellers
             ' The Enter character (13) becomes 0 and is marked handled, so the control never
             ' receives the keystroke that KeyDown has already turned into a Tab.
             Dim KeyAscii As Integer = Asc(e.KeyChar)
-            If KeyAscii = 13 Then KeyAscii = 0
+            If KeyAscii = Keys.Enter Then KeyAscii = 0
             e.KeyChar = Chr(KeyAscii)
             If KeyAscii = 0 Then e.Handled = True
         End If
