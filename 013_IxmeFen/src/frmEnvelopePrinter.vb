@@ -117,11 +117,11 @@ Partial Public Class frmEnvelopePrinter
 
         ' KeyPreview is on, so the form sees Enter before the controls do. Enter is swallowed
         ' unless bMultilineText is set.
-        If KeyAscii = 13 Then 'enter key
+        If KeyAscii = Keys.Enter Then 'enter key
             If bMultilineText = False Then
                 KeyAscii = 0
             End If
-        ElseIf KeyAscii = 27 Then 'esc key
+        ElseIf KeyAscii = Keys.Escape Then 'esc key
             Me.Close()
         End If
 
