@@ -95,7 +95,7 @@ Public Class frmNewAppt
         On Error Resume Next
         ' KeyPreview lets the form see Enter first and turn it into a Tab to move to the next
         ' field.
-        If KeyCode = 13 Then 'treat enter as tab key
+        If KeyCode = Keys.Enter Then 'treat enter as tab key
             System.Windows.Forms.SendKeys.Send("{Tab}")
         End If
 
@@ -106,7 +106,7 @@ Public Class frmNewAppt
 
 
         ' The Enter character is swallowed so it does not reach the focused control after the Tab.
-        If KeyAscii = 13 Then KeyAscii = 0
+        If KeyAscii = Keys.Enter Then KeyAscii = 0
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then
             eventArgs.Handled = True
@@ -157,7 +157,7 @@ Public Class frmNewAppt
             If CalItem.ItemSeqn = 0 Then
                 Prompt = "Warning - No description for appointment..."
                 nResponse = MsgBox(Prompt, MsgBoxStyle.Question + MsgBoxStyle.OkCancel, Text)
-                If nResponse = 2 Then Exit Sub
+                If nResponse = MsgBoxResult.Cancel Then Exit Sub
 
             End If
         End If
