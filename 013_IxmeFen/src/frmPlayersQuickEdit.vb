@@ -303,7 +303,7 @@ Partial Public Class frmPlayersQuickEdit
         ' so it is never passed on to the focused control. Every other character is written back
         ' unchanged.
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        If KeyAscii = 13 Then
+        If KeyAscii = Keys.Enter Then
             KeyAscii = 0
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
