@@ -353,7 +353,7 @@ Partial Public Class frmPropertyInfo
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
 		On Error Resume Next
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			'Used to tab from multiline
 
 			If Not CBool(txtOtherInfo.SelectionStart) Then
@@ -408,7 +408,7 @@ Partial Public Class frmPropertyInfo
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
 		On Error Resume Next
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			'Used to tab from multiline
 
 			If Not CBool(txtShortLegal.SelectionStart) Then
@@ -439,7 +439,7 @@ Partial Public Class frmPropertyInfo
 		Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
 		On Error Resume Next
-		If KeyAscii = 13 Then
+		If KeyAscii = Keys.Enter Then
 			'Used to tab from multiline
 
 			If Not CBool(txtTaxesShown.SelectionStart) Then
