@@ -388,7 +388,7 @@ Partial Public Class frmPropertyInfo
 		If Not bMultiLineTextWithFocus Then
 			' Swallowing the Enter character keeps it out of the control, since KeyDown already
 			' turned it into a Tab.
-			If KeyAscii = 13 Then    ' Enter key
+			If KeyAscii = Keys.Enter Then    ' Enter key
 				KeyAscii = 0
 			End If
 		End If
