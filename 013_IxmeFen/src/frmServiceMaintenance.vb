@@ -90,7 +90,7 @@ Friend Class frmServiceMaintenance
 		If Not bGridHasFocus Then
 			' Swallows the Enter character that KeyDown already turned into a Tab, so the control
 			' does not receive it.
-			If KeyAscii = 13 Then KeyAscii = 0
+			If KeyAscii = Keys.Enter Then KeyAscii = 0
 		End If
 		eventArgs.KeyChar = Chr(KeyAscii)
 		If KeyAscii = 0 Then
