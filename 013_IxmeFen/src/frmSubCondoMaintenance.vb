@@ -66,7 +66,7 @@ Public Class frmSubCondoMaintenance
     Private Sub frmSubCondoMaintenance_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = CShort(Asc(eventArgs.KeyChar))
         ' The Enter character is swallowed so it never reaches the focused control.
-        If KeyAscii = 13 Then KeyAscii = 0
+        If KeyAscii = Keys.Enter Then KeyAscii = 0
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then eventArgs.Handled = True
     End Sub
