@@ -101,7 +101,7 @@ Partial Friend Class frmUWMaintenance
         If gridHasFocus = False Then
             ' KeyDown has already sent a Tab for this Enter; dropping the carriage return stops it
             ' from also reaching the focused control.
-            If KeyAscii = 13 Then KeyAscii = 0
+            If KeyAscii = Keys.Enter Then KeyAscii = 0
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then
