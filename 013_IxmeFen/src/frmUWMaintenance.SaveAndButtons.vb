@@ -177,7 +177,7 @@ Partial Friend Class frmUWMaintenance
 
         ' Backspace (8) clears the whole state selection and the area instead of deleting one
         ' character.
-        If KeyAscii = 8 Then
+        If KeyAscii = Keys.Back Then
             cboAddState.SelectedIndex = -1
             txtAddArea.Text = String.Empty
         End If
