@@ -291,7 +291,7 @@ GroupFileFailed:
     End Sub
     Private Sub txtGroupName_KeyPress(eventSender As Object, eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtGroupName.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        If KeyAscii = 13 Then
+        If KeyAscii = Keys.Enter Then
             ' Zeroing the key marks it Handled below, so Enter produces no beep or character in
             ' the single-line box.
             KeyAscii = 0
