@@ -488,7 +488,7 @@ Public Class SpeedText
         Dim t As String = ""
         Dim str As String() = {"1", "2", "3", "4", "5", "6", "7", "8", "9", "0"}
         If Char.IsNumber(e.KeyChar) Then
-            s = DirectCast(r.Text, String).Insert(r.SelectionStart, e.KeyChar)
+            s = r.Text.Insert(r.SelectionStart, e.KeyChar)
             t = s
             ' The digit count ignores separators and brackets, so a ";" follows every 10th digit
             ' overall. Typing the 10th digit of "555123456" yields "5551234567;", and the 20th
@@ -506,7 +506,7 @@ Public Class SpeedText
             Dim m As Integer = r.SelectionStart
 
             If m > 0 Then
-                s = DirectCast(r.Text, String).Remove(r.SelectionStart - 1, 1)
+                s = r.Text.Remove(r.SelectionStart - 1, 1)
                 r.Text = s
 
                 ' The caret is put back where the removed character was.
