@@ -147,9 +147,9 @@ Public Class HelperFunctions
     Public Shared Function BooleanToInteger(ByVal value As Boolean) As Integer
         Select Case value
             Case True
-                Return CType(1, Integer)
+                Return 1
             Case Else
-                Return CType(0, Integer)
+                Return 0
         End Select
     End Function
     ''' <summary>
@@ -158,9 +158,9 @@ Public Class HelperFunctions
     Public Shared Function BooleanToInteger(ByVal value As String) As Integer
         Select Case value.Trim.ToLower
             Case "true"
-                Return CType(1, Integer)
+                Return 1
             Case Else
-                Return CType(0, Integer)
+                Return 0
         End Select
     End Function
     Public Shared Function IntegerToBoolean(ByVal value As Integer) As Boolean
