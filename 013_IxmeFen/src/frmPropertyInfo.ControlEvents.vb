@@ -207,7 +207,7 @@ Partial Public Class frmPropertyInfo
 		' The selected property is remembered so it can be restored after the sequence dialog.
 		previousProperty = cboProperty.SelectedValue
 		'Centre form on screen
-		f = CType(New frmShortFormLegalSequence With {.nLeft = Me.Left, .nTop = Me.Top}, Form)
+		f = New frmShortFormLegalSequence With {.nLeft = Me.Left, .nTop = Me.Top}
 		f.ShowDialog()
 
 		wShortFormLegal = ShortFormLegalRoutines.GetShortFormLegalComposeSequence()
@@ -233,7 +233,7 @@ Partial Public Class frmPropertyInfo
 		'Centre form on screen
 		frm.nLeft = Me.Left
 		frm.nTop = Me.Top
-		Dim f As Form = CType(frm, Form)
+		Dim f As Form = frm
 		f.ShowDialog()
 
 		' The cached list is refetched only when the maintenance screen reports a change.
@@ -695,7 +695,7 @@ Partial Public Class frmPropertyInfo
 			frm.iPrefixDataBase = ListsDatabases.iPropertyTypes_ListsDB
 			'Centre form on screen
 			Dim f As Form
-			f = CType(frm, Form)
+			f = frm
 			f.ShowDialog()
 
 		End Using
