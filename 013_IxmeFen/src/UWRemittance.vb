@@ -234,7 +234,7 @@ Public Class UWCodes
             FileInfo.Instance.entUWCode = CALMENO.BLL.UWCodesBLL.Initialize
             GetUWNameStateArea = String.Empty
         Else
-            sUWNameStateArea = DirectCast(FileInfo.Instance.entUWCode, CALMENO.DAL.EDMX.UWCODE).UWNAME
+            sUWNameStateArea = FileInfo.Instance.entUWCode.UWNAME
             sUWArea = Trim(sGetUWState & "  " & sGetUWArea)
             If String.IsNullOrEmpty(sUWArea) = False Then
                 sUWNameStateArea = sUWNameStateArea & vbNewLine & sUWArea
@@ -250,7 +250,7 @@ Public Class UWCodes
     ''' </summary>
     Public Shared Sub GetAgentRemittanceRates()
         Dim objBllCard As New CALMENO.BLL.CardsBLL(TelteNex_Public_Variables.dataPath.DatabasesPath, TelteNex_Public_Variables.dbEngine)
-        Dim objEntCard = objBllCard.GetRecord(DirectCast(FileInfo.Instance.ccMaster, CALMENO.DAL.EDMX.CCMASTER).AGENTCODE)
+        Dim objEntCard = objBllCard.GetRecord(FileInfo.Instance.ccMaster.AGENTCODE)
 
         If objEntCard.AGNTREMIT = True Then
             FileInfo.Instance.UWRemittanceRates.dLoanRemitPercent = Convert.ToDouble(objEntCard.AGNTUWRATE.Value)
