@@ -222,8 +222,6 @@ exit_function:
     End Sub
 
     Public Shared Function PhoneTypeListsFileName() As String
-        Dim PhoneTypeListsFile = dataPath.DatabasesPath & "Lists - PhoneTypes.dat"
-
-        Return PhoneTypeListsFile
+        Return dataPath.DatabasesPath & "Lists - PhoneTypes.dat"
     End Function
 End Class
