@@ -1414,9 +1414,7 @@ Partial Public Class MergeDocumentVariables
 
 
     Private Function RelaxedVariableSyntax(ByVal sInBrackets As String) As String
-        Dim sReplaced As String = sInBrackets
-
-        Return sReplaced
+        Return sInBrackets
     End Function
 
     ''' <summary>
