@@ -80,7 +80,7 @@ Public Class FileNotes
         If i <> 0 Then
             j = CShort(InStr(i, sName, "]"))
             If j <> 0 Then
-                sFlagReturn = Mid(sName, i + 1, CShort(j - i) - 1)
+                sFlagReturn = Mid(sName, i + 1, j - i - 1)
             End If
         End If
 
@@ -100,7 +100,7 @@ Public Class FileNotes
             Exit Sub
         End If
 
-        sUserReturn = Mid(sName, i + 1, CShort(j - i) - 1)
+        sUserReturn = Mid(sName, i + 1, j - i - 1)
         sPassedDate = Trim(Left(sName, i - 1))
         ' If the text before "(" is not 14 characters, sDateReturn keeps whatever the caller
         ' passed in.
