@@ -60,7 +60,7 @@ Partial Friend Class frmUWMaintenance
             ' CDec raises on blank or non-numeric text; under Resume Next, SIMOCHRG then keeps its
             ' earlier value instead of becoming zero.
             .SIMOCHRG = CDec(txtSIAmount.Text)
-            .SPLITRATES = CBool(BValueChecked(chkUseSplitRates))
+            .SPLITRATES = BValueChecked(chkUseSplitRates)
             .CHKOPOLNOS = BValueChecked(chkEnforceOwnerPolicyNumberRanges)
 
             .BATCHIDS = BValueChecked(chkEnforceBatchIDs)
