@@ -200,7 +200,7 @@ Friend Class frmSecurityLogin
 
         If passwordRequirements.SpecialChars Then
             If Not bSpecCharFound Then
-                MsgBox("Password must contain at least one special character." & Chr(13) & Chr(10) & """(` ~ ! @ # $ % ^ & * ( ) _ - + = { } [ ] \ | : ; ' < > , . ? /)""",
+                MsgBox("Password must contain at least one special character." & vbCrLf & """(` ~ ! @ # $ % ^ & * ( ) _ - + = { } [ ] \ | : ; ' < > , . ? /)""",
                     MsgBoxStyle.Exclamation, "Password Complexity Failed")
                 Exit Function
             End If
