@@ -117,15 +117,15 @@ Public Class Ten99s
 
             ' The result is an empty string when nothing differs. Otherwise it holds one readable
             ' line per changed field.
-            Dim bChangeTen99 As String = Check1099Arrays(oSellers, oSellerAddress, oSellerCity, oSellerState, oSellerZip, oSellerTaxID, oSellerForeign,
+            Dim sChangeTen99 As String = Check1099Arrays(oSellers, oSellerAddress, oSellerCity, oSellerState, oSellerZip, oSellerTaxID, oSellerForeign,
                                                         nSellers, nSellerAddress, nSellerCity, nSellerState, nSellerZip, nSellerTaxID, nSellerForeign)
 
-            If bChangeTen99 <> String.Empty Then
-                bChangeTen99 = "Change 1099S data to: " & vbCrLf & vbCrLf & bChangeTen99 & vbCrLf & vbCrLf & "Update 1099S ?"
+            If sChangeTen99 <> String.Empty Then
+                sChangeTen99 = "Change 1099S data to: " & vbCrLf & vbCrLf & sChangeTen99 & vbCrLf & vbCrLf & "Update 1099S ?"
 
                 ' The second button (No) is the default, so pressing Enter leaves the file
                 ' unchanged.
-                If MsgBox(bChangeTen99, vbYesNo + vbQuestion + vbDefaultButton2, sFormCaption) = vbYes Then
+                If MsgBox(sChangeTen99, vbYesNo + vbQuestion + vbDefaultButton2, sFormCaption) = vbYes Then
                     Dim NumberOfSellers As Int16 = ten99.NumberofPayees - 1
                     For ssCnt = 0 To NumberOfSellers
                         ' The loop also stops past the last index of the old arrays, so the update
