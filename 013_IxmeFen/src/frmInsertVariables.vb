@@ -162,18 +162,18 @@ Public Class frmInsertVariables
                     sCollectionIndex = "1"
                     'Show the number selection Dialog
                     sCollectionIndex = sColl.CCInputBox(3, "Select by Number:", sCollectionIndex, ddVar.GROUPNAME)
-                    Dim sTempCollectionIndex As Integer = Convert.ToInt32(sCollectionIndex)
+                    Dim iCollectionIndex As Integer = Convert.ToInt32(sCollectionIndex)
 
                     ' Indexes of zero or below, and indexes above 32768, fall back to 1, so the
                     ' spliced index is always between 1 and 32768.
-                    If sTempCollectionIndex <= 0 Then
-                        sTempCollectionIndex = 1
+                    If iCollectionIndex <= 0 Then
+                        iCollectionIndex = 1
                     End If
 
-                    If sTempCollectionIndex > 32768 Then
-                        sTempCollectionIndex = 1
+                    If iCollectionIndex > 32768 Then
+                        iCollectionIndex = 1
                     End If
-                    sCollectionIndex = sTempCollectionIndex.ToString
+                    sCollectionIndex = iCollectionIndex.ToString
                 End If
                 'Generate a Full Collection Variable name
                 variableName = sNameFirstPart & "_" & sCollectionIndex & "_" & sNameSecondPart
