@@ -53,7 +53,7 @@ namespace BackEnd
             return answer;
         }
 
-        private static readonly Dictionary<string, Func<Args, JToken>> UnservedRoutes2 = new Dictionary<string, Func<Args, JToken>>(StringComparer.Ordinal)
+        private static readonly Dictionary<string, Func<Args, JToken>> PropertyAndOrderRoutes = new Dictionary<string, Func<Args, JToken>>(StringComparer.Ordinal)
         {
             ["client/retsly/getretslyspeedorderpropertyvaluesbyaddress"] = PropertyValues,
 
