@@ -314,20 +314,20 @@ Public Class CritItemsDAL
     ''' Chosen for a Long argument; returns Nothing when no record has this ID.
     ''' </summary>
     Public Function GetRecord(ByVal id As Long) As CRITITEM
-        Dim returnedMtpgPayee As CRITITEM = Nothing
+        Dim returnedCritItem As CRITITEM = Nothing
 
         Try
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_critItems, "ID")
                 _retCode = _dbEngine.FindDatabase(_critItems, id)
-                If _retCode = 0 Then returnedMtpgPayee = Get_Field_Values()
+                If _retCode = 0 Then returnedCritItem = Get_Field_Values()
             End If
         Catch ex As System.Exception
             Throw
         Finally
             If _critItems <> 0 Then CloseDatabase()
         End Try
-        Return returnedMtpgPayee
+        Return returnedCritItem
     End Function
     ''' <summary>
     ''' Returns every record under the FILETYPE tag that matches the padded, upper-cased file
@@ -434,9 +434,9 @@ Public Class CritItemsDAL
                     entItems = New List(Of CRITITEM)
                     Do While _retCode = 0
                         If Not _dbEngine.IsRecordDeleted(_critItems) Then
-                            Dim newMtpgPayee As CRITITEM = Get_Field_Values()
-                            If Not newMtpgPayee Is Nothing Then
-                                entItems.Add(newMtpgPayee)
+                            Dim newCritItem As CRITITEM = Get_Field_Values()
+                            If Not newCritItem Is Nothing Then
+                                entItems.Add(newCritItem)
                             End If
                         End If
                         _retCode = _dbEngine.FindDatabaseNext(_critItems, "        ")
