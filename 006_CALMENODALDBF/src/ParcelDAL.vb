@@ -108,8 +108,7 @@ Public Class ParcelDAL
 
         Try
             If Not OpenDatabase() Then Return New List(Of PARCEL)
-            Dim prcls = Get_Field_Values(fileNo)
-            Return prcls
+            Return Get_Field_Values(fileNo)
         Finally
             CloseDatabase()
         End Try
