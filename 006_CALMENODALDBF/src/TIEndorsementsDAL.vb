@@ -435,8 +435,7 @@ Public Class TiEndorsementsDAL
     Public Function GetTiEndorsements(fileNo As String) As List(Of TIEndorsements)
         fileNo = fileNo.ToUpper
         ' The private overload opens and closes the table itself.
-        Dim tiEndorsementsItems As List(Of TIEndorsements) = Get_Field_Values(fileNo)
-        Return tiEndorsementsItems
+        Return Get_Field_Values(fileNo)
     End Function
 
     Private Function OpenDatabase() As Boolean
