@@ -113,7 +113,7 @@ Public Class BsCorpDAL
                 If .CORPORDER.HasValue Then
                     _dbEngine.SetFieldValue(_corpOrder, .CORPORDER.Value)
                 End If
-                _dbEngine.SetFieldValue(_corpName, .CORPNAME, 2)
+                _dbEngine.SetFieldValue(_corpName, .CORPNAME, FieldType.Memo)
                 _dbEngine.SetFieldValue(_corpState, .CORPSTATE)
                 _dbEngine.SetFieldValue(_corpSign1, .CORPSIGN1)
                 _dbEngine.SetFieldValue(_corpTitle1, .CORPTITLE1)
