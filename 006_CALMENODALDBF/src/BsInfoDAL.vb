@@ -201,7 +201,7 @@ Public Class BsInfoDAL
                 _dbEngine.SetFieldValue(_bsPrefix, .BSPREFIX)
                 ' BSSIGNHUD is a memo field (it is read with GetFieldValue_Memo), which is why
                 ' this write takes the extra argument.
-                _dbEngine.SetFieldValue(_bsSignHud, .BSSIGNHUD, 2)
+                _dbEngine.SetFieldValue(_bsSignHud, .BSSIGNHUD, FieldType.Memo)
                 _dbEngine.SetFieldValue(_bsSoundex, .BSSOUNDEX)
                 _dbEngine.SetFieldValue(_bsSsnTaxId, .BSSSNTAXID)
                 _dbEngine.SetFieldValue(_bsState, .BSSTATE)
