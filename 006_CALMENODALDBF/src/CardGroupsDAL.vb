@@ -47,7 +47,7 @@ Public Class CardGroupsDAL
         Try
             With entItem
                 _dbEngine.SetFieldValue(_crdGrpId, CLng(.CRDGRPID))
-                _dbEngine.SetFieldValue(_crdGrpName, .CRDGRPNAME, 0)
+                _dbEngine.SetFieldValue(_crdGrpName, .CRDGRPNAME, FieldType.Character)
             End With
         Catch ex As Exception
             Throw
