@@ -28,21 +28,21 @@ Partial Public Class CcMasterDAL
                 _dbEngine.SetFieldValue(_setlCounty, .SETLCOUNTY)
                 _dbEngine.SetFieldValue(_setlPhone, .SETLPHONE)
                 _dbEngine.SetFieldValue(_setlSigner, .SETLSIGNER)
-                _dbEngine.SetFieldValue(_bNames, .BNAMES, 2)
-                _dbEngine.SetFieldValue(_bNamesAka, .BNAMESAKA, 2)
+                _dbEngine.SetFieldValue(_bNames, .BNAMES, FieldType.Memo)
+                _dbEngine.SetFieldValue(_bNamesAka, .BNAMESAKA, FieldType.Memo)
                 _dbEngine.SetFieldValue(_bProAcknow, .BPROACKNOW)
-                _dbEngine.SetFieldValue(_sNames, .SNAMES, 2)
-                _dbEngine.SetFieldValue(_sNamesAka, .SNAMESAKA, 2)
+                _dbEngine.SetFieldValue(_sNames, .SNAMES, FieldType.Memo)
+                _dbEngine.SetFieldValue(_sNamesAka, .SNAMESAKA, FieldType.Memo)
                 _dbEngine.SetFieldValue(_sProAcknow, .SPROACKNOW)
                 ' Nullable values are written only when present. When one is Nothing the call is
                 ' skipped, so the field keeps whatever the current row already held. Dates go out
                 ' as MM/dd/yyyy text with the extra argument 1, and a single-digit month or day
                 ' gets a leading zero. The "/" in the format is the current culture's date
                 ' separator, so a culture with a different separator changes the stored text.
-                If Not (.ORDMADEDAT Is Nothing) Then _dbEngine.SetFieldValue(_ordMadeDat, .ORDMADEDAT.Value.ToString("MM/dd/yyyy"), 1)
+                If Not (.ORDMADEDAT Is Nothing) Then _dbEngine.SetFieldValue(_ordMadeDat, .ORDMADEDAT.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
                 ' Time values are written as they are, without the formatting the dates get.
                 If Not (.ORDMADETIM Is Nothing) Then _dbEngine.SetFieldValue(_ordMadeTim, .ORDMADETIM)
-                If Not (.DUEBACKDAT Is Nothing) Then _dbEngine.SetFieldValue(_dueBackDat, .DUEBACKDAT.Value.ToString("MM/dd/yyyy"), 1)
+                If Not (.DUEBACKDAT Is Nothing) Then _dbEngine.SetFieldValue(_dueBackDat, .DUEBACKDAT.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
                 If Not (.DUEBACKTIM Is Nothing) Then _dbEngine.SetFieldValue(_dueBackTim, .DUEBACKTIM)
                 ' In Visual Basic a Nothing string compares equal to String.Empty, so both an
                 ' empty and a missing status become "O". The default is also stored back on
@@ -94,7 +94,7 @@ Partial Public Class CcMasterDAL
                 _dbEngine.SetFieldValue(_sitleOpe, .SITLEOPE)
                 _dbEngine.SetFieldValue(_closeOfcr, .CLOSEOFCR)
                 _dbEngine.SetFieldValue(_closePrep, .CLOSEPREP)
-                If Not (.CLOSEDATE Is Nothing) Then _dbEngine.SetFieldValue(_closeDate, .CLOSEDATE.Value.ToString("MM/dd/yyyy"), 1)
+                If Not (.CLOSEDATE Is Nothing) Then _dbEngine.SetFieldValue(_closeDate, .CLOSEDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
                 If Not (.CLOSETIME Is Nothing) Then _dbEngine.SetFieldValue(_closeTime, .CLOSETIME)
                 ' CDbl turns the value into a Double before writing. Amounts with many decimal
                 ' places may not be held exactly in binary floating point.
@@ -107,16 +107,16 @@ Partial Public Class CcMasterDAL
                 If Not (.LOANMONTHS Is Nothing) Then _dbEngine.SetFieldValue(_loanMonths, .LOANMONTHS)
                 If Not (.PIINITIAL Is Nothing) Then _dbEngine.SetFieldValue(_piInitial, .PIINITIAL.Value)
                 If Not (.PIADJMENT Is Nothing) Then _dbEngine.SetFieldValue(_piAdjment, .PIADJMENT.Value)
-                If Not (.FSTPAYDATE Is Nothing) Then _dbEngine.SetFieldValue(_fstPayDate, .FSTPAYDATE.Value.ToString("MM/dd/yyyy"), 1)
-                If Not (.MATURDATE Is Nothing) Then _dbEngine.SetFieldValue(_maturDate, .MATURDATE.Value.ToString("MM/dd/yyyy"), 1)
-                If Not (.RECSNDATE Is Nothing) Then _dbEngine.SetFieldValue(_recsnDate, .RECSNDATE.Value.ToString("MM/dd/yyyy"), 1)
-                If Not (.INTBEGDATE Is Nothing) Then _dbEngine.SetFieldValue(_intBegDate, .INTBEGDATE.Value.ToString("MM/dd/yyyy"), 1)
+                If Not (.FSTPAYDATE Is Nothing) Then _dbEngine.SetFieldValue(_fstPayDate, .FSTPAYDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
+                If Not (.MATURDATE Is Nothing) Then _dbEngine.SetFieldValue(_maturDate, .MATURDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
+                If Not (.RECSNDATE Is Nothing) Then _dbEngine.SetFieldValue(_recsnDate, .RECSNDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
+                If Not (.INTBEGDATE Is Nothing) Then _dbEngine.SetFieldValue(_intBegDate, .INTBEGDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
                 If Not (.PAYSCHEDUL Is Nothing) Then _dbEngine.SetFieldValue(_paySchedul, CDbl(.PAYSCHEDUL))
                 If Not (.PMTADJMENT Is Nothing) Then _dbEngine.SetFieldValue(_pmtAdjment, .PMTADJMENT.Value)
                 If Not (.INTERTYPE Is Nothing) Then _dbEngine.SetFieldValue(_interType, .INTERTYPE)
                 If Not (.INTERDAYYR Is Nothing) Then _dbEngine.SetFieldValue(_interDayYr, .INTERDAYYR)
-                If Not (.INTERFMDAT Is Nothing) Then _dbEngine.SetFieldValue(_interFmDat, .INTERFMDAT.Value.ToString("MM/dd/yyyy"), 1)
-                If Not (.INTERTODAT Is Nothing) Then _dbEngine.SetFieldValue(_interToDat, .INTERTODAT.Value.ToString("MM/dd/yyyy"), 1)
+                If Not (.INTERFMDAT Is Nothing) Then _dbEngine.SetFieldValue(_interFmDat, .INTERFMDAT.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
+                If Not (.INTERTODAT Is Nothing) Then _dbEngine.SetFieldValue(_interToDat, .INTERTODAT.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
                 If Not (.INTERPERDY Is Nothing) Then _dbEngine.SetFieldValue(_interPerDy, .INTERPERDY.Value)
                 If Not (.INTINTERST Is Nothing) Then _dbEngine.SetFieldValue(_intInterst, .INTINTERST.Value)
                 If Not (.TOTCOMBASE Is Nothing) Then _dbEngine.SetFieldValue(_totComBase, .TOTCOMBASE.Value)
@@ -144,9 +144,9 @@ Partial Public Class CcMasterDAL
                 _dbEngine.SetFieldValue(_uwArea, .UWAREA)
                 _dbEngine.SetFieldValue(_batchId, .BATCHID)
                 _dbEngine.SetFieldValue(_agntCode, .AGNTCODE)
-                _dbEngine.SetFieldValue(_lendInsure, .LENDINSURE, 2)
-                _dbEngine.SetFieldValue(_lendAttmnt, .LENDATTMNT, 2)
-                _dbEngine.SetFieldValue(_titleVest, .TITLEVEST, 2)
+                _dbEngine.SetFieldValue(_lendInsure, .LENDINSURE, FieldType.Memo)
+                _dbEngine.SetFieldValue(_lendAttmnt, .LENDATTMNT, FieldType.Memo)
+                _dbEngine.SetFieldValue(_titleVest, .TITLEVEST, FieldType.Memo)
                 If Not (.TYPEESTATE Is Nothing) Then _dbEngine.SetFieldValue(_typeEstate, CDbl(.TYPEESTATE))
 
                 If .LNDCEQLOAN IsNot Nothing Then
@@ -180,8 +180,8 @@ Partial Public Class CcMasterDAL
                 End If
 
                 _dbEngine.SetFieldValue(_prevFileNo, .PREVFILENO)
-                _dbEngine.SetFieldValue(_bNamesJoin, .BNAMESJOIN, 2)
-                _dbEngine.SetFieldValue(_sNamesJoin, .SNAMESJOIN, 2)
+                _dbEngine.SetFieldValue(_bNamesJoin, .BNAMESJOIN, FieldType.Memo)
+                _dbEngine.SetFieldValue(_sNamesJoin, .SNAMESJOIN, FieldType.Memo)
 
                 If .FILELOCKED IsNot Nothing Then
                     If .FILELOCKED Then
@@ -245,8 +245,8 @@ Partial Public Class CcMasterDAL
                     _dbEngine.SetFieldValue(_lendVaCls, "F")
                 End If
 
-                _dbEngine.SetFieldValue(_lendAttach, .LENDATTACH, 2)
-                _dbEngine.SetFieldValue(_lendTruste, .LENDTRUSTE, 2)
+                _dbEngine.SetFieldValue(_lendAttach, .LENDATTACH, FieldType.Memo)
+                _dbEngine.SetFieldValue(_lendTruste, .LENDTRUSTE, FieldType.Memo)
                 _dbEngine.SetFieldValue(_invtrCode, .INVTRCODE)
                 _dbEngine.SetFieldValue(_invtName, .INVTNAME)
                 _dbEngine.SetFieldValue(_invtStret1, .INVTSTRET1)
@@ -371,16 +371,16 @@ Partial Public Class CcMasterDAL
                 _dbEngine.SetFieldValue(_orderClass, .ORDERCLASS)
                 _dbEngine.SetFieldValue(_orderType, .ORDERTYPE)
                 _dbEngine.SetFieldValue(_custClass, .CUSTCLASS)
-                If Not (.CANCELEDDT Is Nothing) Then _dbEngine.SetFieldValue(_canceledDt, .CANCELEDDT.Value.ToString("MM/dd/yyyy"), 1)
+                If Not (.CANCELEDDT Is Nothing) Then _dbEngine.SetFieldValue(_canceledDt, .CANCELEDDT.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
                 _dbEngine.SetFieldValue(_agentCode, .AGENTCODE)
-                _dbEngine.SetFieldValue(_bSignHud, .BSIGNHUD, 2)
-                _dbEngine.SetFieldValue(_sSignHud, .SSIGNHUD, 2)
+                _dbEngine.SetFieldValue(_bSignHud, .BSIGNHUD, FieldType.Memo)
+                _dbEngine.SetFieldValue(_sSignHud, .SSIGNHUD, FieldType.Memo)
 
-                If Not (.ORDBACKDAT Is Nothing) Then _dbEngine.SetFieldValue(_ordBackDat, .ORDBACKDAT.Value.ToString("MM/dd/yyyy"), 1)
+                If Not (.ORDBACKDAT Is Nothing) Then _dbEngine.SetFieldValue(_ordBackDat, .ORDBACKDAT.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
                 ' CInt rounds and can overflow here in the same way as the lender day counts
                 ' above.
                 If Not (.ORDBACKTIM Is Nothing) Then _dbEngine.SetFieldValue(_ordBackTim, CInt(.ORDBACKTIM.Value))
-                If Not (.DISBURSEDT Is Nothing) Then _dbEngine.SetFieldValue(_disburseDt, .DISBURSEDT.Value.ToString("MM/dd/yyyy"), 1)
+                If Not (.DISBURSEDT Is Nothing) Then _dbEngine.SetFieldValue(_disburseDt, .DISBURSEDT.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
 
                 If .REVERSEMTG IsNot Nothing Then
                     If .REVERSEMTG Then
