@@ -161,50 +161,50 @@ Public Class CritItemsDAL
         Try
             fileNo = fileNo.ToUpper
             If fileNo <> String.Empty Then
-                _dbEngine.SetFieldValue(_fileNo, fileNo, 0)
+                _dbEngine.SetFieldValue(_fileNo, fileNo, FieldType.Character)
             End If
-            _dbEngine.SetFieldValue(_type, entCritItem.[TYPE], 0)
+            _dbEngine.SetFieldValue(_type, entCritItem.[TYPE], FieldType.Character)
 
-            _dbEngine.SetFieldValue(_nameAddrx, entCritItem.NAMEADDRX, 0)
+            _dbEngine.SetFieldValue(_nameAddrx, entCritItem.NAMEADDRX, FieldType.Character)
             If entCritItem.ID.HasValue Then
                 _dbEngine.SetFieldValue(_id, entCritItem.ID.Value)
             End If
             ' The last argument follows the field kind: 0 for character fields, 1 for dates
             ' and 2 for the memo.
-            _dbEngine.SetFieldValue(_notes, entCritItem.NOTES, 2)
+            _dbEngine.SetFieldValue(_notes, entCritItem.NOTES, FieldType.Memo)
             If entCritItem.ORDERDATE.HasValue Then
                 Dim dte As DateTime = entCritItem.ORDERDATE.Value
                 ' Dates are written as MM/dd/yyyy. The "/" in a .NET custom format becomes the
                 ' current culture's date separator.
-                _dbEngine.SetFieldValue(_orderDate, dte.ToString("MM/dd/yyyy"), 1)
+                _dbEngine.SetFieldValue(_orderDate, dte.ToString("MM/dd/yyyy"), FieldType.Dates)
             End If
             If entCritItem.CRITDATE.HasValue Then
                 Dim dte As DateTime = entCritItem.CRITDATE.Value
-                _dbEngine.SetFieldValue(_critdate, dte.ToString("MM/dd/yyyy"), 1)
+                _dbEngine.SetFieldValue(_critdate, dte.ToString("MM/dd/yyyy"), FieldType.Dates)
             End If
             If entCritItem.RECVDDATE.HasValue Then
                 Dim dte As DateTime = entCritItem.RECVDDATE.Value
-                _dbEngine.SetFieldValue(_recvdDate, dte.ToString("MM/dd/yyyy"), 1)
+                _dbEngine.SetFieldValue(_recvdDate, dte.ToString("MM/dd/yyyy"), FieldType.Dates)
             End If
-            _dbEngine.SetFieldValue(_toCode, entCritItem.TOCODE, 0)
-            _dbEngine.SetFieldValue(_contact, entCritItem.CONTACT, 0)
+            _dbEngine.SetFieldValue(_toCode, entCritItem.TOCODE, FieldType.Character)
+            _dbEngine.SetFieldValue(_contact, entCritItem.CONTACT, FieldType.Character)
 
-            _dbEngine.SetFieldValue(_polLoanNo, entCritItem.POLLOANNO, 0)
+            _dbEngine.SetFieldValue(_polLoanNo, entCritItem.POLLOANNO, FieldType.Character)
             If entCritItem.EXPMTGDATE.HasValue Then
                 Dim dte As DateTime = entCritItem.EXPMTGDATE.Value
-                _dbEngine.SetFieldValue(_expMtgDate, dte.ToString("MM/dd/yyyy"), 1)
+                _dbEngine.SetFieldValue(_expMtgDate, dte.ToString("MM/dd/yyyy"), FieldType.Dates)
             End If
-            _dbEngine.SetFieldValue(_bookNo, entCritItem.BOOKNO, 0)
-            _dbEngine.SetFieldValue(_pageNo, entCritItem.PAGENO, 0)
-            _dbEngine.SetFieldValue(_zone, entCritItem.ZONE, 0)
+            _dbEngine.SetFieldValue(_bookNo, entCritItem.BOOKNO, FieldType.Character)
+            _dbEngine.SetFieldValue(_pageNo, entCritItem.PAGENO, FieldType.Character)
+            _dbEngine.SetFieldValue(_zone, entCritItem.ZONE, FieldType.Character)
             If entCritItem.[NEW].HasValue Then
                 If entCritItem.[NEW].Value Then
-                    _dbEngine.SetFieldValue(_new, "T", 0)
+                    _dbEngine.SetFieldValue(_new, "T", FieldType.Character)
                 Else
-                    _dbEngine.SetFieldValue(_new, "F", 0)
+                    _dbEngine.SetFieldValue(_new, "F", FieldType.Character)
                 End If
             Else
-                _dbEngine.SetFieldValue(_new, "F", 0)
+                _dbEngine.SetFieldValue(_new, "F", FieldType.Character)
             End If
             If entCritItem.COVERAGE.HasValue Then
                 _dbEngine.SetFieldValue(_coverage, CDbl(entCritItem.COVERAGE.Value))
@@ -212,7 +212,7 @@ Public Class CritItemsDAL
             If entCritItem.PREMIUM.HasValue Then
                 _dbEngine.SetFieldValue(_premium, CDbl(entCritItem.PREMIUM.Value))
             End If
-            _dbEngine.SetFieldValue(_OrderId, entCritItem.OrderID, 0)
+            _dbEngine.SetFieldValue(_OrderId, entCritItem.OrderID, FieldType.Character)
         Catch ex As Exception
             Throw
         End Try
