@@ -67,7 +67,7 @@ Public Class CustsClassDAL
     Private Sub Set_Field_Values(entItem As CUSTSCLASS)
 
         Try
-            _dbEngine.SetFieldValue(_custClass, entItem.CUSTCLASS, 0)
+            _dbEngine.SetFieldValue(_custClass, entItem.CUSTCLASS, FieldType.Character)
         Catch ex As Exception
             Throw
         End Try
