@@ -87,14 +87,14 @@ Public Class CustsSvcsDAL
             With entItem
                 ' All values are written as strings, so Booleans go in as "True" or "False"
                 ' through CStr.
-                _dbEngine.SetFieldValue(_csrvAmount, CStr(.CSRVAMOUNT.Value), 0)
-                _dbEngine.SetFieldValue(_csrvChrGcd, .CSRVCHRGCD, 0)
-                _dbEngine.SetFieldValue(_csrvcode, .CSRVCODE, 0)
-                _dbEngine.SetFieldValue(_csrvgroup, CStr(.CSRVGROUP.Value), 0)
-                _dbEngine.SetFieldValue(_csrvid, CStr(.CSRVID.Value), 0)
-                _dbEngine.SetFieldValue(_csrvname, .CSRVNAME, 0)
-                _dbEngine.SetFieldValue(_csrvstate, .CSRVSTATE, 0)
-                _dbEngine.SetFieldValue(_csrvupgrad, CStr(.CSRVUPGRAD.Value), 0)
+                _dbEngine.SetFieldValue(_csrvAmount, CStr(.CSRVAMOUNT.Value), FieldType.Character)
+                _dbEngine.SetFieldValue(_csrvChrGcd, .CSRVCHRGCD, FieldType.Character)
+                _dbEngine.SetFieldValue(_csrvcode, .CSRVCODE, FieldType.Character)
+                _dbEngine.SetFieldValue(_csrvgroup, CStr(.CSRVGROUP.Value), FieldType.Character)
+                _dbEngine.SetFieldValue(_csrvid, CStr(.CSRVID.Value), FieldType.Character)
+                _dbEngine.SetFieldValue(_csrvname, .CSRVNAME, FieldType.Character)
+                _dbEngine.SetFieldValue(_csrvstate, .CSRVSTATE, FieldType.Character)
+                _dbEngine.SetFieldValue(_csrvupgrad, CStr(.CSRVUPGRAD.Value), FieldType.Character)
             End With
         Catch ex As Exception
             Throw
