@@ -189,7 +189,7 @@ Public Class DeedsDAL
             ' FILENO is written upper-cased and only when not empty, so an update with an empty
             ' file number keeps the stored one.
             If (fileNo <> String.Empty) Then
-                _dbEngine.SetFieldValue(_fileNo, fileNo, 0)
+                _dbEngine.SetFieldValue(_fileNo, fileNo, FieldType.Character)
             End If
 
             If entItem.PROPID.HasValue Then
@@ -202,27 +202,27 @@ Public Class DeedsDAL
 
             ' The third argument follows how each field is read: 0 for fields read as strings, 1
             ' for dates, 2 for memo fields.
-            _dbEngine.SetFieldValue(_grantee, entItem.GRANTEE, 2)
-            _dbEngine.SetFieldValue(_grantor, entItem.GRANTOR, 2)
-            _dbEngine.SetFieldValue(_typeOfDeed, entItem.TYPEOFDEED, 0)
+            _dbEngine.SetFieldValue(_grantee, entItem.GRANTEE, FieldType.Memo)
+            _dbEngine.SetFieldValue(_grantor, entItem.GRANTOR, FieldType.Memo)
+            _dbEngine.SetFieldValue(_typeOfDeed, entItem.TYPEOFDEED, FieldType.Character)
 
             ' In the format string "/" is the current culture's date separator, so the text
             ' written follows the machine's culture; only the month-day-year order is fixed.
-            If entItem.INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, entItem.INSTRDATE.Value.ToString("MM/dd/yyyy"), 1)
-            If entItem.RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, entItem.RECDATE.Value.ToString("MM/dd/yyyy"), 1)
+            If entItem.INSTRDATE.HasValue Then _dbEngine.SetFieldValue(_instrDate, entItem.INSTRDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
+            If entItem.RECDATE.HasValue Then _dbEngine.SetFieldValue(_recDate, entItem.RECDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
 
-            _dbEngine.SetFieldValue(_manOfTitle, entItem.MANOFTITLE, 0)
-            _dbEngine.SetFieldValue(_bookPage, entItem.BOOKPAGE, 0)
-            _dbEngine.SetFieldValue(_docNumber, entItem.DOCNUMBER, 0)
+            _dbEngine.SetFieldValue(_manOfTitle, entItem.MANOFTITLE, FieldType.Character)
+            _dbEngine.SetFieldValue(_bookPage, entItem.BOOKPAGE, FieldType.Character)
+            _dbEngine.SetFieldValue(_docNumber, entItem.DOCNUMBER, FieldType.Character)
 
             If (entItem.CONSIDER.HasValue) Then
                 ' The engine takes CONSIDER as a Double.
                 _dbEngine.SetFieldValue(_consider, CDbl(entItem.CONSIDER.Value))
             End If
 
-            _dbEngine.SetFieldValue(_address, entItem.ADDRESS, 0)
-            _dbEngine.SetFieldValue(_otherInfo, entItem.OTHERINFO, 2)
-            _dbEngine.SetFieldValue(_pageNo, entItem.PAGENO, 0)
+            _dbEngine.SetFieldValue(_address, entItem.ADDRESS, FieldType.Character)
+            _dbEngine.SetFieldValue(_otherInfo, entItem.OTHERINFO, FieldType.Memo)
+            _dbEngine.SetFieldValue(_pageNo, entItem.PAGENO, FieldType.Character)
 
         Catch ex As Exception
             Throw
