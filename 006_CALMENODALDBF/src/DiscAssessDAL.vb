@@ -112,7 +112,7 @@ Public Class DiscAssessDAL
                 'Set all of the fields with values from the given object...
 
                 If (fileNo <> String.Empty) Then
-                    _dbEngine.SetFieldValue(_fileNo, fileNo, 0)
+                    _dbEngine.SetFieldValue(_fileNo, fileNo, FieldType.Character)
                 End If
 
                 If (.ID IsNot Nothing) Then
@@ -121,8 +121,8 @@ Public Class DiscAssessDAL
                     _dbEngine.SetFieldValue(_id, CInt(.ID.Value))
                 End If
 
-                _dbEngine.SetFieldValue(_assessName, .ASSESSNAME, 0)
-                _dbEngine.SetFieldValue(_assessKey, .ASSESSKEY, 0)
+                _dbEngine.SetFieldValue(_assessName, .ASSESSNAME, FieldType.Character)
+                _dbEngine.SetFieldValue(_assessKey, .ASSESSKEY, FieldType.Character)
                 ' CInt(True) is -1 in Visual Basic, so True is stored as -1 and False as 0. CBool
                 ' on read maps both back.
                 If entItem.ISESCROW.HasValue Then _dbEngine.SetFieldValue(_isEscrow, CInt(entItem.ISESCROW.Value))
