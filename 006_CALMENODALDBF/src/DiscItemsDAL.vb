@@ -241,32 +241,32 @@ Public Class DiscItemsDAL
 			With entItems
 				' Field - FILENO
 				If fileNo <> String.Empty Then
-					_dbEngine.SetFieldValue(_fileNo, fileNo, 0)
+					_dbEngine.SetFieldValue(_fileNo, fileNo, FieldType.Character)
 				End If
 				' Field - ID
 				If .ID.HasValue Then
 					_dbEngine.SetFieldValue(_id, .ID.Value)
 				End If
 				' Field - SECTION
-				_dbEngine.SetFieldValue(_section, .SECTION, 0)
+				_dbEngine.SetFieldValue(_section, .SECTION, FieldType.Character)
 				' Field - LINENO
 				If .LINENO.HasValue Then
 					_dbEngine.SetFieldValue(_lineNo, .LINENO.Value)
 				End If
 				' Field - DESCNAME
-				_dbEngine.SetFieldValue(_descName, .DESCNAME, 0)
+				_dbEngine.SetFieldValue(_descName, .DESCNAME, FieldType.Character)
 				' Field - DESCKEY
-				_dbEngine.SetFieldValue(_descKey, .DESCKEY, 0)
+				_dbEngine.SetFieldValue(_descKey, .DESCKEY, FieldType.Character)
 				' Field - PAYEETYPE
 				If .PAYEETYPE.HasValue Then
 					_dbEngine.SetFieldValue(_payeeType, .PAYEETYPE.Value)
 				End If
 				' Field - PAYEECODE
-				_dbEngine.SetFieldValue(_payeeCode, .PAYEECODE, 0)
+				_dbEngine.SetFieldValue(_payeeCode, .PAYEECODE, FieldType.Character)
 				' Field - PAYEENAME
-				_dbEngine.SetFieldValue(_payeeName, .PAYEENAME, 0)
+				_dbEngine.SetFieldValue(_payeeName, .PAYEENAME, FieldType.Character)
 				' Field - PAYEEADDRS
-				_dbEngine.SetFieldValue(_payeeAddrs, .PAYEEADDRS, 0)
+				_dbEngine.SetFieldValue(_payeeAddrs, .PAYEEADDRS, FieldType.Character)
 				' Field - PAIDATBUY
 				If .PAIDATBUY.HasValue Then
 					_dbEngine.SetFieldValue(_paidAtBuy, .PAIDATBUY.Value)
@@ -309,14 +309,14 @@ Public Class DiscItemsDAL
 				End If
 				' Field - FROMDATE
 				If .FROMDATE.HasValue Then
-					_dbEngine.SetFieldValue(_fromDate, .FROMDATE.Value.ToString("MM/dd/yyyy"), 1)
+					_dbEngine.SetFieldValue(_fromDate, .FROMDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
 				End If
 				' Field - THRUDATE
 				If .THRUDATE.HasValue Then
-					_dbEngine.SetFieldValue(_thruDate, .THRUDATE.Value.ToString("MM/dd/yyyy"), 1)
+					_dbEngine.SetFieldValue(_thruDate, .THRUDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
 				End If
 				' Field - PROCODE
-				_dbEngine.SetFieldValue(_proCode, .PROCODE, 0)
+				_dbEngine.SetFieldValue(_proCode, .PROCODE, FieldType.Character)
 				' Field - PROINITIAL
 				If .PROINITIAL.HasValue Then
 					_dbEngine.SetFieldValue(_proInitial, .PROINITIAL.Value)
@@ -336,11 +336,11 @@ Public Class DiscItemsDAL
 					_dbEngine.SetFieldValue(_sellerCrdt, 0)
 				End If
 				' Field - TYPECODE
-				_dbEngine.SetFieldValue(_typeCode, .TYPECODE, 0)
+				_dbEngine.SetFieldValue(_typeCode, .TYPECODE, FieldType.Character)
 				' Field - FIRSTTIME
-				_dbEngine.SetFieldValue(_firstTime, .FIRSTTIME, 0)
+				_dbEngine.SetFieldValue(_firstTime, .FIRSTTIME, FieldType.Character)
 				' Field - TITLEINCOM
-				_dbEngine.SetFieldValue(_titleIncom, .TITLEINCOM, 0)
+				_dbEngine.SetFieldValue(_titleIncom, .TITLEINCOM, FieldType.Character)
 				' Field - TITLEADJ
 				If .TITLEADJ.HasValue Then
 					_dbEngine.SetFieldValue(_titleAdj, .TITLEADJ.Value)
