@@ -177,42 +177,42 @@ Public Class ExistMtgDAL
         Me._dbEngine.SetFieldValue(Me._emtgIdent, CType(entItem.EMTGIDENT, Integer))
         ' The file number is stored trimmed and upper-cased so the upper-cased search keys in
         ' GetRecord and DeleteRecord match it.
-        Me._dbEngine.SetFieldValue(Me._emtgFileNo, fileNo.Trim.ToUpper, 0)
+        Me._dbEngine.SetFieldValue(Me._emtgFileNo, fileNo.Trim.ToUpper, FieldType.Character)
         Me._dbEngine.SetFieldValue(Me._emtgPropId, CType(entItem.EMTGPROPID, Integer))
-        Me._dbEngine.SetFieldValue(Me._mtgeName, entItem.MTGENAME, 2)
-        Me._dbEngine.SetFieldValue(Me._mtgeStreet, entItem.MTGESTREET, 0)
-        Me._dbEngine.SetFieldValue(Me._mtgeCity, entItem.MTGECITY, 0)
-        Me._dbEngine.SetFieldValue(Me._mtgeState, entItem.MTGESTATE, 0)
-        Me._dbEngine.SetFieldValue(Me._mtgeZip, entItem.MTGEZIP, 0)
-        Me._dbEngine.SetFieldValue(Me._mtgrName, entItem.MTGRNAME, 2)
-        Me._dbEngine.SetFieldValue(Me._mtgrStreet, entItem.MTGRSTREET, 0)
-        Me._dbEngine.SetFieldValue(Me._mtgrCity, entItem.MTGRCITY, 0)
-        Me._dbEngine.SetFieldValue(Me._mtgrState, entItem.MTGRSTATE, 0)
-        Me._dbEngine.SetFieldValue(Me._mtgrZip, entItem.MTGRZIP, 0)
+        Me._dbEngine.SetFieldValue(Me._mtgeName, entItem.MTGENAME, FieldType.Memo)
+        Me._dbEngine.SetFieldValue(Me._mtgeStreet, entItem.MTGESTREET, FieldType.Character)
+        Me._dbEngine.SetFieldValue(Me._mtgeCity, entItem.MTGECITY, FieldType.Character)
+        Me._dbEngine.SetFieldValue(Me._mtgeState, entItem.MTGESTATE, FieldType.Character)
+        Me._dbEngine.SetFieldValue(Me._mtgeZip, entItem.MTGEZIP, FieldType.Character)
+        Me._dbEngine.SetFieldValue(Me._mtgrName, entItem.MTGRNAME, FieldType.Memo)
+        Me._dbEngine.SetFieldValue(Me._mtgrStreet, entItem.MTGRSTREET, FieldType.Character)
+        Me._dbEngine.SetFieldValue(Me._mtgrCity, entItem.MTGRCITY, FieldType.Character)
+        Me._dbEngine.SetFieldValue(Me._mtgrState, entItem.MTGRSTATE, FieldType.Character)
+        Me._dbEngine.SetFieldValue(Me._mtgrZip, entItem.MTGRZIP, FieldType.Character)
 
         ' Dates are written as month-first text with two-digit month and day and a four-digit
         ' year. A date left as Nothing is skipped, so an update keeps the stored value.
-        If entItem.MTGDATE IsNot Nothing Then Me._dbEngine.SetFieldValue(Me._mtgDate, CType(entItem.MTGDATE, Date).ToString("MM/dd/yyyy"), 1)
-        If entItem.MTGRECDATE IsNot Nothing Then Me._dbEngine.SetFieldValue(Me._mtgRecDate, CType(entItem.MTGRECDATE, Date).ToString("MM/dd/yyyy"), 1)
+        If entItem.MTGDATE IsNot Nothing Then Me._dbEngine.SetFieldValue(Me._mtgDate, CType(entItem.MTGDATE, Date).ToString("MM/dd/yyyy"), FieldType.Dates)
+        If entItem.MTGRECDATE IsNot Nothing Then Me._dbEngine.SetFieldValue(Me._mtgRecDate, CType(entItem.MTGRECDATE, Date).ToString("MM/dd/yyyy"), FieldType.Dates)
         ' The amount is held as Decimal but written as Double, and it is read back with
         ' GetFieldValue_Double.
         If entItem.MTGAMOUNT IsNot Nothing Then Me._dbEngine.SetFieldValue(Me._mtgAmount, Convert.ToDouble(CType(entItem.MTGAMOUNT, Decimal)))
 
-        Me._dbEngine.SetFieldValue(Me._mtgBookNo, entItem.MTGBOOKNO, 0)
-        Me._dbEngine.SetFieldValue(Me._mtgPageNo, entItem.MTGPAGENO, 0)
-        Me._dbEngine.SetFieldValue(Me._mtgAcctNo, entItem.MTGACCTNO, 0)
+        Me._dbEngine.SetFieldValue(Me._mtgBookNo, entItem.MTGBOOKNO, FieldType.Character)
+        Me._dbEngine.SetFieldValue(Me._mtgPageNo, entItem.MTGPAGENO, FieldType.Character)
+        Me._dbEngine.SetFieldValue(Me._mtgAcctNo, entItem.MTGACCTNO, FieldType.Character)
         ' Nothing leaves the stored flag unchanged. Otherwise it is written as "T" or "F",
         ' matching what ConvertToBoolean reads.
         If entItem.MTGOPENEND IsNot Nothing Then
             If entItem.MTGOPENEND = True Then
-                Me._dbEngine.SetFieldValue(Me._mtgOpenEnd, "T", 0)
+                Me._dbEngine.SetFieldValue(Me._mtgOpenEnd, "T", FieldType.Character)
             Else
-                Me._dbEngine.SetFieldValue(Me._mtgOpenEnd, "F", 0)
+                Me._dbEngine.SetFieldValue(Me._mtgOpenEnd, "F", FieldType.Character)
             End If
         End If
-        Me._dbEngine.SetFieldValue(Me._mtgAssign, entItem.MTGASSIGN, 2)
-        Me._dbEngine.SetFieldValue(Me._mtgOther, entItem.MTGOTHER, 2)
-        Me._dbEngine.SetFieldValue(Me._mtgSat, entItem.MTGSAT, 0)
+        Me._dbEngine.SetFieldValue(Me._mtgAssign, entItem.MTGASSIGN, FieldType.Memo)
+        Me._dbEngine.SetFieldValue(Me._mtgOther, entItem.MTGOTHER, FieldType.Memo)
+        Me._dbEngine.SetFieldValue(Me._mtgSat, entItem.MTGSAT, FieldType.Character)
         ' Written only when set, so an update never overwrites the stored value with an empty
         ' one.
         If entItem.EMTGCRITN IsNot Nothing Then
