@@ -90,7 +90,7 @@ Public Class FileNotesDAL
                 _dbEngine.SetFieldValue(_noteType, .NOTETYPE)
                 _dbEngine.SetFieldValue(_key, .KEY)
                 _dbEngine.SetFieldValue(_noteDesc, .NOTEDESC)
-                _dbEngine.SetFieldValue(_text, .TEXT, 2)
+                _dbEngine.SetFieldValue(_text, .TEXT, FieldType.Memo)
             End With
         Catch ex As Exception
             Throw
