@@ -189,21 +189,21 @@ Public Class JudgmentsDAL
 
                 ' In this method the third argument follows the field kind: 0 for character
                 ' fields, 1 for dates and 2 for memo fields.
-                _dbEngine.SetFieldValue(_judgFileNo, fileNo, 0)
+                _dbEngine.SetFieldValue(_judgFileNo, fileNo, FieldType.Character)
                 _dbEngine.SetFieldValue(_judgIdent, judgIdent)
-                _dbEngine.SetFieldValue(_judgPlain, jdg.JUDGPLAIN, 2)
-                _dbEngine.SetFieldValue(_judgDefend, jdg.JUDGDEFEND, 2)
-                _dbEngine.SetFieldValue(_judgType, jdg.JUDGTYPE, 0)
+                _dbEngine.SetFieldValue(_judgPlain, jdg.JUDGPLAIN, FieldType.Memo)
+                _dbEngine.SetFieldValue(_judgDefend, jdg.JUDGDEFEND, FieldType.Memo)
+                _dbEngine.SetFieldValue(_judgType, jdg.JUDGTYPE, FieldType.Character)
                 ' The amount and the dates are written only when they have a value. Otherwise the
                 ' field keeps what AddRecordStart gave it.
                 If jdg.JUDGAMOUNT.HasValue Then _dbEngine.SetFieldValue(_judgAmount, CDbl(jdg.JUDGAMOUNT.Value))
-                _dbEngine.SetFieldValue(_judgBkPg, jdg.JUDGBKPG, 0)
+                _dbEngine.SetFieldValue(_judgBkPg, jdg.JUDGBKPG, FieldType.Character)
                 ' Dates are written as month/day/year text with a four-digit year.
-                If jdg.JUDGDATE.HasValue Then _dbEngine.SetFieldValue(_judgDate, jdg.JUDGDATE.Value.ToString("MM/dd/yyyy"), 1)
-                If jdg.JUDGRECDAT.HasValue Then _dbEngine.SetFieldValue(_judgRecDat, jdg.JUDGRECDAT.Value.ToString("MM/dd/yyyy"), 1)
-                _dbEngine.SetFieldValue(_judgNumber, jdg.JUDGNUMBER, 0)
-                _dbEngine.SetFieldValue(_judgInfo, jdg.JUDGINFO, 2)
-                _dbEngine.SetFieldValue(_judgPage, jdg.JUDGPAGE, 0)
+                If jdg.JUDGDATE.HasValue Then _dbEngine.SetFieldValue(_judgDate, jdg.JUDGDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
+                If jdg.JUDGRECDAT.HasValue Then _dbEngine.SetFieldValue(_judgRecDat, jdg.JUDGRECDAT.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
+                _dbEngine.SetFieldValue(_judgNumber, jdg.JUDGNUMBER, FieldType.Character)
+                _dbEngine.SetFieldValue(_judgInfo, jdg.JUDGINFO, FieldType.Memo)
+                _dbEngine.SetFieldValue(_judgPage, jdg.JUDGPAGE, FieldType.Character)
 
                 _retCode = _dbEngine.AddRecordFinish(_judgments)
             End If
