@@ -52,7 +52,7 @@ Public Class MannerDAL
 
     Private Function Set_Field_Values(entManner As EDMX.MANNER) As Integer
         Try
-            _dbEngine.SetFieldValue(_manner1, entManner.MANNER1, 0)
+            _dbEngine.SetFieldValue(_manner1, entManner.MANNER1, FieldType.Character)
         Catch ex As Exception
 
         End Try
