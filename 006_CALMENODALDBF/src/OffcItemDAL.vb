@@ -84,7 +84,7 @@ Public Class OffcItemDAL
                 ' ItemDate, ItemTime and ItemSeqn are written only when they have a value, so
                 ' an update leaves the stored value alone when they are Nothing.
                 If (.ItemDate.HasValue) Then
-                    _dbEngine.SetFieldValue(_itemDate, .ItemDate.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_itemDate, .ItemDate.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
                 End If
                 If (.ItemTime.HasValue) Then
                     _dbEngine.SetFieldValue(_itemTime, CLng(.ItemTime.Value))
