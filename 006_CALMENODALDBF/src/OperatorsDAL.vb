@@ -65,9 +65,9 @@ Public Class OperatorsDAL
             ' before this call. Any exception in this method is passed on to the caller, so
             ' fields after the failing one are not written.
             _dbEngine.SetFieldValue(_operNumber, entItem.OPERNUMBER.Value)
-            _dbEngine.SetFieldValue(_operName, entItem.OPERNAME, 0)
-            _dbEngine.SetFieldValue(_operEmail, entItem.OPEREMAIL, 0)
-            _dbEngine.SetFieldValue(_operLic, entItem.OPERLIC, 0)
+            _dbEngine.SetFieldValue(_operName, entItem.OPERNAME, FieldType.Character)
+            _dbEngine.SetFieldValue(_operEmail, entItem.OPEREMAIL, FieldType.Character)
+            _dbEngine.SetFieldValue(_operLic, entItem.OPERLIC, FieldType.Character)
         Catch ex As Exception
             Throw
         End Try
