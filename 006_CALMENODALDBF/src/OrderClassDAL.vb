@@ -66,7 +66,7 @@ Public Class OrderClassDAL
     Private Sub Set_Field_Values(entItem As ORDERCLASS)
 
         Try
-            _dbEngine.SetFieldValue(_orderClass, entItem.ORDERCLASS1, 0)
+            _dbEngine.SetFieldValue(_orderClass, entItem.ORDERCLASS1, FieldType.Character)
         Catch ex As Exception
             Throw
         End Try
