@@ -59,7 +59,7 @@ Public Class OrderTypesDAL
     End Function
     Private Sub Set_Field_Values(entItem As CALMENO.DAL.EDMX.ORDERTYPE)
         Try
-            _dbEngine.SetFieldValue(_orderType, entItem.ORDERTYPE1, 0)
+            _dbEngine.SetFieldValue(_orderType, entItem.ORDERTYPE1, FieldType.Character)
         Catch ex As Exception
             Throw
         End Try
