@@ -105,15 +105,15 @@ Public Class OutSalesDAL
 
         Try
             With entItem
-                _dbEngine.SetFieldValue(_propID, .TPROPID.Value, 0)
-                _dbEngine.SetFieldValue(_identify, .TIDENTIFY.Value, 0)
-                _dbEngine.SetFieldValue(_TGrantee, .TGRANTEE, 0)
-                _dbEngine.SetFieldValue(_grantor, .TGRANTOR, 0)
-                _dbEngine.SetFieldValue(_instrDate, .TINSTRDATE.Value, 1)
-                _dbEngine.SetFieldValue(_recDate, .TRECDATE.Value, 1)
-                _dbEngine.SetFieldValue(_bookPage, .TBOOKPAGE, 0)
-                _dbEngine.SetFieldValue(_otherInfo, .TOTHERINFO, 0)
-                _dbEngine.SetFieldValue(_page, .TPAGE, 0)
+                _dbEngine.SetFieldValue(_propID, .TPROPID.Value, FieldType.Character)
+                _dbEngine.SetFieldValue(_identify, .TIDENTIFY.Value, FieldType.Character)
+                _dbEngine.SetFieldValue(_TGrantee, .TGRANTEE, FieldType.Character)
+                _dbEngine.SetFieldValue(_grantor, .TGRANTOR, FieldType.Character)
+                _dbEngine.SetFieldValue(_instrDate, .TINSTRDATE.Value, FieldType.Dates)
+                _dbEngine.SetFieldValue(_recDate, .TRECDATE.Value, FieldType.Dates)
+                _dbEngine.SetFieldValue(_bookPage, .TBOOKPAGE, FieldType.Character)
+                _dbEngine.SetFieldValue(_otherInfo, .TOTHERINFO, FieldType.Character)
+                _dbEngine.SetFieldValue(_page, .TPAGE, FieldType.Character)
 
             End With
         Catch ex As Exception
