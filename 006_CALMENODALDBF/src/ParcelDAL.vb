@@ -193,7 +193,7 @@ Public Class ParcelDAL
                 ' If the lock fails, nothing is written.
                 If _dbEngine.LockTheRecord(_parcels) Then
                     With entPARCEL
-                        _dbEngine.SetFieldValue(_text, .TEXT, 2)
+                        _dbEngine.SetFieldValue(_text, .TEXT, FieldType.Memo)
                     End With
                     _retCode = _dbEngine.UnlockTheRecord(_parcels)
                 End If
@@ -204,7 +204,7 @@ Public Class ParcelDAL
                 _dbEngine.SetFieldValue(_fileNo, fileNo)
                 _dbEngine.SetFieldValue(_propId, propId)
                 _dbEngine.SetFieldValue(_typeCode, code)
-                _dbEngine.SetFieldValue(_text, entPARCEL.TEXT, 2)
+                _dbEngine.SetFieldValue(_text, entPARCEL.TEXT, FieldType.Memo)
 
                 _retCode = _dbEngine.AddRecordFinish(_parcels)
 
