@@ -221,7 +221,7 @@ Public Class PropertyDAL
                 _dbEngine.SetFieldValue(_unitNo, .UNITNO)
                 _dbEngine.SetFieldValue(_weekNo, .WEEKNO)
                 _dbEngine.SetFieldValue(_subdCondo, .SUBDCONDO)
-                _dbEngine.SetFieldValue(_shortLegal, .SHORTLEGAL, 2)
+                _dbEngine.SetFieldValue(_shortLegal, .SHORTLEGAL, FieldType.Memo)
                 _dbEngine.SetFieldValue(_propTaxYr, .PROPTAXYR)
                 _dbEngine.SetFieldValue(_ctyTaxBase, .CTYTAXBASE)
                 _dbEngine.SetFieldValue(_parcelId, .PARCELID)
@@ -230,8 +230,8 @@ Public Class PropertyDAL
                 _dbEngine.SetFieldValue(_asesImprov, CDbl(DbRoutines.ConvertToDecimal(.ASESIMPROV)))
                 _dbEngine.SetFieldValue(_asesOther, CDbl(DbRoutines.ConvertToDecimal(.ASESOTHER)))
                 _dbEngine.SetFieldValue(_asesTotal, CDbl(DbRoutines.ConvertToDecimal(.ASESTOTAL)))
-                _dbEngine.SetFieldValue(_asesTaxes, .ASESTAXES, 2)
-                _dbEngine.SetFieldValue(_asesInfo, .ASESINFO, 2)
+                _dbEngine.SetFieldValue(_asesTaxes, .ASESTAXES, FieldType.Memo)
+                _dbEngine.SetFieldValue(_asesInfo, .ASESINFO, FieldType.Memo)
                 _dbEngine.SetFieldValue(_propType, .PROPTYPE)
 
             End With
