@@ -79,7 +79,7 @@ Public Class SalesPersnDAL
 
         Try
             _dbEngine.SetFieldValue(_salesNumbr, entItem.SALESNMBR.Value)
-            _dbEngine.SetFieldValue(_salesName, entItem.SALESNAME, 0)
+            _dbEngine.SetFieldValue(_salesName, entItem.SALESNAME, FieldType.Character)
         Catch ex As Exception
             Throw
         End Try
