@@ -75,10 +75,10 @@ Public Class SearchErstDAL
     End Function
     Private Sub Set_Field_Values(entItem As CALMENO.DAL.EDMX.SEARCHERST)
         Try
-            _dbEngine.SetFieldValue(_srchsID, CStr(entItem.SRCHSID), 0)
-            _dbEngine.SetFieldValue(_srchsCode, entItem.SRCHSCODE, 0)
-            _dbEngine.SetFieldValue(_srchsConty, entItem.SRCHSCONTY, 0)
-            _dbEngine.SetFieldValue(_srchsState, entItem.SRCHSSTATE, 0)
+            _dbEngine.SetFieldValue(_srchsID, CStr(entItem.SRCHSID), FieldType.Character)
+            _dbEngine.SetFieldValue(_srchsCode, entItem.SRCHSCODE, FieldType.Character)
+            _dbEngine.SetFieldValue(_srchsConty, entItem.SRCHSCONTY, FieldType.Character)
+            _dbEngine.SetFieldValue(_srchsState, entItem.SRCHSSTATE, FieldType.Character)
         Catch ex As Exception
             Throw
         End Try
