@@ -54,7 +54,7 @@ Public Class SearchTypesDAL
     End Function
     Private Sub Set_Field_Values(entItem As CALMENO.DAL.EDMX.SEARCHTYPE)
         Try
-            _dbEngine.SetFieldValue(_searchType, entItem.SEARCHTYPE1, 0)
+            _dbEngine.SetFieldValue(_searchType, entItem.SEARCHTYPE1, FieldType.Character)
         Catch ex As Exception
             Throw
         End Try
