@@ -95,9 +95,9 @@ Public Class ServicesDAL
         Try
             With entItem
 
-                _dbEngine.SetFieldValue(_amount, .AMOUNT, 0)
-                _dbEngine.SetFieldValue(_group, .GROUP, 0)
-                _dbEngine.SetFieldValue(_ID, .ID, 0)
+                _dbEngine.SetFieldValue(_amount, .AMOUNT, FieldType.Character)
+                _dbEngine.SetFieldValue(_group, .GROUP, FieldType.Character)
+                _dbEngine.SetFieldValue(_ID, .ID, FieldType.Character)
                 _dbEngine.SetFieldValue(_name, .NAME)
                 _dbEngine.SetFieldValue(_state, .STATE)
                 _dbEngine.SetFieldValue(_type, .TYPE)
