@@ -142,29 +142,29 @@ Public Class TiEndorsementsDAL
     Private Sub Set_Field_Values(ByVal entItem As TIEndorsements, fileNo As String)
         Try
             With entItem
-                _dbEngine.SetFieldValue(_fileNo, fileNo, 0)
-                _dbEngine.SetFieldValue(_uwCode, .UWCODE, 0)
-                _dbEngine.SetFieldValue(_uwArea, .UWAREA, 0)
-                _dbEngine.SetFieldValue(_uwState, .UWSTATE, 0)
-                _dbEngine.SetFieldValue(_endName, .ENDNAME, 0)
-                _dbEngine.SetFieldValue(_endNumber, .ENDNUMBER, 0)
-                _dbEngine.SetFieldValue(_policyCd, .POLICYCD, 0)
-                _dbEngine.SetFieldValue(_policyNo, .POLICYNO, 0)
+                _dbEngine.SetFieldValue(_fileNo, fileNo, FieldType.Character)
+                _dbEngine.SetFieldValue(_uwCode, .UWCODE, FieldType.Character)
+                _dbEngine.SetFieldValue(_uwArea, .UWAREA, FieldType.Character)
+                _dbEngine.SetFieldValue(_uwState, .UWSTATE, FieldType.Character)
+                _dbEngine.SetFieldValue(_endName, .ENDNAME, FieldType.Character)
+                _dbEngine.SetFieldValue(_endNumber, .ENDNUMBER, FieldType.Character)
+                _dbEngine.SetFieldValue(_policyCd, .POLICYCD, FieldType.Character)
+                _dbEngine.SetFieldValue(_policyNo, .POLICYNO, FieldType.Character)
                 ' CStr formats with the current culture.
-                _dbEngine.SetFieldValue(_premiumDlr, CStr(.PREMIUMDLR.Value), 0)
-                _dbEngine.SetFieldValue(_remitDlr, CStr(.REMITDLR.Value), 0)
+                _dbEngine.SetFieldValue(_premiumDlr, CStr(.PREMIUMDLR.Value), FieldType.Character)
+                _dbEngine.SetFieldValue(_remitDlr, CStr(.REMITDLR.Value), FieldType.Character)
                 If .ISSUEDATE.HasValue Then
-                    _dbEngine.SetFieldValue(_issueDate, CStr(.ISSUEDATE.Value), 1)
+                    _dbEngine.SetFieldValue(_issueDate, CStr(.ISSUEDATE.Value), FieldType.Dates)
                 End If
-                _dbEngine.SetFieldValue(_issueTime, CStr(.ISSUETIME.Value), 0)
+                _dbEngine.SetFieldValue(_issueTime, CStr(.ISSUETIME.Value), FieldType.Character)
                 If .EFFDATE.HasValue Then
-                    _dbEngine.SetFieldValue(_effDate, CStr(.EFFDATE.Value), 1)
+                    _dbEngine.SetFieldValue(_effDate, CStr(.EFFDATE.Value), FieldType.Dates)
                 End If
-                _dbEngine.SetFieldValue(_effTime, CStr(.EFFTIME.Value), 0)
-                _dbEngine.SetFieldValue(_status, .STATUS, 0)
-                _dbEngine.SetFieldValue(_batchId, .BATCHID, 0)
-                _dbEngine.SetFieldValue(_agentCode, .AGENTCODE, 0)
-                _dbEngine.SetFieldValue(_endHud, .ENDHUD, 0)
+                _dbEngine.SetFieldValue(_effTime, CStr(.EFFTIME.Value), FieldType.Character)
+                _dbEngine.SetFieldValue(_status, .STATUS, FieldType.Character)
+                _dbEngine.SetFieldValue(_batchId, .BATCHID, FieldType.Character)
+                _dbEngine.SetFieldValue(_agentCode, .AGENTCODE, FieldType.Character)
+                _dbEngine.SetFieldValue(_endHud, .ENDHUD, FieldType.Character)
             End With
         Catch ex As Exception
             Throw
