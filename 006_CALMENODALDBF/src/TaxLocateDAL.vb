@@ -85,7 +85,7 @@ Public Class TaxLocateDAL
                 _dbEngine.SetFieldValue(_taxaContct, .TAXACONTCT)
                 _dbEngine.SetFieldValue(_taxaCounty, .TAXACOUNTY)
                 _dbEngine.SetFieldValue(_taxaIdNo, .TAXAIDNO)
-                _dbEngine.SetFieldValue(_taxaMisc, .TAXAMISC, 2)
+                _dbEngine.SetFieldValue(_taxaMisc, .TAXAMISC, FieldType.Memo)
                 _dbEngine.SetFieldValue(_taxaName, .TAXANAME)
                 _dbEngine.SetFieldValue(_taxaPayabl, .TAXAPAYABL)
                 _dbEngine.SetFieldValue(_taxaPhone, .TAXAPHONE)
@@ -96,7 +96,7 @@ Public Class TaxLocateDAL
                 _dbEngine.SetFieldValue(_taxaZip, .TAXAZIP)
                 ' The date is written only when it holds a real value. A null or MinValue date
                 ' leaves the field untouched, so an update keeps the stored date.
-                If .TAXMILDATE.HasValue AndAlso .TAXMILDATE <> DateTime.MinValue Then _dbEngine.SetFieldValue(_taxMilDate, .TAXMILDATE, 1)
+                If .TAXMILDATE.HasValue AndAlso .TAXMILDATE <> DateTime.MinValue Then _dbEngine.SetFieldValue(_taxMilDate, .TAXMILDATE, FieldType.Dates)
                 _dbEngine.SetFieldValue(_taxMilExmp, .TAXMILEXMP)
                 _dbEngine.SetFieldValue(_taxMilRate, .TAXMILRATE)
                 _dbEngine.SetFieldValue(_taxSrchcd, .TAXSRCHCD)
