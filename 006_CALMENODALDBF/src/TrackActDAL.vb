@@ -232,8 +232,8 @@ Public Class TrackActDAL
         Try
             ' An empty file number leaves the stored TACTFILENO as it is, so an update keeps
             ' its existing key.
-            If Not fileNo = String.Empty Then _dbEngine.SetFieldValue(_tactFileNo, fileNo, 0) 'TACTFILENO char(10)
-            _dbEngine.SetFieldValue(_tactCode, entItem.TACTCODE, 0) 'TACTCODE char(8)
+            If Not fileNo = String.Empty Then _dbEngine.SetFieldValue(_tactFileNo, fileNo, FieldType.Character) 'TACTFILENO char(10)
+            _dbEngine.SetFieldValue(_tactCode, entItem.TACTCODE, FieldType.Character) 'TACTCODE char(8)
             ' Nullable fields with no value are skipped. On an update they keep what the
             ' record already holds.
             If entItem.TACTOPER.HasValue Then _dbEngine.SetFieldValue(_tactOper, entItem.TACTOPER.Value)
@@ -241,28 +241,28 @@ Public Class TrackActDAL
             If entItem.TACTSTDATE.HasValue Then
                 ' Dates are written as MM/dd/yyyy text. For example, the fifth of January
                 ' becomes "01/05/" followed by the year.
-                _dbEngine.SetFieldValue(_tactStDate, entItem.TACTSTDATE.Value.ToString("MM/dd/yyyy"), 1) 'TACTSTDATE date
+                _dbEngine.SetFieldValue(_tactStDate, entItem.TACTSTDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates) 'TACTSTDATE date
             End If
 
             If entItem.TACTSTTIME.HasValue Then _dbEngine.SetFieldValue(_tactStTime, entItem.TACTSTTIME.Value)
 
             If entItem.TACTNDDATE.HasValue Then
-                _dbEngine.SetFieldValue(_tactNdDate, entItem.TACTNDDATE.Value.ToString("MM/dd/yyyy"), 1) 'TACTNDDATE date
+                _dbEngine.SetFieldValue(_tactNdDate, entItem.TACTNDDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates) 'TACTNDDATE date
             End If
 
             If entItem.TACTNDTIME.HasValue Then _dbEngine.SetFieldValue(_tactNdTime, entItem.TACTNDTIME.Value)
 
             If entItem.TACTEDDATE.HasValue Then
-                _dbEngine.SetFieldValue(_tactEdDate, entItem.TACTEDDATE.Value.ToString("MM/dd/yyyy"), 1) 'TACTEDDATE date
+                _dbEngine.SetFieldValue(_tactEdDate, entItem.TACTEDDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates) 'TACTEDDATE date
             End If
 
             If entItem.TACTEDTIME.HasValue Then _dbEngine.SetFieldValue(_tactEdTime, entItem.TACTEDTIME.Value)
-            If Not entItem.TACTELAPSD Is Nothing Then _dbEngine.SetFieldValue(_tactElapsd, entItem.TACTELAPSD, 0)
+            If Not entItem.TACTELAPSD Is Nothing Then _dbEngine.SetFieldValue(_tactElapsd, entItem.TACTELAPSD, FieldType.Character)
 
             If entItem.TACTMANGER.HasValue Then _dbEngine.SetFieldValue(_tactManger, entItem.TACTMANGER.Value)
             ' Notes are always written, even when TACTNOTES is Nothing, so an update replaces
             ' the stored memo.
-            _dbEngine.SetFieldValue(_tactNotes, entItem.TACTNOTES, 2)
+            _dbEngine.SetFieldValue(_tactNotes, entItem.TACTNOTES, FieldType.Memo)
 
         Catch oException As Exception
             Throw
@@ -472,12 +472,12 @@ Public Class TrackMstrDAL
     Private Sub Set_Field_Values(entItem As TRACKMSTR)
         Try
             With entItem
-                _dbEngine.SetFieldValue(_trakCode, .TRAKCODE, 0) 'TRAKCODE char(10)
-                _dbEngine.SetFieldValue(_trakName, .TRAKNAME, 2) 'TRAKNAME char(30)
-                _dbEngine.SetFieldValue(_trakOrder, .TRAKORDER, 0) 'TRAKORDER numeric(1)
-                _dbEngine.SetFieldValue(_defDays, .DEFDAYS, 0) 'DEFDAYS numeric(3)
-                _dbEngine.SetFieldValue(_defHours, .DEFHOURS, 0) 'DEFHOURS numeric(3)
-                _dbEngine.SetFieldValue(_defManager, .DEFMANGER, 0) 'DEFMANGER numeric(1)
+                _dbEngine.SetFieldValue(_trakCode, .TRAKCODE, FieldType.Character) 'TRAKCODE char(10)
+                _dbEngine.SetFieldValue(_trakName, .TRAKNAME, FieldType.Memo) 'TRAKNAME char(30)
+                _dbEngine.SetFieldValue(_trakOrder, .TRAKORDER, FieldType.Character) 'TRAKORDER numeric(1)
+                _dbEngine.SetFieldValue(_defDays, .DEFDAYS, FieldType.Character) 'DEFDAYS numeric(3)
+                _dbEngine.SetFieldValue(_defHours, .DEFHOURS, FieldType.Character) 'DEFHOURS numeric(3)
+                _dbEngine.SetFieldValue(_defManager, .DEFMANGER, FieldType.Character) 'DEFMANGER numeric(1)
                 ' SHOWINF is stored as 1 or 0. When it has no value, the stored flag is left
                 ' as it is.
                 If .SHOWINF.HasValue Then _dbEngine.SetFieldValue(_showInf, If(.SHOWINF.Value, 1, 0)) 'SHOWINF logical
