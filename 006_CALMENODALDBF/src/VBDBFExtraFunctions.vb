@@ -278,16 +278,16 @@ Public Class TiCommitsDAL
             fileNo = fileNo.ToUpper
             With entTicommit
                 ' A blank fileNo leaves FILENO as it is. The remaining fields are always written.
-                If fileNo <> String.Empty Then _dbEngine.SetFieldValue(_fileNo, fileNo, 0)
-                _dbEngine.SetFieldValue(_uwCode, .UWCODE, 0)
-                _dbEngine.SetFieldValue(_uwState, .UWSTATE, 0)
-                _dbEngine.SetFieldValue(_uwArea, .UWAREA, 0)
-                _dbEngine.SetFieldValue(_commitNo, .COMMITNO, 0)
+                If fileNo <> String.Empty Then _dbEngine.SetFieldValue(_fileNo, fileNo, FieldType.Character)
+                _dbEngine.SetFieldValue(_uwCode, .UWCODE, FieldType.Character)
+                _dbEngine.SetFieldValue(_uwState, .UWSTATE, FieldType.Character)
+                _dbEngine.SetFieldValue(_uwArea, .UWAREA, FieldType.Character)
+                _dbEngine.SetFieldValue(_commitNo, .COMMITNO, FieldType.Character)
 
                 ' Dates are written as MM/dd/yyyy with flag 1. A date without a value is not
                 ' written, so the stored date stays.
                 If .ISSUEDATE.HasValue Then
-                    _dbEngine.SetFieldValue(_issueDate, .ISSUEDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_issueDate, .ISSUEDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
                 End If
 
                 If .ISSUETIME.HasValue Then
@@ -295,14 +295,14 @@ Public Class TiCommitsDAL
                 End If
 
                 If .EFFDATE.HasValue Then
-                    _dbEngine.SetFieldValue(_effDate, .EFFDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_effDate, .EFFDATE.Value.ToString("MM/dd/yyyy"), FieldType.Dates)
                 End If
 
                 If .EFFTIME.HasValue Then
                     _dbEngine.SetFieldValue(_effTime, .EFFTIME.Value)
                 End If
 
-                _dbEngine.SetFieldValue(_status, .STATUS, 0)
+                _dbEngine.SetFieldValue(_status, .STATUS, FieldType.Character)
             End With
 
         Catch ex As Exception
