@@ -97,13 +97,13 @@ Public Class ZipCodeDAL
         Try
             With entItem
 
-                _dbEngine.SetFieldValue(_city, .CITY, 0)
-                _dbEngine.SetFieldValue(_state, .STATE, 0)
-                _dbEngine.SetFieldValue(_zip, .ZIP, 0)
-                _dbEngine.SetFieldValue(_county, .COUNTY, 0)
-                _dbEngine.SetFieldValue(_stateFip, .STATEFIP, 0)
-                _dbEngine.SetFieldValue(_countyFip, .COUNTYFIP, 0)
-                _dbEngine.SetFieldValue(_stCntyFip, .STCNTYFIP, 0)
+                _dbEngine.SetFieldValue(_city, .CITY, FieldType.Character)
+                _dbEngine.SetFieldValue(_state, .STATE, FieldType.Character)
+                _dbEngine.SetFieldValue(_zip, .ZIP, FieldType.Character)
+                _dbEngine.SetFieldValue(_county, .COUNTY, FieldType.Character)
+                _dbEngine.SetFieldValue(_stateFip, .STATEFIP, FieldType.Character)
+                _dbEngine.SetFieldValue(_countyFip, .COUNTYFIP, FieldType.Character)
+                _dbEngine.SetFieldValue(_stCntyFip, .STCNTYFIP, FieldType.Character)
 
             End With
 
