@@ -378,8 +378,8 @@ Public Class DiscItemsDAL
 
 				_retCode = _dbEngine.AddRecordStart(_discItems)
 				If _retCode = 0 Then
-					Dim entItems As DISCITEM = Initialize_Field_Values()
-					With entItems
+					Dim entItem As DISCITEM = Initialize_Field_Values()
+					With entItem
 						.ID = CLng(idNo)
 						.SECTION = section
 						.LINENO = lineNo
@@ -395,7 +395,7 @@ Public Class DiscItemsDAL
 						End If
 					End With
 
-					Set_Field_Values(entItems, fileNo)
+					Set_Field_Values(entItem, fileNo)
 
 					_retCode = _dbEngine.AddRecordFinish(_discItems)
 					' This add counts as done when AddRecordFinish returns 0.
