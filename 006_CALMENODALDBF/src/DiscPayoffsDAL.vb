@@ -137,10 +137,10 @@ Public Class DiscPayoffsDAL
 
         Dim value As String = String.Empty
 
-        Dim discPayoffs As DISCPAYOFF = Initialize_Field_Values()
+        Dim discPayoff As DISCPAYOFF = Initialize_Field_Values()
 
         Try
-            With discPayoffs
+            With discPayoff
                 .ID = _dbEngine.GetFieldValue_Integer(_id)
                 .LINENO = _dbEngine.GetFieldValue_Integer(_lineNo)
                 .TYPE = _dbEngine.GetFieldValue_String(_type)
@@ -183,12 +183,12 @@ Public Class DiscPayoffsDAL
             Else
                 MsgBox(ex.Message)
             End If
-            discPayoffs = Nothing
+            discPayoff = Nothing
         End Try
 
         'Success...
 
-        Return discPayoffs
+        Return discPayoff
 
     End Function
 
