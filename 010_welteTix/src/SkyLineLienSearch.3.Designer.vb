@@ -1,4 +1,0 @@
-Partial Class SkyLineLienSearch
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
