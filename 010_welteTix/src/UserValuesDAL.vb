@@ -73,8 +73,7 @@ Public Class UserValuesDAL
         fileNo = fileNo.ToUpper()
         Try
             OpenDatabase()
-            Dim uvs As List(Of ccLink.UserValue) = Get_Field_Values(fileNo)
-            Return uvs
+            Return Get_Field_Values(fileNo)
         Finally
             CloseDatabase()
         End Try
