@@ -110,10 +110,7 @@ Partial Public Class ccData
             serializer.MaxJsonLength = Int32.MaxValue
             Dim jsonT As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/getRetslyTransAndAssessmentsByAddress?clientNo=" & args(0) & "&address=" & address, "")
 
-            Dim results As RetslyResultResponse = serializer.Deserialize(Of RetslyResultResponse)(jsonT)
-
-
-            Return results
+            Return serializer.Deserialize(Of RetslyResultResponse)(jsonT)
 
         Catch ex As Exception
 
