@@ -379,7 +379,7 @@ Public Class SetLinkCredentials
 
                 If Not response.success Then
                     ' there was a problem creating the user
-                    MessageBox.Show("Could not create Closers' Link Account" & Chr(13) & Chr(10) & response.ErrorMessage)
+                    MessageBox.Show("Could not create Closers' Link Account" & vbCrLf & response.ErrorMessage)
                     HelperFunctions.SendFailedAuthentication(clientNo, Me.uxUserEmailTextBox.Text.Trim, String.Empty)
 
                     Me.result = False
@@ -398,7 +398,7 @@ Public Class SetLinkCredentials
                 End If
             End If
         Catch ex As Exception
-            MessageBox.Show("Could not create Closers' Link Account" & Chr(13) & Chr(10) & ex.Message)
+            MessageBox.Show("Could not create Closers' Link Account" & vbCrLf & ex.Message)
             HelperFunctions.SendFailedAuthentication(clientNo, Me.uxUserEmailTextBox.Text.Trim, String.Empty)
 
             Me.result = False
