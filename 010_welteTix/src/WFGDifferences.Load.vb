@@ -702,7 +702,7 @@ Partial Public Class WFGDifferences
                                     ' The first item fills the empty control by replacing Text.
                                     ' That is why this branch runs only while the text length is
                                     ' 0. Every later item is appended instead.
-                                    Dim strToInsert As String = $"[#]" + Chr(9) + tmpExc.Content.Trim() + vbCrLf + vbCrLf
+                                    Dim strToInsert As String = $"[#]" + vbTab + tmpExc.Content.Trim() + vbCrLf + vbCrLf
                                     _textControl.Text = strToInsert
                                     _textControl.Refresh()
                                     Dim paraFormat As New TXTextControl.ParagraphFormat
@@ -721,7 +721,7 @@ Partial Public Class WFGDifferences
                                     ' The first-item branch does not reset the counters. They
                                     ' still hold their starting values here, so the first level 1
                                     ' item becomes "A.".
-                                    _textControl.Text = Chr(npos) + "." + Chr(9) + tmpExc.Content.Trim + vbCrLf
+                                    _textControl.Text = Chr(npos) + "." + vbTab + tmpExc.Content.Trim + vbCrLf
                                     Dim paraFormat As New TXTextControl.ParagraphFormat
                                     _textControl.ParagraphFormat.TabPositions = tabStops.ToArray()
                                     paraFormat.HangingIndent = tabStops(1)
@@ -731,7 +731,7 @@ Partial Public Class WFGDifferences
                                     npos3 = 97
                                     npos4 = 65
                                 Case 2
-                                    _textControl.Text = NumberToRoman(npos2) + "." + Chr(9) + tmpExc.Content.Trim + vbCrLf
+                                    _textControl.Text = NumberToRoman(npos2) + "." + vbTab + tmpExc.Content.Trim + vbCrLf
                                     Dim paraFormat As New TXTextControl.ParagraphFormat
                                     _textControl.ParagraphFormat.TabPositions = tabStops.ToArray()
                                     paraFormat.HangingIndent = tabStops(2)
@@ -740,7 +740,7 @@ Partial Public Class WFGDifferences
                                     npos3 = 97
                                     npos4 = 65
                                 Case 3
-                                    _textControl.Text = Chr(npos3) + "." + Chr(9) + tmpExc.Content.Trim + vbCrLf
+                                    _textControl.Text = Chr(npos3) + "." + vbTab + tmpExc.Content.Trim + vbCrLf
                                     Dim paraFormat As New TXTextControl.ParagraphFormat
                                     _textControl.ParagraphFormat.TabPositions = tabStops.ToArray()
                                     paraFormat.HangingIndent = tabStops(3)
@@ -748,7 +748,7 @@ Partial Public Class WFGDifferences
                                     npos3 += 1
                                     npos4 = 65
                                 Case 4
-                                    _textControl.Text = Chr(npos4) + "." + Chr(9) + tmpExc.Content.Trim + vbCrLf
+                                    _textControl.Text = Chr(npos4) + "." + vbTab + tmpExc.Content.Trim + vbCrLf
                                     Dim paraFormat As New TXTextControl.ParagraphFormat
                                     _textControl.ParagraphFormat.TabPositions = tabStops.ToArray()
                                     paraFormat.HangingIndent = tabStops(4)
@@ -812,7 +812,7 @@ Partial Public Class WFGDifferences
                                         ' lower counter. Each level 0 item therefore begins its
                                         ' sub-list again at A, I, a and A.
                                         If isParagraphNumbered Then
-                                            stringToInsert = $"[#]" + Chr(9) + paragraphs(i)
+                                            stringToInsert = $"[#]" + vbTab + paragraphs(i)
                                             isParagraphNumbered = False
                                             npos = 65
                                             npos2 = 1
@@ -826,7 +826,7 @@ Partial Public Class WFGDifferences
                                     ' to 4, so its children number from I, a and A again.
                                     Case 1
                                         If isParagraphNumbered Then
-                                            stringToInsert = Chr(npos) + "." + Chr(9) + paragraphs(i)
+                                            stringToInsert = Chr(npos) + "." + vbTab + paragraphs(i)
                                             isParagraphNumbered = False
                                             npos += 1
                                             npos2 = 1
@@ -840,7 +840,7 @@ Partial Public Class WFGDifferences
                                     ' 4 uses upper-case letters from 65 again.
                                     Case 2
                                         If isParagraphNumbered Then
-                                            stringToInsert = NumberToRoman(npos2) + "." + Chr(9) + paragraphs(i)
+                                            stringToInsert = NumberToRoman(npos2) + "." + vbTab + paragraphs(i)
                                             isParagraphNumbered = False
                                             npos2 += 1
                                             npos3 = 97
@@ -850,7 +850,7 @@ Partial Public Class WFGDifferences
                                         End If
                                     Case 3
                                         If isParagraphNumbered Then
-                                            stringToInsert = Chr(npos3) + "." + Chr(9) + paragraphs(i)
+                                            stringToInsert = Chr(npos3) + "." + vbTab + paragraphs(i)
                                             isParagraphNumbered = False
                                             npos3 += 1
                                             npos4 = 65
@@ -859,7 +859,7 @@ Partial Public Class WFGDifferences
                                         End If
                                     Case 4
                                         If isParagraphNumbered Then
-                                            stringToInsert = Chr(npos4) + "." + Chr(9) + paragraphs(i)
+                                            stringToInsert = Chr(npos4) + "." + vbTab + paragraphs(i)
                                             isParagraphNumbered = False
                                             npos4 += 1
                                         Else
@@ -964,7 +964,7 @@ Partial Public Class WFGDifferences
                                     'If the first line of the 1st paragraph is numbered
                                     Dim startIndex As Integer = 0
 
-                                    Dim strToInsert As String = $"[#]" + Chr(9) + tmpReq.Content.Trim() + vbCrLf + vbCrLf
+                                    Dim strToInsert As String = $"[#]" + vbTab + tmpReq.Content.Trim() + vbCrLf + vbCrLf
                                     _textControl.Text = strToInsert
                                     _textControl.Refresh()
                                     Dim paraFormat As New TXTextControl.ParagraphFormat
@@ -978,7 +978,7 @@ Partial Public Class WFGDifferences
 
                                     Exit Select
                                 Case 1
-                                    _textControl.Text = Chr(npos) + "." + Chr(9) + tmpReq.Content.Trim + vbCrLf
+                                    _textControl.Text = Chr(npos) + "." + vbTab + tmpReq.Content.Trim + vbCrLf
                                     Dim paraFormat As New TXTextControl.ParagraphFormat
                                     _textControl.ParagraphFormat.TabPositions = tabStops.ToArray()
                                     paraFormat.HangingIndent = tabStops(1)
@@ -988,7 +988,7 @@ Partial Public Class WFGDifferences
                                     npos3 = 97
                                     npos4 = 65
                                 Case 2
-                                    _textControl.Text = NumberToRoman(npos2) + "." + Chr(9) + tmpReq.Content.Trim + vbCrLf
+                                    _textControl.Text = NumberToRoman(npos2) + "." + vbTab + tmpReq.Content.Trim + vbCrLf
                                     Dim paraFormat As New TXTextControl.ParagraphFormat
                                     _textControl.ParagraphFormat.TabPositions = tabStops.ToArray()
                                     paraFormat.HangingIndent = tabStops(2)
@@ -997,7 +997,7 @@ Partial Public Class WFGDifferences
                                     npos3 = 97
                                     npos4 = 65
                                 Case 3
-                                    _textControl.Text = Chr(npos3) + "." + Chr(9) + tmpReq.Content.Trim + vbCrLf
+                                    _textControl.Text = Chr(npos3) + "." + vbTab + tmpReq.Content.Trim + vbCrLf
                                     Dim paraFormat As New TXTextControl.ParagraphFormat
                                     _textControl.ParagraphFormat.TabPositions = tabStops.ToArray()
                                     paraFormat.HangingIndent = tabStops(3)
@@ -1005,7 +1005,7 @@ Partial Public Class WFGDifferences
                                     npos3 += 1
                                     npos4 = 65
                                 Case 4
-                                    _textControl.Text = Chr(npos4) + "." + Chr(9) + tmpReq.Content.Trim + vbCrLf
+                                    _textControl.Text = Chr(npos4) + "." + vbTab + tmpReq.Content.Trim + vbCrLf
                                     Dim paraFormat As New TXTextControl.ParagraphFormat
                                     _textControl.ParagraphFormat.TabPositions = tabStops.ToArray()
                                     paraFormat.HangingIndent = tabStops(4)
@@ -1052,7 +1052,7 @@ Partial Public Class WFGDifferences
                                     'Adding tab to the content 
                                     Case 0
                                         If isParagraphNumbered Then
-                                            stringToInsert = $"[#]" + Chr(9) + paragraphs(i)
+                                            stringToInsert = $"[#]" + vbTab + paragraphs(i)
                                             isParagraphNumbered = False
                                             npos = 65
                                             npos2 = 1
@@ -1064,7 +1064,7 @@ Partial Public Class WFGDifferences
 
                                     Case 1
                                         If isParagraphNumbered Then
-                                            stringToInsert = Chr(npos) + "." + Chr(9) + paragraphs(i)
+                                            stringToInsert = Chr(npos) + "." + vbTab + paragraphs(i)
                                             isParagraphNumbered = False
                                             npos += 1
                                             npos2 = 1
@@ -1075,7 +1075,7 @@ Partial Public Class WFGDifferences
                                         End If
                                     Case 2
                                         If isParagraphNumbered Then
-                                            stringToInsert = NumberToRoman(npos2) + "." + Chr(9) + paragraphs(i)
+                                            stringToInsert = NumberToRoman(npos2) + "." + vbTab + paragraphs(i)
                                             isParagraphNumbered = False
                                             npos2 += 1
                                             npos3 = 97
@@ -1085,7 +1085,7 @@ Partial Public Class WFGDifferences
                                         End If
                                     Case 3
                                         If isParagraphNumbered Then
-                                            stringToInsert = Chr(npos3) + "." + Chr(9) + paragraphs(i)
+                                            stringToInsert = Chr(npos3) + "." + vbTab + paragraphs(i)
                                             isParagraphNumbered = False
                                             npos3 += 1
                                             npos4 = 65
@@ -1094,7 +1094,7 @@ Partial Public Class WFGDifferences
                                         End If
                                     Case 4
                                         If isParagraphNumbered Then
-                                            stringToInsert = Chr(npos4) + "." + Chr(9) + paragraphs(i)
+                                            stringToInsert = Chr(npos4) + "." + vbTab + paragraphs(i)
                                             isParagraphNumbered = False
                                             npos4 += 1
                                         Else
