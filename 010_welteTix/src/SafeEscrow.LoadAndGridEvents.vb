@@ -75,7 +75,7 @@ Partial Public Class SafeEscrow
     ''' keeps the grid's own text.
     ''' </summary>
     Private Sub uxDataGrid_CellFormatting(sender As Object, e As CellFormattingEventArgs) Handles uxReceipts.CellFormatting, uxDisbursements.CellFormatting
-        Dim colIds As List(Of String) = {CStr(3), CStr(5)}.ToList()
+        Dim colIds As List(Of String) = {"3", "5"}.ToList()
 
         If colIds.Contains(CStr(e.ColumnIndex)) Then
             Dim data As Classes.SafeEscrowModel.Disbursement = e.Row.DataBoundItem
@@ -86,7 +86,7 @@ Partial Public Class SafeEscrow
                     ' The amount string is parsed with CDec, so text that is not a number throws
                     ' here. The result is shown with the column's FormatString; with "{0:N2}",
                     ' "1250.5" shows as "1,250.50".
-                    e.CellElement.Text = String.Format(e.CellElement.FormatString, CDec(data.Amount.ToString))
+                    e.CellElement.Text = String.Format(e.CellElement.FormatString, CDec(data.Amount))
                     Exit Sub
                 Case 5
                     ' An empty status leaves the cell text unchanged.
