@@ -9,7 +9,7 @@ Imports Telerik.WinControls.Data
 Partial Public Class ccBillingReport
     Inherits Telerik.WinControls.UI.RadForm
 
-    Private Sub CcDifferences_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ccBillingReport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim errorMessage As String = String.Empty
 
         Me.Text = "Invoice and File Report"

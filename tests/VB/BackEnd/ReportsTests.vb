@@ -19,7 +19,7 @@ Public Class ReportsTests
         ''' <summary>The report's months, then its files (number, status, street) for the dates given.</summary>
         Public Function FileReport(from As Date, thru As Date) As String()
             Using form As New welteTix.ccBillingReport With {.clientNo = "1007"}
-                Invoke(form, "CcDifferences_Load", form, EventArgs.Empty)
+                Invoke(form, "ccBillingReport_Load", form, EventArgs.Empty)
                 For Each picker In {"uxNotificationFromDate", "uxNotificationThruDate"}
                     ' Mono's picker gives its text only once it has a window, as on its shown page.
                     Invoke(Member(form, picker), "CreateHandle")
