@@ -51,7 +51,7 @@ Public Class WFGCplJackets
     Private WithEvents CplJacketsOrdersThread As New BackgroundWorker
 #End Region
 
-    Private Sub SytatoCplJackets_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub WFGCplJackets_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         PictureBox1.SizeMode = PictureBoxSizeMode.Normal
         PictureBox1.Image = Logo
         Me.Text = "Services Gateway - CPL / Jackets (WFG) - " & Args(1).Trim
