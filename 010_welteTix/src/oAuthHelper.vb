@@ -28,7 +28,7 @@ Public Class oAuthHelper
 
     Public Shared Function GetEmailServer(ByVal email As String, ByVal AccessToken As String, ByVal provider As Integer, ByVal port As Integer) As EASendMail.SmtpServer
         ' The Integer provider becomes its string ID, so 1 turns into "1".
-        Dim oServer = New EASendMail.SmtpServer(GetServerAddress(CStr(provider))) With {
+        Return New EASendMail.SmtpServer(GetServerAddress(CStr(provider))) With {
                        .Port = port,
                        .ConnectType = EASendMail.SmtpConnectType.ConnectSSLAuto,
                        .AuthType = EASendMail.SmtpAuthType.XOAUTH2,
@@ -36,14 +36,13 @@ Public Class oAuthHelper
                        .User = email,
                        .Password = AccessToken
                    }
-        Return oServer
 
     End Function
     ''' <summary>
     ''' Same setup as the overload above, taken from the branch settings; keep both in step.
     ''' </summary>
     Public Shared Function GetEmailServer(ByVal currentBranch As dalreZa.Branches.Branch) As EASendMail.SmtpServer
-        Dim oServer = New EASendMail.SmtpServer(GetServerAddress(CStr(currentBranch.OAuthProvider))) With {
+        Return New EASendMail.SmtpServer(GetServerAddress(CStr(currentBranch.OAuthProvider))) With {
                        .Port = currentBranch.OAuthPort,
                        .ConnectType = EASendMail.SmtpConnectType.ConnectSSLAuto,
                        .AuthType = EASendMail.SmtpAuthType.XOAUTH2,
@@ -51,7 +50,6 @@ Public Class oAuthHelper
                        .User = currentBranch.EmailAddress,
                        .Password = currentBranch.OAuthToken
                    }
-        Return oServer
 
     End Function
 
