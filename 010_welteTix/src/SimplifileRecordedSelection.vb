@@ -289,9 +289,8 @@ Public Class SimplifileRecordedSelection
             Dim cell As GridCommandCellElement = DirectCast(e.CellElement, GridCommandCellElement)
 
             If cell IsNot Nothing AndAlso DirectCast(e.CellElement.Children(0), RadButtonElement).Image IsNot Nothing Then
-                Dim button As GridCommandCellElement = DirectCast(cell, GridCommandCellElement)
-                button.CommandButton.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
-                button.CommandButton.BorderElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
+                cell.CommandButton.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
+                cell.CommandButton.BorderElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
             End If
         End If
     End Sub
