@@ -1,4 +1,0 @@
-Partial Public Class CplJackets
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class

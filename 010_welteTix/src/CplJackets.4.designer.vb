@@ -1,4 +1,0 @@
-Partial Class CplJackets
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
