@@ -1,4 +1,0 @@
-Partial Class AmTrustCplJackets
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
