@@ -1,4 +1,0 @@
-Partial Class FileNumberInfo
-    Inherits Telerik.WinControls.UI.RadForm
-
-End Class
