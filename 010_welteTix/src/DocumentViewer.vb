@@ -1,5 +1,5 @@
 Imports DTIImageMan = DTI.ImageMan
-Imports TerX = TXTextControl
+Imports TX = TXTextControl
 Imports MailBee.Mime
 Imports MailBee.Outlook
 
@@ -73,8 +73,8 @@ Public Class DocumentViewer
         Select Case _ext
             ' ".xml" is shown as plain text, not parsed.
             Case Is = ".doc", ".docx", ".txt", ".rtf", ".xml"
-                uxDocViewer.EditMode = TerX.EditMode.ReadOnly
-                uxDocViewer.ViewMode = TerX.ViewMode.PageView
+                uxDocViewer.EditMode = TX.EditMode.ReadOnly
+                uxDocViewer.ViewMode = TX.ViewMode.PageView
                 uxDocViewer.Dock = DockStyle.Fill
                 ' A new PrinterSettings refers to the system default printer, so documents
                 ' paginate for that printer until a print switches it.
@@ -83,19 +83,19 @@ Public Class DocumentViewer
 
                 Select Case _ext
                     Case Is = ".doc"
-                        uxDocViewer.Load(_doc.fullName, TerX.StreamType.MSWord)
+                        uxDocViewer.Load(_doc.fullName, TX.StreamType.MSWord)
 
                     Case Is = ".docx"
-                        uxDocViewer.Load(_doc.fullName, TerX.StreamType.WordprocessingML)
+                        uxDocViewer.Load(_doc.fullName, TX.StreamType.WordprocessingML)
 
                     Case Is = ".txt"
-                        uxDocViewer.Load(_doc.fullName, TerX.StreamType.PlainText)
+                        uxDocViewer.Load(_doc.fullName, TX.StreamType.PlainText)
 
                     Case Is = ".rtf"
-                        uxDocViewer.Load(_doc.fullName, TerX.StreamType.RichTextFormat)
+                        uxDocViewer.Load(_doc.fullName, TX.StreamType.RichTextFormat)
 
                     Case Is = ".xml"
-                        uxDocViewer.Load(_doc.fullName, TerX.StreamType.PlainText)
+                        uxDocViewer.Load(_doc.fullName, TX.StreamType.PlainText)
                 End Select
 
                 _pageTotal = uxDocViewer.Pages
@@ -180,8 +180,8 @@ Public Class DocumentViewer
         If uxPdfViewer.Visible = True Then
             uxPdfViewer.GoToPage(1)
         ElseIf uxDocViewer.Visible = True Then
-            Dim _inputPos As TerX.InputPosition = uxDocViewer.InputPosition
-            uxDocViewer.InputPosition = New TerX.InputPosition(1, 1, 0)
+            Dim _inputPos As TX.InputPosition = uxDocViewer.InputPosition
+            uxDocViewer.InputPosition = New TX.InputPosition(1, 1, 0)
             uxDocViewer.ScrollLocation = uxDocViewer.InputPosition.Location
         ElseIf uxGraphicViewer.Visible = True Then
             uxGraphicViewer.Images.MoveFirst()
@@ -197,9 +197,9 @@ Public Class DocumentViewer
             If uxPdfViewer.CurrentPageNumber > 1 Then uxPdfViewer.GoToPage(uxPdfViewer.CurrentPageNumber - 1)
             _nextPage = uxPdfViewer.CurrentPageNumber
         ElseIf uxDocViewer.Visible = True Then
-            Dim _inputPos As TerX.InputPosition = uxDocViewer.InputPosition
+            Dim _inputPos As TX.InputPosition = uxDocViewer.InputPosition
             If _inputPos.Page > 1 Then
-                uxDocViewer.InputPosition = New TerX.InputPosition(_inputPos.Page - 1, 1, 0)
+                uxDocViewer.InputPosition = New TX.InputPosition(_inputPos.Page - 1, 1, 0)
                 uxDocViewer.ScrollLocation = uxDocViewer.InputPosition.Location
             End If
             _nextPage = uxDocViewer.InputPosition.Page
@@ -219,9 +219,9 @@ Public Class DocumentViewer
             If uxPdfViewer.CurrentPageNumber < uxPdfViewer.PageCount Then uxPdfViewer.GoToPage(uxPdfViewer.CurrentPageNumber + 1)
             _nextPage = uxPdfViewer.CurrentPageNumber
         ElseIf uxDocViewer.Visible = True Then
-            Dim _inputPos As TerX.InputPosition = uxDocViewer.InputPosition
+            Dim _inputPos As TX.InputPosition = uxDocViewer.InputPosition
             If _inputPos.Page < uxDocViewer.Pages Then
-                uxDocViewer.InputPosition = New TerX.InputPosition(_inputPos.Page + 1, 1, 0)
+                uxDocViewer.InputPosition = New TX.InputPosition(_inputPos.Page + 1, 1, 0)
                 uxDocViewer.ScrollLocation = uxDocViewer.InputPosition.Location
             End If
             _nextPage = uxDocViewer.InputPosition.Page
@@ -239,8 +239,8 @@ Public Class DocumentViewer
         If uxPdfViewer.Visible = True Then
             uxPdfViewer.GoToPage(uxPdfViewer.PageCount)
         ElseIf uxDocViewer.Visible = True Then
-            Dim _inputPos As TerX.InputPosition = uxDocViewer.InputPosition
-            uxDocViewer.InputPosition = New TerX.InputPosition(uxDocViewer.Pages, 1, 0)
+            Dim _inputPos As TX.InputPosition = uxDocViewer.InputPosition
+            uxDocViewer.InputPosition = New TX.InputPosition(uxDocViewer.Pages, 1, 0)
             uxDocViewer.ScrollLocation = uxDocViewer.InputPosition.Location
             _nextPage = uxDocViewer.InputPosition.Page
         ElseIf uxGraphicViewer.Visible = True Then
@@ -267,14 +267,14 @@ Public Class DocumentViewer
 
                 uxPdfViewer.GoToPage(_nextPage)
             ElseIf uxDocViewer.Visible = True Then
-                Dim _inputPos As TerX.InputPosition = uxDocViewer.InputPosition
+                Dim _inputPos As TX.InputPosition = uxDocViewer.InputPosition
                 If _nextPage > uxDocViewer.Pages Then
                     _nextPage = uxDocViewer.Pages
                 ElseIf _nextPage < 1 Then
                     _nextPage = 1
                 End If
 
-                uxDocViewer.InputPosition = New TerX.InputPosition(_nextPage, 1, 0)
+                uxDocViewer.InputPosition = New TX.InputPosition(_nextPage, 1, 0)
                 uxDocViewer.ScrollLocation = uxDocViewer.InputPosition.Location
             ElseIf uxGraphicViewer.Visible = True Then
                 If _nextPage > uxGraphicViewer.Images.Count Then
@@ -603,7 +603,7 @@ Public Class DocumentViewer
                 uxGraphicViewer.ResumeLayout()
             End If
         ElseIf _fileNo <> String.Empty Then
-            Using _tx As New TerX.ServerTextControl
+            Using _tx As New TX.ServerTextControl
                 _tx.Create()
                 _tx.Clear()
 
@@ -619,7 +619,7 @@ Public Class DocumentViewer
                 ' the branch name. Its id must differ from the header table's id 51.
                 _tx.Tables.Add(1, 1, 50)
 
-                Dim _tr As TerX.TableRow = _tx.Tables.GetItem(50).Rows(0)
+                Dim _tr As TX.TableRow = _tx.Tables.GetItem(50).Rows(0)
                 _tr.CellFormat.TopBorderColor = Color.Black
                 _tr.CellFormat.TopBorderWidth = 10
 
@@ -648,7 +648,7 @@ Public Class DocumentViewer
                 ' when the message has Cc addresses. The same condition decides whether a Cc row
                 ' is written, in both columns.
                 _tx.Tables.Add(_rowCount, 2, 51)
-                Dim _table As TerX.Table = _tx.Tables.GetItem(51)
+                Dim _table As TX.Table = _tx.Tables.GetItem(51)
 
                 ' The widths are in twips: 1440 is one inch for the labels and 9360 is 6.5 inches
                 ' for the values.
@@ -656,7 +656,7 @@ Public Class DocumentViewer
                 _table.Columns(1).Width = 9360
 
                 Dim _rowIndex As Integer = 0
-                Dim _cell As TerX.TableCell = Nothing
+                Dim _cell As TX.TableCell = Nothing
 
                 _rowIndex += 1 'Start with 1
                 _cell = _table.Cells.GetItem(_rowIndex, 1)
@@ -785,8 +785,8 @@ Public Class DocumentViewer
                 _tx.Selection.Text = vbNewLine & vbNewLine & vbNewLine
 
                 Dim _docBytes As Byte() = Nothing
-                uxDocViewer.Save(_docBytes, TerX.BinaryStreamType.InternalUnicodeFormat)
-                _tx.Append(_docBytes, TerX.BinaryStreamType.InternalUnicodeFormat, TerX.AppendSettings.ApplyCharacterFormats)
+                uxDocViewer.Save(_docBytes, TX.BinaryStreamType.InternalUnicodeFormat)
+                _tx.Append(_docBytes, TX.BinaryStreamType.InternalUnicodeFormat, TX.AppendSettings.ApplyCharacterFormats)
 
                 ' Create a PrinterSettings object and set its properties.
                 Dim printerSettings As New System.Drawing.Printing.PrinterSettings()
