@@ -252,7 +252,7 @@ Public Class DocumentViewer
     End Sub
 
     Private Sub uxDocPageSelect_KeyPress(sender As Object, e As KeyPressEventArgs)
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Dim _nextPage As Integer = 0
 
             ' "0" stays 0 and is then clamped to page 1 by the viewer branch below.
@@ -418,7 +418,7 @@ Public Class DocumentViewer
     End Sub
 
     Private Sub uxDocZoomManual_KeyPress(sender As Object, e As KeyPressEventArgs) Handles uxDocZoomManual.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Dim _zoomControl As Telerik.WinControls.UI.RadDropDownListElement = TryCast(sender, Telerik.WinControls.UI.RadDropDownListElement)
 
             If Not _zoomControl Is Nothing AndAlso _zoomControl.TextBox.Text <> String.Empty Then

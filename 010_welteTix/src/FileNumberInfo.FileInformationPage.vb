@@ -55,7 +55,7 @@ Partial Public Class FileNumberInfo
             showHtml &= "<br>"
 
             'file type
-            Dim filetype As String = ccDataSync.GetCcMasterFileTypeBilling(_clientNo, _fileNo).Replace(Chr(34), "")
+            Dim filetype As String = ccDataSync.GetCcMasterFileTypeBilling(_clientNo, _fileNo).Replace(ControlChars.Quote, "")
 
             ' Double quotes were stripped from the stored value. ProperCase then capitalizes each
             ' word, e.g. "CASH SALE" becomes "Cash Sale".
