@@ -431,28 +431,28 @@ Partial Public Class FidelityCPLJackets
                 ' effDate stays empty when the record has no date. Otherwise it is formatted as
                 ' month/day/four-digit year.
                 If entTILENDER.EFFDATE <> Date.MinValue Then effDate = Convert.ToDateTime(entTILENDER.EFFDATE).ToString("MM/dd/yyyy")
-                Using flies As New FidelityJackets
-                    flies.docsInCloud = Me.docsInCloud
-                    flies.effectiveDate = effDate
+                Using lenderJacketForm As New FidelityJackets
+                    lenderJacketForm.docsInCloud = Me.docsInCloud
+                    lenderJacketForm.effectiveDate = effDate
                     ' "L" marks a lender jacket and "O" an owner jacket for FidelityJackets.
-                    flies.jacketType = "L"
-                    flies.args = args
-                    flies.creds = Me.creds
-                    flies.partner = partner
-                    flies.userInfo = Me.userInfo
-                    flies.propertyTYpe = CStr(uxPropertyType.SelectedValue)
-                    flies.agent = CType(uxJacketAgent.SelectedItem.DataBoundItem, JacketAgent)
-                    flies.clientId = clientId
-                    flies.formFields = Me.types.lender
-                    flies.ccM = ccm
-                    flies.tiLender = entTILENDER
-                    flies.tiOwner = entTIOWNER
-                    flies.dbEngine = dbEngine
-                    flies.userToken = userInfo.user_token
-                    flies.NameForDocument = uxJacketNamefordocument.Text
-                    flies.ccMasterId = ccMasterId
-                    flies.formText = Me.Text & " - Lender Policy"
-                    flies.ShowDialog()
+                    lenderJacketForm.jacketType = "L"
+                    lenderJacketForm.args = args
+                    lenderJacketForm.creds = Me.creds
+                    lenderJacketForm.partner = partner
+                    lenderJacketForm.userInfo = Me.userInfo
+                    lenderJacketForm.propertyTYpe = CStr(uxPropertyType.SelectedValue)
+                    lenderJacketForm.agent = CType(uxJacketAgent.SelectedItem.DataBoundItem, JacketAgent)
+                    lenderJacketForm.clientId = clientId
+                    lenderJacketForm.formFields = Me.types.lender
+                    lenderJacketForm.ccM = ccm
+                    lenderJacketForm.tiLender = entTILENDER
+                    lenderJacketForm.tiOwner = entTIOWNER
+                    lenderJacketForm.dbEngine = dbEngine
+                    lenderJacketForm.userToken = userInfo.user_token
+                    lenderJacketForm.NameForDocument = uxJacketNamefordocument.Text
+                    lenderJacketForm.ccMasterId = ccMasterId
+                    lenderJacketForm.formText = Me.Text & " - Lender Policy"
+                    lenderJacketForm.ShowDialog()
                 End Using
                 ' Both lists are refreshed after the dialog closes, whether or not a jacket was
                 ' ordered.
@@ -468,30 +468,30 @@ Partial Public Class FidelityCPLJackets
                 End If
             ElseIf btn.Name.Contains("Owner") Then
                 If entTIOWNER.EFFDATE <> Date.MinValue Then effDate = Convert.ToDateTime(entTIOWNER.EFFDATE).ToString("MM/dd/yyyy")
-                Using fife As New FidelityJackets
-                    fife.docsInCloud = Me.docsInCloud
-                    fife.effectiveDate = effDate
-                    fife.jacketType = "O"
-                    fife.args = args
-                    fife.creds = Me.creds
-                    fife.userInfo = Me.userInfo
-                    fife.partner = partner
+                Using ownerJacketForm As New FidelityJackets
+                    ownerJacketForm.docsInCloud = Me.docsInCloud
+                    ownerJacketForm.effectiveDate = effDate
+                    ownerJacketForm.jacketType = "O"
+                    ownerJacketForm.args = args
+                    ownerJacketForm.creds = Me.creds
+                    ownerJacketForm.userInfo = Me.userInfo
+                    ownerJacketForm.partner = partner
 
-                    fife.propertyTYpe = CStr(uxPropertyType.SelectedValue)
-                    fife.agent = CType(uxJacketAgent.SelectedItem.DataBoundItem,
+                    ownerJacketForm.propertyTYpe = CStr(uxPropertyType.SelectedValue)
+                    ownerJacketForm.agent = CType(uxJacketAgent.SelectedItem.DataBoundItem,
                     JacketAgent)
 
-                    fife.clientId = clientId
-                    fife.ccM = ccm
-                    fife.tiLender = entTILENDER
-                    fife.tiOwner = entTIOWNER
-                    fife.formFields = Me.types.owner
-                    fife.dbEngine = dbEngine
-                    fife.userToken = userInfo.user_token
-                    fife.ccMasterId = ccMasterId
-                    fife.NameForDocument = uxJacketNamefordocument.Text
-                    fife.formText = Me.Text & " - Owner Policy"
-                    fife.ShowDialog()
+                    ownerJacketForm.clientId = clientId
+                    ownerJacketForm.ccM = ccm
+                    ownerJacketForm.tiLender = entTILENDER
+                    ownerJacketForm.tiOwner = entTIOWNER
+                    ownerJacketForm.formFields = Me.types.owner
+                    ownerJacketForm.dbEngine = dbEngine
+                    ownerJacketForm.userToken = userInfo.user_token
+                    ownerJacketForm.ccMasterId = ccMasterId
+                    ownerJacketForm.NameForDocument = uxJacketNamefordocument.Text
+                    ownerJacketForm.formText = Me.Text & " - Owner Policy"
+                    ownerJacketForm.ShowDialog()
                 End Using
                 If Not _cplJacketsOrdersThread.IsBusy Then
                     uxOrdersWaitingBar.Visible = True
