@@ -350,8 +350,8 @@ Partial Public Class AmTrustCplJackets
                         ' sibling jackets on one policy are voided together.
                         voidorders = lg.GetJacketsByUnderwriterAndCCMasterID(CcMasterId, ClientId, Partner).ToList
 
-                        Dim debob As ccLink.tblCPLJacket = voidorders.Where(Function(i) i.Id = SelCPL.Id).FirstOrDefault
-                        voidorders = voidorders.Where(Function(i) i.PolicyId = debob.PolicyId).ToList
+                        Dim selectedJacket As ccLink.tblCPLJacket = voidorders.Where(Function(i) i.Id = SelCPL.Id).FirstOrDefault
+                        voidorders = voidorders.Where(Function(i) i.PolicyId = selectedJacket.PolicyId).ToList
 
                         For Each siblingorder In voidorders
                             lg.UpdateTblCPLJacketByCCMasterIDAndCPLJacketID(CcMasterId, ClientId, siblingorder.Id, "Void")
