@@ -957,13 +957,13 @@ Partial Public Class CcDifferences
 
 
                                                     If propItem.FirstChild.Name = "DEED" Then
-                                                        For Each didid As System.Xml.XmlNode In propItem.ChildNodes
+                                                        For Each deedNode As System.Xml.XmlNode In propItem.ChildNodes
                                                             Dim deed As New ccLink.DEED
                                                             deed.CCMasterID = ccFile.CCMaster.CCMasterID
                                                             deed.PROPID = prop.PROPIDENT
 
-                                                            If didid.ChildNodes.Count > 0 Then
-                                                                For Each deedDid As System.Xml.XmlNode In didid.ChildNodes
+                                                            If deedNode.ChildNodes.Count > 0 Then
+                                                                For Each deedDid As System.Xml.XmlNode In deedNode.ChildNodes
 
                                                                     Select Case deedDid.Name
                                                                         Case "IDENTIFY"
