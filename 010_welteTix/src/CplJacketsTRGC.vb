@@ -507,10 +507,10 @@ Public Class CplJacketsTRGC
                         ' False.
                         Dim docID As Long = HelperFunctions.UploadDocumentToCloud(args, Me.clientId, Me.ccMasterId, Me.creds, "CPL_" & ncp.DocumentName & "." & ncp.FileExtension, "CPL", ncp.bytesReturned, docsInCloud)
 
-                        Using buenoAmigo As New ccLink.TelteNexClient
+                        Using client As New ccLink.TelteNexClient
                             ' An updated letter records the address choice returned in
                             ' ncp.useCPLAddress. A new letter records the checkbox state instead.
-                            buenoAmigo.InsertIntoTblCPLJacketWithUseCPLAddress("CPL", Me.ccMasterId, Me.clientId, docID, Me.partner, Me.creds.userName, ncp.LetterID, Me.uxCplTemplates.SelectedValue, 0, ncp.useCPLAddress)
+                            client.InsertIntoTblCPLJacketWithUseCPLAddress("CPL", Me.ccMasterId, Me.clientId, docID, Me.partner, Me.creds.userName, ncp.LetterID, Me.uxCplTemplates.SelectedValue, 0, ncp.useCPLAddress)
                         End Using
                         'displaying the downloaded documents as cloud docs is a more complex task and would require
                         '   quite a bit of code - defer that to a future release
@@ -689,9 +689,9 @@ Public Class CplJacketsTRGC
 
                         'Then update the cloud with the database row
 
-                        Using buenoAmigo As New ccLink.TelteNexClient
+                        Using client As New ccLink.TelteNexClient
 
-                            buenoAmigo.InsertIntoTblCPLJacketWithUseCPLAddress("CPL", Me.ccMasterId, Me.clientId, docID, Me.partner, Me.creds.userName, ncp.LetterID, Me.uxCplTemplates.SelectedValue, 0, uxInvestorUseCPL.Checked)
+                            client.InsertIntoTblCPLJacketWithUseCPLAddress("CPL", Me.ccMasterId, Me.clientId, docID, Me.partner, Me.creds.userName, ncp.LetterID, Me.uxCplTemplates.SelectedValue, 0, uxInvestorUseCPL.Checked)
 
                         End Using
                         'displaying the downloaded documents as cloud docs is a more complex task and would require
@@ -776,9 +776,9 @@ Public Class CplJacketsTRGC
 
                             'Then update the cloud with the database row
 
-                            Using buenoAmigo As New ccLink.TelteNexClient
+                            Using client As New ccLink.TelteNexClient
 
-                                buenoAmigo.InsertIntoTblCPLJacket("PolicyJacket", Me.ccMasterId, Me.clientId, docID, Me.partner, Me.creds.userName, ncp.PolicyNumber, Me.uxJacketTemplates.SelectedValue, 0)
+                                client.InsertIntoTblCPLJacket("PolicyJacket", Me.ccMasterId, Me.clientId, docID, Me.partner, Me.creds.userName, ncp.PolicyNumber, Me.uxJacketTemplates.SelectedValue, 0)
 
                             End Using
 
