@@ -422,14 +422,14 @@ Partial Public Class FileNumberInfo
             End Using
 
             ' Columns are only ever made visible here, never hidden again on a later load.
-            For Each lientSearch As ccLink.tblLienSearch In _lienSearches
+            For Each lienSearch As ccLink.tblLienSearch In _lienSearches
 
                 ' In VB a Nothing string equals String.Empty, so a missing value counts as empty
                 ' and does not show the column.
-                If lientSearch.PartnerInvoiceNumber <> String.Empty Then
+                If lienSearch.PartnerInvoiceNumber <> String.Empty Then
                     uxLienSearchDocumentsGridView.Columns("PartnerInvoiceNumber").IsVisible = True
                 End If
-                If lientSearch.PartnerOrderID <> String.Empty Then
+                If lienSearch.PartnerOrderID <> String.Empty Then
                     uxLienSearchDocumentsGridView.Columns("PartnerOrderId").IsVisible = True
                 End If
 
