@@ -268,7 +268,7 @@ Public Class BsCorpDAL
                 '   insert the record
                 '
                 _retCode = _dbEngine.AddRecordStart(_bsCorp)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     '
                     '   set field values
                     '
@@ -277,7 +277,7 @@ Public Class BsCorpDAL
                     '   complete record insertion
                     '
                     _retCode = _dbEngine.AddRecordFinish(_bsCorp)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Return True
                     End If
                 End If
@@ -317,7 +317,7 @@ Public Class BsCorpDAL
                     '   insert the record
                     '
                     _retCode = _dbEngine.AddRecordStart(_bsCorp)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         '
                         '   set field values
                         '
@@ -326,7 +326,7 @@ Public Class BsCorpDAL
                         '   complete record insertion
                         '
                         _retCode = _dbEngine.AddRecordFinish(_bsCorp)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             AddRecord = True
                         End If
                     End If
@@ -374,7 +374,7 @@ Public Class BsCorpDAL
                 '
                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchValue)
                 ' A nonzero code means no record has that exact key, and the method returns False.
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     '
                     '   delete the record
                     '
@@ -423,7 +423,7 @@ Public Class BsCorpDAL
                 '
                 '   loop through associated records
                 '
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     ' searchValue holds only the file-number part of the key. FindDatabaseNext is
                     ' given the same partial key, and the loop ends at the first nonzero code.
                     Dim entItem As BSCORP = Get_Field_Values()
@@ -475,7 +475,7 @@ Public Class BsCorpDAL
                 '
                 '   loop through associated records
                 '
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As BSCORP = Get_Field_Values()
                     If entItem IsNot Nothing Then
                         '
@@ -523,7 +523,7 @@ Public Class BsCorpDAL
                         + _dbEngine.PadSearch(_corpOrder, order)
                 '
                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchValue)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     returnValue = Get_Field_Values()
                 End If
             End If
@@ -562,12 +562,12 @@ Public Class BsCorpDAL
                 '
                 '   if not found, add it
                 '
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     '
                     '   insert the record
                     '
                     _retCode = _dbEngine.AddRecordStart(_bsCorp)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         '
                         '   set field values
                         '
@@ -576,7 +576,7 @@ Public Class BsCorpDAL
                         '   complete record insertion
                         '
                         _retCode = _dbEngine.AddRecordFinish(_bsCorp)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Return True
                         End If
                     End If
@@ -591,7 +591,7 @@ Public Class BsCorpDAL
                         '   unlock the record
                         '
                         _retCode = _dbEngine.UnlockTheRecord(_bsCorp)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Return True
                         End If
                     End If
@@ -629,12 +629,12 @@ Public Class BsCorpDAL
                     '
                     '   if not found, add it
                     '
-                    If _retCode <> 0 Then
+                    If _retCode <> DbRoutines.RetCode.Success Then
                         '
                         '   insert the record
                         '
                         _retCode = _dbEngine.AddRecordStart(_bsCorp)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             '
                             '   set field values
                             '
@@ -643,7 +643,7 @@ Public Class BsCorpDAL
                             '   complete record insertion
                             '
                             _retCode = _dbEngine.AddRecordFinish(_bsCorp)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 UpdateRecord = True
                             End If
                         End If
@@ -657,7 +657,7 @@ Public Class BsCorpDAL
                             '   unlock the record
                             '
                             _retCode = _dbEngine.UnlockTheRecord(_bsCorp)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 UpdateRecord = True
                             End If
                         End If
