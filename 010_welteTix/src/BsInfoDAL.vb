@@ -258,10 +258,10 @@ Public Class BsInfoDAL
 			fileNo = fileNo.ToUpper()
 			If (OpenDatabase()) Then
 				_retCode = _dbEngine.AddRecordStart(_bsInfo)
-				If (_retCode = 0) Then
+				If (_retCode = DbRoutines.RetCode.Success) Then
 					Set_Field_Values(entItem, fileNo)
 					_retCode = _dbEngine.AddRecordFinish(_bsInfo)
-					If (_retCode = 0) Then AddRecord = True
+					If (_retCode = DbRoutines.RetCode.Success) Then AddRecord = True
 				End If
 			End If
 		Catch ex As Exception
@@ -279,11 +279,11 @@ Public Class BsInfoDAL
 			If (OpenDatabase()) Then
 				For Each entItem In entItems
 					_retCode = _dbEngine.AddRecordStart(_bsInfo)
-					If (_retCode = 0) Then
+					If (_retCode = DbRoutines.RetCode.Success) Then
 						Set_Field_Values(entItem, fileNo)
 						_retCode = _dbEngine.AddRecordFinish(_bsInfo)
 						' True once any item is added, even if later items fail.
-						If (_retCode = 0) Then AddRecord = True
+						If (_retCode = DbRoutines.RetCode.Success) Then AddRecord = True
 					End If
 				Next
 			End If
@@ -304,7 +304,7 @@ Public Class BsInfoDAL
 				' index.
 				Dim searchOrder As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & flag.ToUpper().Trim() & _dbEngine.PadSearch(_bsOrder, order)
 				_retCode = _dbEngine.FindDatabase(_bsInfo, searchOrder)
-				If (_retCode = 0) Then
+				If (_retCode = DbRoutines.RetCode.Success) Then
 					' The record is deleted only when the lock succeeds. Otherwise it is kept and
 					' the result is False.
 					If (_dbEngine.LockTheRecord(_bsInfo) = True) Then
@@ -330,7 +330,7 @@ Public Class BsInfoDAL
 				' The loop ends when the engine returns a non-zero code.
 				Dim keyField As String = _dbEngine.PadSearch(_bsFileNo, fileNo)
 				_retCode = _dbEngine.FindDatabase(_bsInfo, keyField)
-				Do While _retCode = 0
+				Do While _retCode = DbRoutines.RetCode.Success
 					Dim entItem As BSINFO = Get_Field_Values()
 					If (entItem IsNot Nothing) Then GetRecord.Add(entItem)
 					_retCode = _dbEngine.FindDatabaseNext(_bsInfo, keyField)
@@ -353,7 +353,7 @@ Public Class BsInfoDAL
 				' that flag are returned.
 				Dim keyField As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & flag.ToUpper().Trim()
 				_retCode = _dbEngine.FindDatabase(_bsInfo, keyField)
-				Do While _retCode = 0
+				Do While _retCode = DbRoutines.RetCode.Success
 					Dim entItem As BSINFO = Get_Field_Values()
 					If (entItem IsNot Nothing) Then GetRecord.Add(entItem)
 					_retCode = _dbEngine.FindDatabaseNext(_bsInfo, keyField)
@@ -374,7 +374,7 @@ Public Class BsInfoDAL
 				_dbEngine.SelectTag(_bsInfo, "BSFILFLGOR")
 				Dim searchOrder As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & flag.ToUpper().Trim() & _dbEngine.PadSearch(_bsOrder, order)
 				_retCode = _dbEngine.FindDatabase(_bsInfo, searchOrder)
-				If (_retCode = 0) Then GetRecord = Get_Field_Values()
+				If (_retCode = DbRoutines.RetCode.Success) Then GetRecord = Get_Field_Values()
 				_retCode = _dbEngine.FindDatabaseNext(_bsInfo, searchOrder)
 			End If
 		Catch ex As Exception
@@ -398,12 +398,12 @@ Public Class BsInfoDAL
 				_retCode = _dbEngine.FindDatabase(_bsInfo, searchOrder)
 				' No matching record means the item is added, so this routine both inserts and
 				' updates.
-				If (_retCode <> 0) Then
+				If (_retCode <> DbRoutines.RetCode.Success) Then
 					_retCode = _dbEngine.AddRecordStart(_bsInfo)
-					If (_retCode = 0) Then
+					If (_retCode = DbRoutines.RetCode.Success) Then
 						Set_Field_Values(entItem, fileNo)
 						_retCode = _dbEngine.AddRecordFinish(_bsInfo)
-						If (_retCode = 0) Then UpdateRecord = True
+						If (_retCode = DbRoutines.RetCode.Success) Then UpdateRecord = True
 					End If
 				Else
 					' If the lock cannot be taken, nothing is written and the result stays False.
@@ -418,7 +418,7 @@ Public Class BsInfoDAL
 							' Fields are written while the record is locked. Success depends on
 							' the unlock returning 0.
 							_retCode = _dbEngine.UnlockTheRecord(_bsInfo)
-							If (_retCode = 0) Then UpdateRecord = True
+							If (_retCode = DbRoutines.RetCode.Success) Then UpdateRecord = True
 						End If
 					End If
 				End If
@@ -439,14 +439,14 @@ Public Class BsInfoDAL
 				For Each entItem In entItems
 					Dim searchOrder As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & entItem.BSFLAG.ToUpper().Trim() & _dbEngine.PadSearch(_bsOrder, entItem.BSORDER.Value)
 					_retCode = _dbEngine.FindDatabase(_bsInfo, searchOrder)
-					If (_retCode <> 0) Then
+					If (_retCode <> DbRoutines.RetCode.Success) Then
 						_retCode = _dbEngine.AddRecordStart(_bsInfo)
-						If (_retCode = 0) Then
+						If (_retCode = DbRoutines.RetCode.Success) Then
 							Set_Field_Values(entItem, fileNo)
 							_retCode = _dbEngine.AddRecordFinish(_bsInfo)
 							' The result is True if any one item was written, so failures on other
 							' items are not reported.
-							If (_retCode = 0) Then UpdateRecord = True
+							If (_retCode = DbRoutines.RetCode.Success) Then UpdateRecord = True
 						End If
 					Else
 						If (_dbEngine.LockTheRecord(_bsInfo) = True) Then
@@ -458,7 +458,7 @@ Public Class BsInfoDAL
 							Else
 								Set_Field_Values(entItem, fileNo)
 								_retCode = _dbEngine.UnlockTheRecord(_bsInfo)
-								If (_retCode = 0) Then UpdateRecord = True
+								If (_retCode = DbRoutines.RetCode.Success) Then UpdateRecord = True
 							End If
 						End If
 					End If
