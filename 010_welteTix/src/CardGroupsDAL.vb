@@ -84,10 +84,10 @@ Public Class CardGroupsDAL
                     entItem.crdGrpId = CLng(Val(_dbEngine.GetLastTagValue(_cardGroups, "CRDGRPID")) + 1)
                 End If
                 _retCode = _dbEngine.AddRecordStart(_cardGroups)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_cardGroups)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         AddRecord = True
                     End If
                 End If
@@ -106,7 +106,7 @@ Public Class CardGroupsDAL
             If (OpenDatabase()) Then
                 _dbEngine.SelectTag(_cardGroups, "CRPGRPID")
                 _retCode = _dbEngine.SeekDatabase(_cardGroups, groupId)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     _dbEngine.DeleteRecord(_cardGroups)
                     ' True once the seek succeeds; the result of the delete call is not checked.
                     DeleteRecord = True
@@ -125,7 +125,7 @@ Public Class CardGroupsDAL
             If (OpenDatabase()) Then
                 _dbEngine.SelectTag(_cardGroups, "CRPGRPID")
                 _retCode = _dbEngine.SeekDatabase(_cardGroups, groupId)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     GetRecord = Get_Field_Values()
                 End If
             End If
@@ -142,7 +142,7 @@ Public Class CardGroupsDAL
             If (OpenDatabase()) Then
                 _dbEngine.SelectTag(_cardGroups, "CRDGRPNAME")
                 _retCode = _dbEngine.SeekDatabase(_cardGroups, _crdGrpName, groupName)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     GetRecord = Get_Field_Values()
                 End If
             End If
@@ -162,7 +162,7 @@ Public Class CardGroupsDAL
             If (OpenDatabase()) Then
                 _dbEngine.SelectTag(_cardGroups, "CRDGRPNAME")
                 _retCode = _dbEngine.TopDatabase(_cardGroups)
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
                     Dim groupItem As CardGroup = Get_Field_Values()
                     If (groupItem IsNot Nothing) Then
                         GetRecord.Add(groupItem)
@@ -190,17 +190,17 @@ Public Class CardGroupsDAL
                 ' instead.
                 If (_retCode) Then
                     _retCode = _dbEngine.AddRecordStart(_cardGroups)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_cardGroups)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             UpdateRecord = True
                         End If
                     End If
                 ElseIf (_dbEngine.LockTheRecord(_cardGroups)) Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.UnlockTheRecord(_cardGroups)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         UpdateRecord = True
                     End If
                 End If
