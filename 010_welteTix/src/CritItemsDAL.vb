@@ -180,12 +180,12 @@ Public Class CritItemsDAL
                 ' number stored in the index.
                 Dim tag As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_critItems, tag)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     listValues = New List(Of CRITITEM)
                 End If
                 ' FindDatabaseNext keeps returning 0 while the next key still matches, so this
                 ' walks every row for the file.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim item As New CRITITEM
 
                     With item
@@ -288,7 +288,7 @@ Public Class CritItemsDAL
             ' only items with no received date. FindDatabaseNext with the same key keeps walking
             ' while keys still match.
             _retCode = _dbEngine.FindDatabase(_critItems, "        ")
-            Do While _retCode = 0
+            Do While _retCode = DbRoutines.RetCode.Success
                 ' Records marked deleted still sit in the index, so they are skipped here. The
                 ' by-file reader does not make this check.
                 If Not _dbEngine.IsRecordDeleted(_critItems) Then
@@ -377,12 +377,12 @@ Public Class CritItemsDAL
                     ' a new record is appended. Zero means the row is positioned, then locked and
                     ' overwritten in place.
                     _retCode = _dbEngine.SeekDatabase(_critItems, entItem.ID)
-                    If _retCode <> 0 Then
+                    If _retCode <> DbRoutines.RetCode.Success Then
                         _retCode = _dbEngine.AddRecordStart(_critItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.AddRecordFinish(_critItems)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 ' success is set once any item is written and never cleared. True
                                 ' means at least one item was saved, not every item.
                                 success = True
@@ -394,7 +394,7 @@ Public Class CritItemsDAL
                             ' Field changes are made between lock and unlock. A zero return from
                             ' UnlockTheRecord is what counts as a saved update.
                             _retCode = _dbEngine.UnlockTheRecord(_critItems)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 success = True
                             End If
                         End If
@@ -430,12 +430,12 @@ Public Class CritItemsDAL
                 End If
                 _dbEngine.SelectTag(_critItems, "ID")
                 _retCode = _dbEngine.SeekDatabase(_critItems, entItem.ID)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_critItems)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_critItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             success = True
                         End If
                     End If
@@ -443,7 +443,7 @@ Public Class CritItemsDAL
                     If _dbEngine.LockTheRecord(_critItems) Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.UnlockTheRecord(_critItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             success = True
                         End If
                     End If
@@ -572,7 +572,7 @@ Public Class CritItemsDAL
             End If
             _retCode = _dbEngine.AddRecordStart(_critItems)
 
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 Set_Field_Values(entItem, fileNo)
                 _retCode = _dbEngine.AddRecordFinish(_critItems)
             End If
@@ -599,7 +599,7 @@ Public Class CritItemsDAL
                 End If
                 _retCode = _dbEngine.AddRecordStart(_critItems)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_critItems)
                 End If
@@ -622,7 +622,7 @@ Public Class CritItemsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_critItems, "ID")
                 _retCode = _dbEngine.FindDatabase(_critItems, id)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     If _dbEngine.LockTheRecord(_critItems) Then
                         _dbEngine.DeleteRecord(_critItems)
                         success = True
@@ -649,7 +649,7 @@ Public Class CritItemsDAL
                 _dbEngine.SelectTag(_critItems, "FILETYPE")
                 Dim tag As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_critItems, tag)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     If _dbEngine.LockTheRecord(_critItems) Then
                         _dbEngine.DeleteRecord(_critItems)
                         success = True
@@ -677,7 +677,7 @@ Public Class CritItemsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_critItems, "ID")
                 _retCode = _dbEngine.FindDatabase(_critItems, id)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     returnValue = Get_Field_Values()
                 End If
             End If
@@ -703,10 +703,10 @@ Public Class CritItemsDAL
                 _dbEngine.SelectTag(_critItems, "FILETYPE")
                 Dim tag As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_critItems, tag)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     returnValue = New List(Of ccLink.CRITITEM)
                 End If
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
 
                     Dim item As ccLink.CRITITEM = Get_Field_Values()
                     If item IsNot Nothing Then returnValue.Add(item)
@@ -738,10 +738,10 @@ Public Class CritItemsDAL
                 ' Eight spaces matches a blank received date, so only items not yet received are
                 ' listed.
                 _retCode = _dbEngine.FindDatabase(_critItems, "        ")
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     critItemList = New List(Of ccLink.CRITITEM)
                 End If
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
 
                     If Not _dbEngine.IsRecordDeleted(_critItems) Then
                         Dim item As ccLink.CRITITEM = Get_Field_Values()
@@ -772,7 +772,7 @@ Public Class CritItemsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_critItems, "ORDERID")
                 _retCode = _dbEngine.FindDatabase(_critItems, orderId)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     returnValue = Get_Field_Values()
                 End If
             End If
@@ -797,12 +797,12 @@ Public Class CritItemsDAL
                 End If
                 _dbEngine.SelectTag(_critItems, "ID")
                 _retCode = _dbEngine.SeekDatabase(_critItems, entItem.ID)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_critItems)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_critItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             success = True
                         End If
                     End If
@@ -810,7 +810,7 @@ Public Class CritItemsDAL
                     If _dbEngine.LockTheRecord(_critItems) Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.UnlockTheRecord(_critItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             success = True
                         End If
                     End If
@@ -840,12 +840,12 @@ Public Class CritItemsDAL
 
                     _dbEngine.SelectTag(_critItems, "ID")
                     _retCode = _dbEngine.SeekDatabase(_critItems, entItem.ID)
-                    If _retCode <> 0 Then
+                    If _retCode <> DbRoutines.RetCode.Success Then
                         _retCode = _dbEngine.AddRecordStart(_critItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.AddRecordFinish(_critItems)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 success = True
                             End If
                         End If
@@ -853,7 +853,7 @@ Public Class CritItemsDAL
                         If _dbEngine.LockTheRecord(_critItems) Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_critItems)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 success = True
                             End If
                         End If
@@ -884,7 +884,7 @@ Public Class CritItemsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_critItems, "ORDERID")
                 _retCode = _dbEngine.SeekDatabase(_critItems, _OrderId, orderId)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     item = Get_Field_Values()
                     Dim recvdDate As Date = Nothing
                     ' A default Date (01/01/0001) is treated the same as no date at all.
@@ -898,7 +898,7 @@ Public Class CritItemsDAL
                             ' changed.
                             Set_Field_Values(item, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_critItems)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 success = True
                             End If
                         End If
