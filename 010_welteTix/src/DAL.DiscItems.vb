@@ -333,7 +333,7 @@ Public Class DiscItemsDAL
                 maxDisc = Val(_dbEngine.GetLastTagValue(_discItems, "ID")) + 1
 
                 _retCode = _dbEngine.AddRecordStart(_discItems)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Dim items As ccLink.DISCITEM = Initialize_Field_Values()
                     items.ID = CLng(maxDisc)
                     items.SECTION = section
@@ -351,7 +351,7 @@ Public Class DiscItemsDAL
                     End If
                     Set_Field_Values(items, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_discItems)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         retValue = True
                     End If
                 End If
@@ -380,11 +380,11 @@ Public Class DiscItemsDAL
                 maxDisc = Val(_dbEngine.GetLastTagValue(_discItems, "ID")) + 1
 
                 _retCode = _dbEngine.AddRecordStart(_discItems)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     entItem.ID = CLng(maxDisc)
                     Set_Field_Values(entItem, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_discItems)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         retValue = True
                     End If
                 End If
@@ -415,7 +415,7 @@ Public Class DiscItemsDAL
                 _dbEngine.SelectTag(_discItems, "FILESECLIN")
                 searchVar = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_discItems, searchVar)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     If _dbEngine.LockTheRecord(_discItems) Then
                         _dbEngine.DeleteRecord(_discItems)
                         retValue = True
@@ -451,7 +451,7 @@ Public Class DiscItemsDAL
                 ' FILESECLIN tag: file, then section.
                 searchVar = _dbEngine.PadSearch(_fileNo, fileNo) & _dbEngine.PadSearch(_section, section)
                 _retCode = _dbEngine.FindDatabase(_discItems, searchVar)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     If _dbEngine.LockTheRecord(_discItems) Then
                         _dbEngine.DeleteRecord(_discItems)
                         retValue = True
@@ -488,7 +488,7 @@ Public Class DiscItemsDAL
                 ' deleted.
                 searchVar = _dbEngine.PadSearch(_fileNo, fileNo) & _dbEngine.PadSearch(_section, section) & _dbEngine.PadSearch(_lineNo, lineNo)
                 _retCode = _dbEngine.FindDatabase(_discItems, searchVar)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     If _dbEngine.LockTheRecord(_discItems) Then
                         _dbEngine.DeleteRecord(_discItems)
                         retValue = True
@@ -521,7 +521,7 @@ Public Class DiscItemsDAL
                 _dbEngine.SelectTag(_discItems, "FILENO")
                 searchVar = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_discItems, searchVar)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim discItm = Get_Field_Values()
                     If Not discItm Is Nothing Then
                         retList.Add(discItm)
@@ -554,7 +554,7 @@ Public Class DiscItemsDAL
                 _dbEngine.SelectTag(_discItems, "FILEDESCKY")
                 searchVar = _dbEngine.PadSearch(_fileNo, fileNo) & _dbEngine.PadSearch(_descKey, key)
                 _retCode = _dbEngine.FindDatabase(_discItems, searchVar)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     retItem = Get_Field_Values()
                 End If
             End If
@@ -585,12 +585,12 @@ Public Class DiscItemsDAL
                 _retCode = _dbEngine.SeekDatabase(_discItems, CInt(entItem.ID.Value))
                 ' A nonzero seek result means no record has this ID, so a new record is added with
                 ' the given ID.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_discItems)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_discItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             retValue = True
                         End If
                     End If
@@ -600,7 +600,7 @@ Public Class DiscItemsDAL
                     If _dbEngine.LockTheRecord(_discItems) Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.UnlockTheRecord(_discItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             retValue = True
                         End If
                     End If
@@ -635,12 +635,12 @@ Public Class DiscItemsDAL
                     End If
                     _dbEngine.SelectTag(_discItems, "ID")
                     _retCode = _dbEngine.SeekDatabase(_discItems, CInt(discItm.ID.Value))
-                    If _retCode <> 0 Then
+                    If _retCode <> DbRoutines.RetCode.Success Then
                         _retCode = _dbEngine.AddRecordStart(_discItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(discItm, fileNo)
                             _retCode = _dbEngine.AddRecordFinish(_discItems)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 retValue = True
                             End If
                         End If
@@ -648,7 +648,7 @@ Public Class DiscItemsDAL
                         If _dbEngine.LockTheRecord(_discItems) Then
                             Set_Field_Values(discItm, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_discItems)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 retValue = True
                             End If
                         End If
@@ -686,7 +686,7 @@ Public Class DiscItemsDAL
                 _dbEngine.SelectTag(_discItems, "FILESECLIN")
                 searchVar = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_discItems, searchVar & _dbEngine.PadSearch(_section, section))
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     retValue = _dbEngine.GetFieldValue_Integer(_lineNo)
                     _retCode = _dbEngine.FindDatabaseNext(_discItems, searchVar & _dbEngine.PadSearch(_section, section))
                 End While
