@@ -145,13 +145,13 @@ Public Class DeedsDAL
                     ' gets 1.
                     Dim last As Integer = Val(_dbEngine.GetLastTagValue(_deeds, "IDENTIFY")) + 1
                     _retCode = _dbEngine.AddRecordStart(_deeds)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         entItem.IDENTIFY = last
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_deeds)
                         ' This is True if at least one item was stored, and a later failure does
                         ' not reset it.
-                        If _retCode = 0 Then successful = True
+                        If _retCode = DbRoutines.RetCode.Success Then successful = True
                     End If
                 Next
             End If
@@ -173,10 +173,10 @@ Public Class DeedsDAL
                 ' keeps it even if the add does not finish.
                 entItem.IDENTIFY = Val(_dbEngine.GetLastTagValue(_deeds, "IDENTIFY")) + 1
                 _retCode = _dbEngine.AddRecordStart(_deeds)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_deeds)
-                    If _retCode = 0 Then successful = True
+                    If _retCode = DbRoutines.RetCode.Success Then successful = True
                 End If
             End If
         Catch ex As Exception
@@ -192,7 +192,7 @@ Public Class DeedsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_deeds, "IDENTIFY")
                 _retCode = _dbEngine.SeekDatabase(_deeds, id)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     If _dbEngine.LockTheRecord(_deeds) Then
                         _dbEngine.DeleteRecord(_deeds)
                         successful = True
@@ -219,7 +219,7 @@ Public Class DeedsDAL
                 ' After each delete, FindDatabase runs again with the same key instead of
                 ' FindDatabaseNext, so every pass restarts at the first remaining match. The loop
                 ' ends once the key finds nothing or a record cannot be locked.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     If _dbEngine.LockTheRecord(_deeds) Then
                         _dbEngine.DeleteRecord(_deeds)
                         successful = True
@@ -246,7 +246,7 @@ Public Class DeedsDAL
                 ' narrows the match to one property of the file.
                 Dim searchKey As String = _dbEngine.PadSearch(_fileNo, fileNo) & _dbEngine.PadSearch(_propId, propertyId)
                 _retCode = _dbEngine.FindDatabase(_deeds, searchKey)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     If _dbEngine.LockTheRecord(_deeds) Then
                         _dbEngine.DeleteRecord(_deeds)
                         successful = True
@@ -275,7 +275,7 @@ Public Class DeedsDAL
                 _dbEngine.SelectTag(_deeds, "FILEPROPDT")
                 Dim searchKey As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_deeds, searchKey)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As ccLink.DEED = Get_Field_Values()
                     If entItem IsNot Nothing Then entItems.Add(entItem)
                     _retCode = _dbEngine.FindDatabaseNext(_deeds, searchKey)
@@ -296,7 +296,7 @@ Public Class DeedsDAL
                 _dbEngine.SelectTag(_deeds, "FILEPROPDT")
                 Dim searchKey As String = _dbEngine.PadSearch(_fileNo, fileNo) & _dbEngine.PadSearch(_propId, propertyId)
                 _retCode = _dbEngine.FindDatabase(_deeds, searchKey)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As ccLink.DEED = Get_Field_Values()
                     If entItem IsNot Nothing Then entItems.Add(entItem)
                     _retCode = _dbEngine.FindDatabaseNext(_deeds, searchKey)
@@ -319,7 +319,7 @@ Public Class DeedsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_deeds, "IDENTIFY")
                 _retCode = _dbEngine.FindDatabase(_deeds, id)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     entItem = Get_Field_Values()
                 End If
             End If
@@ -343,12 +343,12 @@ Public Class DeedsDAL
                 End If
                 _dbEngine.SelectTag(_deeds, "IDENTIFY")
                 _retCode = _dbEngine.SeekDatabase(_deeds, entItem.IDENTIFY.Value)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_deeds)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_deeds)
-                        If _retCode = 0 Then successful = True
+                        If _retCode = DbRoutines.RetCode.Success Then successful = True
                     End If
                 Else
                     ' An existing record is locked, its fields are overwritten in place, and
@@ -356,7 +356,7 @@ Public Class DeedsDAL
                     If _dbEngine.LockTheRecord(_deeds) Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.UnlockTheRecord(_deeds)
-                        If _retCode = 0 Then successful = True
+                        If _retCode = DbRoutines.RetCode.Success Then successful = True
                     End If
                 End If
             End If
@@ -378,18 +378,18 @@ Public Class DeedsDAL
                     End If
                     _dbEngine.SelectTag(_deeds, "IDENTIFY")
                     _retCode = _dbEngine.SeekDatabase(_deeds, entItem.IDENTIFY.Value)
-                    If _retCode <> 0 Then
+                    If _retCode <> DbRoutines.RetCode.Success Then
                         _retCode = _dbEngine.AddRecordStart(_deeds)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.AddRecordFinish(_deeds)
-                            If _retCode = 0 Then successful = True
+                            If _retCode = DbRoutines.RetCode.Success Then successful = True
                         End If
                     Else
                         If _dbEngine.LockTheRecord(_deeds) Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_deeds)
-                            If _retCode = 0 Then successful = True
+                            If _retCode = DbRoutines.RetCode.Success Then successful = True
                         End If
                     End If
                 Next
