@@ -86,7 +86,7 @@ Public Class DiscAssessDAL
                 _dbEngine.SelectTag(_discAssess, "FILENO")
                 Dim searchKey As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_discAssess, searchKey)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As ccLink.DISCASSESS = Get_Field_Values()
                     If entItem IsNot Nothing Then entItems.Add(entItem)
                     _retCode = _dbEngine.FindDatabaseNext(_discAssess, searchKey)
