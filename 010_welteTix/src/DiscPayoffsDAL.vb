@@ -217,13 +217,13 @@ Public Class DiscPayoffsDAL
             ' handle.
             Dim searchValue As String = _dbEngine.PadSearch(_fileNo, fileNo)
             _retCode = _dbEngine.FindDatabase(_discPayoffs, searchValue)
-            If (_retCode = 0) Then
+            If (_retCode = DbRoutines.RetCode.Success) Then
                 discPayoffs = New List(Of DISCPAYOFF)()
             End If
 
             ' A return code of 0 means the engine is positioned on a matching record. The
             ' first nonzero code from FindDatabaseNext ends the scan.
-            While (_retCode = 0)
+            While (_retCode = DbRoutines.RetCode.Success)
                 Dim discPayoff As DISCPAYOFF = Get_Field_Values()
                 If (discPayoff IsNot Nothing) Then
                     discPayoffs.Add(discPayoff)
@@ -252,7 +252,7 @@ Public Class DiscPayoffsDAL
             Dim searchValue As String = _dbEngine.PadSearch(_fileNo, fileNo)
             _retCode = _dbEngine.FindDatabase(_discPayoffs, searchValue)
 
-            While (_retCode = 0)
+            While (_retCode = DbRoutines.RetCode.Success)
                 count = count + 1
                 ' Leaves the loop before FindDatabaseNext, so the engine stays on the counted
                 ' line for the read below.
