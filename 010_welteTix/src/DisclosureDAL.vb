@@ -1039,7 +1039,7 @@ Public Class DisclosureDAL
             _retCode = _dbEngine.FindDatabase(_disclosure, searchKey)
             ' Any non-zero code leaves tmpInfo as Nothing, so no field of an unmatched record is
             ' returned.
-            If _retCode = 0 Then 'Success
+            If _retCode = DbRoutines.RetCode.Success Then 'Success
                 tmpInfo = Get_Field_Values()
             End If
         Catch ex As Exception
@@ -1102,7 +1102,7 @@ Public Class DisclosureDAL
             ' SeekDatabase takes the field pointer and the raw key. The read path instead pads the
             ' key with PadSearch and calls FindDatabase.
             _retCode = _dbEngine.SeekDatabase(_disclosure, _fileNo, fileNo)
-            If _retCode = 0 Then 'Success
+            If _retCode = DbRoutines.RetCode.Success Then 'Success
                 ' The lock is requested only after a successful seek, so the record locked is the
                 ' one just found.
                 If _dbEngine.LockTheRecord(_disclosure) = True Then
