@@ -177,7 +177,7 @@ Public Class EndorsementDAL
                 _retCode = _dbEngine.FindDatabase(_endorsemnt, pSearch)
                 ' FindDatabase and FindDatabaseNext return 0 while the current record matches the
                 ' key, so the loop ends at the first record that does not match.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim transDet As Model.Endorsement = Get_Field_Values()
                     If transDet IsNot Nothing Then
                         result.Add(transDet)
@@ -210,7 +210,7 @@ Public Class EndorsementDAL
                 _dbEngine.SelectTag(_endorsemnt, tagName)
                 Dim pSearch As String = _dbEngine.PadSearch(_uwCode, UWCode) & _dbEngine.PadSearch(_state, UWState)
                 _retCode = _dbEngine.FindDatabase(_endorsemnt, pSearch)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim transDet As Model.Endorsement = Get_Field_Values()
                     If transDet IsNot Nothing Then
                         result.Add(transDet)
@@ -248,10 +248,10 @@ Public Class EndorsementDAL
 
                         ' The record is written only if it is found and the lock is obtained. If
                         ' not, no record changes and no success is counted for this item.
-                        If _retCode = 0 AndAlso _dbEngine.LockTheRecord(_endorsemnt) = True Then
+                        If _retCode = DbRoutines.RetCode.Success AndAlso _dbEngine.LockTheRecord(_endorsemnt) = True Then
                             Set_Field_Values(transDet)
                             _retCode = _dbEngine.UnlockTheRecord(_endorsemnt)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 result = True
                             End If
                         End If
@@ -266,13 +266,13 @@ Public Class EndorsementDAL
                             Dim tmpID As Double = Val(_dbEngine.GetLastTagValue(_endorsemnt, "ID")) + 1
 
                             _retCode = _dbEngine.AddRecordStart(_endorsemnt)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 ' The new ID is set on the caller's object, so after saving the
                                 ' caller holds the stored ID.
                                 transDet.ID = tmpID
                                 Set_Field_Values(transDet)
                                 _retCode = _dbEngine.AddRecordFinish(_endorsemnt)
-                                If _retCode = 0 Then
+                                If _retCode = DbRoutines.RetCode.Success Then
                                     result = True
                                 End If
                             End If
@@ -308,10 +308,10 @@ Public Class EndorsementDAL
                     Dim pSearch As String = _dbEngine.PadSearch(_id, entItem.ID)
                     _retCode = _dbEngine.FindDatabase(_endorsemnt, pSearch)
 
-                    If _retCode = 0 AndAlso _dbEngine.LockTheRecord(_endorsemnt) = True Then
+                    If _retCode = DbRoutines.RetCode.Success AndAlso _dbEngine.LockTheRecord(_endorsemnt) = True Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_endorsemnt)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             result = True
                         End If
                     End If
@@ -324,11 +324,11 @@ Public Class EndorsementDAL
                         Dim tmpID As Double = Val(_dbEngine.GetLastTagValue(_endorsemnt, "ID")) + 1
 
                         _retCode = _dbEngine.AddRecordStart(_endorsemnt)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             entItem.ID = tmpID
                             Set_Field_Values(entItem)
                             _retCode = _dbEngine.AddRecordFinish(_endorsemnt)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 result = True
                             End If
                         End If
