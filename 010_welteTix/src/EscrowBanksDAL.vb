@@ -198,7 +198,7 @@ Public Class EscrowBanksDAL
                 ' key.
                 Dim pSearch As String = .PadSearch(_BankCode, bankCode)
                 _retCode = .FindDatabase(_escrowBanks, pSearch)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     result = Get_Field_Values()
                 End If
             End With
@@ -220,7 +220,7 @@ Public Class EscrowBanksDAL
                 _retCode = .SelectTag(_escrowBanks, "BANKNAME")
 
                 _retCode = .TopDatabase(_escrowBanks)
-                While (_retCode = 0)
+                While (_retCode = DbRoutines.RetCode.Success)
                     Dim entItem As EscrowBanks = Get_Field_Values()
                     result.Add(entItem)
                     _retCode = .SkipDatabase(_escrowBanks, 1)
