@@ -32,7 +32,7 @@ Public Class EscrowChecksDAL
                 _retCode = .SelectTag(_escrowChecks, "CHXFILENO")
                 Dim strFind As String = .PadSearch(_CHXFILENO, fileNo)
                 _retCode = .FindDatabase(_escrowChecks, strFind)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     checks.Add(New EscrowChecks With {
                         .chxNumber = _dbEngine.GetFieldValue_String(_CHXNUMBER),
                         .chxFileNo = _dbEngine.GetFieldValue_String(_CHXFILENO),
