@@ -155,7 +155,7 @@ Public Class EscrowWiresDAL
                 _retCode = .FindDatabase(_escrowWires, strFind)
                 ' FindDatabase and FindDatabaseNext return 0 while a matching row is
                 ' positioned. Any other code ends the loop.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim escWire As EscrowWires = Get_Field_Values()
                     If escWire IsNot Nothing Then
                         lstEscrowWires.Add(escWire)
@@ -184,7 +184,7 @@ Public Class EscrowWiresDAL
                 _retCode = .SelectTag(_escrowWires, "WIREFILENO")
                 Dim strFind As String = .PadSearch(_WIREFILENO, fileNo)
                 _retCode = .FindDatabase(_escrowWires, strFind)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     wiresExist = True
                 End If
             End With
