@@ -82,7 +82,7 @@ Public Class ExistMtgAtDAL
             ' The integer is passed to FindDatabase as is, without going through PadSearch.
             _retCode = _dbEngine.FindDatabase(_existMtgAt, id)
 
-            While (_retCode = 0)
+            While (_retCode = DbRoutines.RetCode.Success)
                 Dim existMtg As EXISTMTGAT = Get_Field_Values()
                 If (existMtg IsNot Nothing) Then
                     existMtgAt.Add(existMtg)
