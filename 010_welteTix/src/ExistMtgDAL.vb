@@ -206,7 +206,7 @@ Public Class ExistMtgDAL
             _dbEngine.SelectTag(_existMtg, "EMTGPROPDT")
             queryString = _dbEngine.PadSearch(_emtgFileNo, fileNo)
             _retCode = _dbEngine.FindDatabase(_existMtg, queryString)
-            Do While _retCode = 0
+            Do While _retCode = DbRoutines.RetCode.Success
                 entExistMtg = Get_Field_Values()
                 If entExistMtg IsNot Nothing Then existMtgs.Add(entExistMtg)
                 _retCode = _dbEngine.FindDatabaseNext(_existMtg, queryString)
@@ -228,7 +228,7 @@ Public Class ExistMtgDAL
         Try
             _dbEngine.SelectTag(_existMtg, "EMTGIDENT")
             _retCode = _dbEngine.SeekDatabase(_existMtg, id)
-            If _retCode = 0 Then entExistMtg = Get_Field_Values()
+            If _retCode = DbRoutines.RetCode.Success Then entExistMtg = Get_Field_Values()
         Catch ex As Exception
             Throw
         End Try
@@ -267,7 +267,7 @@ Public Class ExistMtgDAL
         ' parts of the FILEPROPDT tag.
         queryString = _dbEngine.PadSearch(_emtgFileNo, fileNo) + _dbEngine.PadSearch(_emtgPropId, propId)
         _retCode = _dbEngine.FindDatabase(_existMtg, queryString)
-        Do While _retCode = 0
+        Do While _retCode = DbRoutines.RetCode.Success
             If Not (_dbEngine.LockTheRecord(_existMtg) AndAlso _dbEngine.DeleteRecord(_existMtg)) Then Exit Do
             ' After each delete this repeats the first-match search instead of moving to the next
             ' match, so each pass takes whichever matching record remains. A record that cannot be
@@ -289,7 +289,7 @@ Public Class ExistMtgDAL
         _dbEngine.SelectTag(_existMtg, "EMTGIDENT")
         _retCode = _dbEngine.SeekDatabase(_existMtg, Convert.ToInt64(entExistMtg.EMTGIDENT.Value))
 
-        If _retCode = 0 Then
+        If _retCode = DbRoutines.RetCode.Success Then
             If _dbEngine.LockTheRecord(_existMtg) Then
                 ' The file number passed in replaces the stored one, so an update can move the
                 ' record to another file.
@@ -354,7 +354,7 @@ Public Class ExistMtgDAL
             identity = Val(_dbEngine.GetLastTagValue(_existMtg, "EMTGIDENT")) + 1
             _retCode = _dbEngine.AddRecordStart(_existMtg)
 
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 _dbEngine.SetFieldValue(_emtgFileNo, fileNo)
                 If entExistMtg.EMTGPROPID.HasValue Then _dbEngine.SetFieldValue(_emtgPropId, Convert.ToInt32(entExistMtg.EMTGPROPID.Value))
                 ' The identity on the entity is ignored; the computed one is always written.
