@@ -111,10 +111,10 @@ Public Class FileNotesDAL
             fileNo = fileNo.ToUpper
             If OpenDatabase() Then
                 _retCode = _dbEngine.AddRecordStart(_fileNotes)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_fileNotes)
-                    If _retCode = 0 Then AddRecord = True
+                    If _retCode = DbRoutines.RetCode.Success Then AddRecord = True
                 End If
             End If
         Catch ex As Exception
@@ -138,10 +138,10 @@ Public Class FileNotesDAL
             If OpenDatabase() Then
                 For Each item In entItem
                     _retCode = _dbEngine.AddRecordStart(_fileNotes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(item, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_fileNotes)
-                        If _retCode = 0 Then AddRecord = True
+                        If _retCode = DbRoutines.RetCode.Success Then AddRecord = True
                     End If
                 Next
             End If
@@ -167,7 +167,7 @@ Public Class FileNotesDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_fileNotes, "FILENO")
                 _retCode = _dbEngine.FindDatabase(_fileNotes, fileNo)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     item = Get_Field_Values()
                     If item IsNot Nothing Then items.Add(item)
                     _retCode = _dbEngine.FindDatabaseNext(_fileNotes, fileNo)
@@ -190,7 +190,7 @@ Public Class FileNotesDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_fileNotes, "FILENO")
                 _retCode = _dbEngine.FindDatabase(_fileNotes, fileNo)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     item = Get_Field_Values()
                     ' Only the argument is upper-cased. The stored note type is written as given
                     ' and compared case-sensitively, so a type saved in lower case never matches.
