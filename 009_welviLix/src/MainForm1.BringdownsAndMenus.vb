@@ -222,9 +222,9 @@ Partial Public Class MainForm1
             Case "WestCor", "OldRepublicTitleSearch"
                 ' The DataLink dialog expects "WestcorTitleSearch" in place of "WestCor".
                 ' "OldRepublicTitleSearch" is passed through unchanged.
-                Dim tymsPartnerName = row.partnerName
-                If tymsPartnerName = "WestCor" Then
-                    tymsPartnerName = "WestcorTitleSearch"
+                Dim partnerName = row.partnerName
+                If partnerName = "WestCor" Then
+                    partnerName = "WestcorTitleSearch"
                 End If
                 Using frm As New welteTix.BringDown
                     frm.OrderID = row.orderID
@@ -232,7 +232,7 @@ Partial Public Class MainForm1
                     frm.creds.userName = Me.creds.userName
                     frm.creds.userPassword = Me.creds.userPassword
                     frm.args = args
-                    frm.partner = tymsPartnerName
+                    frm.partner = partnerName
                     frm.ccMasterId = row.ccMasterID
                     frm.clientId = _clientId
                     frm.dbEngine = Me.dbEngineDataLink
