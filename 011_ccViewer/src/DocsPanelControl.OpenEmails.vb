@@ -101,13 +101,13 @@ Partial Public Class DocsPanelControl
                     ''''''''''''''''''''''''''' Create a RadCommandBar control
 
 
-                    Dim docDocDocCommandBar As New RadCommandBar
+                    Dim docCommandBar As New RadCommandBar
 
-                    docDocDocCommandBar.Dock = System.Windows.Forms.DockStyle.Top
-                    docDocDocCommandBar.Location = New System.Drawing.Point(0, 0)
-                    docDocDocCommandBar.Name = "uxDocCommandBar"
-                    docDocDocCommandBar.Size = New System.Drawing.Size(330, 30)
-                    docDocDocCommandBar.TabIndex = 0
+                    docCommandBar.Dock = System.Windows.Forms.DockStyle.Top
+                    docCommandBar.Location = New System.Drawing.Point(0, 0)
+                    docCommandBar.Name = "uxDocCommandBar"
+                    docCommandBar.Size = New System.Drawing.Size(330, 30)
+                    docCommandBar.TabIndex = 0
 
                     '''''''''''''''''''''''''' Create a CommandBarRowElement
                     ''''''''''''''''''''''''''' This is the top level
@@ -241,15 +241,15 @@ Partial Public Class DocsPanelControl
                     ''''''''''''''''''''''''' Add the row element to the 
                     ''''''''''''''''''''''''' command bar control’s 
                     ''''''''''''''''''''''''' visual element tree
-                    docDocDocCommandBar.Rows.AddRange(New Telerik.WinControls.UI.CommandBarRowElement() {child})
+                    docCommandBar.Rows.AddRange(New Telerik.WinControls.UI.CommandBarRowElement() {child})
                     '''''''''''''''''''''''''' Add the command bar to the 
                     '''''''''''''''''''''''''' page’s controls
-                    docDocDocCommandBar.SendToBack()
+                    docCommandBar.SendToBack()
                     ' The bar is added after the Fill control, so it sits last in the z-order and
                     ' docks first, taking the top strip. The email control then fills the space
                     ' below it. Adding them the other way round would let the email control cover
                     ' the bar.
-                    aPage.Controls.Add(docDocDocCommandBar)
+                    aPage.Controls.Add(docCommandBar)
 
                 End If
             End If
