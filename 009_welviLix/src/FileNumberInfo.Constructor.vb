@@ -562,83 +562,83 @@ Partial Public Class FileNumberInfo
                 Dim sinfo As List(Of BSINFO) = bsDAL.GetRecord(.FILENO, "S")
 
                 If sinfo.Count > 0 Then
-                    For Each suer In sinfo
-                        sellerString &= "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;""><strong>Seller " & suer.BSORDER.ToString & ": </strong>" & suer.BSNAME & "</span>"
+                    For Each seller In sinfo
+                        sellerString &= "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;""><strong>Seller " & seller.BSORDER.ToString & ": </strong>" & seller.BSNAME & "</span>"
 
-                        If suer.BSEMAIL1 <> String.Empty Then
-                            sellerString &= "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;""><a style=""text-decoration:none;"" href=""#"">" & "(" & suer.BSEMAIL1 & ")" & "</a></span>"
-                        ElseIf suer.BSEMAIL2 <> String.Empty Then
-                            sellerString &= "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;""><a style=""text-decoration:none;"" href=""#"">" & "(" & suer.BSEMAIL2 & ")" & "</a></span>"
-                        ElseIf suer.BSEMAIL3 <> String.Empty Then
-                            sellerString &= "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;""><a style=""text-decoration:none;"" href=""#"">" & "(" & suer.BSEMAIL3 & ")" & "</a></span>"
+                        If seller.BSEMAIL1 <> String.Empty Then
+                            sellerString &= "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;""><a style=""text-decoration:none;"" href=""#"">" & "(" & seller.BSEMAIL1 & ")" & "</a></span>"
+                        ElseIf seller.BSEMAIL2 <> String.Empty Then
+                            sellerString &= "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;""><a style=""text-decoration:none;"" href=""#"">" & "(" & seller.BSEMAIL2 & ")" & "</a></span>"
+                        ElseIf seller.BSEMAIL3 <> String.Empty Then
+                            sellerString &= "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;""><a style=""text-decoration:none;"" href=""#"">" & "(" & seller.BSEMAIL3 & ")" & "</a></span>"
                         End If
 
                         sellerString &= "<br>"
 
-                        If suer.BSSTREET = String.Empty Then suer.BSSTREET = "(No Street)"
-                        If suer.BSCITY = String.Empty Then suer.BSCITY = "(No City)"
-                        If suer.BSSTATE = String.Empty Then suer.BSSTATE = "(No State)"
-                        If suer.BSZIP = String.Empty Then suer.BSZIP = "(No Zip)"
+                        If seller.BSSTREET = String.Empty Then seller.BSSTREET = "(No Street)"
+                        If seller.BSCITY = String.Empty Then seller.BSCITY = "(No City)"
+                        If seller.BSSTATE = String.Empty Then seller.BSSTATE = "(No State)"
+                        If seller.BSZIP = String.Empty Then seller.BSZIP = "(No Zip)"
 
-                        If suer.BSORDER <> sinfo.Count Then
-                            sellerString &= "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & suer.BSORDER.ToString & ": </strong>" & _
-                            "</span><span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & suer.BSSTREET & ", " & suer.BSCITY & ", " & suer.BSSTATE & "  " & suer.BSZIP & "</span>"
+                        If seller.BSORDER <> sinfo.Count Then
+                            sellerString &= "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & seller.BSORDER.ToString & ": </strong>" & _
+                            "</span><span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & seller.BSSTREET & ", " & seller.BSCITY & ", " & seller.BSSTATE & "  " & seller.BSZIP & "</span>"
                         Else
                             sellerString &= "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & _
-                                suer.BSORDER.ToString & ": </strong></span><span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & _
-                                suer.BSSTREET & ", " & suer.BSCITY & ", " & suer.BSSTATE & "  " & suer.BSZIP & "</span>"
+                                seller.BSORDER.ToString & ": </strong></span><span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & _
+                                seller.BSSTREET & ", " & seller.BSCITY & ", " & seller.BSSTATE & "  " & seller.BSZIP & "</span>"
                         End If
 
                         ' The seller phone row is appended only when at least one of the three
                         ' phones is filled in. This also decides whether the extra <br> before it
                         ' is written.
-                        If suer.BSPHONE1 <> String.Empty OrElse suer.BSPHONE2 <> String.Empty OrElse suer.BSPHONE3 <> String.Empty Then
+                        If seller.BSPHONE1 <> String.Empty OrElse seller.BSPHONE2 <> String.Empty OrElse seller.BSPHONE3 <> String.Empty Then
                             sellerString = sellerString & "<br>"
                             bPhoneString = "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & _
-                                suer.BSORDER.ToString & ": </strong></span>"
+                                seller.BSORDER.ToString & ": </strong></span>"
 
-                            If suer.BSPHONE1 <> String.Empty Then
-                                If suer.BSPHONE1TY <> String.Empty Then
+                            If seller.BSPHONE1 <> String.Empty Then
+                                If seller.BSPHONE1TY <> String.Empty Then
                                     bPhoneString = bPhoneString & _
-                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & suer.BSPHONE1TY & _
-                                ": " & suer.BSPHONE1 & "</span>   "
+                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & seller.BSPHONE1TY & _
+                                ": " & seller.BSPHONE1 & "</span>   "
                                 Else
                                     bPhoneString = bPhoneString & _
-                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & suer.BSPHONE1 & "</span>   "
+                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & seller.BSPHONE1 & "</span>   "
                                 End If
                             End If
 
-                            If suer.BSPHONE2 <> String.Empty Then
+                            If seller.BSPHONE2 <> String.Empty Then
                                 If bPhoneString = String.Empty Then bPhoneString = bPhoneString & _
                                     "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " &
-                                    suer.BSORDER.ToString & ": </strong></span>   "
-                                If suer.BSPHONE2TY <> String.Empty Then
+                                    seller.BSORDER.ToString & ": </strong></span>   "
+                                If seller.BSPHONE2TY <> String.Empty Then
                                     bPhoneString = bPhoneString & _
-                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & suer.BSPHONE2TY & _
-                                ": " & suer.BSPHONE2 & "</span>   "
+                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & seller.BSPHONE2TY & _
+                                ": " & seller.BSPHONE2 & "</span>   "
                                 Else
                                     bPhoneString = bPhoneString & _
-                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & suer.BSPHONE2 & "</span>   "
+                                "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & seller.BSPHONE2 & "</span>   "
                                 End If
                             End If
 
-                            If suer.BSPHONE3 <> String.Empty Then
+                            If seller.BSPHONE3 <> String.Empty Then
                                 If bPhoneString = String.Empty Then bPhoneString = bPhoneString & _
                                     "<span style=""color:" & "#" & myHexValue & ";font-size:" & "10" & "pt;""><strong>Seller " & _
-                                    suer.BSORDER.ToString & ": </strong></span>"
-                                If suer.BSPHONE3TY <> String.Empty Then
+                                    seller.BSORDER.ToString & ": </strong></span>"
+                                If seller.BSPHONE3TY <> String.Empty Then
                                     bPhoneString = bPhoneString & _
-                                    "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & suer.BSPHONE3TY & ": " & suer.BSPHONE3 & "</span>   "
+                                    "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">" & seller.BSPHONE3TY & ": " & seller.BSPHONE3 & "</span>   "
                                 Else
                                     bPhoneString = bPhoneString & _
-                                    "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & suer.BSPHONE3 & "</span>   "
+                                    "<span style=""color:" & "#040203" & ";font-size:" & "10" & "pt;"">Phone: " & seller.BSPHONE3 & "</span>   "
                                 End If
                             End If
                             sellerString = sellerString & bPhoneString
                         End If
                         ' As with buyers, the gap after a seller depends on BSORDER matching the
                         ' list position.
-                        If suer.BSORDER <> sinfo.Count Then sellerString = sellerString & "<br><br>"
+                        If seller.BSORDER <> sinfo.Count Then sellerString = sellerString & "<br><br>"
                     Next
                 Else
                     sellerString = sellerString & _
