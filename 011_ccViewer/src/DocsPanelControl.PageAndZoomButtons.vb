@@ -540,7 +540,7 @@ Partial Public Class DocsPanelControl
     End Sub
 
     Private Sub uxDocZoomManual_KeyPress(sender As Object, e As KeyPressEventArgs)
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
 
             Dim zoomddl As RadDropDownListElement = TryCast(sender, RadDropDownListElement)
 
@@ -635,7 +635,7 @@ Partial Public Class DocsPanelControl
     End Sub
 
     Private Sub uxDocPageSelect_KeyPress(sender As Object, e As KeyPressEventArgs)
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Return) Then
 
             Dim txtBox As RadMaskedEditBoxElement = TryCast(sender, RadMaskedEditBoxElement)
 
