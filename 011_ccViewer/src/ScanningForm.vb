@@ -82,7 +82,7 @@ Public Class ScanningForm
 
     Private Sub uxDocPageSelect_KeyPress(sender As Object, e As KeyPressEventArgs)
         Try
-            If e.KeyChar = ChrW(13) Then
+            If e.KeyChar = ChrW(Keys.Return) Then
                 Dim iPage As Integer = 0
                 ' The "0" check covers the initial Value of 0. Empty or non-numeric text makes
                 ' CInt throw, and the Catch reports it.
@@ -155,7 +155,7 @@ Public Class ScanningForm
 
     Private Sub uxDocZoomManual_KeyPress(sender As Object, e As KeyPressEventArgs) Handles uxDocZoomManual.KeyPress
         Try
-            If e.KeyChar = ChrW(13) Then
+            If e.KeyChar = ChrW(Keys.Return) Then
                 Dim iZoomEntry As Integer = CInt(uxDocZoomManual.Text)
                 ' These are the same 25..400 bounds as the dropdown list, so typed values stay in
                 ' the listed range. For example, 500 becomes 400.
