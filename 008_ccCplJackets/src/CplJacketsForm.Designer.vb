@@ -20,7 +20,7 @@ Partial Class CplJacketsForm
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    ' Written for this build (the first commit's Designer held only the fields): the recent files
+    ' Lays out the recent files
     ' drop-down and its search button over the files found, the selected file's details below them,
     ' one page per opened file on the right, and the user and messages in the status strip.
     <System.Diagnostics.DebuggerStepThrough()>
