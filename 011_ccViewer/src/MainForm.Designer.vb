@@ -18,7 +18,7 @@ Partial Class MainForm
     Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
-    ' Written here: the first commit's Designer held only the fields. The main strip has the file
+    ' The main strip has the file
     ' number box with its search button, Refresh, the "Open in Adobe" box that Load inserts at
     ' index 6, the import path and Download All Documents; the status strip the company, printer,
     ' user, authentication and cloud labels Load fills; the page view one tab per open file.
