@@ -208,7 +208,7 @@ Partial Public Class MainForm1
     ''' Filter index 0 to 3 maps to 30, 60, 90 or 120. Any other index, including -1 for no
     ''' selection, returns -1.
     ''' </summary>
-    Private Function GetTrackingFilter() As Int32
+    Private Function GetRequiredFilterDays() As Int32
         If uxRequiredFilter.SelectedIndex = 0 Then
             Return 30
         Else

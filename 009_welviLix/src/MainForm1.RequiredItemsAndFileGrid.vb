@@ -65,7 +65,7 @@ Partial Public Class MainForm1
         End If
 
         ' A return of -1 means no day filter, and the status result is bound unchanged.
-        Dim numberOfDaysInt As Integer = GetTrackingFilter()
+        Dim numberOfDaysInt As Integer = GetRequiredFilterDays()
         If numberOfDaysInt <> -1 AndAlso bdgFiltered IsNot Nothing Then
             For Each rowData In bdgFiltered
                 If rowData IsNot Nothing Then
