@@ -714,7 +714,7 @@ Public Class MainForm
             Return
         End If
 
-        Dim edited As Documents = CType(CType(e, GridViewCellCancelEventArgs).Row.DataBoundItem, Documents)
+        Dim edited As Documents = CType(e.Row.DataBoundItem, Documents)
         If edited IsNot Nothing Then
             Dim strValue As String = e.Value.ToString().Trim()
             If strValue <> String.Empty Then
