@@ -423,7 +423,7 @@ Partial Public Class DocsPanelControl
                 Exit Sub
             End If
 
-            Dim myDocs = DirectCast(CType(e, Telerik.WinControls.UI.GridViewCellCancelEventArgs).Row.DataBoundItem, Documents)
+            Dim myDocs = DirectCast(e.Row.DataBoundItem, Documents)
 
             If myDocs IsNot Nothing Then
 
