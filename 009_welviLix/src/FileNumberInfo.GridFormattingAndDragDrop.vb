@@ -18,7 +18,7 @@ Partial Public Class FileNumberInfo
             If cell IsNot Nothing Then
                 ' Children(0) is taken to be the button; its fill and border are hidden only when
                 ' it has an image, leaving a flat icon, while text buttons keep their chrome.
-                If (DirectCast(DirectCast(e.CellElement, Telerik.WinControls.RadElement).Children(0), RadButtonElement).Image IsNot Nothing) Then
+                If (DirectCast(e.CellElement.Children(0), RadButtonElement).Image IsNot Nothing) Then
                     cell.CommandButton.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                     cell.CommandButton.BorderElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                 End If
@@ -49,7 +49,7 @@ Partial Public Class FileNumberInfo
         If e.CellElement.[GetType]() Is GetType(Telerik.WinControls.UI.GridCommandCellElement) Then
             Dim cell As Telerik.WinControls.UI.GridCommandCellElement = DirectCast(e.CellElement, Telerik.WinControls.UI.GridCommandCellElement)
             If cell IsNot Nothing Then
-                If (DirectCast(DirectCast(e.CellElement, Telerik.WinControls.RadElement).Children(0), RadButtonElement).Image IsNot Nothing) Then
+                If (DirectCast(e.CellElement.Children(0), RadButtonElement).Image IsNot Nothing) Then
                     cell.CommandButton.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                     cell.CommandButton.BorderElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                 End If
@@ -91,7 +91,7 @@ Partial Public Class FileNumberInfo
         If e.CellElement.[GetType]() Is GetType(Telerik.WinControls.UI.GridCommandCellElement) Then
             Dim cell As Telerik.WinControls.UI.GridCommandCellElement = DirectCast(e.CellElement, Telerik.WinControls.UI.GridCommandCellElement)
             If cell IsNot Nothing Then
-                If (DirectCast(DirectCast(e.CellElement, Telerik.WinControls.RadElement).Children(0), RadButtonElement).Image IsNot Nothing) Then
+                If (DirectCast(e.CellElement.Children(0), RadButtonElement).Image IsNot Nothing) Then
                     cell.CommandButton.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                     cell.CommandButton.BorderElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                 End If
