@@ -65,7 +65,7 @@ Partial Public Class FileNumberInfo
                 If Not _cmdCellEdit Is Nothing Then
                     ' Only buttons that have an image lose their fill and border, leaving just the
                     ' icon. Text-only command buttons keep their normal look.
-                    If Not DirectCast(CType(e.CellElement, RadElement).Children(0), RadButtonElement).Image Is Nothing Then
+                    If Not DirectCast(e.CellElement.Children(0), RadButtonElement).Image Is Nothing Then
                         _cmdCellEdit.CommandButton.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                         _cmdCellEdit.CommandButton.BorderElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                     End If
@@ -101,7 +101,7 @@ Partial Public Class FileNumberInfo
         If e.CellElement.GetType() = GetType(GridCommandCellElement) Then
             Dim _cmdCellEdit As Telerik.WinControls.UI.GridCommandCellElement = DirectCast(e.CellElement, GridCommandCellElement)
             If Not _cmdCellEdit Is Nothing Then
-                If Not DirectCast(CType(e.CellElement, RadElement).Children(0), RadButtonElement).Image Is Nothing Then
+                If Not DirectCast(e.CellElement.Children(0), RadButtonElement).Image Is Nothing Then
                     _cmdCellEdit.CommandButton.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                     _cmdCellEdit.CommandButton.BorderElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                 End If
@@ -142,7 +142,7 @@ Partial Public Class FileNumberInfo
         If e.CellElement.GetType() = GetType(GridCommandCellElement) Then
             Dim _cmdCellEdit As Telerik.WinControls.UI.GridCommandCellElement = DirectCast(e.CellElement, GridCommandCellElement)
             If Not _cmdCellEdit Is Nothing Then
-                If Not DirectCast(CType(e.CellElement, RadElement).Children(0), RadButtonElement).Image Is Nothing Then
+                If Not DirectCast(e.CellElement.Children(0), RadButtonElement).Image Is Nothing Then
                     _cmdCellEdit.CommandButton.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                     _cmdCellEdit.CommandButton.BorderElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                 End If
@@ -169,7 +169,7 @@ Partial Public Class FileNumberInfo
         If e.CellElement.GetType() = GetType(GridCommandCellElement) Then
             Dim _cmdCellEdit As Telerik.WinControls.UI.GridCommandCellElement = DirectCast(e.CellElement, GridCommandCellElement)
             If Not _cmdCellEdit Is Nothing Then
-                If Not DirectCast(CType(e.CellElement, RadElement).Children(0), RadButtonElement).Image Is Nothing Then
+                If Not DirectCast(e.CellElement.Children(0), RadButtonElement).Image Is Nothing Then
                     _cmdCellEdit.CommandButton.ButtonFillElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                     _cmdCellEdit.CommandButton.BorderElement.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
                 End If
