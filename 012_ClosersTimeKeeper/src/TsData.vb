@@ -115,7 +115,7 @@ Public Class TsDataDAL
                 '--- Select the required tag and seek the record for the primary key ----
                 _dbEngine.SelectTag(_tsData, "TSDATAID")
                 _retCode = _dbEngine.SeekDatabase(_tsData, tsDataId)
-                If _retCode = 0 Then
+                If _retCode = DbRetCode.Success Then
                     '--- Set field values
                     entItem = Get_Field_Values()
                 End If
@@ -227,7 +227,7 @@ Public Class TsDataDAL
                 ' The TSFILENO tag is keyed on UPPER(TSFILENO). The loop reads matches one by one
                 ' until SeekDatabaseNext returns non-zero.
                 _retCode = _dbEngine.SeekDatabase(_tsData, _tsFileNo, tsFileNo)
-                While _retCode = 0
+                While _retCode = DbRetCode.Success
                     Dim entItem As TsData = (Get_Field_Values())
                     If entItem IsNot Nothing Then
                         workList.Add(entItem)
@@ -261,7 +261,7 @@ Public Class TsDataDAL
                 '--- Select the required tag and find the records for the user.---
                 _dbEngine.SelectTag(_tsData, "TSUSERID")
                 _retCode = _dbEngine.FindDatabase(_tsData, tsUserId)
-                While _retCode = 0
+                While _retCode = DbRetCode.Success
                     Dim entItem As TsData = (Get_Field_Values())
                     If entItem IsNot Nothing Then
                         workList.Add(entItem)
@@ -290,7 +290,7 @@ Public Class TsDataDAL
                 ' unfinished entry. It returns Nothing if none exists.
                 _dbEngine.SelectTag(_tsData, "TSUSERIDOP")
                 _retCode = _dbEngine.SeekDatabase(_tsData, _tsUserId, tsUserId.ToString)
-                If _retCode = 0 Then
+                If _retCode = DbRetCode.Success Then
                     entItem = (Get_Field_Values())
                 End If
             End If
@@ -545,11 +545,11 @@ Public Class TsDataDAL
                 '--- Calculate the next unique ID when the id is not set.
                 If entItem.tsDataId <= 0 Then entItem.tsDataId = Val(_dbEngine.GetLastTagValue(_tsData, "TSDATAID")) + 1
                 _retCode = _dbEngine.AddRecordStart(_tsData)
-                If _retCode = 0 Then
+                If _retCode = DbRetCode.Success Then
                     '--- Set field values
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_tsData)
-                    If _retCode = 0 Then
+                    If _retCode = DbRetCode.Success Then
                         rc = True
                     End If
                 End If
@@ -583,14 +583,14 @@ Public Class TsDataDAL
                 _retCode = _dbEngine.SeekDatabase(_tsData, CDbl(entItem.tsDataId))
                 ' When no record has this id, the entry is added instead. This makes UpdateRecord
                 ' also usable for inserts.
-                If _retCode <> 0 Then
+                If _retCode <> DbRetCode.Success Then
                     '--- Add the new Data record
                     _retCode = _dbEngine.AddRecordStart(_tsData)
-                    If _retCode = 0 Then
+                    If _retCode = DbRetCode.Success Then
                         '--- Set field values
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_tsData)
-                        If _retCode = 0 Then
+                        If _retCode = DbRetCode.Success Then
                             rc = True
                         End If
                     End If
@@ -600,7 +600,7 @@ Public Class TsDataDAL
                     If _dbEngine.LockTheRecord(_tsData) = True Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_tsData)
-                        If _retCode = 0 Then
+                        If _retCode = DbRetCode.Success Then
                             rc = True
                         End If
                     End If
@@ -709,7 +709,7 @@ Public Class TsDataDAL
             keyValue = 0
             '---read the first record in the current database
             _retCode = _dbEngine.TopDatabase(outputCurrentFile)
-            While _retCode = 0
+            While _retCode = DbRetCode.Success
                 '-- Is the record deleted?
 
                 If Not _dbEngine.IsRecordDeleted(outputCurrentFile) Then
@@ -776,7 +776,7 @@ Public Class TsDataDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_tsData, "TSDATAID")
                 _retCode = _dbEngine.SeekDatabase(_tsData, CDbl(id))
-                If _retCode = 0 Then
+                If _retCode = DbRetCode.Success Then
                     '--- Lock and Delete the record
                     If _dbEngine.LockTheRecord(_tsData) = True Then
                         ' The record leaves every tag, since each tag filters on .NOT. Deleted().
