@@ -79,12 +79,12 @@ Public Class TsActivityDAL
 				End If
 
 				_retCode = _dbEngine.AddRecordStart(_tsActivity)
-				If _retCode <> 0 Then
+				If _retCode <> DbRetCode.Success Then
 				Else
 					Set_Field_Values(entItem)
 
 					_retCode = _dbEngine.AddRecordFinish(_tsActivity)
-					If _retCode <> 0 Then
+					If _retCode <> DbRetCode.Success Then
 					Else
 						result = True
 					End If
@@ -114,7 +114,7 @@ Public Class TsActivityDAL
 				_dbEngine.SelectTag(_tsActivity, "TSACTIDENT")
 
 				_retCode = _dbEngine.SeekDatabase(_tsActivity, actId)
-				If _retCode <> 0 Then
+				If _retCode <> DbRetCode.Success Then
 				Else
 					' If the record cannot be locked, nothing is deleted and False is
 					' returned.
@@ -149,7 +149,7 @@ Public Class TsActivityDAL
 				_dbEngine.SelectTag(_tsActivity, "TSACTIDENT")
 
 				_retCode = _dbEngine.SeekDatabase(_tsActivity, actId)
-				If _retCode <> 0 Then
+				If _retCode <> DbRetCode.Success Then
 				Else
 					result = Get_Field_Values()
 				End If
@@ -179,7 +179,7 @@ Public Class TsActivityDAL
 				_dbEngine.SelectTag(_tsActivity, "TSACTNAME")
 				_retCode = _dbEngine.TopDatabase(_tsActivity)
 
-				While _retCode = 0
+				While _retCode = DbRetCode.Success
 					Dim item As TsActivity = Get_Field_Values()
 					If item Is Nothing Then
 					Else
@@ -219,14 +219,14 @@ Public Class TsActivityDAL
 				_retCode = _dbEngine.SeekDatabase(_tsActivity, entItem.tsActIdent)
 				' A missing identifier is added as a new record instead of failing, so this
 				' works as add-or-update.
-				If _retCode <> 0 Then
+				If _retCode <> DbRetCode.Success Then
 					_retCode = _dbEngine.AddRecordStart(_tsActivity)
-					If _retCode <> 0 Then
+					If _retCode <> DbRetCode.Success Then
 					Else
 						Set_Field_Values(entItem)
 
 						_retCode = _dbEngine.AddRecordFinish(_tsActivity)
-						If _retCode <> 0 Then
+						If _retCode <> DbRetCode.Success Then
 						Else
 							result = True
 						End If
@@ -239,7 +239,7 @@ Public Class TsActivityDAL
 						' Success is judged by the unlock result, after the fields are written
 						' under the lock.
 						_retCode = _dbEngine.UnlockTheRecord(_tsActivity)
-						If _retCode <> 0 Then
+						If _retCode <> DbRetCode.Success Then
 						Else
 							result = True
 						End If
