@@ -282,12 +282,12 @@ Partial Public Class MainForm1
             ' Minimized state becomes Normal, so the form never opens minimized. Maximized keeps
             ' the designer size.
             Select Case _dashboardOptions.WindowState
-                Case 0
+                Case FormWindowState.Normal
                     If _dashboardOptions.Size.Height <> 0 AndAlso _dashboardOptions.Size.Width <> 0 Then
                         Me.Size = _dashboardOptions.Size
                     End If
-                Case 1
-                    _dashboardOptions.WindowState = 0
+                Case FormWindowState.Minimized
+                    _dashboardOptions.WindowState = FormWindowState.Normal
                     If _dashboardOptions.Size.Height <> 0 AndAlso _dashboardOptions.Size.Width <> 0 Then
                         Me.Size = _dashboardOptions.Size
                     End If
