@@ -135,10 +135,10 @@ Public Class BsCorpDAL
             fileNo = fileNo.ToUpper
             If OpenDatabase() = True Then
                 _retCode = _dbEngine.AddRecordStart(_bsCorp)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem, fileNo.ToUpper)
                     _retCode = _dbEngine.AddRecordFinish(_bsCorp)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         retFlag = True
                     End If
                 End If
@@ -164,10 +164,10 @@ Public Class BsCorpDAL
             If OpenDatabase() = True Then
                 For Each entItem As BSCORP In entItems
                     _retCode = _dbEngine.AddRecordStart(_bsCorp)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo.ToUpper)
                         _retCode = _dbEngine.AddRecordFinish(_bsCorp)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             retFlag = True
                         End If
                     End If
@@ -195,7 +195,7 @@ Public Class BsCorpDAL
                                              flag.ToUpper.Trim +
                                              _dbEngine.PadSearch(_corpOrder, order)
                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     retFlag = _dbEngine.DeleteRecord(_bsCorp)
                 End If
             End If
@@ -221,7 +221,7 @@ Public Class BsCorpDAL
                 ' or a delete fails.
                 ' retFlag holds only the last delete's result and stays False when nothing
                 ' matched.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     retFlag = _dbEngine.DeleteRecord(_bsCorp)
                     If retFlag = False Then Exit While
                     _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
@@ -246,7 +246,7 @@ Public Class BsCorpDAL
                 ' that file number is removed.
                 Dim searchString As String = _dbEngine.PadSearch(_corpFileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     retFlag = _dbEngine.DeleteRecord(_bsCorp)
                     If retFlag = False Then Exit While
                     _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
@@ -273,7 +273,7 @@ Public Class BsCorpDAL
                 Dim searchString As String = _dbEngine.PadSearch(_corpFileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As BSCORP = Get_Field_Values()
                     If Not entItem Is Nothing Then _
                     entRecords.Add(entItem)
@@ -300,7 +300,7 @@ Public Class BsCorpDAL
                 Dim searchString As String = _dbEngine.PadSearch(_corpFileNo, fileNo) +
                                              flag.ToUpper.Trim
                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As BSCORP = Get_Field_Values()
                     If Not entItem Is Nothing Then _
                     entRecords.Add(entItem)
@@ -329,7 +329,7 @@ Public Class BsCorpDAL
                                              flag.ToUpper.Trim +
                                              _dbEngine.PadSearch(_corpOrder, order)
                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     retRecord = Get_Field_Values()
                 End If
             End If
@@ -357,12 +357,12 @@ Public Class BsCorpDAL
                                              entItem.CORPFLAG.ToUpper.Trim +
                                              _dbEngine.PadSearch(_corpOrder, entItem.CORPORDER.Value)
                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_bsCorp)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_bsCorp)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             retFlag = True
                         End If
                     End If
@@ -372,7 +372,7 @@ Public Class BsCorpDAL
                     If _dbEngine.LockTheRecord(_bsCorp) = True Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.UnlockTheRecord(_bsCorp)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             retFlag = True
                         End If
                     End If
@@ -402,12 +402,12 @@ Public Class BsCorpDAL
                                                  entItem.CORPFLAG.ToUpper.Trim +
                                                  _dbEngine.PadSearch(_corpOrder, entItem.CORPORDER.Value)
                     _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
-                    If _retCode <> 0 Then
+                    If _retCode <> DbRoutines.RetCode.Success Then
                         _retCode = _dbEngine.AddRecordStart(_bsCorp)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.AddRecordFinish(_bsCorp)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 retFlag = True
                             End If
                         End If
@@ -415,7 +415,7 @@ Public Class BsCorpDAL
                         If _dbEngine.LockTheRecord(_bsCorp) = True Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_bsCorp)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 retFlag = True
                             End If
                         End If
@@ -457,7 +457,7 @@ Public Class BsCorpDAL
                         Dim searchString As String = _dbEngine.PadSearch(_corpFileNo, fileNo) +
                                                      corpFlag
                         _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
-                        While _retCode = 0
+                        While _retCode = DbRoutines.RetCode.Success
                             retFlag = _dbEngine.DeleteRecord(_bsCorp)
                             If retFlag = False Then Exit While
                             ' Searches again from the start because the current record was just
@@ -475,7 +475,7 @@ Public Class BsCorpDAL
                                                          corpFlag +
                                                          _dbEngine.PadSearch(_corpOrder, capCorps(ctr - 1).CORPORDER.Value)
                             _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 If ctr <= entItems.Count Then
                                     If _dbEngine.LockTheRecord(_bsCorp) = True Then
                                         Set_Field_Values(entItems(ctr - 1), fileNo)
@@ -498,7 +498,7 @@ Public Class BsCorpDAL
                                                              corpFlag +
                                                              _dbEngine.PadSearch(_corpOrder, capCorps(ctr - 1).CORPORDER.Value)
                                 _retCode = _dbEngine.FindDatabase(_bsCorp, searchString)
-                                If _retCode = 0 Then
+                                If _retCode = DbRoutines.RetCode.Success Then
                                     If _dbEngine.LockTheRecord(_bsCorp) = True Then
                                         Set_Field_Values(entItems(ctr - 1), fileNo)
                                         _retCode = _dbEngine.UnlockTheRecord(_bsCorp)
@@ -506,7 +506,7 @@ Public Class BsCorpDAL
                                 End If
                             Else
                                 _retCode = _dbEngine.AddRecordStart(_bsCorp)
-                                If _retCode = 0 Then
+                                If _retCode = DbRoutines.RetCode.Success Then
                                     Set_Field_Values(entItems(ctr - 1), fileNo)
                                     _retCode = _dbEngine.AddRecordFinish(_bsCorp)
                                 End If
