@@ -283,10 +283,10 @@ Public Class BsInfoDAL
             fileNo = fileNo.ToUpper
             If OpenDatabase() = True Then
                 _retCode = _dbEngine.AddRecordStart(_bsInfo)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_bsInfo)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         'added ok
                         returnValue = True
                     End If
@@ -312,10 +312,10 @@ Public Class BsInfoDAL
                 For Each ei As BSINFO In entItems
                     'add each record
                     _retCode = _dbEngine.AddRecordStart(_bsInfo)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(ei, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_bsInfo)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             'added ok
                             returnValue = True
                         End If
@@ -347,7 +347,7 @@ Public Class BsInfoDAL
                 Dim searchKey As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & flag.ToUpper.Trim _
                                           & _dbEngine.PadSearch(_bsOrder, order)
                 _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     'Record Found then delete
                     returnValue = _dbEngine.DeleteRecord(_bsInfo)
                 End If
@@ -375,7 +375,7 @@ Public Class BsInfoDAL
                 ' Each pass looks up the key again from the start. The loop ends when no
                 ' remaining record matches or a delete fails, so it relies on a deleted record
                 ' no longer being found.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     'Record Found then delete
                     returnValue = _dbEngine.DeleteRecord(_bsInfo)
                     If returnValue = False Then Exit Do
@@ -398,7 +398,7 @@ Public Class BsInfoDAL
                 _dbEngine.SelectTag(_bsInfo, "BSFILFLGOR")
                 Dim searchKey As String = _dbEngine.PadSearch(_bsFileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     'Record Found then delete
                     returnValue = _dbEngine.DeleteRecord(_bsInfo)
                     If returnValue = False Then Exit Do
@@ -428,7 +428,7 @@ Public Class BsInfoDAL
                 Dim searchKey As String = _dbEngine.PadSearch(_bsFileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
                 ' Stops at the first nonzero code from the search.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim resultItem As BSINFO = Get_Field_Values()
                     If resultItem IsNot Nothing Then returnList.Add(resultItem)
                     _retCode = _dbEngine.FindDatabaseNext(_bsInfo, searchKey)
@@ -450,7 +450,7 @@ Public Class BsInfoDAL
                 _dbEngine.SelectTag(_bsInfo, "BSFILFLGOR")
                 Dim searchKey As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & flag.ToUpper.Trim()
                 _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim resultItem As BSINFO = Get_Field_Values()
                     If resultItem IsNot Nothing Then returnList.Add(resultItem)
                     _retCode = _dbEngine.FindDatabaseNext(_bsInfo, searchKey)
@@ -476,7 +476,7 @@ Public Class BsInfoDAL
                 Dim searchKey As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & flag.ToUpper.Trim _
                                           & _dbEngine.PadSearch(_bsOrder, order)
                 _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     returnItem = Get_Field_Values()
                 End If
                 _retCode = _dbEngine.FindDatabaseNext(_bsInfo, searchKey)
@@ -511,12 +511,12 @@ Public Class BsInfoDAL
                     _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
                     ' If no record matches this file number, flag and order, the item is added
                     ' as new; otherwise it is rewritten in place.
-                    If _retCode <> 0 Then
+                    If _retCode <> DbRoutines.RetCode.Success Then
                         _retCode = _dbEngine.AddRecordStart(_bsInfo)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(ei, fileNo)
                             _retCode = _dbEngine.AddRecordFinish(_bsInfo)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 'added ok
                                 returnValue = True
                             End If
@@ -527,7 +527,7 @@ Public Class BsInfoDAL
                         If _dbEngine.LockTheRecord(_bsInfo) = True Then
                             Set_Field_Values(ei, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_bsInfo)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 '.. update was successfull
                                 returnValue = True
                             End If
@@ -563,7 +563,7 @@ Public Class BsInfoDAL
                         'Delete all records by fileNo and flag
                         Dim searchKey As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & bsFlag
                         _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
-                        Do While _retCode = 0
+                        Do While _retCode = DbRoutines.RetCode.Success
                             'Record Found then delete
                             returnValue = _dbEngine.DeleteRecord(_bsInfo)
                             If returnValue = False Then Exit Do 'some reason was not deleted
@@ -579,7 +579,7 @@ Public Class BsInfoDAL
                         For i As Integer = 1 To bsInfoList.Count
                             Dim searchKey As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & bsFlag & _dbEngine.PadSearch(_bsOrder, bsInfoList(i - 1).BSORDER.Value)
                             _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 If i <= entItems.Count Then
                                     If _dbEngine.LockTheRecord(_bsInfo) = True Then
                                         'Update records that were passed in
@@ -605,7 +605,7 @@ Public Class BsInfoDAL
                                 'Update record
                                 Dim searchKey As String = _dbEngine.PadSearch(_bsFileNo, fileNo) & bsFlag & _dbEngine.PadSearch(_bsOrder, bsInfoList(j - 1).BSORDER.Value)
                                 _retCode = _dbEngine.FindDatabase(_bsInfo, searchKey)
-                                If _retCode = 0 Then
+                                If _retCode = DbRoutines.RetCode.Success Then
                                     If _dbEngine.LockTheRecord(_bsInfo) = True Then
                                         Set_Field_Values(entItems(j - 1), fileNo)
                                         _retCode = _dbEngine.UnlockTheRecord(_bsInfo)
@@ -614,7 +614,7 @@ Public Class BsInfoDAL
                             Else
                                 'Add record
                                 _retCode = _dbEngine.AddRecordStart(_bsInfo)
-                                If _retCode = 0 Then
+                                If _retCode = DbRoutines.RetCode.Success Then
                                     Set_Field_Values(entItems(j - 1), fileNo)
                                     _retCode = _dbEngine.AddRecordFinish(_bsInfo)
                                 End If
