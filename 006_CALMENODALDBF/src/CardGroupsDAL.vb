@@ -71,12 +71,12 @@ Public Class CardGroupsDAL
                 ' from both steps counts as success.
                 _retCode = _dbEngine.AddRecordStart(_cardGroups)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem)
 
                     _retCode = _dbEngine.AddRecordFinish(_cardGroups)
 
-                    If _retCode = 0 Then result = True
+                    If _retCode = DbRoutines.RetCode.Success Then result = True
                 End If
             End If
         Catch ex As Exception
@@ -98,7 +98,7 @@ Public Class CardGroupsDAL
 
                 _retCode = _dbEngine.SeekDatabase(_cardGroups, groupId)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     result = _dbEngine.DeleteRecord(_cardGroups)
                 End If
             End If
@@ -121,7 +121,7 @@ Public Class CardGroupsDAL
 
                 _retCode = _dbEngine.SeekDatabase(_cardGroups, groupId)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     cardGroup = Get_Field_Values()
                 End If
             End If
@@ -143,7 +143,7 @@ Public Class CardGroupsDAL
 
                 _retCode = _dbEngine.SeekDatabase(_cardGroups, _crdGrpName, groupName)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     cardGroup = Get_Field_Values()
                 End If
             End If
@@ -167,7 +167,7 @@ Public Class CardGroupsDAL
 
                 _retCode = _dbEngine.TopDatabase(_cardGroups)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     cardGroup = Get_Field_Values()
                     If cardGroup IsNot Nothing Then arr.Add(cardGroup)
 
@@ -198,15 +198,15 @@ Public Class CardGroupsDAL
 
                 ' If the seek finds no record, the item is added instead, so this method behaves
                 ' as an upsert.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_cardGroups)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
 
                         _retCode = _dbEngine.AddRecordFinish(_cardGroups)
 
-                        If _retCode = 0 Then result = True
+                        If _retCode = DbRoutines.RetCode.Success Then result = True
                     End If
                 Else
                     ' Fields are written only while the record lock is held. The result comes from
@@ -216,7 +216,7 @@ Public Class CardGroupsDAL
 
                         _retCode = _dbEngine.UnlockTheRecord(_cardGroups)
 
-                        If _retCode = 0 Then result = True
+                        If _retCode = DbRoutines.RetCode.Success Then result = True
                     End If
                 End If
             End If
