@@ -317,7 +317,7 @@ Public Class CardsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_cards, "CARDNAME")
                 _retCode = _dbEngine.TopDatabase(_cards)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     arr.Add(Get_Field_Values())
                     _retCode = _dbEngine.SkipDatabase(_cards)
                 End While
@@ -344,7 +344,7 @@ Public Class CardsDAL
                 _dbEngine.SelectTag(_cards, "CARDGROUP")
                 Dim pSearch As String = _dbEngine.PadSearch(_cardgroup, cardGrpID)
                 _retCode = _dbEngine.FindDatabase(_cards, pSearch)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     arr.Add(Get_Field_Values())
                     _retCode = _dbEngine.FindDatabaseNext(_cards, pSearch)
                 End While
@@ -381,17 +381,17 @@ Public Class CardsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_cards, "MCARDCODE")
                 _retCode = _dbEngine.SeekDatabase(_cards, _mcardcode, entItem.MCARDCODE)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_cards)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_cards)
-                        If _retCode = 0 Then result = True
+                        If _retCode = DbRoutines.RetCode.Success Then result = True
                     End If
                 ElseIf _dbEngine.LockTheRecord(_cards) Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.UnlockTheRecord(_cards)
-                    If _retCode = 0 Then result = True
+                    If _retCode = DbRoutines.RetCode.Success Then result = True
                 End If
             End If
         Catch ex As Exception
@@ -411,7 +411,7 @@ Public Class CardsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_cards, "MCARDCODE")
                 _retCode = _dbEngine.SeekDatabase(_cards, _mcardcode, cardCode)
-                If _retCode = 0 Then result = _dbEngine.DeleteRecord(_cards)
+                If _retCode = DbRoutines.RetCode.Success Then result = _dbEngine.DeleteRecord(_cards)
             End If
         Catch ex As Exception
             Throw
@@ -438,7 +438,7 @@ Public Class CardsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_cards, tagName)
                 _retCode = _dbEngine.SeekDatabase(_cards, _dbEngine.GetFieldPointer(_cards, tagName), value)
-                If _retCode = 0 Then entItem = Get_Field_Values()
+                If _retCode = DbRoutines.RetCode.Success Then entItem = Get_Field_Values()
             End If
         Catch ex As Exception
             Throw
