@@ -33,7 +33,7 @@ Partial Public Class CcMasterDAL
                 _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, "00000000000000")
                 ' existingData stays Nothing when no blank record is found, and entData is then
                 ' written unchanged.
-                If (_retCode = 0) Then existingData = Get_Field_Values()
+                If (_retCode = DbRoutines.RetCode.Success) Then existingData = Get_Field_Values()
                 If (existingData Is Nothing) Then
                     existingData = entData
                 Else
@@ -85,7 +85,7 @@ Partial Public Class CcMasterDAL
                     ' FILENO was not uppercased.
                     Set_Field_Values(existingData, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_ccMaster)
-                    If (_retCode = 0) Then retVal = True
+                    If (_retCode = DbRoutines.RetCode.Success) Then retVal = True
                 End If
 
             End If
@@ -118,7 +118,7 @@ Partial Public Class CcMasterDAL
                 _dbEngine.SelectTag(_ccMaster, "FILENO")
                 _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, fileNo)
 
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
 
                     'Delete the Record...
                     retVal = _dbEngine.DeleteRecord(_ccMaster)
@@ -152,7 +152,7 @@ Partial Public Class CcMasterDAL
                 _dbEngine.SelectTag(_ccMaster, "FILENO")
                 _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, fileNo)
 
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     'return object
                     retVal = Get_Field_Values()
                 End If
@@ -192,7 +192,7 @@ Partial Public Class CcMasterDAL
                 ' one compound index key.
                 _retCode = _dbEngine.FindDatabase(_ccMaster, fileStatus.ToUpper() & userSearch)
 
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
 
                     value = Get_Field_Values()
                     If value IsNot Nothing Then retVal.Add(value)
@@ -203,7 +203,7 @@ Partial Public Class CcMasterDAL
                 'Search by fileStatus = [H,U,P] and User = [CloserPrep]
                 _dbEngine.SelectTag(_ccMaster, "FSCLOSPREP")
                 _retCode = _dbEngine.FindDatabase(_ccMaster, fileStatus.ToUpper() & userSearch)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim val As CCMasterExt = Get_Field_Values()
                     If val IsNot Nothing Then
                         ' A file can match on several staff roles. This check keeps it in the list
@@ -217,7 +217,7 @@ Partial Public Class CcMasterDAL
                 'Search by fileStatus = [H,U,P] and User = [CloserOfficer]
                 _dbEngine.SelectTag(_ccMaster, "FSCLOSOFCR")
                 _retCode = _dbEngine.FindDatabase(_ccMaster, fileStatus.ToUpper() & userSearch)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim val As CCMasterExt = Get_Field_Values()
                     If val IsNot Nothing Then
                         Dim count As Integer = retVal.Where(Function(x) x.FILENO = val.FILENO).Count
@@ -229,7 +229,7 @@ Partial Public Class CcMasterDAL
                 'Search by fileStatus = [H,U,P] and User = [OrderTakenBy]
                 _dbEngine.SelectTag(_ccMaster, "FSORDTAKBY")
                 _retCode = _dbEngine.FindDatabase(_ccMaster, fileStatus.ToUpper() & userSearch)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim val As CCMasterExt = Get_Field_Values()
                     If val IsNot Nothing Then
                         Dim count As Integer = retVal.Where(Function(x) x.FILENO = val.FILENO).Count
@@ -268,7 +268,7 @@ Partial Public Class CcMasterDAL
                 _dbEngine.SelectTag(_ccMaster, "FILENO")
                 _retCode = _dbEngine.FindDatabase(_ccMaster, fileNo)
 
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
 
                     value = Get_Field_Values()
                     If value IsNot Nothing Then
@@ -301,7 +301,7 @@ Partial Public Class CcMasterDAL
             If (OpenDatabase()) Then
                 _dbEngine.SelectTag(_ccMaster, "CUSTCODE")
                 _retCode = _dbEngine.FindDatabase(_ccMaster, Code)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     FileNo = _dbEngine.GetFieldValue_String(Me._fileNo)
                     Msg = Code & " is the Customer for File Number " + FileNo + " ."
                     ' Exit Sub inside Try still runs Finally, so the table is closed.
@@ -309,14 +309,14 @@ Partial Public Class CcMasterDAL
                 End If
                 _dbEngine.SelectTag(_ccMaster, "SRCHCODE")
                 _retCode = _dbEngine.FindDatabase(_ccMaster, Code)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     FileNo = _dbEngine.GetFieldValue_String(Me._fileNo)
                     Msg = Code & " is the Searcher for File Number " + FileNo + " ."
                     Exit Sub
                 End If
                 _dbEngine.SelectTag(_ccMaster, "LENDCODE")
                 _retCode = _dbEngine.FindDatabase(_ccMaster, Code)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     FileNo = _dbEngine.GetFieldValue_String(Me._fileNo)
                     Msg = Code & " is the Lender for File Number " + FileNo + " ."
                 End If
@@ -346,7 +346,7 @@ Partial Public Class CcMasterDAL
             _dbEngine.SelectTag(_ccMaster, "FILENO")
             _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, fileNo)
 
-            If (_retCode = 0) Then
+            If (_retCode = DbRoutines.RetCode.Success) Then
 
                 If _dbEngine.LockTheRecord(_ccMaster) = 0 Then
                     retVal = True
@@ -380,7 +380,7 @@ Partial Public Class CcMasterDAL
             _dbEngine.SelectTag(_ccMaster, "FILENO")
             _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, fileno)
 
-            If _retCode = 0 AndAlso _dbEngine.LockTheRecord(_ccMaster) Then
+            If _retCode = DbRoutines.RetCode.Success AndAlso _dbEngine.LockTheRecord(_ccMaster) Then
                 _retCode = _dbEngine.UnlockTheRecord(_ccMaster)
                 retVal = True
             End If
@@ -409,7 +409,7 @@ Partial Public Class CcMasterDAL
 
                 _dbEngine.SelectTag(_ccMaster, "FILENO")
                 _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, fileNo.ToUpper())
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     'Edit Existing Record
                     If (_dbEngine.LockTheRecord(_ccMaster)) Then
 
@@ -417,14 +417,14 @@ Partial Public Class CcMasterDAL
                         ' unlock's return code.
                         Set_Field_Values(entData, fileNo.ToUpper())
                         _retCode = _dbEngine.UnlockTheRecord(_ccMaster)
-                        If (_retCode = 0) Then retVal = True
+                        If (_retCode = DbRoutines.RetCode.Success) Then retVal = True
 
                     End If
                 Else
 
                     'Make sure that Blank record is not there...
                     _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, "00000000000000")
-                    If (_retCode = 0) Then existingData = Get_Field_Values()
+                    If (_retCode = DbRoutines.RetCode.Success) Then existingData = Get_Field_Values()
                     If (existingData Is Nothing) Then
                         existingData = entData
                     Else
@@ -473,7 +473,7 @@ Partial Public Class CcMasterDAL
                     If (_dbEngine.AddRecordStart(_ccMaster) = 0) Then
                         Set_Field_Values(existingData, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_ccMaster)
-                        If (_retCode = 0) Then retVal = True
+                        If (_retCode = DbRoutines.RetCode.Success) Then retVal = True
                     End If
 
                 End If
@@ -505,7 +505,7 @@ Partial Public Class CcMasterDAL
                 _dbEngine.SelectTag(_ccMaster, "FILENO")
                 _retCode = _dbEngine.SeekDatabase(_ccMaster, _fileNo, fileNo)
 
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
 
                     If _dbEngine.LockTheRecord(_ccMaster) = True Then retVal = True
 
