@@ -230,7 +230,7 @@ Public Class CritItemsDAL
                 entItem.ID = CType(Val(_dbEngine.GetLastTagValue(_critItems, "ID")) + 1, Long)
             End If
             _retCode = _dbEngine.AddRecordStart(_critItems)
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 Set_Field_Values(entItem, fileNo)
                 _retCode = _dbEngine.AddRecordFinish(_critItems)
             End If
@@ -252,7 +252,7 @@ Public Class CritItemsDAL
                     entItem.ID = CType(Val(_dbEngine.GetLastTagValue(_critItems, "ID")) + 1, Long)
                 End If
                 _retCode = _dbEngine.AddRecordStart(_critItems)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_critItems)
                 End If
@@ -271,7 +271,7 @@ Public Class CritItemsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_critItems, "ID")
                 _retCode = _dbEngine.FindDatabase(_critItems, id)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     bRetVal = _dbEngine.DeleteRecord(_critItems)
                 End If
             End If
@@ -295,7 +295,7 @@ Public Class CritItemsDAL
                 ' The loop ends when no record with this key is found or a delete fails. The
                 ' result is that of the last delete. The key is not upper-cased here, so pass
                 ' it as stored.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     bRetVal = _dbEngine.DeleteRecord(_critItems)
                     If bRetVal = False Then Exit Do
                     _retCode = _dbEngine.FindDatabase(_critItems, searchString)
@@ -320,7 +320,7 @@ Public Class CritItemsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_critItems, "ID")
                 _retCode = _dbEngine.FindDatabase(_critItems, id)
-                If _retCode = 0 Then returnedCritItem = Get_Field_Values()
+                If _retCode = DbRoutines.RetCode.Success Then returnedCritItem = Get_Field_Values()
             End If
         Catch ex As System.Exception
             Throw
@@ -342,9 +342,9 @@ Public Class CritItemsDAL
                 _dbEngine.SelectTag(_critItems, "FILETYPE")
                 Dim searchString As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_critItems, searchString)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     returnedItems = New List(Of CRITITEM)
-                    Do While _retCode = 0
+                    Do While _retCode = DbRoutines.RetCode.Success
                         Dim entItem As CRITITEM = Get_Field_Values()
                         If Not entItem Is Nothing Then
                             returnedItems.Add(entItem)
@@ -372,7 +372,7 @@ Public Class CritItemsDAL
                 _dbEngine.SelectTag(_critItems, "ID")
                 Dim searchString As String = _dbEngine.PadSearch(_id, ID)
                 _retCode = _dbEngine.FindDatabase(_critItems, searchString)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     entItem = Get_Field_Values()
                 End If
             End If
@@ -396,7 +396,7 @@ Public Class CritItemsDAL
                 _dbEngine.SelectTag(_critItems, "ID")
                 Dim searchString As String = _dbEngine.PadSearch(_id, ID)
                 _retCode = _dbEngine.FindDatabase(_critItems, searchString)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Dim entItem As CRITITEM = Get_Field_Values()
                     If Not entItem Is Nothing Then
                         entItem.NAMEADDRX = MtgPayeeNameAddress
@@ -405,7 +405,7 @@ Public Class CritItemsDAL
                         If _dbEngine.LockTheRecord(_critItems) Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_critItems)
-                            If _retCode = 0 Then UpdateRecord = True
+                            If _retCode = DbRoutines.RetCode.Success Then UpdateRecord = True
                         End If
                     End If
                 End If
@@ -430,9 +430,9 @@ Public Class CritItemsDAL
                 ' items whose RECVDDATE is still empty. Records marked deleted are skipped
                 ' here.
                 _retCode = _dbEngine.FindDatabase(_critItems, "        ")
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     entItems = New List(Of CRITITEM)
-                    Do While _retCode = 0
+                    Do While _retCode = DbRoutines.RetCode.Success
                         If Not _dbEngine.IsRecordDeleted(_critItems) Then
                             Dim newCritItem As CRITITEM = Get_Field_Values()
                             If Not newCritItem Is Nothing Then
@@ -462,7 +462,7 @@ Public Class CritItemsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_critItems, "ORDERID")
                 _retCode = _dbEngine.FindDatabase(_critItems, orderId)
-                If _retCode = 0 Then returnedCritItem = Get_Field_Values()
+                If _retCode = DbRoutines.RetCode.Success Then returnedCritItem = Get_Field_Values()
             End If
         Catch ex As System.Exception
             Throw
@@ -488,12 +488,12 @@ Public Class CritItemsDAL
                 End If
                 _dbEngine.SelectTag(_critItems, "ID")
                 _retCode = _dbEngine.SeekDatabase(_critItems, entItem.ID.Value)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_critItems)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_critItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             bRetVal = True
                         End If
                     End If
@@ -501,7 +501,7 @@ Public Class CritItemsDAL
                     If _dbEngine.LockTheRecord(_critItems) Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.UnlockTheRecord(_critItems)
-                        If _retCode = 0 Then bRetVal = True
+                        If _retCode = DbRoutines.RetCode.Success Then bRetVal = True
                     End If
                 End If
             End If
@@ -529,12 +529,12 @@ Public Class CritItemsDAL
                     End If
                     _dbEngine.SelectTag(_critItems, "ID")
                     _retCode = _dbEngine.SeekDatabase(_critItems, entItem.ID.Value)
-                    If _retCode <> 0 Then
+                    If _retCode <> DbRoutines.RetCode.Success Then
                         _retCode = _dbEngine.AddRecordStart(_critItems)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.AddRecordFinish(_critItems)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 bRetVal = True
                             End If
                         End If
@@ -542,7 +542,7 @@ Public Class CritItemsDAL
                         If _dbEngine.LockTheRecord(_critItems) Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_critItems)
-                            If _retCode = 0 Then bRetVal = True
+                            If _retCode = DbRoutines.RetCode.Success Then bRetVal = True
                         End If
                     End If
                 Next
@@ -567,13 +567,13 @@ Public Class CritItemsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_critItems, "ORDERID")
                 _retCode = _dbEngine.SeekDatabase(_critItems, orderId)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Dim entItem As CRITITEM = Get_Field_Values()
                     If _dbEngine.LockTheRecord(_critItems) Then
                         entItem.RECVDDATE = receivedDate
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.UnlockTheRecord(_critItems)
-                        If _retCode = 0 Then bRetVal = True
+                        If _retCode = DbRoutines.RetCode.Success Then bRetVal = True
                     End If
                 End If
             End If
