@@ -92,10 +92,10 @@ Public Class CustsClassDAL
                 ' Add Record 
                 For Each entItem In entItems
                     _retCode = _dbEngine.AddRecordStart(_custClasses)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_custClasses)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             ret = True
                         End If
                     End If
@@ -124,12 +124,12 @@ Public Class CustsClassDAL
             If OpenDatabase() Then
                 ' Add Record
                 _retCode = _dbEngine.AddRecordStart(_custClasses)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
 
                     Set_Field_Values(entItem)
 
                     _retCode = _dbEngine.AddRecordFinish(_custClasses)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         ret = True
                     End If
                 End If
@@ -158,7 +158,7 @@ Public Class CustsClassDAL
                 ' find; GetRecord(name) and UpdateRecord use the same step.
                 Dim szCUSTCLASS As String = _dbEngine.PadSearch(_custClass, name)
                 _retCode = _dbEngine.FindDatabase(_custClasses, szCUSTCLASS)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     ret = _dbEngine.DeleteRecord(_custClasses)
                 End If
             End If
@@ -188,7 +188,7 @@ Public Class CustsClassDAL
                 _retCode = _dbEngine.TopDatabase(_custClasses)
                 ' A return code other than 0 from TopDatabase or SkipDatabase ends the walk,
                 ' so an empty table gives an empty list.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim custClassItem = Get_Field_Values()
                     If custClassItem IsNot Nothing Then custClassList.Add(custClassItem)
                     _retCode = _dbEngine.SkipDatabase(_custClasses)
@@ -220,7 +220,7 @@ Public Class CustsClassDAL
                 _dbEngine.SelectTag(_custClasses, "CUSTSCLASS")
                 Dim szCUSTSCLASS As String = _dbEngine.PadSearch(_custClass, name)
                 _retCode = _dbEngine.FindDatabase(_custClasses, szCUSTSCLASS)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     _CUSTSCLASS = Get_Field_Values()
                 End If
             End If
@@ -251,13 +251,13 @@ Public Class CustsClassDAL
                 _dbEngine.SelectTag(_custClasses, "CUSTSCLASS")
                 Dim szCUSTSCLASS As String = _dbEngine.PadSearch(_custClass, entItem.CUSTCLASS)
                 _retCode = _dbEngine.FindDatabase(_custClasses, szCUSTSCLASS)
-                If (_retCode <> 0) Then
+                If (_retCode <> DbRoutines.RetCode.Success) Then
                     ' Add Record
                     _retCode = _dbEngine.AddRecordStart(_custClasses)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_custClasses)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             ret = True
                         End If
                     End If
@@ -266,7 +266,7 @@ Public Class CustsClassDAL
                     If _dbEngine.LockTheRecord(_custClasses) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_custClasses)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             ret = True
                         End If
                     End If
