@@ -119,7 +119,7 @@ Public Class CustsSvcsDAL
 
                 ' Records come back in NAME tag order, and the loop ends at the first non-zero
                 ' return from SkipDatabase.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     _recCustSvcs = Get_Field_Values()
                     If _recCustSvcs IsNot Nothing Then
                         _srchRecords.Add(_recCustSvcs)
@@ -157,7 +157,7 @@ Public Class CustsSvcsDAL
                 _retCode = _dbEngine.FindDatabase(_custsSvcs, Key)
 
                 ' FindDatabaseNext moves through the further records that match the same key.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     _recCustSvcs = Get_Field_Values()
                     If _recCustSvcs IsNot Nothing Then
                         _srchRecords.Add(_recCustSvcs)
@@ -192,12 +192,12 @@ Public Class CustsSvcsDAL
                 ' Add the record.
                 _retCode = _dbEngine.AddRecordStart(_custsSvcs)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     ' Set the databases field values. 
                     Set_Field_Values(entItem)
                     ' Add the record to the database.
                     _retCode = _dbEngine.AddRecordFinish(_custsSvcs)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         _success = True
                     ElseIf _retCode = 20 Then
                         ' RecordExists is only ever set to True here, so the caller must pass it
@@ -231,8 +231,8 @@ Public Class CustsSvcsDAL
 
                 _retCode = _dbEngine.FindDatabase(_custsSvcs, Key)
 
-                While _retCode = 0
-                    If _retCode = 0 Then
+                While _retCode = DbRoutines.RetCode.Success
+                    If _retCode = DbRoutines.RetCode.Success Then
                         _success = _dbEngine.DeleteRecord(_custsSvcs)
                     End If
                     If Not _success Then Exit While
@@ -266,13 +266,13 @@ Public Class CustsSvcsDAL
 
                 _retCode = _dbEngine.FindDatabase(_custsSvcs, Key)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     ' If the lock is not taken, nothing is written and the method returns False.
                     If _dbEngine.LockTheRecord(_custsSvcs) Then
                         'Write the changed record to the file & unlock.
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_custsSvcs)
-                        If _retCode = 0 Then _success = True
+                        If _retCode = DbRoutines.RetCode.Success Then _success = True
                     End If
                 End If
             End If
