@@ -262,7 +262,7 @@ Public Class DeedsDAL
 
                     _retCode = _dbEngine.AddRecordStart(_deeds)
 
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
 
                         'Set the individual field values...   
 
@@ -272,7 +272,7 @@ Public Class DeedsDAL
 
                         _retCode = _dbEngine.AddRecordFinish(_deeds)
 
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             success = True
                         End If
 
@@ -322,7 +322,7 @@ Public Class DeedsDAL
 
                 _retCode = _dbEngine.AddRecordStart(_deeds)
 
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
 
                     'Set the individual field values...   
 
@@ -332,7 +332,7 @@ Public Class DeedsDAL
 
                     _retCode = _dbEngine.AddRecordFinish(_deeds)
 
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         success = True
                     End If
 
@@ -373,7 +373,7 @@ Public Class DeedsDAL
 
                 _retCode = _dbEngine.SeekDatabase(_deeds, CDbl(id))
 
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
 
                     'Delete the record...
 
@@ -424,7 +424,7 @@ Public Class DeedsDAL
 
                 _retCode = _dbEngine.FindDatabase(_deeds, partialKey)
 
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
 
                     '2. Delete the record found...
 
@@ -482,7 +482,7 @@ Public Class DeedsDAL
 
                 _retCode = _dbEngine.FindDatabase(_deeds, partialKey)
 
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
 
                     '2. Delete the record found...
 
@@ -537,7 +537,7 @@ Public Class DeedsDAL
 
                 _retCode = _dbEngine.FindDatabase(_deeds, partialKey)
 
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
 
                     'Get the record data...
 
@@ -596,7 +596,7 @@ Public Class DeedsDAL
 
                 _retCode = _dbEngine.FindDatabase(_deeds, partialKey)
 
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
 
                     'Get the record data...
 
@@ -644,7 +644,7 @@ Public Class DeedsDAL
 
                 _retCode = _dbEngine.FindDatabase(_deeds, CDbl(id))
 
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
 
                     'Get the record data...
 
@@ -697,13 +697,13 @@ Public Class DeedsDAL
 
                 'Check for record not found...
 
-                If (_retCode <> 0) Then
+                If (_retCode <> DbRoutines.RetCode.Success) Then
 
                     'Start the new record...
 
                     _retCode = _dbEngine.AddRecordStart(_deeds)
 
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
 
                         'Set the individual field values...   
 
@@ -713,7 +713,7 @@ Public Class DeedsDAL
 
                         _retCode = _dbEngine.AddRecordFinish(_deeds)
 
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             success = True
                         End If
 
@@ -733,7 +733,7 @@ Public Class DeedsDAL
 
                         _retCode = _dbEngine.UnlockTheRecord(_deeds)
 
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             success = True
                         End If
 
@@ -786,13 +786,13 @@ Public Class DeedsDAL
 
                     'Check for record not found...
 
-                    If (_retCode <> 0) Then
+                    If (_retCode <> DbRoutines.RetCode.Success) Then
 
                         'Start the new record...
 
                         _retCode = _dbEngine.AddRecordStart(_deeds)
 
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
 
                             'Set the individual field values...   
 
@@ -802,7 +802,7 @@ Public Class DeedsDAL
 
                             _retCode = _dbEngine.AddRecordFinish(_deeds)
 
-                            If (_retCode = 0) Then
+                            If (_retCode = DbRoutines.RetCode.Success) Then
                                 success = True
                             End If
 
@@ -822,7 +822,7 @@ Public Class DeedsDAL
 
                             _retCode = _dbEngine.UnlockTheRecord(_deeds)
 
-                            If (_retCode = 0) Then
+                            If (_retCode = DbRoutines.RetCode.Success) Then
                                 success = True
                             End If
 
