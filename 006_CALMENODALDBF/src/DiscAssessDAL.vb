@@ -157,7 +157,7 @@ Public Class DiscAssessDAL
                 _retCode = _dbEngine.FindDatabase(_discAssess, partialKey)
 
 
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
 
                     'Get the record data...
 
