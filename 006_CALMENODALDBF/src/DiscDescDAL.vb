@@ -91,7 +91,7 @@ Public Class DiscDescDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_discDesc, "SECTION")
                 _retCode = _dbEngine.TopDatabase(_discDesc)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     arr.Add(Get_Field_Values())
                     _retCode = _dbEngine.SkipDatabase(_discDesc)
                 End While
