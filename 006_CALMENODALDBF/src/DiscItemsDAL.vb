@@ -377,7 +377,7 @@ Public Class DiscItemsDAL
 				Dim idNo As Double = Val(_dbEngine.GetLastTagValue(_discItems, "ID")) + 1
 
 				_retCode = _dbEngine.AddRecordStart(_discItems)
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					Dim entItem As DISCITEM = Initialize_Field_Values()
 					With entItem
 						.ID = CLng(idNo)
@@ -399,7 +399,7 @@ Public Class DiscItemsDAL
 
 					_retCode = _dbEngine.AddRecordFinish(_discItems)
 					' This add counts as done when AddRecordFinish returns 0.
-					If _retCode = 0 Then
+					If _retCode = DbRoutines.RetCode.Success Then
 						retVal = True
 					End If
 				End If
@@ -432,11 +432,11 @@ Public Class DiscItemsDAL
 				Dim idNo As Double = Val(_dbEngine.GetLastTagValue(_discItems, "ID"))
 
 				_retCode = _dbEngine.AddRecordStart(_discItems)
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					Set_Field_Values(entItem, fileNo)
 
 					_retCode = _dbEngine.AddRecordFinish(_discItems)
-					If _retCode = 0 Then
+					If _retCode = DbRoutines.RetCode.Success Then
 						retVal = True
 					End If
 				End If
@@ -468,7 +468,7 @@ Public Class DiscItemsDAL
 				' Each search starts again from the first match, so after a delete it finds the
 				' next remaining record. A failed delete ends the loop. The result is that of the
 				' last delete, and it is False when nothing matched.
-				While _retCode = 0
+				While _retCode = DbRoutines.RetCode.Success
 					retVal = _dbEngine.DeleteRecord(_discItems)
 					If Not retVal Then Exit While
 					_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
@@ -499,7 +499,7 @@ Public Class DiscItemsDAL
 				Dim searchStr As String = _dbEngine.PadSearch(_fileNo, fileNo) & _dbEngine.PadSearch(_section, section)
 
 				_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
-				While _retCode = 0
+				While _retCode = DbRoutines.RetCode.Success
 					retVal = _dbEngine.DeleteRecord(_discItems)
 					If Not retVal Then Exit While
 					_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
@@ -529,7 +529,7 @@ Public Class DiscItemsDAL
 				Dim searchStr As String = _dbEngine.PadSearch(_fileNo, fileNo) & _dbEngine.PadSearch(_descKey, key)
 
 				_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
-				While _retCode = 0
+				While _retCode = DbRoutines.RetCode.Success
 					retVal = _dbEngine.DeleteRecord(_discItems)
 					If Not retVal Then Exit While
 					_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
@@ -559,7 +559,7 @@ Public Class DiscItemsDAL
 
 				' Only the first record with this file, section and line is deleted.
 				_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					retVal = _dbEngine.DeleteRecord(_discItems)
 				End If
 			End If
@@ -587,7 +587,7 @@ Public Class DiscItemsDAL
 				Dim searchStr As String = _dbEngine.PadSearch(_fileNo, fileNo)
 
 				_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
-				While _retCode = 0
+				While _retCode = DbRoutines.RetCode.Success
 					Dim entItem As DISCITEM = Get_Field_Values()
 					If entItem IsNot Nothing Then
 						retVal.Add(entItem)
@@ -622,7 +622,7 @@ Public Class DiscItemsDAL
 				Dim searchStr As String = _dbEngine.PadSearch(_fileNo, fileNo) & _dbEngine.PadSearch(_descKey, key)
 
 				_retCode = _dbEngine.FindDatabase(_discItems, searchStr)
-				While _retCode = 0
+				While _retCode = DbRoutines.RetCode.Success
 					Dim entItem As DISCITEM = Get_Field_Values()
 					If entItem IsNot Nothing Then
 						retVal.Add(entItem)
@@ -663,14 +663,14 @@ Public Class DiscItemsDAL
 				_retCode = _dbEngine.SeekDatabase(_discItems, CInt(entItem.ID.Value))
 				' No record with this ID means the item is added as a new record. Otherwise the
 				' found record is locked and overwritten in place.
-				If _retCode <> 0 Then
+				If _retCode <> DbRoutines.RetCode.Success Then
 					_retCode = _dbEngine.AddRecordStart(_discItems)
-					If _retCode = 0 Then
+					If _retCode = DbRoutines.RetCode.Success Then
 						Set_Field_Values(entItem, fileNo)
 						_retCode = _dbEngine.AddRecordFinish(_discItems)
 						' In this method success is a return of 0 from AddRecordFinish or
 						' UnlockTheRecord.
-						If _retCode = 0 Then
+						If _retCode = DbRoutines.RetCode.Success Then
 							retVal = True
 						End If
 					End If
@@ -680,7 +680,7 @@ Public Class DiscItemsDAL
 						Set_Field_Values(entItem, fileNo)
 
 						_retCode = _dbEngine.UnlockTheRecord(_discItems)
-						If _retCode = 0 Then
+						If _retCode = DbRoutines.RetCode.Success Then
 							retVal = True
 						End If
 					End If
@@ -720,12 +720,12 @@ Public Class DiscItemsDAL
 					_dbEngine.SelectTag(_discItems, "ID")
 
 					_retCode = _dbEngine.SeekDatabase(_discItems, CInt(entItem.ID.Value))
-					If _retCode <> 0 Then
+					If _retCode <> DbRoutines.RetCode.Success Then
 						_retCode = _dbEngine.AddRecordStart(_discItems)
-						If _retCode = 0 Then
+						If _retCode = DbRoutines.RetCode.Success Then
 							Set_Field_Values(entItem, fileNo)
 							_retCode = _dbEngine.AddRecordFinish(_discItems)
-							If _retCode = 0 Then
+							If _retCode = DbRoutines.RetCode.Success Then
 								retVal = True
 							End If
 						End If
@@ -735,7 +735,7 @@ Public Class DiscItemsDAL
 							Set_Field_Values(entItem, fileNo)
 
 							_retCode = _dbEngine.UnlockTheRecord(_discItems)
-							If _retCode = 0 Then
+							If _retCode = DbRoutines.RetCode.Success Then
 								retVal = True
 							End If
 						End If
@@ -768,7 +768,7 @@ Public Class DiscItemsDAL
 		Dim searchStr As String = _dbEngine.PadSearch(_fileNo, fileNo)
 
 		_retCode = _dbEngine.FindDatabase(_discItems, searchStr & _dbEngine.PadSearch(_section, section))
-		While _retCode = 0
+		While _retCode = DbRoutines.RetCode.Success
 			GetNextLineNo = _dbEngine.GetFieldValue_Integer(_lineNo)
 			_retCode = _dbEngine.FindDatabaseNext(_discItems, searchStr & _dbEngine.PadSearch(_section, section))
 		End While
