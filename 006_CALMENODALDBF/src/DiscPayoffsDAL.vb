@@ -215,7 +215,7 @@ Public Class DiscPayoffsDAL
 
             _retCode = _dbEngine.FindDatabase(_discPayoffs, searchDescript)
             ' A nonzero return code means no record matches this key.
-            If _retCode <> 0 Then
+            If _retCode <> DbRoutines.RetCode.Success Then
                 'Record Not Found
 
                 Return discPayoffs
@@ -223,7 +223,7 @@ Public Class DiscPayoffsDAL
 
             ' FindDatabaseNext keeps returning 0 while the next record in the index still
             ' matches the key. The first nonzero code ends the loop.
-            Do While _retCode = 0
+            Do While _retCode = DbRoutines.RetCode.Success
 
                 Dim discPayoff As DISCPAYOFF = Get_Field_Values()
                 If discPayoff IsNot Nothing Then
@@ -262,7 +262,7 @@ Public Class DiscPayoffsDAL
             'Find Matching Record
 
             _retCode = _dbEngine.FindDatabase(_discPayoffs, searchDescript)
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 'Process Payoff
 
                 itemNo += 1
