@@ -550,7 +550,7 @@ Public Class DisclosureDAL
                 ' reads from that current record.
                 _retCode = _dbEngine.FindDatabase(_disclosure, tmpString)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     entItem = Get_Field_Values()
                 End If
@@ -593,7 +593,7 @@ Public Class DisclosureDAL
 
                     _retCode = _dbEngine.AddRecordFinish(_disclosure)
                     ' Once the fields are set, only AddRecordFinish decides the result.
-                    If _retCode = 0 Then blnRet = True
+                    If _retCode = DbRoutines.RetCode.Success Then blnRet = True
 
                 End If
             End If
@@ -632,7 +632,7 @@ Public Class DisclosureDAL
 
                 ' Any nonzero code from FindDatabase leads to the append branch, not only a plain
                 ' miss.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     If _dbEngine.AddRecordStart(_disclosure) = 0 Then
                         ' Same rule as in AddRecord: an error inside Set_Field_Values is
                         ' rethrown and stops the finish call below.
@@ -640,7 +640,7 @@ Public Class DisclosureDAL
 
                         _retCode = _dbEngine.AddRecordFinish(_disclosure)
                         ' As in AddRecord, only the finish code decides the result.
-                        If _retCode = 0 Then blnRet = True
+                        If _retCode = DbRoutines.RetCode.Success Then blnRet = True
 
                     End If
                 Else
@@ -654,7 +654,7 @@ Public Class DisclosureDAL
                         ' The unlock's return code is the success signal for an in-place update;
                         ' zero counts as saved.
                         _retCode = _dbEngine.UnlockTheRecord(_disclosure)
-                        If _retCode = 0 Then blnRet = True
+                        If _retCode = DbRoutines.RetCode.Success Then blnRet = True
                     End If
                 End If
 
