@@ -133,7 +133,7 @@ Public Class DocTypesDAL
             ' TopDatabase moves to the first record. A nonzero code means there are no rows.
             ' SkipDatabase moves one record forward and returns nonzero past the last one.
             _retCode = _dbEngine.TopDatabase(_docTypes)
-            Do While _retCode = 0
+            Do While _retCode = DbRoutines.RetCode.Success
 
                 Dim docType As DOCTYPE = Get_Field_Values()
                 If docType IsNot Nothing Then
