@@ -374,7 +374,7 @@ Public Class ESCROW_BANKSsDAL
                 ' order.
                 _dbEngine.SelectTag(_escrowBanks, "BANKNAME")
                 _retCode = _dbEngine.TopDatabase(_escrowBanks)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As ESCROW_BANKS
                     If OnlyBankNames Then
                         entItem = Get_Field_Values_BankCode()
@@ -408,7 +408,7 @@ Public Class ESCROW_BANKSsDAL
                 ' entry. For example, a short code gets trailing fill up to the field length.
                 Dim fullName As String = _dbEngine.PadSearch(_BankCode, BankCode)
                 _retCode = _dbEngine.FindDatabase(_escrowBanks, fullName)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     entItem = Get_Field_Values()
                 End If
             End If
@@ -435,14 +435,14 @@ Public Class ESCROW_BANKSsDAL
                 _retCode = _dbEngine.FindDatabase(_escrowBanks, fullName)
 
                 ' A nonzero code from FindDatabase means no record has this code.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     'We're not on file go ahead and append a record
                     RecordAdded = True
                     _retCode = _dbEngine.AddRecordStart(_escrowBanks)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entITem)
                         _retCode = _dbEngine.AddRecordFinish(_escrowBanks)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             ret = True
                         End If
 
@@ -453,7 +453,7 @@ Public Class ESCROW_BANKSsDAL
                     If _dbEngine.LockTheRecord(_escrowBanks) Then
                         Set_Field_Values(entITem)
                         _retCode = _dbEngine.UnlockTheRecord(_escrowBanks)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             ret = True
                         End If
                     End If
@@ -483,7 +483,7 @@ Public Class ESCROW_BANKSsDAL
                 _retCode = _dbEngine.FindDatabase(_escrowBanks, fullName)
                 ' Each pass searches again after a delete, so duplicate records with the same code
                 ' are all removed, not just the first one.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     rstat = _dbEngine.DeleteRecord(_escrowBanks)
                     If Not rstat Then Exit Do
                     _retCode = _dbEngine.FindDatabase(_escrowBanks, fullName)
