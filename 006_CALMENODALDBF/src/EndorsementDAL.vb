@@ -125,7 +125,7 @@ Public Class EndorsementDAL
                 ' UWCODE tag key column for column.
                 Dim pSearch As String = _dbEngine.PadSearch(_uwCode, UWCode) & _dbEngine.PadSearch(_state, UWState) & _dbEngine.PadSearch(_area, UWArea)
                 _retCode = _dbEngine.FindDatabase(_endorsemnt, pSearch)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     arr.Add(Get_Field_Values())
                     _retCode = _dbEngine.FindDatabaseNext(_endorsemnt, pSearch)
                 Loop
@@ -151,7 +151,7 @@ Public Class EndorsementDAL
                 For Each entItem As Endorsement In entItems
                     If entItem.ID > 0 Then
                         _retCode = _dbEngine.FindDatabase(_endorsemnt, entItem.ID)
-                        If _retCode = 0 AndAlso _dbEngine.LockTheRecord(_endorsemnt) Then
+                        If _retCode = DbRoutines.RetCode.Success AndAlso _dbEngine.LockTheRecord(_endorsemnt) Then
                             Set_Field_Values(entItem)
                             If _dbEngine.UnlockTheRecord(_endorsemnt) = 0 Then result = True
                         End If
@@ -159,7 +159,7 @@ Public Class EndorsementDAL
                         ' The new ID is the last value in the ID tag plus one: after 41 comes 42.
                         entItem.ID = CInt(Val(_dbEngine.GetLastTagValue(_endorsemnt, "ID"))) + 1
                         _retCode = _dbEngine.AddRecordStart(_endorsemnt)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(entItem)
                             If _dbEngine.AddRecordFinish(_endorsemnt) = 0 Then result = True
                         End If
@@ -183,7 +183,7 @@ Public Class EndorsementDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_endorsemnt, "ID")
                 _retCode = _dbEngine.FindDatabase(_endorsemnt, ID)
-                If _retCode = 0 Then result = _dbEngine.DeleteRecord(_endorsemnt)
+                If _retCode = DbRoutines.RetCode.Success Then result = _dbEngine.DeleteRecord(_endorsemnt)
             End If
         Catch ex As Exception
             Throw
@@ -206,7 +206,7 @@ Public Class EndorsementDAL
                 ' The tags leave deleted records out, so seeking the same key again finds the next
                 ' one still standing.
                 _retCode = _dbEngine.FindDatabase(_endorsemnt, pSearch)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     If Not _dbEngine.DeleteRecord(_endorsemnt) Then Exit Do
                     result = True
                     _retCode = _dbEngine.FindDatabase(_endorsemnt, pSearch)
