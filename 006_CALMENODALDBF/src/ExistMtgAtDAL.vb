@@ -71,7 +71,7 @@ Public Class ExistMtgAtDAL
             _retCode = _dbEngine.FindDatabase(_existMtgAt, id)
             ' Zero means a match. The first nonzero code ends the loop, and no match gives an
             ' empty list.
-            Do While _retCode = 0
+            Do While _retCode = DbRoutines.RetCode.Success
                 Dim existingMortgage = Get_Field_Values()
                 If existingMortgage IsNot Nothing Then
                     existingMortgageList.Add(existingMortgage)
@@ -111,7 +111,7 @@ Public Class ExistMtgAtDAL
                 ' The key is padded to the field width so it matches the stored index key.
                 Dim searchVal = _dbEngine.PadSearch(_emtgAId, EMTGAID)
                 _retCode = _dbEngine.FindDatabase(_existMtgAt, searchVal)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     ' Only the first matching record is deleted.
                     isSuccessful = _dbEngine.DeleteRecord(_existMtgAt)
                 End If
