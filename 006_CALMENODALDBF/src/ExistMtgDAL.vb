@@ -244,7 +244,7 @@ Public Class ExistMtgDAL
                 ' that share that leading part.
                 searchKey = Me._dbEngine.PadSearch(Me._emtgFileNo, fileNo)
                 Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, searchKey)
-                While Me._retCode = 0
+                While Me._retCode = DbRoutines.RetCode.Success
                     entItem = Get_Field_Values()
                     If entItem IsNot Nothing Then : entItems.Add(entItem) : End If
                     Me._retCode = Me._dbEngine.FindDatabaseNext(Me._existMtg, searchKey)
@@ -275,7 +275,7 @@ Public Class ExistMtgDAL
                              Me._dbEngine.PadSearch(Me._emtgPropId, propertyId)
 
                 Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, searchKey)
-                While Me._retCode = 0
+                While Me._retCode = DbRoutines.RetCode.Success
                     entItem = Get_Field_Values()
                     If entItem IsNot Nothing Then : entItems.Add(entItem) : End If
                     Me._retCode = Me._dbEngine.FindDatabaseNext(Me._existMtg, searchKey)
@@ -298,7 +298,7 @@ Public Class ExistMtgDAL
             If OpenDatabase() Then
                 Me._dbEngine.SelectTag(Me._existMtg, "EMTGIDENT")
                 Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, id)
-                If Me._retCode = 0 Then
+                If Me._retCode = DbRoutines.RetCode.Success Then
                     entItem = Get_Field_Values()
                 End If
             End If
@@ -324,7 +324,7 @@ Public Class ExistMtgDAL
                 searchKey = Me._dbEngine.PadSearch(Me._emtgFileNo, fileNo)
 
                 Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, searchKey)
-                While Me._retCode = 0
+                While Me._retCode = DbRoutines.RetCode.Success
                     If Not Me._dbEngine.DeleteRecord(Me._existMtg) Then Exit While
                     ' Searches again from the start after each delete instead of moving to the
                     ' next record. The loop ends when no matching record is found or a delete fails.
@@ -354,7 +354,7 @@ Public Class ExistMtgDAL
                             Me._dbEngine.PadSearch(Me._emtgPropId, propId)
 
                 Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, searchKey)
-                While Me._retCode = 0
+                While Me._retCode = DbRoutines.RetCode.Success
                     ' Read before the delete so the identifier is still at hand.
                     entItem = Me.Get_Field_Values()
                     ' The identifier is added only when the engine reports the delete
@@ -383,7 +383,7 @@ Public Class ExistMtgDAL
             If OpenDatabase() Then
                 Me._dbEngine.SelectTag(Me._existMtg, "EMTGIDENT")
                 Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, id)
-                If Me._retCode = 0 Then
+                If Me._retCode = DbRoutines.RetCode.Success Then
                     Me._dbEngine.DeleteRecord(Me._existMtg)
                 End If
             End If
@@ -416,7 +416,7 @@ Public Class ExistMtgDAL
                     ' A newly assigned identifier is not found, so such items take the add
                     ' path below.
                     Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, CType(entItem.EMTGIDENT, Integer))
-                    If Me._retCode = 0 Then
+                    If Me._retCode = DbRoutines.RetCode.Success Then
                         ' If the lock is refused, the item is left unwritten and the loop goes
                         ' on to the next one.
                         If Me._dbEngine.LockTheRecord(Me._existMtg) Then
@@ -425,7 +425,7 @@ Public Class ExistMtgDAL
                         End If
                     Else
                         Me._retCode = Me._dbEngine.AddRecordStart(Me._existMtg)
-                        If Me._retCode = 0 Then
+                        If Me._retCode = DbRoutines.RetCode.Success Then
                             Me.Set_Field_Values(entItem, fileNo)
                             Me._retCode = Me._dbEngine.AddRecordFinish(Me._existMtg)
                         End If
@@ -455,14 +455,14 @@ Public Class ExistMtgDAL
                     entItem.EMTGIDENT = id
                 End If
                 Me._retCode = Me._dbEngine.FindDatabase(Me._existMtg, CType(entItem.EMTGIDENT, Integer))
-                If Me._retCode = 0 Then
+                If Me._retCode = DbRoutines.RetCode.Success Then
                     If Me._dbEngine.LockTheRecord(Me._existMtg) Then
                         Me.Set_Field_Values(entItem, fileNo)
                         Me._retCode = Me._dbEngine.UnlockTheRecord(Me._existMtg)
                     End If
                 Else
                     Me._retCode = Me._dbEngine.AddRecordStart(Me._existMtg)
-                    If Me._retCode = 0 Then
+                    If Me._retCode = DbRoutines.RetCode.Success Then
                         Me.Set_Field_Values(entItem, fileNo)
                         Me._retCode = Me._dbEngine.AddRecordFinish(Me._existMtg)
                     End If
