@@ -123,12 +123,12 @@ Public Class FileNotesDAL
 
                 _retCode = _dbEngine.AddRecordStart(_fileNotes)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem, fileNo)
 
                     _retCode = _dbEngine.AddRecordFinish(_fileNotes)
 
-                    If _retCode = 0 Then Result = True
+                    If _retCode = DbRoutines.RetCode.Success Then Result = True
                 End If
             End If
         Catch ex As Exception
@@ -154,11 +154,11 @@ Public Class FileNotesDAL
                 For Each item As EDMX.FILENOTE In entItem
                     _retCode = _dbEngine.AddRecordStart(_fileNotes)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(item, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_fileNotes)
 
-                        If _retCode = 0 Then Result = True
+                        If _retCode = DbRoutines.RetCode.Success Then Result = True
                     End If
                 Next
             End If
@@ -181,7 +181,7 @@ Public Class FileNotesDAL
                 _dbEngine.SelectTag(_fileNotes, "FILENO")
                 _retCode = _dbEngine.FindDatabase(_fileNotes, fileNo)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As EDMX.FILENOTE = Get_Field_Values()
 
                     If entItem IsNot Nothing Then entItems.Add(entItem)
@@ -211,7 +211,7 @@ Public Class FileNotesDAL
 
                 _retCode = _dbEngine.FindDatabase(_fileNotes, searchString)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As FileNotes = Get_Field_Values()
 
                     ' Only records whose NOTETYPE equals the upper-cased noteType are kept. A
@@ -244,7 +244,7 @@ Public Class FileNotesDAL
 
                 _retCode = _dbEngine.FindDatabase(_fileNotes, searchString)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As FileNotes = Get_Field_Values()
 
                     If entItem IsNot Nothing AndAlso entItem.NOTETYPE = noteType.ToUpper Then
@@ -286,16 +286,16 @@ Public Class FileNotesDAL
                 End If
 
                 _retCode = _dbEngine.FindDatabase(_fileNotes, searchString)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     If entItem.TEXT <> String.Empty Then
                         _retCode = _dbEngine.AddRecordStart(_fileNotes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.AddRecordFinish(_fileNotes)
                         End If
                     End If
 
-                    If _retCode = 0 Then Result = True
+                    If _retCode = DbRoutines.RetCode.Success Then Result = True
                 Else
                     If entItem.TEXT <> String.Empty Then
                         ' Fields are written only if the lock is obtained. The unlock return code
@@ -304,7 +304,7 @@ Public Class FileNotesDAL
                             Set_Field_Values(entItem, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_fileNotes)
 
-                            If _retCode = 0 Then Result = True
+                            If _retCode = DbRoutines.RetCode.Success Then Result = True
                         End If
                     Else
                         Result = _dbEngine.DeleteRecord(_fileNotes)
