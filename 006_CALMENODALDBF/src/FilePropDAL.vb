@@ -73,7 +73,7 @@ Public Class FilePropDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_fileProp, "PLINENO")
                 _retCode = _dbEngine.TopDatabase(_fileProp)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     arr.Add(Get_Field_Values())
                     _retCode = _dbEngine.SkipDatabase(_fileProp)
                 End While
