@@ -66,12 +66,12 @@ Public Class JoiningDAL
                 For Each item As EDMX.JOINING In entItems
                     _retCode = _dbEngine.AddRecordStart(_joinings)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(item)
 
                         _retCode = _dbEngine.AddRecordFinish(_joinings)
 
-                        If _retCode = 0 Then Result = True
+                        If _retCode = DbRoutines.RetCode.Success Then Result = True
                     End If
                 Next
             End If
@@ -91,12 +91,12 @@ Public Class JoiningDAL
 
                 _retCode = _dbEngine.AddRecordStart(_joinings)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem)
 
                     _retCode = _dbEngine.AddRecordFinish(_joinings)
 
-                    If _retCode = 0 Then Result = True
+                    If _retCode = DbRoutines.RetCode.Success Then Result = True
                 End If
             End If
         Catch ex As Exception
@@ -122,7 +122,7 @@ Public Class JoiningDAL
 
                 _retCode = _dbEngine.FindDatabase(_joinings, searchKey)
 
-                If _retCode = 0 Then Result = _dbEngine.DeleteRecord(_joinings)
+                If _retCode = DbRoutines.RetCode.Success Then Result = _dbEngine.DeleteRecord(_joinings)
             End If
         Catch ex As Exception
             Throw
@@ -144,7 +144,7 @@ Public Class JoiningDAL
                 _dbEngine.SelectTag(_joinings, "JOINING")
                 _retCode = _dbEngine.TopDatabase(_joinings)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As EDMX.JOINING = Get_Field_Values()
 
                     If entItem IsNot Nothing Then entItems.Add(entItem)
@@ -175,7 +175,7 @@ Public Class JoiningDAL
 
                 _retCode = _dbEngine.FindDatabase(_joinings, searchKey)
 
-                If _retCode = 0 Then entItem = Get_Field_Values()
+                If _retCode = DbRoutines.RetCode.Success Then entItem = Get_Field_Values()
             End If
         Catch ex As Exception
             MsgBox(ex.Message.ToString)
@@ -200,14 +200,14 @@ Public Class JoiningDAL
                 searchKey = _dbEngine.PadSearch(_joining, entItem.JOINING1)
 
                 _retCode = _dbEngine.FindDatabase(_joinings, searchKey)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_joinings)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
 
                         _retCode = _dbEngine.AddRecordFinish(_joinings)
 
-                        If _retCode = 0 Then Result = True
+                        If _retCode = DbRoutines.RetCode.Success Then Result = True
                     End If
                 Else
                     ' Fields are written only if the lock is obtained. The unlock return code
@@ -217,7 +217,7 @@ Public Class JoiningDAL
 
                         _retCode = _dbEngine.UnlockTheRecord(_joinings)
 
-                        If _retCode = 0 Then Result = True
+                        If _retCode = DbRoutines.RetCode.Success Then Result = True
                     End If
                 End If
             End If
