@@ -122,7 +122,7 @@ Public Class JudgmentsDAL
             _retCode = _dbEngine.FindDatabase(_judgments, padStr)
             ' FindDatabaseNext continues with the same key, so only rows for this file number are
             ' collected. The loop stops on the first non-zero code.
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 Dim judg = Get_Field_Values()
                 If judg IsNot Nothing Then
                     judgments.Add(judg)
@@ -161,7 +161,7 @@ Public Class JudgmentsDAL
         _dbEngine.SelectTag(_judgments, "FILEPROPDT")
         padStr = _dbEngine.PadSearch(_judgFileNo, fileNo)
         _retCode = _dbEngine.FindDatabase(_judgments, padStr)
-        While _retCode = 0
+        While _retCode = DbRoutines.RetCode.Success
             If Not _dbEngine.DeleteRecord(_judgments) Then Exit While
             ' FindDatabase is called again instead of FindDatabaseNext, so each pass starts over
             ' from the first remaining match. The loop ends once it returns non-zero, or when a
@@ -185,7 +185,7 @@ Public Class JudgmentsDAL
             ' is read again for each row, so every row sees the row added before it.
             Dim judgIdent As Integer = CInt(Val(_dbEngine.GetLastTagValue(_judgments, "JUDGIDENT")) + 1)
             _retCode = _dbEngine.AddRecordStart(_judgments)
-            If (_retCode = 0) Then
+            If (_retCode = DbRoutines.RetCode.Success) Then
 
                 ' In this method the third argument follows the field kind: 0 for character
                 ' fields, 1 for dates and 2 for memo fields.
