@@ -71,7 +71,7 @@ Public Class MannerDAL
                 ' row, and SkipDatabase moves one row at a time until it returns non-zero.
                 _dbEngine.SelectTag(_manner, "Manner")
                 _retCode = _dbEngine.TopDatabase(_manner)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim objManner As EDMX.MANNER = Get_Field_Values()
                     If (objManner IsNot Nothing) Then objManners.Add(objManner)
                     _retCode = _dbEngine.SkipDatabase(_manner, 1)
