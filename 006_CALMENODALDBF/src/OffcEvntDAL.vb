@@ -32,7 +32,7 @@ Public Class OffcEvntDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_offcEvnt, "EVENTID")
                 _retCode = _dbEngine.TopDatabase(_offcEvnt)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     arr.Add(New OffcEvnt(_dbEngine.GetFieldValue_Integer(_eventId), _dbEngine.GetFieldValue_String(_eventDesc)))
                     _retCode = _dbEngine.SkipDatabase(_offcEvnt)
                 End While
