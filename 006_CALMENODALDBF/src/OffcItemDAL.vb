@@ -115,7 +115,7 @@ Public Class OffcItemDAL
                 'Search database by FILENO
                 Dim seekStr As String = _dbEngine.PadSearch(_itemFileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_offcItem, seekStr)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     entItem = Get_Field_Values()
                 End If
             End If
@@ -139,7 +139,7 @@ Public Class OffcItemDAL
                 _retCode = _dbEngine.FindDatabase(_offcItem, seekStr)
                 ' Starting at the first match, records are collected while SkipDatabase keeps
                 ' returning 0 and the record still belongs to this file.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As OffcItem = Get_Field_Values()
                     If _dbEngine.PadSearch(_itemFileNo, entItem.ItemFileNo) <> seekStr Then
                         Exit While
@@ -176,7 +176,7 @@ Public Class OffcItemDAL
                 'Search database by FILENO
                 Dim seekStr As String = _dbEngine.PadSearch(_itemFileNo, fileNo) & _dbEngine.PadSearch(_itemEvent, eventID)
                 _retCode = _dbEngine.FindDatabase(_offcItem, seekStr)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     entItem = Get_Field_Values()
                 End If
             End If
@@ -198,7 +198,7 @@ Public Class OffcItemDAL
                 'Search database by FILENO
                 Dim seekStr As String = _dbEngine.PadSearch(_itemFileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_offcItem, seekStr)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     'Delete record if found
                     DeleteRecord = _dbEngine.DeleteRecord(_offcItem)
                 End If
@@ -224,7 +224,7 @@ Public Class OffcItemDAL
                 Dim seekStr As String = _dbEngine.PadSearch(_itemFileNo, fileNo) &
                  _dbEngine.PadSearch(_itemEvent, itemEvent)
                 _retCode = _dbEngine.FindDatabase(_offcItem, seekStr)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     'Delete record if found
                     DeleteRecord = _dbEngine.DeleteRecord(_offcItem)
                 End If
@@ -248,26 +248,26 @@ Public Class OffcItemDAL
                 Dim seekStr As String = _dbEngine.PadSearch(_itemFileNo, fileNo) &
                  _dbEngine.PadSearch(_itemEvent, entItem.ItemEvent)
                 _retCode = _dbEngine.FindDatabase(_offcItem, seekStr)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     'Update existing
                     Set_Field_Values(entItem)
                     ' An update counts as successful only when unlocking the found record
                     ' returns 0.
                     _retCode = _dbEngine.UnlockTheRecord(_offcItem)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         AddupdateRecord = True
                     End If
                 Else
                     'Add new record
                     _retCode = _dbEngine.AddRecordStart(_offcItem)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         ' New records store the upper-cased fileNo parameter in place of the
                         ' entity's own ItemFileNo. The update branch writes the entity's value
                         ' as given.
                         entItem.ItemFileNo = fileNo
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_offcItem)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             AddupdateRecord = True
                         End If
                     End If
