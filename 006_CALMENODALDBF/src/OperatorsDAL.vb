@@ -88,11 +88,11 @@ Public Class OperatorsDAL
                     ' assigned.
                     Dim autoIncrement As Integer = CInt(Val(_dbEngine.GetLastTagValue(_operators, "OPERNUMBER")) + 1)
                     _retCode = _dbEngine.AddRecordStart(_operators)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         operItem.OPERNUMBER = autoIncrement
                         Set_Field_Values(operItem)
                         _retCode = _dbEngine.AddRecordFinish(_operators)
-                        If _retCode = 0 Then bIsSuccess = True
+                        If _retCode = DbRoutines.RetCode.Success Then bIsSuccess = True
                     End If
                 Next
             End If
@@ -114,11 +114,11 @@ Public Class OperatorsDAL
             If OpenDatabase() Then
                 Dim autoIncrement As Integer = CInt(Val(_dbEngine.GetLastTagValue(_operators, "OPERNUMBER")) + 1)
                 _retCode = _dbEngine.AddRecordStart(_operators)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     entItem.OPERNUMBER = autoIncrement
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_operators)
-                    If _retCode = 0 Then bIsSuccess = True
+                    If _retCode = DbRoutines.RetCode.Success Then bIsSuccess = True
                 End If
             End If
         Catch ex As Exception
@@ -139,7 +139,7 @@ Public Class OperatorsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_operators, "OPERNUMBER")
                 _retCode = _dbEngine.SeekDatabase(_operators, id)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     result = _dbEngine.DeleteRecord(_operators)
                 End If
             End If
@@ -161,7 +161,7 @@ Public Class OperatorsDAL
                 _dbEngine.SelectTag(_operators, "OPERNAME")
                 Dim padStr As String = _dbEngine.PadSearch(_operName, name)
                 _retCode = _dbEngine.FindDatabase(_operators, padStr)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     result = _dbEngine.DeleteRecord(_operators)
                 End If
             End If
@@ -182,7 +182,7 @@ Public Class OperatorsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_operators, "OPERNAME")
                 _retCode = _dbEngine.TopDatabase(_operators)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim objOperator As EDMX.OPERATOR = Get_Field_Values()
                     If (objOperator IsNot Nothing) Then operators.Add(objOperator)
                     _retCode = _dbEngine.SkipDatabase(_operators)
@@ -208,7 +208,7 @@ Public Class OperatorsDAL
                 _dbEngine.SelectTag(_operators, "OPERNAME")
                 Dim padStr As String = _dbEngine.PadSearch(_operName, name)
                 _retCode = _dbEngine.FindDatabase(_operators, padStr)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     objOperator = Get_Field_Values()
                 End If
             End If
@@ -230,7 +230,7 @@ Public Class OperatorsDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_operators, "OPERNUMBER")
                 _retCode = _dbEngine.FindDatabase(_operators, id)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     objOperator = Get_Field_Values()
                 End If
             End If
@@ -260,18 +260,18 @@ Public Class OperatorsDAL
 
                 _dbEngine.SelectTag(_operators, "OPERNUMBER")
                 _retCode = _dbEngine.FindDatabase(_operators, entItem.OPERNUMBER.Value)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_operators)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_operators)
-                        If _retCode = 0 Then bIsSuccess = True
+                        If _retCode = DbRoutines.RetCode.Success Then bIsSuccess = True
                     End If
                 Else
                     If _dbEngine.LockTheRecord(_operators) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_operators)
-                        If _retCode = 0 Then bIsSuccess = True
+                        If _retCode = DbRoutines.RetCode.Success Then bIsSuccess = True
                     End If
                 End If
             End If
