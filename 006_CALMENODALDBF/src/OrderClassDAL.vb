@@ -91,10 +91,10 @@ Public Class OrderClassDAL
                 ' Add Record 
                 For Each entItem In entItems
                     _retCode = _dbEngine.AddRecordStart(_orderClasses)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_orderClasses)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             ret = True
                         End If
                     End If
@@ -123,12 +123,12 @@ Public Class OrderClassDAL
             If OpenDatabase() Then
                 ' Add Record
                 _retCode = _dbEngine.AddRecordStart(_orderClasses)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
 
                     Set_Field_Values(entItem)
 
                     _retCode = _dbEngine.AddRecordFinish(_orderClasses)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         ret = True
                     End If
                 End If
@@ -157,7 +157,7 @@ Public Class OrderClassDAL
                 ' find, as in GetRecord(name) and UpdateRecord.
                 Dim szorderClass As String = _dbEngine.PadSearch(_orderClass, ORDERCLASSName)
                 _retCode = _dbEngine.FindDatabase(_orderClasses, szorderClass)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     ret = _dbEngine.DeleteRecord(_orderClasses)
                 End If
             End If
@@ -187,7 +187,7 @@ Public Class OrderClassDAL
                 _retCode = _dbEngine.TopDatabase(_orderClasses)
                 ' TopDatabase and SkipDatabase return 0 while on a record; any other code,
                 ' including for an empty table, stops the loop.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim orderClassItem = Get_Field_Values()
                     If orderClassItem IsNot Nothing Then orderClassList.Add(orderClassItem)
                     _retCode = _dbEngine.SkipDatabase(_orderClasses)
@@ -219,7 +219,7 @@ Public Class OrderClassDAL
                 _dbEngine.SelectTag(_orderClasses, "ORDERCLASS")
                 Dim szorderClass As String = _dbEngine.PadSearch(_orderClass, name)
                 _retCode = _dbEngine.FindDatabase(_orderClasses, szorderClass)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     orderClassItem = Get_Field_Values()
                 End If
             End If
@@ -249,13 +249,13 @@ Public Class OrderClassDAL
                 _dbEngine.SelectTag(_orderClasses, "ORDERCLASS")
                 Dim szorderClass As String = _dbEngine.PadSearch(_orderClass, entItem.ORDERCLASS1)
                 _retCode = _dbEngine.FindDatabase(_orderClasses, szorderClass)
-                If (_retCode <> 0) Then
+                If (_retCode <> DbRoutines.RetCode.Success) Then
                     ' Add Record
                     _retCode = _dbEngine.AddRecordStart(_orderClasses)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_orderClasses)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             ret = True
                         End If
                     End If
@@ -265,7 +265,7 @@ Public Class OrderClassDAL
                     If _dbEngine.LockTheRecord(_orderClasses) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_orderClasses)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             ret = True
                         End If
                     End If
