@@ -81,10 +81,10 @@ Public Class OrderTypesDAL
                     ' Start, fill and finish must run in this order. Fields are set only between
                     ' AddRecordStart and AddRecordFinish.
                     _retCode = _dbEngine.AddRecordStart(_orderTypes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_orderTypes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             AddRecord = True
                         End If
                     End If
@@ -108,10 +108,10 @@ Public Class OrderTypesDAL
             If OpenDatabase() = True Then
                 'Retrieve the Items to add.......
                 _retCode = _dbEngine.AddRecordStart(_orderTypes)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_orderTypes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         AddRecord = True
                     End If
                 End If
@@ -144,7 +144,7 @@ Public Class OrderTypesDAL
                 Dim _searchString As String = _dbEngine.PadSearch(_orderType, ORDERTYPEName)
 
                 _retCode = _dbEngine.FindDatabase(_orderTypes, _searchString)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     DeleteRecord = _dbEngine.DeleteRecord(_orderTypes)
                 End If
             End If
@@ -172,7 +172,7 @@ Public Class OrderTypesDAL
                 ' ends at the first nonzero code.
                 _retCode = _dbEngine.TopDatabase(_orderTypes)
 
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As CALMENO.DAL.EDMX.ORDERTYPE = Get_Field_Values()
                     If entItem Is Nothing = False Then GetRecord.Add(entItem)
 
@@ -204,7 +204,7 @@ Public Class OrderTypesDAL
 
                 _retCode = _dbEngine.FindDatabase(_orderTypes, _searchString)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     GetRecord = Get_Field_Values()
                 End If
             End If
@@ -230,13 +230,13 @@ Public Class OrderTypesDAL
                 Dim _searchString As String = _dbEngine.PadSearch(_orderType, entItem.ORDERTYPE1)
 
                 _retCode = _dbEngine.FindDatabase(_orderTypes, _searchString)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
 
                     _retCode = _dbEngine.AddRecordStart(_orderTypes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_orderTypes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateRecord = True
                         End If
                     End If
@@ -247,7 +247,7 @@ Public Class OrderTypesDAL
                     If _dbEngine.LockTheRecord(_orderTypes) = True Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_orderTypes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateRecord = True
                         End If
 
