@@ -131,7 +131,7 @@ Public Class OutSalesDAL
                 _retCode = _dbEngine.FindDatabase(_outsales, searchString)
                 ' Deletes every record with this key. The result reflects only the last delete,
                 ' and it stays False when nothing matches or the file cannot be opened.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     _retBool = _dbEngine.DeleteRecord(_outsales)
                     _retCode = _dbEngine.FindDatabaseNext(_outsales, searchString)
                 End While
