@@ -100,7 +100,7 @@ Public Class ParagraphsDAL
             ' Records come back in the order of the TYPE tag.
             _dbEngine.SelectTag(_paragraphs, "TYPE")
             _retCode = _dbEngine.TopDatabase(_paragraphs)
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 Dim thisParagraph = Get_Field_Values()
 
                 If thisParagraph IsNot Nothing Then
@@ -128,7 +128,7 @@ Public Class ParagraphsDAL
 
                 Dim searchValue = _dbEngine.PadSearch(_type, Type)
                 _retCode = _dbEngine.FindDatabase(_paragraphs, searchValue)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim thisParagraph = Get_Field_Values()
                     If thisParagraph IsNot Nothing Then
                         paragraphList.Add(thisParagraph)
