@@ -87,7 +87,7 @@ Public Class ParcelDAL
             _dbEngine.SelectTag(_parcels, "FILENO")
             ' The file number is searched as given, without PadSearch.
             _retCode = _dbEngine.FindDatabase(_parcels, fileNo)
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 Dim parcelItem = Get_Field_Values()
                 If parcelItem IsNot Nothing Then
                     parcels.Add(parcelItem)
@@ -139,7 +139,7 @@ Public Class ParcelDAL
                 _dbEngine.SelectTag(_parcels, "FileNo")
                 ' Deletes every record for this file number, across all properties and type codes.
                 _retCode = _dbEngine.SeekDatabase(_parcels, _fileNo, fileNo)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     _retBool = _dbEngine.DeleteRecord(_parcels)
                     _retCode = _dbEngine.FindDatabaseNext(_parcels, _dbEngine.PadSearch(_fileNo, fileNo))
                 End While
@@ -160,7 +160,7 @@ Public Class ParcelDAL
                 _dbEngine.SelectTag(_parcels, "FileNo")
                 Dim searchText = _dbEngine.PadSearch(_fileNo, fileNo) & _dbEngine.PadSearch(_propId, propId)
                 _retCode = _dbEngine.FindDatabase(_parcels, searchText)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     _retBool = _dbEngine.DeleteRecord(_parcels)
                     If Not _retBool Then Exit While
                     ' Each pass repeats the first search rather than moving on, so the loop ends
@@ -188,7 +188,7 @@ Public Class ParcelDAL
             _retCode = _dbEngine.FindDatabase(_parcels, searchText)
 
 
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 ' An existing record gets only its TEXT replaced, and only if the lock succeeds.
                 ' If the lock fails, nothing is written.
                 If _dbEngine.LockTheRecord(_parcels) Then
