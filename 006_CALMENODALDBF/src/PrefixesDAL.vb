@@ -79,10 +79,10 @@ Public Class PrefixesDAL
                 For Each entItem In entItems
                     ' A record's field is written only after AddRecordStart returns 0.
                     _retCode = _dbEngine.AddRecordStart(_prefixes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_prefixes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             retBool = True
                         End If
                     End If
@@ -106,10 +106,10 @@ Public Class PrefixesDAL
         Try
             If OpenDatabase() Then
                 _retCode = _dbEngine.AddRecordStart(_prefixes)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_prefixes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         retBool = True
                     End If
                 End If
@@ -132,7 +132,7 @@ Public Class PrefixesDAL
                 _dbEngine.SelectTag(_prefixes, "PREFIX")
                 Dim searchValue = _dbEngine.PadSearch(_prefix, prefixName)
                 _retCode = _dbEngine.FindDatabase(_prefixes, searchValue)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     retBool = _dbEngine.DeleteRecord(_prefixes)
                 End If
             End If
@@ -151,7 +151,7 @@ Public Class PrefixesDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_prefixes, "PREFIX")
                 _retCode = _dbEngine.TopDatabase(_prefixes)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     Dim thisPrefix = Get_Field_Values()
                     If thisPrefix IsNot Nothing Then
@@ -182,7 +182,7 @@ Public Class PrefixesDAL
                 _dbEngine.SelectTag(_prefixes, "PREFIX")
                 Dim searchValue = _dbEngine.PadSearch(_prefix, name)
                 _retCode = _dbEngine.FindDatabase(_prefixes, searchValue)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     foundPrefix = Get_Field_Values()
 
                 End If
@@ -206,12 +206,12 @@ Public Class PrefixesDAL
                 _dbEngine.SelectTag(_prefixes, "PREFIX")
                 Dim searchString = _dbEngine.PadSearch(_prefix, entItem.PREFIX1)
                 _retCode = _dbEngine.FindDatabase(_prefixes, searchString)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_prefixes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_prefixes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             isComplete = True
                         End If
                     End If
@@ -221,7 +221,7 @@ Public Class PrefixesDAL
                     ' method returns False.
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.UnlockTheRecord(_prefixes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         isComplete = True
                     End If
                 End If
