@@ -264,7 +264,7 @@ Public Class PropertyDAL
 
                 _retCode = _dbEngine.FindDatabase(_property, searchString)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     tmpResult = Get_Field_Values()
 
@@ -316,7 +316,7 @@ Public Class PropertyDAL
 
                 _retCode = _dbEngine.FindDatabase(_property, searchString)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     propCount += 1
 
@@ -370,7 +370,7 @@ Public Class PropertyDAL
 
                 _retCode = _dbEngine.FindDatabase(_property, searchString)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     results = Get_Field_Values()
 
@@ -406,7 +406,7 @@ Public Class PropertyDAL
 
                 _retCode = _dbEngine.FindDatabase(_property, searchString)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     results = _dbEngine.DeleteRecord(_property)
 
@@ -453,15 +453,15 @@ Public Class PropertyDAL
 
                 ' A non-zero return code means no record has this identifier, so a new record is
                 ' appended.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_property)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
 
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_property)
 
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
 
                             results = True
 
@@ -478,7 +478,7 @@ Public Class PropertyDAL
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.UnlockTheRecord(_property)
 
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
 
                             results = True
 
