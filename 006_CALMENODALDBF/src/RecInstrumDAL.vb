@@ -73,7 +73,7 @@ Public Class RecInstrumDAL
 
                 _retCode = _dbEngine.TopDatabase(_recInstrum)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     tmpResult = Get_Field_Values()
 
@@ -110,7 +110,7 @@ Public Class RecInstrumDAL
                 ' Fields are set only between AddRecordStart and AddRecordFinish.
                 _retCode = _dbEngine.AddRecordStart(_recInstrum)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     Dim entRecInstrum As New EDMX.RECINSTRUM
                     entRecInstrum.INSTRUMENT = Instrument
@@ -118,7 +118,7 @@ Public Class RecInstrumDAL
 
                     _retCode = _dbEngine.AddRecordFinish(_recInstrum)
 
-                    If _retCode = 0 Then AddRecord = True
+                    If _retCode = DbRoutines.RetCode.Success Then AddRecord = True
 
                 End If
 
