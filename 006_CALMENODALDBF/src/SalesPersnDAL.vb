@@ -104,12 +104,12 @@ Public Class SalesPersnDAL
                     ' again for every item rather than once before the loop.
                     Dim lastId As Integer = Val(_dbEngine.GetLastTagValue(_salesPersns, "SALESNUMBR")) + 1
                     _retCode = _dbEngine.AddRecordStart(_salesPersns)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         ' Any number the caller put in SALESNMBR is replaced by the new one.
                         entItem.SALESNMBR = lastId
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_salesPersns)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             ' True once any item is added. A later failed item does not set it
                             ' back, and an empty list returns False.
                             ret = True
@@ -138,12 +138,12 @@ Public Class SalesPersnDAL
                 ' Add Record
                 Dim lastId As Integer = Val(_dbEngine.GetLastTagValue(_salesPersns, "SALESNUMBR")) + 1
                 _retCode = _dbEngine.AddRecordStart(_salesPersns)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     ' Any number the caller set is replaced, the same as in the list overload.
                     entItem.SALESNMBR = lastId
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_salesPersns)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         ret = True
                     End If
                 End If
@@ -171,7 +171,7 @@ Public Class SalesPersnDAL
                 ' Deleting by number seeks on the SALESNUMBR tag. Only a return code of 0
                 ' leaves a record positioned for the delete.
                 _retCode = _dbEngine.SeekDatabase(_salesPersns, id)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     ret = _dbEngine.DeleteRecord(_salesPersns)
                 End If
             End If
@@ -199,7 +199,7 @@ Public Class SalesPersnDAL
                 ' the same as in GetRecord(name).
                 Dim szSalesName As String = _dbEngine.PadSearch(_salesName, name)
                 _retCode = _dbEngine.FindDatabase(_salesPersns, szSalesName)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     ret = _dbEngine.DeleteRecord(_salesPersns)
                 End If
             End If
@@ -229,7 +229,7 @@ Public Class SalesPersnDAL
                 _retCode = _dbEngine.TopDatabase(_salesPersns)
                 ' TopDatabase and SkipDatabase return 0 while on a record; any other code ends
                 ' the walk.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim _salesPersn = Get_Field_Values()
                     If _salesPersn IsNot Nothing Then _salesPersnList.Add(_salesPersn)
                     _retCode = _dbEngine.SkipDatabase(_salesPersns)
@@ -261,7 +261,7 @@ Public Class SalesPersnDAL
                 _dbEngine.SelectTag(_salesPersns, "SALESNAME")
                 Dim szSalesName As String = _dbEngine.PadSearch(_salesName, name)
                 _retCode = _dbEngine.FindDatabase(_salesPersns, szSalesName)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     _salesPersn = Get_Field_Values()
                 End If
             End If
@@ -288,7 +288,7 @@ Public Class SalesPersnDAL
                 ' Get Record
                 _dbEngine.SelectTag(_salesPersns, "SALESNUMBR")
                 _retCode = _dbEngine.FindDatabase(_salesPersns, id)
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
                     _salesPersn = Get_Field_Values()
                 End If
             End If
@@ -326,13 +326,13 @@ Public Class SalesPersnDAL
                 _retCode = _dbEngine.FindDatabase(_salesPersns, entItem.SALESNMBR.Value)
                 ' Not found by number: the record is added with the number as it stands.
                 ' Found: it is locked, overwritten and unlocked.
-                If (_retCode <> 0) Then
+                If (_retCode <> DbRoutines.RetCode.Success) Then
                     ' Add Record
                     _retCode = _dbEngine.AddRecordStart(_salesPersns)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_salesPersns)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             ret = True
                         End If
                     End If
@@ -341,7 +341,7 @@ Public Class SalesPersnDAL
                     If _dbEngine.LockTheRecord(_salesPersns) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_salesPersns)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             ret = True
                         End If
                     End If
