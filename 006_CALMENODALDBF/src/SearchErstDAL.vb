@@ -97,7 +97,7 @@ Public Class SearchErstDAL
                 Dim _searchString As String = _dbEngine.PadSearch(_srchsCode, SRCHSCODE)
                 _retCode = _dbEngine.FindDatabase(_searchErst, _searchString)
 
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As CALMENO.DAL.EDMX.SEARCHERST = Get_Field_Values()
                     If entItem Is Nothing = False Then GetRecord.Add(entItem)
                     ' FindDatabaseNext repeats the search with the same key, so the loop stops at
@@ -128,7 +128,7 @@ Public Class SearchErstDAL
                 ' The ID is matched as text through CStr, so 7 is sought as "7".
                 _retCode = _dbEngine.SeekDatabase(_searchErst, _srchsID, CStr(srchsID))
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     DeleteRecord = _dbEngine.DeleteRecord(_searchErst)
 
                 End If
@@ -155,7 +155,7 @@ Public Class SearchErstDAL
 
                 _retCode = _dbEngine.AddRecordStart(_searchErst)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     ' The ID is one more than the last tag value, so "41" gives 42; a blank
                     ' value (an empty table) gives 1.
                     Dim lastSearch As String = _dbEngine.GetLastTagValue(_searchErst, "SRCHSID")
@@ -163,7 +163,7 @@ Public Class SearchErstDAL
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_searchErst)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         AddRecord = True
                     End If
                 End If
@@ -192,14 +192,14 @@ Public Class SearchErstDAL
 
                 _retCode = _dbEngine.SeekDatabase(_searchErst, _srchsID, CStr(entItem.SRCHSID))
 
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
 
                     _retCode = _dbEngine.AddRecordStart(_searchErst)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_searchErst)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateRecord = True
                         End If
                     End If
@@ -211,7 +211,7 @@ Public Class SearchErstDAL
                     If _dbEngine.LockTheRecord(_searchErst) = True Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_searchErst)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateRecord = True
                         End If
 
