@@ -74,10 +74,10 @@ Public Class SearchTypesDAL
 
                     ' Fields may only be set between AddRecordStart and AddRecordFinish.
                     _retCode = _dbEngine.AddRecordStart(_searchTypes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_searchTypes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             AddRecord = True
                         End If
                     End If
@@ -101,10 +101,10 @@ Public Class SearchTypesDAL
             If OpenDatabase() = True Then
                 'Retrieve the Items to add.......
                 _retCode = _dbEngine.AddRecordStart(_searchTypes)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_searchTypes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         AddRecord = True
                     End If
                 End If
@@ -135,7 +135,7 @@ Public Class SearchTypesDAL
                 Dim _searchString As String = _dbEngine.PadSearch(_searchType, SEARCHTYPEName)
 
                 _retCode = _dbEngine.FindDatabase(_searchTypes, _searchString)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     DeleteRecord = _dbEngine.DeleteRecord(_searchTypes)
                 End If
             End If
@@ -162,7 +162,7 @@ Public Class SearchTypesDAL
                 ' The loop runs while the engine reports 0 and stops at the first nonzero code.
                 _retCode = _dbEngine.TopDatabase(_searchTypes)
 
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As CALMENO.DAL.EDMX.SEARCHTYPE = Get_Field_Values()
                     If entItem Is Nothing = False Then GetRecord.Add(entItem)
 
@@ -194,7 +194,7 @@ Public Class SearchTypesDAL
 
                 _retCode = _dbEngine.FindDatabase(_searchTypes, _searchString)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     GetRecord = Get_Field_Values()
                 End If
             End If
@@ -221,13 +221,13 @@ Public Class SearchTypesDAL
                 Dim _searchString As String = _dbEngine.PadSearch(_searchType, entItem.SEARCHTYPE1)
 
                 _retCode = _dbEngine.FindDatabase(_searchTypes, _searchString)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
 
                     _retCode = _dbEngine.AddRecordStart(_searchTypes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_searchTypes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateRecord = True
                         End If
                     End If
@@ -238,7 +238,7 @@ Public Class SearchTypesDAL
                     If _dbEngine.LockTheRecord(_searchTypes) = True Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_searchTypes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateRecord = True
                         End If
 
