@@ -136,7 +136,7 @@ Public Class ServicesDAL
                 _retCode = _dbEngine.TopDatabase(_services)
 
                 'Loop Until Return Code Is Not Zero
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
 
                     entItem = Get_Field_Values()
                     If entItem IsNot Nothing Then
@@ -178,7 +178,7 @@ Public Class ServicesDAL
                 _retCode = _dbEngine.AddRecordStart(_services)
 
                 'Check The Return Code
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     'Fill The Dataset Areas With Data
                     Call Set_Field_Values(entItem)
@@ -187,7 +187,7 @@ Public Class ServicesDAL
                     _retCode = _dbEngine.AddRecordFinish(_services)
 
                     'Check The Return Code
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         AddRecord = True
                     ElseIf _retCode = 20 Then
                         RecordExists = True
@@ -227,10 +227,10 @@ Public Class ServicesDAL
                 _retCode = _dbEngine.FindDatabase(_services, searchstring)
 
                 'Loop Until Return Code Is Not Zero
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
 
                     'Check The Return Code
-                    If _retCode = 0 Then DeleteRecord = _dbEngine.DeleteRecord(_services)
+                    If _retCode = DbRoutines.RetCode.Success Then DeleteRecord = _dbEngine.DeleteRecord(_services)
                     If Not DeleteRecord Then Exit Do
 
                     'Find A Record.
@@ -270,7 +270,7 @@ Public Class ServicesDAL
                 _retCode = _dbEngine.FindDatabase(_services, searchstring)
 
                 ' When no record has this ID, nothing is written and False is returned.
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     'Lock The Record For Updating
                     If _dbEngine.LockTheRecord(_services) = True Then
@@ -283,7 +283,7 @@ Public Class ServicesDAL
 
                         ' Success is only reported once the record has been unlocked with a zero
                         ' return code.
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateRecord = True
                         End If
                     End If
