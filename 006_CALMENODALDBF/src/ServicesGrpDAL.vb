@@ -108,7 +108,7 @@ Public Class ServicesGrpDAL
                 _retCode = _dbEngine.TopDatabase(_servicesGrp)
 
                 'Loop Until Return Code Is Not Zero
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
 
                     entItem = Get_Field_Values()
                     If entItem IsNot Nothing Then
@@ -147,7 +147,7 @@ Public Class ServicesGrpDAL
                 _retCode = _dbEngine.AddRecordStart(_servicesGrp)
 
                 'Check The Return Code
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     'Fill The Dataset Areas With Data
                     Call Set_Field_Values(entItem)
@@ -156,7 +156,7 @@ Public Class ServicesGrpDAL
                     _retCode = _dbEngine.AddRecordFinish(_servicesGrp)
 
                     'Check The Return Code
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         ' Any nonzero finish code, a duplicate included, just leaves the result
                         ' False.
                         AddRecord = True
