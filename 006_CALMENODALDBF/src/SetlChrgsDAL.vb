@@ -293,12 +293,12 @@ Public Class SetlChrgsDAL
 
                 _retCode = _dbEngine.AddRecordStart(Me._setlChrgs)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(Me._setlChrgs)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
 
                         AddRecord = True
 
@@ -330,12 +330,12 @@ Public Class SetlChrgsDAL
 
                     _retCode = _dbEngine.AddRecordStart(Me._setlChrgs)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
 
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(Me._setlChrgs)
 
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
 
                             AddRecord = True
 
@@ -374,7 +374,7 @@ Public Class SetlChrgsDAL
 
                 _retCode = Me._dbEngine.FindDatabase(Me._setlChrgs, searchKey)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     DeleteRecord = Me._dbEngine.DeleteRecord(Me._setlChrgs)
                 End If
             End If
@@ -409,7 +409,7 @@ Public Class SetlChrgsDAL
 
                 ' Keeps reading while FindDatabaseNext still matches the same key, so all records
                 ' of the file are collected.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     Dim item As SetlChrgs = Get_Field_Values()
 
@@ -448,7 +448,7 @@ Public Class SetlChrgsDAL
                 _retCode = Me._dbEngine.FindDatabase(Me._setlChrgs, searchKey)
 
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     Dim Item As SetlChrgs = Get_Field_Values()
                     If Item IsNot Nothing Then items.Add(Item)
@@ -490,7 +490,7 @@ Public Class SetlChrgsDAL
 
                 _retCode = Me._dbEngine.FindDatabase(Me._setlChrgs, searchKey)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     ' Fields are written only while the record is locked. The code from
                     ' UnlockTheRecord decides whether the update counts as done.
@@ -498,7 +498,7 @@ Public Class SetlChrgsDAL
 
                         Set_Field_Values(entItem)
                         _retCode = Me._dbEngine.UnlockTheRecord(Me._setlChrgs)
-                        If _retCode = 0 Then UpdateRecord = True
+                        If _retCode = DbRoutines.RetCode.Success Then UpdateRecord = True
                     End If
                 Else
                     UpdateRecord = False
@@ -533,13 +533,13 @@ Public Class SetlChrgsDAL
 
                 _retCode = Me._dbEngine.FindDatabase(Me._setlChrgs, searchKey)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     If Me._dbEngine.LockTheRecord(Me._setlChrgs) = True Then
 
                         Set_Field_Values(entItem)
                         _retCode = Me._dbEngine.UnlockTheRecord(Me._setlChrgs)
-                        If _retCode = 0 Then AddUpdateRecord = True
+                        If _retCode = DbRoutines.RetCode.Success Then AddUpdateRecord = True
 
                     End If
 
@@ -547,7 +547,7 @@ Public Class SetlChrgsDAL
 
                     _retCode = Me._dbEngine.AddRecordStart(Me._setlChrgs)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
 
                         ' On the add path the caller's object is changed, so its SITMFILENO ends
                         ' up as the upper-cased file number.
@@ -556,7 +556,7 @@ Public Class SetlChrgsDAL
 
                         _retCode = Me._dbEngine.AddRecordFinish(Me._setlChrgs)
 
-                        If _retCode = 0 Then AddUpdateRecord = True
+                        If _retCode = DbRoutines.RetCode.Success Then AddUpdateRecord = True
 
                     End If
 
@@ -599,13 +599,13 @@ Public Class SetlChrgsDAL
 
                     _retCode = Me._dbEngine.FindDatabase(Me._setlChrgs, searchKey)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
 
                         If Me._dbEngine.LockTheRecord(Me._setlChrgs) = True Then
 
                             Set_Field_Values(entItem)
                             _retCode = Me._dbEngine.UnlockTheRecord(Me._setlChrgs)
-                            If _retCode = 0 Then AddUpdateRecord = True
+                            If _retCode = DbRoutines.RetCode.Success Then AddUpdateRecord = True
 
                         End If
 
@@ -613,14 +613,14 @@ Public Class SetlChrgsDAL
 
                         _retCode = Me._dbEngine.AddRecordStart(Me._setlChrgs)
 
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
 
                             entItem.SITMFILENO = fileNo
                             Set_Field_Values(entItem)
 
                             _retCode = Me._dbEngine.AddRecordFinish(Me._setlChrgs)
 
-                            If _retCode = 0 Then AddUpdateRecord = True
+                            If _retCode = DbRoutines.RetCode.Success Then AddUpdateRecord = True
 
                         End If
 
