@@ -1277,7 +1277,7 @@ Public Class StateCountyDAL
                 ' A nonzero code ends the walk, whether it comes from the end of the table or from
                 ' any other condition. The list then holds exactly the rows visited up to that
                 ' point.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     If GetOnlyStateCountyCity = True Then
                         record = Get_Field_Values(GetOnlyStateCountyCity)
                     Else
@@ -1329,7 +1329,7 @@ Public Class StateCountyDAL
                 ' the current row.
                 _retCode = _dbEngine.FindDatabase(_stateCounties, key)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     record = Get_Field_Values()
                 End If
 
@@ -1367,7 +1367,7 @@ Public Class StateCountyDAL
                       _dbEngine.PadSearch(_CountyName, CountyName)
                 _retCode = _dbEngine.FindDatabase(_stateCounties, key)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     record = Get_Field_Values()
                 End If
 
@@ -1399,7 +1399,7 @@ Public Class StateCountyDAL
                 ' The first search for the key; if it returns nonzero, nothing is deleted.
                 _retCode = _dbEngine.FindDatabase(_stateCounties, key)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     _result = _dbEngine.DeleteRecord(_stateCounties)
                     If _result = False Then
                         Exit While
@@ -1410,7 +1410,7 @@ Public Class StateCountyDAL
                     ' DeleteRecord reports False.
                     _retCode = _dbEngine.FindDatabase(_stateCounties, key)
                 End While
-                _result = (_retCode <> 0)
+                _result = (_retCode <> DbRoutines.RetCode.Success)
 
             End If
         Catch
@@ -1449,17 +1449,17 @@ Public Class StateCountyDAL
                 ' The caller must pass in a variable that already holds False, or an update will
                 ' look like an add. If the lock fails on the update path, nothing is written, the
                 ' method returns False and RecordAdded keeps its incoming value.
-                If Not (_retCode = 0) Then
+                If Not (_retCode = DbRoutines.RetCode.Success) Then
                     'add a new record   
                     RecordAdded = True
                     _retCode = _dbEngine.AddRecordStart(_stateCounties)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         ' The add counts as successful only when AddRecordFinish returns 0. A
                         ' nonzero code from AddRecordStart skips the field writes and the finish
                         ' step entirely, and the method returns False.
                         _retCode = _dbEngine.AddRecordFinish(_stateCounties)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             _finalResult = True
                         End If
                     End If
@@ -1474,7 +1474,7 @@ Public Class StateCountyDAL
                         ' that succeeds followed by a nonzero unlock code returns False even
                         ' though Set_Field_Values has already run.
                         _retCode = _dbEngine.UnlockTheRecord(_stateCounties)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             _finalResult = True
                         End If
                     End If
@@ -1483,7 +1483,7 @@ Public Class StateCountyDAL
 
                 _retCode = _dbEngine.FindDatabase(_stateCounties, key)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     entItem = Get_Field_Values()
                 End If
 
