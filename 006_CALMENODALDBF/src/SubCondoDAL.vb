@@ -121,10 +121,10 @@ Public Class SubCondoDAL
                 ' AddRecordFinish then stores them. A nonzero code at either step returns
                 ' False.
                 _retCode = _dbEngine.AddRecordStart(_subCondo)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_subCondo)
-                    If _retCode = 0 Then ret = True
+                    If _retCode = DbRoutines.RetCode.Success Then ret = True
                 End If
 
             End If
@@ -149,7 +149,7 @@ Public Class SubCondoDAL
                 search = _dbEngine.PadSearch(_code, code)
                 _retCode = _dbEngine.FindDatabase(_subCondo, search)
                 ' Only the first record found for the code is deleted.
-                If _retCode = 0 Then ret = _dbEngine.DeleteRecord(_subCondo)
+                If _retCode = DbRoutines.RetCode.Success Then ret = _dbEngine.DeleteRecord(_subCondo)
             End If
         Catch ex As Exception
 
@@ -172,7 +172,7 @@ Public Class SubCondoDAL
                 ' FindDatabaseNext with the same key moves to the next record matching it, so
                 ' every record for the county is collected. No match returns an empty list,
                 ' never Nothing.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Item = Get_Field_Values()
                     If Item IsNot Nothing Then
                         records.Add(Item)
@@ -199,7 +199,7 @@ Public Class SubCondoDAL
                 _retCode = _dbEngine.FindDatabase(_subCondo, search)
                 ' Every record matching the state key is collected this way. No match returns
                 ' an empty list.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Item = Get_Field_Values()
                     If Item IsNot Nothing Then
                         records.Add(Item)
@@ -224,7 +224,7 @@ Public Class SubCondoDAL
                 search = _dbEngine.PadSearch(_code, code)
                 _retCode = _dbEngine.FindDatabase(_subCondo, search)
                 ' Item stays Nothing when the code is not found or the table cannot be opened.
-                If _retCode = 0 Then Item = Get_Field_Values()
+                If _retCode = DbRoutines.RetCode.Success Then Item = Get_Field_Values()
             End If
         Catch ex As Exception
             Throw
@@ -248,7 +248,7 @@ Public Class SubCondoDAL
                 ' table.
                 _dbEngine.SelectTag(_subCondo, "CODE")
                 _retCode = _dbEngine.TopDatabase(_subCondo)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Item = Get_Field_Values()
                     If Item IsNot Nothing Then
                         Item.SubCondoID = nextID
@@ -279,12 +279,12 @@ Public Class SubCondoDAL
                 _retCode = _dbEngine.FindDatabase(_subCondo, search)
                 ' A nonzero return means the code was not found. In that case the record is
                 ' added, so this method inserts or updates.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_subCondo)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_subCondo)
-                        If _retCode = 0 Then ret = True
+                        If _retCode = DbRoutines.RetCode.Success Then ret = True
                     End If
 
                 Else
@@ -294,7 +294,7 @@ Public Class SubCondoDAL
                         _retCode = _dbEngine.UnlockTheRecord(_subCondo)
                         ' Success depends on the unlock result, which is taken as the point
                         ' where the changes are committed.
-                        If _retCode = 0 Then ret = True
+                        If _retCode = DbRoutines.RetCode.Success Then ret = True
                     End If
                 End If
 
