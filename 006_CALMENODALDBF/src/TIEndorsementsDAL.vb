@@ -186,7 +186,7 @@ Public Class TiEndorsementsDAL
                                            _dbEngine.PadSearch(_uwState, UWState) +
                                            _dbEngine.PadSearch(_uwArea, UWArea)
                 _retCode = _dbEngine.FindDatabase(_tiEndorsements, searchExpr)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim tiEndorsementsItem As TIEndorsements = Get_Field_Values()
                     If tiEndorsementsItem IsNot Nothing Then
                         tiEndorsementsItems.Add(tiEndorsementsItem)
@@ -218,7 +218,7 @@ Public Class TiEndorsementsDAL
                 Dim searchExpr As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_tiEndorsements, searchExpr)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim tiEndorsementsItem As TIEndorsements = Get_Field_Values()
                     If tiEndorsementsItem IsNot Nothing Then
                         tiEndorsementsItem.TIENDORSEMENTSID = recordIndex
@@ -249,7 +249,7 @@ Public Class TiEndorsementsDAL
                 _retCode = _dbEngine.AddRecordStart(_tiEndorsements)
                 Set_Field_Values(entItem, fileno)
                 _retCode = _dbEngine.AddRecordFinish(_tiEndorsements)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     success = True
                 End If
             End If
@@ -277,7 +277,7 @@ Public Class TiEndorsementsDAL
                 Dim searchExpr As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_tiEndorsements, searchExpr)
 
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim tiEndorsementsItem As TIEndorsements = Get_Field_Values()
                     If tiEndorsementsItem IsNot Nothing Then
                         tiEndorsementsItem.TIENDORSEMENTSID = _dbEngine.RecordNumber(_tiEndorsements)
@@ -310,10 +310,10 @@ Public Class TiEndorsementsDAL
                 _retCode = _dbEngine.FindDatabase(_tiEndorsements, searchExpr)
                 ' The record is written only while the lock is held. Success requires the unlock
                 ' to return 0.
-                If _retCode = 0 AndAlso _dbEngine.LockTheRecord(_tiEndorsements) Then
+                If _retCode = DbRoutines.RetCode.Success AndAlso _dbEngine.LockTheRecord(_tiEndorsements) Then
                     Set_Field_Values(entITem, FileNo)
                     _retCode = _dbEngine.UnlockTheRecord(_tiEndorsements)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         success = True
                     End If
                 End If
@@ -346,7 +346,7 @@ Public Class TiEndorsementsDAL
                 _dbEngine.SelectTag(_tiEndorsements, "FileNo")
                 Dim searchExpr As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_tiEndorsements, searchExpr)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim ti = Get_Field_Values()
                     If ti IsNot Nothing Then
                         ti.UWCODE = uwCode
@@ -359,7 +359,7 @@ Public Class TiEndorsementsDAL
                             ' The uppercased fileNo is written back to FILENO.
                             Set_Field_Values(ti, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_tiEndorsements)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 success = True
                             End If
                         End If
@@ -392,7 +392,7 @@ Public Class TiEndorsementsDAL
                                            _dbEngine.PadSearch(_uwArea, uwArea) +
                                            _dbEngine.PadSearch(_endName, EndorsementName)
                 _retCode = _dbEngine.FindDatabase(_tiEndorsements, searchExpr)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     success = _dbEngine.DeleteRecord(_tiEndorsements)
                 End If
             End If
@@ -418,7 +418,7 @@ Public Class TiEndorsementsDAL
                 Dim searchExpr As String = _dbEngine.PadSearch(_fileNo, FileNo) +
                                            _dbEngine.PadSearch(_endName, EndorsementName)
                 _retCode = _dbEngine.FindDatabase(_tiEndorsements, searchExpr)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     success = _dbEngine.DeleteRecord(_tiEndorsements)
                 End If
             End If
