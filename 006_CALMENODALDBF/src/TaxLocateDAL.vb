@@ -158,7 +158,7 @@ Public Class TaxLocateDAL
         Try
             _dbEngine.SelectTag(_taxLocate, "TAXANAME")
             _retCode = _dbEngine.TopDatabase(_taxLocate)
-            Do While _retCode = 0
+            Do While _retCode = DbRoutines.RetCode.Success
                 Dim item = Get_Field_Values()
                 If item IsNot Nothing Then rtnVal.Add(item)
                 _retCode = _dbEngine.SkipDatabase(_taxLocate, 1)
@@ -198,7 +198,7 @@ Public Class TaxLocateDAL
                 _dbEngine.SelectTag(_taxLocate, "TAXANAME")
                 Dim key As String = _dbEngine.PadSearch(_taxaName, TAXANAME)
                 _retCode = _dbEngine.FindDatabase(_taxLocate, key)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim item = Get_Field_Values()
                     If item IsNot Nothing Then rtnItems.Add(item)
                     _retCode = _dbEngine.FindDatabaseNext(_taxLocate, key)
@@ -223,7 +223,7 @@ Public Class TaxLocateDAL
                 _dbEngine.SelectTag(_taxLocate, "TAXAIDNO")
                 Dim key As String = _dbEngine.PadSearch(_taxaIdNo, TAXAIDNO)
                 _retCode = _dbEngine.FindDatabase(_taxLocate, key)
-                If _retCode = 0 Then rtnVal = Get_Field_Values()
+                If _retCode = DbRoutines.RetCode.Success Then rtnVal = Get_Field_Values()
             End If
         Catch ex As Exception
             Throw
@@ -246,7 +246,7 @@ Public Class TaxLocateDAL
                 _dbEngine.SelectTag(_taxLocate, "TAXASEARCH")
                 Dim name As String = _dbEngine.PadSearch(_taxaName, TAXANAME)
                 _retCode = _dbEngine.FindDatabase(_taxLocate, name)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Get_Field_Values(_taxaIdNo, _taxasrChst, key, value)
                     rtnVal.Add(key, value)
                     _retCode = _dbEngine.FindDatabaseNext(_taxLocate, name)
@@ -277,10 +277,10 @@ Public Class TaxLocateDAL
                 ' text.
                 entItem.TAXAIDNO = CType(Val(_dbEngine.GetLastTagValue(_taxLocate, "TAXAIDNO")) + 1, Int32)
                 _retCode = _dbEngine.AddRecordStart(_taxLocate)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_taxLocate)
-                    success = (_retCode = 0)
+                    success = (_retCode = DbRoutines.RetCode.Success)
                 End If
             End If
         Catch ex As Exception
@@ -307,7 +307,7 @@ Public Class TaxLocateDAL
                 _dbEngine.SelectTag(_taxLocate, "TAXAIDNO")
                 Dim key As String = _dbEngine.PadSearch(_taxaIdNo, TaxAidNo)
                 _retCode = _dbEngine.FindDatabase(_taxLocate, key)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     success = _dbEngine.DeleteRecord(_taxLocate)
                     If Not success Then Exit Do
                     ' The search restarts from the key after each delete, so the loop ends
@@ -339,13 +339,13 @@ Public Class TaxLocateDAL
                 _dbEngine.SelectTag(_taxLocate, "TAXAIDNO")
                 Dim key As String = _dbEngine.PadSearch(_taxaIdNo, Convert.ToInt32(entitem.TAXAIDNO))
                 _retCode = _dbEngine.FindDatabase(_taxLocate, key)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     If _dbEngine.LockTheRecord(_taxLocate) Then
                         Set_Field_Values(entitem)
                         ' Fields are written while the record is locked. Success depends on
                         ' the unlock return code.
                         _retCode = _dbEngine.UnlockTheRecord(_taxLocate)
-                        If _retCode = 0 Then success = True
+                        If _retCode = DbRoutines.RetCode.Success Then success = True
                     End If
                 End If
             End If
