@@ -64,7 +64,7 @@ Public Class TaxNameDAL
         Try
             _dbEngine.SelectTag(_taxName, "TAXAUTHOR")
             _retCode = _dbEngine.TopDatabase(_taxName)
-            Do While _retCode = 0
+            Do While _retCode = DbRoutines.RetCode.Success
                 Dim item = Get_Field_Values()
                 If item IsNot Nothing Then
                     item.TaxNameID = taxNameID
@@ -109,7 +109,7 @@ Public Class TaxNameDAL
                 _dbEngine.SelectTag(_taxName, "TAXAUTHOR")
                 Dim key As String = _dbEngine.PadSearch(_taxAuthor, TAXANAME)
                 _retCode = _dbEngine.FindDatabase(_taxName, key)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     rtnVal = Get_Field_Values()
                 End If
             End If
@@ -133,10 +133,10 @@ Public Class TaxNameDAL
             If OpenDatabase() Then
 
                 _retCode = _dbEngine.AddRecordStart(_taxName)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_taxName)
-                    success = (_retCode = 0)
+                    success = (_retCode = DbRoutines.RetCode.Success)
 
                 End If
             End If
@@ -164,7 +164,7 @@ Public Class TaxNameDAL
                 _dbEngine.SelectTag(_taxName, "TAXAUTHOR")
                 Dim key As String = _dbEngine.PadSearch(_taxAuthor, TAXAUTHOR)
                 _retCode = _dbEngine.FindDatabase(_taxName, key)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     success = _dbEngine.DeleteRecord(_taxName)
                 End If
 
@@ -193,11 +193,11 @@ Public Class TaxNameDAL
                 Dim key As String = _dbEngine.PadSearch(_taxAuthor, entItem.TAXAUTHOR)
 
                 _retCode = _dbEngine.FindDatabase(_taxName, key)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     If _dbEngine.LockTheRecord(_taxName) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_taxName)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             success = True
                         End If
                     End If
