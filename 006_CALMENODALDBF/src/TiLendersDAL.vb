@@ -424,7 +424,7 @@ Public Class TiLendersDAL
                 ' AddRecord returns True only when this returns 0. It returns False without
                 ' throwing when the table cannot be opened.
                 _retCode = _dbEngine.AddRecordFinish(_tiLenders)
-                If _retCode = 0 Then AddRecord = True
+                If _retCode = DbRoutines.RetCode.Success Then AddRecord = True
             End If
 
         Catch ex As Exception
@@ -452,7 +452,7 @@ Public Class TiLendersDAL
                 Dim keyValue As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_tiLenders, keyValue)
 
-                If _retCode = 0 Then GetRecord = Get_Field_Values()
+                If _retCode = DbRoutines.RetCode.Success Then GetRecord = Get_Field_Values()
             End If
         Catch ex As Exception
             Throw
@@ -480,7 +480,7 @@ Public Class TiLendersDAL
                         & _dbEngine.PadSearch(_policyNo, PolicyNo)
                 _retCode = _dbEngine.FindDatabase(_tiLenders, keyValue)
 
-                If _retCode = 0 Then GetRecord = Get_Field_Values()
+                If _retCode = DbRoutines.RetCode.Success Then GetRecord = Get_Field_Values()
             End If
         Catch ex As Exception
             Throw
@@ -503,19 +503,19 @@ Public Class TiLendersDAL
             If OpenDatabase() = True Then
                 _dbEngine.SelectTag(_tiLenders, "FILENO")
                 _retCode = _dbEngine.SeekDatabase(_tiLenders, _fileNo, fileNo)
-                If _retCode = 0 Then    ' Record found.
+                If _retCode = DbRoutines.RetCode.Success Then    ' Record found.
                     ' Fields may only be written while the record is locked. The result of
                     ' unlocking decides the return value.
                     If _dbEngine.LockTheRecord(_tiLenders) = True Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.UnlockTheRecord(_tiLenders)
-                        If _retCode = 0 Then UpdateRecord = True
+                        If _retCode = DbRoutines.RetCode.Success Then UpdateRecord = True
                     End If
                 Else
                     _retCode = _dbEngine.AddRecordStart(_tiLenders)
                     Set_Field_Values(entItem, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_tiLenders)
-                    If _retCode = 0 Then UpdateRecord = True
+                    If _retCode = DbRoutines.RetCode.Success Then UpdateRecord = True
                 End If
             End If
         Catch ex As Exception
@@ -538,7 +538,7 @@ Public Class TiLendersDAL
                 _dbEngine.SelectTag(_tiLenders, "FILENO")
                 Dim keyValue As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_tiLenders, keyValue)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     If _dbEngine.LockTheRecord(_tiLenders) Then
                         _dbEngine.SetFieldValue(_policyNo, policyNo)
                         If effectiveDate.HasValue Then
@@ -577,9 +577,9 @@ Public Class TiLendersDAL
                 _retCode = _dbEngine.SeekDatabase(_tiLenders, _fileNo, fileNo)
                 ' A non-zero seek result means no record exists for this file number, so a new one
                 ' is added.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_tiLenders)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Dim p As Tilender
                         ' Reads the new record's buffer into an entity so that Set_Field_Values
                         ' writes those values back unchanged. Only the five underwriter, agent and
@@ -593,7 +593,7 @@ Public Class TiLendersDAL
 
                         Set_Field_Values(p, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_tiLenders)
-                        If _retCode = 0 Then AddUpdateRecord = True
+                        If _retCode = DbRoutines.RetCode.Success Then AddUpdateRecord = True
 
                     End If
                 Else
@@ -602,7 +602,7 @@ Public Class TiLendersDAL
                     _dbEngine.SelectTag(_tiLenders, "FILENO")
                     Dim keyValue As String = _dbEngine.PadSearch(_fileNo, fileNo)
                     _retCode = _dbEngine.FindDatabase(_tiLenders, keyValue)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Dim p As Tilender
                         ' The record is read before it is locked, and every field read here is
                         ' written back after the lock together with the five changed ones.
@@ -616,7 +616,7 @@ Public Class TiLendersDAL
 
                             Set_Field_Values(p, fileNo)
                             _retCode = _dbEngine.UnlockTheRecord(_tiLenders)
-                            If _retCode = 0 Then AddUpdateRecord = True
+                            If _retCode = DbRoutines.RetCode.Success Then AddUpdateRecord = True
                         End If
 
                     End If
