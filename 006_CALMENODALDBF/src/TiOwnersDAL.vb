@@ -372,7 +372,7 @@ Public Class TiOwnersDAL
         _retCode = _dbEngine.AddRecordStart(_tiOwners)
         Set_Field_Values(entItem, fileNo)
         _retCode = _dbEngine.AddRecordFinish(_tiOwners)
-        If (_retCode = 0) Then
+        If (_retCode = DbRoutines.RetCode.Success) Then
           success = True
         End If
       End If
@@ -397,7 +397,7 @@ Public Class TiOwnersDAL
         ' The key goes through PadSearch with the FILENO field before the index search.
         Dim tagSearch As String = _dbEngine.PadSearch(_fileNo, fileNo)
         _retCode = _dbEngine.FindDatabase(_tiOwners, tagSearch)
-        If _retCode = 0 Then
+        If _retCode = DbRoutines.RetCode.Success Then
           itemTiOwner = Get_Field_Values()
         End If
       End If
@@ -423,11 +423,11 @@ Public Class TiOwnersDAL
         ' SeekDatabase takes the field pointer and the raw key, while FindDatabase takes the
         ' PadSearch result.
         _retCode = _dbEngine.SeekDatabase(_tiOwners, _fileNo, fileNo)
-        If _retCode = 0 Then
+        If _retCode = DbRoutines.RetCode.Success Then
           If _dbEngine.LockTheRecord(_tiOwners) Then
             Set_Field_Values(entItem, fileNo)
             _retCode = _dbEngine.UnlockTheRecord(_tiOwners)
-            If (_retCode = 0) Then
+            If (_retCode = DbRoutines.RetCode.Success) Then
               success = True
             End If
           End If
@@ -435,7 +435,7 @@ Public Class TiOwnersDAL
           _retCode = _dbEngine.AddRecordStart(_tiOwners)
           Set_Field_Values(entItem, fileNo)
           _retCode = _dbEngine.AddRecordFinish(_tiOwners)
-          If (_retCode = 0) Then
+          If (_retCode = DbRoutines.RetCode.Success) Then
             success = True
           End If
         End If
@@ -459,7 +459,7 @@ Public Class TiOwnersDAL
         _dbEngine.SelectTag(_tiOwners, "FILENO")
         Dim tagSearch As String = _dbEngine.PadSearch(_fileNo, fileNo)
         _retCode = _dbEngine.FindDatabase(_tiOwners, tagSearch)
-        If _retCode = 0 Then
+        If _retCode = DbRoutines.RetCode.Success Then
           If _dbEngine.LockTheRecord(_tiOwners) Then
             _dbEngine.SetFieldValue(_policyNo, policyNo, FieldType.Character)
             If effectiveDate.HasValue Then
@@ -496,9 +496,9 @@ Public Class TiOwnersDAL
         _retCode = _dbEngine.SeekDatabase(_tiOwners, _fileNo, fileNo)
         ' Seek decides whether to add. The update branch then locates the record again with Find
         ' before locking it.
-        If _retCode <> 0 Then ' NOT FOUND THEN ADD IT
+        If _retCode <> DbRoutines.RetCode.Success Then ' NOT FOUND THEN ADD IT
           _retCode = _dbEngine.AddRecordStart(_tiOwners)
-          If _retCode = 0 Then
+          If _retCode = DbRoutines.RetCode.Success Then
             ' This reads the freshly started record buffer, so the other fields are written back
             ' with its blank values. Blank dates stay Nothing and are not written.
             Dim itemTiOwner As TIOwner = Get_Field_Values()
@@ -509,7 +509,7 @@ Public Class TiOwnersDAL
             itemTiOwner.batchID = BatchID
             Set_Field_Values(itemTiOwner, fileNo)
             _retCode = _dbEngine.AddRecordFinish(_tiOwners)
-            If (_retCode = 0) Then
+            If (_retCode = DbRoutines.RetCode.Success) Then
               success = True
             End If
           End If
@@ -517,7 +517,7 @@ Public Class TiOwnersDAL
           _dbEngine.SelectTag(_tiOwners, "FILENO")
           Dim tagSearch As String = _dbEngine.PadSearch(_fileNo, fileNo)
           _retCode = _dbEngine.FindDatabase(_tiOwners, tagSearch)
-          If _retCode = 0 Then  ' FOUND THEN LOCK AND UPDATE IT
+          If _retCode = DbRoutines.RetCode.Success Then  ' FOUND THEN LOCK AND UPDATE IT
             ' Values are read before the lock, then written back with only the five given fields
             ' replaced.
             Dim itemTiOwner As TIOwner = Get_Field_Values()
@@ -529,7 +529,7 @@ Public Class TiOwnersDAL
               itemTiOwner.batchID = BatchID
               Set_Field_Values(itemTiOwner, fileNo)
               _retCode = _dbEngine.UnlockTheRecord(_tiOwners)
-              If (_retCode = 0) Then
+              If (_retCode = DbRoutines.RetCode.Success) Then
                 success = True
               End If
             End If
