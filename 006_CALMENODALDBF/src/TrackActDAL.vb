@@ -112,7 +112,7 @@ Public Class TrackActDAL
             Dim searchPnt As String = _dbEngine.PadSearch(_tactFileNo, fileNo)
             _retCode = _dbEngine.FindDatabase(_trackAct, searchPnt)
 
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 Dim entRec As TRACKACT = Get_Field_Values()
                 If entRec IsNot Nothing Then rec.Add(entRec)
                 _retCode = _dbEngine.FindDatabaseNext(_trackAct, searchPnt)
@@ -138,7 +138,7 @@ Public Class TrackActDAL
             _retCode = _dbEngine.FindDatabase(_trackAct, searchPnt)
 
             ' Only the first match is read. When nothing is found the result stays Nothing.
-            If _retCode = 0 Then rec = Get_Field_Values()
+            If _retCode = DbRoutines.RetCode.Success Then rec = Get_Field_Values()
 
         Catch oException As Exception
             Throw
@@ -192,7 +192,7 @@ Public Class TrackActDAL
             _dbEngine.SelectTag(_trackAct, "TACTEDDATE")
             _retCode = _dbEngine.FindDatabase(_trackAct, "        ")
 
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 ' Only this listing skips records marked deleted. The file-number lookups do
                 ' not check.
                 If Not _dbEngine.IsRecordDeleted(_trackAct) Then
@@ -282,7 +282,7 @@ Public Class TrackActDAL
                 ' posts it.
                 _retCode = _dbEngine.AddRecordStart(_trackAct)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem, fileNo)
 
                     _retCode = _dbEngine.AddRecordFinish(_trackAct)
@@ -310,14 +310,14 @@ Public Class TrackActDAL
                 Dim searchPnt As String = _dbEngine.PadSearch(_tactFileNo, fileNo) + _dbEngine.PadSearch(_tactCode, entItem.TACTCODE)
                 _retCode = _dbEngine.FindDatabase(_trackAct, searchPnt)
 
-                If Not _retCode = 0 Then
+                If Not _retCode = DbRoutines.RetCode.Success Then
                     ' New empty record already created when we append a new record
                     _retCode = _dbEngine.AddRecordStart(_trackAct)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_trackAct)
                         'If Unable to post the record...
-                        If Not _retCode = 0 Then
+                        If Not _retCode = DbRoutines.RetCode.Success Then
                         Else
                             status = True
                         End If
@@ -328,7 +328,7 @@ Public Class TrackActDAL
                     If _dbEngine.LockTheRecord(_trackAct) Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.UnlockTheRecord(_trackAct)
-                        If Not _retCode = 0 Then
+                        If Not _retCode = DbRoutines.RetCode.Success Then
                         Else
                             status = True
                         End If
@@ -358,7 +358,7 @@ Public Class TrackActDAL
                 Dim searchPnt As String = _dbEngine.PadSearch(_tactFileNo, fileNo) + _dbEngine.PadSearch(_tactCode, TACTCODE)
                 _retCode = _dbEngine.FindDatabase(_trackAct, searchPnt)
 
-                If _retCode = 0 Then status = _dbEngine.DeleteRecord(_trackAct)
+                If _retCode = DbRoutines.RetCode.Success Then status = _dbEngine.DeleteRecord(_trackAct)
             End If
 
         Catch oException As Exception
@@ -382,7 +382,7 @@ Public Class TrackActDAL
                 ' The search starts again after each delete instead of moving to the next
                 ' record, and it stops when the find returns nonzero or a delete fails. status
                 ' reflects the last delete only.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     status = _dbEngine.DeleteRecord(_trackAct)
                     If Not status Then Exit While
                     _retCode = _dbEngine.FindDatabase(_trackAct, searchPnt)
@@ -521,7 +521,7 @@ Public Class TrackMstrDAL
             _dbEngine.SelectTag(_trackMstr, "TRAKNAME")
             _retCode = _dbEngine.TopDatabase(_trackMstr)
 
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 Dim entRec As TRACKMSTR = Get_Field_Values()
                 If entRec IsNot Nothing Then track.Add(entRec)
                 _retCode = _dbEngine.SkipDatabase(_trackMstr, 1)
@@ -558,7 +558,7 @@ Public Class TrackMstrDAL
                 _dbEngine.SelectTag(_trackMstr, "TRAKCODE")
                 Dim searchPnt As String = _dbEngine.PadSearch(_trakCode, TrakCode)
                 _retCode = _dbEngine.FindDatabase(_trackMstr, searchPnt)
-                If _retCode = 0 Then track = Get_Field_Values()
+                If _retCode = DbRoutines.RetCode.Success Then track = Get_Field_Values()
             End If
 
         Catch oException As Exception
@@ -579,7 +579,7 @@ Public Class TrackMstrDAL
                 Dim searchPnt As String = _dbEngine.PadSearch(_trakCode, TrakCode)
                 _retCode = _dbEngine.FindDatabase(_trackMstr, searchPnt)
 
-                If _retCode = 0 Then Status = _dbEngine.DeleteRecord(_trackMstr)
+                If _retCode = DbRoutines.RetCode.Success Then Status = _dbEngine.DeleteRecord(_trackMstr)
             End If
 
         Catch oException As Exception
@@ -605,14 +605,14 @@ Public Class TrackMstrDAL
                 Dim searchPnt As String = _dbEngine.PadSearch(_trakCode, entItem.TRAKCODE)
                 _retCode = _dbEngine.FindDatabase(_trackMstr, searchPnt)
 
-                If Not _retCode = 0 Then
+                If Not _retCode = DbRoutines.RetCode.Success Then
                     ' New empty record already created when we append a new record
                     _retCode = _dbEngine.AddRecordStart(_trackMstr)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_trackMstr)
                         'If Unable to post the record...
-                        If Not _retCode = 0 Then
+                        If Not _retCode = DbRoutines.RetCode.Success Then
                         Else
                             Status = True
                         End If
@@ -623,7 +623,7 @@ Public Class TrackMstrDAL
                     If _dbEngine.LockTheRecord(_trackMstr) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_trackMstr)
-                        If Not _retCode = 0 Then
+                        If Not _retCode = DbRoutines.RetCode.Success Then
                         Else
                             Status = True
                         End If
