@@ -86,7 +86,7 @@ Public Class UserValuesDAL
 
             ' A return code of 0 means the cursor is on a matching record. The loop reads that
             ' record before moving on.
-            Do While _retCode = 0
+            Do While _retCode = DbRoutines.RetCode.Success
                 Dim cc As UserValue = Get_Field_Values()
                 If cc Is Nothing = False Then Get_Field_Values.Add(cc)
 
@@ -128,7 +128,7 @@ Public Class UserValuesDAL
                 _retCode = _dbEngine.FindDatabase(_userValues, _searchKey)
                 ' When several records match, the last one read is returned. When none match, the
                 ' result is Nothing.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     'use current field values
                     GetRecordByUserVar = Get_Field_Values() 'this may change depending on what you're working with
                     _retCode = _dbEngine.FindDatabaseNext(_userValues, _searchKey)
@@ -157,14 +157,14 @@ Public Class UserValuesDAL
                 For Each uv In entItem
                     Dim _searchKey As String = _dbEngine.PadSearch(_fileNo, fileNo) & _dbEngine.PadSearch(_userVar, uv.USERVAR)
                     _retCode = _dbEngine.FindDatabase(_userValues, _searchKey)
-                    If _retCode <> 0 Then
+                    If _retCode <> DbRoutines.RetCode.Success Then
                         ' No record exists for this file and variable, so a new one is added, even
                         ' when its value is empty.
                         _retCode = _dbEngine.AddRecordStart(_userValues)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(uv, fileNo)
                             _retCode = _dbEngine.AddRecordFinish(_userValues)
-                            If _retCode = 0 Then UpdateRecord = True
+                            If _retCode = DbRoutines.RetCode.Success Then UpdateRecord = True
                         End If
                     Else
                         ' When the lock fails, the item is skipped and no error is raised.
@@ -177,7 +177,7 @@ Public Class UserValuesDAL
                             Else
                                 _retCode = _dbEngine.UnlockTheRecord(_userValues)
                             End If
-                            If _retCode = 0 Then UpdateRecord = True
+                            If _retCode = DbRoutines.RetCode.Success Then UpdateRecord = True
                         End If
                     End If
                 Next
