@@ -62,7 +62,7 @@ Public Class UserVariablesDAL
                 ' Walks the whole table in UserVar tag order. TopDatabase and SkipDatabase return
                 ' nonzero once no record is left.
                 _retCode = _dbEngine.TopDatabase(_userVariables)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim cc As USER_VARIABLES = Get_Field_Values()
                     If cc Is Nothing = False Then GetRecord.Add(cc)
 
@@ -87,7 +87,7 @@ Public Class UserVariablesDAL
                 'use current field values
                 _dbEngine.SelectTag(_userVariables, "UserVar")
                 _retCode = _dbEngine.TopDatabase(_userVariables)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim uv As USER_VARIABLES = Get_Field_Values()
                     If uv Is Nothing = False Then
                         Dim uvv As New UserVarValues
@@ -124,7 +124,7 @@ Public Class UserVariablesDAL
                 _retCode = _dbEngine.FindDatabase(_userVariables, _searchKey)
                 ' When several records match, the last one read is returned. When none match, the
                 ' result is Nothing.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     'use current field values
                     GetRecordByUserVarNB = Get_Field_Values() 'this may change depending on what you're working with
                     _retCode = _dbEngine.FindDatabaseNext(_userVariables, _searchKey)
