@@ -402,12 +402,12 @@ Public Class UwCodesDAL
             If OpenDatabase() Then
 
                 _retCode = _dbEngine.AddRecordStart(_uwCodes)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     Set_Field_Values(entItem)
 
                     _retCode = _dbEngine.AddRecordFinish(_uwCodes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         bolAddRecord = True
                     End If
 
@@ -451,7 +451,7 @@ Public Class UwCodesDAL
                 Dim wString As String = _dbEngine.PadSearch(_muwCode, uwCode) + _dbEngine.PadSearch(_uwStUse, uwState) + _dbEngine.PadSearch(_uwArea, uwArea)
 
                 _retCode = _dbEngine.FindDatabase(_uwCodes, wString)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     bolDeleteRecord = _dbEngine.DeleteRecord(_uwCodes)
 
@@ -493,7 +493,7 @@ Public Class UwCodesDAL
                 _dbEngine.SelectTag(_uwCodes, "UWNAME")
 
                 _retCode = _dbEngine.TopDatabase(_uwCodes)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     Dim uwCodeItem As UWCodes
 
@@ -539,7 +539,7 @@ Public Class UwCodesDAL
 
                 Dim wString As String = _dbEngine.PadSearch(_muwCode, uwCode)
                 _retCode = _dbEngine.FindDatabase(_uwCodes, wString)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     Dim uwCodeItem As UWCodes = Get_Field_Values()
                     If uwCodeItem IsNot Nothing Then
@@ -578,7 +578,7 @@ Public Class UwCodesDAL
 
                 Dim wString As String = _dbEngine.PadSearch(_uwName, uwName)
                 _retCode = _dbEngine.FindDatabase(_uwCodes, wString)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     Dim uwCodeItem As UWCodes = Get_Field_Values()
                     If uwCodeItem IsNot Nothing Then
@@ -618,7 +618,7 @@ Public Class UwCodesDAL
                 Dim wString As String = _dbEngine.PadSearch(_muwCode, uwCode)
                 Dim nameString As String = _dbEngine.PadSearch(_uwName, uwName)
                 _retCode = _dbEngine.FindDatabase(_uwCodes, wString)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     Dim uwCodeItem As UWCodes = Get_Field_Values()
                     If uwCodeItem IsNot Nothing AndAlso _dbEngine.PadSearch(_uwName, uwCodeItem.UWNAME) = nameString Then
@@ -662,7 +662,7 @@ Public Class UwCodesDAL
                 Dim wString As String = _dbEngine.PadSearch(_muwCode, uwCode) + _dbEngine.PadSearch(_uwStUse, uwState) + _dbEngine.PadSearch(_uwArea, uwArea)
 
                 _retCode = _dbEngine.FindDatabase(_uwCodes, wString)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     result = Get_Field_Values()
                 End If
 
@@ -699,7 +699,7 @@ Public Class UwCodesDAL
                 Dim wString As String = _dbEngine.PadSearch(_muwCode, uwCode) + _dbEngine.PadSearch(_uwStUse, uwState)
 
                 _retCode = _dbEngine.FindDatabase(_uwCodes, wString)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
 
                     Dim item As UWCodes = Get_Field_Values()
                     If item IsNot Nothing Then
@@ -747,15 +747,15 @@ Public Class UwCodesDAL
                 Dim wString As String = _dbEngine.PadSearch(_muwCode, entItem.MUWCODE) + _dbEngine.PadSearch(_uwStUse, entItem.UWSTATE) + _dbEngine.PadSearch(_uwArea, entItem.UWAREA)
                 _retCode = _dbEngine.FindDatabase(_uwCodes, wString)
 
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
 
                     _retCode = _dbEngine.AddRecordStart(_uwCodes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
 
                         Set_Field_Values(entItem)
 
                         _retCode = _dbEngine.AddRecordFinish(_uwCodes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             bolUpdateRecord = True
                         End If
 
@@ -768,7 +768,7 @@ Public Class UwCodesDAL
                         Set_Field_Values(entItem)
 
                         _retCode = _dbEngine.UnlockTheRecord(_uwCodes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             bolUpdateRecord = True
                         End If
 
@@ -810,7 +810,7 @@ Public Class UwCodesDAL
 
             Dim wString As String = _dbEngine.PadSearch(_dbEngine.GetFieldPointer(_uwCodes, "MUWCODE"), uwCode)
             _retCode = _dbEngine.FindDatabase(_uwCodes, wString)
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 result = _dbEngine.GetFieldValue_String(_dbEngine.GetFieldPointer(_uwCodes, "UWNAME"))
             End If
 
