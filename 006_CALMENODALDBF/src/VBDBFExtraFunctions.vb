@@ -85,7 +85,7 @@ Public Class TemplatesDAL
                 _retCode = _dbEngine.TopDatabase(_templates)
                 ' TopDatabase and SkipDatabase return 0 while a record is current. Any other code
                 ' ends the loop, including on an empty table.
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     If Get_Field_Values() IsNot Nothing Then objList.Add(Get_Field_Values())
                     _retCode = _dbEngine.SkipDatabase(_templates)
                 End While
@@ -113,7 +113,7 @@ Public Class TemplatesDAL
                 ' valid after OpenDatabase.
                 Dim key As String = _dbEngine.PadSearch(_name, Name)
                 _retCode = _dbEngine.FindDatabase(_templates, key)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     [Type] = Get_Field_Values().Type
                 End If
                 _retCode = _dbEngine.FindDatabaseNext(_templates, key)
@@ -135,7 +135,7 @@ Public Class TemplatesDAL
                 _dbEngine.SelectTag(_templates, "NAME")
                 Dim key As String = _dbEngine.PadSearch(_name, Name)
                 _retCode = _dbEngine.FindDatabase(_templates, key)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     obj = Get_Field_Values()
                 End If
                 _retCode = _dbEngine.FindDatabaseNext(_templates, key)
@@ -324,12 +324,12 @@ Public Class TiCommitsDAL
             fileNo = fileNo.ToUpper
             If OpenDatabase() Then
                 _retCode = _dbEngine.AddRecordStart(_tiCommit)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     Call Set_Field_Values(entItem, fileNo)
 
                     _retCode = _dbEngine.AddRecordFinish(_tiCommit)
-                    If _retCode = 0 Then AddRecord = True
+                    If _retCode = DbRoutines.RetCode.Success Then AddRecord = True
                 End If
             End If
         Catch ex As Exception
@@ -349,9 +349,9 @@ Public Class TiCommitsDAL
                 ' A nonzero seek means this file has no commitment record yet, so one is added.
                 ' Otherwise the record is found again and updated under a lock.
                 _retCode = _dbEngine.SeekDatabase(_tiCommit, _fileNo, fileNo)
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_tiCommit)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         ' Only the three underwriter fields are replaced. Every other field read
                         ' here is written back by Set_Field_Values.
                         Dim entTicommit As Ticommits = Get_Field_Values()
@@ -362,13 +362,13 @@ Public Class TiCommitsDAL
                         Call Set_Field_Values(entTicommit, fileNo)
 
                         _retCode = _dbEngine.AddRecordFinish(_tiCommit)
-                        If _retCode = 0 Then AddUpdateRecord = True
+                        If _retCode = DbRoutines.RetCode.Success Then AddUpdateRecord = True
                     End If
                 Else
                     _dbEngine.SelectTag(_tiCommit, "FILENO")
                     Dim key As String = _dbEngine.PadSearch(_fileNo, fileNo)
                     _retCode = _dbEngine.FindDatabase(_tiCommit, key)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         ' If the lock fails, nothing is written and the method returns False.
                         If _dbEngine.LockTheRecord(_tiCommit) Then
                             Dim entTicommit As Ticommits = Get_Field_Values()
@@ -380,7 +380,7 @@ Public Class TiCommitsDAL
 
                             ' True only when the unlock that ends the edit succeeds.
                             _retCode = _dbEngine.UnlockTheRecord(_tiCommit)
-                            If _retCode = 0 Then AddUpdateRecord = True
+                            If _retCode = DbRoutines.RetCode.Success Then AddUpdateRecord = True
                         End If
                     End If
                 End If
@@ -406,7 +406,7 @@ Public Class TiCommitsDAL
                 _dbEngine.SelectTag(_tiCommit, "FILENO")
                 Dim key As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_tiCommit, key)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     GetRecord = Get_Field_Values()
                 End If
             End If
@@ -439,7 +439,7 @@ Public Class TiCommitsDAL
                 End If
 
                 _retCode = _dbEngine.FindDatabase(_tiCommit, key)
-                While _retCode = 0
+                While _retCode = DbRoutines.RetCode.Success
                     Dim entTicommit As Ticommits = Get_Field_Values()
                     If entTicommit IsNot Nothing Then
                         ' Records of the same file are skipped. The first record from another file
@@ -477,19 +477,19 @@ Public Class TiCommitsDAL
                 _dbEngine.SelectTag(_tiCommit, "FILENO")
                 _retCode = _dbEngine.SeekDatabase(_tiCommit, _fileNo, fileNo)
                 ' A missing record is added rather than reported, so UpdateRecord also inserts.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_tiCommit)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Call Set_Field_Values(entItem, fileNo)
 
                         _retCode = _dbEngine.AddRecordFinish(_tiCommit)
-                        If _retCode = 0 Then UpdateRecord = True
+                        If _retCode = DbRoutines.RetCode.Success Then UpdateRecord = True
                     End If
                 ElseIf _dbEngine.LockTheRecord(_tiCommit) Then
                     Call Set_Field_Values(entItem, fileNo)
 
                     _retCode = _dbEngine.UnlockTheRecord(_tiCommit)
-                    If _retCode = 0 Then UpdateRecord = True
+                    If _retCode = DbRoutines.RetCode.Success Then UpdateRecord = True
                 End If
             End If
         Catch ex As Exception
