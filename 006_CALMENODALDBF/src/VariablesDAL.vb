@@ -107,7 +107,7 @@ Public Class VariablesDAL
 
 
                 ' A return code of 0 means a record is current; any other code ends the walk.
-                While _retCode = 0 'dl_ok
+                While _retCode = DbRoutines.RetCode.Success 'dl_ok
 
                     If (Get_Field_Values() IsNot Nothing) Then
 
@@ -154,11 +154,11 @@ Public Class VariablesDAL
 
                 _retCode = _dbEngine.FindDatabase(_variables, searchField)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     returnData = New List(Of EDMX.VARIABLE)
                 End If
 
-                Do While _retCode = 0 'dl_ok
+                Do While _retCode = DbRoutines.RetCode.Success 'dl_ok
 
                     Dim ent As VARIABLE = Get_Field_Values()
 
@@ -201,7 +201,7 @@ Public Class VariablesDAL
                 Dim searchField = _dbEngine.PadSearch(_longName, LongName)
                 _retCode = _dbEngine.FindDatabase(_variables, searchField)
 
-                If _retCode = 0 Then 'dl_ok
+                If _retCode = DbRoutines.RetCode.Success Then 'dl_ok
                     entity = Get_Field_Values()
 
                 End If
@@ -235,7 +235,7 @@ Public Class VariablesDAL
                 Dim searchField = _dbEngine.PadSearch(_longName, LongName)
                 _retCode = _dbEngine.FindDatabase(_variables, searchField)
 
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim ent As VARIABLE = Get_Field_Values()
                     If (ent IsNot Nothing) Then
                         returnData.Add(ent)
