@@ -123,12 +123,12 @@ Public Class ZipCodeDAL
                 ' Fields are set only after AddRecordStart returns 0. The method returns True
                 ' only when AddRecordFinish also returns 0.
                 _retCode = _dbEngine.AddRecordStart(_zipCodes)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     ' Set field values of record being added 
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_zipCodes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         AddRecord = True
                     End If
 
@@ -160,8 +160,8 @@ Public Class ZipCodeDAL
                 ' off the trailing parts turns the search into a prefix search.
                 Dim searchField As String = _dbEngine.PadSearch(_state, state) & _dbEngine.PadSearch(_county, County)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
-                Do While _retCode = 0
-                    If _retCode = 0 Then
+                Do While _retCode = DbRoutines.RetCode.Success
+                    If _retCode = DbRoutines.RetCode.Success Then
                         DeleteRecord = _dbEngine.DeleteRecord(_zipCodes)
                         If Not DeleteRecord Then Exit Do
                     End If
@@ -195,8 +195,8 @@ Public Class ZipCodeDAL
                 Dim searchField As String = _dbEngine.PadSearch(_state, state) & _dbEngine.PadSearch(_county, County) & _dbEngine.PadSearch(_city, City)
 
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
-                Do While _retCode = 0
-                    If _retCode = 0 Then
+                Do While _retCode = DbRoutines.RetCode.Success
+                    If _retCode = DbRoutines.RetCode.Success Then
                         DeleteRecord = _dbEngine.DeleteRecord(_zipCodes)
                         If Not DeleteRecord Then Exit Do
                     End If
@@ -229,7 +229,7 @@ Public Class ZipCodeDAL
                 Dim searchField As String = _dbEngine.PadSearch(_state, state) & _dbEngine.PadSearch(_county, County) & _dbEngine.PadSearch(_city, City)
 
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     If Get_Field_Values.ZIP = Zip Then
                         DeleteRecord = _dbEngine.DeleteRecord(_zipCodes)
                         If Not DeleteRecord Then Exit Do
@@ -263,8 +263,8 @@ Public Class ZipCodeDAL
                 Dim searchField As String = _dbEngine.PadSearch(_state, state)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
 
-                Do While _retCode = 0
-                    If _retCode = 0 Then
+                Do While _retCode = DbRoutines.RetCode.Success
+                    If _retCode = DbRoutines.RetCode.Success Then
                         DeleteRecord = _dbEngine.DeleteRecord(_zipCodes)
                         If Not DeleteRecord Then Exit Do
                     End If
@@ -300,7 +300,7 @@ Public Class ZipCodeDAL
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
 
 
-                While _retCode = 0 'dl_ok
+                While _retCode = DbRoutines.RetCode.Success 'dl_ok
                     Dim ent = Get_Field_Values()
                     If ent IsNot Nothing Then
                         returndata.Add(ent)
@@ -341,7 +341,7 @@ Public Class ZipCodeDAL
                 _retCode = _dbEngine.TopDatabase(_zipCodes)
 
 
-                While _retCode = 0 'dl_ok
+                While _retCode = DbRoutines.RetCode.Success 'dl_ok
                     Dim ent = Get_Field_Values()
                     If ent IsNot Nothing Then
                         returndata.Add(New Tuple(Of String, String)(ent.STATE, ent.COUNTY))
@@ -383,7 +383,7 @@ Public Class ZipCodeDAL
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
 
 
-                While _retCode = 0 'dl_ok
+                While _retCode = DbRoutines.RetCode.Success 'dl_ok
                     Dim ent = Get_Field_Values()
                     If ent IsNot Nothing Then
                         returndata.Add(ent)
@@ -427,7 +427,7 @@ Public Class ZipCodeDAL
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
 
 
-                While _retCode = 0 'dl_ok
+                While _retCode = DbRoutines.RetCode.Success 'dl_ok
                     Dim ent = Get_Field_Values()
                     If ent IsNot Nothing Then
                         returndata.Add(ent)
@@ -469,7 +469,7 @@ Public Class ZipCodeDAL
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
 
 
-                While _retCode = 0 'dl_ok
+                While _retCode = DbRoutines.RetCode.Success 'dl_ok
                     Dim ent = Get_Field_Values()
                     If ent IsNot Nothing Then
                         returndata.Add(ent)
@@ -513,17 +513,17 @@ Public Class ZipCodeDAL
 
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
 
-                If _retCode <> 0 Then  'dl_ok
+                If _retCode <> DbRoutines.RetCode.Success Then  'dl_ok
 
                     _retCode = _dbEngine.AddRecordStart(_zipCodes)
                     'Add the record
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
 
                         ' Set field values of record being added 
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_zipCodes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateRecord = True
                         End If
 
@@ -539,7 +539,7 @@ Public Class ZipCodeDAL
                         _retCode = _dbEngine.UnlockTheRecord(_zipCodes)
 
 
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateRecord = True
 
                         End If
@@ -584,13 +584,13 @@ Public Class ZipCodeDAL
 
 
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchField)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     If _dbEngine.LockTheRecord(_zipCodes) Then
                         Dim enitem As ZIPCODE = Get_Field_Values()
                         enitem.STATE = "D.C."
                         Set_Field_Values(enitem)
                         _retCode = _dbEngine.UnlockTheRecord(_zipCodes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateZipsForDC = True
                         End If
                     End If
