@@ -113,10 +113,10 @@ Public Class FileNotes
 			fileNo = fileNo.ToUpper()
 			If OpenDatabase() = True Then
 				_retCode = _dbEngine.AddRecordStart(_fileNotes)
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					Call Set_Field_Values(entItem, fileNo)
 					_retCode = _dbEngine.AddRecordFinish(_fileNotes)
-					If _retCode = 0 Then rtnVal = True
+					If _retCode = DbRoutines.RetCode.Success Then rtnVal = True
 				End If
 			End If
 		Catch ex As Exception
@@ -140,10 +140,10 @@ Public Class FileNotes
 			If OpenDatabase() = True Then
 				For Each note As FILENOTE In entItem
 					_retCode = _dbEngine.AddRecordStart(_fileNotes)
-					If _retCode = 0 Then
+					If _retCode = DbRoutines.RetCode.Success Then
 						Call Set_Field_Values(note, fileNo)
 						_retCode = _dbEngine.AddRecordFinish(_fileNotes)
-						If _retCode = 0 Then rtnVal = True
+						If _retCode = DbRoutines.RetCode.Success Then rtnVal = True
 
 					End If
 				Next
@@ -169,7 +169,7 @@ Public Class FileNotes
 				' no match gives an empty list.
 				_retCode = _dbEngine.FindDatabase(_fileNotes, fileNo)
 
-				Do While _retCode = 0
+				Do While _retCode = DbRoutines.RetCode.Success
 					entItem = Get_Field_Values()
 					If entItem IsNot Nothing Then entries.Add(entItem)
 
@@ -196,7 +196,7 @@ Public Class FileNotes
 				_dbEngine.SelectTag(_fileNotes, "FILENO")
 				_retCode = _dbEngine.FindDatabase(_fileNotes, fileNo)
 
-				Do While _retCode = 0
+				Do While _retCode = DbRoutines.RetCode.Success
 					entItem = Get_Field_Values()
 					If entItem IsNot Nothing Then
 						' The stored NOTETYPE is compared as it is against the upper-cased
