@@ -111,7 +111,7 @@ Public Class JudgmentsDAL
             Dim _searchData As String = _dbEngine.PadSearch(_judgFileNo, fileNo)
             _retCode = _dbEngine.FindDatabase(_judgments, _searchData)
             ' Reads every match until the engine returns a nonzero code.
-            While (_retCode = 0)
+            While (_retCode = DbRoutines.RetCode.Success)
                 _recToAdd = Get_Field_Values()
                 If (_recToAdd IsNot Nothing) Then _judgmentList.Add(_recToAdd)
                 _retCode = _dbEngine.FindDatabaseNext(_judgments, _searchData)
@@ -148,7 +148,7 @@ Public Class JudgmentsDAL
         _dbEngine.SelectTag(_judgments, "FILEPROPDT")
         Dim _searchData As String = _dbEngine.PadSearch(_judgFileNo, fileNo)
         _retCode = _dbEngine.FindDatabase(_judgments, _searchData)
-        While (_retCode = 0)
+        While (_retCode = DbRoutines.RetCode.Success)
             If Not (_dbEngine.LockTheRecord(_judgments) AndAlso _dbEngine.DeleteRecord(_judgments)) Then Exit While
             ' The search starts again from the first match, because the current record has just
             ' been deleted. A record that cannot be locked or deleted ends the loop.
@@ -172,7 +172,7 @@ Public Class JudgmentsDAL
             Dim _judgId As Integer = Val(_dbEngine.GetLastTagValue(_judgments, "JUDGIDENT")) + 1
 
             _retCode = _dbEngine.AddRecordStart(_judgments)
-            If (_retCode = 0) Then
+            If (_retCode = DbRoutines.RetCode.Success) Then
                 ' The last argument matches the read side: 0 for string fields, 1 for dates, 2 for
                 ' memos.
                 _dbEngine.SetFieldValue(_judgFileNo, fileNo, 0)
