@@ -55,7 +55,7 @@ Public Class MannerDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_mannerDb, "MANNER")
                 _retCode = _dbEngine.TopDatabase(_mannerDb)
-                While (_retCode = 0)
+                While (_retCode = DbRoutines.RetCode.Success)
                     Dim dbItem As Manner = Get_Field_Values()
                     ' Rows with an empty manner are left out, including rows whose field could not
                     ' be read.
