@@ -96,10 +96,10 @@ Namespace Model
         fileNo = fileNo.ToUpper
         If OpenDatabase() = True Then
           _retCode = _dbEngine.AddRecordStart(_fileNotes)
-          If _retCode = 0 Then
+          If _retCode = DbRoutines.RetCode.Success Then
             Set_Field_Values(entItem, fileNo)
             _retCode = _dbEngine.AddRecordFinish(_fileNotes)
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
               AddRecord = True
             End If
           End If
@@ -123,10 +123,10 @@ Namespace Model
         If OpenDatabase() = True Then
           For Each itm As FILENOTE In entItem
             _retCode = _dbEngine.AddRecordStart(_fileNotes)
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
               Set_Field_Values(itm, fileNo)
               _retCode = _dbEngine.AddRecordFinish(_fileNotes)
-              If _retCode = 0 Then
+              If _retCode = DbRoutines.RetCode.Success Then
                 AddRecord = True
               End If
             End If
@@ -150,7 +150,7 @@ Namespace Model
           ' walk that index. A return code of 0 means a matching record was found.
           _dbEngine.SelectTag(_fileNotes, "FILENO")
           _retCode = _dbEngine.FindDatabase(_fileNotes, fileNo)
-          While _retCode = 0
+          While _retCode = DbRoutines.RetCode.Success
             Dim entItem As FILENOTE = Get_Field_Values()
 
             If entItem IsNot Nothing Then
@@ -175,7 +175,7 @@ Namespace Model
         If OpenDatabase() = True Then
           _dbEngine.SelectTag(_fileNotes, "FILENO")
           _retCode = _dbEngine.FindDatabase(_fileNotes, fileNo)
-          While _retCode = 0
+          While _retCode = DbRoutines.RetCode.Success
             Dim entItem As FILENOTE = Get_Field_Values()
 
             If entItem IsNot Nothing Then
