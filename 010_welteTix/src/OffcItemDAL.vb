@@ -97,7 +97,7 @@ Public Class OffcItemDAL
             _retCode = _dbEngine.FindDatabase(_offcItem, searchString)
             ' Every item with a matching file number is collected. An unmatched number gives an
             ' empty list.
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 Dim itm As OFFCITEM = Get_Field_Values()
                 If Not itm Is Nothing Then
                     entity.Add(itm)
@@ -116,7 +116,7 @@ Public Class OffcItemDAL
             _dbEngine.SelectTag(_offcItem, "ITEMSEQN")
             ' Returns Nothing when no item has this sequence number.
             _retCode = _dbEngine.SeekDatabase(_offcItem, id)
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 rec = Get_Field_Values()
             End If
         Catch ex As Exception
@@ -144,7 +144,7 @@ Public Class OffcItemDAL
         ' The ITEMDATE tag makes the full list come back in date order.
         _dbEngine.SelectTag(_offcItem, "ITEMDATE")
         _retCode = _dbEngine.TopDatabase(_offcItem)
-        While (_retCode = 0)
+        While (_retCode = DbRoutines.RetCode.Success)
             Dim dbItem As OFFCITEM = Get_Field_Values()
             If Not dbItem Is Nothing Then entity.Add(dbItem)
             _retCode = _dbEngine.SkipDatabase(_offcItem, 1)
@@ -188,7 +188,7 @@ Public Class OffcItemDAL
             ' a last key of 41 gives 42. The caller's item is changed, so it sees the new number.
             If entItem.ITEMSEQN <= 0 Then entItem.ITEMSEQN = Val(_dbEngine.GetLastTagValue(_offcItem, "ITEMSEQN")) + 1
             _retCode = _dbEngine.AddRecordStart(_offcItem)
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 Try
                     Set_Field_Values(entItem)
                 Catch ex As Exception
@@ -212,12 +212,12 @@ Public Class OffcItemDAL
                 ' No match on the sequence number adds a new record; a match overwrites the record
                 ' in place.
                 _retCode = _dbEngine.SeekDatabase(_offcItem, CDbl(entItem.ITEMSEQN))
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_offcItem)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_offcItem)
-                        If _retCode = 0 Then result = True
+                        If _retCode = DbRoutines.RetCode.Success Then result = True
                     End If
                 Else
                     ' If the lock fails, nothing is written and False is returned. Success also
@@ -225,7 +225,7 @@ Public Class OffcItemDAL
                     If _dbEngine.LockTheRecord(_offcItem) Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.UnlockTheRecord(_offcItem)
-                        If _retCode = 0 Then result = True
+                        If _retCode = DbRoutines.RetCode.Success Then result = True
                     End If
                 End If
             End If
