@@ -102,7 +102,7 @@ Public Class OperatorsDAL
 
 					_retCode = _dbEngine.AddRecordStart(_operators)
 
-					If _retCode = 0 Then
+					If _retCode = DbRoutines.RetCode.Success Then
 						' Any number the caller set is replaced, and the caller's object keeps
 						' the new number.
 						entItem.operNumber = lastOperNumber
@@ -111,7 +111,7 @@ Public Class OperatorsDAL
 
 						_retCode = _dbEngine.AddRecordFinish(_operators)
 
-						If _retCode = 0 Then
+						If _retCode = DbRoutines.RetCode.Success Then
 							retVal = True
 						End If
 					End If
@@ -139,14 +139,14 @@ Public Class OperatorsDAL
 
 				_retCode = _dbEngine.AddRecordStart(_operators)
 
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					entItem.operNumber = lastOperNumber
 
 					Set_Field_Values(entItem)
 
 					_retCode = _dbEngine.AddRecordFinish(_operators)
 
-					If _retCode = 0 Then
+					If _retCode = DbRoutines.RetCode.Success Then
 						retVal = True
 					End If
 				End If
@@ -172,7 +172,7 @@ Public Class OperatorsDAL
 				_retCode = _dbEngine.SeekDatabase(_operators, id)
 
 				' True is returned as soon as the number is found.
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					_dbEngine.DeleteRecord(_operators)
 					retVal = True
 				End If
@@ -198,7 +198,7 @@ Public Class OperatorsDAL
 				Dim searchStr As String = _dbEngine.PadSearch(_operName, name)
 				_retCode = _dbEngine.FindDatabase(_operators, searchStr)
 
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					_dbEngine.DeleteRecord(_operators)
 					retVal = True
 				End If
@@ -227,7 +227,7 @@ Public Class OperatorsDAL
 
 				_retCode = _dbEngine.TopDatabase(_operators)
 
-				Do Until _retCode <> 0
+				Do Until _retCode <> DbRoutines.RetCode.Success
 					Dim entity As [OPERATOR] = Get_Field_Values()
 
 					If Not entity Is Nothing Then
@@ -262,7 +262,7 @@ Public Class OperatorsDAL
 				Dim searchStr As String = _dbEngine.PadSearch(_operName, name)
 				_retCode = _dbEngine.FindDatabase(_operators, searchStr)
 
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					entity = Get_Field_Values()
 				End If
 			End If
@@ -290,7 +290,7 @@ Public Class OperatorsDAL
 
 				_retCode = _dbEngine.FindDatabase(_operators, id)
 
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					entity = Get_Field_Values()
 				End If
 			End If
@@ -324,15 +324,15 @@ Public Class OperatorsDAL
 
 				_retCode = _dbEngine.FindDatabase(_operators, entItem.operNumber)
 
-				If _retCode <> 0 Then
+				If _retCode <> DbRoutines.RetCode.Success Then
 					_retCode = _dbEngine.AddRecordStart(_operators)
 
-					If _retCode = 0 Then
+					If _retCode = DbRoutines.RetCode.Success Then
 						Set_Field_Values(entItem)
 
 						_retCode = _dbEngine.AddRecordFinish(_operators)
 
-						If _retCode = 0 Then
+						If _retCode = DbRoutines.RetCode.Success Then
 							retVal = True
 						End If
 					End If
@@ -342,7 +342,7 @@ Public Class OperatorsDAL
 						Set_Field_Values(entItem)
 						_retCode = _dbEngine.UnlockTheRecord(_operators)
 
-						If _retCode = 0 Then
+						If _retCode = DbRoutines.RetCode.Success Then
 							retVal = True
 						End If
 					End If
