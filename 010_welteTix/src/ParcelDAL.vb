@@ -103,7 +103,7 @@ Public Class ParcelDAL
 
             ' The same key is passed to FindDatabaseNext, so the loop keeps going only while rows
             ' still match. Any nonzero code ends it, and no match gives an empty list.
-            Do While (_retCode = 0)
+            Do While (_retCode = DbRoutines.RetCode.Success)
 
                 Dim parcel = Me.Get_Field_Values
 
@@ -174,7 +174,7 @@ Public Class ParcelDAL
 
                 _retCode = Set_Field_Values(entPARCEL, fileNo, propId, code)
 
-                If (_retCode = 0) Then
+                If (_retCode = DbRoutines.RetCode.Success) Then
 
                     bStatus = True
 
@@ -221,7 +221,7 @@ Public Class ParcelDAL
 
             ' An existing entry is edited in place and only TEXT is rewritten. A new row gets all
             ' four fields.
-            If (_retCode = 0) Then
+            If (_retCode = DbRoutines.RetCode.Success) Then
 
                 ' If the lock cannot be taken, the text is left unchanged and no error is raised.
                 If (_dbEngine.LockTheRecord(_parcels)) Then
