@@ -56,10 +56,10 @@ Public Class PayoffReqdDAL
         Try
             If OpenDatabase() Then
                 _retCode = _dbEngine.AddRecordStart(_payoffsReqd)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_payoffsReqd)
-                    If _retCode = 0 Then result = True
+                    If _retCode = DbRoutines.RetCode.Success Then result = True
                 End If
             End If
         Catch ex As Exception
@@ -78,7 +78,7 @@ Public Class PayoffReqdDAL
                 ' Delete, get and update all look the item up by name under the OPERNUMBER tag,
                 ' using the POREQDITEM field.
                 _retCode = _dbEngine.SeekDatabase(_payoffsReqd, _poReqdItem, itemName)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     ' True means the record was found and locked. The delete call's code does not
                     ' change the result.
                     If _dbEngine.LockTheRecord(_payoffsReqd) Then
@@ -102,7 +102,7 @@ Public Class PayoffReqdDAL
                 _dbEngine.SelectTag(_payoffsReqd, "OPERNUMBER")
                 _retCode = _dbEngine.SeekDatabase(_payoffsReqd, _poReqdItem, itemName)
                 ' Returns Nothing when the name is not found or the file does not open.
-                If _retCode = 0 Then entItem = Get_Field_Values()
+                If _retCode = DbRoutines.RetCode.Success Then entItem = Get_Field_Values()
             End If
         Catch ex As Exception
             Throw
@@ -119,7 +119,7 @@ Public Class PayoffReqdDAL
                 ' The POREQDITEM tag returns the full list in item-name order.
                 _dbEngine.SelectTag(_payoffsReqd, "POREQDITEM")
                 _retCode = _dbEngine.TopDatabase(_payoffsReqd)
-                While (_retCode = 0)
+                While (_retCode = DbRoutines.RetCode.Success)
                     Dim dbItem As ccLink.PAYOFFSREQD = Get_Field_Values()
                     ' Get_Field_Values always returns an item, so blank rows are listed too. This
                     ' differs from the manner and instrument lists.
@@ -143,12 +143,12 @@ Public Class PayoffReqdDAL
                 _retCode = _dbEngine.SeekDatabase(_payoffsReqd, _poReqdItem, entItem.POREQDITEM)
                 ' No match on the item name adds a new record; a match overwrites both fields in
                 ' place.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_payoffsReqd)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_payoffsReqd)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             result = True
                         End If
                     End If
@@ -158,7 +158,7 @@ Public Class PayoffReqdDAL
                         ' Success needs the unlock to return zero. A failed lock writes nothing
                         ' and returns False.
                         _retCode = _dbEngine.UnlockTheRecord(_payoffsReqd)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             result = True
                         End If
                     End If
