@@ -19,7 +19,7 @@ Partial Public Class PropertyDAL
 
             ' Any non-zero return code ends the scan, including one for a failed search. An
             ' unknown file gives an empty list.
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 entProperty = Get_Field_Values()
                 If (Not entProperty Is Nothing) Then
                     arrayRecords.Add(entProperty)
@@ -48,7 +48,7 @@ Partial Public Class PropertyDAL
             Dim searchFor = _dbEngine.PadSearch(_pFileNo, fileNo)
             _retCode = _dbEngine.FindDatabase(_property, searchFor)
 
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 propCount += 1
                 If (propCount = propNumber) Then
                     Exit While
@@ -79,7 +79,7 @@ Partial Public Class PropertyDAL
             ' Set the tag field...
             _dbEngine.SelectTag(_property, "PFILENO")
             _retCode = _dbEngine.SeekDatabase(_property, _pFileNo, fileNo)
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 recCount = recCount + 1
                 If (recCount = propNo) Then
                     Exit While
@@ -89,7 +89,7 @@ Partial Public Class PropertyDAL
 
             ' A return code of 0 here means the loop stopped on record propNo, and the engine is
             ' still positioned on that record.
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 If _dbEngine.LockTheRecord(_property) Then
                     With entProperty
                         ' Set all the field values for the PROPERTY record (object)...
@@ -136,7 +136,7 @@ Partial Public Class PropertyDAL
 
                     ' Unlock record...
                     _retCode = _dbEngine.UnlockTheRecord(_property)
-                    If _retCode = 0 Then Return 0
+                    If _retCode = DbRoutines.RetCode.Success Then Return 0
                 End If
             End If
         Catch ex As Exception
@@ -231,7 +231,7 @@ Partial Public Class PropertyDAL
         End If
         _retCode = Set_Field_Values(entProperty, propNumber, fileNo)
         CloseDatabase()
-        If _retCode <> 0 Then
+        If _retCode <> DbRoutines.RetCode.Success Then
             Return "The property record could not be saved."
         End If
 
@@ -256,7 +256,7 @@ Partial Public Class PropertyDAL
         ' Field values are only kept if they are set between AddRecordStart and AddRecordFinish.
         _retCode = _dbEngine.AddRecordStart(_property)
         _retCode = Set_Field_Values_Add(entProperty)
-        If _retCode <> 0 Then
+        If _retCode <> DbRoutines.RetCode.Success Then
             CloseDatabase()
             Return -1
         End If
