@@ -306,7 +306,7 @@ Partial Public Class PropertyDAL
 
                 _retCode = _dbEngine.FindDatabase(_property, sKey)
 
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
 
                     Dim fv As ccLink.PROPERTY = Get_Field_Values()
 
@@ -359,7 +359,7 @@ Partial Public Class PropertyDAL
 
                 _retCode = _dbEngine.FindDatabase(_property, streetAddress)
 
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
 
                     Dim fv As ccLink.PROPERTY = Get_Field_Values()
 
@@ -418,7 +418,7 @@ Partial Public Class PropertyDAL
 
                 _retCode = _dbEngine.FindDatabase(_property, sKey)
 
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
 
                     counter += 1
 
@@ -503,7 +503,7 @@ Partial Public Class PropertyDAL
                     ' False.
                     _retCode = _dbEngine.FindDatabase(_property, entProperty.PROPIDENT.Value)
 
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
 
                         ' If the lock cannot be taken, the record is left unchanged and the result
                         ' is False.
