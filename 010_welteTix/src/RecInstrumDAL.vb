@@ -54,7 +54,7 @@ Public Class RecInstrumDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_recInstrum, "INSTRUMENT")
                 _retCode = _dbEngine.TopDatabase(_recInstrum)
-                While (_retCode = 0)
+                While (_retCode = DbRoutines.RetCode.Success)
                     Dim dbItem As RecInstrum = Get_Field_Values()
                     ' Rows with an empty instrument are left out, including rows whose field could
                     ' not be read.
