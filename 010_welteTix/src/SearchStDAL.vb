@@ -95,12 +95,12 @@ Public Class SearchStDAL
 
 				_retCode = _dbEngine.AddRecordStart(_searcherSt)
 
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					Set_Field_Values(entItem)
 
 					_retCode = _dbEngine.AddRecordFinish(_searcherSt)
 
-					If _retCode = 0 Then
+					If _retCode = DbRoutines.RetCode.Success Then
 						retVal = True
 					End If
 				End If
@@ -125,7 +125,7 @@ Public Class SearchStDAL
 
 				_retCode = _dbEngine.SeekDatabase(_searcherSt, srchId)
 
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					_dbEngine.DeleteRecord(_searcherSt)
 					retVal = True
 				End If
@@ -154,7 +154,7 @@ Public Class SearchStDAL
 
 				_retCode = _dbEngine.SeekDatabase(_searcherSt, srchId)
 
-				If _retCode = 0 Then
+				If _retCode = DbRoutines.RetCode.Success Then
 					entItem = Get_Field_Values()
 				End If
 			End If
@@ -182,7 +182,7 @@ Public Class SearchStDAL
 
 				_retCode = _dbEngine.TopDatabase(_searcherSt)
 
-				Do Until _retCode <> 0
+				Do Until _retCode <> DbRoutines.RetCode.Success
 					Dim entItem As SearcherSt = Get_Field_Values()
 
 					If Not entItem Is Nothing Then
@@ -217,7 +217,7 @@ Public Class SearchStDAL
 
 				_retCode = _dbEngine.FindDatabase(_searcherSt, srchStr)
 
-				Do Until _retCode <> 0
+				Do Until _retCode <> DbRoutines.RetCode.Success
 					Dim entItem As SearcherSt = Get_Field_Values()
 
 					If Not entItem Is Nothing Then
@@ -259,15 +259,15 @@ Public Class SearchStDAL
 
 				_retCode = _dbEngine.SeekDatabase(_searcherSt, entItem.SRCHSID)
 
-				If _retCode <> 0 Then
+				If _retCode <> DbRoutines.RetCode.Success Then
 					_retCode = _dbEngine.AddRecordStart(_searcherSt)
 
-					If _retCode = 0 Then
+					If _retCode = DbRoutines.RetCode.Success Then
 						Set_Field_Values(entItem)
 
 						_retCode = _dbEngine.AddRecordFinish(_searcherSt)
 
-						If _retCode = 0 Then
+						If _retCode = DbRoutines.RetCode.Success Then
 							retVal = True
 						End If
 					End If
@@ -277,7 +277,7 @@ Public Class SearchStDAL
 						Set_Field_Values(entItem)
 						_retCode = _dbEngine.UnlockTheRecord(_searcherSt)
 
-						If _retCode = 0 Then
+						If _retCode = DbRoutines.RetCode.Success Then
 							retVal = True
 						End If
 					End If
