@@ -260,7 +260,7 @@ Public Class SetlChrgsDAL
                 Dim accessStr As String = _dbEngine.PadSearch(_sitmFileNO, fileNo)
 
                 _retCode = _dbEngine.FindDatabase(_setlChrgs, accessStr)
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
                     Dim entItem As SETLCHRG = Get_Field_Values()
                     If Not entItem Is Nothing Then
                         items.Add(entItem)
@@ -291,7 +291,7 @@ Public Class SetlChrgsDAL
                 Dim accessStr As String = _dbEngine.PadSearch(_sitmFileNO, fileNo)
 
                 _retCode = _dbEngine.FindDatabase(_setlChrgs, accessStr)
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
                     entItem = Get_Field_Values()
                     If String.Equals(entItem.SITMDESC, itemDesc, StringComparison.OrdinalIgnoreCase) Then
                         Exit Do
@@ -331,7 +331,7 @@ Public Class SetlChrgsDAL
                 End If
 
                 _retCode = _dbEngine.FindDatabase(_setlChrgs, accessStr & lineNo)
-                Do While (_retCode = 0)
+                Do While (_retCode = DbRoutines.RetCode.Success)
                     num = num + 1
                     If num.ToString.Length = 1 Then
                         lineNo = "0" + num.ToString
@@ -373,7 +373,7 @@ Public Class SetlChrgsDAL
                 If (_dbEngine.AddRecordStart(_setlChrgs) = 0) Then
                     Set_Field_Values(entData, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_setlChrgs)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         success = True
                     End If
                 End If
@@ -402,12 +402,12 @@ Public Class SetlChrgsDAL
                 accessStr = _dbEngine.PadSearch(_sitmFileNO, fileNo) + _dbEngine.PadSearch(_sitmNo, entItem.SITMNO)
 
                 _retCode = _dbEngine.FindDatabase(_setlChrgs, accessStr)
-                If (_retCode <> 0) Then
+                If (_retCode <> DbRoutines.RetCode.Success) Then
                     _retCode = _dbEngine.AddRecordStart(_setlChrgs)
-                    If (_retCode = 0) Then
+                    If (_retCode = DbRoutines.RetCode.Success) Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_setlChrgs)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             success = True
                         End If
                     End If
@@ -419,7 +419,7 @@ Public Class SetlChrgsDAL
                         ' Success depends on the unlock code, because the unlock is the step that
                         ' commits the changed values.
                         _retCode = _dbEngine.UnlockTheRecord(_setlChrgs)
-                        If (_retCode = 0) Then
+                        If (_retCode = DbRoutines.RetCode.Success) Then
                             success = True
                         End If
                     End If
