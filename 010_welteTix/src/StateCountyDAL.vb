@@ -1300,7 +1300,7 @@ Public Class StateCountyDAL
 
                 ' TopDatabase on an empty table returns nonzero, so the loop body never runs. Any
                 ' nonzero code, including reaching the end, stops the walk.
-                Do Until _retCode <> 0
+                Do Until _retCode <> DbRoutines.RetCode.Success
                     Dim entItem As StateCounty
                     ' True selects the overload that reads only the three names, keeping the list
                     ' cheap to build. False reads the whole record.
@@ -1365,7 +1365,7 @@ Public Class StateCountyDAL
                 _retCode = _dbEngine.FindDatabase(_stateCounties, searchString)
 
                 ' Only the first match is read. Other records with the same key are not returned.
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     entItem = Get_Field_Values()
 
@@ -1412,7 +1412,7 @@ Public Class StateCountyDAL
 
                 _retCode = _dbEngine.FindDatabase(_stateCounties, searchString)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     entItem = Get_Field_Values()
 
@@ -1460,14 +1460,14 @@ Public Class StateCountyDAL
                 ' The search starts again from the top after each delete instead of stepping
                 ' forward. Every record sharing the key is therefore removed, and the loop ends at
                 ' the first search that finds none or at a delete that fails.
-                Do Until _retCode <> 0
+                Do Until _retCode <> DbRoutines.RetCode.Success
 
                     If Not _dbEngine.DeleteRecord(_stateCounties) Then Exit Do
 
                     _retCode = _dbEngine.FindDatabase(_stateCounties, searchString)
 
                 Loop
-                returnValue = (_retCode <> 0)
+                returnValue = (_retCode <> DbRoutines.RetCode.Success)
 
             End If
 
@@ -1510,7 +1510,7 @@ Public Class StateCountyDAL
 
                 ' Nonzero means no record has this key, so a new one is added. Zero leaves the
                 ' engine on the match, which is updated in place.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
 
                     ' Set before AddRecordStart, so it is True even when the add then fails. The
                     ' update path never assigns it, so the caller's prior value stands and the
@@ -1521,7 +1521,7 @@ Public Class StateCountyDAL
                     ' False.
                     _retCode = _dbEngine.AddRecordStart(_stateCounties)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
 
                         ' The fields are written into the new record buffer. AddRecordFinish then
                         ' stores it.
@@ -1529,7 +1529,7 @@ Public Class StateCountyDAL
 
                         _retCode = _dbEngine.AddRecordFinish(_stateCounties)
 
-                        If _retCode = 0 Then returnValue = True
+                        If _retCode = DbRoutines.RetCode.Success Then returnValue = True
 
                     End If
 
@@ -1545,7 +1545,7 @@ Public Class StateCountyDAL
                         ' decides the return value.
                         _retCode = _dbEngine.UnlockTheRecord(_stateCounties)
 
-                        If _retCode = 0 Then returnValue = True
+                        If _retCode = DbRoutines.RetCode.Success Then returnValue = True
 
                     End If
 
@@ -1555,7 +1555,7 @@ Public Class StateCountyDAL
                 ' The entity is then read back from it.
                 _retCode = _dbEngine.FindDatabase(_stateCounties, searchString)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
                     'get record just edited to confirm save
                     entItem = Get_Field_Values()
