@@ -146,18 +146,18 @@ Public Class TiCommitsDAL
             fileNo = fileNo.ToUpper()
             If OpenDatabase() Then
                 _retCode = _dbEngine.AddRecordStart(_tiCommit)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_tiCommit)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         retVal = True
                     End If
                 Else
                     _retCode = _dbEngine.AddRecordStart(_tiCommit)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_tiCommit)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             retVal = True
                         End If
                     End If
@@ -189,7 +189,7 @@ Public Class TiCommitsDAL
                 ' it.
                 Dim searchBy As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_tiCommit, searchBy)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     retResult = Get_Field_Values()
                 End If
             End If
@@ -218,19 +218,19 @@ Public Class TiCommitsDAL
 
                 _retCode = _dbEngine.SeekDatabase(_tiCommit, Me._fileNo, fileNo)
                 ' A nonzero seek result means no record has this key.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_tiCommit)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo)
                         _retCode = _dbEngine.AddRecordFinish(_tiCommit)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             retVal = True
                         End If
                     End If
                 ElseIf _dbEngine.LockTheRecord(_tiCommit) Then
                     Set_Field_Values(entItem, fileNo)
                     _retCode = _dbEngine.UnlockTheRecord(_tiCommit)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         retVal = True
                     End If
                 End If
