@@ -191,7 +191,7 @@ Public Class TiEndorsementsDAL
             _retCode = _dbEngine.FindDatabase(_tiEndorsements, searchBy)
             ' FindDatabase places the table on the first match and FindDatabaseNext on each
             ' following one. Any nonzero code ends the loop, and no match gives an empty list.
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 Dim bureauItem = Get_Field_Values()
                 If bureauItem IsNot Nothing Then
                     tiEndorsements.Add(bureauItem)
@@ -237,10 +237,10 @@ Public Class TiEndorsementsDAL
                 ' An endorsement without a name is not stored, and the method returns False.
                 If Not String.IsNullOrWhiteSpace(entItem.ENDNAME) Then
                     _retCode = _dbEngine.AddRecordStart(_tiEndorsements)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem, fileNo.ToUpper())
                         _retCode = _dbEngine.AddRecordFinish(_tiEndorsements)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             retVal = True
                         End If
                     End If
