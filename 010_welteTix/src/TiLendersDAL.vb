@@ -383,7 +383,7 @@ Public Class TiLendersDAL
                 _retCode = _dbEngine.AddRecordStart(_tiLenders)
                 Set_Field_Values(entItem, fileNo)
                 _retCode = _dbEngine.AddRecordFinish(_tiLenders)
-                If _retCode = 0 Then AddRecord = True
+                If _retCode = DbRoutines.RetCode.Success Then AddRecord = True
             End If
         Catch ex As Exception
             Throw
@@ -404,7 +404,7 @@ Public Class TiLendersDAL
                 _dbEngine.SelectTag(_tiLenders, "FILENO")
                 Dim strSeek As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_tiLenders, strSeek)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     ' The record is copied into the TILENDER before the Finally block closes the
                     ' table, so the returned object does not depend on the handle.
                     Return Get_Field_Values()
@@ -433,20 +433,20 @@ Public Class TiLendersDAL
             If OpenDatabase() Then
                 _dbEngine.SelectTag(_tiLenders, "FILENO")
                 _retCode = _dbEngine.SeekDatabase(_tiLenders, _fileNo, fileNo)
-                If _retCode = 0 Then   'Record found, update it
+                If _retCode = DbRoutines.RetCode.Success Then   'Record found, update it
                     ' When the lock is refused, nothing is written and the result stays False.
                     If _dbEngine.LockTheRecord(_tiLenders) Then
                         Set_Field_Values(entItem, fileNo)
                         ' The fields are written between the lock and this unlock, and only the
                         ' unlock's return code decides success.
                         _retCode = _dbEngine.UnlockTheRecord(_tiLenders)
-                        If _retCode = 0 Then UpdateRecord = True
+                        If _retCode = DbRoutines.RetCode.Success Then UpdateRecord = True
                     End If
                 Else    'Record not found, add a new one
                     _retCode = _dbEngine.AddRecordStart(_tiLenders)
                     Set_Field_Values(entItem, fileNo)
                     _retCode = _dbEngine.AddRecordFinish(_tiLenders)
-                    If _retCode = 0 Then UpdateRecord = True
+                    If _retCode = DbRoutines.RetCode.Success Then UpdateRecord = True
                 End If
             End If
         Catch ex As Exception
@@ -469,7 +469,7 @@ Public Class TiLendersDAL
                 ' same lookup GetRecord uses.
                 Dim strSeek As String = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_tiLenders, strSeek)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     If _dbEngine.LockTheRecord(_tiLenders) Then
                         _dbEngine.SetFieldValue(_policyNo, policyNo, 0)
                         _retCode = _dbEngine.UnlockTheRecord(_tiLenders)
