@@ -481,7 +481,7 @@ Public Class TiOwnersDAL
 
                 _retCode = _dbEngine.AddRecordFinish(_tiOwners)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     isAdded = True
                 End If
             End If
@@ -525,7 +525,7 @@ Public Class TiOwnersDAL
 
                 _retCode = _dbEngine.FindDatabase(_tiOwners, searchString)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
 
 
                     entTiOwner = Get_Field_Values()
@@ -563,7 +563,7 @@ Public Class TiOwnersDAL
 
                 _retCode = _dbEngine.SeekDatabase(_tiOwners, _fileNo, fileNo)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     ' Fields are written only while the record is locked. The return value depends
                     ' on UnlockTheRecord, not on the writes.
                     If _dbEngine.LockTheRecord(_tiOwners) Then
@@ -572,7 +572,7 @@ Public Class TiOwnersDAL
 
                         _retCode = _dbEngine.UnlockTheRecord(_tiOwners)
 
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             isUpdated = True
                         End If
                     End If
@@ -585,7 +585,7 @@ Public Class TiOwnersDAL
 
                     _retCode = _dbEngine.AddRecordFinish(_tiOwners)
 
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         isUpdated = True
                     End If
                 End If
@@ -623,7 +623,7 @@ Public Class TiOwnersDAL
                 searchString = _dbEngine.PadSearch(_fileNo, fileNo)
                 _retCode = _dbEngine.FindDatabase(_tiOwners, searchString)
 
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     If _dbEngine.LockTheRecord(_tiOwners) Then
 
                         ' The policy number is written as given, with no upper-casing, unlike the
