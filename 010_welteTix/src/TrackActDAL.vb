@@ -101,7 +101,7 @@ Public Class TrackActDAL
 
 			' A return code of 0 means the current record matches. FindDatabaseNext keeps the loop
 			' on the same key.
-			While _retCode = 0
+			While _retCode = DbRoutines.RetCode.Success
 				If (_dbEngine.IsRecordDeleted(_trackAct)) Then
 					GoTo NextTrack
 				End If
@@ -195,7 +195,7 @@ NextTrack:
 			_dbEngine.SelectTag(_trackAct, "TACTEDDATE")
 			_retCode = _dbEngine.FindDatabase(_trackAct, "        ")
 
-			While _retCode = 0
+			While _retCode = DbRoutines.RetCode.Success
 				If (_dbEngine.IsRecordDeleted(_trackAct)) Then
 					GoTo NextTrack
 				End If
@@ -332,18 +332,18 @@ NextTrack:
 				_retCode = _dbEngine.FindDatabase(_trackAct, searchString)
 				' When there is no match a new record is added. Otherwise the found record is
 				' locked and overwritten.
-				If _retCode <> 0  Then
+				If _retCode <> DbRoutines.RetCode.Success  Then
 					_retCode = _dbEngine.AddRecordStart(_trackAct)
-					If _retCode = 0 Then
+					If _retCode = DbRoutines.RetCode.Success Then
 						Set_Field_Values(entItem, fileNo)
 						_retCode = _dbEngine.AddRecordFinish(_trackAct)
-						If _retCode = 0 Then success = True
+						If _retCode = DbRoutines.RetCode.Success Then success = True
 					End If
 				Else
 					If _dbEngine.LockTheRecord(_trackAct) Then
 						Set_Field_Values(entItem, fileNo)
 						_retCode = _dbEngine.UnlockTheRecord(_trackAct)
-						If _retCode = 0 Then success = True
+						If _retCode = DbRoutines.RetCode.Success Then success = True
 					End If
 				End If
 			End If
