@@ -85,7 +85,7 @@ Public Class TrackMstrDAL
             _dbEngine.SelectTag(_trackMstr, "TRAKNAME")
 
             _retCode = _dbEngine.TopDatabase(_trackMstr)
-            Do While (_retCode = 0)
+            Do While (_retCode = DbRoutines.RetCode.Success)
                 Dim entItem As TRACKMSTR = Get_Field_Values()
                 If Not entItem Is Nothing Then
                     items.Add(entItem)
@@ -113,7 +113,7 @@ Public Class TrackMstrDAL
             ' The code is padded to the TRAKCODE field width to form a full index key.
             Dim accessStr As String = _dbEngine.PadSearch(_trakCode, trackCode)
             _retCode = _dbEngine.FindDatabase(_trackMstr, accessStr)
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 items = Get_Field_Values()
             Else
                 items = New TRACKMSTR
