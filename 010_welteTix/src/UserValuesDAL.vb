@@ -58,7 +58,7 @@ Public Class UserValuesDAL
             Dim searchText As String = _dbEngine.PadSearch(_fileNo, fileNo)
             _retCode = _dbEngine.FindDatabase(_userValues, searchText)
             ' A return code of 0 means a match; any other value ends the loop.
-            While _retCode = 0
+            While _retCode = DbRoutines.RetCode.Success
                 Dim uv As ccLink.UserValue = Get_Field_Values()
                 If Not uv Is Nothing Then userValues.Add(uv)
                 ' Get the next one 
