@@ -234,7 +234,7 @@ Public Class UwCodesDAL
             Dim sKey As String = Me._dbEngine.PadSearch(Me._dbEngine.GetFieldPointer(Me._uwCodes, "MUWCODE"), uwCode)
             _retCode = Me._dbEngine.FindDatabase(Me._uwCodes, sKey)
             ' Only a return code of 0 is treated as a match.
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 rtnStr = Me._dbEngine.GetFieldValue_String(Me._dbEngine.GetFieldPointer(Me._uwCodes, "UWNAME"))
             End If
         Catch ex As Exception
@@ -262,7 +262,7 @@ Public Class UwCodesDAL
             ' the key passed to FindDatabase.
             sKey = Me._dbEngine.PadSearch(Me._dbEngine.GetFieldPointer(Me._uwCodes, "MUWCODE"), uwCode) & Me._dbEngine.PadSearch(Me._dbEngine.GetFieldPointer(Me._uwCodes, "UWSTUSE"), uwState) & Me._dbEngine.PadSearch(Me._dbEngine.GetFieldPointer(Me._uwCodes, "UWAREA"), uwArea)
             _retCode = Me._dbEngine.FindDatabase(Me._uwCodes, sKey)
-            If _retCode = 0 Then
+            If _retCode = DbRoutines.RetCode.Success Then
                 rtnStr = Me._dbEngine.GetFieldValue_String(Me._dbEngine.GetFieldPointer(Me._uwCodes, "UWAGNTCODE"))
 
                 ' An empty agent code on a found record counts the same as not found, so the next,
@@ -271,7 +271,7 @@ Public Class UwCodesDAL
                     ' Second try: code plus state, with no area.
                     sKey = Me._dbEngine.PadSearch(Me._dbEngine.GetFieldPointer(Me._uwCodes, "MUWCODE"), uwCode) & Me._dbEngine.PadSearch(Me._dbEngine.GetFieldPointer(Me._uwCodes, "UWSTUSE"), uwState)
                     _retCode = Me._dbEngine.FindDatabase(Me._uwCodes, sKey)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         rtnStr = Me._dbEngine.GetFieldValue_String(Me._dbEngine.GetFieldPointer(Me._uwCodes, "UWAGNTCODE"))
 
                         If rtnStr = String.Empty Then
@@ -279,7 +279,7 @@ Public Class UwCodesDAL
                             ' the caller gets an empty string.
                             sKey = Me._dbEngine.PadSearch(Me._dbEngine.GetFieldPointer(Me._uwCodes, "MUWCODE"), uwCode)
                             _retCode = Me._dbEngine.FindDatabase(Me._uwCodes, sKey)
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 rtnStr = Me._dbEngine.GetFieldValue_String(Me._dbEngine.GetFieldPointer(Me._uwCodes, "UWAGNTCODE"))
                             End If
                         End If
