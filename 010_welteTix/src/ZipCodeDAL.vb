@@ -116,10 +116,10 @@ Public Class ZipCodeDAL
         Try
             If OpenDatabase() = True Then
                 _retCode = _dbEngine.AddRecordStart(_zipCodes)
-                If _retCode = 0 Then
+                If _retCode = DbRoutines.RetCode.Success Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.AddRecordFinish(_zipCodes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         AddRecord = True
                     End If
                 End If
@@ -149,8 +149,8 @@ Public Class ZipCodeDAL
                 ' up with the compound key.
                 Dim searchString As String = _dbEngine.PadSearch(_state, state) & _dbEngine.PadSearch(_county, County)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
-                Do While _retCode = 0
-                    If _retCode = 0 Then
+                Do While _retCode = DbRoutines.RetCode.Success
+                    If _retCode = DbRoutines.RetCode.Success Then
                         If Not _dbEngine.DeleteRecord(_zipCodes) Then Exit Do
                     End If
                     ' The search starts again from the beginning after each delete. The loop
@@ -179,8 +179,8 @@ Public Class ZipCodeDAL
                 Dim searchString As String = _dbEngine.PadSearch(_state, state) & _dbEngine.PadSearch(_county, County) &
                                              _dbEngine.PadSearch(_city, City)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
-                Do While _retCode = 0
-                    If _retCode = 0 Then
+                Do While _retCode = DbRoutines.RetCode.Success
+                    If _retCode = DbRoutines.RetCode.Success Then
                         If Not _dbEngine.DeleteRecord(_zipCodes) Then Exit Do
                     End If
                     _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
@@ -208,7 +208,7 @@ Public Class ZipCodeDAL
                 Dim searchString As String = _dbEngine.PadSearch(_state, state) & _dbEngine.PadSearch(_county, County) &
                                              _dbEngine.PadSearch(_city, City)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     ' Exact string comparison against the stored ZIP value.
                     If Get_Field_Values.ZIP = Zip Then
                         If Not _dbEngine.DeleteRecord(_zipCodes) Then Exit Do
@@ -238,8 +238,8 @@ Public Class ZipCodeDAL
                 _dbEngine.SelectTag(_zipCodes, "STCITY")
                 Dim searchString As String = _dbEngine.PadSearch(_state, state)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
-                Do While _retCode = 0
-                    If _retCode = 0 Then
+                Do While _retCode = DbRoutines.RetCode.Success
+                    If _retCode = DbRoutines.RetCode.Success Then
                         If Not _dbEngine.DeleteRecord(_zipCodes) Then Exit Do
                     End If
                     _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
@@ -265,7 +265,7 @@ Public Class ZipCodeDAL
                 _dbEngine.SelectTag(_zipCodes, "STCNTYCITY")
                 Dim searchString As String = _dbEngine.PadSearch(_state, state)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim zipcode = Get_Field_Values()
                     If zipcode IsNot Nothing Then
                         GetRecord.Add(zipcode)
@@ -294,7 +294,7 @@ Public Class ZipCodeDAL
             If OpenDatabase() = True Then
                 _dbEngine.SelectTag(_zipCodes, "STCNTYCITY")
                 _retCode = _dbEngine.TopDatabase(_zipCodes)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim zipcode = Get_Field_Values()
                     If zipcode IsNot Nothing Then
                         GetRecord.Add(New Tuple(Of String, String)(zipcode.STATE, zipcode.COUNTY))
@@ -322,7 +322,7 @@ Public Class ZipCodeDAL
                 _dbEngine.SelectTag(_zipCodes, "STCNTYCITY")
                 Dim searchString As String = _dbEngine.PadSearch(_state, state) & _dbEngine.PadSearch(_county, county)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim zipcode = Get_Field_Values()
                     If zipcode IsNot Nothing Then
                         GetRecord.Add(zipcode)
@@ -352,7 +352,7 @@ Public Class ZipCodeDAL
                 Dim searchString As String = _dbEngine.PadSearch(_state, state) & _dbEngine.PadSearch(_county, county) &
                                              _dbEngine.PadSearch(_city, city)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim zipcode = Get_Field_Values()
                     If zipcode IsNot Nothing Then
                         GetRecord.Add(zipcode)
@@ -380,7 +380,7 @@ Public Class ZipCodeDAL
                 _dbEngine.SelectTag(_zipCodes, "ZIP")
                 Dim searchString As String = _dbEngine.PadSearch(_zip, zip)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim zipcode = Get_Field_Values()
                     If zipcode IsNot Nothing Then
                         GetRecordByZip.Add(zipcode)
@@ -412,19 +412,19 @@ Public Class ZipCodeDAL
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                 ' A non-zero return code from FindDatabase is taken to mean the zip is not
                 ' present.
-                If _retCode <> 0 Then
+                If _retCode <> DbRoutines.RetCode.Success Then
                     _retCode = _dbEngine.AddRecordStart(_zipCodes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         Set_Field_Values(entItem)
                         _retCode = _dbEngine.AddRecordFinish(_zipCodes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateRecord = True
                         End If
                     End If
                 ElseIf _dbEngine.LockTheRecord(_zipCodes) Then
                     Set_Field_Values(entItem)
                     _retCode = _dbEngine.UnlockTheRecord(_zipCodes)
-                    If _retCode = 0 Then
+                    If _retCode = DbRoutines.RetCode.Success Then
                         UpdateRecord = True
                     End If
                 End If
@@ -451,14 +451,14 @@ Public Class ZipCodeDAL
                                              _dbEngine.PadSearch(_county, "District of Columbia")
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
                 _retCode = _dbEngine.FindDatabase(_zipCodes, searchString)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     If _dbEngine.LockTheRecord(_zipCodes) Then
                         Dim zipcode = Get_Field_Values()
                         zipcode.STATE = "D.C."
                         Set_Field_Values(zipcode)
 
                         _retCode = _dbEngine.UnlockTheRecord(_zipCodes)
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             UpdateZipsForDC = True
                         End If
                     End If
