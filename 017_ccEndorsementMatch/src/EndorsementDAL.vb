@@ -167,7 +167,7 @@ Public Class EndorsementDAL
                 _retCode = _dbEngine.FindDatabase(_endorsemnt, key)
 
                 ' A return code of 0 means a record was found. Any other value ends the loop.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As Endorsement = Get_Field_Values()
                     If Not entItem Is Nothing Then
                         entItems.Add(entItem)
@@ -199,7 +199,7 @@ Public Class EndorsementDAL
                 ' Starts at the first record in tag order and moves forward one record at a time.
                 _retCode = _dbEngine.TopDatabase(_endorsemnt)
 
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     Dim entItem As Endorsement = Get_Field_Values()
                     If Not entItem Is Nothing Then
                         entItems.Add(entItem)
@@ -233,11 +233,11 @@ Public Class EndorsementDAL
                         Dim key As String = _dbEngine.PadSearch(_id, entItem.ID)
                         _retCode = _dbEngine.FindDatabase(_endorsemnt, key)
 
-                        If _retCode = 0 AndAlso _dbEngine.LockTheRecord(_endorsemnt) = True Then
+                        If _retCode = DbRoutines.RetCode.Success AndAlso _dbEngine.LockTheRecord(_endorsemnt) = True Then
                             Set_Field_Values(entItem)
                             _retCode = _dbEngine.UnlockTheRecord(_endorsemnt)
 
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 status = True
                             End If
                         End If
@@ -250,11 +250,11 @@ Public Class EndorsementDAL
 
                         _retCode = _dbEngine.AddRecordStart(_endorsemnt)
 
-                        If _retCode = 0 Then
+                        If _retCode = DbRoutines.RetCode.Success Then
                             Set_Field_Values(entItem)
                             _retCode = _dbEngine.AddRecordFinish(_endorsemnt)
 
-                            If _retCode = 0 Then
+                            If _retCode = DbRoutines.RetCode.Success Then
                                 status = True
                             End If
                         End If
@@ -281,7 +281,7 @@ Public Class EndorsementDAL
                 _retCode = _dbEngine.FindDatabase(_endorsemnt, key)
                 ' Each pass finds again with the same key after deleting, so every record that
                 ' shares the key is removed, not just the first.
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     _dbEngine.DeleteRecord(_endorsemnt)
                     status = True
                     _retCode = _dbEngine.FindDatabase(_endorsemnt, key)
@@ -310,7 +310,7 @@ Public Class EndorsementDAL
                 _dbEngine.SelectTag(_endorsemnt, "UWCODE")
                 Dim key As String = _dbEngine.PadSearch(_uwCode, UWCode) & _dbEngine.PadSearch(_state, uwState) & _dbEngine.PadSearch(_area, uwArea)
                 _retCode = _dbEngine.FindDatabase(_endorsemnt, key)
-                Do While _retCode = 0
+                Do While _retCode = DbRoutines.RetCode.Success
                     _dbEngine.DeleteRecord(_endorsemnt)
                     status = True
                     _retCode = _dbEngine.FindDatabase(_endorsemnt, key)
