@@ -1,5 +1,5 @@
-// Contract types that the generated files here name (as member types or KnownType) but that stood
-// nowhere in the first commit. Written for the build in the style of their neighbours: the same
+// Contract types that the generated files here name (as member types or KnownType), in the style
+// of their neighbours: the same
 // contract namespace, derived from BaseDataContract as BaseDataContract's KnownType list says, a
 // list wrapper holding its items, and no other members, since no code reads or writes any; what
 // a peer sends beyond that is kept in ExtensionData.

@@ -1,5 +1,5 @@
-// MISMO 3.2 contract types that the generated files here and in services/ name but that stood
-// nowhere in the first commit. Written for the build in the style of their neighbours (same
+// MISMO 3.2 contract types that the generated files here and in services/ name, in the style of
+// their neighbours (same
 // contract namespace, IExtensibleDataObject), with the members the code reads and writes: the
 // MESSAGE > DEAL_SETS > DEAL_SET > DEALS path that RateAndFee reads, and the party's individual,
 // legal entity, name, contact points and role that welteTix and the helpers build and read. The
