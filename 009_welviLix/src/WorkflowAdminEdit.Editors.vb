@@ -1,8 +1,7 @@
 Imports welviLix.WF
 Imports Telerik.WinControls.UI
 
-' The two grid handlers that WorkflowAdminEdit's constructor attaches and that stood nowhere,
-' written from the grid's columns and the form's data.
+' The two grid handlers that WorkflowAdminEdit's constructor attaches.
 Partial Public Class WorkflowAdminEdit
 
     ''' <summary>
