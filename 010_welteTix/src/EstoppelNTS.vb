@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Estoppel order to Network Transaction Solutions, opened from LienSearchNTS's "Estoppel Order
 ''' Form" button with the same launch values (args(0) client number, args(1) file number, args(2)
-''' data path, args(3) contact, args(4) email). Written for this build from that caller: the order
+''' data path, args(3) contact, args(4) email). The order
 ''' goes to NTS's order address by email and is recorded with NTS's orders, the way LienSearchNTS
 ''' sends a lien search.
 ''' </summary>

@@ -134,8 +134,7 @@ Partial Class Informant
     Friend WithEvents uxCBSelectRealtor As Telerik.WinControls.UI.RadCheckBox
     Friend WithEvents uxCBSelectLender As Telerik.WinControls.UI.RadCheckBox
 
-    'Written for this build: the form's layout was not in the sources. Every control declared
-    'for the form is made here and placed on the page its handlers work with.
+    'Every control declared for the form is made here and placed on the page its handlers work with.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

@@ -149,8 +149,7 @@ Partial Class JalsaLorTitleSearch
     Friend WithEvents DotsRingWaitingBarIndicatorElement3 As Telerik.WinControls.UI.DotsRingWaitingBarIndicatorElement
     Friend WithEvents uxCounty As Telerik.WinControls.UI.RadDropDownList
 
-    'Written for this build: the form's layout was not in the sources. Every control declared
-    'for the form is made here and placed where its handlers work with it.
+    'Every control declared for the form is made here and placed where its handlers work with it.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

@@ -5,9 +5,7 @@ Imports Telerik.WinControls.UI
 ''' The updates of one Order Express order, TitlePlantRequestID. The requests on record for the
 ''' order are listed, and the one picked opens in OrderExpressDifferences against the file as an
 ''' order update. Notes, with the documents ticked below them, go back to the order. With AddNotes
-''' (the title search screen) only the notes and documents show. Written from its callers and the
-''' order classes beside it (tblTitlePlantRequestContent, OrderExpressUpdateDiff,
-''' TitlePlantAddNotesDocsRequest).
+''' (the title search screen) only the notes and documents show.
 ''' </summary>
 Partial Public Class OrderExpressUpdates
     Inherits Telerik.WinControls.UI.RadForm

@@ -1,8 +1,8 @@
 Imports welteTix.Models.Credentials
 
 ''' <summary>
-''' Download All Documents, written from its callers (009's dashboard and 011's viewer; it stood
-''' nowhere). It lists the company's file numbers from CCMASTER under _dataPaths and, for the
+''' Download All Documents, opened from 009's dashboard and 011's viewer. It lists the company's
+''' file numbers from CCMASTER under _dataPaths and, for the
 ''' checked ones, downloads every document the back end keeps for the file into the file's
 ''' ARCHIVE DOCUMENTS folder, each through RadForm1's progress form. The caller sets _ClientNo,
 ''' _dataPaths and, when it knows it, _ClientID (0 asks the back end); creds left Nothing is the

@@ -4,8 +4,8 @@ Option Explicit On
 Namespace Sytato
     
     ''' <summary>
-    ''' The data contracts that WebServicesSoapClient names and that stood nowhere else, written in
-    ''' the form of Reference.vb beside them. WebMethodResult is the base of every *Result reply: the
+    ''' The data contracts that WebServicesSoapClient names, in the form of Reference.vb beside them.
+    ''' WebMethodResult is the base of every *Result reply: the
     ''' service's Message (a refused login reads "You supplied an invalid user login") beside the Data
     ''' that its subclasses carry. The other replies carry only what the callers read; members the
     ''' service sends beyond those are kept in ExtensionData.

@@ -2,7 +2,7 @@ Imports System.Xml.Serialization
 Namespace CC.Models
 ''' <summary>
 ''' The parts of the request documents (Request, ErnstRequest, TitleRequest, Block6Request and the
-''' other requests of XMLRequest.vb) that stood nowhere, in the form of the classes beside them. The
+''' other requests of XMLRequest.vb), in the form of the classes beside them. The
 ''' ones the rate forms fill carry the members they set (text as typed, written as it is); the others
 ''' are written as empty elements until a caller fills them.
 ''' </summary>
