@@ -365,7 +365,7 @@ Public Class CombineDocumentsForm
 
     ''' <summary>
     ''' The Add command (and a double click) moves every selected available document to the end of
-    ''' the selection. Written here: New hooks it up and it stood nowhere. Opened marks a document
+    ''' the selection; New hooks it up. Opened marks a document
     ''' as taken, so it greys out and is not added twice; removing it from the selection clears it.
     ''' </summary>
     Private Sub uxDocsAll_CommandCellClick(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs)
