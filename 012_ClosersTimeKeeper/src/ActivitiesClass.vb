@@ -1,4 +1,4 @@
-' Written from its callers (Maintenance, Reporting1): one time entry of TsData as the grid and the
+' One time entry of TsData as the grids of Maintenance and Reporting1 and the
 ' report show it, with the names of its activity, group and operator looked up.
 Public Class ActivitiesClass
     Public Property DataId As Integer

@@ -1,4 +1,4 @@
-' Written from its callers (012's Main; 009 and 011 compile this same file): the program's splash and About box. Main shows it while it
+' The program's splash and About box (009 and 011 compile this same file). Main shows it while it
 ' loads, closes it once Main is shown, and opens it as a dialog from the About button.
 Public Class RadAboutBox1
     Inherits Telerik.WinControls.UI.RadForm
