@@ -1,5 +1,5 @@
 ''' <summary>
-''' The choices the dialogs name and that stood nowhere, written from their callers. The numbers are
+''' The choices the dialogs name. The numbers are
 ''' this code's; each caller compares only names of one enum with each other.
 ''' </summary>
 Public Module Closers_Choice_Types

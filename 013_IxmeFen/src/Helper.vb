@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Xml.Serialization
 
 ''' <summary>
-''' The dialogs' Helper calls, which stood nowhere in 013, written from their callers: the BrariZa
+''' The dialogs' Helper calls: the BrariZa
 ''' web API (handed on to welteTix's APIFunctions.CallBrariZaAPI, which reads the BrariZaAPI
 ''' appSetting), the state lists (welteTix's StateRoutinesClass) and the request serialization.
 ''' </summary>

@@ -2,8 +2,8 @@ Imports CALMENO.BLL
 Imports CALMENO.DAL.EDMX
 
 ''' <summary>
-''' The part of MergeDocumentVariables that stood nowhere, written from its callers in gv,
-''' CheckVariable and HandleCards: the value of one variable, put in place of the variable's text.
+''' The part of MergeDocumentVariables that gv, CheckVariable and HandleCards call: the value of one
+''' variable, put in place of the variable's text.
 ''' </summary>
 Partial Public Class MergeDocumentVariables
 

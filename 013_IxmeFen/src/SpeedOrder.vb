@@ -1,6 +1,6 @@
 ''' <summary>
-''' The speed order dialog StartProgram.SpeedOrder opens (it stood nowhere; written from that caller,
-''' which empties FileInfo.Instance.Properties and BSINFO, shows this dialog and answers with the
+''' The speed order dialog StartProgram.SpeedOrder opens (that caller empties
+''' FileInfo.Instance.Properties and BSINFO, shows this dialog and answers with the
 ''' first property and every BSINFO entry): the property's address, county and parcel and up to two
 ''' sellers. OK adds them to FileInfo (sellers with BSFLAG "S"); Cancel adds nothing. With the
 ''' client's ShowSpeedOrderDataInCaps the entries are kept in capitals.

@@ -1,8 +1,8 @@
 Imports CALMENO.BLL
 
 ''' <summary>
-''' The address book card editor that frmAddressBookSelector and frmUWLenderAgentCustomer open (it
-''' stood nowhere; written from those callers): selectedCard is the card edited; with Addnew a new
+''' The address book card editor that frmAddressBookSelector and frmUWLenderAgentCustomer open:
+''' selectedCard is the card edited; with Addnew a new
 ''' card is made in the address book group named by group. Save writes the card through CardsBLL
 ''' (which adds a card whose quick name is new) and keeps it in selectedCard; Cancel leaves it.
 ''' </summary>

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The input box MergeDocumentVariables.CCInputBox shows (it stood nowhere; written from that
-''' caller): the prompt and caption it is given, a box holding sDefault, OK and Cancel. OK checks
+''' The input box MergeDocumentVariables.CCInputBox shows: the prompt and caption it is given, a
+''' box holding sDefault, OK and Cancel. OK checks
 ''' the answer against iDataType (1 date, 2 integer, 3 text, 4 decimal) and keeps it in answer;
 ''' Cancel or closing the window sets bCancel.
 ''' </summary>

@@ -1,8 +1,8 @@
 Imports CALMENO.BLL
 
 ''' <summary>
-''' The post-closing dialog StartProgram.PostClose opens (it stood nowhere; written from that caller,
-''' which loads the file's master, lender and owner policies and properties into FileInfo first):
+''' The post-closing dialog StartProgram.PostClose opens (that caller loads the file's master,
+''' lender and owner policies and properties into FileInfo first):
 ''' the lender's and the owner's policy number, issue date, recorded instrument, recording date,
 ''' book and page. Save writes both policies back through TILendersBLL/TIOwnersBLL and lists the
 ''' saved values in FileInfo.Instance.response.SaveValues; Cancel changes nothing.

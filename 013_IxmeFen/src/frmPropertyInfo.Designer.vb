@@ -49,8 +49,7 @@ Partial Class frmPropertyInfo
     Public WithEvents lblSubcondoSort As Telerik.WinControls.UI.RadLabel
     Public WithEvents _lblPropertyAddress_7 As Telerik.WinControls.UI.RadLabel
     Public WithEvents _lblPropertyAddress_8 As Telerik.WinControls.UI.RadLabel
-    ' The first commit's Designer files held only the fields: InitializeComponent is written here,
-    ' every control created and placed in the frame the code fills it from.
+    ' Every control is created here and placed in the frame the code fills it from.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

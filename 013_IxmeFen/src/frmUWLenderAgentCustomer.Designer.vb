@@ -118,8 +118,8 @@ Partial Class frmUWLenderAgentCustomer
     Friend WithEvents cmdFinished As Telerik.WinControls.UI.RadButton
     Friend WithEvents RadButton1 As Telerik.WinControls.UI.RadButton
     Friend WithEvents BrariZaMenu1 As BrariZaMenu
-    ' The first commit's Designer held only the fields: the constructor and InitializeComponent
-    ' are written here, every control created and placed in the frame the code fills it from.
+    ' The constructor and InitializeComponent: every control is created here and placed in the
+    ' frame the code fills it from.
     Public Sub New()
         InitializeComponent()
     End Sub

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The part of frmUWLenderAgentCustomer that stood nowhere, written from its caller in Load.
+''' The part of frmUWLenderAgentCustomer that Load calls.
 ''' </summary>
 Partial Friend Class frmUWLenderAgentCustomer
 

@@ -2,8 +2,8 @@ Imports System.Xml.Serialization
 
 Namespace Model.Response
 ''' <summary>
-''' The parts of the rate service's reply (Response and the classes beside it) that stood nowhere, in
-''' the form of the classes beside them. The ones the rate form reads carry the members it reads; the
+''' The parts of the rate service's reply (Response and the classes beside it), in the form of the
+''' classes beside them. The ones the rate form reads carry the members it reads; the
 ''' others are read as empty elements (their content is skipped).
 ''' </summary>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.6.1055.0"), _
