@@ -4,7 +4,7 @@ Partial Public Class ccData
 
     ''' <summary>
     ''' Opens the DocuSign screen for the file in args (0 client no, 1 file no, 2 data path), as
-    ''' ShowNexsys opens Nexsys's (written from 011's caller; nothing opened DocuSign): the ids from
+    ''' ShowNexsys opens Nexsys's: the ids from
     ''' the back end, the link credentials and any stored DocuSign collaboration credentials (the
     ''' screen hides the partner login when there are none), the file's tables.
     ''' </summary>
