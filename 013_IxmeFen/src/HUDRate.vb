@@ -1,5 +1,5 @@
 ''' <summary>
-''' The rate lookup's result rows, written from frmErnstRates: a settlement-charge line (HUDRate,
+''' The rate lookup's result rows that frmErnstRates shows: a settlement-charge line (HUDRate,
 ''' shown in rgHudData) and a closing-disclosure fee (CFPBRate).
 ''' </summary>
 Public Class HUDRate
