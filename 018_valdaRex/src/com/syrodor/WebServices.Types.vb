@@ -11,8 +11,8 @@ Imports System.Xml.Serialization
 Namespace com.syrodor
     
     ''' <summary>
-    ''' The types of this web reference that WebServices names and that stand nowhere else, written
-    ''' from the proxy's signatures and from what SytatoConnect reads (see the README). Each
+    ''' The types of this web reference that WebServices names, as the proxy's signatures and
+    ''' SytatoConnect use them (see the README). Each
     ''' class carries only the members that this library reads or passes on; the XML reader
     ''' skips any other element the service sends.
     ''' </summary>
