@@ -5,9 +5,9 @@ Imports IxmeFen
 ''' documents (Speed Text's attachment).
 ''' </summary>
 <Collection("Forms")>
-Public Class UnservedRoutes2Tests
+Public Class CloudDocumentsRoutesTests
 
-    Public Class Routes2Job
+    Public Class CloudDocumentsJob
         Inherits IxmeFenRoutesTests.IxmeFenJob
 
         ''' <summary>Closing file CC-1 of client 1007 in the back end; its CCMasterID.</summary>
@@ -34,7 +34,7 @@ Public Class UnservedRoutes2Tests
     Public Sub SpeedTextAttachesACloudDocumentsBytes()
         Using storage As New Azurite(5741), backEnd As New BackEndStandIn(5742, storage.Port)
             backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
-            Dim job = backEnd.Job(Of Routes2Job)()
+            Dim job = backEnd.Job(Of CloudDocumentsJob)()
             job.Start(backEnd.Company)
             Dim ccMasterId = job.SaveFile()
             backEnd.Put("documents", "1", $"{{ ""DocumentID"": 1, ""ClientID"": 7, ""CCMasterId"": {ccMasterId}, ""DocumentName"": ""deed.pdf"", ""DocumentExtn"": ""pdf"", ""FileSize"": 9 }}")
