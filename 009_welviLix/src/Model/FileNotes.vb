@@ -91,7 +91,7 @@ Public Class FileNotes
 				_dbEngine.SetFieldValue(_noteType, .NOTETYPE)
 				_dbEngine.SetFieldValue(_key, .KEY)
 				_dbEngine.SetFieldValue(_noteDesc, .NOTEDESC)
-				_dbEngine.SetFieldValue(_text, .TEXT, 2)
+				_dbEngine.SetFieldValue(_text, .TEXT, Enums.FieldType.Memo)
 			End With
 		Catch ex As Exception
 			Throw
