@@ -175,20 +175,20 @@ Public Class JudgmentsDAL
             If (_retCode = DbRoutines.RetCode.Success) Then
                 ' The last argument matches the read side: 0 for string fields, 1 for dates, 2 for
                 ' memos.
-                _dbEngine.SetFieldValue(_judgFileNo, fileNo, 0)
+                _dbEngine.SetFieldValue(_judgFileNo, fileNo, Enums.FieldType.Character)
                 _dbEngine.SetFieldValue(_judgIdent, _judgId)
-                _dbEngine.SetFieldValue(_judgPlain, judgment.JUDGPLAIN, 2)
-                _dbEngine.SetFieldValue(_judgDefend, judgment.JUDGDEFEND, 2)
-                _dbEngine.SetFieldValue(_judgType, judgment.JUDGTYPE, 0)
+                _dbEngine.SetFieldValue(_judgPlain, judgment.JUDGPLAIN, Enums.FieldType.Memo)
+                _dbEngine.SetFieldValue(_judgDefend, judgment.JUDGDEFEND, Enums.FieldType.Memo)
+                _dbEngine.SetFieldValue(_judgType, judgment.JUDGTYPE, Enums.FieldType.Character)
                 ' Null amounts and dates are left unwritten.
                 If (judgment.JUDGAMOUNT.HasValue) Then _dbEngine.SetFieldValue(_judgAmount, CDbl(judgment.JUDGAMOUNT.Value))
-                _dbEngine.SetFieldValue(_judgBkPg, judgment.JUDGBKPG, 0)
+                _dbEngine.SetFieldValue(_judgBkPg, judgment.JUDGBKPG, Enums.FieldType.Character)
                 ' Dates are stored as MM/dd/yyyy text, which the reader parses back.
-                If (judgment.JUDGDATE.HasValue) Then _dbEngine.SetFieldValue(_judgDate, judgment.JUDGDATE.Value.ToString("MM/dd/yyyy"), 1)
-                If (judgment.JUDGRECDAT.HasValue) Then _dbEngine.SetFieldValue(_judgRecDat, judgment.JUDGRECDAT.Value.ToString("MM/dd/yyyy"), 1)
-                _dbEngine.SetFieldValue(_judgNumber, judgment.JUDGNUMBER, 0)
-                _dbEngine.SetFieldValue(_judgInfo, judgment.JUDGINFO, 2)
-                _dbEngine.SetFieldValue(_judgPage, judgment.JUDGPAGE, 0)
+                If (judgment.JUDGDATE.HasValue) Then _dbEngine.SetFieldValue(_judgDate, judgment.JUDGDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
+                If (judgment.JUDGRECDAT.HasValue) Then _dbEngine.SetFieldValue(_judgRecDat, judgment.JUDGRECDAT.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
+                _dbEngine.SetFieldValue(_judgNumber, judgment.JUDGNUMBER, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_judgInfo, judgment.JUDGINFO, Enums.FieldType.Memo)
+                _dbEngine.SetFieldValue(_judgPage, judgment.JUDGPAGE, Enums.FieldType.Character)
                 _retCode = _dbEngine.AddRecordFinish(_judgments)
             End If
         Next
