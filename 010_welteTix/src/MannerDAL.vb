@@ -43,7 +43,7 @@ Public Class MannerDAL
     Private Sub Set_Field_Values(ByVal entItem As Manner)
         Try
             With entItem
-                _dbEngine.SetFieldValue(_manner, .manner, 0)
+                _dbEngine.SetFieldValue(_manner, .manner, Enums.FieldType.Character)
             End With
         Catch ex As Exception
         End Try
