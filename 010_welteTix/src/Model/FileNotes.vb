@@ -75,12 +75,12 @@ Namespace Model
         fileNo = fileNo.ToUpper
         ' An empty file number leaves FILENO unset on the new record.
         If fileNo <> String.Empty Then
-          _dbEngine.SetFieldValue(_fileNo, fileNo, 0)
+          _dbEngine.SetFieldValue(_fileNo, fileNo, Enums.FieldType.Character)
         End If
-        _dbEngine.SetFieldValue(_noteType, itm.NOTETYPE, 0)
-        _dbEngine.SetFieldValue(_key, itm.KEY, 0)
-        _dbEngine.SetFieldValue(_noteDesc, itm.NOTEDESC, 0)
-        _dbEngine.SetFieldValue(_text, itm.TEXT, 2)
+        _dbEngine.SetFieldValue(_noteType, itm.NOTETYPE, Enums.FieldType.Character)
+        _dbEngine.SetFieldValue(_key, itm.KEY, Enums.FieldType.Character)
+        _dbEngine.SetFieldValue(_noteDesc, itm.NOTEDESC, Enums.FieldType.Character)
+        _dbEngine.SetFieldValue(_text, itm.TEXT, Enums.FieldType.Memo)
 
         itm = Nothing
       Catch ex As Exception
