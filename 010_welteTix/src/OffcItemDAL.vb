@@ -165,15 +165,15 @@ Public Class OffcItemDAL
 #Region "Record Add/Update"
     Private Sub Set_Field_Values(ByVal entItem As OFFCITEM)
         Try
-            _dbEngine.SetFieldValue(_itemFileNo, entItem.ITEMFILENO, 0)
+            _dbEngine.SetFieldValue(_itemFileNo, entItem.ITEMFILENO, Enums.FieldType.Character)
             ' CInt narrows the Long. A value above Integer.MaxValue throws OverflowException,
             ' which is passed on to the caller, so the record is not finished.
             _dbEngine.SetFieldValue(_itemEvent, CInt(entItem.ITEMEVENT))
             _dbEngine.SetFieldValue(_itemStaff, CInt(entItem.ITEMSTAFF))
-            _dbEngine.SetFieldValue(_itemDesc, entItem.ITEMDESC, 0)
+            _dbEngine.SetFieldValue(_itemDesc, entItem.ITEMDESC, Enums.FieldType.Character)
             _dbEngine.SetFieldValue(_itemSeqn, CInt(entItem.ITEMSEQN))
-            _dbEngine.SetFieldValue(_itemTime, entItem.ITEMTIME, 0)
-            _dbEngine.SetFieldValue(_itemDate, entItem.ITEMDATE, 1)
+            _dbEngine.SetFieldValue(_itemTime, entItem.ITEMTIME, Enums.FieldType.Character)
+            _dbEngine.SetFieldValue(_itemDate, entItem.ITEMDATE, Enums.FieldType.Dates)
         Catch ex As Exception
             Throw
         End Try
