@@ -226,7 +226,7 @@ Public Class ParcelDAL
                 ' If the lock cannot be taken, the text is left unchanged and no error is raised.
                 If (_dbEngine.LockTheRecord(_parcels)) Then
 
-                    _dbEngine.SetFieldValue(_text, entPARCEL.TEXT, 2)
+                    _dbEngine.SetFieldValue(_text, entPARCEL.TEXT, Enums.FieldType.Memo)
 
                     _retCode = _dbEngine.UnlockTheRecord(_parcels)
 
@@ -239,7 +239,7 @@ Public Class ParcelDAL
                 _dbEngine.SetFieldValue(_fileNo, fileNo)
                 _dbEngine.SetFieldValue(_propId, CInt(propId))
                 _dbEngine.SetFieldValue(_typeCode, code)
-                _dbEngine.SetFieldValue(_text, entPARCEL.TEXT, 2)
+                _dbEngine.SetFieldValue(_text, entPARCEL.TEXT, Enums.FieldType.Memo)
 
                 _retCode = _dbEngine.AddRecordFinish(_parcels)
 
