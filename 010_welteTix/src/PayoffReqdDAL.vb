@@ -44,8 +44,8 @@ Public Class PayoffReqdDAL
     Private Sub Set_Field_Values(ByVal entItem As ccLink.PAYOFFSREQD)
         Try
             With entItem
-                _dbEngine.SetFieldValue(_poReqdItem, .POREQDITEM, 0)
-                _dbEngine.SetFieldValue(_poReqdDoc, .POREQDDOC, 0)
+                _dbEngine.SetFieldValue(_poReqdItem, .POREQDITEM, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_poReqdDoc, .POREQDDOC, Enums.FieldType.Character)
             End With
         Catch ex As Exception
             Throw
