@@ -111,7 +111,7 @@ Partial Public Class PropertyDAL
                         _dbEngine.SetFieldValue(_unitNo, .UNITNO)
                         _dbEngine.SetFieldValue(_weekNo, .WEEKNO)
                         _dbEngine.SetFieldValue(_subdCondo, .SUBDCONDO)
-                        _dbEngine.SetFieldValue(_shortLegal, .SHORTLEGAL, 2)
+                        _dbEngine.SetFieldValue(_shortLegal, .SHORTLEGAL, Enums.FieldType.Memo)
                         _dbEngine.SetFieldValue(_propTaxYr, .PROPTAXYR)
                         _dbEngine.SetFieldValue(_ctyTaxBase, .CTYTAXBASE)
                         _dbEngine.SetFieldValue(_parcelId, .PARCELID)
@@ -129,8 +129,8 @@ Partial Public Class PropertyDAL
                         If .ASESTOTAL.HasValue Then
                             _dbEngine.SetFieldValue(_asesTotal, CDbl(.ASESTOTAL.Value))
                         End If
-                        _dbEngine.SetFieldValue(_asesTaxes, .ASESTAXES, 2)
-                        _dbEngine.SetFieldValue(_asesInfo, .ASESINFO, 2)
+                        _dbEngine.SetFieldValue(_asesTaxes, .ASESTAXES, Enums.FieldType.Memo)
+                        _dbEngine.SetFieldValue(_asesInfo, .ASESINFO, Enums.FieldType.Memo)
                         _dbEngine.SetFieldValue(_propType, .PROPTYPE)
                     End With
 
@@ -171,7 +171,7 @@ Partial Public Class PropertyDAL
                 _dbEngine.SetFieldValue(_unitNo, .UNITNO)
                 _dbEngine.SetFieldValue(_weekNo, .WEEKNO)
                 _dbEngine.SetFieldValue(_subdCondo, .SUBDCONDO)
-                _dbEngine.SetFieldValue(_shortLegal, .SHORTLEGAL, 2)
+                _dbEngine.SetFieldValue(_shortLegal, .SHORTLEGAL, Enums.FieldType.Memo)
                 _dbEngine.SetFieldValue(_propTaxYr, .PROPTAXYR)
                 _dbEngine.SetFieldValue(_ctyTaxBase, .CTYTAXBASE)
                 _dbEngine.SetFieldValue(_parcelId, .PARCELID)
@@ -187,8 +187,8 @@ Partial Public Class PropertyDAL
                 If .ASESTOTAL.HasValue Then
                     _dbEngine.SetFieldValue(_asesTotal, CDbl(.ASESTOTAL.Value))
                 End If
-                _dbEngine.SetFieldValue(_asesTaxes, .ASESTAXES, 2)
-                _dbEngine.SetFieldValue(_asesInfo, .ASESINFO, 2)
+                _dbEngine.SetFieldValue(_asesTaxes, .ASESTAXES, Enums.FieldType.Memo)
+                _dbEngine.SetFieldValue(_asesInfo, .ASESINFO, Enums.FieldType.Memo)
                 _dbEngine.SetFieldValue(_propType, .PROPTYPE)
             End With
             Return 0
