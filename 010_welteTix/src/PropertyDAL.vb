@@ -210,7 +210,7 @@ Partial Public Class PropertyDAL
                 ' existing file link.
                 If (fileNo <> String.Empty) Then
 
-                    Call _dbEngine.SetFieldValue(_pFileNo, fileNo.ToUpper, 0)
+                    Call _dbEngine.SetFieldValue(_pFileNo, fileNo.ToUpper, Enums.FieldType.Character)
 
                 End If
 
@@ -234,7 +234,7 @@ Partial Public Class PropertyDAL
                 _dbEngine.SetFieldValue(_subdCondo, .SUBDCONDO)
                 ' Memo fields (SHORTLEGAL, ASESTAXES, ASESINFO) are written with the extra
                 ' argument 2, the same as the parcel TEXT memo.
-                _dbEngine.SetFieldValue(_shortLegal, .SHORTLEGAL, 2)
+                _dbEngine.SetFieldValue(_shortLegal, .SHORTLEGAL, Enums.FieldType.Memo)
                 _dbEngine.SetFieldValue(_propTaxYr, .PROPTAXYR)
                 _dbEngine.SetFieldValue(_ctyTaxBase, .CTYTAXBASE)
                 _dbEngine.SetFieldValue(_parcelId, .PARCELID)
@@ -265,8 +265,8 @@ Partial Public Class PropertyDAL
 
                 End If
 
-                _dbEngine.SetFieldValue(_asesTaxes, .ASESTAXES, 2)
-                _dbEngine.SetFieldValue(_asesInfo, .ASESINFO, 2)
+                _dbEngine.SetFieldValue(_asesTaxes, .ASESTAXES, Enums.FieldType.Memo)
+                _dbEngine.SetFieldValue(_asesInfo, .ASESINFO, Enums.FieldType.Memo)
                 _dbEngine.SetFieldValue(_propType, .PROPTYPE)
 
             End With
