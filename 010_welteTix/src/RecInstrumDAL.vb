@@ -43,7 +43,7 @@ Public Class RecInstrumDAL
     Private Sub Set_Field_Values(ByVal entItem As RecInstrum)
         Try
             With entItem
-                _dbEngine.SetFieldValue(_instrument, .Instrument, 0)
+                _dbEngine.SetFieldValue(_instrument, .Instrument, Enums.FieldType.Character)
             End With
         Catch ex As Exception
         End Try
