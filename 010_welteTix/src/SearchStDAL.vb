@@ -71,9 +71,9 @@ Public Class SearchStDAL
 		Try
 			With entItem
 				_dbEngine.SetFieldValue(_srchsId, .SRCHSID)
-				_dbEngine.SetFieldValue(_srchsCode, .SRCHSCODE, 0)
-				_dbEngine.SetFieldValue(_srchsState, .SRCHSSTATE, 0)
-				_dbEngine.SetFieldValue(_srchsConty, .SRCHSCONTY, 0)
+				_dbEngine.SetFieldValue(_srchsCode, .SRCHSCODE, Enums.FieldType.Character)
+				_dbEngine.SetFieldValue(_srchsState, .SRCHSSTATE, Enums.FieldType.Character)
+				_dbEngine.SetFieldValue(_srchsConty, .SRCHSCONTY, Enums.FieldType.Character)
 			End With
 		Catch ex As Exception
 			Throw
