@@ -109,27 +109,27 @@ Public Class TiCommitsDAL
             With entTICOMMIT
                 ' An empty file number leaves FILENO as it is in the current record.
                 If fileNo <> String.Empty Then
-                    _dbEngine.SetFieldValue(Me._fileNo, fileNo, 0)
+                    _dbEngine.SetFieldValue(Me._fileNo, fileNo, Enums.FieldType.Character)
                 End If
-                _dbEngine.SetFieldValue(Me._uwCode, .UWCODE, 0)
-                _dbEngine.SetFieldValue(Me._uwState, .UWSTATE, 0)
-                _dbEngine.SetFieldValue(Me._uwArea, .UWAREA, 0)
-                _dbEngine.SetFieldValue(Me._commitNo, .COMMITNO, 0)
+                _dbEngine.SetFieldValue(Me._uwCode, .UWCODE, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(Me._uwState, .UWSTATE, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(Me._uwArea, .UWAREA, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(Me._commitNo, .COMMITNO, Enums.FieldType.Character)
                 ' Nullable values that are Nothing are not written, so the stored field keeps its
                 ' previous content.
                 If .ISSUEDATE.HasValue Then
-                    _dbEngine.SetFieldValue(Me._issueDate, .ISSUEDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(Me._issueDate, .ISSUEDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
                 If .ISSUETIME.HasValue Then
                     _dbEngine.SetFieldValue(Me._issueTime, .ISSUETIME.Value)
                 End If
                 If .EFFDATE.HasValue Then
-                    _dbEngine.SetFieldValue(Me._effDate, .EFFDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(Me._effDate, .EFFDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
                 If .EFFTIME.HasValue Then
                     _dbEngine.SetFieldValue(Me._effTime, .EFFTIME.Value)
                 End If
-                _dbEngine.SetFieldValue(Me._status, .STATUS, 0)
+                _dbEngine.SetFieldValue(Me._status, .STATUS, Enums.FieldType.Character)
             End With
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString())
