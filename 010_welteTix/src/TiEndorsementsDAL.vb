@@ -138,14 +138,14 @@ Public Class TiEndorsementsDAL
         Try
             With entItem
                 ' FILENO is always written here, even when the file number is empty.
-                _dbEngine.SetFieldValue(_fileNo, fileNo, 0)
-                _dbEngine.SetFieldValue(_uwCode, .UWCODE, 0)
-                _dbEngine.SetFieldValue(_uwState, .UWSTATE, 0)
-                _dbEngine.SetFieldValue(_uwArea, .UWAREA, 0)
-                _dbEngine.SetFieldValue(_endName, .ENDNAME, 0)
-                _dbEngine.SetFieldValue(_endNumber, .ENDNUMBER, 0)
-                _dbEngine.SetFieldValue(_policyCd, .POLICYCD, 0)
-                _dbEngine.SetFieldValue(_policyNo, .POLICYNO, 0)
+                _dbEngine.SetFieldValue(_fileNo, fileNo, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_uwCode, .UWCODE, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_uwState, .UWSTATE, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_uwArea, .UWAREA, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_endName, .ENDNAME, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_endNumber, .ENDNUMBER, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_policyCd, .POLICYCD, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_policyNo, .POLICYNO, Enums.FieldType.Character)
                 ' A Nothing amount is not written, so the new record keeps the table's default for
                 ' that field.
                 If .PREMIUMDLR.HasValue Then
@@ -155,21 +155,21 @@ Public Class TiEndorsementsDAL
                     _dbEngine.SetFieldValue(_remitDlr, CDbl(.REMITDLR.Value))
                 End If
                 If .ISSUEDATE.HasValue Then
-                    _dbEngine.SetFieldValue(Me._issueDate, .ISSUEDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(Me._issueDate, .ISSUEDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
                 If .ISSUETIME.HasValue Then
                     _dbEngine.SetFieldValue(Me._issueTime, .ISSUETIME.Value)
                 End If
                 If .EFFDATE.HasValue Then
-                    _dbEngine.SetFieldValue(Me._effDate, .EFFDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(Me._effDate, .EFFDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
                 If .EFFTIME.HasValue Then
                     _dbEngine.SetFieldValue(Me._effTime, .EFFTIME.Value)
                 End If
-                _dbEngine.SetFieldValue(Me._status, .STATUS, 0)
-                _dbEngine.SetFieldValue(Me._batchId, .BATCHID, 0)
-                _dbEngine.SetFieldValue(Me._agentCode, .AGENTCODE, 0)
-                _dbEngine.SetFieldValue(Me._endHud, .ENDHUD, 0)
+                _dbEngine.SetFieldValue(Me._status, .STATUS, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(Me._batchId, .BATCHID, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(Me._agentCode, .AGENTCODE, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(Me._endHud, .ENDHUD, Enums.FieldType.Character)
             End With
         Catch ex As Exception
             MsgBox(If(ex.InnerException, ex).ToString())
