@@ -311,13 +311,13 @@ Public Class TiOwnersDAL
                 ' An empty file number is not written. On update the record keeps its key, and on
                 ' add the FILENO field stays as the new record starts.
                 If fileNo <> String.Empty Then
-                    _dbEngine.SetFieldValue(_fileNo, fileNo, 0)
+                    _dbEngine.SetFieldValue(_fileNo, fileNo, Enums.FieldType.Character)
                 End If
-                _dbEngine.SetFieldValue(_uwCode, .UWCODE, 0)
-                _dbEngine.SetFieldValue(_uwState, .UWSTATE, 0)
-                _dbEngine.SetFieldValue(_uwArea, .UWAREA, 0)
-                _dbEngine.SetFieldValue(_policyNo, .POLICYNO, 0)
-                _dbEngine.SetFieldValue(_estateTyp, .ESTATETYP, 0)
+                _dbEngine.SetFieldValue(_uwCode, .UWCODE, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_uwState, .UWSTATE, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_uwArea, .UWAREA, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_policyNo, .POLICYNO, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_estateTyp, .ESTATETYP, Enums.FieldType.Character)
 
                 ' Nullable values are written only when they are set, so a property left Nothing
                 ' keeps what the record already holds on update. Character and memo fields are
@@ -334,34 +334,34 @@ Public Class TiOwnersDAL
                 If .ISSUEDATE.HasValue Then
                     ' Dates are written as MM/dd/yyyy text with 1 as the third argument. Memo
                     ' fields use 2 and character fields use 0.
-                    _dbEngine.SetFieldValue(_issueDate, .ISSUEDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_issueDate, .ISSUEDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
                 If .ISSUETIME.HasValue Then
                     _dbEngine.SetFieldValue(_issueTime, .ISSUETIME.Value)
                 End If
 
                 If .EFFDATE.HasValue Then
-                    _dbEngine.SetFieldValue(_effDate, .EFFDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_effDate, .EFFDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
                 If .EFFTIME.HasValue Then
                     _dbEngine.SetFieldValue(_effTime, .EFFTIME.Value)
                 End If
 
-                _dbEngine.SetFieldValue(_instrName, .INSTRNAME, 0)
+                _dbEngine.SetFieldValue(_instrName, .INSTRNAME, Enums.FieldType.Character)
                 If .INSTRDATE.HasValue Then
-                    _dbEngine.SetFieldValue(_instrDate, .INSTRDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_instrDate, .INSTRDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
                 If .RECDATE.HasValue Then
-                    _dbEngine.SetFieldValue(_recDate, .RECDATE.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_recDate, .RECDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
                 If .RECTIME.HasValue Then
                     _dbEngine.SetFieldValue(_recTime, .RECTIME.Value)
                 End If
-                _dbEngine.SetFieldValue(_bookNo, .BOOKNO, 0)
-                _dbEngine.SetFieldValue(_pageNo, .PAGENO, 0)
+                _dbEngine.SetFieldValue(_bookNo, .BOOKNO, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_pageNo, .PAGENO, Enums.FieldType.Character)
 
-                _dbEngine.SetFieldValue(_signed, .SIGNED, 2)
-                _dbEngine.SetFieldValue(_info, .INFO, 2)
+                _dbEngine.SetFieldValue(_signed, .SIGNED, Enums.FieldType.Memo)
+                _dbEngine.SetFieldValue(_info, .INFO, Enums.FieldType.Memo)
 
                 If .OWN2COVER.HasValue Then
                     _dbEngine.SetFieldValue(_own2Cover, .OWN2COVER.Value)
@@ -375,7 +375,7 @@ Public Class TiOwnersDAL
                     _dbEngine.SetFieldValue(_homeDiscnt, .HOMEDISCNT.Value)
                 End If
 
-                _dbEngine.SetFieldValue(_status, .STATUS, 0)
+                _dbEngine.SetFieldValue(_status, .STATUS, Enums.FieldType.Character)
 
                 If .RSKPREMIUM.HasValue Then
                     _dbEngine.SetFieldValue(_rskPremium, .RSKPREMIUM.Value)
@@ -384,8 +384,8 @@ Public Class TiOwnersDAL
                     _dbEngine.SetFieldValue(_calcTeCode, .CALCTECODE.Value)
                 End If
 
-                _dbEngine.SetFieldValue(_batchId, .BATCHID, 0)
-                _dbEngine.SetFieldValue(_agentCode, .AGENTCODE, 0)
+                _dbEngine.SetFieldValue(_batchId, .BATCHID, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_agentCode, .AGENTCODE, Enums.FieldType.Character)
 
                 If .REISSUEYRS.HasValue Then
                     _dbEngine.SetFieldValue(_reissueYrs, .REISSUEYRS.Value)
@@ -394,46 +394,46 @@ Public Class TiOwnersDAL
                     _dbEngine.SetFieldValue(_reissueAmt, .REISSUEAMT.Value)
                 End If
 
-                _dbEngine.SetFieldValue(_prevUwArea, .PREVUWAREA, 0)
-                _dbEngine.SetFieldValue(_instrName2, .INSTRNAME2, 0)
+                _dbEngine.SetFieldValue(_prevUwArea, .PREVUWAREA, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_instrName2, .INSTRNAME2, Enums.FieldType.Character)
 
                 If .ENCUMAMT2.HasValue Then
                     _dbEngine.SetFieldValue(_encumAmt2, .ENCUMAMT2.Value)
                 End If
 
                 If .INSTRDATE2.HasValue Then
-                    _dbEngine.SetFieldValue(_instrDate2, .INSTRDATE2.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_instrDate2, .INSTRDATE2.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
 
                 If .RECDATE2.HasValue Then
-                    _dbEngine.SetFieldValue(_recDate2, .RECDATE2.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_recDate2, .RECDATE2.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
 
                 If .RECTIME2.HasValue Then
                     _dbEngine.SetFieldValue(_recTime2, .RECTIME2.Value)
                 End If
 
-                _dbEngine.SetFieldValue(_bookNo2, .BOOKNO2, 0)
-                _dbEngine.SetFieldValue(_pageNo2, .PAGENO2, 0)
-                _dbEngine.SetFieldValue(_instrName3, .INSTRNAME3, 0)
+                _dbEngine.SetFieldValue(_bookNo2, .BOOKNO2, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_pageNo2, .PAGENO2, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_instrName3, .INSTRNAME3, Enums.FieldType.Character)
 
                 If .ENCUMAMT3.HasValue Then
                     _dbEngine.SetFieldValue(_encumAmt3, .ENCUMAMT3.Value)
                 End If
 
                 If .INSTRDATE3.HasValue Then
-                    _dbEngine.SetFieldValue(_instrDate3, .INSTRDATE3.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_instrDate3, .INSTRDATE3.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
 
                 If .RECDATE3.HasValue Then
-                    _dbEngine.SetFieldValue(_recDate3, .RECDATE3.Value.ToString("MM/dd/yyyy"), 1)
+                    _dbEngine.SetFieldValue(_recDate3, .RECDATE3.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
                 End If
 
                 If .RECTIME3.HasValue Then
                     _dbEngine.SetFieldValue(_recTime3, .RECTIME3.Value)
                 End If
-                _dbEngine.SetFieldValue(_bookNo3, .BOOKNO3, 0)
-                _dbEngine.SetFieldValue(_pageNo3, .PAGENO3, 0)
+                _dbEngine.SetFieldValue(_bookNo3, .BOOKNO3, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_pageNo3, .PAGENO3, Enums.FieldType.Character)
 
                 If .SPLITPREM.HasValue Then
                     _dbEngine.SetFieldValue(_splitPrem, .SPLITPREM.Value)
@@ -628,7 +628,7 @@ Public Class TiOwnersDAL
 
                         ' The policy number is written as given, with no upper-casing, unlike the
                         ' file number.
-                        _dbEngine.SetFieldValue(_policyNo, policyNo, 0)
+                        _dbEngine.SetFieldValue(_policyNo, policyNo, Enums.FieldType.Character)
                         _retCode = _dbEngine.UnlockTheRecord(_tiOwners)
 
                     End If
