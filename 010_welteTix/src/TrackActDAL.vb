@@ -279,38 +279,38 @@ NextTrack:
 		fileNo = fileNo.ToUpper
 		Try
 			If fileNo <> String.Empty Then
-				_dbEngine.SetFieldValue(_tactFileNo, fileNo, 0)
+				_dbEngine.SetFieldValue(_tactFileNo, fileNo, Enums.FieldType.Character)
 			End If
-			_dbEngine.SetFieldValue(_tactCode, entItem.TACTCODE, 0)
+			_dbEngine.SetFieldValue(_tactCode, entItem.TACTCODE, Enums.FieldType.Character)
 			If entItem.TACTOPER.HasValue Then
 				_dbEngine.SetFieldValue(_tactOper, entItem.TACTOPER.Value)
 			End If
 			If entItem.TACTSTDATE.HasValue Then
 				' In this format the "/" becomes the current culture's date separator.
-				_dbEngine.SetFieldValue(_tactStDate, entItem.TACTSTDATE.Value.ToString("MM/dd/yyyy"), 1)
+				_dbEngine.SetFieldValue(_tactStDate, entItem.TACTSTDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
 			End If
 			If entItem.TACTSTTIME.HasValue Then
 				_dbEngine.SetFieldValue(_tactStTime, entItem.TACTSTTIME.Value)
 			End If
 			If entItem.TACTNDDATE.HasValue Then
-				_dbEngine.SetFieldValue(_tactNdDate, entItem.TACTNDDATE.Value.ToString("MM/dd/yyyy"), 1)
+				_dbEngine.SetFieldValue(_tactNdDate, entItem.TACTNDDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
 			End If
 			If entItem.TACTNDTIME.HasValue Then
 				_dbEngine.SetFieldValue(_tactNdTime, entItem.TACTNDTIME.Value)
 			End If
 			If entItem.TACTEDDATE.HasValue Then
-				_dbEngine.SetFieldValue(_tactEdDate, entItem.TACTEDDATE.Value.ToString("MM/dd/yyyy"), 1)
+				_dbEngine.SetFieldValue(_tactEdDate, entItem.TACTEDDATE.Value.ToString("MM/dd/yyyy"), Enums.FieldType.Dates)
 			End If
 			If entItem.TACTEDTIME.HasValue Then
 				_dbEngine.SetFieldValue(_tactEdTime, entItem.TACTEDTIME.Value)
 			End If
 			If entItem.TACTELAPSD IsNot Nothing Then
-				_dbEngine.SetFieldValue(_tactElapsd, entItem.TACTELAPSD, 0)
+				_dbEngine.SetFieldValue(_tactElapsd, entItem.TACTELAPSD, Enums.FieldType.Character)
 			End If
 			If entItem.TACTMANGER.HasValue Then
 				_dbEngine.SetFieldValue(_tactManger, entItem.TACTMANGER.Value)
 			End If
-			_dbEngine.SetFieldValue(_tactNotes, entItem.TACTNOTES, 2)
+			_dbEngine.SetFieldValue(_tactNotes, entItem.TACTNOTES, Enums.FieldType.Memo)
 		Catch ex As Exception
 			Throw
 		End Try
