@@ -94,13 +94,13 @@ Public Class ZipCodeDAL
     Private Sub Set_Field_Values(ByVal entItem As ZIPCODE)
         Try
             With entItem
-                _dbEngine.SetFieldValue(_city, .CITY, 0)
-                _dbEngine.SetFieldValue(_state, .STATE, 0)
-                _dbEngine.SetFieldValue(_zip, .ZIP, 0)
-                _dbEngine.SetFieldValue(_county, .COUNTY, 0)
-                _dbEngine.SetFieldValue(_stateFip, .STATEFIP, 0)
-                _dbEngine.SetFieldValue(_countyFip, .COUNTYFIP, 0)
-                _dbEngine.SetFieldValue(_stCntyFip, .STCNTYFIP, 0)
+                _dbEngine.SetFieldValue(_city, .CITY, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_state, .STATE, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_zip, .ZIP, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_county, .COUNTY, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_stateFip, .STATEFIP, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_countyFip, .COUNTYFIP, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_stCntyFip, .STCNTYFIP, Enums.FieldType.Character)
             End With
         Catch ex As Exception
             Throw
