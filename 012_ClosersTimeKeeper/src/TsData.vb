@@ -339,12 +339,12 @@ Public Class TsDataDAL
                 ' the error is passed on to the caller.
                 _dbEngine.SetFieldValue(_tsDataId, CDbl(.tsDataId))
                 _dbEngine.SetFieldValue(_tsActId, CDbl(.tsActId))
-                _dbEngine.SetFieldValue(_tsFileNo, .tsFileNo, 0)
-                _dbEngine.SetFieldValue(_tsReferenc, .tsReferenc, 0)
+                _dbEngine.SetFieldValue(_tsFileNo, .tsFileNo, Enums.FieldType.Character)
+                _dbEngine.SetFieldValue(_tsReferenc, .tsReferenc, Enums.FieldType.Character)
                 _dbEngine.SetFieldValue(_tsUserId, CDbl(.tsUserId))
-                _dbEngine.SetFieldValue(_tsStartDat, .tsStartDat, 1)
+                _dbEngine.SetFieldValue(_tsStartDat, .tsStartDat, Enums.FieldType.Dates)
                 _dbEngine.SetFieldValue(_tsStartTim, CDbl(.tsStartTim))
-                _dbEngine.SetFieldValue(_tsEndDate, .tsEndDate, 1)
+                _dbEngine.SetFieldValue(_tsEndDate, .tsEndDate, Enums.FieldType.Dates)
                 _dbEngine.SetFieldValue(_tsEndTime, CDbl(.tsEndTime))
                 _dbEngine.SetFieldValue(_tsElapsed, CDbl(.tsElapsed))
             End With
