@@ -85,8 +85,8 @@ Public Class FidelityePay
 
 
     Private Sub uxJacketAgent_SelectedIndexChanged(sender As Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles uxJacketAgent.SelectedIndexChanged
-        ' An agent change made while files are loading starts no new load.
-        If uxJacketAgent.SelectedItem IsNot Nothing AndAlso Not uxJacketAgent.SelectedValue = String.Empty AndAlso Not _filesThread.IsBusy Then
+        ' An agent change made while files, agents or banks are loading starts no new load.
+        If uxJacketAgent.SelectedItem IsNot Nothing AndAlso Not uxJacketAgent.SelectedValue = String.Empty AndAlso Not _filesThread.IsBusy AndAlso Not _initializeThread.IsBusy Then
             ordersWaitingBar.Visible = True : ordersWaitingBar.StartWaiting()
             _filesThread.RunWorkerAsync()
             ' Banks load alongside the files, so the bank list always belongs to the selected

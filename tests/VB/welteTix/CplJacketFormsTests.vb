@@ -174,6 +174,32 @@ Public Class CplJacketFormsTests
             End Using
         End Function
 
+        ''' <summary>
+        ''' Fidelity ePay as ccData opens it (code 41): Florida's agents load, then the first one's
+        ''' files and banks. Texas is picked and, while its agents load, Florida's second agent. Gives
+        ''' the error that pick raised (if any) and the files listed once every load has ended.
+        ''' </summary>
+        Public Function EPayAgentPickedWhileAgentsLoad() As String()
+            Using form As New FidelityePay With {.clientId = 1, .creds = New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}}
+                Dim seen = PartnerFormHost.Answering(form, AddressOf form.Show)
+                Dim agents = Member(Of RadDropDownList)(form, "uxJacketAgent")
+                Dim files = Member(Of RadGridView)(form, "uxPendingFiles")
+                Dim busy = Function() {"_filesThread", "_initializeThread"}.Any(Function(w) Member(Of ComponentModel.BackgroundWorker)(form, w).IsBusy)
+                Dim listed = Function() String.Join(",", files.Rows.Select(Function(r) CStr(CallByName(r.DataBoundItem, "FileNumber", CallType.Get))))
+                Until(Function() files.Rows.Count > 0 AndAlso Not busy())
+                Dim first = listed()
+                Dim failure = ""
+                Member(Of RadDropDownList)(form, "uxState").SelectedValue = "TX"
+                Try
+                    agents.SelectedIndex = 1
+                Catch ex As InvalidOperationException
+                    failure = ex.Message
+                End Try
+                Until(Function() CStr(agents.SelectedValue) = "T1" AndAlso listed() = "T-1" AndAlso Not busy())
+                Return {first, failure, listed(), String.Join("|", seen)}
+            End Using
+        End Function
+
         Private Shared Function Archived(data As String, fileNo As String, name As String) As String
             Dim path = data & "ARCHIVE DOCUMENTS\" & fileNo & "\" & name
             Return If(IO.File.Exists(path), IO.File.ReadAllText(path), "(none)")
@@ -276,6 +302,16 @@ Public Class CplJacketFormsTests
             For Each part In {"""CPLorJacket"": ""PolicyJacket""", """PolicyNumber"": ""ORJ-1""", """PolicyId"": ""42""", """UnderWriter"": ""OldRepublicCPLJacket"""}
                 Assert.Contains(part, order)
             Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FidelityEPayAgentPickedWhileTheStatesAgentsLoadWaitsForThem()
+        Using host As New PartnerFormHost(7510)
+            host.Put("partnerlists", "fidelity-agents", "{""Partner"": ""Fidelity"", ""List"": ""Agents"", ""Items"": {""Florida"": [{""agentNumber"": ""F1""}, {""agentNumber"": ""F2""}], ""Texas"": [{""agentNumber"": ""T1""}]}}")
+            host.Put("partnerlists", "fidelity-files", "{""Partner"": ""Fidelity"", ""List"": ""EPayFiles"", ""Items"": {""F1"": [{""FileNumber"": ""F-1""}], ""F2"": [{""FileNumber"": ""F-2""}], ""T1"": [{""FileNumber"": ""T-1""}]}}")
+            ' The pick starts no load while Texas's agents load; the first of them then loads its files.
+            Assert.Equal({"F-1", "", "T-1", ""}, host.Job(Of FormsJob)().EPayAgentPickedWhileAgentsLoad())
         End Using
     End Sub
 
