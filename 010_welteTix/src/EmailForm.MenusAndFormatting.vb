@@ -287,10 +287,11 @@ Partial Public Class EmailForm
     End Sub
     Private Sub uxCombine_Click()
         Dim lstPDFs As New List(Of String)
+        Dim lstMerged As New List(Of ListViewDataItem)
         Try
-            ' The list is copied first because items are removed inside the loop. Selection order
-            ' sets the page order of the merged PDF, and files with other extensions stay in the
-            ' list.
+            ' The items merged are taken off the list only once a file name is chosen. Selection
+            ' order sets the page order of the merged PDF, and files with other extensions stay in
+            ' the list.
             For Each item As ListViewDataItem In uxAttachments.SelectedItems.ToList()
 
                 Dim att As Attachments = TryCast(item.DataBoundItem, Attachments)
@@ -301,7 +302,7 @@ Partial Public Class EmailForm
                         Select Case ext
                             Case ".pdf"
                                 lstPDFs.Add(att.FileName)
-                                uxAttachments.Items.Remove(item)
+                                lstMerged.Add(item)
                             Case ".docx", ".doc", ".rtf", ".txt"
                                 Using tx As New TXTextControl.ServerTextControl
                                     ' A ServerTextControl must be created before Load, and the
@@ -328,7 +329,7 @@ Partial Public Class EmailForm
                                     tx.Save(tempFile, TXTextControl.StreamType.AdobePDF)
                                     lstPDFs.Add(tempFile)
 
-                                    uxAttachments.Items.Remove(item)
+                                    lstMerged.Add(item)
                                 End Using
                             Case ".bmp", ".dcx", ".dxf", ".eps", ".fpx", ".gif", ".img", ".jpg", ".jpeg", ".jp2", ".pcd", ".pcx", ".png", ".tga", ".tif", ".tiff", ".wmf", ".wpg"
                                 Dim tempFile As String = att.FileName.Substring(0, att.FileName.Length - ext.Length) & ".pdf"
@@ -337,7 +338,7 @@ Partial Public Class EmailForm
                                     lstPDFs.Add(tempFile)
 
                                 End Using
-                                uxAttachments.Items.Remove(item)
+                                lstMerged.Add(item)
                         End Select
                     End If
                 End If
@@ -365,8 +366,11 @@ Partial Public Class EmailForm
                 If d.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                     fileName = d.FileName
+                    For Each item As ListViewDataItem In lstMerged
+                        uxAttachments.Items.Remove(item)
+                    Next
                 Else
-                    ' If the dialog is cancelled, nothing is merged and nothing is deleted.
+                    ' If the dialog is cancelled, nothing is merged, taken off the list or deleted.
                     Return
                 End If
 

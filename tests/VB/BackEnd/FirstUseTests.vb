@@ -126,6 +126,57 @@ Public Class FirstUseTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' 010's e-mail form as ccData.ShowEmailForms opens it with the PDFs given: all selected, Combine,
+    ''' its save dialog closed unanswered, then the form closed; the attachments listed after the cancel.
+    ''' </summary>
+    Public Class EmailCombineJob
+        Inherits MarshalByRefObject
+
+        Public Function Run(dataPath As String, pdfs As String()) As String()
+            Dim seen As New List(Of String)
+            Dim stage = 0
+            Dim timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick,
+                Sub()
+                    Dim form = Application.OpenForms.OfType(Of welteTix.EmailForm)().FirstOrDefault(Function(f) f.Visible)
+                    If form Is Nothing Then Return
+                    Dim list = CType(Member(form, "uxAttachments"), Telerik.WinControls.UI.RadListView)
+                    Dim others = Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form AndAlso f.Visible).ToList()
+                    For Each other In others
+                        seen.Add(If(other.GetType().Name = "MessageBoxForm", "message: " & PartnerJob.BoxText(other), "closed: " & other.Text))
+                        other.Close()
+                    Next
+                    If others.Count > 0 Then
+                        stage = 2
+                    ElseIf stage = 0 Then
+                        stage = 1
+                        list.Select(list.Items.ToArray())
+                        form.BeginInvoke(New Action(Sub() form.GetType().GetMethod("uxCombine_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, Nothing)))
+                    ElseIf stage = 2 Then
+                        stage = 3
+                        seen.Add("listed: " & String.Join(",", list.Items.Select(Function(i) i.Text)))
+                        form.Close()
+                    End If
+                End Sub
+            timer.Start()
+            Call New welteTix.ccData().ShowEmailForms(pdfs, "1001", "GW-4", dataPath, "Main", False, "", 0, subject:="Closing papers")
+            timer.Stop()
+            Return seen.ToArray()
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub TheEmailFormsCombineCancelledAtItsSaveDialogKeepsTheAttachments()
+        Using run As New GatewayRun("GW-4", "FL", "Pinellas", 7511)
+            Dim pdfs = {run.Store & "/Deed.pdf", run.Store & "/Note.pdf"}
+            For Each pdf In pdfs
+                File.WriteAllText(pdf, "%PDF-1.4")
+            Next
+            Assert.Equal({"closed: Save As", "listed: Deed.pdf,Note.pdf"}, InDomain(run, Function(job As EmailCombineJob) job.Run(run.DataPath, pdfs)))
+        End Using
+    End Sub
+
     ''' <summary>The splash as ccData.ShowSplashScreen shows it, twice: each message's picture, acknowledged.</summary>
     Public Class SplashJob
         Inherits MarshalByRefObject
