@@ -248,6 +248,16 @@ Partial Public Class CcDifferences
                                 drg.documentName = String.Concat(drg.documentName, "_UpdateTSR_", Date.Today.ToString("MMddyyyy"), ".", drg.docExtension)
                             End If
 
+                            If _docsInCloud Then
+                                If Not cloudDocs Is Nothing Then
+                                    If cloudDocs.Exists(Function(p) p.DocType = drg.docType And p.documentName = drg.documentName) Then
+                                        drg.documentName = System.Text.RegularExpressions.Regex.Replace(drg.documentName, "." & drg.docExtension, "", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                                        drg.documentName = String.Concat(drg.documentName, "_UpdateTSR_", Date.Today.ToString("MMddyyyy"), ".", drg.docExtension)
+
+                                    End If
+                                End If
+                            End If
+
                             If Not IsWithinFolder(ccFileDir, drg.documentName) Then Continue For
 
                             Select Case drg.docExtension.ToLower
@@ -281,13 +291,6 @@ Partial Public Class CcDifferences
                             End Select
 
                             If _docsInCloud Then
-                                If Not cloudDocs Is Nothing Then
-                                    If cloudDocs.Exists(Function(p) p.DocType = drg.docType And p.documentName = drg.documentName) Then
-                                        drg.documentName = System.Text.RegularExpressions.Regex.Replace(drg.documentName, "." & drg.docExtension, "", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
-                                        drg.documentName = String.Concat(drg.documentName, "_UpdateTSR_", Date.Today.ToString("MMddyyyy"), ".", drg.docExtension)
-
-                                    End If
-                                End If
                                 'upload document to cloud
                                 If CcMasterId <> 0 AndAlso ClientId <> 0 Then
                                     If IsWithinFolder(ccFileDir, drg.documentName) AndAlso IO.File.Exists(String.Concat(ccFileDir, "\", drg.documentName)) Then

@@ -105,6 +105,22 @@ Public Class TitleResponsesTests
     End Sub
 
     <Fact>
+    Public Sub CaticsDocumentNamedAsACloudDocumentOfItsTypeIsUploadedUnderItsNewName()
+        Using storage As New Azurite(7512), run As New GatewayRun("TR-10", "FL", "Pinellas", 7513, storage.Port)
+            run.Put("clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""FL"", ""AreDocsInCloud"": true }")
+            Order(run, "CATIC", "CATIC", "1", "Ordered")
+            Response(run, "CATIC", "1", ClosersReply.Replace("</CC_File>", "<DOCUMENT><NAME>Commitment.pdf</NAME><DOCUMENTTYPE>Title</DOCUMENTTYPE><BASE64>" &
+                Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("%PDF commitment")) & "</BASE64></DOCUMENT></CC_File>"))
+            Synced(run, "TR-10")
+            run.Put("documents/1.json", "{ ""DocumentID"": 1, ""ClientID"": 1, ""CCMasterId"": 1, ""DocumentName"": ""Commitment.pdf"", ""DocType"": ""Title"" }")
+            run.Start(3, "TR-10", "MainForm|partner|CATIC", "CATICTitleSearch|press|btnAcceptEULA", "CATICTitleSearch|rows|uxTitleSearchDocumentsGridView|1|OrderID",
+                "CATICTitleSearch|cell|uxTitleSearchDocumentsGridView|0|Refresh", "CcDifferences|rows|uxLienSearchDocumentsGridView|1|Code", "CcDifferences|press|uxCancel", "CATICTitleSearch|close")
+            ' The stored Commitment.pdf stays; the partner's is uploaded beside it under the day's name.
+            Assert.Contains($"Commitment_UpdateTSR_{Today:MMddyyyy}.pdf", run.Records("documents").Select(Function(d) d("DocumentName").ToString()))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SytatosRefreshOffersTheResponseUntilItsDifferencesAreAcceptedNotWhenCancelled()
         Using run As New GatewayRun("TR-3", "FL", "Pinellas", 5342)
             Order(run, "Sytato", "Sytato", "6f1c2b9e-77", "Complete")
