@@ -237,13 +237,12 @@ Partial Public Class FileNumberInfo
                         borrower = "Exchanger"
                         seller = "Exchanger"
                 End Select
-                ' A positive 303 amount is labelled "From" and printed negated, so 1200 prints as
-                ' a negative currency amount. Zero or negative is labelled "To" and printed
-                ' unchanged.
+                ' A positive 303 amount is cash from the borrower. Otherwise it is shown negated
+                ' under "To", e.g. -1200 shows "303. Cash To Borrower: $1,200.00".
                 If amounts.cashFromToBorrower303 > 0 Then
-                    showHtml &= "<span><strong>303. Cash From " & borrower & ": </strong>" & (amounts.cashFromToBorrower303 * -1).ToString("C") & "</span><br>"
+                    showHtml &= "<span><strong>303. Cash From " & borrower & ": </strong>" & amounts.cashFromToBorrower303.ToString("C") & "</span><br>"
                 Else
-                    showHtml &= "<span><strong>303. Cash To " & borrower & ": </strong>" & amounts.cashFromToBorrower303.ToString("C") & "</span><br>"
+                    showHtml &= "<span><strong>303. Cash To " & borrower & ": </strong>" & (amounts.cashFromToBorrower303 * -1).ToString("C") & "</span><br>"
                 End If
                 ' REFINANCE was not defaulted on this path. If it is null, Not gives Nothing and
                 ' the 603 line is skipped, the same as for a refinance.

@@ -2,7 +2,8 @@ Imports CALMENO.DAL.DBF
 
 ''' <summary>
 ''' The dashboard's file list (009 MainForm1.GetOpenFiles) over the files that 010's sync (ccData code 0)
-''' saved in the back end's stand-in, and the sync's saves that send some parts as Nothing.
+''' saved in the back end's stand-in, the file screen it opens for one, and the sync's saves that send
+''' some parts as Nothing.
 ''' </summary>
 <Collection("Forms")>
 Public Class DashboardFilesTests
@@ -66,6 +67,19 @@ Public Class DashboardFilesTests
                 Dim found = CType(Member(find, "finalresult"), List(Of welviLix.Result)).Select(Function(r) r.fileno & " " & Path.GetFileName(r.documentName))
                 Return found.Concat({Member(find, "errors").ToString()}).ToArray()
             End Using
+        End Function
+
+        ''' <summary>The file screen 009 opens for a file (010's FileNumberInfo): its file information panel.</summary>
+        Public Function FileInformation(dataPath As String, fileNo As String) As String
+            Dim engine As New DbRoutines
+            engine.InitializeCodebase(dataPath)
+            Try
+                Using screen As New welteTix.FileNumberInfo(engine, "1007", fileNo, dataPath, False, "Main")
+                    Return CType(Member(screen, "uxFileInfoLabel"), Control).Text
+                End Using
+            Finally
+                engine.FinishCodebase()
+            End Try
         End Function
 
         Public Function Sellers(fileNo As String) As String()
@@ -172,6 +186,24 @@ Public Class DashboardFilesTests
 
             Dim found = job.FindUwDocuments(backEnd.Company, "ORT", "commitment")
             Assert.Equal({"", "CC-1 Commitment.docx", "CC-1 Commitment.rtf"}, found.OrderBy(Function(f) f)) ' no error
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFileScreenShowsTheBuyersCashOfTheOldStatementAsAPositiveAmount()
+        Using backEnd As New BackEndStandIn(7514)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            Dim engine As New DbRoutines
+            engine.InitializeCodebase(backEnd.DataPath)
+            Dim files As New welteTix.CcMasterDAL(backEnd.DataPath, engine)
+            Dim m = files.Initialize_Field_Values()
+            m.SALESPRICE = 250000D
+            Assert.True(files.AddRecord(m, "CC-1"))
+            engine.FinishCodebase()
+            Dim job = backEnd.Job(Of DashboardJob)()
+            job.Sync(backEnd.DataPath, "CC-1")
+            ' A sale of 250,000 with no charges: line 303 (gross due less paid by the buyer) is cash from the buyer.
+            Assert.Contains("303. Cash From Buyer: </strong>" & 250000D.ToString("C") & "<", job.FileInformation(backEnd.DataPath, "CC-1"))
         End Using
     End Sub
 
