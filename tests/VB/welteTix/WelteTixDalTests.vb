@@ -109,6 +109,26 @@ Public Class WelteTixDalTests
     End Sub
 
     <Fact>
+    Public Sub AnEndorsementUpdateByAnIdNotInTheTableWritesNoOtherRecord()
+        ' The DAL upper-cases the company path, so its UNDERWRITERS\ is copied under a path in capitals.
+        Dim upper = "/ENTERPRISETESTS/" & Guid.NewGuid().ToString("N").ToUpperInvariant()
+        Directory.CreateDirectory(upper & "/UNDERWRITERS")
+        For Each f In Directory.GetFiles(company & "/UNDERWRITERS")
+            IO.File.Copy(f, upper & "/UNDERWRITERS/" & Path.GetFileName(f))
+        Next
+        Try
+            Dim endorsement = Function(id As Integer, name As String) New Model.Endorsement With {.ID = id, .UWCODE = "100", .STATE = "FL", .AREA = "", .NAME = name, .DOCCLASS = "", .DOCNAME = "", .DOCSUFFIX = ""}
+            Dim dal As New EndorsementDAL(upper & "\DATA\", engine)
+            Assert.True(dal.UpdateRecord(New List(Of Model.Endorsement) From {endorsement(0, "ALTA 8.1"), endorsement(0, "ALTA 9")}))
+            ' ID 7 is in no record (one deleted meanwhile): nothing is written.
+            Assert.False(dal.UpdateRecord(New List(Of Model.Endorsement) From {endorsement(7, "ALTA 4")}))
+            Assert.Equal({"1 ALTA 8.1", "2 ALTA 9"}, dal.GetRecord("100", "FL").Select(Function(e) $"{e.ID} {e.NAME.Trim}"))
+        Finally
+            Directory.Delete(upper, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AnOfficeWithoutEscrowAccountingKeepsTheCallersOpenTables()
         ' The sample company has no ESCROW ACCOUNTING folder, so the bank and wire tables don't open.
         Dim master = engine.OpenDatabase(dataPath & "CCMASTER.DBF")
