@@ -17,9 +17,9 @@ Partial Public Class MainForm1
         ' Dates go out as MM/dd/yyyy. uxItemStatus needs a selected item, because its Value is
         ' read directly.
         Dim notificationResponse = JsonConvert.DeserializeObject(Of NotificationResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Notifications/GetNotificationsForDateRangeAndTypeAndStatus?ClientID=" & _clientId & "&FromDate=" & uxNotificationFromDate.Value.ToString("MM/dd/yyyy") & "&ToDate=" & uxNotificationThruDate.Value.ToString("MM/dd/yyyy") & "&notificationType=" & uxNotificationTypes.Text & "&status=" & uxItemStatus.SelectedItem.Value & "&fileNo=" & Uri.EscapeDataString(uxFileNum4.Text), ""))
-        Dim query As List(Of Notification) = notificationResponse.notifications.OrderByDescending(Function(i) i.CreatedDatetime).ToList()
+        Dim query As List(Of Notification) = If(notificationResponse?.notifications, New List(Of Notification)).OrderByDescending(Function(i) i.CreatedDatetime).ToList()
         lblHIstoryCount.Text = "Total : " & query.Count()
-        If (notificationResponse.showNotification = True AndAlso notificationResponse IsNot Nothing) Then
+        If (notificationResponse IsNot Nothing AndAlso notificationResponse.showNotification = True) Then
             ' Messages are added in one batch while updates are suspended, so the chat redraws
             ' once rather than once per notification.
             Me.uxNotificationRange.SuspendUpdate()
@@ -174,8 +174,8 @@ Partial Public Class MainForm1
         Dim searchAttempt = JsonConvert.DeserializeObject(Of BringDownResponse)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TitleSearch/GetAllTitleSearchTWWestCorByFileNumber?ClientID=" & _clientId & "&fileNo=" & Uri.EscapeDataString(txtFileNum.Text), ""))
         ' A missing bringDown means the lookup gave nothing usable, and the response Message is
         ' shown instead.
-        If searchAttempt.bringDown Is Nothing Then
-            MsgBox(searchAttempt.Message, vbCritical + vbOKOnly, "BringDown")
+        If searchAttempt?.bringDown Is Nothing Then
+            MsgBox(searchAttempt?.Message, vbCritical + vbOKOnly, "BringDown")
             Exit Sub
         End If
         ' If a bringdown is already ordered, another is only opened after the user answers Yes. No

@@ -88,6 +88,22 @@ Public Module Privates
         Return t.GetMethod(name, flags).Invoke(If(TypeOf target Is Type, Nothing, target), args)
     End Function
 
+    ''' <summary>A listener on the port's /api/ that answers every request with an empty body (a back end that sends nothing back).</summary>
+    Public Function EmptyAnswers(port As Integer) As Net.HttpListener
+        Dim listener As New Net.HttpListener
+        listener.Prefixes.Add($"http://127.0.0.1:{port}/api/")
+        listener.Start()
+        Threading.Tasks.Task.Run(Sub()
+                                     Do While listener.IsListening
+                                         Try
+                                             listener.GetContext().Response.Close()
+                                         Catch ex As Exception ' closed
+                                         End Try
+                                     Loop
+                                 End Sub)
+        Return listener
+    End Function
+
     ''' <summary>Runs an action; each message box (any form opened meanwhile) is answered with the button named answer, else closed.</summary>
     Public Sub Answering(action As Action, Optional answer As String = "")
         Dim before = Application.OpenForms.Cast(Of Form)().ToList()

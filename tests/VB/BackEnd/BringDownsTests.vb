@@ -5,7 +5,7 @@ Imports CALMENO.DAL.DBF
 ''' Bring-downs through the back end's stand-in: 009's list of the client's TitleWave/WestCor/Old
 ''' Republic title searches (MainForm1's bring-down worker) and a WestCor bring-down ordered on one
 ''' through 010's BringDown dialog, which then shows it in its history; TitleWave's bring-down dialog and
-''' Sytato's update dialog order theirs on the partner's search.
+''' Sytato's update dialog order theirs on the partner's search; the tab's search when the back end sends nothing back.
 ''' </summary>
 <Collection("Forms")>
 Public Class BringDownsTests
@@ -28,6 +28,24 @@ Public Class BringDownsTests
                 Invoke(form, "BringdownsThread_DoWork", form, e)
                 Return String.Join(",", CType(e.Result, List(Of welviLix.BringDown)).Select(Function(b) $"{b.fileNo} {b.TrackingName} {b.partnerName} {b.orderID} {b.bringDownOrdered}"))
             End Using
+        End Function
+
+        ''' <summary>The bring-down tab's Search on a file number; the message boxes it showed.</summary>
+        Public Function LookUp(fileNo As String) As Integer
+            Dim shown = 0
+            Using form As New welviLix.MainForm1, answerer As New Timer With {.Interval = 100}
+                AddHandler answerer.Tick, Sub()
+                                              For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                                  shown += 1
+                                                  box.Close()
+                                              Next
+                                          End Sub
+                answerer.Start()
+                SetMember(form, "_clientId", 7)
+                Member(form, "txtFileNum").Text = fileNo
+                Invoke(form, "RadButton1_Click", form, EventArgs.Empty)
+            End Using
+            Return shown
         End Function
 
         ''' <summary>010's BringDown dialog for a WestCor order: loads, submits its first product, shows its history.</summary>
@@ -116,6 +134,13 @@ Public Class BringDownsTests
             Dim update = Directory.GetFiles(Path.Combine(backEnd.Store, "titlesearches")).Select(Function(f) Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(f))).
                 Single(Function(o) CStr(o("RequestType")) = "Update")
             Assert.Equal({"1", "Received"}, {CStr(update("ParentOrderID")), CStr(update("OrderStatus"))})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ABringDownLookUpThatGetsNothingBackSaysSo()
+        Using listener = EmptyAnswers(5815), backEnd As New BackEndDomain(5815, False)
+            Assert.Equal(1, backEnd.Job(Of BringDownsJob)().LookUp("BD-4"))
         End Using
     End Sub
 

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Notifications sent by 010 (HelperFunctions.SendNotification, as the buyer/seller import sends them)
-''' and the dashboard's notification list and history (009 MainForm1), through the back end's stand-in.
+''' and the dashboard's notification list and history (009 MainForm1), through the back end's stand-in; the history
+''' when the back end's answer is empty.
 ''' </summary>
 <Collection("Forms")>
 Public Class NotificationsTests
@@ -34,6 +35,18 @@ Public Class NotificationsTests
                         CType(Member(form, "lblHIstoryCount"), Control).Text}
             End Using
         End Function
+
+        ''' <summary>The history's total after Run, with All statuses.</summary>
+        Public Function HistoryTotal() As String
+            Using form As New welviLix.MainForm1
+                Dim statuses = CType(Member(form, "uxItemStatus"), Telerik.WinControls.UI.RadDropDownList)
+                statuses.DisplayMember = "Value"
+                statuses.ValueMember = "Value"
+                statuses.DataSource = New Dictionary(Of String, String) From {{"", "All"}}
+                Invoke(form, "uxNotifictionRun_Click", form, EventArgs.Empty)
+                Return CType(Member(form, "lblHIstoryCount"), Control).Text
+            End Using
+        End Function
     End Class
 
     <Fact>
@@ -46,6 +59,13 @@ Public Class NotificationsTests
             job.Send(8, 2, "Update", "Other office")
 
             Assert.Equal({"2", "Buyer added,Seller updated", "Add,Update", "Total : 1"}, job.Dashboard(7, "Update"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyHistoryAnswerListsNoNotifications()
+        Using listener = EmptyAnswers(5811), backEnd As New BackEndDomain(5811, False)
+            Assert.Equal("Total : 0", backEnd.Job(Of NotificationsJob)().HistoryTotal())
         End Using
     End Sub
 
