@@ -91,9 +91,12 @@ Partial Public Class MainForm1
     ''' This runs back on the UI thread, so the grid and waiting bar can be touched here.
     ''' </summary>
     Private Sub _supervisorViewThread_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _supervisorViewThread.RunWorkerCompleted
-        Dim fileresponse As WF.AssignedFilesResponse = e.Result
+        Dim fileresponse As WF.AssignedFilesResponse = If(e.Error Is Nothing, e.Result, Nothing)
 
-        If fileresponse.success Then
+        ' An empty reply (CallBrariZaAPI has shown a failed call) or no option checked leaves the grid as it was.
+        If fileresponse Is Nothing Then
+            If e.Error IsNot Nothing Then MsgBox(e.Error.Message, MsgBoxStyle.Critical, Me.Text)
+        ElseIf fileresponse.success Then
             uxSupervisorgrid.ClearSelection()
             uxSupervisorgrid.DataSource = fileresponse.files
             ' The child template is unbound and its grouping cleared on every load. Otherwise
@@ -233,7 +236,7 @@ Partial Public Class MainForm1
             ' The task's ignoreTask value is sent as the new ignore state through a GET call.
             Dim resp As WF.Response = Json.JsonConvert.DeserializeObject(Of WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "/Workflow/IgnoreTask?TaskID=" + selectedTask.TaskID.ToString + "&ignore=" + selectedTask.ignoreTask.ToString, ""))
 
-            If resp.success Then
+            If resp?.success Then
                 uxMyAssignedFiles.BeginUpdate()
                 ' Status is blanked so the row loses its red coloring at once, before the full
                 ' reload.
@@ -243,7 +246,7 @@ Partial Public Class MainForm1
 
                 btnRefreshMyAssignedTasks.PerformClick()
             Else
-                MsgBox(resp.ErrorMessage, MsgBoxStyle.Critical, "Update Task")
+                MsgBox(resp?.ErrorMessage, MsgBoxStyle.Critical, "Update Task")
             End If
         End If
     End Sub
@@ -256,7 +259,7 @@ Partial Public Class MainForm1
 
             Dim resp As WF.Response = Json.JsonConvert.DeserializeObject(Of WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "/Workflow/IgnoreTask?TaskID=" + selectedTask.TaskID.ToString + "&ignore=" + selectedTask.ignoreTask.ToString, ""))
 
-            If resp.success Then
+            If resp?.success Then
                 uxMyAssignedTasks.BeginUpdate()
                 selectedTask.Status = ""
                 uxMyAssignedTasks.Refresh()
@@ -264,7 +267,7 @@ Partial Public Class MainForm1
 
                 btnRefreshMyAssignedTasks.PerformClick()
             Else
-                MsgBox(resp.ErrorMessage, MsgBoxStyle.Critical, "Update Task")
+                MsgBox(resp?.ErrorMessage, MsgBoxStyle.Critical, "Update Task")
             End If
         End If
     End Sub
@@ -393,7 +396,7 @@ Partial Public Class MainForm1
             Dim tasksByMeResponseJson As String = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Workflow/GetTasksCreatedBy?emailAddress=" + Uri.EscapeDataString(creds.userName) + "&ClientID=" + _clientId.ToString, "")
             Dim taskResponse As WF.GetTasksAssignedToUserresponse = Json.JsonConvert.DeserializeObject(Of WF.GetTasksAssignedToUserresponse)(tasksByMeResponseJson)
 
-            uxMyAssignedTasks.DataSource = taskResponse.tasks
+            uxMyAssignedTasks.DataSource = taskResponse?.tasks
             ' Group descriptors are cleared before adding, so choosing this view again does not
             ' stack a second "Grouping" group.
             uxMyAssignedTasks.GroupDescriptors.Clear()
@@ -459,7 +462,7 @@ Partial Public Class MainForm1
 
         Dim response As WF.Response = Json.JsonConvert.DeserializeObject(Of WF.Response)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "Workflow/CreatenewTask", Json.JsonConvert.SerializeObject(newTask)))
 
-        If response.success Then
+        If response?.success Then
             MsgBox("Task Added", MsgBoxStyle.Information, "Add Task")
             txtTaskDescOthertask.Text = ""
             ' After a successful add, the form resets: need-by becomes today and the task is
@@ -468,7 +471,7 @@ Partial Public Class MainForm1
             uxAssignedToOtherTask.Text = creds.userName
             txtFileNumOtherTask.Text = ""
         Else
-            MsgBox("Error adding Task - " + response.ErrorMessage, MsgBoxStyle.Critical, "Add Task")
+            MsgBox("Error adding Task - " + response?.ErrorMessage, MsgBoxStyle.Critical, "Add Task")
         End If
 
     End Sub

@@ -236,6 +236,20 @@ Public Class DashboardTests
     End Sub
 
     <Fact>
+    Public Sub AFailedSupervisorViewLoadStopsItsWaitingBar()
+        Using main As New welviLix.MainForm1
+            Dim bar = CType(Member(main, "uxSupervisorWaitingBar"), Telerik.WinControls.UI.RadWaitingBar)
+            ' An empty reply (Nothing), and a reply that was no JSON (the worker's error).
+            For Each failed In {New RunWorkerCompletedEventArgs(Nothing, Nothing, False),
+                                New RunWorkerCompletedEventArgs(Nothing, New Newtonsoft.Json.JsonReaderException("Unexpected character encountered while parsing value: <."), False)}
+                bar.StartWaiting()
+                Answering(Sub() Invoke(main, "_supervisorViewThread_RunWorkerCompleted", main, failed))
+                Assert.False(bar.IsWaiting)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheAreaAssignmentDialogClosesThroughItsClosingHandler()
         Using dialog As New welviLix.WorkflowAdminEdit
             ' Its Load asks the back end for the file's areas; only the way out is tried here.
