@@ -313,8 +313,8 @@ Public Class TrackingEditForm
             ' Activities are matched on file number plus code. SingleOrDefault throws when more
             ' than one matches, which lands in the catch.
             Dim trackedActivity = trackedMatches.SingleOrDefault
-            If trackedActivity Is Nothing Then
-                ' Only unfinished activities are added to trackingAll.
+            If trackedActivity Is Nothing OrElse Activity.TACTEDDATE IsNot Nothing Then
+                ' Only unfinished activities are added to trackingAll; a finished one leaves it.
                 If Activity.TACTEDDATE Is Nothing Then
                     MainForm1.trackingAll.Add(Activity)
                 Else

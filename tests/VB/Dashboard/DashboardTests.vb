@@ -148,10 +148,11 @@ Public Class DashboardTests
         Return If(field IsNot Nothing, field.GetValue(owner), owner.GetType().GetProperty(name, flags).GetValue(owner))
     End Function
 
-    <Fact>
-    Public Sub AnOpenActivityAddedFromTheCalendarShowsOnItsNeedByDate()
+    ' A closing file, the activity Title Search (TS), and what MainForm1 holds once it has loaded the
+    ' branch (its first operator is the empty one); the dashboard.
+    Private Function DashboardWithFile(fileNo As String) As Object
         Dim files As New welteTix.CcMasterDAL(dataPath, engine)
-        Assert.True(files.AddRecord(files.Initialize_Field_Values(), "CAL-1"))
+        Assert.True(files.AddRecord(files.Initialize_Field_Values(), fileNo))
         Dim activities = CodeBase.d4open(engine.Cb, dataPath & "TRACKMSTR.DBF")
         CodeBase.d4appendStart(activities, 0)
         CodeBase.d4blank(activities)
@@ -159,13 +160,18 @@ Public Class DashboardTests
         CodeBase.f4assign(CodeBase.d4field(activities, "TRAKNAME"), "Title Search")
         CodeBase.d4append(activities)
         CodeBase.d4close(activities)
-        ' What MainForm1 holds once it has loaded the branch (its first operator is the empty one).
         Dim forms = GetType(welviLix.Calendar).Assembly.GetType("welviLix.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         Dim main = forms.GetType().GetProperty("MainForm1").GetValue(forms)
         main.GetType().GetField("dataPaths").SetValue(main, New welteTix.DataPaths(company & "\"))
         main.GetType().GetField("dbEngine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, engine)
         main.GetType().GetField("branchCurrent").SetValue(main, New dalreZa.Branches.Branch With {.Files = New dalreZa.Branches.BranchFiles})
         CType(Member(main, "operators"), List(Of welteTix.OPERATOR)).Add(New welteTix.OPERATOR With {.operName = ""})
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub AnOpenActivityAddedFromTheCalendarShowsOnItsNeedByDate()
+        DashboardWithFile("CAL-1")
 
         Using calendar As New welviLix.Calendar(), answerer As New Timer With {.Interval = 100}
             AddHandler answerer.Tick,
@@ -190,6 +196,37 @@ Public Class DashboardTests
             Assert.Equal({"CAL-1", "12/20/2026", "12/20/2026"}, {added.Summary, added.Start.ToString("MM/dd/yyyy"), added.End.ToString("MM/dd/yyyy")})
         End Using
         Assert.Equal("TS", New welteTix.TrackActDAL(dataPath, engine).Get_Field_Values(dataPath, "CAL-1").Single().TACTCODE)
+    End Sub
+
+    <Fact>
+    Public Sub AnActivitySavedWithAFinishedDateLeavesTheOpenList()
+        Dim main = DashboardWithFile("FIN-1")
+        Dim tracking As New welteTix.TrackActDAL(dataPath, engine)
+        tracking.UpdateRecord(New welteTix.TRACKACT With {.TACTFILENO = "FIN-1", .TACTCODE = "TS", .TACTNAME = "Title Search", .TACTNDDATE = #12/20/2026#}, "FIN-1")
+        Dim open As New BindingList(Of welteTix.TRACKACT)(tracking.Get_Field_Values_Open(dataPath))
+        main.GetType().GetField("trackingAll", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, open)
+
+        ' The calendar and the dashboard's list edit the open list's own activity.
+        Using edit As New welviLix.TrackingEditForm With {.Activity = open.Single()}, user As New Timer With {.Interval = 100}
+            Dim saved = False
+            AddHandler user.Tick,
+                Sub()
+                    For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f IsNot edit).ToList()
+                        box.Close() ' the save's error
+                    Next
+                    If Not edit.Visible Then Return
+                    If saved Then edit.Close() : Return ' the save failed
+                    saved = True
+                    CType(Member(edit, "FinishedDatePicker"), Telerik.WinControls.UI.RadDateTimePicker).Value = #12/18/2026#
+                    Dim save = CType(Member(edit, "SaveButton"), Telerik.WinControls.UI.RadButton)
+                    edit.BeginInvoke(New Action(AddressOf save.PerformClick)) ' outside the tick, which closes its error
+                End Sub
+            user.Start()
+            edit.ShowDialog()
+            Assert.Equal(DialogResult.OK, edit.DialogResult)
+        End Using
+        Assert.Empty(open)
+        Assert.Equal(#12/18/2026#, tracking.Get_Field_Values(dataPath, "FIN-1").Single().TACTEDDATE.Value.Date)
     End Sub
 
     <Fact>
