@@ -242,7 +242,8 @@ Public Class UploadDownloadProgressForm
                 End Sub)
 
             Dim uopts As New UploadOptions
-            uopts.DestinationAccessCondition = AccessCondition.GenerateIfNotExistsCondition()
+            ' No condition: the blob is gone (deleted above), and the transfer's read of it refuses If-None-Match.
+            uopts.DestinationAccessCondition = AccessCondition.GenerateEmptyCondition()
 
             Dim uploadTask As Task
             If Me.bytes Is Nothing Then

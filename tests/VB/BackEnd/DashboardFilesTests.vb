@@ -2,8 +2,8 @@ Imports CALMENO.DAL.DBF
 
 ''' <summary>
 ''' The dashboard's file list (009 MainForm1.GetOpenFiles) over the files that 010's sync (ccData code 0)
-''' saved in the back end's stand-in, the file screen it opens for one, and the sync's saves that send
-''' some parts as Nothing.
+''' saved in the back end's stand-in, the file screen it opens for one, the sync's saves that send
+''' some parts as Nothing, and a document uploaded from the file screen (UploadDownloadProgressForm) to the cloud.
 ''' </summary>
 <Collection("Forms")>
 Public Class DashboardFilesTests
@@ -85,6 +85,25 @@ Public Class DashboardFilesTests
         Public Function Sellers(fileNo As String) As String()
             Using c As New welteTix.ccLink.TelteNexClient
                 Return c.GetBSInfoByCCMasterID(7, c.GetCCMasterIdByClientIdAndFileNo(7, fileNo)).Select(Function(b) b.BSLASTNAME.Trim()).ToArray()
+            End Using
+        End Function
+
+        ''' <summary>A document put in through the file screen's progress dialog, and the name of its record in the back end (in store).</summary>
+        Public Function Upload(file As String, ccMasterId As Long, store As String) As String
+            Using form As New welviLix.UploadDownloadProgressForm With {.clientId = 7, .ccMasterId = ccMasterId, .uploadDocumentFullName = file,
+                .creds = New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}}, answerer As New Timer With {.Interval = 100}
+                ' An error is shown in a box; the record is written once the transfer is done, after the dialog may have closed.
+                AddHandler answerer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f IsNot form).ToList().ForEach(Sub(f) f.Close())
+                answerer.Start()
+                form.ShowDialog()
+                Dim limit = Date.Now.AddSeconds(20)
+                Do Until Directory.Exists(Path.Combine(store, "documents")) OrElse Date.Now > limit
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                Loop
+            End Using
+            Using c As New welteTix.ccLink.TelteNexClient
+                Return c.GetDocumentByDocName(Path.GetFileName(file), 7, ccMasterId)?.DocumentName
             End Using
         End Function
 
@@ -204,6 +223,16 @@ Public Class DashboardFilesTests
             job.Sync(backEnd.DataPath, "CC-1")
             ' A sale of 250,000 with no charges: line 303 (gross due less paid by the buyer) is cash from the buyer.
             Assert.Contains("303. Cash From Buyer: </strong>" & 250000D.ToString("C") & "<", job.FileInformation(backEnd.DataPath, "CC-1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ADocumentIsUploadedToTheFilesCloudFolder()
+        Using storage As New Azurite(5812), backEnd As New BackEndStandIn(5813, storage.Port)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            Dim deed = Path.Combine(backEnd.Store, "deed.pdf")
+            File.WriteAllText(deed, "%PDF deed")
+            Assert.Equal("deed.pdf", backEnd.Job(Of DashboardJob)().Upload(deed, 5, backEnd.Store))
         End Using
     End Sub
 
