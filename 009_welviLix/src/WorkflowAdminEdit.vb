@@ -42,8 +42,8 @@ Partial Public Class WorkflowAdminEdit
         Dim _response = JsonConvert.DeserializeObject(Of WF.Response)(APIFunctions.
             CallBrariZaAPI(WebMethods.POSTMethod, "/WorkFlow/UpdateAreaAssignment", JsonConvert.SerializeObject(_UpdateAreaAssignmentRequest)))
 
-        If _response.success = False Then
-            MsgBox("Error updating assignment " & Environment.NewLine & "  -" & _response.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
+        If _response Is Nothing OrElse _response.success = False Then
+            MsgBox("Error updating assignment " & Environment.NewLine & "  -" & _response?.ErrorMessage, MsgBoxStyle.Critical, Me.Text)
             _returnval = False
         Else
             Return True
@@ -73,7 +73,9 @@ Partial Public Class WorkflowAdminEdit
 
     End Sub
     Private Sub _GetAreasThread_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _GetAreasThread.RunWorkerCompleted
-        If e.Result Is Nothing = False Then
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message)
+        ElseIf e.Result Is Nothing = False Then
             Dim _getAreasResponse As GetAreasResponse = CType(e.Result, GetAreasResponse)
             If _getAreasResponse.success = True Then
                 rgFileWorkflow.DataSource = _getAreasResponse.areas

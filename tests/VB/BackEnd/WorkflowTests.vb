@@ -3,7 +3,7 @@ Imports System.ComponentModel
 ''' <summary>
 ''' The workflow through the back end's stand-in: 010's WorkflowAdmin sets up an area and its task, and
 ''' 009's supervisor view, assignment editor (WorkflowAdminEdit), task list and task editor (WorkFlowEdit)
-''' take a synced file from unassigned to assigned to completed.
+''' take a synced file from unassigned to assigned to completed; its actions when the back end sends nothing back.
 ''' </summary>
 <Collection("Forms")>
 Public Class WorkflowTests
@@ -96,6 +96,25 @@ Public Class WorkflowTests
             End Using
         End Function
 
+        ''' <summary>Tasks Created By Me, Add Task and the assignment editor's save when the back end sends nothing back: the
+        ''' tasks listed and whether the save counted as done.</summary>
+        Public Function WithoutAnswers() As String
+            Using form = Dashboard(), edit As New welviLix.WorkflowAdminEdit With {._clientID = 7, .ccMasterID = 1, .creds = ann,
+                .userstoArea = New welviLix.WF.UsersByAreaResponse With {.users = New List(Of welviLix.WF.tblAreaToUser)}}
+                Dim saved = True
+                Answering(Sub()
+                              CType(Member(form, "uxTasksCreatedbyme"), Telerik.WinControls.UI.RadRadioButton).IsChecked = True
+                              Member(form, "txtTaskDescOthertask").Text = "Call the buyer"
+                              CType(Member(form, "uxONeedBy"), Telerik.WinControls.UI.RadDateTimePicker).Value = Today
+                              Invoke(form, "btnAddOtherTask_Click", form, EventArgs.Empty) ' its error is shown
+                              CType(Member(edit, "rgFileWorkflow"), Telerik.WinControls.UI.RadGridView).DataSource =
+                                  New List(Of welviLix.WF.Area) From {New welviLix.WF.Area With {.AreaName = "Title", .AssignedUser = ann.userName}}
+                              saved = edit.UpdateAssigneduser()
+                          End Sub)
+                Return CType(Member(form, "uxMyAssignedTasks"), Telerik.WinControls.UI.RadGridView).Rows.Count & " " & saved
+            End Using
+        End Function
+
         ''' <summary>Ann's open tasks, then each started and completed through the task editor.</summary>
         Public Function WorkMyTasks() As String
             Using form = Dashboard(), edit As New welviLix.WorkFlowEdit With {.clientID = 7, .creds = ann}
@@ -132,6 +151,13 @@ Public Class WorkflowTests
             Assert.Equal("", job.Supervisor("uxShowAssignedFiles"))
             Assert.Equal("WF-1", job.Supervisor("uxSVCompletedFiles"))
             Assert.Equal("", job.WorkMyTasks())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheWorkflowActionsGoOnWhenTheBackEndSendsNothingBack()
+        Using listener = EmptyAnswers(5814), backEnd As New BackEndDomain(5814, False)
+            Assert.Equal("0 False", backEnd.Job(Of WorkflowJob)().WithoutAnswers())
         End Using
     End Sub
 

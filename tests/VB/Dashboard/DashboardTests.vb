@@ -6,8 +6,9 @@ Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 ''' <summary>
 ''' 009's jobs that run without the back end, on a temporary copy of the sample company
 ''' (data/Company): the Excel imports of closing files and of address book cards (ImportFiles), the
-''' file screen's notes (Model.FileNotes), and the workflow tab's forms: the files grid bound to the
-''' tasks and the area assignment dialog closed through its Closing handler.
+''' file screen's notes (Model.FileNotes), a tracking activity saved as finished, and the workflow tab's forms:
+''' the files grid bound to the tasks, a failed supervisor view or area load, and the area assignment dialog
+''' closed through its Closing handler.
 ''' </summary>
 <Collection("Forms")>
 Public Class DashboardTests
@@ -283,6 +284,15 @@ Public Class DashboardTests
                 Answering(Sub() Invoke(main, "_supervisorViewThread_RunWorkerCompleted", main, failed))
                 Assert.False(bar.IsWaiting)
             Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFailedAreaLoadLeavesTheAssignmentDialogOpenAndEmpty()
+        Using dialog As New welviLix.WorkflowAdminEdit
+            Dim failed As New RunWorkerCompletedEventArgs(Nothing, New Newtonsoft.Json.JsonReaderException("Unexpected character encountered while parsing value: <."), False)
+            Answering(Sub() Invoke(dialog, "_GetAreasThread_RunWorkerCompleted", dialog, failed))
+            Assert.Null(CType(Member(dialog, "rgFileWorkflow"), Telerik.WinControls.UI.RadGridView).DataSource)
         End Using
     End Sub
 
