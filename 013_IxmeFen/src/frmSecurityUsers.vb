@@ -5,13 +5,14 @@ Friend Class frmSecurityUsers
 	
 	Private l_bSuccess As Boolean
 	''' <summary>
-	''' Compared as exact, case-sensitive text in Load, ItemClick and LoadUserDetails; only
-	''' "Administrator" shows the security buttons and allows editing any account.
+	''' The signed-in user's group, read in Load. Compared as exact, case-sensitive text in Load,
+	''' ItemClick, LoadUserDetails and the Edit command; only "Administrator" shows the security
+	''' buttons and allows editing any account.
 	''' </summary>
 	Private l_bFirstTime As Boolean
 	Public nLeft As Single
 	Public nTop As Single
-	Private belongsToGroup As String = "Administrator"
+	Private belongsToGroup As String = String.Empty
 	
 	Public ReadOnly Property bSuccess() As Boolean
 		Get
@@ -43,6 +44,7 @@ Friend Class frmSecurityUsers
 		'                    eventArgs
 		'------------------------------------------------------------------------------
 		Dim li As System.Windows.Forms.ListViewItem
+		belongsToGroup = Newtonsoft.Json.JsonConvert.DeserializeObject(Of UserFeaturesResponse)(Helper.SendBrariZaWebRequest(WebMethods.POSTMethod, "CCData/GetUserInfo", Newtonsoft.Json.JsonConvert.SerializeObject(New With {.ClientID = FileInfo.Instance.tblclient.ClientId, .emailAddress = FileInfo.Instance.CurrentUser}))).UserGroup
 		' Password options and disable-security are shown only to the "Administrator" group; every
 		' other group has both hidden.
 		If belongsToGroup = "Administrator" Then
@@ -150,6 +152,7 @@ Friend Class frmSecurityUsers
 		'pass the user name to the user setup class module
 		Using uctNewUser As New frmSecurityUserSettings
 			uctNewUser.emailAddress = sLoginName
+			uctNewUser.currentUserGroup = belongsToGroup
 			uctNewUser.ShowDialog()
 		End Using
 	End Sub
@@ -202,8 +205,15 @@ Friend Class frmSecurityUsers
         ' "Disable" to be handled.
         Select Case e.Column.Name
             Case "Edit"
+                ' The same check as LoadUserDetails: non-administrators may edit only accounts whose
+                ' role is "User".
+                If belongsToGroup <> "Administrator" AndAlso user.Role <> "User" Then
+                    MsgBox("You do not have permission to edit an 'Administrator' or 'Power User' account.", MsgBoxStyle.Exclamation, "Permission Error")
+                    Exit Sub
+                End If
                 Using form As New frmSecurityUserSettings
                     form.emailAddress = user.emailAddress
+                    form.currentUserGroup = belongsToGroup
                     form.ShowDialog()
                 End Using
             Case "Unlock"

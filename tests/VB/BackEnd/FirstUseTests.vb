@@ -73,6 +73,8 @@ Public Class FirstUseTests
             timer.Start()
             Dim program = CreateObject("IxmeFen.StartProgram")
             program.Start("1001")
+            ' The user signed in, as 013's login keeps them: an administrator (the test's back end says).
+            FileInfo.Instance.CurrentUser = "ann@example.com"
             program.SecurityUsers()
             timer.Stop()
             Return seen.ToArray()
@@ -82,6 +84,7 @@ Public Class FirstUseTests
     <Fact>
     Public Sub APasswordRuleSavedComesBackWhenTheRequirementsOpenAgain()
         Using run As New GatewayRun("GW-2", "FL", "Pinellas", 5621)
+            run.Put("users/ann.json", "{ ""Email"": ""ann@example.com"", ""Password"": ""s3cret"", ""Active"": true, ""ClientID"": 1, ""Role"": ""Administrator"" }")
             Assert.Equal({"0 0 upper False", "8 0 upper True"}, InDomain(run, Function(job As PasswordRulesJob) job.Run()))
         End Using
     End Sub

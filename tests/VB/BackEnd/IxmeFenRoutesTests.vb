@@ -55,6 +55,33 @@ Public Class IxmeFenRoutesTests
             End Using
         End Function
 
+        ''' <summary>
+        ''' frmSecurityUsers as loaded for the user signed in (FileInfo.CurrentUser, as 013's login keeps it):
+        ''' whether the password options and disable security show, and the forms its Edit command opens for the account.
+        ''' </summary>
+        Public Function SecurityUsers(signedIn As String, account As String) As String()
+            FileInfo.Instance.CurrentUser = signedIn
+            Using form = CType(Activator.CreateInstance(GetType(StartProgram).Assembly.GetType("IxmeFen.frmSecurityUsers"), True), Form)
+                Invoke(form, "frmSecurityUsers_Load", form, EventArgs.Empty)
+                Dim bar = CType(Member(form, "ssToolBar"), ToolStrip)
+                Dim grid = CType(Member(form, "uxUsers"), Telerik.WinControls.UI.RadGridView)
+                Dim row = grid.Rows.First(Function(r) CType(r.DataBoundItem, User).emailAddress = account)
+                Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+                Dim opened As New List(Of String)
+                Using closer As New Timer With {.Interval = 50}
+                    AddHandler closer.Tick, Sub()
+                                                For Each f In Application.OpenForms.Cast(Of Form)().Except(before).ToList()
+                                                    opened.Add(f.GetType().Name)
+                                                    f.Close()
+                                                Next
+                                            End Sub
+                    closer.Start()
+                    Invoke(form, "uxUsers_CommandCellClick", grid, New Telerik.WinControls.UI.GridViewCellEventArgs(row, grid.Columns("Edit"), Nothing))
+                End Using
+                Return {$"options {bar.Items("ID_PasswordOptions").Available}, disable security {bar.Items("ID_DisableSecurity").Available}", $"edit {account}: {String.Join(", ", opened)}"}
+            End Using
+        End Function
+
         ''' <summary>A user's settings as the dialog loads them, after pressing its enable/disable button when asked.</summary>
         Public Function UserSettings(email As String, toggle As Boolean) As String
             Using form As New frmSecurityUserSettings With {.emailAddress = email}
@@ -112,6 +139,17 @@ Public Class IxmeFenRoutesTests
             Assert.Equal({"ann@example.com Ann Closer Administrator", "bob@example.com Bob Baker User"}, job.Users())
             Assert.Equal("Bob Baker: Disable User, unlock False", job.UserSettings("bob@example.com", False))
             Assert.Equal("Bob Baker: Enable User, unlock False", job.UserSettings("bob@example.com", True))
+            job.Finish()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub APlainUserSeesNoSecurityOptionsAndCannotEditAnAdministrator()
+        Using backEnd As New BackEndStandIn(5733)
+            Dim job = Started(backEnd)
+            backEnd.Put("users", "bob@example.com", "{ ""Email"": ""bob@example.com"", ""Password"": ""pw"", ""Active"": true, ""ClientID"": 7, ""Role"": ""User"", ""FirstName"": ""Bob"", ""LastName"": ""Baker"" }")
+            Assert.Equal({"options False, disable security False", "edit ann@example.com: MessageBoxForm"}, job.SecurityUsers("bob@example.com", "ann@example.com"))
+            Assert.Equal({"options True, disable security True", "edit ann@example.com: frmSecurityUserSettings"}, job.SecurityUsers("ann@example.com", "ann@example.com"))
             job.Finish()
         End Using
     End Sub
