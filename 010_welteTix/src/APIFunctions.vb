@@ -18,6 +18,18 @@ Public Class APIFunctions
         Return Uri.EscapeDataString(value)
     End Function
 
+    ''' <summary>
+    ''' Writes value as the JSON body of a POST request: a user name and password go there, not in
+    ''' the URL, which server and proxy logs keep. Opening the body connects, so set Timeout first.
+    ''' </summary>
+    Public Shared Sub WriteJsonBody(request As WebRequest, value As Object)
+        Dim data As Byte() = System.Text.Encoding.UTF8.GetBytes(JsonConvert.SerializeObject(value))
+        request.ContentLength = data.Length
+        Using newStream = request.GetRequestStream()
+            newStream.Write(data, 0, data.Length)
+        End Using
+    End Sub
+
     Public Shared Function GetAzureBlobSize(clientId As Integer, ccMasterId As Long, docName As String) As Long
 
         Dim blobSiz As Long = 0

@@ -124,10 +124,11 @@ Partial Public Class MainForm
         Dim retVal As Boolean = True
 
         Try
-            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("file/require/ValidateFileNumberUniqueness?reQuireUserId=" + Uri.EscapeDataString(_credsCollab.Credential.CollabUserName) + "&reQuirePassword=" + System.Web.HttpUtility.UrlEncode(_credsCollab.Credential.CollabPassword)) + "&fileNumber=" + Uri.EscapeDataString(Args(1).Trim) + "&ccmasterid=" + CcMasterId.ToString + "&clientID=" + ClientId.ToString)
-            request.Method = "GET"
+            Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("file/require/ValidateFileNumberUniqueness?fileNumber=" + Uri.EscapeDataString(Args(1).Trim)) + "&ccmasterid=" + CcMasterId.ToString + "&clientID=" + ClientId.ToString)
+            request.Method = "POST"
             request.Timeout = 60000
             request.ContentType = "application/json"
+            APIFunctions.WriteJsonBody(request, New With {.reQuireUserId = _credsCollab.Credential.CollabUserName, .reQuirePassword = _credsCollab.Credential.CollabPassword})
 
             Dim json As New System.Web.Script.Serialization.JavaScriptSerializer
             json.MaxJsonLength = Int32.MaxValue
@@ -177,10 +178,11 @@ Partial Public Class MainForm
             Else
 
                 'Ask reQuire what happened to this file
-                request = WebRequest.Create(APIFunctions.MakeRequestPath("file/require/GetFileStatus?reQuireUserId=" + Uri.EscapeDataString(_credsCollab.Credential.CollabUserName) + "&reQuirePassword=" + System.Web.HttpUtility.UrlEncode(_credsCollab.Credential.CollabPassword)) + "&fileNumber=" + Uri.EscapeDataString(Args(1).Trim) + "&ccmasterid=" & CcMasterId & "&clientID=" & ClientId)
-                request.Method = "GET"
+                request = WebRequest.Create(APIFunctions.MakeRequestPath("file/require/GetFileStatus?fileNumber=" + Uri.EscapeDataString(Args(1).Trim)) + "&ccmasterid=" & CcMasterId & "&clientID=" & ClientId)
+                request.Method = "POST"
                 request.Timeout = 60000
                 request.ContentType = "application/json"
+                APIFunctions.WriteJsonBody(request, New With {.reQuireUserId = _credsCollab.Credential.CollabUserName, .reQuirePassword = _credsCollab.Credential.CollabPassword})
 
                 Dim fileStatusResponse As GetFileStatusResponse = Nothing
 

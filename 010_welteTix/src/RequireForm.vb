@@ -50,13 +50,14 @@ Public Class RequireForm
         Dim stateInit As String = HelperFunctions.StateNameToInitials(_curProp.PROPSTATE)
 
         ' Each text value is URL-encoded so that a space, & or = cannot break the query. The two
-        ' ids are numbers and go in as they are.
-        Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("file/require/GetCourtInformationObjectsForStateCode?reQuireUserId=" + HttpUtility.UrlEncode(credsCollab.Credential.CollabUserName) + "&reQuirePassword=" + HttpUtility.UrlEncode(credsCollab.Credential.CollabPassword) + "&fileNumber=" & HttpUtility.UrlEncode(args(1).Trim()) & "&ccmasterid=" & ccMasterId & "&clientid=" & clientId & "&stateCode=" + HttpUtility.UrlEncode(stateInit)))
-        request.Method = "GET"
+        ' ids are numbers and go in as they are. The reQuire user and password go in the body.
+        Dim request As WebRequest = WebRequest.Create(APIFunctions.MakeRequestPath("file/require/GetCourtInformationObjectsForStateCode?fileNumber=" & HttpUtility.UrlEncode(args(1).Trim()) & "&ccmasterid=" & ccMasterId & "&clientid=" & clientId & "&stateCode=" + HttpUtility.UrlEncode(stateInit)))
+        request.Method = "POST"
         ' 60000 ms is 60 seconds. A timeout or an error status arrives as a WebException thrown
-        ' from GetResponse.
+        ' from GetRequestStream or GetResponse.
         request.Timeout = 60000
         request.ContentType = "application/json"
+        APIFunctions.WriteJsonBody(request, New With {.reQuireUserId = credsCollab.Credential.CollabUserName, .reQuirePassword = credsCollab.Credential.CollabPassword})
 
         Dim _js As New JavaScriptSerializer
         ' The default limit is 2,097,152 characters; raising it keeps a long court list from

@@ -234,6 +234,20 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub RequireSendsTheStoredPasswordInNoAddress()
+        Using run As New GatewayRun("GW-41", "FL", "Pinellas", 5731)
+            run.Put("gatewaypartners/pt.json", "{ ""Section"": ""PaymentTracking"", ""ShortName"": ""reQuire"", ""States"": [""FL""] }")
+            run.Put("partnerlists/courts.json", "{ ""Partner"": ""reQuire"", ""List"": ""Courts"", ""Items"": { ""FL"": [ { ""CourtGUID"": ""6f1c2b9e-0000-4000-8000-000000000001"", ""CourtID"": 7, ""CourtName"": ""Pinellas Clerk"" } ] } }")
+            run.Credentials("reQuire")
+
+            ' The courts are listed for the new file, and its status after the order, with the user and password in no URL.
+            Dim noted = run.Start(31, "GW-41", "MainForm|partner|reQuire", "RequireForm|note|uxGuidGrid", "RequireForm|urls|password=", "RequireForm|press|uxSelect")
+            noted = noted.Concat(run.Start(31, "GW-41", "MainForm|partner|reQuire", "RequireOrderForm|urls|password=", "RequireOrderForm|close")).ToArray()
+            Assert.Equal({"uxGuidGrid: Pinellas Clerk", "message: Order successfully saved to reQuire.", "result: **SUCCESS**", "result: **SUCCESS**"}, noted)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PatriotSearchOfTheFilesPartiesIsFiledAndListedForJalrovio()
         Using run As New GatewayRun("GW-6", "FL", "Pinellas")
             run.Put("partnerlists/offices.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": { ""FL"": { ""offices"": { ""OF1"": ""Tampa"" }, ""underWriters"": { ""FNT"": ""Fidelity National"" } } } }")

@@ -167,7 +167,7 @@ End Class
 ''' index, once the list has it), tick and untick (checks or unchecks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
 ''' ',' between them), ticks (notes a grid's first column, 1 for a ticked row), cell (clicks a grid row's cell, a command
 ''' cell's button among them, once the grid has the row), paints (notes how often a grid painted in the second after a second to settle), page (selects a page view's page by name), note (notes a control's text), await (waits until a control
-''' shows the text, then notes it), close.
+''' shows the text, then notes it), urls (notes each back end address requested so far that holds the text given there, see ApiAddresses), close.
 ''' </summary>
 Public Class GatewayJob
     Inherits MarshalByRefObject
@@ -197,6 +197,7 @@ Public Class GatewayJob
     End Function
 
     Private Function Play(steps As String(), job As Func(Of String)) As String()
+        ApiAddresses.Keep()
         Dim noted As New List(Of String)
         Dim i = 0
         Dim closing As Form = Nothing
@@ -277,6 +278,8 @@ Public Class GatewayJob
                         noted.Add("paints: " & painted)
                     Case "note"
                         noted.Add(s(2) & ": " & control.Text)
+                    Case "urls"
+                        noted.AddRange(ApiAddresses.Holding(s(2)).Select(Function(u) "url: " & u))
                     Case "await"
                         If control.Text <> s(3) Then Return
                         noted.Add(s(2) & ": " & control.Text)
@@ -311,6 +314,35 @@ Public Class GatewayJob
     Private Shared Function Buttons(form As Form) As IEnumerable(Of Telerik.WinControls.UI.CommandBarButton)
         Return form.Controls.Find("RadCommandBar1", True).Concat(form.Controls.Find("RadCommandBar2", True)).Cast(Of Telerik.WinControls.UI.RadCommandBar)().
             SelectMany(Function(bar) bar.Rows.SelectMany(Function(r) r.Strips.SelectMany(Function(st) st.Items.OfType(Of Telerik.WinControls.UI.CommandBarButton)())))
+    End Function
+
+End Class
+
+''' <summary>
+''' Keeps each address that the suite's code in this domain requests from the back end's web API
+''' (BrariZaAPI), so that a test can see what an address carries; the request is the usual one.
+''' </summary>
+Public Class ApiAddresses
+    Implements Net.IWebRequestCreate
+
+    Private Shared ReadOnly requested As New List(Of String)
+
+    Public Shared Sub Keep()
+        Net.WebRequest.RegisterPrefix(Configuration.ConfigurationManager.AppSettings("BrariZaAPI"), New ApiAddresses)
+    End Sub
+
+    Public Function Create(uri As Uri) As Net.WebRequest Implements Net.IWebRequestCreate.Create
+        SyncLock requested
+            requested.Add(uri.ToString())
+        End SyncLock
+        Return Net.WebRequest.CreateDefault(uri)
+    End Function
+
+    ''' <summary>The addresses requested so far that hold the text (in any case).</summary>
+    Public Shared Function Holding(text As String) As String()
+        SyncLock requested
+            Return requested.Where(Function(u) u.IndexOf(text, StringComparison.OrdinalIgnoreCase) >= 0).ToArray()
+        End SyncLock
     End Function
 
 End Class
