@@ -461,7 +461,7 @@ Public Class APIFunctions
                 Case "OldRepublicTitleSearch"
                     If storedCredRes IsNot Nothing AndAlso storedCredRes.Result = AgentConnectionsResult.Connected AndAlso storedCredRes.Credential IsNot Nothing Then
                         'Make first call to make sure credentials are good.
-                        Dim testResponse As String = CallBrariZaAPI(WebMethods.GETMethod, "TitleSearch/oldRepublic/getOldRepublicTitleSearchToken?emailID=" & QueryValue(storedCredRes.Credential.CollabUserName) & "&password=" & QueryValue(storedCredRes.Credential.CollabPassword) & "&ClientID=" & clientId & "&telteNexEmailID=" & QueryValue(creds.userName))
+                        Dim testResponse As String = CallBrariZaAPI(WebMethods.POSTMethod, "TitleSearch/oldRepublic/getOldRepublicTitleSearchToken?ClientID=" & clientId & "&telteNexEmailID=" & QueryValue(creds.userName), JsonConvert.SerializeObject(New With {.emailID = storedCredRes.Credential.CollabUserName, .password = storedCredRes.Credential.CollabPassword}))
                         Dim testResult As String = serializer.Deserialize(Of String)(testResponse)
                         If testResult = String.Empty Then
                             storedCredRes.Result = AgentConnectionsResult.ErrorEncounter
@@ -473,7 +473,7 @@ Public Class APIFunctions
                 Case "IndependenceTitleSearch"
                     If storedCredRes IsNot Nothing AndAlso storedCredRes.Result = AgentConnectionsResult.Connected AndAlso storedCredRes.Credential IsNot Nothing Then
                         'Make first call to make sure credentials are good.
-                        Dim testResponse As String = CallBrariZaAPI(WebMethods.GETMethod, "TitleSearch/independence/getIndependenceTitleSearchToken?emailID=" & QueryValue(storedCredRes.Credential.CollabUserName) & "&password=" & QueryValue(storedCredRes.Credential.CollabPassword) & "&ClientID=" & clientId & "&telteNexEmailID=" & QueryValue(creds.userName))
+                        Dim testResponse As String = CallBrariZaAPI(WebMethods.POSTMethod, "TitleSearch/independence/getIndependenceTitleSearchToken?ClientID=" & clientId & "&telteNexEmailID=" & QueryValue(creds.userName), JsonConvert.SerializeObject(New With {.emailID = storedCredRes.Credential.CollabUserName, .password = storedCredRes.Credential.CollabPassword}))
                         Dim testResult As String = serializer.Deserialize(Of String)(testResponse)
                         If testResult = String.Empty Then
                             storedCredRes.Result = AgentConnectionsResult.ErrorEncounter
@@ -483,7 +483,7 @@ Public Class APIFunctions
                     End If
                 Case "FirstNationalTitleSearch"
                     If storedCredRes IsNot Nothing AndAlso storedCredRes.Result = AgentConnectionsResult.Connected AndAlso storedCredRes.Credential IsNot Nothing Then
-                        Dim testResponse As String = CallBrariZaAPI(WebMethods.GETMethod, "TitleSearch/FirstNational/getFirstNationalTitleSearchToken?emailID=" & QueryValue(storedCredRes.Credential.CollabUserName) & "&password=" & QueryValue(storedCredRes.Credential.CollabPassword) & "&ClientID=" & clientId & "&telteNexEmailID=" & QueryValue(creds.userName))
+                        Dim testResponse As String = CallBrariZaAPI(WebMethods.POSTMethod, "TitleSearch/FirstNational/getFirstNationalTitleSearchToken?ClientID=" & clientId & "&telteNexEmailID=" & QueryValue(creds.userName), JsonConvert.SerializeObject(New With {.emailID = storedCredRes.Credential.CollabUserName, .password = storedCredRes.Credential.CollabPassword}))
                         Dim testResult As String = serializer.Deserialize(Of String)(testResponse)
                         If testResult = String.Empty Then
                             storedCredRes.Result = AgentConnectionsResult.ErrorEncounter

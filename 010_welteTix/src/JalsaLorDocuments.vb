@@ -801,15 +801,13 @@ Public Class JalsaLorDocuments
 
         Try
 
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/oldRepublic/getOrderDocumentsForOldRepublicTitleSearchOrder?" & "emailID=" & Uri.EscapeDataString(credsCollab.Credential.CollabUserName) _
-                                                                                                      & "&password=" & Uri.EscapeDataString(credsCollab.Credential.CollabPassword) _
-                                                                                                                    & "&ClientID=" & clientId.ToString() _
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/oldRepublic/getOrderDocumentsForOldRepublicTitleSearchOrder?" & "ClientID=" & clientId.ToString() _
                                                                                        & "&CCMasterID=" & ccMasterId _
                                                                                        & "&orderID=" & orderId _
                                                                                        & "&telteNexEmailID=" & Uri.EscapeDataString(creds.userName)))
 
             'Prepare the return result...
-            request.Method = "GET"
+            request.Method = "POST"
             request.Timeout = 60000 'Set it to the timeout value needed.
 
             Dim javascriptSerializer As New System.Web.Script.Serialization.JavaScriptSerializer() With
@@ -820,6 +818,7 @@ Public Class JalsaLorDocuments
             Dim jsonData As String = "[]"
 
             request.ContentType = "application/json"
+            welteTix.APIFunctions.WriteJsonBody(request, New With {.emailID = credsCollab.Credential.CollabUserName, .password = credsCollab.Credential.CollabPassword})
 
             Dim response As System.Net.WebResponse = request.GetResponse()
             Using dataStream As System.IO.Stream = response.GetResponseStream()
@@ -854,15 +853,13 @@ Public Class JalsaLorDocuments
     Private Sub GetTitleSearchDocumentsFirstNational()
         Try
 
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/FirstNational/getOrderDocumentsForFirstNationalTitleSearchOrder?" & "emailID=" & Uri.EscapeDataString(credsCollab.Credential.CollabUserName) _
-                                                                                                      & "&password=" & Uri.EscapeDataString(credsCollab.Credential.CollabPassword) _
-                                                                                                                    & "&ClientID=" & clientId.ToString() _
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/FirstNational/getOrderDocumentsForFirstNationalTitleSearchOrder?" & "ClientID=" & clientId.ToString() _
                                                                                        & "&CCMasterID=" & ccMasterId _
                                                                                        & "&orderID=" & orderId _
                                                                                        & "&telteNexEmailID=" & Uri.EscapeDataString(creds.userName)))
 
             'Prepare the return result...
-            request.Method = "GET"
+            request.Method = "POST"
             request.Timeout = 60000 'Set it to the timeout value needed.
 
             Dim javascriptSerializer As New System.Web.Script.Serialization.JavaScriptSerializer() With
@@ -874,6 +871,7 @@ Public Class JalsaLorDocuments
             Dim jsonData As String = "[]"
 
             request.ContentType = "application/json"
+            welteTix.APIFunctions.WriteJsonBody(request, New With {.emailID = credsCollab.Credential.CollabUserName, .password = credsCollab.Credential.CollabPassword})
 
             Dim response As System.Net.WebResponse = request.GetResponse()
             Using dataStream As System.IO.Stream = response.GetResponseStream()
@@ -909,15 +907,13 @@ Public Class JalsaLorDocuments
 
         Try
 
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/independence/getOrderDocumentsForIndependenceTitleSearchOrder?" & "emailID=" & Uri.EscapeDataString(credsCollab.Credential.CollabUserName) _
-                                                                                                      & "&password=" & Uri.EscapeDataString(credsCollab.Credential.CollabPassword) _
-                                                                                                                    & "&ClientID=" & clientId.ToString() _
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(welteTix.APIFunctions.MakeRequestPath("TitleSearch/independence/getOrderDocumentsForIndependenceTitleSearchOrder?" & "ClientID=" & clientId.ToString() _
                                                                                        & "&CCMasterID=" & ccMasterId _
                                                                                        & "&orderID=" & orderId _
                                                                                        & "&telteNexEmailID=" & Uri.EscapeDataString(creds.userName)))
 
             'Prepare the return result...
-            request.Method = "GET"
+            request.Method = "POST"
             request.Timeout = 60000 'Set it to the timeout value needed.
 
             Dim javascriptSerializer As New System.Web.Script.Serialization.JavaScriptSerializer() With
@@ -928,6 +924,7 @@ Public Class JalsaLorDocuments
             Dim jsonData As String = "[]"
 
             request.ContentType = "application/json"
+            welteTix.APIFunctions.WriteJsonBody(request, New With {.emailID = credsCollab.Credential.CollabUserName, .password = credsCollab.Credential.CollabPassword})
 
             Dim response As System.Net.WebResponse = request.GetResponse()
             Using dataStream As System.IO.Stream = response.GetResponseStream()

@@ -153,10 +153,11 @@ Public Class NotesHistory
             Dim request As WebRequest
             ' Only the string values go through QueryValue. clientId and ccMasterId are numbers
             ' and need no escaping.
-            request = WebRequest.Create(MakeRequestPath($"TitleSearch/oldRepublic/getOrderNotesForOldRepublicTitleSearchOrder?emailID={QueryValue(credsCollab.Credential.CollabUserName)}&password={QueryValue(credsCollab.Credential.CollabPassword)}&ClientID={clientId}&CCMasterID={ccMasterId}&orderID={QueryValue(orderId)}&telteNexEmailID={QueryValue(creds.userName)}"))
-            request.Method = "GET"
+            request = WebRequest.Create(MakeRequestPath($"TitleSearch/oldRepublic/getOrderNotesForOldRepublicTitleSearchOrder?ClientID={clientId}&CCMasterID={ccMasterId}&orderID={QueryValue(orderId)}&telteNexEmailID={QueryValue(creds.userName)}"))
+            request.Method = "POST"
             request.Timeout = 60000
             request.ContentType = "application/json"
+            WriteJsonBody(request, New With {.emailID = credsCollab.Credential.CollabUserName, .password = credsCollab.Credential.CollabPassword})
 
             Dim serializer As System.Web.Script.Serialization.JavaScriptSerializer = New System.Web.Script.Serialization.JavaScriptSerializer
             serializer.MaxJsonLength = Int32.MaxValue
@@ -183,10 +184,11 @@ Public Class NotesHistory
     Private Sub GetNotesFirstNational()
         Try
             Dim request As WebRequest
-            request = WebRequest.Create(MakeRequestPath($"TitleSearch/FirstNational/getOrderNotesForFirstNationalTitleSearchOrder?emailID={QueryValue(credsCollab.Credential.CollabUserName)}&password={QueryValue(credsCollab.Credential.CollabPassword)}&ClientID={clientId}&CCMasterID={ccMasterId}&orderID={QueryValue(orderId)}&telteNexEmailID={QueryValue(creds.userName)}"))
-            request.Method = "GET"
+            request = WebRequest.Create(MakeRequestPath($"TitleSearch/FirstNational/getOrderNotesForFirstNationalTitleSearchOrder?ClientID={clientId}&CCMasterID={ccMasterId}&orderID={QueryValue(orderId)}&telteNexEmailID={QueryValue(creds.userName)}"))
+            request.Method = "POST"
             request.Timeout = 60000
             request.ContentType = "application/json"
+            WriteJsonBody(request, New With {.emailID = credsCollab.Credential.CollabUserName, .password = credsCollab.Credential.CollabPassword})
 
             Dim serializer As System.Web.Script.Serialization.JavaScriptSerializer = New System.Web.Script.Serialization.JavaScriptSerializer
             serializer.MaxJsonLength = Int32.MaxValue
@@ -211,10 +213,11 @@ Public Class NotesHistory
     Private Sub GetNotesIndependence()
         Try
             Dim request As WebRequest
-            request = WebRequest.Create(MakeRequestPath($"TitleSearch/independence/getOrderNotesForIndependenceTitleSearchOrder?emailID={QueryValue(credsCollab.Credential.CollabUserName)}&password={QueryValue(credsCollab.Credential.CollabPassword)}&ClientID={clientId}&CCMasterID={ccMasterId}&orderID={QueryValue(orderId)}&telteNexEmailID={QueryValue(creds.userName)}"))
-            request.Method = "GET"
+            request = WebRequest.Create(MakeRequestPath($"TitleSearch/independence/getOrderNotesForIndependenceTitleSearchOrder?ClientID={clientId}&CCMasterID={ccMasterId}&orderID={QueryValue(orderId)}&telteNexEmailID={QueryValue(creds.userName)}"))
+            request.Method = "POST"
             request.Timeout = 60000
             request.ContentType = "application/json"
+            WriteJsonBody(request, New With {.emailID = credsCollab.Credential.CollabUserName, .password = credsCollab.Credential.CollabPassword})
 
             Dim serializer As System.Web.Script.Serialization.JavaScriptSerializer = New System.Web.Script.Serialization.JavaScriptSerializer
             serializer.MaxJsonLength = Int32.MaxValue
@@ -239,10 +242,11 @@ Public Class NotesHistory
     Private Sub GetNotesWestcor()
         Try
             Dim request As WebRequest
-            request = WebRequest.Create(MakeRequestPath($"TitleSearch/Westcor/getOrderNotesForWestcorTitleSearchOrder?emailID={QueryValue(credsCollab.Credential.CollabUserName)}&password={QueryValue(credsCollab.Credential.CollabPassword)}&ClientID={clientId}&CCMasterID={ccMasterId}&orderID={QueryValue(orderId)}&telteNexEmailID={QueryValue(creds.userName)}"))
-            request.Method = "GET"
+            request = WebRequest.Create(MakeRequestPath($"TitleSearch/Westcor/getOrderNotesForWestcorTitleSearchOrder?ClientID={clientId}&CCMasterID={ccMasterId}&orderID={QueryValue(orderId)}&telteNexEmailID={QueryValue(creds.userName)}"))
+            request.Method = "POST"
             request.Timeout = 60000
             request.ContentType = "application/json"
+            WriteJsonBody(request, New With {.emailID = credsCollab.Credential.CollabUserName, .password = credsCollab.Credential.CollabPassword})
 
             Dim serializer As System.Web.Script.Serialization.JavaScriptSerializer = New System.Web.Script.Serialization.JavaScriptSerializer
             serializer.MaxJsonLength = Int32.MaxValue

@@ -84,16 +84,17 @@ Public Class OldRepublicAddNotesDocs
                     ' Method throws and the catch below shows the error.
                     Select Case partner
                         Case "OldRepublicTitleSearch"
-                            request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/oldRepublic/addNoteToOldRepublicTitleSearchOrder?emailID=" + QueryValue(credsCollab.Credential.CollabUserName) + "&password=" + QueryValue(credsCollab.Credential.CollabPassword) + "&ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&noteText=" + QueryValue(uxNotes.Text) + "&telteNexEmailID=" + QueryValue(creds.userName)))
+                            request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/oldRepublic/addNoteToOldRepublicTitleSearchOrder?ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&noteText=" + QueryValue(uxNotes.Text) + "&telteNexEmailID=" + QueryValue(creds.userName)))
                         Case "IndependenceTitleSearch"
-                            request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/independence/addNoteToIndependenceTitleSearchOrder?emailID=" + QueryValue(credsCollab.Credential.CollabUserName) + "&password=" + QueryValue(credsCollab.Credential.CollabPassword) + "&ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&noteText=" + QueryValue(uxNotes.Text) + "&telteNexEmailID=" + QueryValue(creds.userName)))
+                            request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/independence/addNoteToIndependenceTitleSearchOrder?ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&noteText=" + QueryValue(uxNotes.Text) + "&telteNexEmailID=" + QueryValue(creds.userName)))
                         Case "FirstNationalTitleSearch"
-                            request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/FirstNational/addNoteToFirstNationalTitleSearchOrder?emailID=" + QueryValue(credsCollab.Credential.CollabUserName) + "&password=" + QueryValue(credsCollab.Credential.CollabPassword) + "&ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&noteText=" + QueryValue(uxNotes.Text) + "&telteNexEmailID=" + QueryValue(creds.userName)))
+                            request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/FirstNational/addNoteToFirstNationalTitleSearchOrder?ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&noteText=" + QueryValue(uxNotes.Text) + "&telteNexEmailID=" + QueryValue(creds.userName)))
                     End Select
 
-                    request.Method = "GET"
+                    request.Method = "POST"
                     request.Timeout = 60000
                     request.ContentType = "application/json"
+                    APIFunctions.WriteJsonBody(request, New With {.emailID = credsCollab.Credential.CollabUserName, .password = credsCollab.Credential.CollabPassword})
 
                     ' Get the stream containing content returned by the server.
                     ' The using block ensures the stream is automatically closed.
@@ -122,16 +123,17 @@ Public Class OldRepublicAddNotesDocs
 
                         Select Case partner
                             Case "OldRepublicTitleSearch"
-                                request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/oldRepublic/addDocumentToOldRepublicTitleSearchOrder?emailID=" + QueryValue(credsCollab.Credential.CollabUserName) + "&password=" + QueryValue(credsCollab.Credential.CollabPassword) + "&ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&documentId=" + itm.ToString() + "&telteNexEmailID=" + QueryValue(creds.userName)))
+                                request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/oldRepublic/addDocumentToOldRepublicTitleSearchOrder?ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&documentId=" + itm.ToString() + "&telteNexEmailID=" + QueryValue(creds.userName)))
                             Case "IndependenceTitleSearch"
-                                request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/independence/addDocumentToIndependenceTitleSearchOrder?emailID=" + QueryValue(credsCollab.Credential.CollabUserName) + "&password=" + QueryValue(credsCollab.Credential.CollabPassword) + "&ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&documentId=" + itm.ToString() + "&telteNexEmailID=" + QueryValue(creds.userName)))
+                                request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/independence/addDocumentToIndependenceTitleSearchOrder?ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&documentId=" + itm.ToString() + "&telteNexEmailID=" + QueryValue(creds.userName)))
                             Case "FirstNationalTitleSearch"
-                                request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/FirstNational/addDocumentToFirstNationalTitleSearchOrder?emailID=" + QueryValue(credsCollab.Credential.CollabUserName) + "&password=" + QueryValue(credsCollab.Credential.CollabPassword) + "&ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&documentId=" + itm.ToString() + "&telteNexEmailID=" + QueryValue(creds.userName)))
+                                request = WebRequest.Create(APIFunctions.MakeRequestPath("TitleSearch/FirstNational/addDocumentToFirstNationalTitleSearchOrder?ClientID=" + CStr(clientId) + "&CCMasterID=" + CStr(ccMasterId) + "&orderID=" + QueryValue(orderId) + "&documentId=" + itm.ToString() + "&telteNexEmailID=" + QueryValue(creds.userName)))
                         End Select
 
-                        request.Method = "GET"
+                        request.Method = "POST"
                         request.Timeout = 60000
                         request.ContentType = "application/json"
+                        APIFunctions.WriteJsonBody(request, New With {.emailID = credsCollab.Credential.CollabUserName, .password = credsCollab.Credential.CollabPassword})
 
                         ' Get the stream containing content returned by the server.
                         ' The using block ensures the stream is automatically closed.

@@ -173,15 +173,17 @@ Partial Public Class TitleSearchForm
         Try
             ' Null credential values are sent as empty strings, and every value is URL-escaped.
             ' CredsCollab itself must be set, or the Catch reports the failure.
-            Dim requestPath As String = APIFunctions.MakeRequestPath("TitleSearch/OldRepublic/getTradingpartnerList?emailID=" + Uri.EscapeDataString(If(CredsCollab.Credential.CollabUserName, String.Empty)) + "&password=" + Uri.EscapeDataString(If(CredsCollab.Credential.CollabPassword, String.Empty)) + "&ClientID=" + CStr(ClientId) + "&telteNexEmailID=" + Uri.EscapeDataString(If(Creds.userName, String.Empty)))
+            Dim requestPath As String = APIFunctions.MakeRequestPath("TitleSearch/OldRepublic/getTradingpartnerList?ClientID=" + CStr(ClientId) + "&telteNexEmailID=" + Uri.EscapeDataString(If(Creds.userName, String.Empty)))
             request = WebRequest.Create(requestPath)
 
             'Build the request
-            request.Method = "Get"
+            request.Method = "POST"
             ' 60 seconds for getting the request stream and the response. Reading the body is
             ' governed by ReadWriteTimeout, not this value.
             request.Timeout = 60000
             request.ContentType = "application/json"
+            ' The partner's user and password go in the body, not the URL, which server and proxy logs keep.
+            APIFunctions.WriteJsonBody(request, New With {.emailID = If(CredsCollab.Credential.CollabUserName, String.Empty), .password = If(CredsCollab.Credential.CollabPassword, String.Empty)})
 
             ' The serializer's default JSON length limit is 2,097,152 characters. Raising it keeps
             ' large lists from throwing on deserialize.
@@ -228,13 +230,14 @@ Partial Public Class TitleSearchForm
 
         ErrorDesc = "**SUCCESS**"
         Try
-            Dim requestPath As String = APIFunctions.MakeRequestPath("TitleSearch/independence/getIndependenceTradingpartnerList?emailID=" + Uri.EscapeDataString(If(CredsCollab.Credential.CollabUserName, String.Empty)) + "&password=" + Uri.EscapeDataString(If(CredsCollab.Credential.CollabPassword, String.Empty)) + "&ClientID=" + CStr(ClientId) + "&telteNexEmailID=" + Uri.EscapeDataString(If(Creds.userName, String.Empty)))
+            Dim requestPath As String = APIFunctions.MakeRequestPath("TitleSearch/independence/getIndependenceTradingpartnerList?ClientID=" + CStr(ClientId) + "&telteNexEmailID=" + Uri.EscapeDataString(If(Creds.userName, String.Empty)))
             request = WebRequest.Create(requestPath)
 
             'Build the request
-            request.Method = "Get"
+            request.Method = "POST"
             request.Timeout = 60000
             request.ContentType = "application/json"
+            APIFunctions.WriteJsonBody(request, New With {.emailID = If(CredsCollab.Credential.CollabUserName, String.Empty), .password = If(CredsCollab.Credential.CollabPassword, String.Empty)})
 
             Dim serializer As New System.Web.Script.Serialization.JavaScriptSerializer() With {
                 .MaxJsonLength = Integer.MaxValue
@@ -277,13 +280,14 @@ Partial Public Class TitleSearchForm
 
         ErrorDesc = "**SUCCESS**"
         Try
-            Dim requestPath As String = APIFunctions.MakeRequestPath("TitleSearch/FirstNational/getTradingpartnerList?emailID=" + Uri.EscapeDataString(If(CredsCollab.Credential.CollabUserName, String.Empty)) + "&password=" + Uri.EscapeDataString(If(CredsCollab.Credential.CollabPassword, String.Empty)) + "&ClientID=" + CStr(ClientId) + "&telteNexEmailID=" + Uri.EscapeDataString(If(Creds.userName, String.Empty)))
+            Dim requestPath As String = APIFunctions.MakeRequestPath("TitleSearch/FirstNational/getTradingpartnerList?ClientID=" + CStr(ClientId) + "&telteNexEmailID=" + Uri.EscapeDataString(If(Creds.userName, String.Empty)))
             request = WebRequest.Create(requestPath)
 
             'Build the request
-            request.Method = "Get"
+            request.Method = "POST"
             request.Timeout = 60000
             request.ContentType = "application/json"
+            APIFunctions.WriteJsonBody(request, New With {.emailID = If(CredsCollab.Credential.CollabUserName, String.Empty), .password = If(CredsCollab.Credential.CollabPassword, String.Empty)})
 
             Dim serializer As New System.Web.Script.Serialization.JavaScriptSerializer() With {
                 .MaxJsonLength = Integer.MaxValue

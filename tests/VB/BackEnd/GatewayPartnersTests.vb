@@ -177,6 +177,23 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub OldRepublicsOrderNoteAndNotesHistorySendTheStoredPasswordInNoAddress()
+        Using run As New GatewayRun("GW-42", "FL", "Pinellas", 5732)
+            run.Put("gatewaypartners/or.json", "{ ""Section"": ""Title"", ""ShortName"": ""OldRepublicTitleSearch"", ""States"": [""FL""] }")
+            run.Put("partnerlists/or.json", "{ ""Partner"": ""OldRepublicTitleSearch"", ""List"": ""TradingPartners"", ""Items"": { ""TP1"": ""Acme Abstract"" } }")
+            run.Credentials("OldRepublicTitleSearch")
+
+            ' Its sign-in, trading partners, order, a note and the notes history, with the user and password in no URL.
+            Dim noted = run.Start(3, "GW-42", "MainForm|partner|OldRepublicTitleSearch", "TitleSearchForm|press|uxGetTitleSearchButton",
+                "TitleSearchForm|rows|uxTitleSearchDocumentsGridView|1|OrderID", "TitleSearchForm|cell|uxTitleSearchDocumentsGridView|0|NotesDocs",
+                "OldRepublicAddNotesDocs|set|uxNotes|Survey to follow", "OldRepublicAddNotesDocs|press|uxSubmit",
+                "TitleSearchForm|cell|uxTitleSearchDocumentsGridView|0|NotesHistory", "NotesHistory|rows|uxNotesGridView|1|note,publishedBy",
+                "NotesHistory|urls|password=", "NotesHistory|close", "TitleSearchForm|close")
+            Assert.Equal({"row: 1", "row: Survey to follow ann@example.com", "result: **SUCCESS**"}, noted)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ERecordingMakesASimplifilePackageForTheCountysFipsAndCscFindsTheCounty()
         Using run As New GatewayRun("GW-4", "FL", "Pinellas")
             run.Put("gatewaypartners/sf.json", "{ ""Section"": ""eRecording"", ""ShortName"": ""Simplifile"", ""States"": [""FL""] }")
