@@ -34,7 +34,7 @@ Partial Public Class EmailConfiguration
                 Return False
             End If
             APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/SetClientWantToUseOwnEmailCredentials?ClientID=" & ClientID & "&val=true", "")
-            APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, String.Format("client/SetClientOwnEmailCredentials?ClientID={0}&emailAddress={1}&emailPassword={2}", ClientID, HttpUtility.UrlEncode(uxAuthenticationUserCompanyTextBox.Text), HttpUtility.UrlEncode(uxAuthenticationPasswordCompanyTextBox.Text)), "")
+            APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "client/SetClientOwnEmailCredentials?ClientID=" & ClientID, JsonConvert.SerializeObject(New With {.emailAddress = uxAuthenticationUserCompanyTextBox.Text, .emailPassword = uxAuthenticationPasswordCompanyTextBox.Text}))
         Else
             APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "client/SetClientWantToUseOwnEmailCredentials?ClientID=" & ClientID & "&val=false", "")
         End If

@@ -9,13 +9,16 @@ Public Class EmailConfigurationTests
 
     ''' <summary>
     ''' Runs in that domain: opens the configuration, enters a server and a subject flag (or, with
-    ''' smtp, picks SMTP with the personal login), saves.
+    ''' smtp, picks SMTP with the personal login; with ownCredentials, the company's own login for
+    ''' the automatic e-mails too), saves.
     ''' </summary>
     Public Class ConfigurationJob
         Inherits MarshalByRefObject
 
-        Public Function Run(smtp As Boolean) As Boolean
+        Public Function Run(smtp As Boolean, ownCredentials As Boolean) As Boolean
+            ApiAddresses.Keep()
             Dim entered = False
+            Dim due = Date.Now.AddSeconds(60)
             Dim timer As New Timer With {.Interval = 200}
             AddHandler timer.Tick, Sub()
                                        For Each box In Application.OpenForms.Cast(Of Form)().ToList()
@@ -29,8 +32,16 @@ Public Class EmailConfigurationTests
                                                    box.Controls.Find("uxSmtpServerTextBox", True)(0).Text = "127.0.0.1"
                                                    CType(box.Controls.Find("uxIncludePropertyInSubject", True)(0), CheckBox).Checked = True
                                                End If
+                                               If ownCredentials Then
+                                                   CType(box.Controls.Find("uxAutoEmailsCreds", True)(0), CheckBox).Checked = True
+                                                   box.Controls.Find("uxEmailCompanyTextBox", True)(0).Text = "office@example.com"
+                                                   box.Controls.Find("uxAuthenticationUserCompanyTextBox", True)(0).Text = "office@example.com"
+                                                   box.Controls.Find("uxAuthenticationPasswordCompanyTextBox", True)(0).Text = "s3cret"
+                                               End If
                                                Dim save = CType(box.Controls.Find("uxSaveButton", True)(0), Button)
                                                box.BeginInvoke(New Action(AddressOf save.PerformClick))
+                                           ElseIf Date.Now > due Then
+                                               box.Close() ' still open a minute on: the save failed, and the job says so
                                            End If
                                        Next
                                    End Sub
@@ -39,14 +50,20 @@ Public Class EmailConfigurationTests
             timer.Stop()
             Return saved
         End Function
+
+        ''' <summary>The back end addresses requested in this domain that hold the text.</summary>
+        Public Function Addresses(text As String) As String()
+            Return ApiAddresses.Holding(text)
+        End Function
     End Class
 
     ''' <summary>
     ''' Copies the sample company, names it in Branches.xml as branch Main (with branchXml's extra
     ''' elements), runs the job there against the back end on port, then checks the company folder and
-    ''' the settings folder.
+    ''' the settings folder (the back end's store is the company folder's parent); the back end addresses
+    ''' the job requested that hold a password.
     ''' </summary>
-    Private Shared Sub RunJob(branchXml As String, port As Integer, smtp As Boolean, check As Action(Of String, String))
+    Private Shared Function RunJob(branchXml As String, port As Integer, smtp As Boolean, check As Action(Of String, String), Optional ownCredentials As Boolean = False) As String()
         Dim bin = Path.GetDirectoryName(GetType(EmailConfigurationTests).Assembly.Location)
         Dim store = Path.Combine(Path.GetTempPath(), "mailcfg-" & Guid.NewGuid().ToString("N"))
         Dim company = Path.Combine(store, "COMPANY") & "/"
@@ -72,8 +89,9 @@ Public Class EmailConfigurationTests
             Assert.NotNull(server.StandardOutput.ReadLine())
             domain = AppDomain.CreateDomain("EmailConfiguration", Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = store & "/job.config"})
             Dim job = CType(domain.CreateInstanceAndUnwrap(GetType(ConfigurationJob).Assembly.FullName, GetType(ConfigurationJob).FullName), ConfigurationJob)
-            Assert.True(job.Run(smtp))
+            Assert.True(job.Run(smtp, ownCredentials))
             check(company, settings)
+            Return job.Addresses("password=")
         Finally
             If domain IsNot Nothing Then AppDomain.Unload(domain)
             server.Kill()
@@ -81,7 +99,7 @@ Public Class EmailConfigurationTests
             If savedAzureFile Is Nothing Then File.Delete(azureFile) Else File.WriteAllText(azureFile, savedAzureFile)
             Directory.Delete(store, True)
         End Try
-    End Sub
+    End Function
 
     <Fact>
     Public Sub TheSamplesEmailOptionsOpenAndSave()
@@ -107,6 +125,19 @@ Public Class EmailConfigurationTests
                    Assert.Equal("1", branch.Element("EmailAuthenticationMode").Value)
                    Assert.Equal("s3cret", New welteTix.ccData().Decrypt(branch.Element("EmailAuthenticationPassword").Value, "ann@example.com"))
                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The company's own e-mail login for the automatic e-mails is kept with the back end, its
+    ''' password in no URL.
+    ''' </summary>
+    <Fact>
+    Public Sub TheCompanysOwnEmailPasswordIsSavedInNoAddress()
+        Dim requested = RunJob("", 6093, False, Sub(company, settings)
+                                                    Dim kept = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(Path.Combine(company, "..", "clientsettings", "1.json")))
+                                                    Assert.Equal("s3cret", CStr(kept("OwnEmailCredentials")("emailPassword")))
+                                                End Sub, True)
+        Assert.Empty(requested)
     End Sub
 
 End Class
