@@ -621,17 +621,17 @@ Public Class JalsaLorDocuments
                                 ' does not open the folder.
                                 If selectedDocument.docBytes Is Nothing OrElse selectedDocument.docBytes = String.Empty Then
 
-                                    ' The containers are built once, from the first row without
-                                    ' bytes, and reused for the rest of the loop. Later cloud rows
-                                    ' are therefore read from that first row's clientid and
-                                    ' ccmasterid folder.
+                                    ' The account and this file's container are built once, from
+                                    ' the first row without bytes, and reused for the rest of the
+                                    ' loop. Each row is read from its own clientid and ccmasterid
+                                    ' folder.
                                     If cloudAccountInfo Is Nothing Then
                                         cloudAccountInfo = ds.GetAzureAccountInfo()
                                         Dim cloudstorage As CloudStorageAccount = CloudStorageAccount.Parse("DefaultEndpointsProtocol=https;" & "AccountName=" & cloudAccountInfo.cloudAccountName & ";AccountKey=" & cloudAccountInfo.cloudAccountKey)
                                         blobClient = cloudstorage.CreateCloudBlobClient()
-                                        blobContainer = blobClient.GetContainerReference(cloudAccountInfo.cloudBlobContainer & "/" & selectedDocument.clientid.ToString & "/" & selectedDocument.ccmasterid.ToString & "/")
                                         ccBlobContainer = blobClient.GetContainerReference(cloudAccountInfo.cloudBlobContainer & "/" & clientId.ToString & "/" & ccMasterId.ToString & "/")
                                     End If
+                                    blobContainer = blobClient.GetContainerReference(cloudAccountInfo.cloudBlobContainer & "/" & selectedDocument.clientid.ToString & "/" & selectedDocument.ccmasterid.ToString & "/")
 
                                     Dim blob As CloudBlockBlob = blobContainer.GetBlockBlobReference(selectedDocument.DocumentName)
                                     Dim ccBlob As CloudBlockBlob = ccBlobContainer.GetBlockBlobReference(selectedDocument.DocumentName)

@@ -188,6 +188,27 @@ Public Class TitleResponsesTests
     End Sub
 
     <Fact>
+    Public Sub XchangeOrdersDocumentsKeptUnderTwoPartnerFilesAreBothCopiedIntoTheFileByDownload()
+        Using blobs As New Azurite(5871), run As New GatewayRun("TR-10", "FL", "Pinellas", 5872, blobs.Port)
+            run.Put("gatewaypartners/Beacon.json", "{ ""Section"": ""Title"", ""ShortName"": ""Beacon"", ""States"": [""FL""] }")
+            run.Credentials("Beacon")
+            run.Put("titlesearches/1.json", "{ ""id"": 1, ""ClientID"": 1, ""CCMasterID"": 1, ""Partner"": ""Beacon"", ""OrderID"": ""X-5"", ""OrderStatus"": ""Completed"", ""CreateDatetime"": ""2024-05-01T09:00:00"", " &
+                """Documents"": [ { ""DocumentName"": ""Survey.pdf"", ""extn"": "".pdf"", ""clientid"": 7, ""ccmasterid"": 70 }, { ""DocumentName"": ""Plat.pdf"", ""extn"": "".pdf"", ""clientid"": 8, ""ccmasterid"": 80 } ] }")
+            Dim source = Path.GetTempFileName()
+            File.WriteAllText(source, "Survey of lot 4")
+            blobs.Upload("7/70/Survey.pdf", source)
+            File.WriteAllText(source, "Plat map")
+            blobs.Upload("8/80/Plat.pdf", source)
+            File.Delete(source)
+            Dim noted = run.Start(3, "TR-10", "MainForm|partner|Beacon", "TitleSearchForm|rows|uxTitleSearchDocumentsGridView|1|OrderID", "TitleSearchForm|cell|uxTitleSearchDocumentsGridView|0|View",
+                "JalsaLorDocuments|tick|uxTitleSearchDocumentsGridView|0|Select", "JalsaLorDocuments|tick|uxTitleSearchDocumentsGridView|1|Select", "JalsaLorDocuments|press|uxDownload", "TitleSearchForm|close")
+            ' Each document is copied from its own partner file's folder into this file's and recorded with its size.
+            Assert.Contains("message: 2 documents have been downloaded.", noted)
+            Assert.Equal({"Plat.pdf 8", "Survey.pdf 15"}, run.Records("documents").Select(Function(d) $"{d("DocumentName")} {d("FileSize")}").OrderBy(Function(d) d))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnOrderExpressOrderAcceptedIntoAnExistingFileOpensItsDifferencesWhoseAcceptWritesTheTickedRows()
         Using run As New GatewayRun("TR-6", "FL", "Pinellas", 5345)
             run.Put("orderexpressorders/1.json", "{ ""TitlePlantRequestID"": 1, ""OrderNumber"": ""OE-1"", ""UnderWriterClientID"": 1, ""ClientID"": 9, ""OrderStatus"": ""Created"", " &
