@@ -324,8 +324,8 @@ Partial Public Class Informant
         Catch ex As Exception
         End Try
         ' This is outside the Try, so the saved list is reloaded even when processing failed.
-        ' RunWorkerAsync requires the worker to be idle.
-        _savedDocumentsThread.RunWorkerAsync()
+        ' RunWorkerAsync requires the worker to be idle, so a load still running is left to finish.
+        If Not _savedDocumentsThread.IsBusy Then _savedDocumentsThread.RunWorkerAsync()
     End Sub
 
     Private Function DoesClientHaveTimeTracker() As Boolean

@@ -359,6 +359,16 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub InformantTakesDocumentsPickedAgainWhileTheSavedListIsStillLoading()
+        Using run As New GatewayRun("IN-1", "FL", "Pinellas", 5874)
+            run.Put("clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""FL"", ""Features"": { ""isInformant"": 1 } }")
+            ' Documents are picked twice in a row: the second pick comes while the list reload of the first is still running.
+            Dim noted = run.Start(14, "IN-1", "Informant|fileok|OpenFileDialog1|2", "Informant|close")
+            Assert.Equal({"result: **SUCCESS**"}, noted)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NotaryLoopAsksForTheZipThenPlacesTheSigningWithTheNotaryAndListsIt()
         Using run As New GatewayRun("NL-1", "FL", "Pinellas", 5462)
             run.Put("partnerlists/notaries.json", "{ ""Partner"": ""NotaryLoop"", ""List"": ""Notaries"", ""Items"": [ { ""na_id"": 41, ""agency_name"": ""Bay Notaries"" } ] }")

@@ -166,7 +166,7 @@ End Class
 ''' partners (notes the partner buttons), partner (clicks one), set (a control's text), pick (a list's
 ''' index, once the list has it), tick and untick (checks or unchecks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
 ''' ',' between them), ticks (notes a grid's first column, 1 for a ticked row), cell (clicks a grid row's cell, a command
-''' cell's button among them, once the grid has the row), paints (notes how often a grid painted in the second after a second to settle), page (selects a page view's page by name), note (notes a control's text), await (waits until a control
+''' cell's button among them, once the grid has the row), fileok (raises the form's file dialog's FileOk, as often as given, each with no file picked), paints (notes how often a grid painted in the second after a second to settle), page (selects a page view's page by name), note (notes a control's text), await (waits until a control
 ''' shows the text, then notes it), urls (notes each back end address requested so far that holds the text given there, see ApiAddresses), close.
 ''' </summary>
 Public Class GatewayJob
@@ -276,6 +276,11 @@ Public Class GatewayJob
                         End If
                         If Date.Now < since.AddSeconds(2) Then Return
                         noted.Add("paints: " & painted)
+                    Case "fileok"
+                        Dim dialog = form.GetType().GetProperty(s(2), BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)
+                        For n = 1 To CInt(s(3))
+                            GetType(FileDialog).GetMethod("OnFileOk", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(dialog, {New ComponentModel.CancelEventArgs()})
+                        Next
                     Case "note"
                         noted.Add(s(2) & ": " & control.Text)
                     Case "urls"
@@ -307,7 +312,7 @@ Public Class GatewayJob
 
     Private Shared Function Find(form As Form, name As String) As Control
         Dim field = form.GetType().GetField("_" & name, BindingFlags.Instance Or BindingFlags.NonPublic)
-        If field IsNot Nothing Then Return CType(field.GetValue(form), Control)
+        If field IsNot Nothing Then Return TryCast(field.GetValue(form), Control)
         Return form.Controls.Find(name, True).FirstOrDefault()
     End Function
 
