@@ -243,7 +243,8 @@ Public Class JalsaLorTitleSearch
 
     ''' <summary>
     ''' The result goes to whichever tab is selected when the work finishes, not the tab that
-    ''' started it. Both waiting bars are stopped either way.
+    ''' started it. Both waiting bars are stopped either way. A DoWork that threw (e.Error) is passed
+    ''' over as a Nothing result is.
     ''' </summary>
     Private Sub _loadFirmOfficeThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _loadFirmOfficeThread.RunWorkerCompleted
         uxInitializeWaitingBar.StopWaiting()
@@ -253,7 +254,7 @@ Public Class JalsaLorTitleSearch
         uxBTInitializingBar.Visible = False
 
         If uxTabs.SelectedPage Is uxTabTItle Then
-            If e.Result IsNot Nothing Then
+            If e.Error Is Nothing AndAlso e.Result IsNot Nothing Then
                 Dim response As JALROVIOBusTransResponse = CType(e.Result, JALROVIOBusTransResponse)
 
                 If response.success = False Then
@@ -340,7 +341,7 @@ Public Class JalsaLorTitleSearch
 
 
         Else
-            If e.Result IsNot Nothing Then
+            If e.Error Is Nothing AndAlso e.Result IsNot Nothing Then
                 Dim response As JALROVIOBusTransResponse = CType(e.Result, JALROVIOBusTransResponse)
 
                 If response.success = False Then
