@@ -361,14 +361,15 @@ ErrHandler:
             'Check to see if the CCNum Exists  
             Dim data As New CcMasterDAL(args(2), dbEngine)
             Dim ccm As CCMASTER = data.GetRecord(fileNumber)
-            ' When the number is already taken, the button is left in whatever state it was in
-            ' before.
+            ' When the number is already taken, the button is turned off as for an empty number.
             If ccm Is Nothing Then
                 'No record means the file number is free to use
                 uxAcceptOrder.Enabled = True
                 uxAcceptOrder.BackColor = Color.Green
                 uxAcceptOrder.Text = "Accept"
-
+            Else
+                uxAcceptOrder.Enabled = False
+                uxAcceptOrder.BackColor = Color.Gray
             End If
         End If
     End Sub

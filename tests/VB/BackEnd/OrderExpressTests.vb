@@ -140,6 +140,26 @@ Public Class OrderExpressTests
             End Using
         End Function
 
+        ''' <summary>The classic import's Accept button (enabled, colour) after each file number typed in turn; the company
+        ''' holds file TAKEN-1.</summary>
+        Public Function AcceptAfterTyping(dataPath As String, ParamArray numbers As String()) As String()
+            Dim engine As New CALMENO.DAL.DBF.DbRoutines
+            engine.InitializeCodebase(dataPath)
+            Dim files As New welteTix.CcMasterDAL(dataPath, engine)
+            files.AddRecord(files.Initialize_Field_Values(), "TAKEN-1")
+            Try
+                Using form As New welteTix.OrderExpressClassicImport With {.args = {"1007", "", dataPath}, .dbEngine = engine, .uwClientId = 7}
+                    Dim accept = CType(Member(form, "uxAcceptOrder"), Control)
+                    Return numbers.Select(Function(n)
+                                              CType(Member(form, "uxFileNumber"), Control).Text = n
+                                              Return $"{n} {accept.Enabled} {accept.BackColor.Name}"
+                                          End Function).ToArray()
+                End Using
+            Finally
+                engine.FinishCodebase()
+            End Try
+        End Function
+
         ''' <summary>The Complete Order form's Double Time export of a file, run under a culture that writes dates with
         ''' dots: the .fpx written to the temp folder, else the messages shown (its upload dialog and messages are closed).</summary>
         Public Function DoubleTimeExport(fileNo As String) As String
@@ -243,6 +263,13 @@ Public Class OrderExpressTests
             Dim export = Path.Combine(backEnd.DataPath, "export.xml")
             File.WriteAllText(export, "<CC_Export><CC_File><CCMASTER><LOANNO>LN-77</LOANNO></CCMASTER><PROPERTY><PROPIDENT/><PROPSTREET>9 Bay Rd</PROPSTREET></PROPERTY></CC_File></CC_Export>")
             Assert.Equal({"9 Bay Rd", "LN-77"}, backEnd.Job(Of OrderExpressJob)().ClassicImport(export.Replace("\"c, "/"c)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheClassicImportsAcceptTurnsOffForAFileNumberAlreadyTaken()
+        Using backEnd As New BackEndStandIn(6741)
+            Assert.Equal({"FREE-1 True Green", "TAKEN-1 False Gray"}, backEnd.Job(Of OrderExpressJob)().AcceptAfterTyping(backEnd.DataPath, "FREE-1", "TAKEN-1"))
         End Using
     End Sub
 
