@@ -211,10 +211,10 @@ Partial Public Class OrderExpressSubmitDocuments
             ' Requirements
             child = rootNode.AppendChild(ccDoc.CreateElement("REQUIREMENTS"))
             For Each Property1 In fullFile.Property
-                ' SingleOrDefault throws when two PARCEL rows share a PROPID, and that aborts the
-                ' whole export. A property with no parcel row adds nothing.
+                ' SingleOrDefault throws when two PARCEL rows share a PROPID and a type code, and
+                ' that aborts the whole export. A property with no parcel row adds nothing.
                 Dim requirementRecord = (From par As ccLink.PARCEL In fullFile.Parcel
-                                         Where par.PROPID = Property1.PROPIDENT).Select(Function(par) par).SingleOrDefault
+                                         Where par.PROPID = Property1.PROPIDENT AndAlso par.TYPECODE = "CR").Select(Function(par) par).SingleOrDefault
                 If requirementRecord IsNot Nothing Then
                     ' The single text control is reused for every parcel, so it is cleared before
                     ' each load to keep earlier text out.
@@ -233,7 +233,7 @@ Partial Public Class OrderExpressSubmitDocuments
             Next
             For Each Property1 In fullFile.Property
                 Dim amendRecord = (From par As ccLink.PARCEL In fullFile.Parcel
-                                         Where par.PROPID = Property1.PROPIDENT).Select(Function(par) par).SingleOrDefault
+                                         Where par.PROPID = Property1.PROPIDENT AndAlso par.TYPECODE = "CAR").Select(Function(par) par).SingleOrDefault
                 ' These entries are added under the same REQUIREMENTS node as the loop above,
                 ' since child is unchanged.
                 If amendRecord IsNot Nothing Then
@@ -251,7 +251,7 @@ Partial Public Class OrderExpressSubmitDocuments
             child = rootNode.AppendChild(ccDoc.CreateElement("EXCEPTIONS"))
             For Each Property1 In fullFile.Property
                 Dim exceptionRecord = (From par As ccLink.PARCEL In fullFile.Parcel
-                                       Where par.PROPID = Property1.PROPIDENT).Select(Function(par) par).SingleOrDefault
+                                       Where par.PROPID = Property1.PROPIDENT AndAlso par.TYPECODE = "CE").Select(Function(par) par).SingleOrDefault
                 If exceptionRecord IsNot Nothing Then
                     _textControl.Text = String.Empty
                     _textControl.Load(exceptionRecord.TEXT, StringStreamType.RichTextFormat)
@@ -267,12 +267,12 @@ Partial Public Class OrderExpressSubmitDocuments
             Next
             ' Legals
             child = rootNode.AppendChild(ccDoc.CreateElement("DESCRIPTIONS"))
-            ' One DESCRIPTION holds a LEGAL for every property that has a parcel row. The legal
-            ' text is kept whole, not split.
+            ' One DESCRIPTION holds a LEGAL for every property that has a legal ("LGL") parcel
+            ' row. The legal text is kept whole, not split.
             Dim descriptionNode As XmlNode = child.AppendChild(ccDoc.CreateElement("DESCRIPTION"))
             For Each Property1 In fullFile.Property
                 Dim legalRecord = (From par As ccLink.PARCEL In fullFile.Parcel
-                                   Where par.PROPID = Property1.PROPIDENT).Select(Function(par) par).SingleOrDefault
+                                   Where par.PROPID = Property1.PROPIDENT AndAlso par.TYPECODE = "LGL").Select(Function(par) par).SingleOrDefault
                 If legalRecord IsNot Nothing Then
                     _textControl.Text = String.Empty
                     _textControl.Load(legalRecord.TEXT, StringStreamType.RichTextFormat)

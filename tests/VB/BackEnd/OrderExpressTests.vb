@@ -181,6 +181,23 @@ Public Class OrderExpressTests
             Return text
         End Function
 
+        ''' <summary>The Complete Order form's LandTech export of a file: the texts of the requirements, exceptions and
+        ''' legals of the .xml written to the temp folder ('|' between them), else the messages shown.</summary>
+        Public Function LandTechExport(dataPath As String, fileNo As String) As String()
+            Dim written = Path.Combine(Path.GetTempPath(), fileNo & ".xml")
+            File.Delete(written)
+            Dim shown As List(Of String)
+            Using form As New welteTix.OrderExpressSubmitDocuments With {.args = {"1007", fileNo, dataPath}, .fileNo = fileNo, .clientId = 7, .creds = ann}
+                shown = PartnerFormHost.Answering(form, Sub() Invoke(form, "ExportLandTech"))
+            End Using
+            If Not File.Exists(written) Then Return shown.ToArray()
+            Dim doc As New Xml.XmlDocument
+            doc.Load(written)
+            File.Delete(written)
+            Return {"REQUIREMENTS/REQUIREMENT", "EXCEPTIONS/EXCEPTION", "DESCRIPTIONS/DESCRIPTION/LEGAL"}.
+                Select(Function(x) String.Join("|", doc.SelectNodes("APPLICATION/" & x).Cast(Of Xml.XmlNode)().Select(Function(n) n.InnerText.Trim()))).ToArray()
+        End Function
+
         Private Shared Function Controls(parent As Control) As List(Of Control)
             Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c))).ToList()
         End Function
@@ -286,6 +303,21 @@ Public Class OrderExpressTests
             Assert.Equal("true", CType(doc.SelectSingleNode("//interestRate"), Xml.XmlElement).GetAttribute("nil", xsi))
             Assert.Equal("true", CType(doc.SelectSingleNode("//loanAmount"), Xml.XmlElement).GetAttribute("nil", xsi))
             Assert.Equal("05/31/2024", doc.SelectSingleNode("//closingDate").InnerText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheLandTechExportListsEachParcelTextOnceUnderItsOwnHeading()
+        Using backEnd As New BackEndStandIn(6742)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            Dim parcel = Function(type As String, text As String) $"{{ ""PROPID"": 1, ""TYPECODE"": ""{type}"", ""TEXT"": ""{{\\rtf1 {text}}}"" }}"
+            Dim file = Function(id As Integer, fileNo As String, parcels As String) $"{{ ""CCMaster"": {{ ""CCMasterID"": {id}, ""ClientID"": 7, ""FILENO"": ""{fileNo}"" }}, ""TiCommit"": {{}}, ""TiLender"": {{}}, ""TiOwner"": {{}}, ""BSInfo"": [], ""Bscorp"": [],
+                ""Property"": [ {{ ""PROPIDENT"": 1, ""PROPSTREET"": ""9 Bay Rd"" }} ], ""Parcel"": [ {parcels} ] }}"
+            backEnd.Put("files", "1", file(1, "LT-1", parcel("CR", "Pay the taxes.[#]Record the deed.")))
+            backEnd.Put("files", "2", file(2, "LT-2", String.Join(", ", parcel("CR", "Pay the taxes."), parcel("CAR", "Release the lien."), parcel("CE", "Easement of record."), parcel("LGL", "Lot 4, Block 2"))))
+            Dim job = backEnd.Job(Of OrderExpressJob)()
+            Assert.Equal({"Pay the taxes.|Record the deed.", "", ""}, job.LandTechExport(backEnd.DataPath, "LT-1"))
+            Assert.Equal({"Pay the taxes.|Release the lien.", "Easement of record.", "Lot 4, Block 2"}, job.LandTechExport(backEnd.DataPath, "LT-2"))
         End Using
     End Sub
 
