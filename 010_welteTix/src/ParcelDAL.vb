@@ -204,7 +204,7 @@ Public Class ParcelDAL
 
     Private Function Set_Field_Values(entPARCEL As ccLink.PARCEL, fileNo As String, propId As Long, code As String) As Integer
 
-        Dim retcode As Integer = 0
+        Dim retcode As Integer = -1
 
         Try
 
@@ -223,12 +223,12 @@ Public Class ParcelDAL
             ' four fields.
             If (_retCode = DbRoutines.RetCode.Success) Then
 
-                ' If the lock cannot be taken, the text is left unchanged and no error is raised.
+                ' If the lock cannot be taken, the text is left unchanged and the save reports failure.
                 If (_dbEngine.LockTheRecord(_parcels)) Then
 
                     _dbEngine.SetFieldValue(_text, entPARCEL.TEXT, Enums.FieldType.Memo)
 
-                    _retCode = _dbEngine.UnlockTheRecord(_parcels)
+                    retcode = _dbEngine.UnlockTheRecord(_parcels)
 
                 End If
 
@@ -241,7 +241,7 @@ Public Class ParcelDAL
                 _dbEngine.SetFieldValue(_typeCode, code)
                 _dbEngine.SetFieldValue(_text, entPARCEL.TEXT, Enums.FieldType.Memo)
 
-                _retCode = _dbEngine.AddRecordFinish(_parcels)
+                retcode = _dbEngine.AddRecordFinish(_parcels)
 
             End If
 

@@ -129,6 +129,21 @@ Public Class WelteTixDalTests
     End Sub
 
     <Fact>
+    Public Sub AParcelTextLockedByAnotherUserIsNotReportedSaved()
+        Dim parcels As New ParcelDAL(dataPath, engine)
+        Assert.True(parcels.SaveParcel(New ccLink.PARCEL With {.TEXT = "Pay the taxes."}, "T-400", 1, "CR"))
+        Dim other As New DbRoutines
+        other.InitializeCodebase(dataPath)
+        Dim table = other.OpenDatabase(dataPath & "PARCEL.DBF")
+        Assert.Equal(0S, other.TopDatabase(table))
+        Assert.True(other.LockTheRecord(table))
+        Assert.False(parcels.SaveParcel(New ccLink.PARCEL With {.TEXT = "Record the deed."}, "T-400", 1, "CR"))
+        Assert.Equal(0S, other.UnlockTheRecord(table))
+        other.FinishCodebase()
+        Assert.Equal("Pay the taxes.", parcels.GetParcels("T-400").Single().TEXT.Trim)
+    End Sub
+
+    <Fact>
     Public Sub AnOfficeWithoutEscrowAccountingKeepsTheCallersOpenTables()
         ' The sample company has no ESCROW ACCOUNTING folder, so the bank and wire tables don't open.
         Dim master = engine.OpenDatabase(dataPath & "CCMASTER.DBF")
