@@ -22,7 +22,7 @@ Public Class SytatoApprovedAtty
     Public Selsettlement As sytatoSettlementCompany = Nothing
     Public SelSecAgency As sytatoSecondaryAgency = Nothing
     Public FavAtty As List(Of sytatoApprovedAttorney) = Nothing
-    Public Favsettlement As List(Of sytatoSettlementAgency) = Nothing
+    Public Favsettlement As List(Of sytatoSettlementCompany) = Nothing
     Public FavSecagency As List(Of sytatoSecondaryAgency) = Nothing
 
     Private Sub btnAttySearch_Click(sender As Object, e As EventArgs) Handles btnAttySearch.Click

@@ -6,7 +6,8 @@ Imports Telerik.WinControls.UI
 ''' 010's forms as a user drives them: RejectForm, a dialog its own buttons hide, hands back what was
 ''' typed and gives the calling window back; PropLogixLienSearch picks its default order type in the
 ''' list it binds under BeginUpdate; NextDealReplace closed by its close box counts as cancel;
-''' NexsysParticipant updated keeps the stored values it shows.
+''' NexsysParticipant updated keeps the stored values it shows; SytatoApprovedAtty hands back the settlement company
+''' picked among the favourites.
 ''' </summary>
 <Collection("Forms")>
 Public Class DialogTests
@@ -90,6 +91,19 @@ Public Class DialogTests
             CType(Member(form, "btnAdd"), RadButton).PerformClick()
         End Using
         Assert.Equal({"1234", "6789"}, {participant.pin, participant.ssn})
+    End Sub
+
+    <Fact>
+    Public Sub SytatoSettlementCompanySelectedAmongTheFavouritesIsHandedBack()
+        Dim favourite As New welteTix.sytatoSettlementCompany With {.Name = "Bay Settlements", .City = "Tampa"}
+        Using dialog As New welteTix.SytatoApprovedAtty With {.form = welteTix.SytatoApprovedAtty.FormType.settlementCompany, .propState = "FL",
+                                                             .Favsettlement = New List(Of welteTix.sytatoSettlementCompany) From {favourite}}
+            dialog.Show()
+            Dim grid = CType(Member(dialog, "uxApprovedAttorney"), RadGridView)
+            dialog.GetType().GetMethod("uxApprovedAttorney_CommandCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).
+                Invoke(dialog, {grid, New GridViewCellEventArgs(grid.Rows(0), grid.Columns("Select"), Nothing)})
+            Assert.Same(favourite, dialog.Selsettlement)
+        End Using
     End Sub
 
 End Class
