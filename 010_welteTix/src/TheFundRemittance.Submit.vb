@@ -88,7 +88,7 @@ Partial Public Class TheFundRemittance
                     ' A record already built for the same pair of document ids is reused instead
                     ' of created again. A file with no owner PDFs keeps ownerDocId at 0, so it
                     ' matches an existing record whose ownerPolicyDocument is "0".
-                    If remittanceFiles IsNot Nothing And remittanceFiles.Where(Function(i) (i.loanPolicyDocument = loanDocId.ToString) And (i.ownerPolicyDocument = ownerDocId.ToString)).Count > 0 Then
+                    If remittanceFiles IsNot Nothing AndAlso remittanceFiles.Where(Function(i) (i.loanPolicyDocument = loanDocId.ToString) And (i.ownerPolicyDocument = ownerDocId.ToString)).Count > 0 Then
                         partialFiles.Add(remittanceFiles.Where(Function(i) (i.loanPolicyDocument = loanDocId.ToString) And (i.ownerPolicyDocument = ownerDocId.ToString)).FirstOrDefault)
                     Else
                         'create new record
@@ -244,7 +244,7 @@ Partial Public Class TheFundRemittance
 
                         ' Only loanPolicyDocument is matched here, because in this branch it holds
                         ' the document id of the zip, not of a loan policy.
-                        If remittanceFiles IsNot Nothing And remittanceFiles.Where(Function(i) (i.loanPolicyDocument = loanDocId.ToString)).Count > 0 Then
+                        If remittanceFiles IsNot Nothing AndAlso remittanceFiles.Where(Function(i) (i.loanPolicyDocument = loanDocId.ToString)).Count > 0 Then
                             partialFiles.Add(remittanceFiles.Where(Function(i) (i.loanPolicyDocument = loanDocId.ToString)).FirstOrDefault)
                         Else
                             'create new record
