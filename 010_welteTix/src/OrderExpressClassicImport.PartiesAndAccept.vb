@@ -240,33 +240,35 @@ ErrHandler:
         If Me.uxFileNumber.Text.Trim.ToUpper = String.Empty Then
             Return
         End If
+        ' The order becomes the file whose number this screen shows, not the file open behind it.
+        Dim fileNo As String = Me.uxFileNumber.Text.Trim.ToUpper
         Using New WaitCursor
             Try
                 'Add the record then add record to other stuff
                 Dim cmdal As New CcMasterDAL(args(2), dbEngine)
                 ' The file record is saved first, and every later record is saved under the same
-                ' file number, args(1).
-                cmdal.UpdateRecord(ccMaster, args(1).Trim())
+                ' file number, fileNo.
+                cmdal.UpdateRecord(ccMaster, fileNo)
 
                 Dim lstbsinfos As New List(Of BSINFO)
                 ' Buyers and sellers are saved together in one list, with buyers first.
                 lstbsinfos.InsertRange(0, buyers)
                 lstbsinfos.InsertRange(lstbsinfos.Count, sellers)
                 Dim bsDal As New BsInfoDAL(args(2), dbEngine)
-                bsDal.UpdateRecord(lstbsinfos, args(1).Trim())
+                bsDal.UpdateRecord(lstbsinfos, fileNo)
 
                 Dim pDal As New PropertyDAL(args(2), dbEngine)
                 For Each p In props
-                    pDal.AddRecord(p, args(1).Trim())
+                    pDal.AddRecord(p, fileNo)
                 Next
                 ' The properties are reloaded after being added so that each one has its stored
                 ' PROPIDENT. Parcels and deeds treat PROPID as a 1-based position in this reloaded
                 ' list.
-                props = pDal.GetRecord(args(1).Trim())
+                props = pDal.GetRecord(fileNo)
 
                 Dim parDal As New ParcelDAL(args(2), dbEngine)
                 For Each p In parcels
-                    parDal.SaveParcel(p, args(1).Trim(), props(p.PROPID - 1).PROPIDENT, p.TYPECODE)
+                    parDal.SaveParcel(p, fileNo, props(p.PROPID - 1).PROPIDENT, p.TYPECODE)
                 Next
 
                 Dim dDal As New DeedsDAL(args(2), dbEngine)
@@ -274,22 +276,24 @@ ErrHandler:
                     ' PROPID is overwritten in place with the stored identifier, so this mapping
                     ' must run only once per deed.
                     d.PROPID = props(d.PROPID - 1).PROPIDENT
-                    dDal.UpdateRecord(d, args(1).Trim())
+                    dDal.UpdateRecord(d, fileNo)
                 Next
 
                 Dim tCommitsDal As New TiCommitsDAL(args(2), dbEngine)
-                tCommitsDal.AddRecord(tiCommits, args(1).Trim())
+                tCommitsDal.AddRecord(tiCommits, fileNo)
 
                 Dim tOwnersDal As New TiOwnersDAL(args(2), dbEngine)
-                tOwnersDal.AddRecord(tiOwners, args(1).Trim())
+                tOwnersDal.AddRecord(tiOwners, fileNo)
 
                 Dim tLendersDAL As New TiLendersDAL(args(2), dbEngine)
-                tLendersDAL.AddRecord(tiLenders, args(1).Trim())
+                tLendersDAL.AddRecord(tiLenders, fileNo)
 
                 Dim myReadData As New ccData()
                 ' This starts only after all records above are saved, so the import reads a
                 ' complete file.
-                myReadData.StartProgram(0, args) 'Start the datalink program so it will read the file and add records
+                Dim importArgs As String() = CType(args.Clone(), String())
+                importArgs(1) = fileNo
+                myReadData.StartProgram(0, importArgs) 'Start the datalink program so it will read the file and add records
 
                 Dim newClientRequest As WebRequest = Nothing
                 Dim listOfDocIDs As New List(Of Long)

@@ -118,9 +118,15 @@ Public Class OrderExpressTests
                 Return shown.ToArray()
             End Using
         End Function
-        ''' <summary>Order Express's classic import on an export file picked in its dialog: the property street and loan number it shows.</summary>
-        Public Function ClassicImport(file As String) As String()
-            Using form As New welteTix.OrderExpressClassicImport With {.args = {"1007", "", ""}, .uwClientId = 7}
+        ''' <summary>Order Express's classic import on an export file picked in its dialog: the property street and loan number it shows;
+        ''' with acceptAs, the Orders screen opened on file openFile of the company, and the order accepted under that number
+        ''' (its messages closed).</summary>
+        Public Function ClassicImport(file As String, Optional dataPath As String = "", Optional openFile As String = "", Optional acceptAs As String = "") As String()
+            Dim args(15) As String
+            args(0) = "1007" : args(1) = openFile : args(2) = dataPath
+            Dim engine As CALMENO.DAL.DBF.DbRoutines = Nothing
+            If dataPath <> "" Then engine = New CALMENO.DAL.DBF.DbRoutines : engine.InitializeCodebase(dataPath)
+            Using form As New welteTix.OrderExpressClassicImport With {.args = args, .uwClientId = 7, .dbEngine = engine}
                 Using picker As New Timer With {.Interval = 50}
                     Dim typed = 0
                     AddHandler picker.Tick, Sub()
@@ -136,6 +142,11 @@ Public Class OrderExpressTests
                     picker.Start()
                     Invoke(form, "OrderExpressClassicImport_Load", form, EventArgs.Empty)
                 End Using
+                If acceptAs <> "" Then
+                    CType(Member(form, "uxFileNumber"), Control).Text = acceptAs
+                    Answering(Sub() Invoke(form, "uxAcceptOrder_Click", form, EventArgs.Empty))
+                End If
+                If engine IsNot Nothing Then engine.FinishCodebase()
                 Return {CType(Member(form, "uxPropertyStreet"), Control).Text, CType(Member(form, "uxLoanNumber"), Control).Text}
             End Using
         End Function
@@ -287,6 +298,27 @@ Public Class OrderExpressTests
     Public Sub TheClassicImportsAcceptTurnsOffForAFileNumberAlreadyTaken()
         Using backEnd As New BackEndStandIn(6741)
             Assert.Equal({"FREE-1 True Green", "TAKEN-1 False Gray"}, backEnd.Job(Of OrderExpressJob)().AcceptAfterTyping(backEnd.DataPath, "FREE-1", "TAKEN-1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AClassicImportAcceptedUnderANewNumberBecomesThatFileNotTheOneOpen()
+        Using backEnd As New BackEndStandIn(6743)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            Dim engine As New CALMENO.DAL.DBF.DbRoutines
+            engine.InitializeCodebase(backEnd.DataPath)
+            Dim files As New welteTix.CcMasterDAL(backEnd.DataPath, engine)
+            Dim open = files.Initialize_Field_Values()
+            open.LOANNO = "LN-1"
+            files.AddRecord(open, "OPEN-1")
+            engine.FinishCodebase()
+            Dim export = Path.Combine(backEnd.DataPath, "export.xml")
+            File.WriteAllText(export, "<CC_Export><CC_File><CCMASTER><LOANNO>LN-77</LOANNO></CCMASTER><PROPERTY><PROPIDENT/><PROPSTREET>9 Bay Rd</PROPSTREET></PROPERTY></CC_File></CC_Export>")
+            backEnd.Job(Of OrderExpressJob)().ClassicImport(export.Replace("\"c, "/"c), backEnd.DataPath, "OPEN-1", "NEW-1")
+            engine.InitializeCodebase(backEnd.DataPath)
+            Dim kept = {"OPEN-1", "NEW-1"}.Select(Function(n) files.GetRecord(n)?.LOANNO?.Trim()).ToArray()
+            engine.FinishCodebase()
+            Assert.Equal({"LN-1", "LN-77"}, kept)
         End Using
     End Sub
 
