@@ -47,7 +47,7 @@ Public Class DarwinReport
         If results Is Nothing Then Return
         If results.success Then
             If reportType = reportType.Personnel Then
-                persons = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of Personnal))(Newtonsoft.Json.JsonConvert.DeserializeObject(e.Result))
+                persons = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of Personnal))(results.report)
                 uxPersonnalInfo.DataSource = persons
 
                 txtName.Focus()

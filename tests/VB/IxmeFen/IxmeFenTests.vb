@@ -400,4 +400,13 @@ Public Class IxmeFenTests
             Assert.Equal("5", box.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ADarwinPersonnelReportListsThePeopleItSends()
+        Using form As New DarwinReport With {.reportType = reportType.Personnel}
+            Dim answer As New DarwinReportResponse With {.success = True, .report = "[{""personName"":""Ann Lee"",""personType"":""Agent""}]"}
+            Invoke(form, "_InitialLoadThread_RunWorkerCompleted", form, New ComponentModel.RunWorkerCompletedEventArgs(answer, Nothing, False))
+            Assert.Equal({"Ann Lee"}, CType(Member(form, "persons"), List(Of Personnal)).Select(Function(p) p.personName))
+        End Using
+    End Sub
 End Class
