@@ -23,7 +23,7 @@ Partial Public Class frmEnvelopePrinter
     Private l_sEnvelopeText As String
 
     Dim sEnvelopePrinter As String
-    Dim ccEnvelopes As dalreZa.Envelopes
+    Dim ccEnvelopes As New dalreZa.Envelopes
 
 
     Dim sData() As String
@@ -57,8 +57,9 @@ Partial Public Class frmEnvelopePrinter
         bLoading = True
 
         ' Settings must be loaded before LoadPrinterSettings, because selecting the default
-        ' printer fires the handler that reads the saved bin and paper size.
-        ccEnvelopes = dalreZa.Envelopes.GetSettings
+        ' printer fires the handler that reads the saved bin and paper size. Without a saved
+        ' Envelopes.xml the defaults are kept.
+        ccEnvelopes = If(dalreZa.Envelopes.GetSettings, ccEnvelopes)
         sEnvelopePrinter = currentPrinter
 
 
