@@ -356,7 +356,9 @@ L0:
             sData(nDataCount) = l_sEnvelopeText
         End If
 
-        txtEnvelopeText.Text = l_sEnvelopeText
+        ' Without envelope text the box keeps what it holds: the selected card's address from
+        ' Load, or what the user typed.
+        If l_sEnvelopeText <> vbNullString Then txtEnvelopeText.Text = l_sEnvelopeText
 
     End Sub
 

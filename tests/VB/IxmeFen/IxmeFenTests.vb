@@ -409,4 +409,14 @@ Public Class IxmeFenTests
             Assert.Equal({"Ann Lee"}, CType(Member(form, "persons"), List(Of Personnal)).Select(Function(p) p.personName))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheEnvelopeShowsTheSelectedCardsAddressOnceActivated()
+        Dim card As New CALMENO.DAL.EDMX.Models.Card With {.CARDNAME = "Alpha Shores Bank", .CARDSTRET1 = "1 Bay Rd", .CARDCITY = "Tampa", .CARDSTATE = "FL", .CARDZIP = "33601"}
+        Using form As New frmEnvelopePrinter With {.selectedCard = card}
+            form.Show()
+            Invoke(form, "frmEnvelopePrinter_Activated", form, EventArgs.Empty)
+            Assert.Equal(String.Join(Environment.NewLine, "Alpha Shores Bank", "1 Bay Rd", "Tampa, FL 33601"), form.Controls.Find("txtEnvelopeText", True)(0).Text)
+        End Using
+    End Sub
 End Class
