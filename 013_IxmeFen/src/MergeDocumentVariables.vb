@@ -508,10 +508,9 @@ Partial Public Class MergeDocumentVariables
                 Next
 
                 Counter = collectionIndex - 1
-                ' The prompt shows one " n - name" line per party, with 1 as the default answer.
-                ' An empty return covers both cancel and a blank entry, and the two cannot be told
-                ' apart.
-                sAnswer = CCInputBox(3, sAnswer, 1, documentName & " " & formatPicture)
+                ' The prompt shows one " n - name" line per party, with 1 as the default answer,
+                ' and takes a whole number only (2 = Integer). An empty return is a cancel.
+                sAnswer = CCInputBox(2, sAnswer, 1, documentName & " " & formatPicture)
 
                 If sAnswer = String.Empty Then
                     clearAnswer = False

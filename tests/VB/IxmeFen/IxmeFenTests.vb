@@ -419,4 +419,28 @@ Public Class IxmeFenTests
             Assert.Equal(String.Join(Environment.NewLine, "Alpha Shores Bank", "1 Bay Rd", "Tampa, FL 33601"), form.Controls.Find("txtEnvelopeText", True)(0).Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheBuyerNamePickerAsksAgainUntilANumberIsTyped()
+        WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"BuyerNamePicker", "BSNAME", "C", "BSINFO"})
+        FileInfo.Instance.BSINFO = New List(Of CALMENO.DAL.EDMX.BSINFO) From {
+            New CALMENO.DAL.EDMX.BSINFO With {.BSFLAG = "B", .BSORDER = 1, .BSNAME = "Ann Buyer"}, New CALMENO.DAL.EDMX.BSINFO With {.BSFLAG = "B", .BSORDER = 2, .BSNAME = "Bob Buyer", .BSCITY = "Tampa", .BSSTATE = "FL", .BSZIP = "33601"}}
+        Dim typed As New Queue(Of String)({"b", "2"})
+        Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+        Using timer As New Timer With {.Interval = 100}, document As New TXTextControl.TextControl
+            ' The refusal's message is closed; each answer is typed into the picker and OK pressed (after the tick).
+            AddHandler timer.Tick, Sub()
+                                       Dim message = Application.OpenForms.Cast(Of Form)().Except(before).FirstOrDefault(Function(f) TypeOf f IsNot frmInputBox AndAlso f.Visible)
+                                       If message IsNot Nothing Then message.Close() : Return
+                                       Dim picker = Application.OpenForms.OfType(Of frmInputBox)().FirstOrDefault()
+                                       If picker Is Nothing OrElse typed.Count = 0 Then Return
+                                       CType(Member(picker, "txtAnswer"), Control).Text = typed.Dequeue()
+                                       picker.BeginInvoke(Sub() CType(Member(picker, "cmdOK"), Telerik.WinControls.UI.RadButton).PerformClick())
+                                   End Sub
+            timer.Start()
+            document.Text = "[CustomerName]: [BuyerNamePicker]"
+            Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
+            Assert.Equal("Acme Title: Bob Buyer", document.Text)
+        End Using
+    End Sub
 End Class
