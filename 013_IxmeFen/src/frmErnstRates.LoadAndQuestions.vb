@@ -112,6 +112,7 @@ Partial Public Class frmErnstRates
         If FileInfo.Instance.Properties Is Nothing OrElse FileInfo.Instance.Properties.Count <= 0 Then
             MsgBox("Property Not found ", MsgBoxStyle.Critical, " File " & FileInfo.Instance.CurrentFileNo)
             Me.Close()
+            Return
         End If
 
         ' Item1 is the document code sent to the service, and Item2 is the text shown to the user.

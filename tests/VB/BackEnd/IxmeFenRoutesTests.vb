@@ -118,6 +118,29 @@ Public Class IxmeFenRoutesTests
             End Using
         End Function
 
+        ''' <summary>frmErnstRates loaded for a file with no property rows: the captions of the messages shown, each closed.</summary>
+        Public Function ErnstRatesMessages() As String()
+            Dim paths = CType(GetType(StartProgram).Assembly.GetType("IxmeFen.Closers_Choice_Public_Variables").GetField("dataPath").GetValue(Nothing), welteTix.DataPaths)
+            Dim files As New CcMasterDAL(paths.DatabasesPath, engine)
+            files.AddRecord(files.Initialize_Field_Values(), "CC-1")
+            Dim shown As New List(Of String)
+            Dim before = Application.OpenForms.Cast(Of Form)().ToList()
+            Using closer As New Timer With {.Interval = 50}
+                AddHandler closer.Tick, Sub()
+                                            For Each f In Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(o) TypeOf o IsNot frmErnstRates AndAlso o.Visible).ToList()
+                                                shown.Add(f.Text)
+                                                f.Close()
+                                            Next
+                                        End Sub
+                closer.Start()
+                FileInfo.Instance.CurrentFileNo = "CC-1"
+                Using form As New frmErnstRates
+                    Invoke(form, "ErnstRates_Load", form, EventArgs.Empty)
+                End Using
+            End Using
+            Return shown.ToArray()
+        End Function
+
         Public Sub Finish()
             engine.FinishCodebase()
         End Sub
@@ -167,6 +190,16 @@ Public Class IxmeFenRoutesTests
             Assert.Equal({"a.pdf ", "b.pdf "}, job.DocumentTypes(folder, 0))
             Assert.Equal({"a.pdf Survey", "b.pdf "}, job.DocumentTypes(folder, 2))
             Assert.Equal({"a.pdf Survey", "b.pdf "}, job.DocumentTypes(folder, 0))
+            job.Finish()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ErnstRatesForAFileWithoutAPropertySaysSoAndCloses()
+        Using backEnd As New BackEndStandIn(5736)
+            Dim job = Started(backEnd)
+            backEnd.Put("collabcredentials", "1", "{ ""ClientID"": 7, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""Ernst"", ""CollabUserName"": ""annErnst"", ""CollabPassword"": ""pw"" }")
+            Assert.Equal({" File CC-1"}, job.ErnstRatesMessages())
             job.Finish()
         End Using
     End Sub
