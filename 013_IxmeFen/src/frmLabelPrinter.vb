@@ -14,7 +14,8 @@ Public Class frmLabelPrinter
 
         LabelMearsurements = New LabelMeasurementsStructure()
 
-        ccLabels = dalreZa.Labels.GetSettings()
+        ' Without a saved Labels.xml the default label settings apply.
+        ccLabels = If(dalreZa.Labels.GetSettings(), New dalreZa.Labels)
 
         LoadPrinterSettings()
 
