@@ -5,7 +5,7 @@ Public Class frmLabelPrinter
     Private bLoading As Boolean = False
     Dim ccLabels As dalreZa.Labels
     Dim LabelMearsurements As LabelMeasurementsStructure
-    Private str As System.Text.StringBuilder
+    Private str As New System.Text.StringBuilder
     Public selectedCard As CALMENO.DAL.EDMX.Models.Card
 
     Private Sub frmLabelPrinter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -51,7 +51,7 @@ Public Class frmLabelPrinter
 
         If selectedCard IsNot Nothing Then
             ' The label text is built only here, and only when selectedCard is assigned before the
-            ' form loads. CreateLabel reads str on every rebuild.
+            ' form loads; without a card it stays empty. CreateLabel reads str on every rebuild.
             str = New System.Text.StringBuilder()
             str.Append(selectedCard.CARDNAME).Append(Environment.NewLine)
             str.Append(selectedCard.CARDSTRET1).Append(Environment.NewLine)

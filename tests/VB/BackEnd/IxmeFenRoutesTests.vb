@@ -141,6 +141,15 @@ Public Class IxmeFenRoutesTests
             Return shown.ToArray()
         End Function
 
+        ''' <summary>frmLabelPrinter loaded without a selected card: its sheet's rows and first label.</summary>
+        Public Function LabelSheet() As String
+            Using form As New frmLabelPrinter
+                Invoke(form, "frmLabelPrinter_Load", form, EventArgs.Empty)
+                Dim sheet = CType(Member(form, "TextControl1"), TXTextControl.TextControl).Tables.GetItem(0)
+                Return $"{sheet.Rows.Count} rows, first label '{sheet.Cells.GetItem(1, 1).Text}'"
+            End Using
+        End Function
+
         Public Sub Finish()
             engine.FinishCodebase()
         End Sub
@@ -200,6 +209,23 @@ Public Class IxmeFenRoutesTests
             Dim job = Started(backEnd)
             backEnd.Put("collabcredentials", "1", "{ ""ClientID"": 7, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""Ernst"", ""CollabUserName"": ""annErnst"", ""CollabPassword"": ""pw"" }")
             Assert.Equal({" File CC-1"}, job.ErnstRatesMessages())
+            job.Finish()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LabelsWithoutASelectedCardLayOutAnEmptySheet()
+        Using blobs As New Azurite(5737), backEnd As New BackEndStandIn(5738, blobs.Port)
+            ' The 5266 sheet (the default label type): a table of 15 rows by 2, kept with the templates.
+            Dim template = Path.Combine(backEnd.Store, "5266.doc")
+            Using sheet As New TXTextControl.ServerTextControl
+                sheet.Create()
+                sheet.Tables.Add(15, 2, 1)
+                sheet.Save(template, TXTextControl.StreamType.WordprocessingML)
+            End Using
+            blobs.Upload("Templates/5266.doc", template)
+            Dim job = Started(backEnd)
+            Assert.Equal("15 rows, first label ''", job.LabelSheet())
             job.Finish()
         End Using
     End Sub
