@@ -220,11 +220,11 @@ Public Class WFGResponseData
     <DataMember()> Public Property OpenDate As Date
     <DataMember()> Public Property CommitDate As Date
     ''' <summary>
-    ''' Single keeps about 7 significant digits, so 1234567.89 comes back as roughly 1234568.
+    ''' Decimal keeps the cents, so 1234567.89 comes back as 1234567.89.
     ''' Nothing means the value was absent, not zero.
     ''' </summary>
-    <DataMember()> Public Property LoanAmount As Nullable(Of Single)
-    <DataMember()> Public Property SalesPrice As Nullable(Of Single)
+    <DataMember()> Public Property LoanAmount As Nullable(Of Decimal)
+    <DataMember()> Public Property SalesPrice As Nullable(Of Decimal)
     <DataMember()> Public Property Underwriter As String
     <DataMember()> Public Property LoanNumber As String
     <DataMember()> Public Property LegalDescription As String

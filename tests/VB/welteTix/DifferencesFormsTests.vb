@@ -162,6 +162,17 @@ Public Class DifferencesFormsTests
             engine.FinishCodebase()
             Return shown.Concat(written).ToArray()
         End Function
+
+        ''' <summary>WFG's form on a response whose loan amount is given, driven to its Cancel; the rows it listed.</summary>
+        Public Function WfgRows(data As String, loan As Decimal) As String
+            Open(data)
+            Dim response As New WFGData With {.Data = New WFGResponseData With {.WFGFileNumber = "WFG-1", .LoanAmount = loan,
+                .Properties = {}, .Buyers = {}, .Sellers = {}, .RequirementsAndExceptions = {}, .AttachedDocuments = {}}}
+            Using form As New WFGDifferences With {.args = {"1001", "WF-1", dataPath, "", "", "False"}, .dbEngine = engine, .responses = response}
+                WfgRows = Drive(form, "uxCancel")(0)
+            End Using
+            engine.FinishCodebase()
+        End Function
     End Class
 
     ''' <summary>
@@ -309,6 +320,14 @@ Public Class DifferencesFormsTests
                          "PROPSTREET2=>2 Oak Ave;PROPCITY2=>;PROPSTATE2=>;PROPZIP2=>;UNITNO2=>;PROPCOUNTY2=>", result(0))
             ' Every row of the first property is declined, so a blank property is added before the second.
             Assert.Equal({",2 Oak Ave", "WFG-1"}, result.Skip(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WfgListsALoanAmountWithItsCents()
+        Using host As New PartnerFormHost(7317)
+            AddFile(host, "WF-1")
+            Assert.Contains("LOANAMOUNT=100,000.00>250,000.55", host.Job(Of DifferencesJob)().WfgRows(host.DataPath, 250000.55D))
         End Using
     End Sub
 
