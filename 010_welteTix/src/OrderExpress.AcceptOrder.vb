@@ -1097,10 +1097,10 @@ Partial Public Class OrderExpress
 
                 End If
             Catch ex As Exception
-                ' Any exception from the steps above only goes to the console. The form then
-                ' closes, and rows already written stay in place.
+                ' Any exception from the steps above is shown. The form then closes, and rows
+                ' already written stay in place.
                 Dim msg As String = ex.Message
-                Console.WriteLine(msg)
+                MessageBox.Show(msg)
             End Try
         End Using
 
@@ -1130,7 +1130,8 @@ Partial Public Class OrderExpress
 
     ''' <summary>
     ''' Puts the master record that AddRecord has just written on the service for the office of
-    ''' clientNo and returns the id the service gives the file, or 0 when the save fails.
+    ''' clientNo and returns the id the service gives the file, or 0 when the save fails, after
+    ''' showing its error.
     ''' </summary>
     Private Function SaveCCMasterNew(clientNo As String, dataPath As String, fileNo As String) As Long
         Dim newId As Long = 0
@@ -1144,7 +1145,7 @@ Partial Public Class OrderExpress
                 newId = client.GetCCMasterIdByClientIdAndFileNo(officeId, fileNo)
             End Using
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
         Return newId
     End Function

@@ -151,6 +151,20 @@ Public Class OrderExpressTests
             End Using
         End Function
 
+        ''' <summary>The Accept Order screen's accept of order OE-9 (with fees, documents kept in the company) as the new file
+        ''' fileNo, its sales price given; the messages shown.</summary>
+        Public Function AcceptNew(dataPath As String, fileNo As String, salesPrice As String) As String
+            Dim engine As New CALMENO.DAL.DBF.DbRoutines
+            engine.InitializeCodebase(dataPath)
+            Dim order As New welteTix.TitlePlantCreate With {.Fees = New List(Of welteTix.Fee), .additionalInfo = New welteTix.Additionalinfo With {.salesPrice = salesPrice}}
+            Using form As New welteTix.OrderExpress With {.args = {"1007", "", dataPath}, .dbEngine = engine, .creds = ann, .uwClientId = 7, .orderNumber = "OE-9", .myResponse = order}
+                CType(Member(form, "uxFileNumber"), Control).Text = fileNo
+                Dim shown = PartnerFormHost.Answering(form, Sub() Invoke(form, "uxAcceptOrder_Click", form, EventArgs.Empty))
+                engine.FinishCodebase()
+                Return String.Join(" | ", shown)
+            End Using
+        End Function
+
         ''' <summary>The classic import's Accept button (enabled, colour) after each file number typed in turn; the company
         ''' holds file TAKEN-1.</summary>
         Public Function AcceptAfterTyping(dataPath As String, ParamArray numbers As String()) As String()
@@ -319,6 +333,13 @@ Public Class OrderExpressTests
             Dim kept = {"OPEN-1", "NEW-1"}.Select(Function(n) files.GetRecord(n)?.LOANNO?.Trim()).ToArray()
             engine.FinishCodebase()
             Assert.Equal({"LN-1", "LN-77"}, kept)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnAcceptThatFailsOnTheOrdersDataSaysSo()
+        Using backEnd As New BackEndStandIn(6862)
+            Assert.Contains("TBD", backEnd.Job(Of OrderExpressJob)().AcceptNew(backEnd.DataPath, "AB-13", "TBD"))
         End Using
     End Sub
 
