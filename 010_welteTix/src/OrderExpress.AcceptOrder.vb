@@ -1028,7 +1028,7 @@ Partial Public Class OrderExpress
                                 System.IO.Directory.CreateDirectory(docDestination)
                             End If
 
-                            System.IO.File.WriteAllText(docDestination & "\" & fileNo + "_RequestData.txt", reqDataString)
+                            System.IO.File.WriteAllText(docDestination & "\" & HelperFunctions.ValidFileName(fileNo) + "_RequestData.txt", reqDataString)
 
                         End If
 

@@ -337,6 +337,17 @@ Public Class OrderExpressTests
     End Sub
 
     <Fact>
+    Public Sub AnOrderAcceptedAsAFileNumberWithASlashKeepsItsRequestDataAndIsCompleted()
+        Using backEnd As New BackEndStandIn(6861)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            backEnd.Put("orderexpressorders", "9", "{ ""TitlePlantRequestID"": 9, ""OrderNumber"": ""OE-9"", ""UnderWriterClientID"": 7, ""OrderStatus"": ""In Progress"" }")
+            Assert.Equal("", backEnd.Job(Of OrderExpressJob)().AcceptNew(backEnd.DataPath, "AB/12", ""))
+            Assert.True(File.Exists(backEnd.Company & "DATA/ARCHIVE DOCUMENTS/AB!12/AB!12_RequestData.txt"))
+            Assert.Equal("Completed", CStr(Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(Path.Combine(backEnd.Store, "orderexpressorders", "9.json")))("OrderStatus")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnAcceptThatFailsOnTheOrdersDataSaysSo()
         Using backEnd As New BackEndStandIn(6862)
             Assert.Contains("TBD", backEnd.Job(Of OrderExpressJob)().AcceptNew(backEnd.DataPath, "AB-13", "TBD"))
