@@ -1072,10 +1072,11 @@ Public Class FundDifferences
                                 seller4.BSZIP = sellers(3).BSZIP
 
                             Case "titleVestedInType"
-                                ' REFINANCE is nullable. Only an explicit False writes the lender
-                                ' policy. True or Nothing writes the owner policy. This choice
-                                ' ignores which record supplied the displayed current value.
-                                If ccFile.CCMaster.REFINANCE IsNot Nothing AndAlso Not ccFile.CCMaster.REFINANCE Then
+                                ' REFINANCE is nullable. A purchase (False) writes the lender
+                                ' policy, the one Load compares first, and so does a refinance
+                                ' (True), which has only a lender policy. Nothing writes the owner
+                                ' policy.
+                                If ccFile.CCMaster.REFINANCE IsNot Nothing Then
                                     ccFile.TiLender.ESTATETYP = row.Cells("New").Value
                                     saveLender = True
                                 Else

@@ -143,6 +143,19 @@ Public Class DifferencesFormsTests
             Return shown.Concat(written).ToArray()
         End Function
 
+        ''' <summary>The Fund's form on a reply, driven to its Accept Changes; then the lender's and the owner's estate types.</summary>
+        Public Function FundAccepted(data As String, reply As String) As String()
+            Open(data)
+            Dim shown As String()
+            Using form As New FundDifferences With {.args = {"1001", "FD-1", dataPath}, .dbEngine = engine,
+                .responses = {New ccLink.tblTitlePartnerResponse With {.id = 5, .OrderId = "77", .TitleAgentXML = reply}}}
+                shown = Drive(form, "uxAcceptChanges")
+            End Using
+            Dim written = {New TiLendersDAL(dataPath, engine).GetRecord("FD-1")?.ESTATETYP, New TiOwnersDAL(dataPath, engine).GetRecord("FD-1")?.ESTATETYP}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
+
         ''' <summary>
         ''' WFG's form on a response that lists two properties, 1 Main St and 2 Oak Ave, driven to its
         ''' Accept Changes with the rows of the codes given unticked; then the file's property streets
@@ -307,6 +320,19 @@ Public Class DifferencesFormsTests
             ' The reply's 2:30:15 PM differs from the stored morning time, and its estate from the owner's.
             Assert.Equal("COMMITMENTEFFECTIVEDATE=05/01/2024 02:30:15>05/01/2024 14:30:15;ESTATE=Leasehold>Fee Simple", result(0))
             Assert.Equal({"05/01/2024", "143015", "Fee Simple"}, result.Skip(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FundAcceptWritesARefinancesEstateTypeToItsLenderPolicy()
+        Using host As New PartnerFormHost(7352)
+            AddBareFile(host, "FD-1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": ""FD-1"", ""REFINANCE"": true}, ""Property"": [], ""Parcel"": [], ""BSInfo"": [], ""Bscorp"": []," &
+                        """TiCommit"": {}, ""TiOwner"": {}, ""TiLender"": {""ESTATETYP"": ""Fee Simple""}}")
+            Dim result = host.Job(Of DifferencesJob)().FundAccepted(host.DataPath, "<ns0:FundProduct xmlns:ns0=""http://TheFund.PODS.Services.Generic.Schemas.VendorProductDelivery"">" &
+                "<ns0:policies><ns0:titleVestedInType>Leasehold</ns0:titleVestedInType></ns0:policies></ns0:FundProduct>")
+            Assert.Equal({"ns0:titleVestedInType=Fee Simple>Leasehold", "True", ""}, {result(0), result(3), result(4)})
+            ' A refinance has only the lender's policy, whose estate type was shown; no owner's policy is made.
+            Assert.Equal({"Leasehold", Nothing}, result.Skip(5))
         End Using
     End Sub
 
