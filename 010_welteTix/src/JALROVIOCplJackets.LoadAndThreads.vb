@@ -44,6 +44,13 @@ Partial Public Class JALROVIOCplJackets
                 Exit Sub
             End If
         End If
+        ' Without the file's own record there is nothing to fill or order from either.
+        If ccm Is Nothing Then
+            MsgBox("File not found. ")
+            Me.Close()
+            bLoading = False
+            Exit Sub
+        End If
 
         ' PROPSTATE holds a state name. The comparisons with "SC" and "MO" use the initials
         ' produced here.

@@ -174,6 +174,16 @@ Public Class CplJacketFormsTests
             End Using
         End Function
 
+        ''' <summary>JALROVIO as StartCplJackets opens it for the file given: what it showed and whether it closed.</summary>
+        Public Function JalrovioOpened(data As String, fileNo As String) As String()
+            Using form As New JALROVIOCplJackets With {.args = {"1001", fileNo, data}, .partner = "JALROVIO", .ccMasterId = 1, .clientId = 1, .dbEngine = Engine(data),
+                .creds = New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"},
+                .credsCollab = New Models.Credentials.StoredCredentialResponse With {.Credential = New ccLink.tblCollaborationUserCredential With {.CollabUserName = "annJ", .CollabPassword = "pw"}}}
+                Dim seen = PartnerFormHost.Answering(form, AddressOf form.Show)
+                Return {String.Join("|", seen), form.Visible.ToString()}
+            End Using
+        End Function
+
         ''' <summary>
         ''' Fidelity ePay as ccData opens it (code 41): Florida's agents load, then the first one's
         ''' files and banks. Texas is picked and, while its agents load, Florida's second agent. Gives
@@ -324,6 +334,20 @@ Public Class CplJacketFormsTests
             host.Put("cpljackets", "3", "{""Id"": 3, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""Fidelity"", ""PolicyNumber"": ""F-1"", ""CreatedDateTIme"": ""2024-05-03T10:00:00""}")
             ' Another underwriter's order is not the partner's.
             Assert.Equal({"CPL G-1,PolicyJacket G-2", ""}, host.Job(Of FormsJob)().GarbeTixOrders(host.DataPath))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JalrovioClosesOnAFileWhosePropertyIsKeptButNotItsRecord()
+        Using host As New PartnerFormHost(7353)
+            Dim engine As New DbRoutines
+            engine.InitializeCodebase(host.DataPath)
+            Dim props As New PropertyDAL(host.DataPath, engine)
+            Dim prop = props.Initialize_Field_Values()
+            prop.PROPSTATE = "Florida"
+            Assert.True(props.AddRecord(prop, "JR-2"))
+            engine.FinishCodebase()
+            Assert.Equal({"File not found. ", "False"}, host.Job(Of FormsJob)().JalrovioOpened(host.DataPath, "JR-2"))
         End Using
     End Sub
 
