@@ -784,6 +784,13 @@ Public Class DocumentViewer
                 _tx.Selection.Start = _tx.Text.Length
                 _tx.Selection.Text = vbNewLine & vbNewLine & vbNewLine
 
+                ' The text viewer, which opening an e-mail leaves empty, takes the message's body
+                ' first: its HTML when it has one, else its plain text.
+                If dMessage.BodyHtmlText <> String.Empty Then
+                    uxDocViewer.Load(dMessage.BodyHtmlText, TX.StringStreamType.HTMLFormat)
+                Else
+                    uxDocViewer.Load(dMessage.BodyPlainText, TX.StringStreamType.PlainText)
+                End If
                 Dim _docBytes As Byte() = Nothing
                 uxDocViewer.Save(_docBytes, TX.BinaryStreamType.InternalUnicodeFormat)
                 _tx.Append(_docBytes, TX.BinaryStreamType.InternalUnicodeFormat, TX.AppendSettings.ApplyCharacterFormats)
