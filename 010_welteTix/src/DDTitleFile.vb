@@ -62,17 +62,18 @@ Public Class RadioButtonCellElementApplyTo
     ''' to turn on.
     ''' </summary>
     Protected Overrides Sub SetContentCore(value As Object)
-        ' On a null or DBNull value the buttons keep whatever states they already had.
-        If Me.Value Is Nothing OrElse Me.Value Is DBNull.Value Then
-            Return
-        End If
-
         Dim buttonValue As Integer
-        ' All children are cleared first so that at most one shows as on. The cast expects every
-        ' child to be a RadRadioButtonElement.
+        ' All children are cleared first so that at most one shows as on, and none on a row the
+        ' grid hands this element after another. The cast expects every child to be a
+        ' RadRadioButtonElement.
         For buttonValue = 0 To Me.Children.Count - 1
             DirectCast(Me.Children(buttonValue), RadRadioButtonElement).ToggleState = Telerik.WinControls.Enumerations.ToggleState.Off
         Next
+
+        ' A null or DBNull value leaves every button off.
+        If Me.Value Is Nothing OrElse Me.Value Is DBNull.Value Then
+            Return
+        End If
 
         ' The value's text must parse as an integer, or Integer.Parse throws.
         Select Case Integer.Parse(Me.Value.ToString())
@@ -180,18 +181,18 @@ Public Class RadioButtonCellElementTabOrder
     End Sub
 
     ''' <summary>
-    ''' Same mapping as the apply-to cell. Null or DBNull keeps the previous states, and a number
-    ''' outside 0 to 2 clears all three buttons.
+    ''' Same mapping as the apply-to cell. Null or DBNull, or a number outside 0 to 2, clears all
+    ''' three buttons.
     ''' </summary>
     Protected Overrides Sub SetContentCore(value As Object)
-        If Me.Value Is Nothing OrElse Me.Value Is DBNull.Value Then
-            Return
-        End If
-
         Dim buttonValue As Integer
         For buttonValue = 0 To Me.Children.Count - 1
             DirectCast(Me.Children(buttonValue), RadRadioButtonElement).ToggleState = Telerik.WinControls.Enumerations.ToggleState.Off
         Next
+
+        If Me.Value Is Nothing OrElse Me.Value Is DBNull.Value Then
+            Return
+        End If
 
         Select Case Integer.Parse(Me.Value.ToString())
             Case 0

@@ -32,6 +32,17 @@ Public Class WelteTixTests
     End Sub
 
     <Fact>
+    Public Sub ApplyToCellReusedForARowWithNoPolicyShowsNoneChosen()
+        Dim cell As New welteTix.RadioButtonCellElementApplyTo(Nothing, Nothing)
+        cell.Value = 1
+        Dim owners = CType(cell.Children(1), Telerik.WinControls.UI.RadRadioButtonElement)
+        Assert.Equal(Telerik.WinControls.Enumerations.ToggleState.On, owners.ToggleState)
+        ' The grid hands the element to a row whose apply-to value is null.
+        cell.Value = Nothing
+        Assert.Equal(Telerik.WinControls.Enumerations.ToggleState.Off, owners.ToggleState)
+    End Sub
+
+    <Fact>
     Public Sub DataPathsLayOutTheCompanyFolder()
         Dim root = Path.Combine(Path.GetTempPath(), "welteTix-" & Guid.NewGuid().ToString("N")) & "/"
         Try
