@@ -636,7 +636,7 @@ Public Class JalsaLorTitleSearch
                     .searchTypeId = uxSearchTypes.SelectedValue
 
                     If rgCopyType.Visible = True Then
-                        uxCopyType1.ToggleState = ToggleState.On
+                        If uxCopyType2.ToggleState <> ToggleState.On AndAlso uxCopyType3.ToggleState <> ToggleState.On Then uxCopyType1.ToggleState = ToggleState.On
 
                         Select Case ToggleState.On
                             Case uxCopyType1.ToggleState

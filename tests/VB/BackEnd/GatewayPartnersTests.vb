@@ -96,6 +96,24 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub JalrovioTitleSearchSendsTheCopyTypePicked()
+        Using run As New GatewayRun("GW-14", "FL", "Pinellas", 7652)
+            run.Put("gatewaypartners/jal.json", "{ ""Section"": ""Title"", ""ShortName"": ""JALROVIO"", ""States"": [""FL""] }")
+            run.Put("partnerlists/firms.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""Firms"", ""Items"": { ""FL"": { ""10"": ""Sample Title Firm"" } } }")
+            run.Put("partnerlists/offices.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": { ""FL"": { ""offices"": { ""101"": ""Tampa"" }, ""underWriters"": { ""FNT"": ""Fidelity National"" } } } }")
+            run.Put("partnerlists/types.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""TransactionBusSegments"", ""Items"": { ""FL"": { ""transactionType"": { ""1"": ""Sale w/Mortgage"" }, ""businessSegment"": { ""1"": ""Residential"" }, " &
+                """orderinfo"": true, ""copyType"": { ""P"": { ""description"": ""Paper"" }, ""E"": { ""description"": ""Electronic"" } } } } }")
+            run.Put("partnerlists/products.json", "{ ""Partner"": ""JALROVIO"", ""List"": ""ProductPropTypes"", ""Items"": { ""FL"": { ""productTypes"": [ { ""productID"": ""501"", ""ProductDescr"": ""Full Search"", ""ProductIdCode"": ""FS"" } ], ""propTypes"": { ""SFR"": ""Single Family Residence"" } } } }")
+            run.Credentials("JALROVIO")
+
+            Dim noted = run.Start(3, "GW-14", "MainForm|partner|JALROVIO", "JalsaLorTitleSearch|await|uxCopyType2|Electronic",
+                "JalsaLorTitleSearch|toggle|uxCopyType2", "JalsaLorTitleSearch|press|uxRequestTitleSearch", "JalsaLorTitleSearch|rows|uxTitleSearchDocumentsGridView|1|OrderNumber", "JalsaLorTitleSearch|close")
+            Assert.Equal({"uxCopyType2: Electronic", "message: Full Search successfully ordered.", "row: JAL-1", "result: **SUCCESS**"}, noted)
+            Assert.Contains("""copyTypeID"":""E""", run.Records("titlesearches").Single()("Request").ToString())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TitlePartnersOrderThroughCaticAfterItsEulaAndThroughSytatosService()
         Using run As New GatewayRun("GW-3", "FL", "Pinellas")
             run.Put("gatewaypartners/catic.json", "{ ""Section"": ""Title"", ""ShortName"": ""CATIC"", ""States"": [""FL""] }")

@@ -257,6 +257,8 @@ Public Class GatewayJob
                         Dim grid = CType(control, Telerik.WinControls.UI.RadGridView)
                         If grid.Rows.Count <= CInt(s(3)) Then Return
                         grid.Rows(CInt(s(3))).Cells(s(4)).Value = s(1) = "tick"
+                    Case "toggle"
+                        CType(control, Telerik.WinControls.UI.RadToggleButton).ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
                     Case "page"
                         Dim view = CType(control, Telerik.WinControls.UI.RadPageView)
                         view.SelectedPage = view.Pages.First(Function(p) p.Name = s(3))
