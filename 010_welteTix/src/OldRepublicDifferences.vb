@@ -57,9 +57,8 @@ Public Class OldRepublicDifferences
         Using awc As New WaitCursor
             Try
                 Dim tsXML As New Xml.XmlDocument
-                ' theXml takes precedence over the stored response. responses(0) is still used for
-                ' the archive name and the status update, so at least one response must be present
-                ' even when theXml is given.
+                ' theXml takes precedence over the stored response. An imported file comes with
+                ' theXml and no responses; the archive is then named after the partner.
                 If Not theXml = String.Empty Then
                     tsXML.LoadXml(theXml)
                 Else
@@ -80,7 +79,7 @@ Public Class OldRepublicDifferences
                 ' with a path separator. The folder name is the trimmed file number made valid as
                 ' a file name.
                 Dim archivePath As String = args(2) & "ARCHIVE DOCUMENTS\" & HelperFunctions.ValidFileName(args(1).Trim)
-                Dim responseFile As String = archivePath & "\" & responses(0).Partner & "_Response.xml"
+                Dim responseFile As String = archivePath & "\" & partner & "_Response.xml"
                 If Not IO.Directory.Exists(archivePath) Then IO.Directory.CreateDirectory(archivePath)
 
                 Dim docsNode As Xml.XmlNode
@@ -95,7 +94,7 @@ Public Class OldRepublicDifferences
                         Using rf1 As New RadForm1
                             rf1.creds = creds
                             rf1.uploadDocumentFullName = responseFile
-                            rf1.uploadDocumentName = responses(0).Partner & "_Response.xml"
+                            rf1.uploadDocumentName = partner & "_Response.xml"
                             rf1.ccMasterId = ccMasterId
                             rf1.clientId = clientId
                             rf1.orderId = orderId
@@ -139,9 +138,9 @@ Public Class OldRepublicDifferences
                     ' both passed to GetFullFileInfoByClientIDAndFileNo.
                     ccFile = tsClient.GetFullFileInfoByClientIDAndFileNo(args(0), args(1).Trim)
                 End Using
-                ' This is always taken from the stored response, even when theXml was the XML
-                ' parsed above.
-                titlepartnerResponseXML = responses(0).TitleAgentXML
+                ' This is taken from the stored response, even when theXml was the XML parsed
+                ' above; an imported file with no response keeps theXml.
+                titlepartnerResponseXML = If(responses Is Nothing, theXml, responses(0).TitleAgentXML)
                 docsNode = tsXML.DocumentElement.SelectSingleNode("Documents")
                 If Not docsNode Is Nothing Then
                     For Each oneNode As Xml.XmlNode In docsNode.ChildNodes
@@ -1438,7 +1437,7 @@ Public Class OldRepublicDifferences
                 ' The response status is set only when every save above has run without an
                 ' exception. Any failure skips this step and the message is shown, but the form
                 ' still closes.
-                If responses.Count > 0 Then
+                If responses IsNot Nothing AndAlso responses.Count > 0 Then
                     Using tsClient As New ccLink.TelteNexClient
                         tsClient.SetTblTitlePartnerResponseStatusForThatResponse(responses(0).OrderId, ccFile.CCMaster.CCMasterID, ccFile.CCMaster.ClientID, partner, False, responses(0).id)
                     End Using
@@ -1451,8 +1450,8 @@ Public Class OldRepublicDifferences
         Me.Close()
     End Sub
     Private Sub uxCancel_Click(sender As Object, e As EventArgs) Handles uxCancel.Click
-        ' The response is marked only when the user answers Yes. The form closes either way.
-        If MessageBox.Show("Do you want to skip this response?", "Skip Response", MessageBoxButtons.YesNo) = DialogResult.Yes Then
+        ' The response is marked only when the user answers Yes and there is one. The form closes either way.
+        If MessageBox.Show("Do you want to skip this response?", "Skip Response", MessageBoxButtons.YesNo) = DialogResult.Yes AndAlso responses IsNot Nothing Then
             Using tsClient As New ccLink.TelteNexClient
                 tsClient.SetTblTitlePartnerResponseStatusForThatResponse(responses(0).OrderId, ccFile.CCMaster.CCMasterID, ccFile.CCMaster.ClientID, partner, False, responses(0).id)
             End Using
@@ -1474,8 +1473,8 @@ Public Class OldRepublicDifferences
     End Sub
     ''' <summary>
     ''' This runs on every close: after Accept, after Cancel, and on the early closes in Load when
-    ''' there is no response. It always opens JalsaLorDocuments with the same context. It reads
-    ''' responses(0).OrderId, so it relies on at least one response being present.
+    ''' there is no response. It always opens JalsaLorDocuments with the same context. The order id
+    ''' is responses(0).OrderId, and stays empty when there is no response.
     ''' </summary>
     Private Sub OldRepublicDifferences_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Using documentsForm As New JalsaLorDocuments
@@ -1483,7 +1482,7 @@ Public Class OldRepublicDifferences
             documentsForm.partnerName = partner
             documentsForm.creds = creds
             documentsForm.credsCollab = credsCollab
-            documentsForm.orderId = responses(0).OrderId
+            If responses IsNot Nothing AndAlso responses.Count > 0 Then documentsForm.orderId = responses(0).OrderId
             documentsForm.clientId = clientId
             documentsForm.ccMasterId = ccMasterId
             documentsForm.dbEngine = dbEngine

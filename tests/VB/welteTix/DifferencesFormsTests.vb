@@ -186,6 +186,28 @@ Public Class DifferencesFormsTests
             End Using
             engine.FinishCodebase()
         End Function
+
+        ''' <summary>Old Republic's form given no response, shown: the boxes and forms that open as it closes itself.</summary>
+        Public Function OldRepublicWithoutResponse(data As String) As String()
+            Open(data)
+            Using form As New OldRepublicDifferences With {.args = {"1001", "OR-1", dataPath}, .dbEngine = engine, .partner = "OldRepublicTitleSearch", .responses = {}}
+                Dim shown = PartnerFormHost.Answering(form, AddressOf form.Show)
+                engine.FinishCodebase()
+                Return shown.ToArray()
+            End Using
+        End Function
+
+        ''' <summary>Old Republic's form on an imported reply (no response), driven to its Accept Changes; then the file's sales price.</summary>
+        Public Function OldRepublicImported(data As String, reply As String) As String()
+            Open(data)
+            Dim shown As String()
+            Using form As New OldRepublicDifferences With {.args = {"1001", "OR-1", dataPath}, .dbEngine = engine, .partner = "OldRepublicTitleSearch", .theXml = reply}
+                shown = Drive(form, "uxAcceptChanges")
+            End Using
+            Dim written = {If(New CcMasterDAL(dataPath, engine).GetRecord("OR-1").SALESPRICE, 0D).ToString()}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
     End Class
 
     ''' <summary>
@@ -354,6 +376,18 @@ Public Class DifferencesFormsTests
         Using host As New PartnerFormHost(7317)
             AddFile(host, "WF-1")
             Assert.Contains("LOANAMOUNT=100,000.00>250,000.55", host.Job(Of DifferencesJob)().WfgRows(host.DataPath, 250000.55D))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OldRepublicWithNoResponseSaysSoOrComparesTheImportedReply()
+        Using host As New PartnerFormHost(7653)
+            Dim result = host.Job(Of DifferencesJob)().OldRepublicWithoutResponse(host.DataPath)
+            Assert.Equal({"No response has been received.", "View Documents"}, result)
+            AddFile(host, "OR-1")
+            ' An imported reply comes with no response.
+            result = host.Job(Of DifferencesJob)().OldRepublicImported(host.DataPath, "<Order><SalesPrice>300000</SalesPrice></Order>")
+            Assert.Equal({"SALESPRICE=.00>300,000.00", "0", "1", "True", "View Documents", "300000"}, result)
         End Using
     End Sub
 
