@@ -355,16 +355,18 @@ Public Class ImportFiles
 
         Try
 
-            Dim xlsx As IExcelDataReader = ExcelReaderFactory.CreateOpenXmlReader(System.IO.File.Open(filepath, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            Using stream As System.IO.FileStream = System.IO.File.Open(filepath, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                Dim xlsx As IExcelDataReader = ExcelReaderFactory.CreateOpenXmlReader(stream)
 
-            Dim result1 As DataSet = xlsx.AsDataSet(New ExcelDataSetConfiguration() With {
-                .ConfigureDataTable = Function(__) New ExcelDataTableConfiguration() With {
-                    .UseHeaderRow = True
-                }
-            })
-            xlsx.Close()
+                Dim result1 As DataSet = xlsx.AsDataSet(New ExcelDataSetConfiguration() With {
+                    .ConfigureDataTable = Function(__) New ExcelDataTableConfiguration() With {
+                        .UseHeaderRow = True
+                    }
+                })
+                xlsx.Close()
 
-            Return result1
+                Return result1
+            End Using
         Catch ex As Exception
             errorstr.Append(ex.Message).Append(Environment.NewLine)
             errorstr.Append(ex.StackTrace.ToString)

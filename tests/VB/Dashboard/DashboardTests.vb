@@ -90,6 +90,17 @@ Public Class DashboardTests
     End Sub
 
     <Fact>
+    Public Sub ImportLeavesTheWorkbookClosedWhetherItReadsOrNot()
+        Dim good = Workbook({"C0"}, {""})
+        Dim bad = Path.Combine(company, "bad.xlsx")
+        File.WriteAllText(bad, "not a workbook")
+        For Each file In {good, bad}
+            Import(welviLix.ImportFileType.Files, file)
+            IO.File.Open(file, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ImportAddressBookPutsCardsInTheCoaHoaGroupAndAReImportUpdatesThem()
         Dim header = {"Name", "Unused", "Contact", "Address", "Phone", "Fax", "Email"}
         Dim name = "Palm Grove Homeowners Association"
