@@ -70,9 +70,9 @@ Partial Public Class MainForm1
 
     Private Sub GetOpenFiles(fileNumber As String, fileType As String, userName As String)
         Try
-            ' The list is cleared first, so a failed call leaves the grid with no files rather
-            ' than the previous ones.
-            _files.Clear()
+            ' A new empty list is started, so a failed call leaves the grid with no files rather
+            ' than the previous ones; the list the grid is bound to is not touched here.
+            _files = New List(Of DashboardFiles)
             If uxDaysFilter.SelectedIndex = -1 Then uxDaysFilter.SelectedIndex = 0
             Dim days As Integer = 0
 

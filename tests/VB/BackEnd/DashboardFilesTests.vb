@@ -30,6 +30,18 @@ Public Class DashboardFilesTests
             End Using
         End Function
 
+        ''' <summary>The files of the list the grid is bound to, once the files worker's load has run again.</summary>
+        Public Function BoundFilesAfterReload() As Integer
+            Using form As New welviLix.MainForm1
+                SetMember(form, "_clientId", 7)
+                Dim grid = CType(Member(form, "uxFileNumberGridView"), Telerik.WinControls.UI.RadGridView)
+                Invoke(form, "GetOpenFiles", "", "Opened", "-- All --")
+                grid.DataSource = Member(form, "_files")
+                Invoke(form, "FilesOpenThread_DoWork", form, New System.ComponentModel.DoWorkEventArgs(New With {.fileNumber = "", .filetype = "Opened", .username = "-- All --"}))
+                Return CType(grid.DataSource, List(Of welviLix.DashboardFiles)).Count
+            End Using
+        End Function
+
         ''' <summary>The dashboard opened on the settings' last branch: the files it lists then and after each branch named is picked.</summary>
         Public Function PickBranches(ParamArray names As String()) As String()
             Dim listed As New List(Of String)
@@ -142,6 +154,17 @@ Public Class DashboardFilesTests
             Assert.Equal({"CC-1 Sale CC-1", "CC-2 Sale CC-2"}, job.Files("Opened", ""))
             Assert.Equal({"CC-3 Sale CC-3"}, job.Files("Closed", "3"))
             Assert.Empty(job.Files("Closed", "1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFilesWorkerLeavesTheListTheGridShowsUntilItsNewListIsBound()
+        Using backEnd As New BackEndStandIn(7654)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            AddFile(backEnd, "CC-1", "O")
+            Dim job = backEnd.Job(Of DashboardJob)()
+            job.Sync(backEnd.DataPath, "CC-1")
+            Assert.Equal(1, job.BoundFilesAfterReload())
         End Using
     End Sub
 
