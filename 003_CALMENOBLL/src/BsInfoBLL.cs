@@ -39,9 +39,9 @@ namespace CALMENO.BLL
 
         /// <summary>
         /// Pairs each buyer or seller with its corporate details. Only rows with BSTYPE "C" get a
-        /// match, and the match is the first corporate row whose CORPORDER equals the party's
-        /// BSORDER. cCorpClass stays null for other party types, and also when no corporate row has
-        /// that order.
+        /// match, and the match is the first corporate row whose CORPFLAG and CORPORDER equal the
+        /// party's BSFLAG and BSORDER. cCorpClass stays null for other party types, and also when no
+        /// corporate row has that flag and order.
         /// </summary>
         public List<BuyerSeller> GetRecord(string fileNo, bool IncludeBsCorp)
         {
@@ -52,8 +52,8 @@ namespace CALMENO.BLL
             if (HelperBLL.SaveToDBF)
             {
                 bsInfos = new DAL.DBF.BsInfoDAL(_dataPath, _dbEngine).GetRecord(fileNo);
-                // Both lists are read for the same file number, so matching on order only pairs
-                // rows from one file.
+                // Both lists are read for the same file number, so matching on flag and order only
+                // pairs rows from one file.
                 bsCorp = new DAL.DBF.BsCorpDAL(_dataPath, _dbEngine).GetRecord(fileNo);
             }
 
@@ -63,7 +63,7 @@ namespace CALMENO.BLL
                 buyerSeller.bsInfo = bsInfo;
                 if (bsInfo.BSTYPE == "C")
                 {
-                    buyerSeller.cCorpClass = bsCorp.Where(i => i.CORPORDER == bsInfo.BSORDER).FirstOrDefault();
+                    buyerSeller.cCorpClass = bsCorp.Where(i => i.CORPFLAG == bsInfo.BSFLAG && i.CORPORDER == bsInfo.BSORDER).FirstOrDefault();
                 }
                 buyerSellers.Add(buyerSeller);
             }

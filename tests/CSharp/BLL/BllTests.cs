@@ -127,6 +127,19 @@ namespace EnterpriseTests.BLL
         }
 
         [Fact]
+        public void ACorporateSellerGetsItsOwnDetailsNotTheBuyersOfTheSameOrder()
+        {
+            var info = new BsInfoBLL(data, engine);
+            var corp = new BsCorpBLL(data, engine);
+            Assert.True(info.UpdateRecord(new List<BSINFO> { new BSINFO { BSFLAG = "B", BSORDER = 1, BSTYPE = "C", BSNAME = "Buyer Co" } }, "CC-8", "B"));
+            Assert.True(info.UpdateRecord(new List<BSINFO> { new BSINFO { BSFLAG = "S", BSORDER = 1, BSTYPE = "C", BSNAME = "Seller Co" } }, "CC-8", "S"));
+            Assert.True(corp.UpdateRecord(new List<BSCORP> { new BSCORP { CORPFLAG = "B", CORPORDER = 1, CORPNAME = "Buyer Co" } }, "CC-8", "B"));
+            Assert.True(corp.UpdateRecord(new List<BSCORP> { new BSCORP { CORPFLAG = "S", CORPORDER = 1, CORPNAME = "Seller Co" } }, "CC-8", "S"));
+
+            Assert.All(info.GetRecord("CC-8", true), p => Assert.Equal(p.bsInfo.BSNAME, p.cCorpClass.CORPNAME));
+        }
+
+        [Fact]
         public void LenderOwnerAndCommitmentFollowTheFilesUnderwriter()
         {
             // As the lender/agent/customer dialog saves a file's underwriter.
