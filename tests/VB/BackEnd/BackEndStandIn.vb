@@ -97,7 +97,9 @@ Public Module Privates
                                      Do While listener.IsListening
                                          Try
                                              listener.GetContext().Response.Close()
-                                         Catch ex As Exception ' closed
+                                         Catch ex As ObjectDisposedException ' closed (Mono's IsListening stays True)
+                                             Exit Do
+                                         Catch ex As Exception
                                          End Try
                                      Loop
                                  End Sub)
