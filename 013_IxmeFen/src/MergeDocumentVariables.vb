@@ -1374,11 +1374,11 @@ Partial Public Class MergeDocumentVariables
                     End With
                 End If
 
-            ' Other names read the BSINFO property named by SHORTNAME through late binding. Any
-            ' failure is swallowed and sAnswer keeps its earlier value.
+            ' Other names read, through late binding, the property named by SHORTNAME of bsdb (the
+            ' party of that side and order). Any failure is swallowed and sAnswer keeps its earlier value.
             Case Else
                 Try
-                    sAnswer = CallByName(FileInfo.Instance.BSINFO(collectionIndex), ddVar.SHORTNAME, CallType.Get)
+                    sAnswer = CallByName(bsdb, ddVar.SHORTNAME, CallType.Get)
                 Catch ex As Exception
                 End Try
 

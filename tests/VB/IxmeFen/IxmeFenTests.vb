@@ -115,6 +115,19 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub ABuyerOrSellerFieldReadsThePartyOfItsSideAndNumber()
+        WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"B_NAME", "BSNAME", "C", "BSINFO"}, {"S_NAME", "BSNAME", "C", "BSINFO"})
+        FileInfo.Instance.BSINFO = New List(Of CALMENO.DAL.EDMX.BSINFO) From {
+            New CALMENO.DAL.EDMX.BSINFO With {.BSFLAG = "B", .BSORDER = 1, .BSNAME = "Ann Buyer"}, New CALMENO.DAL.EDMX.BSINFO With {.BSFLAG = "B", .BSORDER = 2, .BSNAME = "Bob Buyer"},
+            New CALMENO.DAL.EDMX.BSINFO With {.BSFLAG = "S", .BSORDER = 1, .BSNAME = "Sam Seller"}}
+        Using document As New TXTextControl.TextControl
+            document.Text = "[CustomerName]|[B_2_NAME]|[S_1_NAME]"
+            Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
+            Assert.Equal("Acme Title|Bob Buyer|Sam Seller", document.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EachPictureTheInsertVariableDialogOffersFormatsAsItsNameSays()
         WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"ClosingDate", "CLOSEDATE", "D", "CCMASTER"}, {"SalesPrice", "SALESPRICE", "N", "CCMASTER"},
                        {"B_ADDRESS", "BSSTREET", "C", "BSINFO"})
