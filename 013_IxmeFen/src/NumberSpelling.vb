@@ -170,7 +170,8 @@ Public Class NumberSpelling
             End If
             '
         Next
-        SpellNumber = RTrim$(sSpell)
+        ' Zeros add no word, so a whole part of zero (none before the point, as in ".5") reads "Zero".
+        SpellNumber = If(sSpell = "", "Zero", RTrim$(sSpell))
     End Function
 #End Region
 #Region "---- Spell Dollars -----------------------------------"

@@ -143,6 +143,11 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub AnAmountBelowOneIsSpelledFromZero()
+        Assert.Equal("Zero & one half percent", NumberSpelling.SpellPercents(0.5))
+    End Sub
+
+    <Fact>
     Public Sub InsertVariablesOkHandsTheFieldTextToItsTargetAndCancelHandsNothing()
         WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"})
         For Each button In {"cmdPaste", "cmdClose"}
