@@ -145,6 +145,7 @@ Public Class IxmeFenTests
     <Fact>
     Public Sub AnAmountBelowOneIsSpelledFromZero()
         Assert.Equal("Zero & one half percent", NumberSpelling.SpellPercents(0.5))
+        Assert.Equal("Zero dollars & Fifty cents ", NumberSpelling.SpellDollars(0.5D))
     End Sub
 
     <Fact>
