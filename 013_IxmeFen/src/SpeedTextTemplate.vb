@@ -190,7 +190,9 @@ Public Class SpeedTextTemplate
                 Dim Val As String = ""
                 Select Case EVal1(0).ToUpper().Trim()
                     Case "CLOSINGDATE"
-                        Val = ccRecord.CLOSEDATE.Value
+                        ' A file with no closing date (Nothing, or Date.MinValue as its record is
+                        ' read) leaves Val empty.
+                        If ccRecord.CLOSEDATE.GetValueOrDefault <> Date.MinValue Then Val = ccRecord.CLOSEDATE.Value
                         Dim d As Date
                         If Date.TryParse(Val, d) Then
 

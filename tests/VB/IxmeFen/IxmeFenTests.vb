@@ -179,6 +179,13 @@ Public Class IxmeFenTests
         Using speedText As New SpeedTextTemplate()
             speedText.GetType().GetMethod("MergeVariables", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(speedText, {"File [FileNumber] closes [ClosingDate].", "CC-1001", Nothing})
             Assert.Equal("File CC-1001 closes May 01, 2024.", speedText.SelectedTemplate)
+            ' A file with no closing date: the date is left out.
+            Dim files As New CcMasterDAL(company & "\DATA\", engine)
+            Dim undated = files.Initialize_Field_Values()
+            undated.CLOSEDATE = Nothing
+            Assert.True(files.AddRecord(undated, "CC-1002"))
+            speedText.GetType().GetMethod("MergeVariables", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(speedText, {"File [FileNumber] closes [ClosingDate].", "CC-1002", Nothing})
+            Assert.Equal("File CC-1002 closes .", speedText.SelectedTemplate)
         End Using
     End Sub
 
