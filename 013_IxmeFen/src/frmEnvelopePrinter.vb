@@ -389,7 +389,7 @@ L0:
     Private Sub optPagesSelection_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _optPagesSelection_0.CheckStateChanged, _optPagesSelection_1.CheckStateChanged, _optPagesSelection_2.CheckStateChanged
 
         If eventSender.Checked Then
-            Dim cbo As Telerik.WinControls.UI.RadCheckBox = eventSender
+            Dim cbo As Telerik.WinControls.UI.RadRadioButton = eventSender
             ' The case is chosen by Tag, not by the control's name suffix. _optPagesSelection_1
             ' carries "2" (Pages) and _optPagesSelection_2 carries "1" (Current Page).
             Dim Index As Short = cbo.Tag
@@ -402,11 +402,11 @@ L0:
                     txtFromPage.Enabled = False
                     txtToPage.Enabled = False
                 Case 1 'Current PAGE
-                    txtFromPage.Enabled = True
-                    txtToPage.Enabled = True
-                Case 2 'Pages 
                     txtFromPage.Enabled = False
                     txtToPage.Enabled = False
+                Case 2 'Pages 
+                    txtFromPage.Enabled = True
+                    txtToPage.Enabled = True
                 Case Else
             End Select
         End If

@@ -437,6 +437,17 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub TheEnvelopesPagesOptionOpensThePageRangeAndCurrentPageClosesIt()
+        Using form As New frmEnvelopePrinter
+            form.Show()
+            form._optPagesSelection_1.IsChecked = True
+            Assert.Equal({True, True}, {form.txtFromPage.Enabled, form.txtToPage.Enabled})
+            form._optPagesSelection_2.IsChecked = True
+            Assert.Equal({False, False}, {form.txtFromPage.Enabled, form.txtToPage.Enabled})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheEnvelopeShowsTheSelectedCardsAddressOnceActivated()
         Dim card As New CALMENO.DAL.EDMX.Models.Card With {.CARDNAME = "Alpha Shores Bank", .CARDSTRET1 = "1 Bay Rd", .CARDCITY = "Tampa", .CARDSTATE = "FL", .CARDZIP = "33601"}
         Using form As New frmEnvelopePrinter With {.selectedCard = card}
