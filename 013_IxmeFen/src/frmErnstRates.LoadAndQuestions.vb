@@ -125,7 +125,7 @@ Partial Public Class frmErnstRates
         ' while no rate type is selected.
         Dim id As String = "Mort"
 
-        If FileInfo.Instance.ccMaster.REFINANCE Then
+        If FileInfo.Instance.ccMaster?.REFINANCE Then
             id = "MortRefi"
         End If
 
@@ -226,8 +226,8 @@ Partial Public Class frmErnstRates
         If uxRateType.SelectedItem IsNot Nothing Then
             Dim model = New With {
                 .State = FileInfo.Instance.Properties(0).PROPSTATE,
-                .MortgageAmount = FileInfo.Instance.ccMaster.LOANAMOUNT,
-                .SalesPrice = FileInfo.Instance.ccMaster.SALESPRICE,
+                .MortgageAmount = FileInfo.Instance.ccMaster?.LOANAMOUNT,
+                .SalesPrice = FileInfo.Instance.ccMaster?.SALESPRICE,
                 .ZipCode = FileInfo.Instance.Properties(0).PROPZIP,
                 .County = FileInfo.Instance.Properties(0).PROPCOUNTY,
                 .emailID = ccBranch.BrariZaUser
@@ -259,7 +259,7 @@ Partial Public Class frmErnstRates
         Dim documents As New List(Of String)
         ' Exactly one of Mort or MortRefi is always sent. The other document codes are added only
         ' for the options filled in or checked. These codes match Item1 in GetRateTypes.
-        If FileInfo.Instance.ccMaster.REFINANCE.GetValueOrDefault Then
+        If FileInfo.Instance.ccMaster?.REFINANCE.GetValueOrDefault Then
             documents.Add("MortRefi")
         Else
             documents.Add("Mort")
@@ -287,8 +287,8 @@ Partial Public Class frmErnstRates
         Dim model = New With {
             .State = FileInfo.Instance.Properties(0).PROPSTATE,
             .MortgageType = documents,
-            .MortgageAmount = FileInfo.Instance.ccMaster.LOANAMOUNT,
-            .SalesPrice = FileInfo.Instance.ccMaster.SALESPRICE,
+            .MortgageAmount = FileInfo.Instance.ccMaster?.LOANAMOUNT,
+            .SalesPrice = FileInfo.Instance.ccMaster?.SALESPRICE,
             .ZipCode = FileInfo.Instance.Properties(0).PROPZIP,
             .County = FileInfo.Instance.Properties(0).PROPCOUNTY,
             .emailID = ccBranch.BrariZaUser,

@@ -124,8 +124,8 @@ Partial Public Class frmErnstRates
 
             ' Values 0 and 1 fill settlement-charge lines and leave at the end of this branch.
             ' Value 2 falls through to the closing-disclosure code below the Select. Any other
-            ' value stops after the office details have been shown.
-            Select Case FileInfo.Instance.ccMaster.USENEWHUD
+            ' value, or a file with no master record, stops after the office details have been shown.
+            Select Case FileInfo.Instance.ccMaster?.USENEWHUD
                 Case 0, 1
                     ' The save list and MaxLineNo are reset on every lookup, so repeated lookups
                     ' do not add the same charges twice.

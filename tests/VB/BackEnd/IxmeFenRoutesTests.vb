@@ -118,11 +118,17 @@ Public Class IxmeFenRoutesTests
             End Using
         End Function
 
-        ''' <summary>frmErnstRates loaded for a file with no property rows: the captions of the messages shown, each closed.</summary>
-        Public Function ErnstRatesMessages() As String()
+        ''' <summary>frmErnstRates loaded for a file with its master record and no property rows, or the other way round: the captions of the messages shown, each closed.</summary>
+        Public Function ErnstRatesMessages(master As Boolean) As String()
             Dim paths = CType(GetType(StartProgram).Assembly.GetType("IxmeFen.Closers_Choice_Public_Variables").GetField("dataPath").GetValue(Nothing), welteTix.DataPaths)
             Dim files As New CcMasterDAL(paths.DatabasesPath, engine)
-            files.AddRecord(files.Initialize_Field_Values(), "CC-1")
+            If master Then
+                files.AddRecord(files.Initialize_Field_Values(), "CC-1")
+            Else
+                Dim prop = New PropertyDAL(paths.DatabasesPath, engine).Initialize_Field_Values()
+                prop.PROPSTATE = "FL"
+                Call New CALMENO.BLL.PropertyBLL(paths.DatabasesPath, engine).UpdateRecord(prop, "CC-1")
+            End If
             Dim shown As New List(Of String)
             Dim before = Application.OpenForms.Cast(Of Form)().ToList()
             Using closer As New Timer With {.Interval = 50}
@@ -208,7 +214,17 @@ Public Class IxmeFenRoutesTests
         Using backEnd As New BackEndStandIn(5736)
             Dim job = Started(backEnd)
             backEnd.Put("collabcredentials", "1", "{ ""ClientID"": 7, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""Ernst"", ""CollabUserName"": ""annErnst"", ""CollabPassword"": ""pw"" }")
-            Assert.Equal({" File CC-1"}, job.ErnstRatesMessages())
+            Assert.Equal({" File CC-1"}, job.ErnstRatesMessages(True))
+            job.Finish()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ErnstRatesOpensForAFileWithoutAMasterRecord()
+        Using backEnd As New BackEndStandIn(5954)
+            Dim job = Started(backEnd)
+            backEnd.Put("collabcredentials", "1", "{ ""ClientID"": 7, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""Ernst"", ""CollabUserName"": ""annErnst"", ""CollabPassword"": ""pw"" }")
+            Assert.Empty(job.ErnstRatesMessages(False))
             job.Finish()
         End Using
     End Sub
