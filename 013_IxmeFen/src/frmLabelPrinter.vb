@@ -270,15 +270,15 @@ Public Class frmLabelPrinter
                     .nMarginTop = 720.0F
                     .nMarginBottom = 720.0F
 
-                    .nMarginLeft = 763.2F
-                    .nMarginRight = 763.2F
+                    .nMarginLeft = 230.4F
+                    .nMarginRight = 230.4F
 
-                    .nWidth = 4953.6F
-                    .nHeight = 964.8F
+                    .nWidth = 5760.0F
+                    .nHeight = 2880.0F
 
-                    .nSeparator = 806.4F
+                    .nSeparator = 273.6F
 
-                    .iRows = 15
+                    .iRows = 5
                     .iColumns = 2
 
                 Case 4 '5266 - 2 across(3.1 in.) x 15 down(.5 in.)(3 lines text max)
@@ -300,15 +300,15 @@ Public Class frmLabelPrinter
                     .nMarginTop = 720.0F
                     .nMarginBottom = 720.0F
 
-                    .nMarginLeft = 230.4F
-                    .nMarginRight = 230.4F
+                    .nMarginLeft = 763.2F
+                    .nMarginRight = 763.2F
 
-                    .nWidth = 5760.0F
-                    .nHeight = 2880.0F
+                    .nWidth = 4953.6F
+                    .nHeight = 964.8F
 
-                    .nSeparator = 273.6F
+                    .nSeparator = 806.4F
 
-                    .iRows = 5
+                    .iRows = 15
                     .iColumns = 2
 
             End Select

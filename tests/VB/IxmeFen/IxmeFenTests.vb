@@ -448,6 +448,22 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub EachLabelSheetTakesItsOwnRowsAndPictureWidth()
+        Using form As New frmLabelPrinter
+            ' Loading is kept on, so no preview is made (its templates are the back end's): the sheet's measures alone.
+            SetMember(form, "bLoading", True)
+            SetMember(form, "LabelMearsurements", Activator.CreateInstance(GetType(frmLabelPrinter).GetNestedType("LabelMeasurementsStructure", BindingFlags.NonPublic)))
+            Invoke(form, "LoadLabelType")
+            Dim sheet = Function(index As Integer)
+                            CType(Member(form, "uxLabelType"), Telerik.WinControls.UI.RadDropDownList).SelectedIndex = index
+                            Return $"{CType(Member(form, "txtStartingLineNumber"), Telerik.WinControls.UI.RadSpinEditor).Maximum} rows, picture {CType(Member(form, "txtPictureWidth"), Telerik.WinControls.UI.RadSpinEditor).Maximum:0.00} in."
+                        End Function
+            ' 5263, then 5366.
+            Assert.Equal({"5 rows, picture 3.79 in.", "15 rows, picture 3.23 in."}, {sheet(3), sheet(5)})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheEnvelopeShowsTheSelectedCardsAddressOnceActivated()
         Dim card As New CALMENO.DAL.EDMX.Models.Card With {.CARDNAME = "Alpha Shores Bank", .CARDSTRET1 = "1 Bay Rd", .CARDCITY = "Tampa", .CARDSTATE = "FL", .CARDZIP = "33601"}
         Using form As New frmEnvelopePrinter With {.selectedCard = card}
