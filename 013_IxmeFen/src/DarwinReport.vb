@@ -9,7 +9,7 @@ Public Class DarwinReport
     ''' Holds the full unfiltered list; Rebind binds new filtered lists, so Clear can restore
     ''' everything by binding this one again.
     ''' </summary>
-    Dim persons As List(Of Personnal)
+    Dim persons As New List(Of Personnal)
     ''' <summary>
     ''' Passed into the query strings; if it is Nothing, the ClientID parameter is sent empty.
     ''' </summary>

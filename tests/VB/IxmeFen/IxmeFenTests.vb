@@ -437,6 +437,16 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub ADarwinSearchAfterAFailedLoadListsNoOne()
+        Using form As New DarwinReport With {.reportType = reportType.Personnel}
+            ' The load's failure was caught (and shown) in DoWork, so no result came.
+            Invoke(form, "_InitialLoadThread_RunWorkerCompleted", form, New ComponentModel.RunWorkerCompletedEventArgs(Nothing, Nothing, False))
+            Invoke(form, "btnSearch_Click", form, EventArgs.Empty)
+            Assert.Empty(CType(Member(form, "uxPersonnalInfo"), Telerik.WinControls.UI.RadGridView).Rows)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheEnvelopesPagesOptionOpensThePageRangeAndCurrentPageClosesIt()
         Using form As New frmEnvelopePrinter
             form.Show()
