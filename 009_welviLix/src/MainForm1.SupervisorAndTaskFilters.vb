@@ -138,12 +138,13 @@ Partial Public Class MainForm1
     End Sub
 
     ''' <summary>
-    ''' Keys act only on child rows (Parent set), that is, tasks under a file. The exact-type check
-    ''' skips any row whose bound item is not a WF.Task.
+    ''' Keys act only on child rows (Parent set), that is, tasks under a file. A file's group header
+    ''' row has no bound item and is skipped; the exact-type check skips any row whose bound item is
+    ''' not a WF.Task.
     ''' </summary>
     Private Sub uxMyAssignedFiles_KeyDown(sender As Object, e As KeyEventArgs) Handles uxMyAssignedFiles.KeyDown
         'if S is pressed start work if row is a task not a file
-        If uxMyAssignedFiles.CurrentRow IsNot Nothing AndAlso uxMyAssignedFiles.CurrentRow.Parent IsNot Nothing Then
+        If uxMyAssignedFiles.CurrentRow IsNot Nothing AndAlso uxMyAssignedFiles.CurrentRow.Parent IsNot Nothing AndAlso uxMyAssignedFiles.CurrentRow.DataBoundItem IsNot Nothing Then
 
             Dim updated As Boolean = False
 
@@ -180,7 +181,8 @@ Partial Public Class MainForm1
     End Sub
 
     Private Sub uxMyAssignedTasks_KeyDown(sender As Object, e As KeyEventArgs) Handles uxMyAssignedTasks.KeyDown
-        If uxMyAssignedTasks.CurrentRow IsNot Nothing Then
+        ' A group header row has no bound task, so the keys act on task rows only.
+        If uxMyAssignedTasks.CurrentRow IsNot Nothing AndAlso uxMyAssignedTasks.CurrentRow.DataBoundItem IsNot Nothing Then
             Dim updated As Boolean = False
             If e.KeyCode = Keys.S Then
                 uxMyAssignedTasks.BeginUpdate()

@@ -7,8 +7,8 @@ Imports DbRoutines = CALMENO.DAL.DBF.DbRoutines
 ''' 009's jobs that run without the back end, on a temporary copy of the sample company
 ''' (data/Company): the Excel imports of closing files and of address book cards (ImportFiles), the
 ''' file screen's notes (Model.FileNotes), a tracking activity saved as finished, and the workflow tab's forms:
-''' the files grid bound to the tasks, a failed supervisor view or area load, and the area assignment dialog
-''' closed through its Closing handler.
+''' the files grid bound to the tasks, the task keys on a group header row, a failed supervisor view or area
+''' load, and the area assignment dialog closed through its Closing handler.
 ''' </summary>
 <Collection("Forms")>
 Public Class DashboardTests
@@ -281,6 +281,23 @@ Public Class DashboardTests
             Assert.Equal({"fileno", "propertyAddress", "closingDate", "AreaName", "ignoreTask", "TaskName", "startDate", "needByDate", "completionDate", "Start", "Complete"},
                          grid.Columns.Select(Function(c) c.Name))
             Assert.Equal("CC-1001", CType(grid.Rows(0).DataBoundItem, welviLix.WF.Task).fileno)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheTaskKeysOnAGroupHeaderRowDoNothing()
+        Using main As New welviLix.MainForm1
+            Dim tasks As New List(Of welviLix.WF.Task) From {New welviLix.WF.Task With {.TaskID = 7, .fileno = "CC-1001", .Grouping = "1.Today"}}
+            For Each view In {("uxMyAssignedTasks", "Grouping", "1.Today"), ("uxMyAssignedFiles", "fileno", "CC-1001")}
+                Dim grid = CType(Member(main, view.Item1), Telerik.WinControls.UI.RadGridView)
+                grid.DataSource = tasks
+                grid.GroupDescriptors.Add(view.Item2, ListSortDirection.Ascending)
+                ' The group's header row is current, as a click on it makes it.
+                grid.CurrentRow = New Telerik.WinControls.UI.GridViewGroupRowInfo(grid.MasterTemplate.MasterViewInfo, view.Item3, 0)
+                For Each key In {Keys.E, Keys.C, Keys.S}
+                    GetType(welviLix.MainForm1).GetMethod(view.Item1 & "_KeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, {grid, New KeyEventArgs(key)})
+                Next
+            Next
         End Using
     End Sub
 
