@@ -154,6 +154,8 @@ Partial Public Class WorkflowAdminEdit
 
     Private Sub uxDefAssignment_Click(sender As Object, e As EventArgs) Handles uxDefAssignment.Click
         Dim _alist As List(Of WF.Area) = rgFileWorkflow.DataSource
+        ' Before the areas have loaded, or when their load failed, there is nothing to fill.
+        If _alist Is Nothing Then Exit Sub
         rgFileWorkflow.BeginUpdate()
         For Each ix In _alist
 

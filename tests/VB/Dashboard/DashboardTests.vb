@@ -320,6 +320,8 @@ Public Class DashboardTests
         Using dialog As New welviLix.WorkflowAdminEdit
             Dim failed As New RunWorkerCompletedEventArgs(Nothing, New Newtonsoft.Json.JsonReaderException("Unexpected character encountered while parsing value: <."), False)
             Answering(Sub() Invoke(dialog, "_GetAreasThread_RunWorkerCompleted", dialog, failed))
+            ' Its default-assignment button has no areas to fill.
+            Invoke(dialog, "uxDefAssignment_Click", dialog, EventArgs.Empty)
             Assert.Null(CType(Member(dialog, "rgFileWorkflow"), Telerik.WinControls.UI.RadGridView).DataSource)
         End Using
     End Sub
