@@ -382,9 +382,9 @@ Partial Public Class DocsPanelControl
 					_textControl.Selection.Start = _textControl.Text.Length
 					_textControl.Selection.Text = vbCrLf & vbCrLf & vbCrLf
 
-					' A TextControl named uxEmail must exist under this panel. Find returns an
+					' A TextControl named uxEmail must exist under the selected tab. Find returns an
 					' empty array otherwise, and indexing it throws.
-					Dim tc As TextControl = TryCast((Controls.Find("uxEmail", True)(0)), TextControl)
+					Dim tc As TextControl = TryCast((uxViewerPageView.SelectedPage.Controls.Find("uxEmail", True)(0)), TextControl)
 					Dim data As Byte() = Nothing
 					' Save fills data with the displayed message body as RTF.
 					tc.Save(data, StreamType.RichTextFormat)

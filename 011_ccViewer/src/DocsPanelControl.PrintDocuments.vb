@@ -383,7 +383,7 @@ Partial Public Class DocsPanelControl
                 ms.Selection.Text = vbCrLf + vbCrLf + vbCrLf
 
                 ' Grab Email Document as Temp Email
-                Dim cnt() = Me.Controls.Find("uxEmail", True)
+                Dim cnt() = uxViewerPageView.SelectedPage.Controls.Find("uxEmail", True)
                 Dim tx As TextControl = cnt(0)
                 Dim o() As Byte = Nothing
                 ' The body is serialised to RTF bytes so it can be appended to the separate
@@ -704,8 +704,8 @@ Partial Public Class DocsPanelControl
                         ms.Selection.Start = ms.Text.Length
                         ms.Selection.Text = vbCrLf + vbCrLf + vbCrLf
 
-                        ' Grab Email Document as Temp Email
-                        Dim cnt() = Me.Controls.Find("uxEmail", True)
+                        ' Grab this tab's Email Document as Temp Email
+                        Dim cnt() = page.Controls.Find("uxEmail", True)
                         Dim tx As TextControl = cnt(0)
                         Dim o() As Byte = Nothing
                         tx.Save(o, TXTextControl.BinaryStreamType.RichTextFormat)
