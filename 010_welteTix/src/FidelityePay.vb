@@ -143,6 +143,12 @@ Public Class FidelityePay
             Exit Sub
         End If
 
+        ' A bank list that failed to load or is empty has no selected bank to pay from.
+        If uxBanks.SelectedItem Is Nothing Then
+            MsgBox("Please select a bank to ePay")
+            Exit Sub
+        End If
+
         Dim ePayData As New EPayRequest
         Dim _bank As BanksForEPay = CType(uxBanks.SelectedItem.DataBoundItem, BanksForEPay)
         ' Only the bank token is sent; the AccountNumber value member is not used for payment.

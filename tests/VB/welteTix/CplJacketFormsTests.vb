@@ -210,6 +210,18 @@ Public Class CplJacketFormsTests
             End Using
         End Function
 
+        ''' <summary>Fidelity ePay once Florida's first agent's files have loaded (its bank list is empty): its first file ticked, Pay pressed; the messages shown.</summary>
+        Public Function EPayWithoutABank() As String
+            Using form As New FidelityePay With {.clientId = 1, .creds = New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}}
+                Dim seen = PartnerFormHost.Answering(form, AddressOf form.Show)
+                Dim files = Member(Of RadGridView)(form, "uxPendingFiles")
+                Until(Function() files.Rows.Count > 0 AndAlso Not {"_filesThread", "_initializeThread"}.Any(Function(w) Member(Of ComponentModel.BackgroundWorker)(form, w).IsBusy))
+                CType(files.DataSource, List(Of FileInfoForEpay))(0).Selected = True
+                seen.AddRange(PartnerFormHost.Answering(form, AddressOf Member(Of RadButton)(form, "btnPay").PerformClick))
+                Return String.Join("|", seen)
+            End Using
+        End Function
+
         Private Shared Function Archived(data As String, fileNo As String, name As String) As String
             Dim path = data & "ARCHIVE DOCUMENTS\" & fileNo & "\" & name
             Return If(IO.File.Exists(path), IO.File.ReadAllText(path), "(none)")
@@ -322,6 +334,15 @@ Public Class CplJacketFormsTests
             host.Put("partnerlists", "fidelity-files", "{""Partner"": ""Fidelity"", ""List"": ""EPayFiles"", ""Items"": {""F1"": [{""FileNumber"": ""F-1""}], ""F2"": [{""FileNumber"": ""F-2""}], ""T1"": [{""FileNumber"": ""T-1""}]}}")
             ' The pick starts no load while Texas's agents load; the first of them then loads its files.
             Assert.Equal({"F-1", "", "T-1", ""}, host.Job(Of FormsJob)().EPayAgentPickedWhileAgentsLoad())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FidelityEPayWithNoBankToPayFromSaysSo()
+        Using host As New PartnerFormHost(7583)
+            host.Put("partnerlists", "fidelity-agents", "{""Partner"": ""Fidelity"", ""List"": ""Agents"", ""Items"": {""Florida"": [{""agentNumber"": ""F1""}]}}")
+            host.Put("partnerlists", "fidelity-files", "{""Partner"": ""Fidelity"", ""List"": ""EPayFiles"", ""Items"": {""F1"": [{""FileNumber"": ""F-1""}]}}")
+            Assert.Equal("Please select a bank to ePay", host.Job(Of FormsJob)().EPayWithoutABank())
         End Using
     End Sub
 
