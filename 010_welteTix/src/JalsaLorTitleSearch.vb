@@ -1598,7 +1598,8 @@ Public Class JalsaLorTitleSearch
         If uxTabs.SelectedPage Is Me.uxTabBackTitle AndAlso Counties Is Nothing Then
             uxBTInitializingBar.Visible = True
             uxBTInitializingBar.StartWaiting()
-            _loadFirmOfficeThread.RunWorkerAsync("0")
+            ' A firm load still running (the form's first) hands its result to this tab when it ends.
+            If Not _loadFirmOfficeThread.IsBusy Then _loadFirmOfficeThread.RunWorkerAsync("0")
 
             Counties = JsonConvert.DeserializeObject(Of List(Of AgentNetTypeData))(APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "TItle/JALROVIO/GetCountiesByState?StateCode=" & propertyState & "&emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId, ""))
             uxCounty.DisplayMember = "Description"

@@ -173,6 +173,26 @@ Public Class GatewayTests
                                                            Member(f, "uxEmail").Text, CType(Member(f, "uxNeedByDatePicker"), RadDateTimePicker).Value.ToString("MM/dd/yyyy")))
             End Using
         End Function
+
+        ''' <summary>The back-title tab opened while the form's first firm load still runs: the error the tab raised, if any, once every load has ended.</summary>
+        Public Function JalsaLorBackTitleOpenedWhileFirmsLoad() As String
+            Using form As New JalsaLorTitleSearch With {.args = Args, .creds = ann, .dbEngine = engine, .partner = "JALROVIO"}
+                Dim failure = ""
+                PartnerFormHost.Answering(form, Sub()
+                                                    form.Show()
+                                                    Try
+                                                        CType(Member(form, "uxTabs"), RadPageView).SelectedPage = CType(Member(form, "uxTabBackTitle"), RadPageViewPage)
+                                                    Catch ex As InvalidOperationException
+                                                        failure = ex.Message
+                                                    End Try
+                                                    Dim loads = CType(Member(form, "_loadFirmOfficeThread"), BackgroundWorker)
+                                                    While loads.IsBusy
+                                                        Application.DoEvents()
+                                                    End While
+                                                End Sub)
+                Return failure
+            End Using
+        End Function
     End Class
 
     Private Shared Function InBackEnd(port As Integer, job As Func(Of GatewayJob, String), Optional startBackEnd As Boolean = True) As String
@@ -218,5 +238,10 @@ Public Class GatewayTests
     Public Sub JalsaLorTitleSearchOpensOnTheFilesStreetAndNeedByDate()
         Assert.Equal("Services Gateway - Title Search (JALROVIO) - CC-1001|12|Oak Lane|Springfield|ann@example.com|05/17/2026",
                      InBackEnd(5286, Function(job) job.JalsaLorTitleSearch()))
+    End Sub
+
+    <Fact>
+    Public Sub JalsaLorBackTitleOpenedWhileTheFirmsLoadStartsNoSecondLoad()
+        Assert.Equal("", InBackEnd(6887, Function(job) job.JalsaLorBackTitleOpenedWhileFirmsLoad()))
     End Sub
 End Class
