@@ -548,16 +548,14 @@ Partial Public Class OrderExpress
                                         '
                                         If party.homephone <> String.Empty Then
                                             ' Lender and broker phones are reformatted; borrower
-                                            ' and seller phones are stored as given. Characters
-                                            ' 0–9 are used, so "5551234567" becomes "(555)
-                                            ' 123-4567". A value shorter than 10 characters makes
-                                            ' Substring throw, and anything past the tenth
-                                            ' character is dropped.
-                                            newCcMaster.LENDPHONE1 = "(" & party.homephone.Substring(0, 3) & ") " & party.homephone.Substring(3, 3) & "-" & party.homephone.Substring(6, 4)
+                                            ' and seller phones are stored as given. The digits
+                                            ' are laid out as the differences form lays them out,
+                                            ' so "555.123.4567" becomes "(555) 123-4567".
+                                            newCcMaster.LENDPHONE1 = HelperFunctions.PhoneNumberFormat(party.homephone)
                                         End If
 
                                         If party.cellphone <> String.Empty Then
-                                            newCcMaster.LENDPHONE2 = "(" & party.cellphone.Substring(0, 3) & ") " & party.cellphone.Substring(3, 3) & "-" & party.cellphone.Substring(6, 4)
+                                            newCcMaster.LENDPHONE2 = HelperFunctions.PhoneNumberFormat(party.cellphone)
                                         End If
                                     End If
                                 Case "ListingBroker"
@@ -574,11 +572,11 @@ Partial Public Class OrderExpress
                                     newCcMaster.RLT1EMAIL = party.email
 
                                     If party.homephone <> String.Empty Then
-                                        newCcMaster.RLT1PHONE1 = "(" & party.homephone.Substring(0, 3) & ") " & party.homephone.Substring(3, 3) & "-" & party.homephone.Substring(6, 4)
+                                        newCcMaster.RLT1PHONE1 = HelperFunctions.PhoneNumberFormat(party.homephone)
                                     End If
 
                                     If party.cellphone <> String.Empty Then
-                                        newCcMaster.RLT1PHONE2 = "(" & party.cellphone.Substring(0, 3) & ") " & party.cellphone.Substring(3, 3) & "-" & party.cellphone.Substring(6, 4)
+                                        newCcMaster.RLT1PHONE2 = HelperFunctions.PhoneNumberFormat(party.cellphone)
                                     End If
 
                                     newCcMaster.RLT1CONTCT = party.contact
@@ -595,11 +593,11 @@ Partial Public Class OrderExpress
                                     newCcMaster.RLT2EMAIL = party.email
 
                                     If party.homephone <> String.Empty Then
-                                        newCcMaster.RLT2PHONE1 = "(" & party.homephone.Substring(0, 3) & ") " & party.homephone.Substring(3, 3) & "-" & party.homephone.Substring(6, 4)
+                                        newCcMaster.RLT2PHONE1 = HelperFunctions.PhoneNumberFormat(party.homephone)
                                     End If
 
                                     If party.cellphone <> String.Empty Then
-                                        newCcMaster.RLT2PHONE2 = "(" & party.cellphone.Substring(0, 3) & ") " & party.cellphone.Substring(3, 3) & "-" & party.cellphone.Substring(6, 4)
+                                        newCcMaster.RLT2PHONE2 = HelperFunctions.PhoneNumberFormat(party.cellphone)
                                     End If
 
                                     newCcMaster.RLT2CONTCT = party.contact

@@ -152,11 +152,12 @@ Public Class OrderExpressTests
         End Function
 
         ''' <summary>The Accept Order screen's accept of order OE-9 (with fees, documents kept in the company) as the new file
-        ''' fileNo, its sales price given; the messages shown.</summary>
-        Public Function AcceptNew(dataPath As String, fileNo As String, salesPrice As String) As String
+        ''' fileNo, its sales price (and a lender's home and cell phones) given; the messages shown.</summary>
+        Public Function AcceptNew(dataPath As String, fileNo As String, salesPrice As String, Optional lenderPhones As String() = Nothing) As String
             Dim engine As New CALMENO.DAL.DBF.DbRoutines
             engine.InitializeCodebase(dataPath)
             Dim order As New welteTix.TitlePlantCreate With {.Fees = New List(Of welteTix.Fee), .additionalInfo = New welteTix.Additionalinfo With {.salesPrice = salesPrice}}
+            If lenderPhones IsNot Nothing Then order.parties = New List(Of welteTix.Party) From {New welteTix.Party With {.partytype = "Lender", .name = "First Bank", .homephone = lenderPhones(0), .cellphone = lenderPhones(1)}}
             Using form As New welteTix.OrderExpress With {.args = {"1007", "", dataPath}, .dbEngine = engine, .creds = ann, .uwClientId = 7, .orderNumber = "OE-9", .myResponse = order}
                 CType(Member(form, "uxFileNumber"), Control).Text = fileNo
                 Dim shown = PartnerFormHost.Answering(form, Sub() Invoke(form, "uxAcceptOrder_Click", form, EventArgs.Empty))
@@ -351,6 +352,20 @@ Public Class OrderExpressTests
     Public Sub AnAcceptThatFailsOnTheOrdersDataSaysSo()
         Using backEnd As New BackEndStandIn(6862)
             Assert.Contains("TBD", backEnd.Job(Of OrderExpressJob)().AcceptNew(backEnd.DataPath, "AB-13", "TBD"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnOrderAcceptedWithALendersPhonesWrittenAnyWayStoresThemAsNumbers()
+        Using backEnd As New BackEndStandIn(6889)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            backEnd.Put("orderexpressorders", "9", "{ ""TitlePlantRequestID"": 9, ""OrderNumber"": ""OE-9"", ""UnderWriterClientID"": 7, ""OrderStatus"": ""In Progress"" }")
+            Assert.Equal("", backEnd.Job(Of OrderExpressJob)().AcceptNew(backEnd.DataPath, "PH-1", "", {"555.123.4567", "555-1234"}))
+            Dim engine As New CALMENO.DAL.DBF.DbRoutines
+            engine.InitializeCodebase(backEnd.DataPath)
+            Dim phone = New welteTix.CcMasterDAL(backEnd.DataPath, engine).GetRecord("PH-1").LENDPHONE1.Trim()
+            engine.FinishCodebase()
+            Assert.Equal("(555) 123-4567", phone)
         End Using
     End Sub
 
