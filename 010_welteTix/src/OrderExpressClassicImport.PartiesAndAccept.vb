@@ -249,6 +249,9 @@ ErrHandler:
                 ' The file record is saved first, and every later record is saved under the same
                 ' file number, fileNo.
                 cmdal.UpdateRecord(ccMaster, fileNo)
+                ' The number is now taken, so Accept turns off as for a taken number typed: a second
+                ' click, after a later step failed, would add the properties and map the deeds again.
+                uxFileNumber_TextChanged(uxFileNumber, EventArgs.Empty)
 
                 Dim lstbsinfos As New List(Of BSINFO)
                 ' Buyers and sellers are saved together in one list, with buyers first.

@@ -120,8 +120,8 @@ Public Class OrderExpressTests
         End Function
         ''' <summary>Order Express's classic import on an export file picked in its dialog: the property street and loan number it shows;
         ''' with acceptAs, the Orders screen opened on file openFile of the company, and the order accepted under that number
-        ''' (its messages closed).</summary>
-        Public Function ClassicImport(file As String, Optional dataPath As String = "", Optional openFile As String = "", Optional acceptAs As String = "") As String()
+        ''' (its messages closed), and with acceptTwice accepted again if its Accept button is still on.</summary>
+        Public Function ClassicImport(file As String, Optional dataPath As String = "", Optional openFile As String = "", Optional acceptAs As String = "", Optional acceptTwice As Boolean = False) As String()
             Dim args(15) As String
             args(0) = "1007" : args(1) = openFile : args(2) = dataPath
             Dim engine As CALMENO.DAL.DBF.DbRoutines = Nothing
@@ -145,6 +145,7 @@ Public Class OrderExpressTests
                 If acceptAs <> "" Then
                     CType(Member(form, "uxFileNumber"), Control).Text = acceptAs
                     Answering(Sub() Invoke(form, "uxAcceptOrder_Click", form, EventArgs.Empty))
+                    If acceptTwice AndAlso CType(Member(form, "uxAcceptOrder"), Control).Enabled Then Answering(Sub() Invoke(form, "uxAcceptOrder_Click", form, EventArgs.Empty))
                 End If
                 If engine IsNot Nothing Then engine.FinishCodebase()
                 Return {CType(Member(form, "uxPropertyStreet"), Control).Text, CType(Member(form, "uxLoanNumber"), Control).Text}
@@ -334,6 +335,22 @@ Public Class OrderExpressTests
             Dim kept = {"OPEN-1", "NEW-1"}.Select(Function(n) files.GetRecord(n)?.LOANNO?.Trim()).ToArray()
             engine.FinishCodebase()
             Assert.Equal({"LN-1", "LN-77"}, kept)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AClassicImportAcceptedAgainAfterTheOrderWasRefusedKeepsOnePropertyWithItsDeed()
+        Using backEnd As New BackEndStandIn(6887)
+            Dim export = Path.Combine(backEnd.DataPath, "export.xml")
+            File.WriteAllText(export, "<CC_Export><CC_File><CCMASTER><LOANNO>LN-2</LOANNO></CCMASTER><PROPERTY><PROPIDENT/><PROPSTREET>9 Bay Rd</PROPSTREET><DEEDS><PROPID/><GRANTEE>Ann Buyer</GRANTEE></DEEDS></PROPERTY></CC_File></CC_Export>")
+            ' The back end refuses the order (the file is not in it), so the screen stays open.
+            backEnd.Job(Of OrderExpressJob)().ClassicImport(export.Replace("\"c, "/"c), backEnd.DataPath, "", "NEW-2", True)
+            Dim engine As New CALMENO.DAL.DBF.DbRoutines
+            engine.InitializeCodebase(backEnd.DataPath)
+            Dim kept = {String.Join(",", New welteTix.PropertyDAL(backEnd.DataPath, engine).GetRecord("NEW-2").Select(Function(p) p.PROPIDENT)),
+                        String.Join(",", New welteTix.DeedsDAL(backEnd.DataPath, engine).GetRecord("NEW-2").Select(Function(d) d.PROPID))}
+            engine.FinishCodebase()
+            Assert.Equal({"1", "1"}, kept)
         End Using
     End Sub
 
