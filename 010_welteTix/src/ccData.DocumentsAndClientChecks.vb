@@ -200,12 +200,16 @@ Partial Public Class ccData
         Try
 
 
+            Dim address As String
+            ' args(0) is the client number and args(1) the file number; the first property of the file
+            ' gives the address, and a file without one fails here.
             Using linkapi As New ccLink.TelteNexClient
                 Dim clientid As Integer = linkapi.GetClientIDByClientNo(args(0))
+                Dim prop As ccLink.PROPERTY = linkapi.GetPropertyListByCCMasterID(clientid, linkapi.GetCCMasterIdByClientIdAndFileNo(clientid, args(1).Trim))(0)
+                address = prop.PROPSTREET & " " & prop.PROPCITY & " " & HelperFunctions.StateNameToInitials(prop.PROPSTATE) & " " & prop.PROPZIP
             End Using
 
-            Dim address As String = "100 Example Ave., Sampleville, FL  00000"
-            Dim request As WebRequest = WebRequest.Create(String.Format("https://maps.googleapis.com/maps/api/staticmap?size=480x480&zoom=20&maptype=hybrid&center={0}&markers=color:blue|label:P|" & address & "&key=YOUR_GOOGLE_MAPS_API_KEY", Uri.EscapeDataString(address)))
+            Dim request As WebRequest = WebRequest.Create(String.Format("https://maps.googleapis.com/maps/api/staticmap?size=480x480&zoom=20&maptype=hybrid&center={0}&markers=color:blue|label:P|{0}&key=YOUR_GOOGLE_MAPS_API_KEY", Uri.EscapeDataString(address)))
             request.Method = "Get"
             ' 60000 ms gives a 60-second timeout.
             request.Timeout = 60000

@@ -40,6 +40,30 @@ Public Class CcDataCodesTests
         Public Function Token(password As String) As String
             Return welteTix.APIFunctions.BrariZaTokenAquire("1007", "CC-1", "ann@example.com", password, "start.aspx")
         End Function
+
+        ''' <summary>The address that ccData's map image (GetGoogleImage, with a file's arguments) asks the map service for,
+        ''' for a file saved with its property; the request is kept here, not sent, and the box then shown is closed.</summary>
+        Public Function MapRequest(fileNo As String) As String
+            Using c As New welteTix.ccLink.TelteNexClient
+                c.SaveFullFile(fileNo, "1007", New welteTix.ccLink.FullFile With {.CCMaster = New welteTix.ccLink.CCMASTER With {.FILENO = fileNo},
+                    .Property = {New welteTix.ccLink.PROPERTY With {.PROPSTREET = "12 Main St", .PROPCITY = "Clearwater", .PROPSTATE = "FL", .PROPZIP = "33755"}}})
+            End Using
+            Net.WebRequest.RegisterPrefix("https://maps.googleapis.com/", New MapService)
+            Dim image = GetType(welteTix.ccData).GetMethod("GetGoogleImage", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(Object())}, Nothing)
+            Answering(Sub() image.Invoke(New welteTix.ccData, {New Object() {"1007", fileNo, ""}}))
+            Return Uri.UnescapeDataString(MapService.Asked)
+        End Function
+    End Class
+
+    Public Class MapService
+        Implements Net.IWebRequestCreate
+
+        Public Shared Asked As String
+
+        Public Function Create(uri As Uri) As Net.WebRequest Implements Net.IWebRequestCreate.Create
+            Asked = uri.AbsoluteUri
+            Throw New Net.WebException("not sent")
+        End Function
     End Class
 
     Private Shared Function LocalItems(backEnd As BackEndStandIn, fileNo As String) As String()
@@ -93,6 +117,15 @@ Public Class CcDataCodesTests
                 Dim again = Assert.Throws(Of Net.WebException)(Function() web.DownloadString(page))
                 Assert.Equal(Net.HttpStatusCode.NotFound, CType(again.Response, Net.HttpWebResponse).StatusCode)
             End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheMapImageIsAskedForAtTheFilesProperty()
+        Using backEnd As New BackEndStandIn(6545)
+            backEnd.Put("clients", "7", "{ ""ClientId"": 7, ""ClientNo"": ""1007"" }")
+            Dim asked = backEnd.Job(Of CodesJob)().MapRequest("CC-1")
+            Assert.Contains("center=12 Main St Clearwater FL 33755&markers=color:blue|label:P|12 Main St Clearwater FL 33755&", asked)
         End Using
     End Sub
 
