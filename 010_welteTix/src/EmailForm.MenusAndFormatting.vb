@@ -323,8 +323,10 @@ Partial Public Class EmailForm
                                     End If
 
                                     ' The PDF is written beside the source file with the same base
-                                    ' name, so "Deed.docx" becomes "Deed.pdf".
+                                    ' name, so "Deed.docx" becomes "Deed.pdf"; when a "Deed.pdf" is
+                                    ' already there, it is kept and "Deed.docx.pdf" is written.
                                     Dim tempFile As String = att.FileName.Substring(0, att.FileName.Length - ext.Length) & ".pdf"
+                                    If System.IO.File.Exists(tempFile) Then tempFile = att.FileName & ".pdf"
 
                                     tx.Save(tempFile, TXTextControl.StreamType.AdobePDF)
                                     lstPDFs.Add(tempFile)
@@ -333,6 +335,7 @@ Partial Public Class EmailForm
                                 End Using
                             Case ".bmp", ".dcx", ".dxf", ".eps", ".fpx", ".gif", ".img", ".jpg", ".jpeg", ".jp2", ".pcd", ".pcx", ".png", ".tga", ".tif", ".tiff", ".wmf", ".wpg"
                                 Dim tempFile As String = att.FileName.Substring(0, att.FileName.Length - ext.Length) & ".pdf"
+                                If System.IO.File.Exists(tempFile) Then tempFile = att.FileName & ".pdf"
                                 Using ms As New IO.MemoryStream
                                     HelperFunctions.ConvertImagetoPDF(att.FileName, tempFile)
                                     lstPDFs.Add(tempFile)

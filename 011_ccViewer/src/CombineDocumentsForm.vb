@@ -246,8 +246,10 @@ Public Class CombineDocumentsForm
                     If File.Exists(myDoc.FullName) Then
                         Dim fileExt As String = IO.Path.GetExtension(myDoc.FullName).ToLower
                         ' Converted PDFs are written beside the source with the extension changed.
-                        ' An existing .pdf of the same base name in that folder is replaced.
+                        ' An existing .pdf of the same base name in that folder is kept, and the
+                        ' converted one takes the whole name, so "Deed.docx" gives "Deed.docx.pdf".
                         Dim newFileName = IO.Path.ChangeExtension(myDoc.FullName, ".pdf")
+                        If File.Exists(newFileName) Then newFileName = myDoc.FullName & ".pdf"
                         ' Extensions not named below are left out of the merge without a message.
                         Select Case fileExt
                             Case ".pdf"

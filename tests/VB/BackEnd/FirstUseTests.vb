@@ -130,7 +130,7 @@ Public Class FirstUseTests
     End Sub
 
     ''' <summary>
-    ''' 010's e-mail form as ccData.ShowEmailForms opens it with the PDFs given: all selected, Combine,
+    ''' 010's e-mail form as ccData.ShowEmailForms opens it with the files given: all selected, Combine,
     ''' its save dialog closed unanswered, then the form closed; the attachments listed after the cancel.
     ''' </summary>
     Public Class EmailCombineJob
@@ -172,11 +172,14 @@ Public Class FirstUseTests
     <Fact>
     Public Sub TheEmailFormsCombineCancelledAtItsSaveDialogKeepsTheAttachments()
         Using run As New GatewayRun("GW-4", "FL", "Pinellas", 7511)
-            Dim pdfs = {run.Store & "/Deed.pdf", run.Store & "/Note.pdf"}
+            Dim pdfs = {run.Store & "/Deed.pdf", run.Store & "/Note.pdf", run.Store & "/Deed.txt"}
             For Each pdf In pdfs
                 File.WriteAllText(pdf, "%PDF-1.4")
             Next
-            Assert.Equal({"closed: Save As", "listed: Deed.pdf,Note.pdf"}, InDomain(run, Function(job As EmailCombineJob) job.Run(run.DataPath, pdfs)))
+            File.WriteAllText(pdfs(2), "Deed text")
+            Assert.Equal({"closed: Save As", "listed: Deed.pdf,Note.pdf,Deed.txt"}, InDomain(run, Function(job As EmailCombineJob) job.Run(run.DataPath, pdfs)))
+            ' Deed.txt's PDF leaves the Deed.pdf beside it as it was.
+            Assert.Equal("%PDF-1.4", File.ReadAllText(pdfs(0)))
         End Using
     End Sub
 

@@ -265,4 +265,20 @@ Public Class ViewerTests
             Assert.Equal(1, all.Rows.Where(Function(r) CType(r.DataBoundItem, welteTix.Documents).Opened = "").Count())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub CombineKeepsThePdfOfTheSameNameAsADocumentItConverts()
+        File.WriteAllText(archive & "Notes.pdf", "%PDF-1.4")
+        Using combine As New CombineDocumentsForm With {.DataPath = paths, .FileNo = "CC-1001"}, closer As New Timer With {.Interval = 100}
+            combine.Show()
+            Dim all = CType(Member(combine, "uxDocsAll"), RadGridView)
+            all.Rows.First(Function(r) CType(r.DataBoundItem, welteTix.Documents).DisplayText = "Notes.txt").IsSelected = True
+            Run(combine, "uxDocsAll_CommandCellClick", Nothing, Nothing)
+            ' The save dialog, shown once Notes.txt is converted, is closed unanswered.
+            AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close())
+            closer.Start()
+            Run(combine, "uxCombineButton_Click", Nothing, EventArgs.Empty)
+        End Using
+        Assert.Equal("%PDF-1.4", File.ReadAllText(archive & "Notes.pdf"))
+    End Sub
 End Class
