@@ -349,28 +349,34 @@ Public Class AddDocumentsSytato
                 ' Assign ContentLength of Byte Array
                 httpRequest.ContentLength = byteArray.Length
 
-                ' Get the request Stream
-                Using dataStream As IO.Stream = httpRequest.GetRequestStream()
-                    ' Exactly the ContentLength bytes must be written. It counts UTF-8 bytes, not
-                    ' characters, so an "é" adds 2.
-                    dataStream.Write(byteArray, 0, byteArray.Length)
-                End Using
+                Try
+                    ' Get the request Stream
+                    Using dataStream As IO.Stream = httpRequest.GetRequestStream()
+                        ' Exactly the ContentLength bytes must be written. It counts UTF-8 bytes, not
+                        ' characters, so an "é" adds 2.
+                        dataStream.Write(byteArray, 0, byteArray.Length)
+                    End Using
 
-                ' Get the response for the webRequest, and return
-                Using reader As New System.IO.StreamReader(httpRequest.GetResponse().GetResponseStream())
-                    Dim responseJsonString As String = reader.ReadToEnd()
-                    ' Convert JSON into a Response object and check the IsSuccess property
-                    Dim Response As Response = json.Deserialize(Of Response)(responseJsonString)
+                    ' Get the response for the webRequest, and return
+                    Using reader As New System.IO.StreamReader(httpRequest.GetResponse().GetResponseStream())
+                        Dim responseJsonString As String = reader.ReadToEnd()
+                        ' Convert JSON into a Response object and check the IsSuccess property
+                        Dim Response As Response = json.Deserialize(Of Response)(responseJsonString)
 
-                    ' A failed reply is shown raw and the loop moves on to the next row. A success
-                    ' message is shown once for each row.
-                    If Response.success = False Then
-                        MsgBox("Response from Orders Gateway " & Environment.NewLine & responseJsonString)
-                        Continue For
-                    Else
-                        MsgBox("Document(s) submitted successfully")
-                    End If
-                End Using
+                        ' A failed reply is shown raw and the loop moves on to the next row. A success
+                        ' message is shown once for each row.
+                        If Response.success = False Then
+                            MsgBox("Response from Orders Gateway " & Environment.NewLine & responseJsonString)
+                            Continue For
+                        Else
+                            MsgBox("Document(s) submitted successfully")
+                        End If
+                    End Using
+                Catch ex As Exception
+                    ' A call that fails (an error status or no connection) is shown the same way and
+                    ' the loop moves on to the next row.
+                    MsgBox("Response from Orders Gateway " & Environment.NewLine & ex.Message)
+                End Try
 
             End If
         Next

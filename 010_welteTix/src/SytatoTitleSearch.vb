@@ -280,25 +280,31 @@ Public Class SytatoTitleSearch
 
                 sytatoRequest.ContentLength = postBuffer.Length()
 
-                Using sytatoPostStream As Stream = sytatoRequest.GetRequestStream()
+                Try
+                    Using sytatoPostStream As Stream = sytatoRequest.GetRequestStream()
 
-                    sytatoPostStream.Write(postBuffer, 0, postBuffer.Length())
-                End Using
+                        sytatoPostStream.Write(postBuffer, 0, postBuffer.Length())
+                    End Using
 
-                Using sytatoReader As StreamReader = New StreamReader(sytatoRequest.GetResponse().GetResponseStream())
+                    Using sytatoReader As StreamReader = New StreamReader(sytatoRequest.GetResponse().GetResponseStream())
 
-                    Dim responseString As String = sytatoReader.ReadToEnd()
+                        Dim responseString As String = sytatoReader.ReadToEnd()
 
-                    Dim sytatoResponseObject = requestSerializer.Deserialize(Of Response)(responseString)
-                    ' A rejected document shows the raw reply and the loop moves on to the next
-                    ' row. Each accepted document shows its own message.
-                    If sytatoResponseObject.success = False Then
-                        MsgBox("Response from Orders Gateway " & System.Environment.NewLine & responseString)
-                        Continue For
-                    End If
+                        Dim sytatoResponseObject = requestSerializer.Deserialize(Of Response)(responseString)
+                        ' A rejected document shows the raw reply and the loop moves on to the next
+                        ' row. Each accepted document shows its own message.
+                        If sytatoResponseObject.success = False Then
+                            MsgBox("Response from Orders Gateway " & System.Environment.NewLine & responseString)
+                            Continue For
+                        End If
 
-                    MsgBox("Search submitted successfully")
-                End Using
+                        MsgBox("Search submitted successfully")
+                    End Using
+                Catch ex As Exception
+                    ' A call that fails (an error status or no connection) is shown the same way and
+                    ' the loop moves on to the next row.
+                    MsgBox("Response from Orders Gateway " & System.Environment.NewLine & ex.Message)
+                End Try
             End If
         Next
     End Sub

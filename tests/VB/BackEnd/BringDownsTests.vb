@@ -5,7 +5,8 @@ Imports CALMENO.DAL.DBF
 ''' Bring-downs through the back end's stand-in: 009's list of the client's TitleWave/WestCor/Old
 ''' Republic title searches (MainForm1's bring-down worker) and a WestCor bring-down ordered on one
 ''' through 010's BringDown dialog, which then shows it in its history; TitleWave's bring-down dialog and
-''' Sytato's update dialog order theirs on the partner's search; the tab's search when the back end sends nothing back.
+''' Sytato's update dialog order theirs on the partner's search; the tab's search when the back end sends nothing back;
+''' Sytato's add-documents dialog when its gateway can't be reached.
 ''' </summary>
 <Collection("Forms")>
 Public Class BringDownsTests
@@ -100,6 +101,20 @@ Public Class BringDownsTests
                 Return offered
             End Using
         End Function
+
+        ''' <summary>010's AddDocumentsSytato on an order: the file's archived PDF (stored already, id 5) ticked and submitted; the messages shown.</summary>
+        Public Function SubmitSytatoDocument(dataPath As String, fileNo As String) As String()
+            Directory.CreateDirectory(dataPath & "ARCHIVE DOCUMENTS\" & fileNo)
+            File.WriteAllText(dataPath & "ARCHIVE DOCUMENTS\" & fileNo & "\Deed.pdf", "%PDF-1.4")
+            Using form As New welteTix.AddDocumentsSytato With {.DataPath = dataPath, .FileNo = fileNo, .OrderGuid = "g-1", .clientId = 7,
+                .creds = New welteTix.Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}}
+                Invoke(form, "AddDocumentsSytato_Load", form, EventArgs.Empty)
+                Dim row = CType(Member(form, "uxDocsGridView"), Telerik.WinControls.UI.RadGridView).Rows(0)
+                row.Cells(0).Value = True
+                row.Cells(4).Value = "5"
+                Return PartnerFormHost.Answering(form, Sub() Invoke(form, "uxSubmitDocuments_Click", form, EventArgs.Empty)).ToArray()
+            End Using
+        End Function
     End Class
 
     <Fact>
@@ -141,6 +156,14 @@ Public Class BringDownsTests
     Public Sub ABringDownLookUpThatGetsNothingBackSaysSo()
         Using listener = EmptyAnswers(5815), backEnd As New BackEndDomain(5815, False)
             Assert.Equal(1, backEnd.Job(Of BringDownsJob)().LookUp("BD-4"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SytatoDocumentsSubmittedWhileTheGatewayCannotBeReachedSaySo()
+        ' Nothing listens on the port: the gateway cannot be reached.
+        Using backEnd As New BackEndDomain(5897, False)
+            Assert.Single(backEnd.Job(Of BringDownsJob)().SubmitSytatoDocument(backEnd.Company & "DATA\", "BD-5"))
         End Using
     End Sub
 
