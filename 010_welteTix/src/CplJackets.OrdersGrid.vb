@@ -112,7 +112,7 @@ Partial Public Class CplJackets
                             End If
                         End If
                     Else
-                        If responses.errorDescription <> String.Empty Then
+                        If responses IsNot Nothing AndAlso responses.errorDescription <> String.Empty Then
                             MessageBox.Show(responses.errorDescription)
                         Else
                             MessageBox.Show("Failed to Void")
@@ -159,7 +159,7 @@ Partial Public Class CplJackets
                             DeleteDocument(row)
                         End If
                     Else
-                        MessageBox.Show(response.errorString)
+                        MessageBox.Show(If(response IsNot Nothing, response.errorString, "Failed to Void"))
                     End If
                 Else
                     Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/PRIBETOR/VoidPRIBETORJacket?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId & "&jacketNumber=" & row.PolicyId & "&branchid=" & uxBranchesPRIBETOR.SelectedValue, String.Empty)
@@ -188,7 +188,7 @@ Partial Public Class CplJackets
                             Next
                         End Using
                     Else
-                        MessageBox.Show(response.errorString)
+                        MessageBox.Show(If(response IsNot Nothing, response.errorString, "Failed to Void"))
                     End If
                 End If
 
@@ -467,7 +467,7 @@ Partial Public Class CplJackets
                                 _cplJacketDocumentsThread.RunWorkerAsync()
                             End If
                         Else
-                            MsgBox(responses.ErrorMessage, MsgBoxStyle.Exclamation, Me.Text)
+                            MsgBox(If(responses IsNot Nothing, responses.ErrorMessage, "Failed to Void"), MsgBoxStyle.Exclamation, Me.Text)
                         End If
                 End Select
         End Select

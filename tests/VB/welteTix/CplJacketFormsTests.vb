@@ -222,6 +222,22 @@ Public Class CplJacketFormsTests
             End Using
         End Function
 
+        ''' <summary>Investors' CplJackets as StartCplJackets opens it: the file's order listed, then its Void clicked; the messages the void showed.</summary>
+        Public Function InvestorsVoid(data As String) As String()
+            Dim db = Engine(data)
+            Using form As New CplJackets With {.args = {"1001", "FJ-1", data}, .partner = "Investors", .clientId = 1, .ccMasterId = 1, .dbEngine = db,
+                .creds = New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}, .invResponse = New InvestorsAuthenticationResponse With {
+                    .invTitleAvailableIssuingOfficeList = New List(Of TalveRiaAvailableissuingoffice) From {New TalveRiaAvailableissuingoffice With {.id = "IO-1", .displayName = "Austin Office"}},
+                    .lInvTitleSettlementProviderList = New List(Of TalveRiaAvailablesettlementprovider)}}
+                PartnerFormHost.Answering(form, AddressOf form.Show)
+                Dim orders = Member(Of RadGridView)(form, "uxOrdersGridView")
+                Until(Function() orders.Rows.Count > 0)
+                Dim seen = PartnerFormHost.Answering(form, Sub() ClickCell(orders, "PolicyNumber", "INV-1", "Void"))
+                db.FinishCodebase()
+                Return seen.ToArray()
+            End Using
+        End Function
+
         Private Shared Function Archived(data As String, fileNo As String, name As String) As String
             Dim path = data & "ARCHIVE DOCUMENTS\" & fileNo & "\" & name
             Return If(IO.File.Exists(path), IO.File.ReadAllText(path), "(none)")
@@ -355,6 +371,16 @@ Public Class CplJacketFormsTests
             host.Put("cpljackets", "3", "{""Id"": 3, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""Fidelity"", ""PolicyNumber"": ""F-1"", ""CreatedDateTIme"": ""2024-05-03T10:00:00""}")
             ' Another underwriter's order is not the partner's.
             Assert.Equal({"CPL G-1,PolicyJacket G-2", ""}, host.Job(Of FormsJob)().GarbeTixOrders(host.DataPath))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnInvestorsVoidAnsweredWithNothingSaysItFailed()
+        Using api As New PartnerAnswers(5258, New Dictionary(Of String, String)), host As New PartnerFormHost(5257, api.Address)
+            AddFile(host, "FJ-1")
+            host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""Investors"", ""PolicyNumber"": ""INV-1"", ""PolicyId"": ""77""}")
+            Assert.Equal({"Failed to Void"}, host.Job(Of FormsJob)().InvestorsVoid(host.DataPath))
+            Assert.True(api.Received.ContainsKey("Client/CPLJacket/Investors/VoidProduct"))
         End Using
     End Sub
 
