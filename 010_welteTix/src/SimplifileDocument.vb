@@ -132,9 +132,9 @@ Public Class SimplifileDocument
         ' With an empty package this is skipped, so Opened keeps whatever value the caller gave
         ' it.
         If packageDocs.Count > 0 Then
-            ' Rows are matched to package documents by name, ignoring case. SingleOrDefault throws
-            ' if two package documents share a name, and then no row formatting happens.
-            Dim pkgDoc = (From d In packageDocs Where d.name.ToLower = e.RowElement.RowInfo.Cells(1).Value.ToString.ToLower).SingleOrDefault
+            ' Rows are matched to package documents by name, ignoring case. When two package
+            ' documents share a name, the first one is taken.
+            Dim pkgDoc = (From d In packageDocs Where d.name.ToLower = e.RowElement.RowInfo.Cells(1).Value.ToString.ToLower).FirstOrDefault
             If pkgDoc IsNot Nothing Then ' this doc already exists in package, don't allow to upload it
                 e.RowElement.ForeColor = Color.Blue
                 If boldRowFont Is Nothing Then boldRowFont = New Font(uxDocsGridView.Font, FontStyle.Bold)
@@ -159,7 +159,7 @@ Public Class SimplifileDocument
         ' A new list is made on every click, so repeated clicks never add duplicates.
         selDocs = New List(Of Models.Simplifile.Documents)
         For Each d In myDocs
-            Dim pkgDoc = (From ds In packageDocs Where ds.name.ToLower = d.Name.ToLower).SingleOrDefault
+            Dim pkgDoc = (From ds In packageDocs Where ds.name.ToLower = d.Name.ToLower).FirstOrDefault
             ' Only ticked documents that are not already in the package are returned.
             If d.Selected AndAlso pkgDoc Is Nothing Then
                 d.Opened = False

@@ -7,7 +7,8 @@ Imports Telerik.WinControls.UI
 ''' typed and gives the calling window back; PropLogixLienSearch picks its default order type in the
 ''' list it binds under BeginUpdate; NextDealReplace closed by its close box counts as cancel;
 ''' NexsysParticipant updated keeps the stored values it shows; SytatoApprovedAtty hands back the settlement company
-''' picked among the favourites.
+''' picked among the favourites; SimplifileDocument hands back the documents picked beside a package that names one
+''' document twice.
 ''' </summary>
 <Collection("Forms")>
 Public Class DialogTests
@@ -103,6 +104,23 @@ Public Class DialogTests
             dialog.GetType().GetMethod("uxApprovedAttorney_CommandCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).
                 Invoke(dialog, {grid, New GridViewCellEventArgs(grid.Rows(0), grid.Columns("Select"), Nothing)})
             Assert.Same(favourite, dialog.Selsettlement)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SimplifileDocumentsPickedBesideAPackageNamingOneDocumentTwiceAreHandedBack()
+        Dim note As New welteTix.Models.Simplifile.Documents With {.Name = "Note.pdf", .Selected = True}
+        Dim deed As New welteTix.Models.Simplifile.Documents With {.Name = "Deed.pdf"}
+        Using dialog As New welteTix.SimplifileDocument With {.myDocs = New List(Of welteTix.Models.Simplifile.Documents) From {deed, note},
+                                                          .packageDocs = New List(Of welteTix.Models.Simplifile.PackageDocuments) From {
+                                                              New welteTix.Models.Simplifile.PackageDocuments With {.name = "Deed.pdf"},
+                                                              New welteTix.Models.Simplifile.PackageDocuments With {.name = "DEED.PDF"}}}
+            dialog.Show()
+            Application.DoEvents()
+            dialog.GetType().GetMethod("uxSelect_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(dialog, {Nothing, EventArgs.Empty})
+            ' The package's Deed row is shown as in it, and only the new pick comes back.
+            Assert.True(deed.Opened)
+            Assert.Equal({note}, dialog.selDocs)
         End Using
     End Sub
 
