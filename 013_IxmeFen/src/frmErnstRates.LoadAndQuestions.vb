@@ -86,9 +86,9 @@ Partial Public Class frmErnstRates
             If FileInfo.Instance.ccMaster.USENEWHUD = 1 Then
                 Dim ccSetlbll As New SetlChrgsBLL(dataPath.DatabasesPath, dbEngine)
                 FileInfo.Instance.setlChrgs = ccSetlbll.GetRecord(FileInfo.Instance.CurrentFileNo)
-                txtPgesDeed.Text = FileInfo.Instance.setlChrgs.Where(Function(i) i.SITMNO = 1202 And i.SITMSUB = "D").FirstOrDefault().SITMPAGES.Value
-                txtPgesMtg.Text = FileInfo.Instance.setlChrgs.Where(Function(i) i.SITMNO = 1202 And i.SITMSUB = "M").FirstOrDefault().SITMPAGES.Value
-                txtReleasePages.Text = FileInfo.Instance.setlChrgs.Where(Function(i) i.SITMNO = 1202 And i.SITMSUB = "R").FirstOrDefault().SITMPAGES.Value
+                txtPgesDeed.Text = FileInfo.Instance.setlChrgs.Where(Function(i) i.SITMNO = 1202 And i.SITMSUB = "D").FirstOrDefault()?.SITMPAGES.ToString()
+                txtPgesMtg.Text = FileInfo.Instance.setlChrgs.Where(Function(i) i.SITMNO = 1202 And i.SITMSUB = "M").FirstOrDefault()?.SITMPAGES.ToString()
+                txtReleasePages.Text = FileInfo.Instance.setlChrgs.Where(Function(i) i.SITMNO = 1202 And i.SITMSUB = "R").FirstOrDefault()?.SITMPAGES.ToString()
             ElseIf FileInfo.Instance.ccMaster.USENEWHUD = 2 Then
                 discItems = New DiscItemBLL(dataPath.DatabasesPath, dbEngine).GetRecord(FileInfo.Instance.CurrentFileNo)
 

@@ -147,6 +147,27 @@ Public Class IxmeFenRoutesTests
             Return shown.ToArray()
         End Function
 
+        ''' <summary>frmErnstRates loaded for a settlement-statement file (USENEWHUD 1) whose only recording row is a 3-page deed: the deed, mortgage and release pages shown.</summary>
+        Public Function ErnstRatesPages() As String
+            Dim paths = CType(GetType(StartProgram).Assembly.GetType("IxmeFen.Closers_Choice_Public_Variables").GetField("dataPath").GetValue(Nothing), welteTix.DataPaths)
+            Dim files As New CcMasterDAL(paths.DatabasesPath, engine)
+            Dim closing = files.Initialize_Field_Values()
+            closing.USENEWHUD = 1
+            files.AddRecord(closing, "CC-1")
+            Dim prop = New PropertyDAL(paths.DatabasesPath, engine).Initialize_Field_Values()
+            prop.PROPSTATE = "FL"
+            Call New CALMENO.BLL.PropertyBLL(paths.DatabasesPath, engine).UpdateRecord(prop, "CC-1")
+            Dim charges As New SetlChrgsDAL(paths.DatabasesPath, engine)
+            Dim deed = charges.Initialize_Field_Values()
+            deed.SITMFILENO = "CC-1" : deed.SITMNO = 1202 : deed.SITMSUB = "D" : deed.SITMPAGES = 3
+            charges.AddRecord(deed)
+            FileInfo.Instance.CurrentFileNo = "CC-1"
+            Using form As New frmErnstRates
+                Invoke(form, "ErnstRates_Load", form, EventArgs.Empty)
+                Return String.Join(", ", {"txtPgesDeed", "txtPgesMtg", "txtReleasePages"}.Select(Function(n) $"'{CType(Member(form, n), Control).Text}'"))
+            End Using
+        End Function
+
         ''' <summary>frmLabelPrinter loaded without a selected card: its sheet's rows and first label.</summary>
         Public Function LabelSheet() As String
             Using form As New frmLabelPrinter
@@ -225,6 +246,16 @@ Public Class IxmeFenRoutesTests
             Dim job = Started(backEnd)
             backEnd.Put("collabcredentials", "1", "{ ""ClientID"": 7, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""Ernst"", ""CollabUserName"": ""annErnst"", ""CollabPassword"": ""pw"" }")
             Assert.Empty(job.ErnstRatesMessages(False))
+            job.Finish()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ErnstRatesOpensForASettlementFileWithoutAMortgageOrReleaseRecordingRow()
+        Using backEnd As New BackEndStandIn(5955)
+            Dim job = Started(backEnd)
+            backEnd.Put("collabcredentials", "1", "{ ""ClientID"": 7, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""Ernst"", ""CollabUserName"": ""annErnst"", ""CollabPassword"": ""pw"" }")
+            Assert.Equal("'3', '', ''", job.ErnstRatesPages())
             job.Finish()
         End Using
     End Sub
