@@ -404,7 +404,9 @@ Public Class frmLabelPrinter
     End Sub
 
     Private Sub TextControl1_MouseDown(sender As Object, e As MouseEventArgs) Handles TextControl1.MouseDown
-        ' This empties the cell that holds the current input position in the preview.
+        ' This empties the cell that holds the current input position in the preview; outside a
+        ' label cell, or with no sheet laid out, nothing is emptied.
+        If TextControl1.Tables.GetItem(0)?.Cells.GetItem() Is Nothing Then Exit Sub
         With TextControl1.Tables.GetItem(0)
             Dim nRow = .Cells.GetItem.Row
             Dim nCol = .Cells.GetItem.Column

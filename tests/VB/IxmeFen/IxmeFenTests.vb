@@ -474,6 +474,18 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub AClickInTheLabelPreviewBelowTheSheetEmptiesNoLabel()
+        Using form As New frmLabelPrinter
+            Dim preview = CType(Member(form, "TextControl1"), TXTextControl.TextControl)
+            preview.Tables.Add(1, 2, 0)
+            preview.Tables.GetItem(0).Cells.GetItem(1, 1).Text = "Ann Closer"
+            preview.Selection.Start = preview.Text.Length
+            Invoke(form, "TextControl1_MouseDown", preview, New MouseEventArgs(MouseButtons.Left, 1, 10, 400, 0))
+            Assert.Equal("Ann Closer", preview.Tables.GetItem(0).Cells.GetItem(1, 1).Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TheEnvelopeShowsTheSelectedCardsAddressOnceActivated()
         Dim card As New CALMENO.DAL.EDMX.Models.Card With {.CARDNAME = "Alpha Shores Bank", .CARDSTRET1 = "1 Bay Rd", .CARDCITY = "Tampa", .CARDSTATE = "FL", .CARDZIP = "33601"}
         Using form As New frmEnvelopePrinter With {.selectedCard = card}
