@@ -205,12 +205,18 @@ Public Class DarwinReport
         Dim selPropReport As PropReport = e.Row.DataBoundItem
 
         'get the full property details 
-        Dim results As DarwinReportResponse = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DarwinReportResponse)(Helper.SendBrariZaWebRequest(WebMethods.GETMethod, $"client/Darwin/getPropertyByID?ClientID={ClientID}&PropertyID={selPropReport.propertyId}", ""))
-        If results.success = True Then
-            selProperty = Newtonsoft.Json.JsonConvert.DeserializeObject(Of PropertyReport)(results.report)
-        Else
-            MsgBox(results.errormessage, vbCritical, "Property Report")
-        End If
+        ' A reply that can't be read is shown, as in the searches' workers; no reply (a failed
+        ' call, which SendBrariZaWebRequest shows) picks nothing.
+        Try
+            Dim results As DarwinReportResponse = Newtonsoft.Json.JsonConvert.DeserializeObject(Of DarwinReportResponse)(Helper.SendBrariZaWebRequest(WebMethods.GETMethod, $"client/Darwin/getPropertyByID?ClientID={ClientID}&PropertyID={selPropReport.propertyId}", ""))
+            If results?.success = True Then
+                selProperty = Newtonsoft.Json.JsonConvert.DeserializeObject(Of PropertyReport)(results.report)
+            ElseIf results IsNot Nothing Then
+                MsgBox(results.errormessage, vbCritical, "Property Report")
+            End If
+        Catch ex As Exception
+            MsgBox("Error getting report from Darwin: " & ex.Message, vbCritical, "Property Report")
+        End Try
         ' The form closes even when the lookup fails, and selProperty is then left unchanged.
         Me.Close()
 

@@ -496,6 +496,28 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub APropertyRowClickedWhileTheBackEndAnswersNothingPicksNoProperty()
+        Using listener = EmptyAnswers(5291), backEnd As New BackEndDomain(5291, False)
+            Assert.True(backEnd.Job(Of DarwinJob)().PickedNothing())
+        End Using
+    End Sub
+
+    ''' <summary>Runs in a domain whose BrariZaAPI is the test's listener: DarwinReport's property report.</summary>
+    Public Class DarwinJob
+        Inherits MarshalByRefObject
+
+        ''' <summary>A found property's row clicked; whether no property was picked.</summary>
+        Public Function PickedNothing() As Boolean
+            Using form As New DarwinReport With {.reportType = reportType.properties, .ClientID = 1}
+                Dim grid = CType(Member(form, "uxPropertyreport"), Telerik.WinControls.UI.RadGridView)
+                grid.DataSource = New List(Of PropReport) From {New PropReport With {.propertyId = "5", .propertyAddress = "12 Main St"}}
+                Invoke(form, "uxPropertyreport_CommandCellClick", grid, New Telerik.WinControls.UI.GridViewCellEventArgs(grid.Rows(0), grid.Columns(0), Nothing))
+                Return form.selProperty Is Nothing
+            End Using
+        End Function
+    End Class
+
+    <Fact>
     Public Sub TheBuyerNamePickerAsksAgainUntilANumberIsTyped()
         WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"BuyerNamePicker", "BSNAME", "C", "BSINFO"})
         FileInfo.Instance.BSINFO = New List(Of CALMENO.DAL.EDMX.BSINFO) From {
