@@ -1391,8 +1391,8 @@ Partial Public Class MergeDocumentVariables
     ''' <summary>
     ''' Only the exact text "MULTILINE" puts the city line on its own line, because the comparison
     ''' is case-sensitive. Any other picture joins with ", ", so "12 Main St" and "Springfield, IL
-    ''' 62701" give "12 Main St, Springfield, IL 62701". An empty address returns the city line
-    ''' alone.
+    ''' 62701" give "12 Main St, Springfield, IL 62701". An empty or missing address returns the
+    ''' city line alone.
     ''' </summary>
     Private Function SetMultiLineAddress(ByVal Address As String, ByVal CityStateZip As String, ByVal formatPictureUCase As String) As String
         Dim sCRLFBlank As String
@@ -1404,7 +1404,7 @@ Partial Public Class MergeDocumentVariables
         End Select
 
         Dim combAddress As String = ""
-        combAddress = Address
+        combAddress = If(Address, "")
         If combAddress.Length <> 0 Then combAddress += sCRLFBlank
         combAddress = combAddress & CityStateZip
         Return combAddress

@@ -496,6 +496,19 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub AnAddressWithNoStreetMergesAsItsCityLine()
+        WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"B_ADDRESS", "BSSTREET", "C", "BSINFO"}, {"BuyerPickedFromList-Address", "BSSTREET", "C", "BSINFO"})
+        FileInfo.Instance.BSINFO = New List(Of CALMENO.DAL.EDMX.BSINFO) From {
+            New CALMENO.DAL.EDMX.BSINFO With {.BSFLAG = "B", .BSORDER = 1, .BSNAME = "Ann Buyer", .BSCITY = "Newark", .BSSTATE = "NJ", .BSZIP = "07102"}}
+        Using document As New TXTextControl.TextControl
+            ' No buyer was picked from the list yet: its address is empty.
+            document.Text = "[CustomerName]|[B_ADDRESS]|[BuyerPickedFromList-Address]"
+            Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
+            Assert.Equal("Acme Title|Newark, NJ  07102|", document.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub APropertyRowClickedWhileTheBackEndAnswersNothingPicksNoProperty()
         Using listener = EmptyAnswers(5291), backEnd As New BackEndDomain(5291, False)
             Assert.True(backEnd.Job(Of DarwinJob)().PickedNothing())
