@@ -490,7 +490,7 @@ Partial Public Class MergeDocumentVariables
                 ' Masks the first six characters with X but keeps hyphens (code 45), so
                 ' "123-45-6789" becomes "XXX-XX-6789". Mid used as a statement replaces characters
                 ' in place, so the length never changes.
-                For i = 1 To 6
+                For i = 1 To Math.Min(6, Len(sAnswer))
                     If Asc(Mid(sAnswer, i, 1)) <> 45 Then Mid(sAnswer, i, 1) = "X"
                 Next
 
@@ -587,7 +587,7 @@ Partial Public Class MergeDocumentVariables
             Case "BuyerPickedFromList-SSNTaxIDEncrypted".ToUpper
                 clearAnswer = True
                 sAnswer = buyerPickedSSNTaxID
-                For i = 1 To 6
+                For i = 1 To Math.Min(6, Len(sAnswer))
                     If Asc(Mid(sAnswer, i, 1)) <> 45 Then Mid(sAnswer, i, 1) = "X"
                 Next
 
@@ -608,7 +608,7 @@ Partial Public Class MergeDocumentVariables
             Case UCase("SellerPickedFromList-SSNTaxIDEncrypted")
                 clearAnswer = True
                 sAnswer = sellerPickedSSNTaxID
-                For i = 1 To 6
+                For i = 1 To Math.Min(6, Len(sAnswer))
                     If Asc(Mid(sAnswer, i, 1)) <> 45 Then Mid(sAnswer, i, 1) = "X"
                 Next
 

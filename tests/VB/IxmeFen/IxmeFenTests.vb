@@ -115,6 +115,18 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub AMaskedTaxIdThatIsMissingMergesEmpty()
+        WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"B_SSNTAXIDENCRYPTED", "BSSSNTAXID", "C", "BSINFO"}, {"BuyerPickedFromList-SSNTaxIDEncrypted", "BSSSNTAXID", "C", "BSINFO"})
+        FileInfo.Instance.BSINFO = New List(Of CALMENO.DAL.EDMX.BSINFO) From {New CALMENO.DAL.EDMX.BSINFO With {.BSFLAG = "B", .BSORDER = 1, .BSNAME = "Ann Buyer"}}
+        Using document As New TXTextControl.TextControl
+            ' No tax id for the buyer, and none picked from the list yet.
+            document.Text = "[CustomerName]|[B_SSNTAXIDENCRYPTED]|[BuyerPickedFromList-SSNTaxIDEncrypted]"
+            Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
+            Assert.Equal("Acme Title||", document.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ABuyerOrSellerFieldReadsThePartyOfItsSideAndNumber()
         WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"B_NAME", "BSNAME", "C", "BSINFO"}, {"S_NAME", "BSNAME", "C", "BSINFO"})
         FileInfo.Instance.BSINFO = New List(Of CALMENO.DAL.EDMX.BSINFO) From {
