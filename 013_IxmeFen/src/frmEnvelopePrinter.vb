@@ -442,8 +442,9 @@ L0:
         If e.KeyChar = Chr(Keys.Return) Then
             Dim cbo As Telerik.WinControls.UI.RadDropDownListElement = TryCast(sender, Telerik.WinControls.UI.RadDropDownListElement)
             If cbo IsNot Nothing Then
-                ' With Option Strict Off, the typed text is converted implicitly, so non-numeric
-                ' text raises a cast exception here.
+                ' Text that is not a number is left unapplied. With Option Strict Off, a number is
+                ' converted implicitly.
+                If Not IsNumeric(cbo.TextBox.Text) Then Return
                 Dim zoomValueInPercent As Integer = cbo.TextBox.Text
 
                 ' Keeps typed values in the same 25 to 400 range as the zoom list and the zoom

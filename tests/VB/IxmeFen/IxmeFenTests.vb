@@ -508,6 +508,19 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub AZoomTypedForTheEnvelopeIsAppliedAndTextThatIsNoNumberIsPassedOver()
+        Using form As New frmEnvelopePrinter
+            form.Show()
+            Dim zoom = CType(Member(form, "uxDocZoomManual"), Telerik.WinControls.UI.CommandBarDropDownList).DropDownListElement
+            For Each typed In {"150", "abc"}
+                zoom.TextBox.Text = typed
+                Invoke(form, "uxDocZoomManual_KeyPress", zoom, New KeyPressEventArgs(ChrW(Keys.Return)))
+            Next
+            Assert.Equal(150, CType(Member(form, "TextControl1"), TXTextControl.TextControl).ZoomFactor)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnAddressWithNoStreetMergesAsItsCityLine()
         WriteVariables({"CustomerName", "CUSTNAME", "C", "CCMASTER"}, {"B_ADDRESS", "BSSTREET", "C", "BSINFO"}, {"BuyerPickedFromList-Address", "BSSTREET", "C", "BSINFO"})
         FileInfo.Instance.BSINFO = New List(Of CALMENO.DAL.EDMX.BSINFO) From {
