@@ -520,11 +520,14 @@ Public Class SpeedTextTemplate
         End Using
     End Sub
     Private Sub FontLargerButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FontLargerButton.Click
+        ' As in TextChanged, an empty box (the user cleared it) is skipped: there is no size to change.
+        If FontSizeDropDown.Text.Trim() = String.Empty Then Return
         Dim currentFontSize As Integer = CType(FontSizeDropDown.Text, Integer)
         currentFontSize += 1
         FontSizeDropDown.Text = currentFontSize.ToString()
     End Sub
     Private Sub FontSmallerButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles FontSmallerButton.Click
+        If FontSizeDropDown.Text.Trim() = String.Empty Then Return
         Dim currentFontSize As Integer = CType(FontSizeDropDown.Text, Integer)
         currentFontSize -= 1
         ' Shrinking stops at 6 pt, while growing has no upper limit. Setting Text raises

@@ -202,6 +202,21 @@ Public Class IxmeFenTests
     End Sub
 
     <Fact>
+    Public Sub TheFontSizeButtonsLeaveAClearedSizeBoxAlone()
+        Using speedText As New SpeedTextTemplate()
+            Dim box = CType(Member(speedText, "FontSizeDropDown"), Telerik.WinControls.UI.CommandBarDropDownList)
+            For Each button In {"FontLargerButton_Click", "FontSmallerButton_Click"}
+                box.Text = ""
+                Invoke(speedText, button, speedText, EventArgs.Empty)
+                Assert.Equal("", box.Text)
+            Next
+            box.Text = "12"
+            Invoke(speedText, "FontLargerButton_Click", speedText, EventArgs.Empty)
+            Assert.Equal("13", box.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnUnderwriterAddedInMaintenanceIsWrittenWithItsCodeAndNameAndKeepsItsNameOnASave()
         Dim form = CType(Activator.CreateInstance(GetType(StartProgram).Assembly.GetType("IxmeFen.frmUWMaintenance")), Form)
         Using form
