@@ -213,8 +213,9 @@ Partial Public Class CplJackets
                 Dim EscrowArray As String = js.Deserialize(Of String)(response)
 
                 ' A voided order is marked Void and its document set inactive (a document kept
-                ' locally has id 0). A failed void shows the raw reply and nothing is updated.
-                If EscrowArray.Contains("<Status>SUCCEED</Status>") Then
+                ' locally has id 0). A failed void shows the raw reply (Failed to Void when there is
+                ' none) and nothing is updated.
+                If EscrowArray IsNot Nothing AndAlso EscrowArray.Contains("<Status>SUCCEED</Status>") Then
                     Using cl As New TelteNexClient
                         cl.UpdateTblDocumentMakeDocumentActiveOrInactive(row.DocumentId, clientId, False)
 
@@ -242,7 +243,7 @@ Partial Public Class CplJackets
                     End If
 
                 Else
-                    MessageBox.Show(EscrowArray)
+                    MessageBox.Show(If(EscrowArray, "Failed to Void"))
                 End If
             Case "CATIC"
                 ' Column names are compared in upper case, so a column's casing does not affect
@@ -385,8 +386,12 @@ Partial Public Class CplJackets
                                 Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/VoidCATICJacket?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&policyid=" & data.PolicyId & "&policyNumber=" & data.PolicyNumber & "&voidComment=" & Web.HttpUtility.UrlEncode(_selectedReason) & "&voidReasonID=" & _selectedReasonId, "")
                                 Dim responses As EJacketsRequestEnvelope = js.Deserialize(Of EJacketsRequestEnvelope)(responseString)
 
-                                ' Any returned message aborts before the records change. Exit Sub
-                                ' also skips the list refresh below.
+                                ' No reply, or any returned message, aborts before the records
+                                ' change. Exit Sub also skips the list refresh below.
+                                If responses Is Nothing Then
+                                    MessageBox.Show("Failed to Void")
+                                    Exit Sub
+                                End If
                                 If responses.Messages IsNot Nothing AndAlso responses.Messages.Count > 0 Then
                                     Dim errorStr As String = String.Empty
                                     For Each msg As EnvelopeMessage In responses.Messages

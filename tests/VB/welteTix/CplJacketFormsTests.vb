@@ -15,6 +15,14 @@ Public Class CplJacketFormsTests
     Public Class FormsJob
         Inherits MarshalByRefObject
 
+        ''' <summary>Mono's System.Web, first used in this domain (CATIC's form encodes with it), keeps the domain's config, as in PartnerJob.</summary>
+        Public Sub New()
+            Dim configSystem = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)
+            Dim own = configSystem.GetValue(Nothing)
+            System.Web.HttpUtility.UrlEncode("a b")
+            configSystem.SetValue(Nothing, own)
+        End Sub
+
         Private Shared Function Member(Of T)(form As System.Windows.Forms.Form, name As String) As T
             Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
             Dim prop = form.GetType().GetProperty(name, flags)
@@ -238,6 +246,49 @@ Public Class CplJacketFormsTests
             End Using
         End Function
 
+        ''' <summary>
+        ''' A partner's CplJackets (TRGC's form for TRGCCPLJacket) as StartCplJackets opens it, its orders
+        ''' listed; then each click ("number/column" on that order's command cell, or "jackets" to list the
+        ''' jackets). A void reason asked for is given with a note; the messages the clicks showed.
+        ''' </summary>
+        Public Function OrderClicks(data As String, partner As String, ParamArray clicks As String()) As String()
+            Dim db = Engine(data)
+            Dim creds = New Models.Credentials.LinkCredentials With {.userName = "ann@example.com"}
+            Using form As System.Windows.Forms.Form = If(partner = "TRGCCPLJacket", New CplJacketsTRGC With {.args = {"1001", "FJ-1", data}, .partner = partner, .clientId = 1, .ccMasterId = 1, .dbEngine = db, .creds = creds},
+                                    CType(New CplJackets With {.args = {"1001", "FJ-1", data}, .partner = partner, .clientId = 1, .ccMasterId = 1, .dbEngine = db, .creds = creds}, System.Windows.Forms.Form))
+                PartnerFormHost.Answering(form, AddressOf form.Show)
+                Dim orders = Member(Of RadGridView)(form, "uxOrdersGridView")
+                Dim busy = Function() {"_cplJacketsOrdersThread", "_cplJacketDocumentsThread"}.Any(Function(w) Member(Of ComponentModel.BackgroundWorker)(form, w).IsBusy)
+                Dim seen As New List(Of String)
+                Using answerer As New Timer With {.Interval = 50}
+                    AddHandler answerer.Tick,
+                        Sub()
+                            For Each box In Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Where(Function(f) f IsNot form AndAlso f.Visible).ToList()
+                                If TypeOf box Is VoidReasonCatic Then
+                                    Member(Of RadTextBoxControl)(box, "uxAdditionalNotes").Text = "Issued in error"
+                                    Member(Of RadButton)(box, "uxVoidReason").PerformClick()
+                                Else
+                                    seen.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
+                                    box.Close()
+                                End If
+                            Next
+                        End Sub
+                    answerer.Start()
+                    For Each click In clicks
+                        Until(Function() Not busy() AndAlso (click = "jackets" OrElse orders.Rows.Count > 0))
+                        If click = "jackets" Then
+                            GetType(RadRadioButton).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Member(Of RadRadioButton)(form, "uxJacketsRadioButton"), {EventArgs.Empty})
+                        Else
+                            ClickCell(orders, "PolicyNumber", click.Split("/"c)(0), click.Split("/"c)(1))
+                        End If
+                    Next
+                    Until(Function() Not busy())
+                End Using
+                db.FinishCodebase()
+                Return seen.ToArray()
+            End Using
+        End Function
+
         Private Shared Function Archived(data As String, fileNo As String, name As String) As String
             Dim path = data & "ARCHIVE DOCUMENTS\" & fileNo & "\" & name
             Return If(IO.File.Exists(path), IO.File.ReadAllText(path), "(none)")
@@ -381,6 +432,26 @@ Public Class CplJacketFormsTests
             host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""Investors"", ""PolicyNumber"": ""INV-1"", ""PolicyId"": ""77""}")
             Assert.Equal({"Failed to Void"}, host.Job(Of FormsJob)().InvestorsVoid(host.DataPath))
             Assert.True(api.Received.ContainsKey("Client/CPLJacket/Investors/VoidProduct"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFirstNationalJacketVoidAnsweredWithNothingSaysItFailed()
+        Using api As New PartnerAnswers(5258, New Dictionary(Of String, String)), host As New PartnerFormHost(5257, api.Address)
+            AddFile(host, "FJ-1")
+            host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""PolicyJacket"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""FirstNational"", ""PolicyNumber"": ""FN-1""}")
+            Assert.Equal({"Failed to Void"}, host.Job(Of FormsJob)().OrderClicks(host.DataPath, "FirstNational", "jackets", "FN-1/Void"))
+            Assert.True(api.Received.ContainsKey("Client/CPLJacket/FirstNational/FNTIVoid"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACaticJacketVoidAnsweredWithNothingSaysItFailed()
+        Using api As New PartnerAnswers(5258, New Dictionary(Of String, String)), host As New PartnerFormHost(5257, api.Address)
+            AddFile(host, "FJ-1")
+            host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""PolicyJacket"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""CATIC"", ""PolicyNumber"": ""CJ-1"", ""PolicyId"": ""9""}")
+            Assert.Equal({"Failed to Void"}, host.Job(Of FormsJob)().OrderClicks(host.DataPath, "CATIC", "jackets", "CJ-1/Void"))
+            Assert.True(api.Received.ContainsKey("Client/CPLJacket/CATIC/VoidCATICJacket"))
         End Using
     End Sub
 
