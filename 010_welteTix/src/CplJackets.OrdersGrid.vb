@@ -254,6 +254,10 @@ Partial Public Class CplJackets
                         Dim row As tblCPLJacket = TryCast(e.Row.DataBoundItem, tblCPLJacket)
                         Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/ReviseCATICCPL?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&cplType=" & row.PolicyType & "&cplid=" & row.PolicyId, "")
                         Dim responses As ICLEnvelope = js.Deserialize(Of ICLEnvelope)(responseString)
+                        If responses Is Nothing Then
+                            MessageBox.Show("Failed to Revise")
+                            Exit Sub
+                        End If
 
                         ' A failed status stops here only when the reply has no documents and has
                         ' messages. A failed status that has documents, or has no messages,
@@ -315,6 +319,10 @@ Partial Public Class CplJackets
                         Dim row As tblCPLJacket = TryCast(e.Row.DataBoundItem, tblCPLJacket)
                         Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/ResubmitCATICCPL?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&cplType=" & row.PolicyType & "&cplid=" & row.PolicyId, "")
                         Dim responses As ICLEnvelope = js.Deserialize(Of ICLEnvelope)(responseString)
+                        If responses Is Nothing Then
+                            MessageBox.Show("Failed to Resubmit")
+                            Exit Sub
+                        End If
 
                         If responses.Status <> GarbeTix.EnvelopeStatus.Success Then
                             If responses.ICLDocuments Is Nothing OrElse responses.ICLDocuments.Count = 0 Then

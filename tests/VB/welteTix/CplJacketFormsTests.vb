@@ -456,6 +456,15 @@ Public Class CplJacketFormsTests
     End Sub
 
     <Fact>
+    Public Sub ACaticLetterRevisedOrResubmittedAndAnsweredWithNothingSaysItFailed()
+        Using api As New PartnerAnswers(5258, New Dictionary(Of String, String)), host As New PartnerFormHost(5257, api.Address)
+            AddFile(host, "FJ-1")
+            host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""CATIC"", ""PolicyNumber"": ""CL-1"", ""PolicyId"": ""5"", ""PolicyType"": ""3""}")
+            Assert.Equal({"Failed to Revise", "Failed to Resubmit"}, host.Job(Of FormsJob)().OrderClicks(host.DataPath, "CATIC", "CL-1/Revise", "CL-1/Resubmit"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub JalrovioClosesOnAFileWhosePropertyIsKeptButNotItsRecord()
         Using host As New PartnerFormHost(7353)
             Dim engine As New DbRoutines
