@@ -389,7 +389,7 @@ Partial Public Class CplJackets
                                 ' The reason id comes from the dropdown. The free-text comment is
                                 ' trimmed and URL-encoded below.
                                 Dim _selectedReasonId As Long = voidReason.uxVoidReasonsDropdown.SelectedValue
-                                Dim _selectedReason As String = voidReason.uxVoidReason.Text.Trim()
+                                Dim _selectedReason As String = voidReason.uxAdditionalNotes.Text.Trim()
 
                                 Dim responseString = APIFunctions.CallBrariZaAPI(WebMethods.GETMethod, "Client/CPLJacket/CATIC/VoidCATICJacket?emailAddress=" & Uri.EscapeDataString(creds.userName) & "&ClientID=" & clientId.ToString & "&ccmasterid=" & ccMasterId.ToString & "&policyid=" & data.PolicyId & "&policyNumber=" & data.PolicyNumber & "&voidComment=" & Web.HttpUtility.UrlEncode(_selectedReason) & "&voidReasonID=" & _selectedReasonId, "")
                                 Dim responses As EJacketsRequestEnvelope = js.Deserialize(Of EJacketsRequestEnvelope)(responseString)

@@ -465,6 +465,16 @@ Public Class CplJacketFormsTests
     End Sub
 
     <Fact>
+    Public Sub ACaticJacketVoidSendsTheNotesTypedWithTheReason()
+        Using api As New PartnerAnswers(5258, New Dictionary(Of String, String) From {{"Client/CPLJacket/CATIC/VoidCATICJacket", "{}"}}), host As New PartnerFormHost(5257, api.Address)
+            AddFile(host, "FJ-1")
+            host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""PolicyJacket"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""CATIC"", ""PolicyNumber"": ""CJ-1"", ""PolicyId"": ""9""}")
+            host.Job(Of FormsJob)().OrderClicks(host.DataPath, "CATIC", "jackets", "CJ-1/Void")
+            Assert.Contains("&voidComment=Issued+in+error&", api.Received("Client/CPLJacket/CATIC/VoidCATICJacket"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub JalrovioClosesOnAFileWhosePropertyIsKeptButNotItsRecord()
         Using host As New PartnerFormHost(7353)
             Dim engine As New DbRoutines

@@ -3,7 +3,7 @@ Imports System.Net
 ''' <summary>
 ''' A partner's answers in a test, where the back end's stand-in has none: a listener standing in
 ''' for BrariZaAPI that answers the routes given with their JSON (any other route gets an empty
-''' body, as the stand-in answers it) and keeps the body each route was last sent.
+''' body, as the stand-in answers it) and keeps the body (and query) each route was last sent.
 ''' </summary>
 Public NotInheritable Class PartnerAnswers
     Implements IDisposable
@@ -35,7 +35,7 @@ Public NotInheritable Class PartnerAnswers
             End Try
             Dim route = context.Request.Url.AbsolutePath.Substring("/api/".Length)
             Using reader As New StreamReader(context.Request.InputStream)
-                Received(route) = reader.ReadToEnd()
+                Received(route) = reader.ReadToEnd() & context.Request.Url.Query
             End Using
             Dim answer As String = Nothing
             Dim bytes = Text.Encoding.UTF8.GetBytes(If(answers.TryGetValue(route, answer), answer, ""))
