@@ -465,9 +465,10 @@ Public Class CplJacketsTRGC
                 ncp = Newtonsoft.Json.JsonConvert.DeserializeObject(Of TRGCVoidPolicyResponse)(jsonContract)
 
 
-                ' Nothing is changed in the database when the service reports an error.
-                If ncp.hasErrors Then
-                    MessageBox.Show(ncp.ErrorDesc)
+                ' Nothing is changed in the database when the service reports an error or
+                ' gives no reply.
+                If ncp Is Nothing OrElse ncp.hasErrors Then
+                    MessageBox.Show(If(ncp IsNot Nothing, ncp.ErrorDesc, "Failed to Void"))
                 Else
 
                     Using client As New ccLink.TelteNexClient
@@ -496,8 +497,8 @@ Public Class CplJacketsTRGC
                 ncp = Newtonsoft.Json.JsonConvert.DeserializeObject(Of TRGCCPLResponse)(jsonContract)
 
 
-                If ncp.hasErrors Then
-                    MsgBox(ncp.errorDescription)
+                If ncp Is Nothing OrElse ncp.hasErrors Then
+                    MsgBox(If(ncp IsNot Nothing, ncp.errorDescription, "Failed to Update"))
                 Else
 
                     If Not String.IsNullOrEmpty(ncp.bytesReturned) Then

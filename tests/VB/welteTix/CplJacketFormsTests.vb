@@ -475,6 +475,16 @@ Public Class CplJacketFormsTests
     End Sub
 
     <Fact>
+    Public Sub ATrgcLetterUpdateOrJacketVoidAnsweredWithNothingSaysItFailed()
+        Using api As New PartnerAnswers(5258, New Dictionary(Of String, String) From {{"TRGC/GetTRGCInitialValues", "{}"}}), host As New PartnerFormHost(5257, api.Address)
+            AddFile(host, "FJ-1")
+            host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""TRGCCPLJacket"", ""PolicyNumber"": ""L-1""}")
+            host.Put("cpljackets", "2", "{""Id"": 2, ""CPLorJacket"": ""PolicyJacket"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""TRGCCPLJacket"", ""PolicyNumber"": ""P-1""}")
+            Assert.Equal({"Failed to Update", "Failed to Void"}, host.Job(Of FormsJob)().OrderClicks(host.DataPath, "TRGCCPLJacket", "L-1/Update", "jackets", "P-1/Void"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub JalrovioClosesOnAFileWhosePropertyIsKeptButNotItsRecord()
         Using host As New PartnerFormHost(7353)
             Dim engine As New DbRoutines
