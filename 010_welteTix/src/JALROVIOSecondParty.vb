@@ -33,7 +33,7 @@ Public Class JALROVIOSecondParty
             ' Selecting the placeholder raises uxRole_SelectedIndexChanged. That handler clears
             ' both state lists and returns early, so they stay empty until a real role is chosen.
             uxRole.Items(0).Selected = True
-            uxOffState.SelectedIndex = 0
+            If uxOffState.Items.Count > 0 Then uxOffState.SelectedIndex = 0
         ElseIf form = formName.AttorneyName Then
             Me.Text = "Attorney Search"
             pnlAttorney.Visible = True
