@@ -1001,8 +1001,9 @@ Public Class JalsaLorDifference
                             Case "1NLMTGCLA"
                                 ' The load step compared against LENDINSURE and LENDATTACH joined
                                 ' together. The whole accepted value goes into LENDINSURE, and
-                                ' LENDATTACH is left unchanged.
+                                ' LENDATTACH is emptied, so the two joined hold the accepted value.
                                 Me.ccFile.CCMaster.LENDINSURE = row.Cells("New").Value
+                                Me.ccFile.CCMaster.LENDATTACH = String.Empty
                                 CcMasterUpdated = True
                             Case "PI1LLEGA"
 

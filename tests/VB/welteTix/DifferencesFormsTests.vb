@@ -176,6 +176,20 @@ Public Class DifferencesFormsTests
             Return shown.Concat(written).ToArray()
         End Function
 
+        ''' <summary>JALROVIO's form on a reply, driven to its Accept Changes; then the file's lender insured and attachment texts.</summary>
+        Public Function JalsaLorAccepted(data As String, reply As String) As String()
+            Open(data)
+            Dim shown As String()
+            Using form As New JalsaLorDifference With {.args = {"1001", "JL-1", dataPath}, .dbEngine = engine,
+                .responses = {New ccLink.tblTitlePartnerResponse With {.id = 5, .OrderId = "77", .TitleAgentXML = reply}}}
+                shown = Drive(form, "uxAcceptChanges")
+            End Using
+            Dim master = New CcMasterDAL(dataPath, engine).GetRecord("JL-1")
+            Dim written = {master.LENDINSURE, master.LENDATTACH}
+            engine.FinishCodebase()
+            Return shown.Concat(written).ToArray()
+        End Function
+
         ''' <summary>WFG's form on a response whose loan amount is given, driven to its Cancel; the rows it listed.</summary>
         Public Function WfgRows(data As String, loan As Decimal) As String
             Open(data)
@@ -368,6 +382,19 @@ Public Class DifferencesFormsTests
                          "PROPSTREET2=>2 Oak Ave;PROPCITY2=>;PROPSTATE2=>;PROPZIP2=>;UNITNO2=>;PROPCOUNTY2=>", result(0))
             ' Every row of the first property is declined, so a blank property is added before the second.
             Assert.Equal({",2 Oak Ave", "WFG-1"}, result.Skip(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JalrovioAcceptOfTheLenderInsuredRowLeavesTheAttachmentTextOnce()
+        Using host As New PartnerFormHost(7655)
+            AddBareFile(host, "JL-1", "{""CCMaster"": {""CCMasterID"": 1, ""ClientID"": 1, ""FILENO"": ""JL-1"", ""TITLEVEST"": """", ""LENDINSURE"": ""First Bank"", ""LENDATTACH"": "" ISAOA""}," &
+                        """Property"": [], ""Parcel"": [], ""BSInfo"": [], ""Bscorp"": [], ""TiCommit"": {}, ""TiOwner"": {}, ""TiLender"": {}}")
+            Dim result = host.Job(Of DifferencesJob)().JalsaLorAccepted(host.DataPath,
+                "<Document><DataFields><DataField><Code>1NLMTGCLA</Code><Name>Lender</Name><Value>Second Bank ISAOA</Value></DataField></DataFields><Phrases/></Document>")
+            Assert.Equal({"1NLMTGCLA=First Bank ISAOA>Second Bank ISAOA", "True", ""}, {result(0), result(3), result(4)})
+            ' The row compares the insured and attachment texts joined: the accepted value takes the place of both.
+            Assert.Equal({"Second Bank ISAOA", ""}, result.Skip(5))
         End Using
     End Sub
 
