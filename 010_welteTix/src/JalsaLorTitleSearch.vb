@@ -55,6 +55,11 @@ Public Class JalsaLorTitleSearch
     ''' InvalidOperationException if started while IsBusy.
     ''' </summary>
     Private WithEvents _loadFirmOfficeThread As New BackgroundWorker
+    ''' <summary>
+    ''' Set when a firm is picked or credentials are saved while a load runs: offices and underwriters are
+    ''' loaded again once that load has ended.
+    ''' </summary>
+    Dim reloadFirmOffices As Boolean
     Private WithEvents TitleSearchDocsThread As New BackgroundWorker
 
 
@@ -247,6 +252,13 @@ Public Class JalsaLorTitleSearch
     ''' over as a Nothing result is.
     ''' </summary>
     Private Sub _loadFirmOfficeThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _loadFirmOfficeThread.RunWorkerCompleted
+        ' A reload asked for while this load ran starts once this result has been shown (unless the
+        ' form is gone by then).
+        If reloadFirmOffices AndAlso Not IsDisposed Then
+            reloadFirmOffices = False
+            BeginInvoke(New MethodInvoker(Sub() uxFirm_SelectedIndexChanged(uxFirm, Nothing)))
+        End If
+
         uxInitializeWaitingBar.StopWaiting()
         uxInitializeWaitingBar.Visible = False
 
@@ -1119,7 +1131,7 @@ Public Class JalsaLorTitleSearch
         uxPartnerLogin.Text = credsCollab.Credential.CollabUserName
         uxInitializeWaitingBar.StartWaiting()
         uxInitializeWaitingBar.Visible = True
-        _loadFirmOfficeThread.RunWorkerAsync("1")
+        If _loadFirmOfficeThread.IsBusy Then reloadFirmOffices = True Else _loadFirmOfficeThread.RunWorkerAsync("1")
     End Sub
 
     Private Sub uxVideos_Click(sender As Object, e As EventArgs) Handles uxVideos.Click
@@ -1134,7 +1146,7 @@ Public Class JalsaLorTitleSearch
         If bLoading = False AndAlso ((uxFirm.SelectedItem IsNot Nothing AndAlso uxFirm.SelectedValue <> String.Empty) OrElse (uxBTFirm.SelectedItem IsNot Nothing AndAlso uxBTFirm.SelectedValue <> String.Empty)) Then
             uxInitializeWaitingBar.StartWaiting()
             uxInitializeWaitingBar.Visible = True
-            _loadFirmOfficeThread.RunWorkerAsync("1")
+            If _loadFirmOfficeThread.IsBusy Then reloadFirmOffices = True Else _loadFirmOfficeThread.RunWorkerAsync("1")
         End If
     End Sub
 

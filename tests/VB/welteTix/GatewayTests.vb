@@ -193,6 +193,38 @@ Public Class GatewayTests
                 Return failure
             End Using
         End Function
+
+        ''' <summary>
+        ''' A second firm picked on the title search tab while the offices of the first still load: the error the
+        ''' pick raised, if any, and once every load has ended, how many office loads ran and whether the last asked
+        ''' for the firm shown.
+        ''' </summary>
+        Public Function JalsaLorFirmPickedWhileOfficesLoad() As String
+            Using form As New JalsaLorTitleSearch With {.args = Args, .creds = ann, .dbEngine = engine, .partner = "JALROVIO"}
+                Dim failure = ""
+                Dim asked As New List(Of String)
+                Dim firms = CType(Member(form, "uxFirm"), RadDropDownList)
+                Dim loads = CType(Member(form, "_loadFirmOfficeThread"), BackgroundWorker)
+                AddHandler loads.DoWork, Sub(s, e) If CStr(e.Argument) = "1" Then asked.Add(CStr(firms.SelectedValue))
+                PartnerFormHost.Answering(form, Sub()
+                                                    form.Show()
+                                                    While loads.IsBusy
+                                                        Application.DoEvents()
+                                                    End While
+                                                    Try
+                                                        firms.SelectedIndex = 1
+                                                        firms.SelectedIndex = 0
+                                                    Catch ex As InvalidOperationException
+                                                        failure = ex.Message
+                                                    End Try
+                                                    Dim deadline = Now.AddSeconds(10)
+                                                    While loads.IsBusy OrElse (asked.Count < 2 AndAlso Now < deadline)
+                                                        Application.DoEvents()
+                                                    End While
+                                                End Sub)
+                Return failure & "|" & asked.Count & "|" & (asked.LastOrDefault() = CStr(firms.SelectedValue)).ToString()
+            End Using
+        End Function
     End Class
 
     Private Shared Function InBackEnd(port As Integer, job As Func(Of GatewayJob, String), Optional startBackEnd As Boolean = True) As String
@@ -243,5 +275,17 @@ Public Class GatewayTests
     <Fact>
     Public Sub JalsaLorBackTitleOpenedWhileTheFirmsLoadStartsNoSecondLoad()
         Assert.Equal("", InBackEnd(6887, Function(job) job.JalsaLorBackTitleOpenedWhileFirmsLoad()))
+    End Sub
+
+    <Fact>
+    Public Sub JalsaLorFirmPickedWhileTheOfficesLoadLoadsItsOfficesOnceThatLoadEnds()
+        Using host As New PartnerFormHost(7657)
+            host.Put("collabcredentials", "1", "{""ClientID"": 1, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""JALROVIO"", ""CollabUserName"": ""ann-j"", ""CollabPassword"": ""pw""}")
+            host.Put("partnerlists", "firms", "{""Partner"": ""JALROVIO"", ""List"": ""Firms"", ""Items"": {""FL"": {""10"": ""Bay Title"", ""20"": ""Gulf Title""}}}")
+            host.Put("partnerlists", "offices", "{""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": {""FL"": {""offices"": {""101"": ""Tampa""}, ""underWriters"": {""FNT"": ""Fidelity National""}}}}")
+            Dim job = host.Job(Of GatewayJob)()
+            job.Open(host.Company.TrimEnd("/"c) & "\")
+            Assert.Equal("|2|True", job.JalsaLorFirmPickedWhileOfficesLoad())
+        End Using
     End Sub
 End Class
