@@ -31,6 +31,8 @@ Partial Public Class OrderExpressClassicImport
             uxBuyerPhone.Text = buyers(e.Position).BSPHONE2
         ElseIf buyers(e.Position).BSPHONE3 <> String.Empty Then
             uxBuyerPhone.Text = buyers(e.Position).BSPHONE3
+        Else
+            uxBuyerPhone.Text = String.Empty
         End If
 
         'Thought we would show any Email if they have one by checking each one
@@ -40,6 +42,8 @@ Partial Public Class OrderExpressClassicImport
             uxBuyerEmail.Text = buyers(e.Position).BSEMAIL2
         ElseIf buyers(e.Position).BSEMAIL3 <> String.Empty Then
             uxBuyerEmail.Text = buyers(e.Position).BSEMAIL3
+        Else
+            uxBuyerEmail.Text = String.Empty
         End If
 
         uxBuyerSsn.Text = buyers(e.Position).BSSSNTAXID
@@ -64,6 +68,8 @@ Partial Public Class OrderExpressClassicImport
             uxSellerPhone.Text = sellers(e.Position).BSPHONE2
         ElseIf sellers(e.Position).BSPHONE3 <> String.Empty Then
             uxSellerPhone.Text = sellers(e.Position).BSPHONE3
+        Else
+            uxSellerPhone.Text = String.Empty
         End If
 
         'Thought we would show any Email if they have one by checking each one
@@ -73,6 +79,8 @@ Partial Public Class OrderExpressClassicImport
             uxSellerEmail.Text = sellers(e.Position).BSEMAIL2
         ElseIf sellers(e.Position).BSEMAIL3 <> String.Empty Then
             uxSellerEmail.Text = sellers(e.Position).BSEMAIL3
+        Else
+            uxSellerEmail.Text = String.Empty
         End If
 
         uxSellerSsn.Text = sellers(e.Position).BSSSNTAXID

@@ -120,8 +120,10 @@ Public Class OrderExpressTests
         End Function
         ''' <summary>Order Express's classic import on an export file picked in its dialog: the property street and loan number it shows;
         ''' with acceptAs, the Orders screen opened on file openFile of the company, and the order accepted under that number
-        ''' (its messages closed), and with acceptTwice accepted again if its Accept button is still on.</summary>
-        Public Function ClassicImport(file As String, Optional dataPath As String = "", Optional openFile As String = "", Optional acceptAs As String = "", Optional acceptTwice As Boolean = False) As String()
+        ''' (its messages closed), and with acceptTwice accepted again if its Accept button is still on; with lastParties,
+        ''' the phone and e-mail shown once the last buyer and the last seller are picked.</summary>
+        Public Function ClassicImport(file As String, Optional dataPath As String = "", Optional openFile As String = "", Optional acceptAs As String = "", Optional acceptTwice As Boolean = False,
+                                      Optional lastParties As Boolean = False) As String()
             Dim args(15) As String
             args(0) = "1007" : args(1) = openFile : args(2) = dataPath
             Dim engine As CALMENO.DAL.DBF.DbRoutines = Nothing
@@ -148,6 +150,13 @@ Public Class OrderExpressTests
                     If acceptTwice AndAlso CType(Member(form, "uxAcceptOrder"), Control).Enabled Then Answering(Sub() Invoke(form, "uxAcceptOrder_Click", form, EventArgs.Empty))
                 End If
                 If engine IsNot Nothing Then engine.FinishCodebase()
+                If lastParties Then
+                    Return {"Buyer", "Seller"}.SelectMany(Function(side)
+                                                            Dim list = CType(Member(form, $"ux{side}s"), Telerik.WinControls.UI.RadListControl)
+                                                            list.SelectedIndex = list.Items.Count - 1
+                                                            Return {CType(Member(form, $"ux{side}Phone"), Control).Text, CType(Member(form, $"ux{side}Email"), Control).Text}
+                                                        End Function).ToArray()
+                End If
                 Return {CType(Member(form, "uxPropertyStreet"), Control).Text, CType(Member(form, "uxLoanNumber"), Control).Text}
             End Using
         End Function
@@ -307,6 +316,19 @@ Public Class OrderExpressTests
             Dim export = Path.Combine(backEnd.DataPath, "export.xml")
             File.WriteAllText(export, "<CC_Export><CC_File><CCMASTER><LOANNO>LN-77</LOANNO></CCMASTER><PROPERTY><PROPIDENT/><PROPSTREET>9 Bay Rd</PROPSTREET></PROPERTY></CC_File></CC_Export>")
             Assert.Equal({"9 Bay Rd", "LN-77"}, backEnd.Job(Of OrderExpressJob)().ClassicImport(export.Replace("\"c, "/"c)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheClassicImportShowsNoPhoneOrEmailForAPartyPickedWithoutThem()
+        Using backEnd As New BackEndStandIn(7656)
+            Dim export = Path.Combine(backEnd.DataPath, "export.xml")
+            File.WriteAllText(export, "<CC_Export><CC_File><CCMASTER/>" &
+                "<BSINFO><BSFLAG>B</BSFLAG><BSNAME>Ann Buyer</BSNAME><BSPHONE1>727-555-0100</BSPHONE1><BSEMAIL1>ann@example.com</BSEMAIL1></BSINFO><BSINFO><BSFLAG>B</BSFLAG><BSNAME>Bob Buyer</BSNAME></BSINFO>" &
+                "<BSINFO><BSFLAG>S</BSFLAG><BSNAME>Sue Seller</BSNAME><BSPHONE2>727-555-0199</BSPHONE2><BSEMAIL3>sue@example.com</BSEMAIL3></BSINFO><BSINFO><BSFLAG>S</BSFLAG><BSNAME>Sam Seller</BSNAME></BSINFO>" &
+                "</CC_File></CC_Export>")
+            ' The first buyer and seller are shown first; the second of each has neither.
+            Assert.Equal({"", "", "", ""}, backEnd.Job(Of OrderExpressJob)().ClassicImport(export.Replace("\"c, "/"c), lastParties:=True))
         End Using
     End Sub
 
