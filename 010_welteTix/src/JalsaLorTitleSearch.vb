@@ -51,8 +51,8 @@ Public Class JalsaLorTitleSearch
     Dim c2go As C2GoRes = New C2GoRes
     ''' <summary>
     ''' Argument "0" loads the firm list; any other argument loads offices and underwriters for the
-    ''' firm selected in uxFirm. A BackgroundWorker runs one job at a time and throws
-    ''' InvalidOperationException if started while IsBusy.
+    ''' firm selected in uxFirm, or in uxBTFirm while the back-title tab is shown. A BackgroundWorker
+    ''' runs one job at a time and throws InvalidOperationException if started while IsBusy.
     ''' </summary>
     Private WithEvents _loadFirmOfficeThread As New BackgroundWorker
     ''' <summary>
@@ -239,7 +239,7 @@ Public Class JalsaLorTitleSearch
             req.ccmasterid = ccMasterId
             req.clientID = clientId
             req.emailID = creds.userName
-            req.firmID = uxFirm.SelectedValue.ToString
+            req.firmID = If(uxTabs.SelectedPage Is uxTabBackTitle, uxBTFirm, uxFirm).SelectedValue.ToString
             req.propertyState = propertyState
             e.Result = JsonConvert.DeserializeObject(Of JALROVIOBusTransResponse)(APIFunctions.CallBrariZaAPI(WebMethods.POSTMethod, "JALROVIO/Title/GetOfficeUW", JsonConvert.SerializeObject(req)))
         End If

@@ -225,6 +225,30 @@ Public Class GatewayTests
                 Return failure & "|" & asked.Count & "|" & (asked.LastOrDefault() = CStr(firms.SelectedValue)).ToString()
             End Using
         End Function
+
+        ''' <summary>The second firm picked on the back-title tab: the firms the office loads asked for (as the back end answers them) and the firm shown.</summary>
+        Public Function JalsaLorBackTitleFirmPicked() As String
+            Using form As New JalsaLorTitleSearch With {.args = Args, .creds = ann, .dbEngine = engine, .partner = "JALROVIO"}
+                Dim asked As New List(Of String)
+                Dim firms = CType(Member(form, "uxBTFirm"), RadDropDownList)
+                Dim loads = CType(Member(form, "_loadFirmOfficeThread"), BackgroundWorker)
+                AddHandler loads.DoWork, Sub(s, e) If CStr(e.Argument) = "1" Then asked.Add(TryCast(e.Result, JALROVIOBusTransResponse)?.firmID)
+                PartnerFormHost.Answering(form, Sub()
+                                                    Dim settle = Sub()
+                                                                     While loads.IsBusy
+                                                                         Application.DoEvents()
+                                                                     End While
+                                                                 End Sub
+                                                    form.Show()
+                                                    settle()
+                                                    CType(Member(form, "uxTabs"), RadPageView).SelectedPage = CType(Member(form, "uxTabBackTitle"), RadPageViewPage)
+                                                    settle()
+                                                    firms.SelectedIndex = 1
+                                                    settle()
+                                                End Sub)
+                Return String.Join(",", asked) & "|" & CStr(firms.SelectedValue)
+            End Using
+        End Function
     End Class
 
     Private Shared Function InBackEnd(port As Integer, job As Func(Of GatewayJob, String), Optional startBackEnd As Boolean = True) As String
@@ -286,6 +310,19 @@ Public Class GatewayTests
             Dim job = host.Job(Of GatewayJob)()
             job.Open(host.Company.TrimEnd("/"c) & "\")
             Assert.Equal("|2|True", job.JalsaLorFirmPickedWhileOfficesLoad())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JalsaLorBackTitleFirmPickedLoadsThatFirmsOffices()
+        Using host As New PartnerFormHost(7658)
+            host.Put("collabcredentials", "1", "{""ClientID"": 1, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""JALROVIO"", ""CollabUserName"": ""ann-j"", ""CollabPassword"": ""pw""}")
+            host.Put("partnerlists", "firms", "{""Partner"": ""JALROVIO"", ""List"": ""Firms"", ""Items"": {""FL"": {""10"": ""Bay Title"", ""20"": ""Gulf Title""}}}")
+            host.Put("partnerlists", "offices", "{""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": {""FL"": {""offices"": {""101"": ""Tampa""}, ""underWriters"": {""FNT"": ""Fidelity National""}}}}")
+            Dim job = host.Job(Of GatewayJob)()
+            job.Open(host.Company.TrimEnd("/"c) & "\")
+            ' The title search tab keeps its firm, 10.
+            Assert.Equal("20|20", job.JalsaLorBackTitleFirmPicked())
         End Using
     End Sub
 End Class
