@@ -171,6 +171,12 @@ Partial Public Class Informant
                 proxy.DeleteInformantFileViewableByViewerListByCCMasterID(ccMasterId, clientId, viewLevels.ToArray())
             End Using
         Catch ex As Exception
+            ' The group keeps its access on the server, so its checkbox (named after the group) is
+            ' turned back on.
+            _loading = True
+            CType(Controls.Find("uxAllowFileAccess" & who, True)(0), RadCheckBox).ToggleState = Enumerations.ToggleState.On
+            _loading = False
+            MsgBox("Unable to update file access. Please try again.")
         End Try
     End Sub
 

@@ -16,6 +16,8 @@
 //   client/getDistinctUsersByClientIDAndAncillaryUserCompanyName, user/deleteuser
 //       Order Express's company users: users/<email>.json sponsored by a client (SponsoredBy, AncillaryUserCompanyName,
 //       Role the kind of player), without a password (no e-mail is sent) and not among the client's own users
+//   user/isPlayerAlreadySponsoredForInformant      true when users/ holds the e-mail sponsored by the client
+//                                                  (SponsoredBy) as that kind of player (Role, e.g. Buyer)
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -122,6 +124,8 @@ namespace BackEnd
                     u["FirsName"] = u.Str("FirstName");
                     return u;
                 })),
+            ["user/isplayeralreadysponsoredforinformant"] = a => Store.Where("users", u => u.Is("Email", a.S("emailAddress")) && u.Num("SponsoredBy") == a.I("clientId")
+                && u.Is("Role", a.S("ancillaryUserType"))).Any(),
             ["user/deleteuser"] = a => { var u = StoredUser(a.S("emailaddress")); return u != null && Store.Delete(u); },
 
             ["ccdata/getdocumenttypes"] = a => new JArray(Store.All("documenttypes").Select(t => new JObject { ["Key"] = t.Data.Num("lkpDocumentID"), ["Value"] = t.Data.Str("DocumentType") })),

@@ -387,6 +387,27 @@ Public Class GatewayPartnersTests
     End Sub
 
     <Fact>
+    Public Sub InformantKeepsAGroupsFileAccessShownWhenTheServiceFailsToRemoveIt()
+        Using run As New GatewayRun("IN-2", "FL", "Pinellas", 6916)
+            run.Put("clients/1.json", "{ ""ClientId"": 1, ""ClientNo"": ""1001"", ""ClientName"": ""Sample Title"", ""State"": ""FL"", ""Features"": { ""isInformant"": 1 } }")
+            ' The buyer is sponsored, so the buyers' file access can be switched.
+            run.Put("users/ann.buyer.json", "{ ""Email"": ""ann.buyer@example.com"", ""SponsoredBy"": 1, ""Role"": ""Buyer"" }")
+            Dim engine As New CALMENO.DAL.DBF.DbRoutines
+            engine.InitializeCodebase(run.DataPath)
+            Dim parties As New welteTix.BsInfoDAL(run.DataPath, engine)
+            Dim buyer = parties.GetRecord("IN-2", "B", 1)
+            buyer.BSEMAIL1 = "ann.buyer@example.com"
+            parties.UpdateRecord(buyer, "IN-2")
+            engine.FinishCodebase()
+            ' Access is granted, then the back end stops before the user takes it away again.
+            Dim noted = run.Start(14, "IN-2", "Informant|toggle|uxAllowFileAccessBuyers", "Informant|stop", "Informant|untoggle|uxAllowFileAccessBuyers",
+                "Informant|state|uxAllowFileAccessBuyers", "Informant|close")
+            Assert.Equal({"message: Unable to update file access. Please try again.", "uxAllowFileAccessBuyers: On", "result: **SUCCESS**"}, noted)
+            Assert.Equal("Buyer", run.Records("informantfileviewers").Single()("ViewableBy").ToString())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NotaryLoopAsksForTheZipThenPlacesTheSigningWithTheNotaryAndListsIt()
         Using run As New GatewayRun("NL-1", "FL", "Pinellas", 5462)
             run.Put("partnerlists/notaries.json", "{ ""Partner"": ""NotaryLoop"", ""List"": ""Notaries"", ""Items"": [ { ""na_id"": 41, ""agency_name"": ""Bay Notaries"" } ] }")

@@ -143,6 +143,7 @@ Public NotInheritable Class GatewayRun
 
     Private Function InDomain(run As Func(Of GatewayJob, String())) As String()
         Dim domain = AppDomain.CreateDomain("Gateway", Nothing, New AppDomainSetup With {.ApplicationBase = bin, .ConfigurationFile = Store & "/job.config"})
+        domain.SetData("BackEnd", server.Id)
         Try
             Return run(CType(domain.CreateInstanceAndUnwrap(GetType(GatewayJob).Assembly.FullName, GetType(GatewayJob).FullName), GatewayJob))
         Finally
@@ -151,7 +152,7 @@ Public NotInheritable Class GatewayRun
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        server.Kill()
+        If Not server.HasExited Then server.Kill()
         server.WaitForExit()
         If savedAzureFile Is Nothing Then File.Delete(azureFile) Else File.WriteAllText(azureFile, savedAzureFile)
         Directory.Delete(Store, True)
@@ -164,7 +165,8 @@ End Class
 ''' Runs in the gateway's domain. A step is "Form|action|control|value": it waits until a visible form
 ''' of that type is open (and, for rows, until the grid holds that many rows), then acts:
 ''' partners (notes the partner buttons), partner (clicks one), set (a control's text), pick (a list's
-''' index, once the list has it), tick and untick (checks or unchecks a grid row's cell, once the grid has the row), press (clicks a button), rows (notes the grid's rows: the values of the columns named,
+''' index, once the list has it), tick and untick (checks or unchecks a grid row's cell, once the grid has the row), press (clicks a button),
+''' toggle and untoggle (switches a toggle or check box on or off), state (notes whether it is on), stop (stops the back end), rows (notes the grid's rows: the values of the columns named,
 ''' ',' between them), ticks (notes a grid's first column, 1 for a ticked row), cell (clicks a grid row's cell, a command
 ''' cell's button among them, once the grid has the row), fileok (raises the form's file dialog's FileOk, as often as given, each with no file picked), paints (notes how often a grid painted in the second after a second to settle), page (selects a page view's page by name), note (notes a control's text), await (waits until a control
 ''' shows the text, then notes it), urls (notes each back end address requested so far that holds the text given there, see ApiAddresses), close.
@@ -259,6 +261,15 @@ Public Class GatewayJob
                         grid.Rows(CInt(s(3))).Cells(s(4)).Value = s(1) = "tick"
                     Case "toggle"
                         CType(control, Telerik.WinControls.UI.RadToggleButton).ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+                    Case "untoggle"
+                        Dim box = CType(control, Telerik.WinControls.UI.RadToggleButton)
+                        form.BeginInvoke(New Action(Sub() box.ToggleState = Telerik.WinControls.Enumerations.ToggleState.Off))
+                    Case "state"
+                        noted.Add(s(2) & ": " & CType(control, Telerik.WinControls.UI.RadToggleButton).ToggleState.ToString())
+                    Case "stop"
+                        Dim backEnd = Process.GetProcessById(CInt(AppDomain.CurrentDomain.GetData("BackEnd")))
+                        backEnd.Kill()
+                        backEnd.WaitForExit()
                     Case "page"
                         Dim view = CType(control, Telerik.WinControls.UI.RadPageView)
                         view.SelectedPage = view.Pages.First(Function(p) p.Name = s(3))
