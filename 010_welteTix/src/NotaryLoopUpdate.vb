@@ -44,6 +44,7 @@ Public Class NotaryLoopUpdate
                 Me.GetOrderRequestContent()
                 Me.LoadNotaryAddress()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End Using
     End Sub

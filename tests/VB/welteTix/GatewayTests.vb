@@ -249,6 +249,13 @@ Public Class GatewayTests
                 Return String.Join(",", asked) & "|" & CStr(firms.SelectedValue)
             End Using
         End Function
+
+        ''' <summary>A NotaryLoop order's update form opened when its saved documents can't be had: how many messages it showed.</summary>
+        Public Function NotaryLoopUpdateWithoutSavedDocuments() As String
+            Using form As New NotaryLoopUpdate With {.args = Args, .creds = ann, .docsInCloud = True, .clientId = 1, .ccMasterId = 1, .orderID = "1", .Command = "Update"}
+                Return CStr(PartnerFormHost.Answering(form, Sub() form.Show()).Count)
+            End Using
+        End Function
     End Class
 
     Private Shared Function InBackEnd(port As Integer, job As Func(Of GatewayJob, String), Optional startBackEnd As Boolean = True) As String
@@ -294,6 +301,12 @@ Public Class GatewayTests
     Public Sub JalsaLorTitleSearchOpensOnTheFilesStreetAndNeedByDate()
         Assert.Equal("Services Gateway - Title Search (JALROVIO) - CC-1001|12|Oak Lane|Springfield|ann@example.com|05/17/2026",
                      InBackEnd(5286, Function(job) job.JalsaLorTitleSearch()))
+    End Sub
+
+    <Fact>
+    Public Sub NotaryLoopUpdateSaysSoWhenItsSavedDocumentsCannotBeLoaded()
+        ' No back end listens on the port: the cloud documents' lookup fails, and the form says so once.
+        Assert.Equal("1", InBackEnd(6915, Function(job) job.NotaryLoopUpdateWithoutSavedDocuments(), False))
     End Sub
 
     <Fact>
