@@ -86,11 +86,11 @@ Public Class TrackActDAL
 	End Sub
 
 	''' <summary>
-	''' Returns every non-deleted activity for fileNo. dataPath here is only passed to the track and
-	''' operator lookups.
+	''' Returns every non-deleted activity for fileNo, or an empty list when the table cannot be
+	''' opened. dataPath here is only passed to the track and operator lookups.
 	''' </summary>
 	Public Function Get_Field_Values(dataPath As String, fileNo As String) As List(Of TRACKACT)
-		OpenDatabase()
+		If Not OpenDatabase() Then Return New List(Of TRACKACT)
 
 		Dim traks As New List(Of TRACKACT)
 		Try
@@ -185,10 +185,10 @@ NextTrack:
 	End Function
 	''' <summary>
 	''' Returns open activities. Eight spaces is the key of a blank dBase date, so only records with
-	''' no completion date match.
+	''' no completion date match. The list is empty when the table cannot be opened.
 	''' </summary>
 	Public Function Get_Field_Values_Open(dataPath As String) As List(Of TRACKACT)
-		OpenDatabase()
+		If Not OpenDatabase() Then Return New List(Of TRACKACT)
 
 		Dim traks As New List(Of TRACKACT)
 		Try
