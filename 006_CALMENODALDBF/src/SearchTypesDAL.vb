@@ -46,8 +46,7 @@ Public Class SearchTypesDAL
     Private Function Get_Field_Values() As CALMENO.DAL.EDMX.SEARCHTYPE
         Get_Field_Values = Initialize_Field_Values()
         Try
-            ' The field is read as an integer and stored as text, so 3 becomes "3".
-            Get_Field_Values.SEARCHTYPE1 = CStr(_dbEngine.GetFieldValue_Integer(_searchType))
+            Get_Field_Values.SEARCHTYPE1 = _dbEngine.GetFieldValue_String(_searchType)
         Catch ex As Exception
             Throw
         End Try

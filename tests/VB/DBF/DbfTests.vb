@@ -363,4 +363,12 @@ Public Class DbfTests
         Assert.True(dal.AddRecord(New List(Of JOINING) From {New JOINING With {.JOINING1 = "and"}, New JOINING With {.JOINING1 = "or"}}))
         Assert.Equal({"and", "or"}, dal.GetRecord().Select(Function(j) j.JOINING1.Trim()))
     End Sub
+
+    <Fact>
+    Public Sub SearchTypesAreReadBackByTheirNames()
+        Dim dal As New SearchTypesDAL(dataPath, engine)
+        Assert.True(dal.AddRecord(New List(Of SEARCHTYPE) From {New SEARCHTYPE With {.SEARCHTYPE1 = "Title"}, New SEARCHTYPE With {.SEARCHTYPE1 = "Update"}}))
+        Assert.Equal({"Title", "Update"}, dal.GetRecord().Select(Function(t) t.SEARCHTYPE1))
+        Assert.Equal("Update", dal.GetRecord("update").SEARCHTYPE1)
+    End Sub
 End Class
