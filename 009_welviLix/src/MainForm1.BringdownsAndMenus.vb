@@ -108,9 +108,12 @@ Partial Public Class MainForm1
     End Sub
 
     Private Sub uxBringdownRefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles uxBringdownRefresh.Click
-        bringdownWaitingBar.Visible = True
-        bringdownWaitingBar.StartWaiting()
-        BringdownsThread.RunWorkerAsync()
+        ' A click while the bring-downs still load does nothing; that load refreshes the list.
+        If Not BringdownsThread.IsBusy Then
+            bringdownWaitingBar.Visible = True
+            bringdownWaitingBar.StartWaiting()
+            BringdownsThread.RunWorkerAsync()
+        End If
     End Sub
 
     Private Sub rgBringDowns_RowFormatting(ByVal sender As Object, ByVal e As RowFormattingEventArgs) Handles rgBringDowns.RowFormatting

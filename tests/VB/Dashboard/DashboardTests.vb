@@ -316,6 +316,19 @@ Public Class DashboardTests
     End Sub
 
     <Fact>
+    Public Sub RefreshingTheBringDownsWhileTheyLoadLetsThatLoadFinish()
+        Using main As New welviLix.MainForm1
+            Dim loading As New Threading.ManualResetEventSlim
+            Dim worker As New BackgroundWorker
+            AddHandler worker.DoWork, Sub() loading.Wait()
+            SetMember(main, "_BringdownsThread", worker)
+            worker.RunWorkerAsync()
+            Invoke(main, "uxBringdownRefresh_Click", main, EventArgs.Empty)
+            loading.Set()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AFailedAreaLoadLeavesTheAssignmentDialogOpenAndEmpty()
         Using dialog As New welviLix.WorkflowAdminEdit
             Dim failed As New RunWorkerCompletedEventArgs(Nothing, New Newtonsoft.Json.JsonReaderException("Unexpected character encountered while parsing value: <."), False)
