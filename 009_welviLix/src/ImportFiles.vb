@@ -336,8 +336,10 @@ Public Class ImportFiles
 
     Private Sub _importThread_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles _importThread.RunWorkerCompleted
         ' The user sees errorstr, not e.Result. Early exits that skip setting e.Result still show
-        ' whatever errorstr holds, such as ReadXlsx's exception text.
+        ' whatever errorstr holds, such as ReadXlsx's exception text. A row that threw ends the
+        ' run, and its error follows the rows done before it.
         txtMessage.Text = errorstr.ToString
+        If e.Error IsNot Nothing Then txtMessage.Text &= Environment.NewLine & "Error - Import stopped. " & e.Error.Message
         btnimport.Enabled = True
         rwbImporting.StopWaiting()
         rwbImporting.Visible = False

@@ -90,6 +90,27 @@ Public Class DashboardTests
     End Sub
 
     <Fact>
+    Public Sub AnImportStoppedByARowSaysSoUnderWhatItDid()
+        Dim header = Enumerable.Range(0, 18).Select(Function(i) "C" & i).ToArray()
+        Dim file = Workbook(header, {"", "", "", "", "", "", "no number"}, {"IMP-2", "call us"})
+        Using frm As New welviLix.ImportFiles With {.dbEngine = engine, .formType = welviLix.ImportFileType.Files}
+            frm.args(2) = dataPath
+            frm.Show()
+            CType(Member(frm, "OpenFileDialog1"), OpenFileDialog).FileName = file
+            Dim import = CType(Member(frm, "btnimport"), Telerik.WinControls.UI.RadButton)
+            import.PerformClick()
+            Dim deadline = Now.AddSeconds(30)
+            Do Until import.Enabled OrElse Now > deadline
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            Loop
+            Dim shown = CType(Member(frm, "txtMessage"), Control).Text
+            Assert.Contains("File Number is blank.Row- 1", shown)
+            Assert.Contains("Import stopped", shown)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ImportLeavesTheWorkbookClosedWhetherItReadsOrNot()
         Dim good = Workbook({"C0"}, {""})
         Dim bad = Path.Combine(company, "bad.xlsx")
