@@ -61,7 +61,7 @@ Public Class Maintenance
         With RadGridView1
             ' Refresh is deferred until the block ends, so these settings apply in one pass.
             Using (.DeferRefresh())
-                .SelectionMode = GridViewSelectionMode.CellSelect
+                .SelectionMode = GridViewSelectionMode.FullRowSelect
                 .EnableHotTracking = False
                 .EnableCustomFiltering = True
                 .EnableFiltering = True

@@ -774,7 +774,8 @@ namespace Telerik.WinControls.UI
                 int col = dgv.CurrentCell?.ColumnIndex ?? FirstVisibleColumn();
                 if (dgv.CurrentCell == null || dgv.CurrentCell.RowIndex != i) SetDgvCurrent(i, col < 0 ? FirstVisibleColumn() : col);
             }
-            if (row != null && !(row is GridViewNewRowInfo))
+            // In cell selection mode the cell is selected, not its row: SelectedRows stays empty.
+            if (row != null && !(row is GridViewNewRowInfo) && dgv.SelectionMode != DataGridViewSelectionMode.CellSelect)
             {
                 bool was = syncing;
                 syncing = true;
@@ -1355,8 +1356,7 @@ namespace Telerik.WinControls.UI
                 {
                     var d = display[i];
                     if (d.Kind != Kind.Data) continue;
-                    bool selected = dgv.Rows.GetRowState(i).HasFlag(DataGridViewElementStates.Selected) ||
-                                    (dgv.SelectionMode == DataGridViewSelectionMode.CellSelect && dgv.CurrentCell?.RowIndex == i);
+                    bool selected = dgv.Rows.GetRowState(i).HasFlag(DataGridViewElementStates.Selected);
                     if (d.Row.IsSelected != selected) { d.Row.IsSelected = selected; changed = true; rowElements.Remove(i); }
                 }
             }

@@ -161,6 +161,22 @@ Public Class TimeKeeperTests
     End Sub
 
     <Fact>
+    Public Sub AnEntrySelectedInTheGridFillsTheFormAndDeleteRemovesIt()
+        Assert.True(New TsDataDAL(dataPath, engine).AddRecord(Entry("F-2", 7, 1, "03/02/2026", 615, 135)))
+        SetUpMain()
+        Using edit As New Maintenance()
+            edit.Show()
+            Member(edit, "RadDropDownList1").Text = "F-2"
+            ' Listing the file's entries selects the first one.
+            edit.GetFileActivities()
+            Assert.Equal({"Ann", "Search"}, {Member(edit, "uxOperatorsDropDown").Text, Member(edit, "uxActivitiesDropDown").Text})
+            Run(edit, "uxDeleteRecordButton_Click")
+            Assert.Empty(New TsDataDAL(dataPath, engine).GetRecord("F-2"))
+            Assert.Equal(0, CType(Member(edit, "RadGridView1"), Telerik.WinControls.UI.RadGridView).RowCount)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AfterAddTheEmptyPickersTakeTypingAPickedDayOrTheUpDownButtons()
         SetUpMain()
         Using edit As New Maintenance()
