@@ -1,7 +1,7 @@
 // Stands in for Telerik UI for WinForms: the drop-down list item of a command bar strip. The strip
 // shows it through a real RadDropDownList (a ComboBox); its items, selection and events are that
-// list's, raised again with this item as sender. Typed text goes through TextChanging, which can
-// refuse it.
+// list's, raised again with this item as sender (SelectedIndexChanged and KeyPress with the list's
+// element, which their handlers read). Typed text goes through TextChanging, which can refuse it.
 using System;
 using System.ComponentModel;
 using System.Windows.Forms;
@@ -15,11 +15,11 @@ namespace Telerik.WinControls.UI
 
         public CommandBarDropDownList()
         {
-            box.SelectedIndexChanged += (s, e) => SelectedIndexChanged?.Invoke(this, e);
+            box.SelectedIndexChanged += (s, e) => SelectedIndexChanged?.Invoke(box.DropDownListElement, e);
             box.SelectedValueChanged += (s, e) => SelectedValueChanged?.Invoke(this, e);
             box.PopupOpening += (s, e) => PopupOpening?.Invoke(this, e);
             box.VisualListItemFormatting += (s, e) => VisualItemFormatting?.Invoke(this, e);
-            box.KeyPress += (s, e) => KeyPress?.Invoke(this, e);
+            box.KeyPress += (s, e) => KeyPress?.Invoke(box.DropDownListElement, e);
             box.Click += (s, e) => PerformClick();
             box.TextChanged += (s, e) =>
             {

@@ -526,10 +526,10 @@ Public Class IxmeFenTests
     Public Sub AZoomTypedForTheEnvelopeIsAppliedAndTextThatIsNoNumberIsPassedOver()
         Using form As New frmEnvelopePrinter
             form.Show()
-            Dim zoom = CType(Member(form, "uxDocZoomManual"), Telerik.WinControls.UI.CommandBarDropDownList).DropDownListElement
+            Dim zoom = CType(Member(form, "uxDocZoomManual"), Telerik.WinControls.UI.CommandBarDropDownList)
             For Each typed In {"150", "abc"}
-                zoom.TextBox.Text = typed
-                Invoke(form, "uxDocZoomManual_KeyPress", zoom, New KeyPressEventArgs(ChrW(Keys.Return)))
+                zoom.DropDownListElement.TextBox.Text = typed
+                Invoke(Member(zoom, "box"), "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Return)))
             Next
             Assert.Equal(150, CType(Member(form, "TextControl1"), TXTextControl.TextControl).ZoomFactor)
         End Using
