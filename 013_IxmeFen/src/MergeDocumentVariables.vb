@@ -459,13 +459,15 @@ Partial Public Class MergeDocumentVariables
 
         End Select
 
-        ' to get the order number from the Bsinfo collection from DB (collections starts at "1")
+        ' to get the order number from the Bsinfo collection from DB (collections starts at "1");
+        ' a party that the file lacks (such as B_2 on a file with one buyer) merges empty.
         Dim bsdb = FileInfo.Instance.BSINFO.Where(Function(i) i.BSORDER = collectionIndex AndAlso i.BSFLAG = BuyerSeller).FirstOrDefault
 
         Select Case variable.ToUpper
 
             Case "B_ADDRESS", "S_ADDRESS"
 
+                If bsdb Is Nothing Then Exit Select
                 Address = bsdb.BSSTREET
                 City = bsdb.BSCITY
                 State = bsdb.BSSTATE
@@ -477,6 +479,7 @@ Partial Public Class MergeDocumentVariables
 
             Case "B_CITYSTATEZIP", "S_CITYSTATEZIP", "BUYERCITYSTATEZIP", "SELLERCITYSTATEZIP"
 
+                If bsdb Is Nothing Then Exit Select
                 City = bsdb.BSCITY
                 State = bsdb.BSSTATE
                 sZip = FormatZipCode(bsdb.BSZIP)
@@ -485,6 +488,7 @@ Partial Public Class MergeDocumentVariables
 
             Case "B_SSNTAXIDENCRYPTED", "S_SSNTAXIDENCRYPTED"
 
+                If bsdb Is Nothing Then Exit Select
                 clearAnswer = True
                 sAnswer = FormatTaxId(bsdb.BSSSNTAXID, bsdb.BSTYPE)
                 ' Masks the first six characters with X but keeps hyphens (code 45), so

@@ -541,10 +541,10 @@ Public Class IxmeFenTests
         FileInfo.Instance.BSINFO = New List(Of CALMENO.DAL.EDMX.BSINFO) From {
             New CALMENO.DAL.EDMX.BSINFO With {.BSFLAG = "B", .BSORDER = 1, .BSNAME = "Ann Buyer", .BSCITY = "Newark", .BSSTATE = "NJ", .BSZIP = "07102"}}
         Using document As New TXTextControl.TextControl
-            ' No buyer was picked from the list yet: its address is empty.
-            document.Text = "[CustomerName]|[B_ADDRESS]|[BuyerPickedFromList-Address]"
+            ' No buyer was picked from the list yet: its address is empty; the file has no second buyer.
+            document.Text = "[CustomerName]|[B_ADDRESS]|[BuyerPickedFromList-Address]|[B_2_ADDRESS]"
             Call New MergeDocumentVariables().gv(document, Nothing, False, "Letter", 0)
-            Assert.Equal("Acme Title|Newark, NJ  07102|", document.Text)
+            Assert.Equal("Acme Title|Newark, NJ  07102||", document.Text)
         End Using
     End Sub
 
