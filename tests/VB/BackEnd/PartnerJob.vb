@@ -23,6 +23,10 @@ Public Class PartnerJob
     ''' used once here and the domain's configuration put back, as a program's own domain keeps it.
     ''' </summary>
     Public Sub New()
+        KeepDomainConfig()
+    End Sub
+
+    Public Shared Sub KeepDomainConfig()
         Dim configSystem = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)
         Dim own = configSystem.GetValue(Nothing)
         System.Web.HttpUtility.UrlEncode("a b")

@@ -17,10 +17,7 @@ Public Class CplJacketFormsTests
 
         ''' <summary>Mono's System.Web, first used in this domain (CATIC's form encodes with it), keeps the domain's config, as in PartnerJob.</summary>
         Public Sub New()
-            Dim configSystem = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)
-            Dim own = configSystem.GetValue(Nothing)
-            System.Web.HttpUtility.UrlEncode("a b")
-            configSystem.SetValue(Nothing, own)
+            PartnerJob.KeepDomainConfig()
         End Sub
 
         Private Shared Function Member(Of T)(form As System.Windows.Forms.Form, name As String) As T

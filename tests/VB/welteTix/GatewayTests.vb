@@ -314,14 +314,20 @@ Public Class GatewayTests
         Assert.Equal("", InBackEnd(6887, Function(job) job.JalsaLorBackTitleOpenedWhileFirmsLoad()))
     End Sub
 
+    ''' <summary>JALROVIO's credentials, two firms and an office in the host's store; the gateway job opened on its company.</summary>
+    Private Shared Function JalrovioFirms(host As PartnerFormHost) As GatewayJob
+        host.Put("collabcredentials", "1", "{""ClientID"": 1, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""JALROVIO"", ""CollabUserName"": ""ann-j"", ""CollabPassword"": ""pw""}")
+        host.Put("partnerlists", "firms", "{""Partner"": ""JALROVIO"", ""List"": ""Firms"", ""Items"": {""FL"": {""10"": ""Bay Title"", ""20"": ""Gulf Title""}}}")
+        host.Put("partnerlists", "offices", "{""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": {""FL"": {""offices"": {""101"": ""Tampa""}, ""underWriters"": {""FNT"": ""Fidelity National""}}}}")
+        Dim job = host.Job(Of GatewayJob)()
+        job.Open(host.Company.TrimEnd("/"c) & "\")
+        Return job
+    End Function
+
     <Fact>
     Public Sub JalsaLorFirmPickedWhileTheOfficesLoadLoadsItsOfficesOnceThatLoadEnds()
         Using host As New PartnerFormHost(7657)
-            host.Put("collabcredentials", "1", "{""ClientID"": 1, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""JALROVIO"", ""CollabUserName"": ""ann-j"", ""CollabPassword"": ""pw""}")
-            host.Put("partnerlists", "firms", "{""Partner"": ""JALROVIO"", ""List"": ""Firms"", ""Items"": {""FL"": {""10"": ""Bay Title"", ""20"": ""Gulf Title""}}}")
-            host.Put("partnerlists", "offices", "{""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": {""FL"": {""offices"": {""101"": ""Tampa""}, ""underWriters"": {""FNT"": ""Fidelity National""}}}}")
-            Dim job = host.Job(Of GatewayJob)()
-            job.Open(host.Company.TrimEnd("/"c) & "\")
+            Dim job = JalrovioFirms(host)
             Assert.Equal("|2|True", job.JalsaLorFirmPickedWhileOfficesLoad())
         End Using
     End Sub
@@ -329,11 +335,7 @@ Public Class GatewayTests
     <Fact>
     Public Sub JalsaLorBackTitleFirmPickedLoadsThatFirmsOffices()
         Using host As New PartnerFormHost(7658)
-            host.Put("collabcredentials", "1", "{""ClientID"": 1, ""UserID"": ""ann@example.com"", ""CollabAgentName"": ""JALROVIO"", ""CollabUserName"": ""ann-j"", ""CollabPassword"": ""pw""}")
-            host.Put("partnerlists", "firms", "{""Partner"": ""JALROVIO"", ""List"": ""Firms"", ""Items"": {""FL"": {""10"": ""Bay Title"", ""20"": ""Gulf Title""}}}")
-            host.Put("partnerlists", "offices", "{""Partner"": ""JALROVIO"", ""List"": ""Offices"", ""Items"": {""FL"": {""offices"": {""101"": ""Tampa""}, ""underWriters"": {""FNT"": ""Fidelity National""}}}}")
-            Dim job = host.Job(Of GatewayJob)()
-            job.Open(host.Company.TrimEnd("/"c) & "\")
+            Dim job = JalrovioFirms(host)
             ' The title search tab keeps its firm, 10.
             Assert.Equal("20|20", job.JalsaLorBackTitleFirmPicked())
         End Using
