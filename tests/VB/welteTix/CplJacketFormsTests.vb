@@ -448,7 +448,8 @@ Public Class CplJacketFormsTests
             AddFile(host, "FJ-1")
             host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""PolicyJacket"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""CATIC"", ""PolicyNumber"": ""CJ-1"", ""PolicyId"": ""9""}")
             Assert.Equal({"Failed to Void"}, host.Job(Of FormsJob)().OrderClicks(host.DataPath, "CATIC", "jackets", "CJ-1/Void"))
-            Assert.True(api.Received.ContainsKey("Client/CPLJacket/CATIC/VoidCATICJacket"))
+            ' The notes typed with the reason are the void's comment.
+            Assert.Contains("&voidComment=Issued+in+error&", api.Received("Client/CPLJacket/CATIC/VoidCATICJacket"))
         End Using
     End Sub
 
@@ -458,16 +459,6 @@ Public Class CplJacketFormsTests
             AddFile(host, "FJ-1")
             host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""CPL"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""CATIC"", ""PolicyNumber"": ""CL-1"", ""PolicyId"": ""5"", ""PolicyType"": ""3""}")
             Assert.Equal({"Failed to Revise", "Failed to Resubmit"}, host.Job(Of FormsJob)().OrderClicks(host.DataPath, "CATIC", "CL-1/Revise", "CL-1/Resubmit"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub ACaticJacketVoidSendsTheNotesTypedWithTheReason()
-        Using api As New PartnerAnswers(5258, New Dictionary(Of String, String) From {{"Client/CPLJacket/CATIC/VoidCATICJacket", "{}"}}), host As New PartnerFormHost(5257, api.Address)
-            AddFile(host, "FJ-1")
-            host.Put("cpljackets", "1", "{""Id"": 1, ""CPLorJacket"": ""PolicyJacket"", ""CCMasterID"": 1, ""ClientID"": 1, ""UnderWriter"": ""CATIC"", ""PolicyNumber"": ""CJ-1"", ""PolicyId"": ""9""}")
-            host.Job(Of FormsJob)().OrderClicks(host.DataPath, "CATIC", "jackets", "CJ-1/Void")
-            Assert.Contains("&voidComment=Issued+in+error&", api.Received("Client/CPLJacket/CATIC/VoidCATICJacket"))
         End Using
     End Sub
 
